@@ -1,0 +1,169 @@
+Imports System.ServiceProcess
+
+''' <summary>
+''' サービス関連のクラス
+''' </summary>
+''' <remarks></remarks>
+Public Class ServiceUtil
+
+    ''' <summary>
+    ''' BackupUtilサービス開始用
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub BackupServiceProcessStart()
+
+        Try
+            ' Any failure here, such as an unknown service name or missing rights, is only
+            ' logged. The caller gets no result and carries on.
+            Dim sc As New ServiceController("BackupUtil Service")
+
+            ' A service that is already running is not started again, and the wait then
+            ' returns at once. No timeout is given, so the wait returns only once the service
+            ' reports Running.
+            If sc.Status <> ServiceControllerStatus.Running Then
+                'サービスの開始
+                sc.Start()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Running)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("バックアップサービスの開始は失敗しています。")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' BackupUtilサービス停止用
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub BackupServiceProcessStop()
+
+        Try
+            Dim sc As New ServiceController("BackupUtil Service")
+
+            ' Mirrors the start method: stop only when the service is not already stopped,
+            ' then wait with no timeout until it reports Stopped.
+            If sc.Status <> ServiceControllerStatus.Stopped Then
+                sc.Stop()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("バックアップサービスの停止は失敗しています。")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' ゆりかご顧問先自動連携用サービス開始
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub YurikagoServiceProcessStart()
+
+        Try
+            ' Same pattern as the BackupUtil start, for ePAPYurikagoService. Failures are only
+            ' logged.
+            Dim sc As New ServiceController("ePAPYurikagoService")
+
+            If sc.Status <> ServiceControllerStatus.Running Then
+
+                'サービスの開始
+                sc.Start()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Running)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("ゆりかご顧問先自動連携用サービスの開始は失敗しています。")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' ゆりかご顧問先自動連携用サービス停止
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub YurikagoServiceProcessStop()
+
+        Try
+            ' Same pattern as the BackupUtil stop, for ePAPYurikagoService.
+            Dim sc As New ServiceController("ePAPYurikagoService")
+
+            If sc.Status <> ServiceControllerStatus.Stopped Then
+                sc.Stop()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("ゆりかご顧問先自動連携用サービスの停止は失敗しています。")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' アップデートサービス開始
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub UpdateServiceProcessStart()
+        Try
+            ' Same pattern as the BackupUtil start, for ePAPUpdateService. Failures are only
+            ' logged.
+            Dim sc As New ServiceController("ePAPUpdateService")
+
+            If sc.Status <> ServiceControllerStatus.Running Then
+                'サービスの開始
+                sc.Start()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Running)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("ePAPアップデートサービスの開始は失敗しています。")
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' アップデートサービス停止
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Sub UpdateServiceProcessStop()
+
+        Try
+            ' Same pattern as the BackupUtil stop, for ePAPUpdateService.
+            Dim sc As New ServiceController("ePAPUpdateService")
+
+            If sc.Status <> ServiceControllerStatus.Stopped Then
+                sc.Stop()
+            End If
+
+            '指定した状態になるまで待機
+            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+
+            sc.Dispose()
+
+        Catch ex As Exception
+            UpdateUtil.LogOut("ePAPアップデートサービスの停止は失敗しています。")
+        End Try
+
+    End Sub
+
+End Class

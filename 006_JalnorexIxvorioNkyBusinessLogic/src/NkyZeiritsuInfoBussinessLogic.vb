@@ -1,0 +1,33 @@
+Imports Jalnorex.Ixvorio.Framework.BusinessLogic
+Imports Jalnorex.Ixvorio.Framework.DataAccess
+Imports Jalnorex.Ixvorio.Framework.Library
+Imports Jalnorex.Ixvorio.Framework.Data
+''' <summary>税率情報用ロジックです。</summary>
+<Jalnorex.Ixvorio.Framework.Library.Attribute.ClassVersionAttribute("1.0.0")> _
+Public Class NkyZeiritsuInfoBussinessLogic
+    Inherits BusinessLogicBase
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    ''' <summary>
+    ''' Returns the tax-rate table for the context unchanged.
+    ''' </summary>
+    Public Function GetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData) As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData
+        Dim dac As New Jalnorex.Ixvorio.Nky.DataAccess.NkyZeiritsuInfoResultDac
+
+        Dim dt As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData = dac.SelectData(userContext)
+
+        Return dt
+    End Function
+
+    Public Sub SetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData, resultData As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData)
+        Dim dac As New Jalnorex.Ixvorio.Nky.DataAccess.NkyZeiritsuInfoResultDac
+
+        ' The delete and the insert both run inside the data-access call. This layer adds no
+        ' transaction or validation of its own.
+        dac.DeleteInsertData(userContext, resultData)
+    End Sub
+
+End Class

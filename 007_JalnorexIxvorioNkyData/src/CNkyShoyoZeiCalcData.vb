@@ -1,0 +1,6 @@
+Imports Jalnorex.Ixvorio.Framework
+
+Partial Class CNkyShoyoZeiCalcData
+
+
+End Class

@@ -1,0 +1,9 @@
+Partial Public Class NkyCommonTodofukenData
+    Inherits DataSet
+
+    ''' <summary>
+    ''' データセットの識別名
+    ''' </summary>
+    Public Const TypeDataSetId As String = "NkyCommonTodofukenData"
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class NkyKyuyoGensenTokureiKisoData
+    Partial Class M_NkyKyuyoGensenTokureiKisoDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class NkyRodoHokenSanteiData
+End Class

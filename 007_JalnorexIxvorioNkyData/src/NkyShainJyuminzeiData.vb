@@ -1,0 +1,2 @@
+Partial Class NkyShainJyuminzeiData
+End Class

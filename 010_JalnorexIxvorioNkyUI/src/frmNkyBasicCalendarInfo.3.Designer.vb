@@ -1,0 +1,51 @@
+Partial Class frmNkyBasicCalendarInfo
+    Inherits Jalnorex.Ixvorio.Nky.UI.frmNkyTreePageBase
+
+    Friend WithEvents lblDay16 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay15 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay14 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay13 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay12 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay11 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay10 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay9 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay8 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay7 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay6 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay5 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay4 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay3 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblColon5 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblDay18 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblTime2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblTime1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblKyuyoShikyubi7 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents btnCalendar1 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar2 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar3 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar11 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar10 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar9 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar8 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar7 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar6 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar5 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar4 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar12 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar17 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar16 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar15 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar14 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents btnCalendar13 As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor
+    Friend WithEvents JalnorexGroupBox1 As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents JalnorexRadioButton1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optJikanKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optJikanKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents linCalenderBottom As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linCalenderTop As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linCalenderRight As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linCalenderLeft As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents dgdCalender As GrapeCity.Win.ElTabelle.WorkBook
+End Class

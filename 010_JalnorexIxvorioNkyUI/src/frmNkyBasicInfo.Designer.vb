@@ -1,0 +1,49 @@
+Partial Public Class frmNkyBasicInfo
+    Inherits frmNkyTreePageBase
+
+    Friend WithEvents JalnorexLine3 As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents JalnorexLine4 As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents gpbSikyuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents dgdSikyu As GrapeCity.Win.ElTabelle.WorkBook
+    Friend WithEvents lblJikanKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbShainKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents cboKyuyoShiharaiKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexComboEditor
+    Friend WithEvents shtSikyu As Jalnorex.Ixvorio.Framework.UI.JalnorexSheetEx
+    Friend WithEvents grbShoyo As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents txtShoyoKiteiKaisu As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtShoyoKikanTsukisu As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents lblShoyoKiteiKaisu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblShoyoKikanTsukisu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblKaisu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblTsukisu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents JalnorexLabel1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents JalnorexLabel2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents optShikyuHasuShori2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optShikyuHasuShori3 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents grbShoyoKaisuInfo As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents lblShoyoKaisuInfo As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbJyuminChoshuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents optJyuminChoshuKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optJyuminChoshuKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents lblColon7 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents pnlMeisaiKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+    Friend WithEvents lblMeisaiKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents optMeisaiKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMeisaiKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents lblShoyoShahoChoshu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents cboShoyoShahoChoshuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexComboEditor
+    Friend WithEvents lblColon8 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents cboShainHyojiJunKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexComboEditor
+    Friend WithEvents pnlJikanKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+    Friend WithEvents lblColon4 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbHokenKakudaiKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents chkTokuteiTekiyoJigyosho As Jalnorex.Ixvorio.Framework.UI.JalnorexCheckEditor
+    Friend WithEvents lblShikyuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents pnlJuminzeiNouhuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+    Friend WithEvents lblJuminzeiNouhuKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents optJuminzeiNouhuKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optJuminzeiNouhuKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents lblJuminzeiNouhuKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents JalnorexLabel4 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblShainjunKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+End Class

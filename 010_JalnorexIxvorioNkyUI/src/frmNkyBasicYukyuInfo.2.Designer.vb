@@ -1,0 +1,4 @@
+Partial Class frmNkyBasicYukyuInfo
+    Inherits frmNkyTreePageBase
+
+End Class

@@ -1,0 +1,270 @@
+<Global.Jalnorex.Ixvorio.Framework.Library.Attribute.ClassVersionAttribute("11.3.0")> _
+Partial Class frmNkyHokenRireki
+    Inherits Jalnorex.Ixvorio.Framework.UI.FormBase
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    Friend WithEvents lblMainTitle As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents btnClose As Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+    Friend WithEvents linKomokuRight As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linKomokuLeft As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linKomokuBottom As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents linKomokuTop As Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+    Friend WithEvents gpbRirekiTsuika As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents txtTekiyoKaishibi As Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor2
+    Friend WithEvents lblColon As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblTekiyoKaishibi As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbRirekiSansho As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents dgdRireki As GrapeCity.Win.ElTabelle.WorkBook
+    Friend WithEvents btnAdd As Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+    Friend WithEvents btnRirekiAdd As Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+    Friend WithEvents shtRireki As Jalnorex.Ixvorio.Framework.UI.JalnorexSheetEx
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim sheetToolTipDataCollection8 As Jalnorex.Ixvorio.Framework.Data.SheetToolTipDataCollection = New Jalnorex.Ixvorio.Framework.Data.SheetToolTipDataCollection
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmNkyHokenRireki))
+        Me.lblMainTitle = New Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+        Me.gpbRirekiTsuika = New Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+        Me.txtTekiyoKaishibi = New Jalnorex.Ixvorio.Framework.UI.JalnorexDateTimeEditor2
+        Me.lblColon = New Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+        Me.lblTekiyoKaishibi = New Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+        Me.btnAdd = New Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+        Me.btnClose = New Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+        Me.gpbRirekiSansho = New Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+        Me.linKomokuRight = New Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+        Me.linKomokuLeft = New Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+        Me.linKomokuBottom = New Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+        Me.linKomokuTop = New Jalnorex.Ixvorio.Framework.UI.JalnorexLine
+        Me.dgdRireki = New GrapeCity.Win.ElTabelle.WorkBook
+        Me.shtRireki = New Jalnorex.Ixvorio.Framework.UI.JalnorexSheetEx
+        Me.btnRirekiAdd = New Jalnorex.Ixvorio.Framework.UI.JalnorexButton
+        CType(Me.gpbRirekiTsuika, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.gpbRirekiTsuika.SuspendLayout()
+        CType(Me.gpbRirekiSansho, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.gpbRirekiSansho.SuspendLayout()
+        Me.dgdRireki.SuspendLayout()
+        CType(Me.shtRireki, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblMainTitle
+        '
+        appearance18.TextVAlignAsString = "Middle"
+        Me.lblMainTitle.Appearance = appearance18
+        Me.lblMainTitle.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblMainTitle.Location = New System.Drawing.Point(16, 16)
+        Me.lblMainTitle.Name = "lblMainTitle"
+        Me.lblMainTitle.Size = New System.Drawing.Size(104, 24)
+        Me.lblMainTitle.TabIndex = 1721
+        Me.lblMainTitle.Text = "保険履歴情報"
+        '
+        'gpbRirekiTsuika
+        '
+        Me.gpbRirekiTsuika.Controls.Add(Me.txtTekiyoKaishibi)
+        Me.gpbRirekiTsuika.Controls.Add(Me.lblColon)
+        Me.gpbRirekiTsuika.Controls.Add(Me.lblTekiyoKaishibi)
+        Me.gpbRirekiTsuika.Controls.Add(Me.btnAdd)
+        Me.gpbRirekiTsuika.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        appearance2.ForeColor = System.Drawing.Color.Blue
+        Me.gpbRirekiTsuika.HeaderAppearance = appearance2
+        Me.gpbRirekiTsuika.Location = New System.Drawing.Point(16, 384)
+        Me.gpbRirekiTsuika.Name = "gpbRirekiTsuika"
+        Me.gpbRirekiTsuika.Size = New System.Drawing.Size(536, 64)
+        Me.gpbRirekiTsuika.TabIndex = 2
+        Me.gpbRirekiTsuika.Text = "履歴追加"
+        '
+        'txtTekiyoKaishibi
+        '
+        Me.txtTekiyoKaishibi.Day = 0
+        Me.txtTekiyoKaishibi.DefaultValue = New Date(CType(0, Long))
+        Me.txtTekiyoKaishibi.Era = ""
+        Me.txtTekiyoKaishibi.EraNumber = 0
+        Me.txtTekiyoKaishibi.EraRangeDate = New Date(CType(0, Long))
+        Me.txtTekiyoKaishibi.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtTekiyoKaishibi.Location = New System.Drawing.Point(152, 24)
+        Me.txtTekiyoKaishibi.Month = 0
+        Me.txtTekiyoKaishibi.Name = "txtTekiyoKaishibi"
+        Me.txtTekiyoKaishibi.Size = New System.Drawing.Size(192, 24)
+        Me.txtTekiyoKaishibi.TabIndex = 1
+        Me.txtTekiyoKaishibi.Value = New Date(CType(0, Long))
+        Me.txtTekiyoKaishibi.Year = 0
+        '
+        'lblColon
+        '
+        appearance9.TextVAlignAsString = "Middle"
+        Me.lblColon.Appearance = appearance9
+        Me.lblColon.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblColon.JustifyFull = True
+        Me.lblColon.Location = New System.Drawing.Point(128, 24)
+        Me.lblColon.Name = "lblColon"
+        Me.lblColon.Size = New System.Drawing.Size(16, 24)
+        Me.lblColon.TabIndex = 100
+        Me.lblColon.Text = "："
+        '
+        'lblTekiyoKaishibi
+        '
+        appearance6.TextVAlignAsString = "Middle"
+        Me.lblTekiyoKaishibi.Appearance = appearance6
+        Me.lblTekiyoKaishibi.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblTekiyoKaishibi.JustifyFull = True
+        Me.lblTekiyoKaishibi.Location = New System.Drawing.Point(16, 24)
+        Me.lblTekiyoKaishibi.Name = "lblTekiyoKaishibi"
+        Me.lblTekiyoKaishibi.Size = New System.Drawing.Size(104, 24)
+        Me.lblTekiyoKaishibi.TabIndex = 100
+        Me.lblTekiyoKaishibi.Text = "適用開始日"
+        '
+        'btnAdd
+        '
+        Me.btnAdd.BackColorInternal = System.Drawing.SystemColors.ControlLight
+        Me.btnAdd.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btnAdd.Location = New System.Drawing.Point(360, 20)
+        Me.btnAdd.Name = "btnAdd"
+        Me.btnAdd.Size = New System.Drawing.Size(70, 32)
+        Me.btnAdd.TabIndex = 2
+        Me.btnAdd.Text = "追加"
+        Me.btnAdd.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'btnClose
+        '
+        Me.btnClose.BackColorInternal = System.Drawing.SystemColors.ControlLight
+        Me.btnClose.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btnClose.Location = New System.Drawing.Point(480, 456)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(70, 32)
+        Me.btnClose.TabIndex = 3
+        Me.btnClose.Text = "閉じる"
+        Me.btnClose.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'gpbRirekiSansho
+        '
+        Me.gpbRirekiSansho.Controls.Add(Me.linKomokuRight)
+        Me.gpbRirekiSansho.Controls.Add(Me.linKomokuLeft)
+        Me.gpbRirekiSansho.Controls.Add(Me.linKomokuBottom)
+        Me.gpbRirekiSansho.Controls.Add(Me.linKomokuTop)
+        Me.gpbRirekiSansho.Controls.Add(Me.dgdRireki)
+        Me.gpbRirekiSansho.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        appearance12.ForeColor = System.Drawing.Color.Blue
+        Me.gpbRirekiSansho.HeaderAppearance = appearance12
+        Me.gpbRirekiSansho.Location = New System.Drawing.Point(16, 48)
+        Me.gpbRirekiSansho.Name = "gpbRirekiSansho"
+        Me.gpbRirekiSansho.Size = New System.Drawing.Size(536, 328)
+        Me.gpbRirekiSansho.TabIndex = 5
+        Me.gpbRirekiSansho.Text = "履歴参照"
+        '
+        'linKomokuRight
+        '
+        Me.linKomokuRight.LineType = Jalnorex.Ixvorio.Framework.UI.JalnorexLine.LineTypes.VerticalLine
+        Me.linKomokuRight.Location = New System.Drawing.Point(495, 32)
+        Me.linKomokuRight.Name = "linKomokuRight"
+        Me.linKomokuRight.Size = New System.Drawing.Size(1, 275)
+        Me.linKomokuRight.TabIndex = 6
+        Me.linKomokuRight.TabStop = False
+        '
+        'linKomokuLeft
+        '
+        Me.linKomokuLeft.LineType = Jalnorex.Ixvorio.Framework.UI.JalnorexLine.LineTypes.VerticalLine
+        Me.linKomokuLeft.Location = New System.Drawing.Point(16, 32)
+        Me.linKomokuLeft.Name = "linKomokuLeft"
+        Me.linKomokuLeft.Size = New System.Drawing.Size(1, 275)
+        Me.linKomokuLeft.TabIndex = 5
+        Me.linKomokuLeft.TabStop = False
+        '
+        'linKomokuBottom
+        '
+        Me.linKomokuBottom.LineType = Jalnorex.Ixvorio.Framework.UI.JalnorexLine.LineTypes.HorizontalLine
+        Me.linKomokuBottom.Location = New System.Drawing.Point(16, 306)
+        Me.linKomokuBottom.Name = "linKomokuBottom"
+        Me.linKomokuBottom.Size = New System.Drawing.Size(480, 1)
+        Me.linKomokuBottom.TabIndex = 4
+        Me.linKomokuBottom.TabStop = False
+        '
+        'linKomokuTop
+        '
+        Me.linKomokuTop.LineType = Jalnorex.Ixvorio.Framework.UI.JalnorexLine.LineTypes.HorizontalLine
+        Me.linKomokuTop.Location = New System.Drawing.Point(16, 32)
+        Me.linKomokuTop.Name = "linKomokuTop"
+        Me.linKomokuTop.Size = New System.Drawing.Size(480, 1)
+        Me.linKomokuTop.TabIndex = 3
+        Me.linKomokuTop.TabStop = False
+        '
+        'dgdRireki
+        '
+        Me.dgdRireki.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.dgdRireki.Controls.Add(Me.shtRireki)
+        Me.dgdRireki.KeepHighlighted = False
+        Me.dgdRireki.Location = New System.Drawing.Point(16, 32)
+        Me.dgdRireki.Name = "dgdRireki"
+        Me.dgdRireki.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.dgdRireki.ShowTabs = False
+        Me.dgdRireki.Size = New System.Drawing.Size(497, 275)
+        Me.dgdRireki.TabFont = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.dgdRireki.TabIndex = 2
+        '
+        'shtRireki
+        '
+        Me.shtRireki.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.shtRireki.CustomToolTipInfo = sheetToolTipDataCollection8
+        Me.shtRireki.Data = CType(resources.GetObject("shtRireki.Data"), GrapeCity.Win.ElTabelle.SheetData)
+        Me.shtRireki.HelpKind = Jalnorex.Ixvorio.Framework.Data.FwkConst.SheetHelpKind.ToolTip
+        Me.shtRireki.HoldBackColor = System.Drawing.Color.Empty
+        Me.shtRireki.HoldForeColor = System.Drawing.Color.Empty
+        Me.shtRireki.Location = New System.Drawing.Point(0, 0)
+        Me.shtRireki.Name = "shtRireki"
+        Me.shtRireki.Size = New System.Drawing.Size(480, 275)
+        Me.shtRireki.TabIndex = 2
+        Me.shtRireki.ToolTipDisplayPositionLowerRate = New Decimal(New Integer() {0, 0, 0, 0})
+        '
+        'btnRirekiAdd
+        '
+        Me.btnRirekiAdd.BackColorInternal = System.Drawing.SystemColors.ControlLight
+        Me.btnRirekiAdd.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btnRirekiAdd.Location = New System.Drawing.Point(125, 18)
+        Me.btnRirekiAdd.Name = "btnRirekiAdd"
+        Me.btnRirekiAdd.Size = New System.Drawing.Size(245, 32)
+        Me.btnRirekiAdd.TabIndex = 4
+        Me.btnRirekiAdd.Text = "協会けんぽ最新健康保険料率履歴追加"
+        Me.btnRirekiAdd.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'frmNkyHokenRireki
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
+        Me.AutoScroll = False
+        Me.ClientSize = New System.Drawing.Size(584, 496)
+        Me.Controls.Add(Me.btnRirekiAdd)
+        Me.Controls.Add(Me.gpbRirekiSansho)
+        Me.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.gpbRirekiTsuika)
+        Me.Controls.Add(Me.lblMainTitle)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmNkyHokenRireki"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "保険履歴情報"
+        CType(Me.gpbRirekiTsuika, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.gpbRirekiTsuika.ResumeLayout(False)
+        CType(Me.gpbRirekiSansho, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.gpbRirekiSansho.ResumeLayout(False)
+        Me.dgdRireki.ResumeLayout(False)
+        CType(Me.shtRireki, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmNkyKyuyoMeisaiInput
+    Inherits Jalnorex.Ixvorio.Nky.UI.frmNkyBase
+
+    Friend WithEvents txtKojoName14 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtKojoName13 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtKojoName12 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtKojoName11 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents lblChosei As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents txtChoseiName1 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtChoseiName2 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtKazeiTaishoName As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtKazeiTaishoCode As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtTsukinhiCode As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtHikazeiTaishoCode As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtTsukinhiName As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtHikazeiTaishoName As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtSashihikiShikyuCode As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtSashihikiShikyuName As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents lblShikyuGetsu As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents chkLockFlg As Jalnorex.Ixvorio.Framework.UI.JalnorexCheckEditor
+    Friend WithEvents chkJidoTaishogaiFlg As Jalnorex.Ixvorio.Framework.UI.JalnorexCheckEditor
+    Friend WithEvents lblKoyouKbnIDLabel As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblComment As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblInputKbnLabel As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblShainName As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblBukaName As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblKoyouKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblInputKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbSashihikiShikyu As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+    Friend WithEvents gpbChosei As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+    Friend WithEvents lbl1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents txtShainCode As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents lblShainCode As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbShainCode As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents optMonth12 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth11 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth10 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth9 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth8 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth7 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth6 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth5 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth4 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth3 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optMonth1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents txtComment As Jalnorex.Ixvorio.Framework.UI.JalnorexMultiLineTextBox
+    Friend WithEvents JalnorexRadioButton1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents lblShikyubiLabel As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblShikyubi As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents txtKintaiCode2 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultTextEditor
+    Friend WithEvents txtKintaiCode12 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultTextEditor
+    Friend WithEvents txtKintaiCode9 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultTextEditor
+    Friend WithEvents txtKintaiCode13 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultTextEditor
+End Class

@@ -1,0 +1,427 @@
+Imports Jalnorex.Ixvorio.Framework.Library
+
+Partial Public Class frmNkyShainShikyuDateInfo
+    Inherits frmNkyBase
+
+    ''' <summary>
+    ''' Methodr : コンポーネントの初期化メソッド
+    ''' </summary>
+    <DebuggerStepThrough()>
+    Private Sub InitializeComponentPart7()
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+
+        CType(Me.txtKyuyoGenzeiGaku11, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku9.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku9.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku9.Enabled = False
+        Me.txtKyuyoGenzeiGaku9.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku9.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku9.Location = New System.Drawing.Point(79, 316)
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku9.Name = "txtKyuyoGenzeiGaku9"
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku9.Size = New System.Drawing.Size(67, 24)
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku9.TabIndex = 7
+        Me.txtKyuyoGenzeiGaku9.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku9, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku12.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku12.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku12.Enabled = False
+        Me.txtKyuyoGenzeiGaku12.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku12.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku12.Location = New System.Drawing.Point(79, 412)
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku12.Name = "txtKyuyoGenzeiGaku12"
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku12.Size = New System.Drawing.Size(67, 24)
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku12.TabIndex = 13
+        Me.txtKyuyoGenzeiGaku12.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku12, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku7.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku7.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku7.Enabled = False
+        Me.txtKyuyoGenzeiGaku7.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku7.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku7.Location = New System.Drawing.Point(78, 252)
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku7.Name = "txtKyuyoGenzeiGaku7"
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku7.Size = New System.Drawing.Size(68, 24)
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku7.TabIndex = 3
+        Me.txtKyuyoGenzeiGaku7.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku7, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku10.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku10.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku10.Enabled = False
+        Me.txtKyuyoGenzeiGaku10.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku10.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku10.Location = New System.Drawing.Point(79, 348)
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku10.Name = "txtKyuyoGenzeiGaku10"
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku10.Size = New System.Drawing.Size(67, 24)
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku10.TabIndex = 9
+        Me.txtKyuyoGenzeiGaku10.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku10, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku8.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku8.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku8.Enabled = False
+        Me.txtKyuyoGenzeiGaku8.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku8.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku8.Location = New System.Drawing.Point(78, 284)
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku8.Name = "txtKyuyoGenzeiGaku8"
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku8.Size = New System.Drawing.Size(68, 24)
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku8.TabIndex = 5
+        Me.txtKyuyoGenzeiGaku8.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku8, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.txtKyuyoGenzeiGaku6.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtKyuyoGenzeiGaku6.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku6.Enabled = False
+        Me.txtKyuyoGenzeiGaku6.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtKyuyoGenzeiGaku6.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+        Me.txtKyuyoGenzeiGaku6.Location = New System.Drawing.Point(78, 221)
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).MaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).MinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtKyuyoGenzeiGaku6.Name = "txtKyuyoGenzeiGaku6"
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(New String() {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"}, New GrapeCity.Win.Input.KeyActions() {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.[Next], GrapeCity.Win.Input.KeyActions.Previous})
+        Me.txtKyuyoGenzeiGaku6.Size = New System.Drawing.Size(68, 24)
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).Spin = New GrapeCity.Win.Input.Spin(0, 1, True, True, GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtKyuyoGenzeiGaku6.TabIndex = 1
+        Me.txtKyuyoGenzeiGaku6.TextVAlign = GrapeCity.Win.Input.AlignVertical.Middle
+        CType(Me.txtKyuyoGenzeiGaku6, GrapeCity.Win.Input.Number).Value = Nothing
+        Me.JalnorexLine10.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine10.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine10.LineType = Framework.UI.JalnorexLine.LineTypes.VERTICAL
+        Me.JalnorexLine10.Location = New System.Drawing.Point(231, 26)
+        Me.JalnorexLine10.Name = "JalnorexLine10"
+        Me.JalnorexLine10.Size = New System.Drawing.Size(1, 414)
+        Me.JalnorexLine10.TabIndex = 1805
+        Me.JalnorexLine10.TabStop = False
+        Me.JalnorexLine11.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine11.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine11.LineType = Framework.UI.JalnorexLine.LineTypes.VERTICAL
+        Me.JalnorexLine11.Location = New System.Drawing.Point(72, 26)
+        Me.JalnorexLine11.Name = "JalnorexLine11"
+        Me.JalnorexLine11.Size = New System.Drawing.Size(1, 414)
+        Me.JalnorexLine11.TabIndex = 1804
+        Me.JalnorexLine11.TabStop = False
+        Me.JalnorexLine12.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine12.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine12.LineType = Framework.UI.JalnorexLine.LineTypes.VERTICAL
+        Me.JalnorexLine12.Location = New System.Drawing.Point(16, 26)
+        Me.JalnorexLine12.Name = "JalnorexLine12"
+        Me.JalnorexLine12.Size = New System.Drawing.Size(1, 414)
+        Me.JalnorexLine12.TabIndex = 1803
+        Me.JalnorexLine12.TabStop = False
+        Me.JalnorexLine13.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine13.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine13.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine13.Location = New System.Drawing.Point(16, 440)
+        Me.JalnorexLine13.Name = "JalnorexLine13"
+        Me.JalnorexLine13.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine13.TabIndex = 1802
+        Me.JalnorexLine13.TabStop = False
+        Me.JalnorexLine14.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine14.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine14.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine14.Location = New System.Drawing.Point(16, 408)
+        Me.JalnorexLine14.Name = "JalnorexLine14"
+        Me.JalnorexLine14.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine14.TabIndex = 1801
+        Me.JalnorexLine14.TabStop = False
+        Me.JalnorexLine15.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine15.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine15.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine15.Location = New System.Drawing.Point(16, 376)
+        Me.JalnorexLine15.Name = "JalnorexLine15"
+        Me.JalnorexLine15.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine15.TabIndex = 1800
+        Me.JalnorexLine15.TabStop = False
+        Me.JalnorexLine16.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine16.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine16.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine16.Location = New System.Drawing.Point(16, 344)
+        Me.JalnorexLine16.Name = "JalnorexLine16"
+        Me.JalnorexLine16.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine16.TabIndex = 1799
+        Me.JalnorexLine16.TabStop = False
+        Me.JalnorexLine17.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine17.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine17.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine17.Location = New System.Drawing.Point(16, 312)
+        Me.JalnorexLine17.Name = "JalnorexLine17"
+        Me.JalnorexLine17.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine17.TabIndex = 1798
+        Me.JalnorexLine17.TabStop = False
+        Me.JalnorexLine18.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine18.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine18.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine18.Location = New System.Drawing.Point(16, 280)
+        Me.JalnorexLine18.Name = "JalnorexLine18"
+        Me.JalnorexLine18.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine18.TabIndex = 1797
+        Me.JalnorexLine18.TabStop = False
+        Me.JalnorexLine19.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine19.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine19.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine19.Location = New System.Drawing.Point(16, 248)
+        Me.JalnorexLine19.Name = "JalnorexLine19"
+        Me.JalnorexLine19.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine19.TabIndex = 1796
+        Me.JalnorexLine19.TabStop = False
+        Me.JalnorexLine20.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine20.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine20.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine20.Location = New System.Drawing.Point(16, 216)
+        Me.JalnorexLine20.Name = "JalnorexLine20"
+        Me.JalnorexLine20.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine20.TabIndex = 1795
+        Me.JalnorexLine20.TabStop = False
+        Me.JalnorexLine21.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine21.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine21.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine21.Location = New System.Drawing.Point(16, 184)
+        Me.JalnorexLine21.Name = "JalnorexLine21"
+        Me.JalnorexLine21.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine21.TabIndex = 1794
+        Me.JalnorexLine21.TabStop = False
+        Me.JalnorexLine22.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine22.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine22.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine22.Location = New System.Drawing.Point(16, 152)
+        Me.JalnorexLine22.Name = "JalnorexLine22"
+        Me.JalnorexLine22.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine22.TabIndex = 1793
+        Me.JalnorexLine22.TabStop = False
+        Me.JalnorexLine23.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine23.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine23.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine23.Location = New System.Drawing.Point(16, 120)
+        Me.JalnorexLine23.Name = "JalnorexLine23"
+        Me.JalnorexLine23.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine23.TabIndex = 1792
+        Me.JalnorexLine23.TabStop = False
+        Me.JalnorexLine24.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine24.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine24.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine24.Location = New System.Drawing.Point(16, 88)
+        Me.JalnorexLine24.Name = "JalnorexLine24"
+        Me.JalnorexLine24.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine24.TabIndex = 1791
+        Me.JalnorexLine24.TabStop = False
+        Me.JalnorexLine25.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.JalnorexLine25.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.JalnorexLine25.LineType = Framework.UI.JalnorexLine.LineTypes.HORIZONTAL
+        Me.JalnorexLine25.Location = New System.Drawing.Point(16, 56)
+        Me.JalnorexLine25.Name = "JalnorexLine25"
+        Me.JalnorexLine25.Size = New System.Drawing.Size(216, 1)
+        Me.JalnorexLine25.TabIndex = 1790
+        Me.JalnorexLine25.TabStop = False
+        Appearance8.TextHAlignAsString = "Right"
+        Appearance8.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei12.Appearance = Appearance8
+        Me.lblKyuyoGenzei12.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei12.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei12.Location = New System.Drawing.Point(24, 416)
+        Me.lblKyuyoGenzei12.Name = "lblKyuyoGenzei12"
+        Me.lblKyuyoGenzei12.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei12.TabIndex = 1785
+        Me.lblKyuyoGenzei12.Text = "XX月分"
+        Appearance14.TextHAlignAsString = "Right"
+        Appearance14.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei11.Appearance = Appearance14
+        Me.lblKyuyoGenzei11.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei11.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei11.Location = New System.Drawing.Point(24, 384)
+        Me.lblKyuyoGenzei11.Name = "lblKyuyoGenzei11"
+        Me.lblKyuyoGenzei11.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei11.TabIndex = 1780
+        Me.lblKyuyoGenzei11.Text = "XX月分"
+        Appearance7.TextHAlignAsString = "Right"
+        Appearance7.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei10.Appearance = Appearance7
+        Me.lblKyuyoGenzei10.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei10.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei10.Location = New System.Drawing.Point(24, 352)
+        Me.lblKyuyoGenzei10.Name = "lblKyuyoGenzei10"
+        Me.lblKyuyoGenzei10.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei10.TabIndex = 1775
+        Me.lblKyuyoGenzei10.Text = "XX月分"
+        Appearance9.TextHAlignAsString = "Right"
+        Appearance9.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei9.Appearance = Appearance9
+        Me.lblKyuyoGenzei9.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei9.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei9.Location = New System.Drawing.Point(24, 320)
+        Me.lblKyuyoGenzei9.Name = "lblKyuyoGenzei9"
+        Me.lblKyuyoGenzei9.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei9.TabIndex = 1770
+        Me.lblKyuyoGenzei9.Text = "XX月分"
+        Appearance6.TextHAlignAsString = "Right"
+        Appearance6.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei8.Appearance = Appearance6
+        Me.lblKyuyoGenzei8.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei8.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei8.Location = New System.Drawing.Point(24, 288)
+        Me.lblKyuyoGenzei8.Name = "lblKyuyoGenzei8"
+        Me.lblKyuyoGenzei8.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei8.TabIndex = 1765
+        Me.lblKyuyoGenzei8.Text = "XX月分"
+        Appearance4.TextHAlignAsString = "Right"
+        Appearance4.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei7.Appearance = Appearance4
+        Me.lblKyuyoGenzei7.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei7.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei7.Location = New System.Drawing.Point(24, 256)
+        Me.lblKyuyoGenzei7.Name = "lblKyuyoGenzei7"
+        Me.lblKyuyoGenzei7.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei7.TabIndex = 1760
+        Me.lblKyuyoGenzei7.Text = "XX月分"
+        Appearance13.TextHAlignAsString = "Right"
+        Appearance13.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei6.Appearance = Appearance13
+        Me.lblKyuyoGenzei6.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei6.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei6.Location = New System.Drawing.Point(24, 224)
+        Me.lblKyuyoGenzei6.Name = "lblKyuyoGenzei6"
+        Me.lblKyuyoGenzei6.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei6.TabIndex = 1755
+        Me.lblKyuyoGenzei6.Text = "XX月分"
+        Appearance15.TextHAlignAsString = "Right"
+        Appearance15.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei5.Appearance = Appearance15
+        Me.lblKyuyoGenzei5.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei5.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei5.Location = New System.Drawing.Point(24, 192)
+        Me.lblKyuyoGenzei5.Name = "lblKyuyoGenzei5"
+        Me.lblKyuyoGenzei5.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei5.TabIndex = 1750
+        Me.lblKyuyoGenzei5.Text = "XX月分"
+        Appearance17.TextHAlignAsString = "Right"
+        Appearance17.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei4.Appearance = Appearance17
+        Me.lblKyuyoGenzei4.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei4.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei4.Location = New System.Drawing.Point(24, 160)
+        Me.lblKyuyoGenzei4.Name = "lblKyuyoGenzei4"
+        Me.lblKyuyoGenzei4.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei4.TabIndex = 1745
+        Me.lblKyuyoGenzei4.Text = "XX月分"
+        Appearance19.TextHAlignAsString = "Right"
+        Appearance19.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei3.Appearance = Appearance19
+        Me.lblKyuyoGenzei3.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei3.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei3.Location = New System.Drawing.Point(24, 128)
+        Me.lblKyuyoGenzei3.Name = "lblKyuyoGenzei3"
+        Me.lblKyuyoGenzei3.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei3.TabIndex = 1740
+        Me.lblKyuyoGenzei3.Text = "XX月分"
+        Appearance1.TextHAlignAsString = "Right"
+        Appearance1.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei2.Appearance = Appearance1
+        Me.lblKyuyoGenzei2.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei2.Location = New System.Drawing.Point(24, 96)
+        Me.lblKyuyoGenzei2.Name = "lblKyuyoGenzei2"
+        Me.lblKyuyoGenzei2.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei2.TabIndex = 1735
+        Me.lblKyuyoGenzei2.Text = "XX月分"
+        Appearance11.TextHAlignAsString = "Right"
+        Appearance11.TextVAlignAsString = "Middle"
+        Me.lblKyuyoGenzei1.Appearance = Appearance11
+        Me.lblKyuyoGenzei1.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(242, Byte), Integer))
+        Me.lblKyuyoGenzei1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Me.lblKyuyoGenzei1.Location = New System.Drawing.Point(24, 64)
+        Me.lblKyuyoGenzei1.Name = "lblKyuyoGenzei1"
+        Me.lblKyuyoGenzei1.Size = New System.Drawing.Size(48, 24)
+        Me.lblKyuyoGenzei1.TabIndex = 1730
+        Me.lblKyuyoGenzei1.Text = "1月分"
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShoyoGenzeiZanRetsu)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShoyoGenzeiGakuRetsu)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine38)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiZan1)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiZan2)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiZan3)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiZan4)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiZan5)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine36)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiGaku4)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiGaku5)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiGaku2)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine26)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiGaku3)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine27)
+        Me.gpbShoyoGenzei.Controls.Add(Me.txtShoyoGenzeiGaku1)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine28)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine29)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine30)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine31)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine32)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine33)
+        Me.gpbShoyoGenzei.Controls.Add(Me.JalnorexLine34)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShikyukaiR5)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShikyukaiR4)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShikyukaiR3)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShikyukaiR2)
+        Me.gpbShoyoGenzei.Controls.Add(Me.lblShikyukaiR1)
+        Me.gpbShoyoGenzei.Font = New System.Drawing.Font("MS UI Gothic", 9.75!)
+        Appearance22.ForeColor = System.Drawing.Color.Blue
+        Me.gpbShoyoGenzei.HeaderAppearance = Appearance22
+        Me.gpbShoyoGenzei.Location = New System.Drawing.Point(738, 96)
+        Me.gpbShoyoGenzei.Name = "gpbShoyoGenzei"
+        Me.gpbShoyoGenzei.Size = New System.Drawing.Size(236, 232)
+        Me.gpbShoyoGenzei.TabIndex = 5
+        Me.gpbShoyoGenzei.Text = "賞与月次減税額・減税残"
+        Me.txtShoyoGenzeiZan1.CalculateValue = New Decimal(New Integer() {0, 0, 0, 0})
+        CType(Me.txtShoyoGenzeiZan1, GrapeCity.Win.Input.Number).ClearAction = GrapeCity.Win.Input.ClearAction.ClearText
+        Me.txtShoyoGenzeiZan1.ControlEffect = GrapeCity.Win.Input.ControlEffect.[Default]
+        CType(Me.txtShoyoGenzeiZan1, GrapeCity.Win.Input.Number).DisplayFormat = New GrapeCity.Win.Input.NumberDisplayFormat("##,###,##0", "", "", "-", "", "0", "")
+        CType(Me.txtShoyoGenzeiZan1, GrapeCity.Win.Input.Number).DropDown = New GrapeCity.Win.Input.DropDown(GrapeCity.Win.Input.ButtonPosition.Right, False, GrapeCity.Win.Input.Visibility.Automatic, System.Windows.Forms.FlatStyle.System)
+        Me.txtShoyoGenzeiZan1.Enabled = False
+        Me.txtShoyoGenzeiZan1.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!)
+        Me.txtShoyoGenzeiZan1.Format = New GrapeCity.Win.Input.NumberFormat("##,###,##0", "", "", "-", "", "0", "")
+    End Sub
+End Class

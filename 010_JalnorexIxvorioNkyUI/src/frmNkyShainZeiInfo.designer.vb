@@ -1,0 +1,53 @@
+Partial Public Class frmNkyShainZeiInfo
+    Inherits frmNkyTreePageBase
+
+    Friend WithEvents lblJyuminzei12 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei11 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei10 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei9 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei8 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei5 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei4 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei3 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei2 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzeiYokuCount As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents txtJyuminzeiYokuCount As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzeiYoku5 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzeiYoku4 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzeiYoku3 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzeiYoku2 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzeiYoku1 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzei7 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzei6 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzei1 As Jalnorex.Ixvorio.Framework.UI.JalnorexNumericEditor
+    Friend WithEvents txtJyuminzei12 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei11 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei10 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei9 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei8 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei5 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei4 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei3 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents txtJyuminzei2 As Jalnorex.Ixvorio.Framework.UI.JalnorexResultNumericEditor
+    Friend WithEvents cboZeigakuhyoKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexComboEditor
+    Friend WithEvents gpbShainSentaku As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents optShainSentaku1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents lblShainName As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblBukaName As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents txtShichosonCode As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents lblJyuminzeiYoku As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJyuminzei As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblColon6 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblColon7 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents gpbJyuminzeiChoshuKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexGroupBox
+    Friend WithEvents optJyuminzeiChoshuKbn2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optJyuminzeiChoshuKbn1 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optShainSentaku2 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents optShainSentaku3 As Jalnorex.Ixvorio.Framework.UI.JalnorexRadioButton
+    Friend WithEvents txtJusho1 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents txtJusho2 As Jalnorex.Ixvorio.Framework.UI.JalnorexTextEditor
+    Friend WithEvents lblColon3_1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJusho As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents lblJushochui1 As Jalnorex.Ixvorio.Framework.UI.JalnorexLabel
+    Friend WithEvents pnlKisetsuHiyatoiKbn As Jalnorex.Ixvorio.Framework.UI.JalnorexPanel
+End Class
