@@ -1,0 +1,11 @@
+CREATE TABLE [dbo].[M_CmmKomokuGuide] (
+    [JimushoID] varchar(10) NULL,
+    [KomokuGuideNumber] int NULL,
+    [GuideNumber] int NULL,
+    [KomokuGuideName] nvarchar(255) NULL,
+    [GuideItem] nvarchar(255) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,9 @@
+CREATE TABLE [dbo].[M_CmmKomonsakiRendoInfo] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [NkyNenchoAutoRendoKbn] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,22 @@
+CREATE TABLE [dbo].[M_NkyCalender] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [Tsuki] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [KisanNissu] int NULL,
+    [KisanNissuKbn] int NULL,
+    [ShoteiRoudouNissu] int NULL,
+    [ShoteiRoudouJikan] decimal(18, 4) NULL,
+    [ShoteiRoudouJikanKbn] int NULL,
+    [ShoteiKyujitsuNissu] int NULL,
+    [KisanDay] int NULL,
+    [ShoteiRoudouDay] int NULL,
+    [ShoteiRoudouTime] nvarchar(255) NULL,
+    [ShoteiKyujitsuDay] int NULL,
+    [Month] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,13 @@
+CREATE TABLE [dbo].[M_NkyCommonRyoritsu] (
+    [JimushoID] varchar(10) NULL,
+    [EndYmd] varchar(8) NULL,
+    [HokenShubetsu] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [ZentaiRyoritsu] decimal(18, 6) NULL,
+    [Ryoritsu] decimal(18, 6) NULL,
+    [ShoyoJyogen] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyHyojunHoushuKenpo] (
+    [JimushoID] varchar(10) NULL,
+    [EndYmd] varchar(8) NULL,
+    [KenpoToukyu] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [HoushuKagen] decimal(18, 4) NULL,
+    [HoushuJyogen] decimal(18, 4) NULL,
+    [HyojunHoushu] decimal(18, 4) NULL,
+    [ToukyuKyokaiKbn] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyKinshu] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KinshuID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [Kinshu] decimal(18, 4) NULL,
+    [KinshuUseFlg] bit NULL DEFAULT (0),
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKinshu] PRIMARY KEY ([JimushoID], [NaibuID], [KinshuID], [StartYmd])
+)
+GO

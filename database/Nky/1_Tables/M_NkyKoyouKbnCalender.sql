@@ -1,0 +1,18 @@
+CREATE TABLE [dbo].[M_NkyKoyouKbnCalender] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoyouKbnID] int NULL,
+    [Tsuki] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [KisanNissu] int NULL,
+    [KisanNissuKbn] int NULL,
+    [ShoteiRoudouNissu] int NULL,
+    [ShoteiRoudouJikan] decimal(18, 4) NULL,
+    [ShoteiRoudouJikanKbn] int NULL,
+    [ShoteiKyujitsuNissu] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

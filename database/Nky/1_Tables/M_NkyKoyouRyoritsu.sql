@@ -1,0 +1,12 @@
+CREATE TABLE [dbo].[M_NkyKoyouRyoritsu] (
+    [JimushoID] varchar(10) NULL,
+    [EndYmd] varchar(8) NULL,
+    [JigyoshoKbn] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [ZentaiRyoritsu] decimal(18, 6) NULL,
+    [Ryoritsu] decimal(18, 6) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuran] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [ShahoKojo] decimal(18, 4) NULL,
+    [Ritsu] decimal(18, 6) NULL,
+    [Kasan] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKyuyoGensenOtsuran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

@@ -1,0 +1,12 @@
+CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuranKojo] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [Kojo] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKyuyoGensenOtsuranKojo] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

@@ -1,0 +1,12 @@
+CREATE TABLE [dbo].[M_NkyKyuyoGensenTokurei2] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [Kojo] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKyuyoGensenTokurei2] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyKyuyoGensenTokurei3] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [KazeiKyuyoShotoku] decimal(18, 4) NULL,
+    [Ritsu] decimal(18, 6) NULL,
+    [Kojo] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    CONSTRAINT [PK_M_NkyKyuyoGensenTokurei3] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

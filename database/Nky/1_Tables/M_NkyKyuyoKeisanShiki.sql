@@ -1,0 +1,20 @@
+CREATE TABLE [dbo].[M_NkyKyuyoKeisanShiki] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [ParameterEnzanshiKbn] varchar(10) NULL,
+    [ParameterKbn] varchar(10) NULL,
+    [ParameterKoteichi] decimal(18, 4) NULL,
+    [ParameterKoumokuKbn] varchar(10) NULL,
+    [ParameterKoumokuID] int NULL,
+    [KoyouKbnID] int NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KoumokuID] int NULL,
+    [KeisanShikiID] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [KeisanShikiUseFlg] bit NULL DEFAULT (0),
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

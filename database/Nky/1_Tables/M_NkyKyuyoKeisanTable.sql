@@ -1,0 +1,24 @@
+CREATE TABLE [dbo].[M_NkyKyuyoKeisanTable] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [KisoKoumokuKbn] int NULL,
+    [KisoKoumokuID] int NULL,
+    [RankKagen] decimal(18, 4) NULL,
+    [RankJyogen] decimal(18, 4) NULL,
+    [ParameterEnzanshiKbn] varchar(10) NULL,
+    [ParameterKbn] varchar(10) NULL,
+    [ParameterKoteichi] decimal(18, 4) NULL,
+    [ParameterKoumokuKbn] varchar(10) NULL,
+    [ParameterKoumokuID] int NULL,
+    [KoyouKbnID] int NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KoumokuID] int NULL,
+    [RankID] int NULL,
+    [KeisanShikiID] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,23 @@
+CREATE TABLE [dbo].[M_NkyKyuyoKojo] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoumokuName] nvarchar(255) NULL,
+    [KoumokuUseFlg] bit NULL DEFAULT (0),
+    [HyojiJunjo] int NULL,
+    [KoteiHendouKbn] int NULL,
+    [KoteigakuHendouKbn] varchar(10) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [KeisanShikiUseFlg] bit NULL DEFAULT (0),
+    [KeisanLevel] int NULL,
+    [KojoHasuShori] nvarchar(255) NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKyuyoKojo] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
+)
+GO

@@ -1,0 +1,12 @@
+CREATE TABLE [dbo].[M_NkyKyuyoShikyuDay] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [KyuyoMonth] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [ShikyuDay] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

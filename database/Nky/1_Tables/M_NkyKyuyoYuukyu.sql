@@ -1,0 +1,19 @@
+CREATE TABLE [dbo].[M_NkyKyuyoYuukyu] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoumokuName] nvarchar(255) NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [YuukyuInputKbn] int NULL,
+    [KagenKbn] varchar(10) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [KoumokuUseFlg] bit NULL DEFAULT (0),
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyKyuyoYuukyu] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
+)
+GO

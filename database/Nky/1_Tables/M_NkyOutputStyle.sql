@@ -1,0 +1,15 @@
+CREATE TABLE [dbo].[M_NkyOutputStyle] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [OutputStyleType] nvarchar(255) NULL,
+    [OutputStyleCode] varchar(50) NULL,
+    [StartYmd] varchar(8) NULL,
+    [OutputStyleName] nvarchar(255) NULL,
+    [OutputStyleKbn] varchar(10) NULL,
+    [OutputStyleValue] nvarchar(255) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

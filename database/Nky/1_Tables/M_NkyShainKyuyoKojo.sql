@@ -1,0 +1,17 @@
+CREATE TABLE [dbo].[M_NkyShainKyuyoKojo] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [KanriID] int NULL,
+    [Tsuki] int NULL,
+    [Kai] int NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KoumokuID] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [Kojo] decimal(18, 4) NULL,
+    [KoumokuKeisanKbn] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,20 @@
+CREATE TABLE [dbo].[M_NkyShainRyoritsu] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [Hokenryo] decimal(18, 4) NULL,
+    [KanriID] int NULL,
+    [HokenShubetsu] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [ZentaiRyoritsu] decimal(18, 6) NULL,
+    [Ryoritsu] decimal(18, 6) NULL,
+    [SanteiHokenryo] decimal(18, 4) NULL,
+    [HokenryoKbn] bit NULL DEFAULT (0),
+    [KaishaHokenryo] decimal(18, 4) NULL,
+    [KaishaHokenryoKbn] bit NULL DEFAULT (0),
+    [Comment] nvarchar(1000) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

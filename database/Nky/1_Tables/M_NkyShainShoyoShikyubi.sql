@@ -1,0 +1,18 @@
+CREATE TABLE [dbo].[M_NkyShainShoyoShikyubi] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KanriID] int NOT NULL,
+    [Tsuki] int NOT NULL,
+    [Kai] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [Shikyubi] datetime NULL,
+    [ShikyubiKbn] bit NULL DEFAULT (0),
+    [InputFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [Genzeigaku] decimal(18, 4) NULL,
+    CONSTRAINT [PK_M_NkyShainShoyoShikyubi] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [Tsuki], [Kai], [StartYmd])
+)
+GO

@@ -1,0 +1,20 @@
+CREATE TABLE [dbo].[M_NkyShoyoGensenKouran] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [GensenZeiRitsu] decimal(18, 6) NULL,
+    [ShahoKojoFuyo0] nvarchar(255) NULL,
+    [ShahoKojoFuyo1] nvarchar(255) NULL,
+    [ShahoKojoFuyo2] nvarchar(255) NULL,
+    [ShahoKojoFuyo3] nvarchar(255) NULL,
+    [ShahoKojoFuyo4] nvarchar(255) NULL,
+    [ShahoKojoFuyo5] nvarchar(255) NULL,
+    [ShahoKojoFuyo6] nvarchar(255) NULL,
+    [ShahoKojoFuyo7] nvarchar(255) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyShoyoGensenKouran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

@@ -1,0 +1,13 @@
+CREATE TABLE [dbo].[M_NkyShoyoGensenOtsuran] (
+    [JimushoID] varchar(10) NOT NULL,
+    [GyoID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [ShahoKojo] decimal(18, 4) NULL,
+    [GensenZeiRitsu] decimal(18, 6) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyShoyoGensenOtsuran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
+)
+GO

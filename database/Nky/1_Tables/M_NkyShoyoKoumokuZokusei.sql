@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyShoyoKoumokuZokusei] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [StartYmd] varchar(8) NULL,
+    [KoumokuZokuseiName] nvarchar(255) NULL,
+    [Comment] nvarchar(1000) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

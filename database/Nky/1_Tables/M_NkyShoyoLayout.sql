@@ -1,0 +1,17 @@
+CREATE TABLE [dbo].[M_NkyShoyoLayout] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KoyouKbnID] int NOT NULL,
+    [KoumokuLayoutID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KoumokuID] int NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
+    [KoumokuHyojiNameKbn] bit NULL DEFAULT (0),
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_M_NkyShoyoLayout] PRIMARY KEY ([JimushoID], [NaibuID], [KoyouKbnID], [KoumokuLayoutID], [StartYmd])
+)
+GO

@@ -1,0 +1,26 @@
+CREATE TABLE [dbo].[M_NkyShoyoShikyu] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [KoumokuName] nvarchar(255) NULL,
+    [KoumokuUseFlg] bit NULL DEFAULT (0),
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [KagenKbn] varchar(10) NULL,
+    [KazeiKbn] bit NULL DEFAULT (0),
+    [ChinginShukeiKbn] varchar(10) NULL,
+    [HoushuShukeiKbn] varchar(10) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [KeisanShikiUseFlg] bit NULL DEFAULT (0),
+    [KeisanTableUseFlg] bit NULL DEFAULT (0),
+    [KeisanLevel] int NULL,
+    [ShikyuHasuShori] nvarchar(255) NULL,
+    [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    CONSTRAINT [PK_M_NkyShoyoShikyu] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
+)
+GO

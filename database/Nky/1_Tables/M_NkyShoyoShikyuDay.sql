@@ -1,0 +1,13 @@
+CREATE TABLE [dbo].[M_NkyShoyoShikyuDay] (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [EndYmd] varchar(8) NULL,
+    [ShoyoKai] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [ShikyuDay] int NULL,
+    [ShoyoName] nvarchar(255) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL
+)
+GO

@@ -1,0 +1,14 @@
+CREATE TABLE [dbo].[M_NkyUserSetteiMenuUser] (
+    [JimushoID] varchar(10) NOT NULL,
+    [UserID] varchar(80) NOT NULL,
+    [MenuNumber] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
+    [SelectMenuNumber] varchar(50) NULL,
+    [MenuID] varchar(50) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    CONSTRAINT [PK_M_NkyUserSetteiMenuUser] PRIMARY KEY ([JimushoID], [UserID], [MenuNumber], [StartYmd])
+)
+GO

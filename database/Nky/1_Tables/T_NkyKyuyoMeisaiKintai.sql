@@ -1,0 +1,24 @@
+CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKintai] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [Tsuki] int NOT NULL,
+    [Kai] int NOT NULL,
+    [KanriID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
+    [KoyouKbnID] int NULL,
+    [KoumokuLayoutID] int NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KintaiInputKbn] int NULL,
+    [KagenKbn] varchar(10) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [KoumokuKeisanShiki] nvarchar(1000) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_T_NkyKyuyoMeisaiKintai] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
+)
+GO

@@ -1,0 +1,26 @@
+CREATE TABLE [dbo].[T_NkyKyuyoMeisaiTanka] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [Tsuki] int NOT NULL,
+    [Kai] int NOT NULL,
+    [KanriID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [KoyouKbnID] int NULL,
+    [KoumokuLayoutID] int NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
+    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanShiki] nvarchar(1000) NULL,
+    [TankaHasuShoriTanni] nvarchar(255) NULL,
+    [TankaHasuShoriKbn] varchar(10) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [Hikazei] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_T_NkyKyuyoMeisaiTanka] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
+)
+GO

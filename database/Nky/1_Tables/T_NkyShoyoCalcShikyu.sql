@@ -1,0 +1,28 @@
+CREATE TABLE [dbo].[T_NkyShoyoCalcShikyu] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [Tsuki] int NOT NULL,
+    [Kai] int NOT NULL,
+    [KanriID] int NOT NULL,
+    [KoumokuKbn] varchar(10) NOT NULL,
+    [KoumokuID] int NOT NULL,
+    [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KazeiTaisho] decimal(18, 4) NULL,
+    [HikazeiTaisho] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoyouKbnID] int NULL,
+    [KoumokuLayoutID] int NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
+    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanShiki] nvarchar(1000) NULL,
+    [ShikyuHasuShori] nvarchar(255) NULL,
+    [TitlePrintKbn] varchar(10) NULL,
+    [ChinginShukeiKbn] varchar(10) NULL,
+    [HoushuShukeiKbn] varchar(10) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
+    [RowVersion] timestamp NOT NULL,
+    CONSTRAINT [PK_T_NkyShoyoCalcShikyu] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
+)
+GO
