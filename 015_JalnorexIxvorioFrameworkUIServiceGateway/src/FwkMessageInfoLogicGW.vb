@@ -1,5 +1,3 @@
-Imports Jalnorex.Ixvorio.Framework.Data.Locales
-
 ''' <summary>
 ''' Gateway to FwkMessageInfoLogic: message texts by message ID.
 ''' </summary>
@@ -28,8 +26,8 @@ Public Class FwkMessageInfoLogicGW
     ''' <summary>
     ''' Reads a message that has its own button texts.
     ''' </summary>
-    Public Function GetMessageInfoEX2(ByVal userContext As UserContextData, ByVal messageID As String, ByVal parameters() As MessageParameter) As MessageInfoData2
-        Return DirectCast(Me.Invoke(userContext, "GetMessageInfoEX2", New Object() {messageID, parameters}), MessageInfoData2)
+    Public Function GetMessageInfoEX2(ByVal userContext As UserContextData, ByVal messageID As String, ByVal parameters() As MessageParameter) As Locales.MessageInfoData2
+        Return DirectCast(Me.Invoke(userContext, "GetMessageInfoEX2", New Object() {messageID, parameters}), Locales.MessageInfoData2)
     End Function
 
 End Class

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Runtime.ExceptionServices
-
 ''' <summary>
 ''' Base class of every service gateway. A screen calls a method of a gateway, and the gateway
 ''' hands the call on to the business logic class of the same name through Invoke.
@@ -58,7 +55,7 @@ Public MustInherit Class ServiceGatewayBase
         Try
             result = method.Invoke(logic, invokeArgs)
         Catch ex As TargetInvocationException When ex.InnerException IsNot Nothing
-            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
             Throw
         End Try
 
@@ -125,20 +122,20 @@ Public MustInherit Class ServiceGatewayBase
     Private Shared Function LoadLogicAssembly(ByVal assemblyName As String, ByVal gatewayType As Type) As Assembly
         Try
             Return Assembly.Load(New AssemblyName(assemblyName))
-        Catch ex As FileNotFoundException
+        Catch ex As IO.FileNotFoundException
         End Try
 
         Dim folders As New List(Of String)
         folders.Add(AppDomain.CurrentDomain.BaseDirectory)
         If Not String.IsNullOrEmpty(gatewayType.Assembly.Location) Then
-            folders.Add(Path.GetDirectoryName(gatewayType.Assembly.Location))
+            folders.Add(IO.Path.GetDirectoryName(gatewayType.Assembly.Location))
         End If
-        folders.Add(Path.GetDirectoryName(GetType(ServiceGatewayBase).Assembly.Location))
+        folders.Add(IO.Path.GetDirectoryName(GetType(ServiceGatewayBase).Assembly.Location))
         For Each folder As String In folders
             If String.IsNullOrEmpty(folder) Then
                 Continue For
             End If
-            Dim file As String = Path.Combine(folder, assemblyName & ".dll")
+            Dim file As String = IO.Path.Combine(folder, assemblyName & ".dll")
             If IO.File.Exists(file) Then
                 Return Assembly.LoadFrom(file)
             End If
