@@ -167,7 +167,7 @@ Imports Jalnorex.Ixvorio.Framework.Data
                 ' Unmanaged block
                 ' delete flag - is the false if the block is not cleared
 
-                Marshal.StructureToPtr(objRecip(iLoop), lBuffer, False)
+                Marshal.StructureToPtr(objRecip(iLoop), New IntPtr(lBuffer), False)
 
                 ' Move the pointer to to the next object
                 lBuffer = lBuffer + iDimSize
