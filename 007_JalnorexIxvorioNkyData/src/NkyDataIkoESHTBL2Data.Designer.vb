@@ -1,0 +1,172 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyDataIkoESHTBL2Data
+    Inherits Global.System.Data.DataSet
+
+    Private tableESHTBL2 As ESHTBL2DataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property ESHTBL2() As ESHTBL2DataTable
+        Get
+            Return Me.tableESHTBL2
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyDataIkoESHTBL2Data = CType(MyBase.Clone(), NkyDataIkoESHTBL2Data)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableESHTBL2 = CType(MyBase.Tables("ESHTBL2"), ESHTBL2DataTable)
+        If Me.tableESHTBL2 IsNot Nothing Then
+            Me.tableESHTBL2.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyDataIkoESHTBL2Data"
+        Me.tableESHTBL2 = New ESHTBL2DataTable()
+        MyBase.Tables.Add(Me.tableESHTBL2)
+    End Sub
+
+    Public Delegate Sub ESHTBL2RowChangeEventHandler(ByVal sender As Object, ByVal e As ESHTBL2RowChangeEvent)
+
+    Partial Public Class ESHTBL2DataTable
+        Inherits Global.System.Data.TypedTableBase(Of ESHTBL2Row)
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "ESHTBL2"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As ESHTBL2Row
+            Get
+                Return CType(Me.Rows(index), ESHTBL2Row)
+            End Get
+        End Property
+
+        Public Event ESHTBL2RowChanging As ESHTBL2RowChangeEventHandler
+
+        Public Event ESHTBL2RowChanged As ESHTBL2RowChangeEventHandler
+
+        Public Event ESHTBL2RowDeleting As ESHTBL2RowChangeEventHandler
+
+        Public Event ESHTBL2RowDeleted As ESHTBL2RowChangeEventHandler
+
+        Public Overloads Sub AddESHTBL2Row(ByVal row As ESHTBL2Row)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ESHTBL2DataTable = CType(MyBase.Clone(), ESHTBL2DataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ESHTBL2DataTable()
+        End Function
+
+        Friend Sub InitVars()
+        End Sub
+
+        Private Sub InitClass()
+        End Sub
+
+        Public Function NewESHTBL2Row() As ESHTBL2Row
+            Return CType(Me.NewRow(), ESHTBL2Row)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ESHTBL2Row(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ESHTBL2Row)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent ESHTBL2RowChanged(Me, New ESHTBL2RowChangeEvent(CType(e.Row, ESHTBL2Row), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent ESHTBL2RowChanging(Me, New ESHTBL2RowChangeEvent(CType(e.Row, ESHTBL2Row), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent ESHTBL2RowDeleted(Me, New ESHTBL2RowChangeEvent(CType(e.Row, ESHTBL2Row), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent ESHTBL2RowDeleting(Me, New ESHTBL2RowChangeEvent(CType(e.Row, ESHTBL2Row), e.Action))
+        End Sub
+
+        Public Sub RemoveESHTBL2Row(ByVal row As ESHTBL2Row)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class ESHTBL2Row
+        Inherits Global.System.Data.DataRow
+
+        Private tableESHTBL2 As ESHTBL2DataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableESHTBL2 = CType(Me.Table, ESHTBL2DataTable)
+        End Sub
+
+    End Class
+
+    Partial Public Class ESHTBL2RowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As ESHTBL2Row
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As ESHTBL2Row, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As ESHTBL2Row
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

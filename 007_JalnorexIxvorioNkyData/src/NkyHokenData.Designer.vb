@@ -1,0 +1,1301 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyHokenData
+    Inherits Global.System.Data.DataSet
+
+    Private tableM_NkyHoken As M_NkyHokenDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property M_NkyHoken() As M_NkyHokenDataTable
+        Get
+            Return Me.tableM_NkyHoken
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyHokenData = CType(MyBase.Clone(), NkyHokenData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableM_NkyHoken = CType(MyBase.Tables("M_NkyHoken"), M_NkyHokenDataTable)
+        If Me.tableM_NkyHoken IsNot Nothing Then
+            Me.tableM_NkyHoken.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyHokenData"
+        Me.tableM_NkyHoken = New M_NkyHokenDataTable()
+        MyBase.Tables.Add(Me.tableM_NkyHoken)
+    End Sub
+
+    Public Delegate Sub M_NkyHokenRowChangeEventHandler(ByVal sender As Object, ByVal e As M_NkyHokenRowChangeEvent)
+
+    Partial Public Class M_NkyHokenDataTable
+        Inherits Global.System.Data.TypedTableBase(Of M_NkyHokenRow)
+
+        Private columnKenpoSeiriCode1 As Global.System.Data.DataColumn
+
+        Private columnKenpoSeiriCode2 As Global.System.Data.DataColumn
+
+        Private columnKenpoJimushoCode As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnJigyoshoID As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnKenpoKbn As Global.System.Data.DataColumn
+
+        Private columnRouhoKanyuKbn As Global.System.Data.DataColumn
+
+        Private columnKenpoKanyuKbn As Global.System.Data.DataColumn
+
+        Private columnKenpoHasuShori As Global.System.Data.DataColumn
+
+        Private columnKaigoShiteiKbn As Global.System.Data.DataColumn
+
+        Private columnKounenKanyuKbn As Global.System.Data.DataColumn
+
+        Private columnKounenSeiriCode1 As Global.System.Data.DataColumn
+
+        Private columnKounenSeiriCode2 As Global.System.Data.DataColumn
+
+        Private columnKounenHasuShori As Global.System.Data.DataColumn
+
+        Private columnKikinKanyuKbn As Global.System.Data.DataColumn
+
+        Private columnKikinCode As Global.System.Data.DataColumn
+
+        Private columnKikinJimushoCode As Global.System.Data.DataColumn
+
+        Private columnKikinSetsuritsuYmd As Global.System.Data.DataColumn
+
+        Private columnKikinHasuShori As Global.System.Data.DataColumn
+
+        Private columnRouhoJimushoCode1 As Global.System.Data.DataColumn
+
+        Private columnRouhoJimushoCode2 As Global.System.Data.DataColumn
+
+        Private columnRouhoJimushoCode3 As Global.System.Data.DataColumn
+
+        Private columnRouhoJigyoshoKbn As Global.System.Data.DataColumn
+
+        Private columnRouhoHasuShori As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "M_NkyHoken"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property KenpoSeiriCode1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoSeiriCode1
+            End Get
+        End Property
+
+        Public ReadOnly Property KenpoSeiriCode2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoSeiriCode2
+            End Get
+        End Property
+
+        Public ReadOnly Property KenpoJimushoCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoJimushoCode
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property JigyoshoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJigyoshoID
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property KenpoKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoKanyuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoKanyuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KenpoKanyuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoKanyuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KenpoHasuShoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKenpoHasuShori
+            End Get
+        End Property
+
+        Public ReadOnly Property KaigoShiteiKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKaigoShiteiKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KounenKanyuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKounenKanyuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KounenSeiriCode1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKounenSeiriCode1
+            End Get
+        End Property
+
+        Public ReadOnly Property KounenSeiriCode2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKounenSeiriCode2
+            End Get
+        End Property
+
+        Public ReadOnly Property KounenHasuShoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKounenHasuShori
+            End Get
+        End Property
+
+        Public ReadOnly Property KikinKanyuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKikinKanyuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KikinCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKikinCode
+            End Get
+        End Property
+
+        Public ReadOnly Property KikinJimushoCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKikinJimushoCode
+            End Get
+        End Property
+
+        Public ReadOnly Property KikinSetsuritsuYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKikinSetsuritsuYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property KikinHasuShoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKikinHasuShori
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoJimushoCode1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoJimushoCode1
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoJimushoCode2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoJimushoCode2
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoJimushoCode3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoJimushoCode3
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoJigyoshoKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoJigyoshoKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property RouhoHasuShoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRouhoHasuShori
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As M_NkyHokenRow
+            Get
+                Return CType(Me.Rows(index), M_NkyHokenRow)
+            End Get
+        End Property
+
+        Public Event M_NkyHokenRowChanging As M_NkyHokenRowChangeEventHandler
+
+        Public Event M_NkyHokenRowChanged As M_NkyHokenRowChangeEventHandler
+
+        Public Event M_NkyHokenRowDeleting As M_NkyHokenRowChangeEventHandler
+
+        Public Event M_NkyHokenRowDeleted As M_NkyHokenRowChangeEventHandler
+
+        Public Overloads Sub AddM_NkyHokenRow(ByVal row As M_NkyHokenRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddM_NkyHokenRow(ByVal pKenpoSeiriCode1 As String, ByVal pKenpoSeiriCode2 As String, ByVal pKenpoJimushoCode As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKenpoKbn As String, ByVal pRouhoKanyuKbn As Boolean, ByVal pKenpoKanyuKbn As Boolean, ByVal pKenpoHasuShori As String, ByVal pKaigoShiteiKbn As String, ByVal pKounenKanyuKbn As Boolean, ByVal pKounenSeiriCode1 As String, ByVal pKounenSeiriCode2 As String, ByVal pKounenHasuShori As String, ByVal pKikinKanyuKbn As Boolean, ByVal pKikinCode As String, ByVal pKikinJimushoCode As String, ByVal pKikinSetsuritsuYmd As Date, ByVal pKikinHasuShori As String, ByVal pRouhoJimushoCode1 As String, ByVal pRouhoJimushoCode2 As String, ByVal pRouhoJimushoCode3 As String, ByVal pRouhoJigyoshoKbn As String, ByVal pRouhoHasuShori As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHokenRow
+            Dim rowM_NkyHokenRow As M_NkyHokenRow = CType(Me.NewRow(), M_NkyHokenRow)
+            rowM_NkyHokenRow.ItemArray = New Object() {pKenpoSeiriCode1, pKenpoSeiriCode2, pKenpoJimushoCode, pJimushoID, pNaibuID, pJigyoshoID, pStartYmd, pEndYmd, pKenpoKbn, pRouhoKanyuKbn, pKenpoKanyuKbn, pKenpoHasuShori, pKaigoShiteiKbn, pKounenKanyuKbn, pKounenSeiriCode1, pKounenSeiriCode2, pKounenHasuShori, pKikinKanyuKbn, pKikinCode, pKikinJimushoCode, pKikinSetsuritsuYmd, pKikinHasuShori, pRouhoJimushoCode1, pRouhoJimushoCode2, pRouhoJimushoCode3, pRouhoJigyoshoKbn, pRouhoHasuShori, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            Me.Rows.Add(rowM_NkyHokenRow)
+            Return rowM_NkyHokenRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As M_NkyHokenDataTable = CType(MyBase.Clone(), M_NkyHokenDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New M_NkyHokenDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnKenpoSeiriCode1 = MyBase.Columns("KenpoSeiriCode1")
+            Me.columnKenpoSeiriCode2 = MyBase.Columns("KenpoSeiriCode2")
+            Me.columnKenpoJimushoCode = MyBase.Columns("KenpoJimushoCode")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnJigyoshoID = MyBase.Columns("JigyoshoID")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnKenpoKbn = MyBase.Columns("KenpoKbn")
+            Me.columnRouhoKanyuKbn = MyBase.Columns("RouhoKanyuKbn")
+            Me.columnKenpoKanyuKbn = MyBase.Columns("KenpoKanyuKbn")
+            Me.columnKenpoHasuShori = MyBase.Columns("KenpoHasuShori")
+            Me.columnKaigoShiteiKbn = MyBase.Columns("KaigoShiteiKbn")
+            Me.columnKounenKanyuKbn = MyBase.Columns("KounenKanyuKbn")
+            Me.columnKounenSeiriCode1 = MyBase.Columns("KounenSeiriCode1")
+            Me.columnKounenSeiriCode2 = MyBase.Columns("KounenSeiriCode2")
+            Me.columnKounenHasuShori = MyBase.Columns("KounenHasuShori")
+            Me.columnKikinKanyuKbn = MyBase.Columns("KikinKanyuKbn")
+            Me.columnKikinCode = MyBase.Columns("KikinCode")
+            Me.columnKikinJimushoCode = MyBase.Columns("KikinJimushoCode")
+            Me.columnKikinSetsuritsuYmd = MyBase.Columns("KikinSetsuritsuYmd")
+            Me.columnKikinHasuShori = MyBase.Columns("KikinHasuShori")
+            Me.columnRouhoJimushoCode1 = MyBase.Columns("RouhoJimushoCode1")
+            Me.columnRouhoJimushoCode2 = MyBase.Columns("RouhoJimushoCode2")
+            Me.columnRouhoJimushoCode3 = MyBase.Columns("RouhoJimushoCode3")
+            Me.columnRouhoJigyoshoKbn = MyBase.Columns("RouhoJigyoshoKbn")
+            Me.columnRouhoHasuShori = MyBase.Columns("RouhoHasuShori")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnKenpoSeiriCode1 = New Global.System.Data.DataColumn("KenpoSeiriCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoSeiriCode1)
+            Me.columnKenpoSeiriCode2 = New Global.System.Data.DataColumn("KenpoSeiriCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoSeiriCode2)
+            Me.columnKenpoJimushoCode = New Global.System.Data.DataColumn("KenpoJimushoCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoJimushoCode)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnJigyoshoID = New Global.System.Data.DataColumn("JigyoshoID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJigyoshoID)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnKenpoKbn = New Global.System.Data.DataColumn("KenpoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoKbn)
+            Me.columnRouhoKanyuKbn = New Global.System.Data.DataColumn("RouhoKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoKanyuKbn)
+            Me.columnKenpoKanyuKbn = New Global.System.Data.DataColumn("KenpoKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoKanyuKbn)
+            Me.columnKenpoHasuShori = New Global.System.Data.DataColumn("KenpoHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoHasuShori)
+            Me.columnKaigoShiteiKbn = New Global.System.Data.DataColumn("KaigoShiteiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKaigoShiteiKbn)
+            Me.columnKounenKanyuKbn = New Global.System.Data.DataColumn("KounenKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKounenKanyuKbn)
+            Me.columnKounenSeiriCode1 = New Global.System.Data.DataColumn("KounenSeiriCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKounenSeiriCode1)
+            Me.columnKounenSeiriCode2 = New Global.System.Data.DataColumn("KounenSeiriCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKounenSeiriCode2)
+            Me.columnKounenHasuShori = New Global.System.Data.DataColumn("KounenHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKounenHasuShori)
+            Me.columnKikinKanyuKbn = New Global.System.Data.DataColumn("KikinKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKikinKanyuKbn)
+            Me.columnKikinCode = New Global.System.Data.DataColumn("KikinCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKikinCode)
+            Me.columnKikinJimushoCode = New Global.System.Data.DataColumn("KikinJimushoCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKikinJimushoCode)
+            Me.columnKikinSetsuritsuYmd = New Global.System.Data.DataColumn("KikinSetsuritsuYmd", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKikinSetsuritsuYmd)
+            Me.columnKikinHasuShori = New Global.System.Data.DataColumn("KikinHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKikinHasuShori)
+            Me.columnRouhoJimushoCode1 = New Global.System.Data.DataColumn("RouhoJimushoCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoJimushoCode1)
+            Me.columnRouhoJimushoCode2 = New Global.System.Data.DataColumn("RouhoJimushoCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoJimushoCode2)
+            Me.columnRouhoJimushoCode3 = New Global.System.Data.DataColumn("RouhoJimushoCode3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoJimushoCode3)
+            Me.columnRouhoJigyoshoKbn = New Global.System.Data.DataColumn("RouhoJigyoshoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoJigyoshoKbn)
+            Me.columnRouhoHasuShori = New Global.System.Data.DataColumn("RouhoHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoHasuShori)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+        End Sub
+
+        Public Function NewM_NkyHokenRow() As M_NkyHokenRow
+            Return CType(Me.NewRow(), M_NkyHokenRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New M_NkyHokenRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(M_NkyHokenRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent M_NkyHokenRowChanged(Me, New M_NkyHokenRowChangeEvent(CType(e.Row, M_NkyHokenRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent M_NkyHokenRowChanging(Me, New M_NkyHokenRowChangeEvent(CType(e.Row, M_NkyHokenRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent M_NkyHokenRowDeleted(Me, New M_NkyHokenRowChangeEvent(CType(e.Row, M_NkyHokenRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent M_NkyHokenRowDeleting(Me, New M_NkyHokenRowChangeEvent(CType(e.Row, M_NkyHokenRow), e.Action))
+        End Sub
+
+        Public Sub RemoveM_NkyHokenRow(ByVal row As M_NkyHokenRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyHokenRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableM_NkyHoken As M_NkyHokenDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableM_NkyHoken = CType(Me.Table, M_NkyHokenDataTable)
+        End Sub
+
+        Public Property NKenpoSeiriCode1() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = value
+            End Set
+        End Property
+
+        Public Property KenpoSeiriCode1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = value
+            End Set
+        End Property
+
+        Public Property NKenpoSeiriCode2() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = value
+            End Set
+        End Property
+
+        Public Property KenpoSeiriCode2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = value
+            End Set
+        End Property
+
+        Public Property NKenpoJimushoCode() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KenpoJimushoCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyHoken.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NJigyoshoID() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.JigyoshoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JigyoshoID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.JigyoshoIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NKenpoKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KenpoKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KenpoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NRouhoKanyuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property RouhoKanyuKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKenpoKanyuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KenpoKanyuKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKenpoHasuShori() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property KenpoHasuShori() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property NKaigoShiteiKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KaigoShiteiKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKounenKanyuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KounenKanyuKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKounenSeiriCode1() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KounenSeiriCode1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = value
+            End Set
+        End Property
+
+        Public Property KounenSeiriCode1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = value
+            End Set
+        End Property
+
+        Public Property NKounenSeiriCode2() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KounenSeiriCode2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = value
+            End Set
+        End Property
+
+        Public Property KounenSeiriCode2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = value
+            End Set
+        End Property
+
+        Public Property NKounenHasuShori() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KounenHasuShoriColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property KounenHasuShori() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenHasuShoriColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property NKikinKanyuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KikinKanyuKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKikinCode() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KikinCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KikinCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KikinCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KikinCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NKikinJimushoCode() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KikinJimushoCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NKikinSetsuritsuYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property KikinSetsuritsuYmd() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'KikinSetsuritsuYmd' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NKikinHasuShori() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.KikinHasuShoriColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property KikinHasuShori() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinHasuShoriColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property NRouhoJimushoCode1() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = value
+            End Set
+        End Property
+
+        Public Property RouhoJimushoCode1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = value
+            End Set
+        End Property
+
+        Public Property NRouhoJimushoCode2() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = value
+            End Set
+        End Property
+
+        Public Property RouhoJimushoCode2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = value
+            End Set
+        End Property
+
+        Public Property NRouhoJimushoCode3() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = value
+            End Set
+        End Property
+
+        Public Property RouhoJimushoCode3() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = value
+            End Set
+        End Property
+
+        Public Property NRouhoJigyoshoKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property RouhoJigyoshoKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NRouhoHasuShori() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property RouhoHasuShori() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyHoken.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyHoken.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyHoken.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKenpoSeiriCode1Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode1Column)
+        End Function
+
+        Public Sub SetKenpoSeiriCode1Null()
+            Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoSeiriCode2Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode2Column)
+        End Function
+
+        Public Sub SetKenpoSeiriCode2Null()
+            Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoJimushoCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoJimushoCodeColumn)
+        End Function
+
+        Public Sub SetKenpoJimushoCodeNull()
+            Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyHoken.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyHoken.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJigyoshoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.JigyoshoIDColumn)
+        End Function
+
+        Public Sub SetJigyoshoIDNull()
+            Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyHoken.StartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyHoken.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKbnColumn)
+        End Function
+
+        Public Sub SetKenpoKbnNull()
+            Me(Me.tableM_NkyHoken.KenpoKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoKanyuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoKanyuKbnColumn)
+        End Function
+
+        Public Sub SetRouhoKanyuKbnNull()
+            Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoKanyuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKanyuKbnColumn)
+        End Function
+
+        Public Sub SetKenpoKanyuKbnNull()
+            Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoHasuShoriNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoHasuShoriColumn)
+        End Function
+
+        Public Sub SetKenpoHasuShoriNull()
+            Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaigoShiteiKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KaigoShiteiKbnColumn)
+        End Function
+
+        Public Sub SetKaigoShiteiKbnNull()
+            Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenKanyuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenKanyuKbnColumn)
+        End Function
+
+        Public Sub SetKounenKanyuKbnNull()
+            Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenSeiriCode1Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode1Column)
+        End Function
+
+        Public Sub SetKounenSeiriCode1Null()
+            Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenSeiriCode2Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode2Column)
+        End Function
+
+        Public Sub SetKounenSeiriCode2Null()
+            Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenHasuShoriNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenHasuShoriColumn)
+        End Function
+
+        Public Sub SetKounenHasuShoriNull()
+            Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinKanyuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinKanyuKbnColumn)
+        End Function
+
+        Public Sub SetKikinKanyuKbnNull()
+            Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinCodeColumn)
+        End Function
+
+        Public Sub SetKikinCodeNull()
+            Me(Me.tableM_NkyHoken.KikinCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinJimushoCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinJimushoCodeColumn)
+        End Function
+
+        Public Sub SetKikinJimushoCodeNull()
+            Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinSetsuritsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn)
+        End Function
+
+        Public Sub SetKikinSetsuritsuYmdNull()
+            Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinHasuShoriNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinHasuShoriColumn)
+        End Function
+
+        Public Sub SetKikinHasuShoriNull()
+            Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoJimushoCode1Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode1Column)
+        End Function
+
+        Public Sub SetRouhoJimushoCode1Null()
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoJimushoCode2Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode2Column)
+        End Function
+
+        Public Sub SetRouhoJimushoCode2Null()
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoJimushoCode3Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode3Column)
+        End Function
+
+        Public Sub SetRouhoJimushoCode3Null()
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoJigyoshoKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn)
+        End Function
+
+        Public Sub SetRouhoJigyoshoKbnNull()
+            Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRouhoHasuShoriNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoHasuShoriColumn)
+        End Function
+
+        Public Sub SetRouhoHasuShoriNull()
+            Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyHoken.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyHokenRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As M_NkyHokenRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As M_NkyHokenRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As M_NkyHokenRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

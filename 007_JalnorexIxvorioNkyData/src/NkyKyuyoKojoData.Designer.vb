@@ -1,0 +1,890 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyKyuyoKojoData
+    Inherits Global.System.Data.DataSet
+
+    Private tableM_NkyKyuyoKojo As M_NkyKyuyoKojoDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property M_NkyKyuyoKojo() As M_NkyKyuyoKojoDataTable
+        Get
+            Return Me.tableM_NkyKyuyoKojo
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyKyuyoKojoData = CType(MyBase.Clone(), NkyKyuyoKojoData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableM_NkyKyuyoKojo = CType(MyBase.Tables("M_NkyKyuyoKojo"), M_NkyKyuyoKojoDataTable)
+        If Me.tableM_NkyKyuyoKojo IsNot Nothing Then
+            Me.tableM_NkyKyuyoKojo.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyKyuyoKojoData"
+        Me.tableM_NkyKyuyoKojo = New M_NkyKyuyoKojoDataTable()
+        MyBase.Tables.Add(Me.tableM_NkyKyuyoKojo)
+    End Sub
+
+    Public Delegate Sub M_NkyKyuyoKojoRowChangeEventHandler(ByVal sender As Object, ByVal e As M_NkyKyuyoKojoRowChangeEvent)
+
+    Partial Public Class M_NkyKyuyoKojoDataTable
+        Inherits Global.System.Data.TypedTableBase(Of M_NkyKyuyoKojoRow)
+
+        Private columnKoumokuName As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuID As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnKoumokuZokuseiCode As Global.System.Data.DataColumn
+
+        Private columnKoteiHendouKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuUseFlg As Global.System.Data.DataColumn
+
+        Private columnKoteigakuHendouKbn As Global.System.Data.DataColumn
+
+        Private columnTitlePrintKbn As Global.System.Data.DataColumn
+
+        Private columnKeisanShikiUseFlg As Global.System.Data.DataColumn
+
+        Private columnKeisanLevel As Global.System.Data.DataColumn
+
+        Private columnKojoHasuShori As Global.System.Data.DataColumn
+
+        Private columnHyojiJunjo As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "M_NkyKyuyoKojo"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property KoumokuNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuName
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuZokuseiCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuZokuseiCode
+            End Get
+        End Property
+
+        Public ReadOnly Property KoteiHendouKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoteiHendouKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuUseFlgColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuUseFlg
+            End Get
+        End Property
+
+        Public ReadOnly Property KoteigakuHendouKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoteigakuHendouKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property TitlePrintKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTitlePrintKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KeisanShikiUseFlgColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKeisanShikiUseFlg
+            End Get
+        End Property
+
+        Public ReadOnly Property KeisanLevelColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKeisanLevel
+            End Get
+        End Property
+
+        Public ReadOnly Property KojoHasuShoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKojoHasuShori
+            End Get
+        End Property
+
+        Public ReadOnly Property HyojiJunjoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHyojiJunjo
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As M_NkyKyuyoKojoRow
+            Get
+                Return CType(Me.Rows(index), M_NkyKyuyoKojoRow)
+            End Get
+        End Property
+
+        Public Event M_NkyKyuyoKojoRowChanging As M_NkyKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyKyuyoKojoRowChanged As M_NkyKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyKyuyoKojoRowDeleting As M_NkyKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyKyuyoKojoRowDeleted As M_NkyKyuyoKojoRowChangeEventHandler
+
+        Public Overloads Sub AddM_NkyKyuyoKojoRow(ByVal row As M_NkyKyuyoKojoRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddM_NkyKyuyoKojoRow(ByVal pKoumokuName As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuZokuseiCode As String, ByVal pKoteiHendouKbn As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoteigakuHendouKbn As String, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pKojoHasuShori As String, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoKojoRow
+            Dim rowM_NkyKyuyoKojoRow As M_NkyKyuyoKojoRow = CType(Me.NewRow(), M_NkyKyuyoKojoRow)
+            rowM_NkyKyuyoKojoRow.ItemArray = New Object() {pKoumokuName, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pKoumokuZokuseiCode, pKoteiHendouKbn, pKoumokuUseFlg, pKoteigakuHendouKbn, pTitlePrintKbn, pKeisanShikiUseFlg, pKeisanLevel, pKojoHasuShori, pHyojiJunjo, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            Me.Rows.Add(rowM_NkyKyuyoKojoRow)
+            Return rowM_NkyKyuyoKojoRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As M_NkyKyuyoKojoDataTable = CType(MyBase.Clone(), M_NkyKyuyoKojoDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New M_NkyKyuyoKojoDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnKoumokuName = MyBase.Columns("KoumokuName")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnKoumokuKbn = MyBase.Columns("KoumokuKbn")
+            Me.columnKoumokuID = MyBase.Columns("KoumokuID")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnKoumokuZokuseiCode = MyBase.Columns("KoumokuZokuseiCode")
+            Me.columnKoteiHendouKbn = MyBase.Columns("KoteiHendouKbn")
+            Me.columnKoumokuUseFlg = MyBase.Columns("KoumokuUseFlg")
+            Me.columnKoteigakuHendouKbn = MyBase.Columns("KoteigakuHendouKbn")
+            Me.columnTitlePrintKbn = MyBase.Columns("TitlePrintKbn")
+            Me.columnKeisanShikiUseFlg = MyBase.Columns("KeisanShikiUseFlg")
+            Me.columnKeisanLevel = MyBase.Columns("KeisanLevel")
+            Me.columnKojoHasuShori = MyBase.Columns("KojoHasuShori")
+            Me.columnHyojiJunjo = MyBase.Columns("HyojiJunjo")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnKoumokuName = New Global.System.Data.DataColumn("KoumokuName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuName)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
+            Me.columnKoteiHendouKbn = New Global.System.Data.DataColumn("KoteiHendouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoteiHendouKbn)
+            Me.columnKoumokuUseFlg = New Global.System.Data.DataColumn("KoumokuUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuUseFlg)
+            Me.columnKoteigakuHendouKbn = New Global.System.Data.DataColumn("KoteigakuHendouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoteigakuHendouKbn)
+            Me.columnTitlePrintKbn = New Global.System.Data.DataColumn("TitlePrintKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTitlePrintKbn)
+            Me.columnKeisanShikiUseFlg = New Global.System.Data.DataColumn("KeisanShikiUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKeisanShikiUseFlg)
+            Me.columnKeisanLevel = New Global.System.Data.DataColumn("KeisanLevel", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKeisanLevel)
+            Me.columnKojoHasuShori = New Global.System.Data.DataColumn("KojoHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKojoHasuShori)
+            Me.columnHyojiJunjo = New Global.System.Data.DataColumn("HyojiJunjo", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHyojiJunjo)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+        End Sub
+
+        Public Function NewM_NkyKyuyoKojoRow() As M_NkyKyuyoKojoRow
+            Return CType(Me.NewRow(), M_NkyKyuyoKojoRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New M_NkyKyuyoKojoRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(M_NkyKyuyoKojoRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent M_NkyKyuyoKojoRowChanged(Me, New M_NkyKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent M_NkyKyuyoKojoRowChanging(Me, New M_NkyKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent M_NkyKyuyoKojoRowDeleted(Me, New M_NkyKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent M_NkyKyuyoKojoRowDeleting(Me, New M_NkyKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyKyuyoKojoRow), e.Action))
+        End Sub
+
+        Public Sub RemoveM_NkyKyuyoKojoRow(ByVal row As M_NkyKyuyoKojoRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyKyuyoKojoRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableM_NkyKyuyoKojo As M_NkyKyuyoKojoDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableM_NkyKyuyoKojo = CType(Me.Table, M_NkyKyuyoKojoDataTable)
+        End Sub
+
+        Public Property NKoumokuName() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuID() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuZokuseiCode() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuZokuseiCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoteiHendouKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoteiHendouKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuUseFlg() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuUseFlg() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoteigakuHendouKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoteigakuHendouKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NTitlePrintKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property TitlePrintKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKeisanShikiUseFlg() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property KeisanShikiUseFlg() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property NKeisanLevel() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = value
+            End Set
+        End Property
+
+        Public Property KeisanLevel() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = value
+            End Set
+        End Property
+
+        Public Property NKojoHasuShori() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property KojoHasuShori() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = value
+            End Set
+        End Property
+
+        Public Property NHyojiJunjo() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = value
+            End Set
+        End Property
+
+        Public Property HyojiJunjo() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKoumokuNameNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn)
+        End Function
+
+        Public Sub SetKoumokuNameNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKbnNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn)
+        End Function
+
+        Public Sub SetKoumokuIDNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuZokuseiCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn)
+        End Function
+
+        Public Sub SetKoumokuZokuseiCodeNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoteiHendouKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn)
+        End Function
+
+        Public Sub SetKoteiHendouKbnNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuUseFlgNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn)
+        End Function
+
+        Public Sub SetKoumokuUseFlgNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoteigakuHendouKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn)
+        End Function
+
+        Public Sub SetKoteigakuHendouKbnNull()
+            Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTitlePrintKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn)
+        End Function
+
+        Public Sub SetTitlePrintKbnNull()
+            Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKeisanShikiUseFlgNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn)
+        End Function
+
+        Public Sub SetKeisanShikiUseFlgNull()
+            Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKeisanLevelNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn)
+        End Function
+
+        Public Sub SetKeisanLevelNull()
+            Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKojoHasuShoriNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn)
+        End Function
+
+        Public Sub SetKojoHasuShoriNull()
+            Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsHyojiJunjoNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn)
+        End Function
+
+        Public Sub SetHyojiJunjoNull()
+            Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyKyuyoKojoRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As M_NkyKyuyoKojoRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As M_NkyKyuyoKojoRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As M_NkyKyuyoKojoRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

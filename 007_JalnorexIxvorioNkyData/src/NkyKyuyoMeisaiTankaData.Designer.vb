@@ -1,0 +1,1001 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyKyuyoMeisaiTankaData
+    Inherits Global.System.Data.DataSet
+
+    Private tableT_NkyKyuyoMeisaiTanka As T_NkyKyuyoMeisaiTankaDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property T_NkyKyuyoMeisaiTanka() As T_NkyKyuyoMeisaiTankaDataTable
+        Get
+            Return Me.tableT_NkyKyuyoMeisaiTanka
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyKyuyoMeisaiTankaData = CType(MyBase.Clone(), NkyKyuyoMeisaiTankaData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableT_NkyKyuyoMeisaiTanka = CType(MyBase.Tables("T_NkyKyuyoMeisaiTanka"), T_NkyKyuyoMeisaiTankaDataTable)
+        If Me.tableT_NkyKyuyoMeisaiTanka IsNot Nothing Then
+            Me.tableT_NkyKyuyoMeisaiTanka.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyKyuyoMeisaiTankaData"
+        Me.tableT_NkyKyuyoMeisaiTanka = New T_NkyKyuyoMeisaiTankaDataTable()
+        MyBase.Tables.Add(Me.tableT_NkyKyuyoMeisaiTanka)
+    End Sub
+
+    Public Delegate Sub T_NkyKyuyoMeisaiTankaRowChangeEventHandler(ByVal sender As Object, ByVal e As T_NkyKyuyoMeisaiTankaRowChangeEvent)
+
+    Partial Public Class T_NkyKyuyoMeisaiTankaDataTable
+        Inherits Global.System.Data.TypedTableBase(Of T_NkyKyuyoMeisaiTankaRow)
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnTsuki As Global.System.Data.DataColumn
+
+        Private columnKai As Global.System.Data.DataColumn
+
+        Private columnKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuID As Global.System.Data.DataColumn
+
+        Private columnKoyouKbnID As Global.System.Data.DataColumn
+
+        Private columnKoumokuLayoutID As Global.System.Data.DataColumn
+
+        Private columnKoumokuDisplayName As Global.System.Data.DataColumn
+
+        Private columnKoumokuSetteichi As Global.System.Data.DataColumn
+
+        Private columnKoumokuSetteichiKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuZokuseiCode As Global.System.Data.DataColumn
+
+        Private columnKoumokuKeisanKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuKeisanShiki As Global.System.Data.DataColumn
+
+        Private columnTankaHasuShoriTanni As Global.System.Data.DataColumn
+
+        Private columnTankaHasuShoriKbn As Global.System.Data.DataColumn
+
+        Private columnTitlePrintKbn As Global.System.Data.DataColumn
+
+        Private columnHikazei As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "T_NkyKyuyoMeisaiTanka"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property TsukiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTsuki
+            End Get
+        End Property
+
+        Public ReadOnly Property KaiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKai
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoyouKbnIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoyouKbnID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuLayoutIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuLayoutID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuDisplayNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuDisplayName
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuSetteichiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuSetteichi
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuSetteichiKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuSetteichiKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuZokuseiCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuZokuseiCode
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKeisanKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKeisanKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKeisanShikiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKeisanShiki
+            End Get
+        End Property
+
+        Public ReadOnly Property TankaHasuShoriTanniColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTankaHasuShoriTanni
+            End Get
+        End Property
+
+        Public ReadOnly Property TankaHasuShoriKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTankaHasuShoriKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property TitlePrintKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTitlePrintKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property HikazeiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHikazei
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As T_NkyKyuyoMeisaiTankaRow
+            Get
+                Return CType(Me.Rows(index), T_NkyKyuyoMeisaiTankaRow)
+            End Get
+        End Property
+
+        Public Event T_NkyKyuyoMeisaiTankaRowChanging As T_NkyKyuyoMeisaiTankaRowChangeEventHandler
+
+        Public Event T_NkyKyuyoMeisaiTankaRowChanged As T_NkyKyuyoMeisaiTankaRowChangeEventHandler
+
+        Public Event T_NkyKyuyoMeisaiTankaRowDeleting As T_NkyKyuyoMeisaiTankaRowChangeEventHandler
+
+        Public Event T_NkyKyuyoMeisaiTankaRowDeleted As T_NkyKyuyoMeisaiTankaRowChangeEventHandler
+
+        Public Overloads Sub AddT_NkyKyuyoMeisaiTankaRow(ByVal row As T_NkyKyuyoMeisaiTankaRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddT_NkyKyuyoMeisaiTankaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pTankaHasuShoriTanni As String, ByVal pTankaHasuShoriKbn As String, ByVal pTitlePrintKbn As String, ByVal pHikazei As Decimal, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiTankaRow
+            Dim rowT_NkyKyuyoMeisaiTankaRow As T_NkyKyuyoMeisaiTankaRow = CType(Me.NewRow(), T_NkyKyuyoMeisaiTankaRow)
+            rowT_NkyKyuyoMeisaiTankaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKanriID, pTsuki, pKai, pKoumokuKbn, pKoumokuID, pKoyouKbnID, pKoumokuLayoutID, pKoumokuDisplayName, pKoumokuSetteichi, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pTankaHasuShoriTanni, pTankaHasuShoriKbn, pTitlePrintKbn, pHikazei, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            Me.Rows.Add(rowT_NkyKyuyoMeisaiTankaRow)
+            Return rowT_NkyKyuyoMeisaiTankaRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As T_NkyKyuyoMeisaiTankaDataTable = CType(MyBase.Clone(), T_NkyKyuyoMeisaiTankaDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New T_NkyKyuyoMeisaiTankaDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnTsuki = MyBase.Columns("Tsuki")
+            Me.columnKai = MyBase.Columns("Kai")
+            Me.columnKoumokuKbn = MyBase.Columns("KoumokuKbn")
+            Me.columnKoumokuID = MyBase.Columns("KoumokuID")
+            Me.columnKoyouKbnID = MyBase.Columns("KoyouKbnID")
+            Me.columnKoumokuLayoutID = MyBase.Columns("KoumokuLayoutID")
+            Me.columnKoumokuDisplayName = MyBase.Columns("KoumokuDisplayName")
+            Me.columnKoumokuSetteichi = MyBase.Columns("KoumokuSetteichi")
+            Me.columnKoumokuSetteichiKbn = MyBase.Columns("KoumokuSetteichiKbn")
+            Me.columnKoumokuZokuseiCode = MyBase.Columns("KoumokuZokuseiCode")
+            Me.columnKoumokuKeisanKbn = MyBase.Columns("KoumokuKeisanKbn")
+            Me.columnKoumokuKeisanShiki = MyBase.Columns("KoumokuKeisanShiki")
+            Me.columnTankaHasuShoriTanni = MyBase.Columns("TankaHasuShoriTanni")
+            Me.columnTankaHasuShoriKbn = MyBase.Columns("TankaHasuShoriKbn")
+            Me.columnTitlePrintKbn = MyBase.Columns("TitlePrintKbn")
+            Me.columnHikazei = MyBase.Columns("Hikazei")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnTsuki = New Global.System.Data.DataColumn("Tsuki", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTsuki)
+            Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKai)
+            Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
+            Me.columnKoyouKbnID = New Global.System.Data.DataColumn("KoyouKbnID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoyouKbnID)
+            Me.columnKoumokuLayoutID = New Global.System.Data.DataColumn("KoumokuLayoutID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuLayoutID)
+            Me.columnKoumokuDisplayName = New Global.System.Data.DataColumn("KoumokuDisplayName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuDisplayName)
+            Me.columnKoumokuSetteichi = New Global.System.Data.DataColumn("KoumokuSetteichi", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuSetteichi)
+            Me.columnKoumokuSetteichiKbn = New Global.System.Data.DataColumn("KoumokuSetteichiKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
+            Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
+            Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
+            Me.columnTankaHasuShoriTanni = New Global.System.Data.DataColumn("TankaHasuShoriTanni", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTankaHasuShoriTanni)
+            Me.columnTankaHasuShoriKbn = New Global.System.Data.DataColumn("TankaHasuShoriKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTankaHasuShoriKbn)
+            Me.columnTitlePrintKbn = New Global.System.Data.DataColumn("TitlePrintKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTitlePrintKbn)
+            Me.columnHikazei = New Global.System.Data.DataColumn("Hikazei", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHikazei)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+        End Sub
+
+        Public Function NewT_NkyKyuyoMeisaiTankaRow() As T_NkyKyuyoMeisaiTankaRow
+            Return CType(Me.NewRow(), T_NkyKyuyoMeisaiTankaRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New T_NkyKyuyoMeisaiTankaRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(T_NkyKyuyoMeisaiTankaRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent T_NkyKyuyoMeisaiTankaRowChanged(Me, New T_NkyKyuyoMeisaiTankaRowChangeEvent(CType(e.Row, T_NkyKyuyoMeisaiTankaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent T_NkyKyuyoMeisaiTankaRowChanging(Me, New T_NkyKyuyoMeisaiTankaRowChangeEvent(CType(e.Row, T_NkyKyuyoMeisaiTankaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent T_NkyKyuyoMeisaiTankaRowDeleted(Me, New T_NkyKyuyoMeisaiTankaRowChangeEvent(CType(e.Row, T_NkyKyuyoMeisaiTankaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent T_NkyKyuyoMeisaiTankaRowDeleting(Me, New T_NkyKyuyoMeisaiTankaRowChangeEvent(CType(e.Row, T_NkyKyuyoMeisaiTankaRow), e.Action))
+        End Sub
+
+        Public Sub RemoveT_NkyKyuyoMeisaiTankaRow(ByVal row As T_NkyKyuyoMeisaiTankaRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class T_NkyKyuyoMeisaiTankaRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableT_NkyKyuyoMeisaiTanka As T_NkyKyuyoMeisaiTankaDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableT_NkyKyuyoMeisaiTanka = CType(Me.Table, T_NkyKyuyoMeisaiTankaDataTable)
+        End Sub
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property Tsuki() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property Kai() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoyouKbnID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoyouKbnID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuLayoutID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuLayoutID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuDisplayName() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuDisplayName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuSetteichi() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuSetteichi() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuSetteichiKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuSetteichiKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuZokuseiCode() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuZokuseiCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKeisanKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKeisanKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKeisanShiki() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKeisanShiki() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = value
+            End Set
+        End Property
+
+        Public Property NTankaHasuShoriTanni() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = value
+            End Set
+        End Property
+
+        Public Property TankaHasuShoriTanni() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = value
+            End Set
+        End Property
+
+        Public Property NTankaHasuShoriKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property TankaHasuShoriKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NTitlePrintKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property TitlePrintKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NHikazei() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = value
+            End Set
+        End Property
+
+        Public Property Hikazei() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiTanka' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiTanka' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn)
+        End Function
+
+        Public Sub SetTsukiNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn)
+        End Function
+
+        Public Sub SetKaiNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKbnNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn)
+        End Function
+
+        Public Sub SetKoumokuIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoyouKbnIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn)
+        End Function
+
+        Public Sub SetKoyouKbnIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuLayoutIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn)
+        End Function
+
+        Public Sub SetKoumokuLayoutIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuDisplayNameNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn)
+        End Function
+
+        Public Sub SetKoumokuDisplayNameNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuSetteichiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn)
+        End Function
+
+        Public Sub SetKoumokuSetteichiNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuSetteichiKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuSetteichiKbnNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuZokuseiCodeNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn)
+        End Function
+
+        Public Sub SetKoumokuZokuseiCodeNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKeisanKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKeisanKbnNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKeisanShikiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn)
+        End Function
+
+        Public Sub SetKoumokuKeisanShikiNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTankaHasuShoriTanniNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn)
+        End Function
+
+        Public Sub SetTankaHasuShoriTanniNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTankaHasuShoriKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn)
+        End Function
+
+        Public Sub SetTankaHasuShoriKbnNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTitlePrintKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn)
+        End Function
+
+        Public Sub SetTitlePrintKbnNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsHikazeiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn)
+        End Function
+
+        Public Sub SetHikazeiNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class T_NkyKyuyoMeisaiTankaRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As T_NkyKyuyoMeisaiTankaRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As T_NkyKyuyoMeisaiTankaRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As T_NkyKyuyoMeisaiTankaRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

@@ -1,0 +1,1186 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyShainFurikomiKozaData
+    Inherits Global.System.Data.DataSet
+
+    Private tableM_NkyShainFurikomiKoza As M_NkyShainFurikomiKozaDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property M_NkyShainFurikomiKoza() As M_NkyShainFurikomiKozaDataTable
+        Get
+            Return Me.tableM_NkyShainFurikomiKoza
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyShainFurikomiKozaData = CType(MyBase.Clone(), NkyShainFurikomiKozaData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableM_NkyShainFurikomiKoza = CType(MyBase.Tables("M_NkyShainFurikomiKoza"), M_NkyShainFurikomiKozaDataTable)
+        If Me.tableM_NkyShainFurikomiKoza IsNot Nothing Then
+            Me.tableM_NkyShainFurikomiKoza.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyShainFurikomiKozaData"
+        Me.tableM_NkyShainFurikomiKoza = New M_NkyShainFurikomiKozaDataTable()
+        MyBase.Tables.Add(Me.tableM_NkyShainFurikomiKoza)
+    End Sub
+
+    Public Delegate Sub M_NkyShainFurikomiKozaRowChangeEventHandler(ByVal sender As Object, ByVal e As M_NkyShainFurikomiKozaRowChangeEvent)
+
+    Partial Public Class M_NkyShainFurikomiKozaDataTable
+        Inherits Global.System.Data.TypedTableBase(Of M_NkyShainFurikomiKozaRow)
+
+        Private columnBankCode As Global.System.Data.DataColumn
+
+        Private columnFurikomiBankID As Global.System.Data.DataColumn
+
+        Private columnFurikomiKozaID As Global.System.Data.DataColumn
+
+        Private columnBankName As Global.System.Data.DataColumn
+
+        Private columnShitenCode As Global.System.Data.DataColumn
+
+        Private columnShitenName As Global.System.Data.DataColumn
+
+        Private columnKozaShubetsu As Global.System.Data.DataColumn
+
+        Private columnKozaCode As Global.System.Data.DataColumn
+
+        Private columnShitenNameFurigana As Global.System.Data.DataColumn
+
+        Private columnKozaName As Global.System.Data.DataColumn
+
+        Private columnKozaNameFurigana As Global.System.Data.DataColumn
+
+        Private columnFurikomi As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnKyuyoShoyoKbn As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnBankNameKbn As Global.System.Data.DataColumn
+
+        Private columnBankNameFurigana As Global.System.Data.DataColumn
+
+        Private columnBankNameFuriganaKbn As Global.System.Data.DataColumn
+
+        Private columnShitenCodeKbn As Global.System.Data.DataColumn
+
+        Private columnShitenNameKbn As Global.System.Data.DataColumn
+
+        Private columnShitenNameFuriganaKbn As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "M_NkyShainFurikomiKoza"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property BankCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBankCode
+            End Get
+        End Property
+
+        Public ReadOnly Property FurikomiBankIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFurikomiBankID
+            End Get
+        End Property
+
+        Public ReadOnly Property FurikomiKozaIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFurikomiKozaID
+            End Get
+        End Property
+
+        Public ReadOnly Property BankNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBankName
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenCode
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenName
+            End Get
+        End Property
+
+        Public ReadOnly Property KozaShubetsuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKozaShubetsu
+            End Get
+        End Property
+
+        Public ReadOnly Property KozaCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKozaCode
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenNameFuriganaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenNameFurigana
+            End Get
+        End Property
+
+        Public ReadOnly Property KozaNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKozaName
+            End Get
+        End Property
+
+        Public ReadOnly Property KozaNameFuriganaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKozaNameFurigana
+            End Get
+        End Property
+
+        Public ReadOnly Property FurikomiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFurikomi
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property KyuyoShoyoKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKyuyoShoyoKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property BankNameKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBankNameKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property BankNameFuriganaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBankNameFurigana
+            End Get
+        End Property
+
+        Public ReadOnly Property BankNameFuriganaKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBankNameFuriganaKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenCodeKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenCodeKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenNameKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenNameKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property ShitenNameFuriganaKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShitenNameFuriganaKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As M_NkyShainFurikomiKozaRow
+            Get
+                Return CType(Me.Rows(index), M_NkyShainFurikomiKozaRow)
+            End Get
+        End Property
+
+        Public Event M_NkyShainFurikomiKozaRowChanging As M_NkyShainFurikomiKozaRowChangeEventHandler
+
+        Public Event M_NkyShainFurikomiKozaRowChanged As M_NkyShainFurikomiKozaRowChangeEventHandler
+
+        Public Event M_NkyShainFurikomiKozaRowDeleting As M_NkyShainFurikomiKozaRowChangeEventHandler
+
+        Public Event M_NkyShainFurikomiKozaRowDeleted As M_NkyShainFurikomiKozaRowChangeEventHandler
+
+        Public Overloads Sub AddM_NkyShainFurikomiKozaRow(ByVal row As M_NkyShainFurikomiKozaRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddM_NkyShainFurikomiKozaRow(ByVal pBankCode As String, ByVal pFurikomiBankID As Integer, ByVal pFurikomiKozaID As Integer, ByVal pBankName As String, ByVal pShitenCode As String, ByVal pShitenName As String, ByVal pKozaShubetsu As String, ByVal pKozaCode As String, ByVal pShitenNameFurigana As String, ByVal pKozaName As String, ByVal pKozaNameFurigana As String, ByVal pFurikomi As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKyuyoShoyoKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pBankNameKbn As String, ByVal pBankNameFurigana As String, ByVal pBankNameFuriganaKbn As String, ByVal pShitenCodeKbn As String, ByVal pShitenNameKbn As String, ByVal pShitenNameFuriganaKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainFurikomiKozaRow
+            Dim rowM_NkyShainFurikomiKozaRow As M_NkyShainFurikomiKozaRow = CType(Me.NewRow(), M_NkyShainFurikomiKozaRow)
+            rowM_NkyShainFurikomiKozaRow.ItemArray = New Object() {pBankCode, pFurikomiBankID, pFurikomiKozaID, pBankName, pShitenCode, pShitenName, pKozaShubetsu, pKozaCode, pShitenNameFurigana, pKozaName, pKozaNameFurigana, pFurikomi, pJimushoID, pNaibuID, pKanriID, pKyuyoShoyoKbn, pStartYmd, pEndYmd, pBankNameKbn, pBankNameFurigana, pBankNameFuriganaKbn, pShitenCodeKbn, pShitenNameKbn, pShitenNameFuriganaKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            Me.Rows.Add(rowM_NkyShainFurikomiKozaRow)
+            Return rowM_NkyShainFurikomiKozaRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As M_NkyShainFurikomiKozaDataTable = CType(MyBase.Clone(), M_NkyShainFurikomiKozaDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New M_NkyShainFurikomiKozaDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnBankCode = MyBase.Columns("BankCode")
+            Me.columnFurikomiBankID = MyBase.Columns("FurikomiBankID")
+            Me.columnFurikomiKozaID = MyBase.Columns("FurikomiKozaID")
+            Me.columnBankName = MyBase.Columns("BankName")
+            Me.columnShitenCode = MyBase.Columns("ShitenCode")
+            Me.columnShitenName = MyBase.Columns("ShitenName")
+            Me.columnKozaShubetsu = MyBase.Columns("KozaShubetsu")
+            Me.columnKozaCode = MyBase.Columns("KozaCode")
+            Me.columnShitenNameFurigana = MyBase.Columns("ShitenNameFurigana")
+            Me.columnKozaName = MyBase.Columns("KozaName")
+            Me.columnKozaNameFurigana = MyBase.Columns("KozaNameFurigana")
+            Me.columnFurikomi = MyBase.Columns("Furikomi")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnKyuyoShoyoKbn = MyBase.Columns("KyuyoShoyoKbn")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnBankNameKbn = MyBase.Columns("BankNameKbn")
+            Me.columnBankNameFurigana = MyBase.Columns("BankNameFurigana")
+            Me.columnBankNameFuriganaKbn = MyBase.Columns("BankNameFuriganaKbn")
+            Me.columnShitenCodeKbn = MyBase.Columns("ShitenCodeKbn")
+            Me.columnShitenNameKbn = MyBase.Columns("ShitenNameKbn")
+            Me.columnShitenNameFuriganaKbn = MyBase.Columns("ShitenNameFuriganaKbn")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnBankCode = New Global.System.Data.DataColumn("BankCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBankCode)
+            Me.columnFurikomiBankID = New Global.System.Data.DataColumn("FurikomiBankID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFurikomiBankID)
+            Me.columnFurikomiKozaID = New Global.System.Data.DataColumn("FurikomiKozaID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFurikomiKozaID)
+            Me.columnBankName = New Global.System.Data.DataColumn("BankName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBankName)
+            Me.columnShitenCode = New Global.System.Data.DataColumn("ShitenCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenCode)
+            Me.columnShitenName = New Global.System.Data.DataColumn("ShitenName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenName)
+            Me.columnKozaShubetsu = New Global.System.Data.DataColumn("KozaShubetsu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKozaShubetsu)
+            Me.columnKozaCode = New Global.System.Data.DataColumn("KozaCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKozaCode)
+            Me.columnShitenNameFurigana = New Global.System.Data.DataColumn("ShitenNameFurigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenNameFurigana)
+            Me.columnKozaName = New Global.System.Data.DataColumn("KozaName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKozaName)
+            Me.columnKozaNameFurigana = New Global.System.Data.DataColumn("KozaNameFurigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKozaNameFurigana)
+            Me.columnFurikomi = New Global.System.Data.DataColumn("Furikomi", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFurikomi)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnKyuyoShoyoKbn = New Global.System.Data.DataColumn("KyuyoShoyoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKyuyoShoyoKbn)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnBankNameKbn = New Global.System.Data.DataColumn("BankNameKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBankNameKbn)
+            Me.columnBankNameFurigana = New Global.System.Data.DataColumn("BankNameFurigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBankNameFurigana)
+            Me.columnBankNameFuriganaKbn = New Global.System.Data.DataColumn("BankNameFuriganaKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBankNameFuriganaKbn)
+            Me.columnShitenCodeKbn = New Global.System.Data.DataColumn("ShitenCodeKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenCodeKbn)
+            Me.columnShitenNameKbn = New Global.System.Data.DataColumn("ShitenNameKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenNameKbn)
+            Me.columnShitenNameFuriganaKbn = New Global.System.Data.DataColumn("ShitenNameFuriganaKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShitenNameFuriganaKbn)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+        End Sub
+
+        Public Function NewM_NkyShainFurikomiKozaRow() As M_NkyShainFurikomiKozaRow
+            Return CType(Me.NewRow(), M_NkyShainFurikomiKozaRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New M_NkyShainFurikomiKozaRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(M_NkyShainFurikomiKozaRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent M_NkyShainFurikomiKozaRowChanged(Me, New M_NkyShainFurikomiKozaRowChangeEvent(CType(e.Row, M_NkyShainFurikomiKozaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent M_NkyShainFurikomiKozaRowChanging(Me, New M_NkyShainFurikomiKozaRowChangeEvent(CType(e.Row, M_NkyShainFurikomiKozaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent M_NkyShainFurikomiKozaRowDeleted(Me, New M_NkyShainFurikomiKozaRowChangeEvent(CType(e.Row, M_NkyShainFurikomiKozaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent M_NkyShainFurikomiKozaRowDeleting(Me, New M_NkyShainFurikomiKozaRowChangeEvent(CType(e.Row, M_NkyShainFurikomiKozaRow), e.Action))
+        End Sub
+
+        Public Sub RemoveM_NkyShainFurikomiKozaRow(ByVal row As M_NkyShainFurikomiKozaRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainFurikomiKozaRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableM_NkyShainFurikomiKoza As M_NkyShainFurikomiKozaDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableM_NkyShainFurikomiKoza = CType(Me.Table, M_NkyShainFurikomiKozaDataTable)
+        End Sub
+
+        Public Property NBankCode() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property BankCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NFurikomiBankID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = value
+            End Set
+        End Property
+
+        Public Property FurikomiBankID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NFurikomiKozaID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = value
+            End Set
+        End Property
+
+        Public Property FurikomiKozaID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NBankName() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = value
+            End Set
+        End Property
+
+        Public Property BankName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenCode() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenName() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NKozaShubetsu() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = value
+            End Set
+        End Property
+
+        Public Property KozaShubetsu() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = value
+            End Set
+        End Property
+
+        Public Property NKozaCode() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KozaCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenNameFurigana() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenNameFurigana() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property NKozaName() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = value
+            End Set
+        End Property
+
+        Public Property KozaName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NKozaNameFurigana() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property KozaNameFurigana() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property NFurikomi() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = value
+            End Set
+        End Property
+
+        Public Property Furikomi() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKyuyoShoyoKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KyuyoShoyoKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NBankNameKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property BankNameKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NBankNameFurigana() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property BankNameFurigana() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = value
+            End Set
+        End Property
+
+        Public Property NBankNameFuriganaKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property BankNameFuriganaKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenCodeKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenCodeKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenNameKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenNameKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NShitenNameFuriganaKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property ShitenNameFuriganaKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainFurikomiKoza' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainFurikomiKoza' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsBankCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn)
+        End Function
+
+        Public Sub SetBankCodeNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsFurikomiBankIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn)
+        End Function
+
+        Public Sub SetFurikomiBankIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsFurikomiKozaIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn)
+        End Function
+
+        Public Sub SetFurikomiKozaIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBankNameNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameColumn)
+        End Function
+
+        Public Sub SetBankNameNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn)
+        End Function
+
+        Public Sub SetShitenCodeNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenNameNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn)
+        End Function
+
+        Public Sub SetShitenNameNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKozaShubetsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn)
+        End Function
+
+        Public Sub SetKozaShubetsuNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKozaCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn)
+        End Function
+
+        Public Sub SetKozaCodeNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenNameFuriganaNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn)
+        End Function
+
+        Public Sub SetShitenNameFuriganaNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKozaNameNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn)
+        End Function
+
+        Public Sub SetKozaNameNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKozaNameFuriganaNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn)
+        End Function
+
+        Public Sub SetKozaNameFuriganaNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsFurikomiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn)
+        End Function
+
+        Public Sub SetFurikomiNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKyuyoShoyoKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn)
+        End Function
+
+        Public Sub SetKyuyoShoyoKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBankNameKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn)
+        End Function
+
+        Public Sub SetBankNameKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBankNameFuriganaNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn)
+        End Function
+
+        Public Sub SetBankNameFuriganaNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBankNameFuriganaKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn)
+        End Function
+
+        Public Sub SetBankNameFuriganaKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenCodeKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn)
+        End Function
+
+        Public Sub SetShitenCodeKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenNameKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn)
+        End Function
+
+        Public Sub SetShitenNameKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShitenNameFuriganaKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn)
+        End Function
+
+        Public Sub SetShitenNameFuriganaKbnNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainFurikomiKozaRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As M_NkyShainFurikomiKozaRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As M_NkyShainFurikomiKozaRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As M_NkyShainFurikomiKozaRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

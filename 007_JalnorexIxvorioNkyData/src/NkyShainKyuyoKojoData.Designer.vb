@@ -1,0 +1,705 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyShainKyuyoKojoData
+    Inherits Global.System.Data.DataSet
+
+    Private tableM_NkyShainKyuyoKojo As M_NkyShainKyuyoKojoDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property M_NkyShainKyuyoKojo() As M_NkyShainKyuyoKojoDataTable
+        Get
+            Return Me.tableM_NkyShainKyuyoKojo
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyShainKyuyoKojoData = CType(MyBase.Clone(), NkyShainKyuyoKojoData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableM_NkyShainKyuyoKojo = CType(MyBase.Tables("M_NkyShainKyuyoKojo"), M_NkyShainKyuyoKojoDataTable)
+        If Me.tableM_NkyShainKyuyoKojo IsNot Nothing Then
+            Me.tableM_NkyShainKyuyoKojo.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyShainKyuyoKojoData"
+        Me.tableM_NkyShainKyuyoKojo = New M_NkyShainKyuyoKojoDataTable()
+        MyBase.Tables.Add(Me.tableM_NkyShainKyuyoKojo)
+    End Sub
+
+    Public Delegate Sub M_NkyShainKyuyoKojoRowChangeEventHandler(ByVal sender As Object, ByVal e As M_NkyShainKyuyoKojoRowChangeEvent)
+
+    Partial Public Class M_NkyShainKyuyoKojoDataTable
+        Inherits Global.System.Data.TypedTableBase(Of M_NkyShainKyuyoKojoRow)
+
+        Private columnKojo As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnKoumokuID As Global.System.Data.DataColumn
+
+        Private columnKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnTsuki As Global.System.Data.DataColumn
+
+        Private columnKai As Global.System.Data.DataColumn
+
+        Private columnKoumokuKeisanKbn As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "M_NkyShainKyuyoKojo"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property KojoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKojo
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property TsukiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTsuki
+            End Get
+        End Property
+
+        Public ReadOnly Property KaiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKai
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKeisanKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKeisanKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As M_NkyShainKyuyoKojoRow
+            Get
+                Return CType(Me.Rows(index), M_NkyShainKyuyoKojoRow)
+            End Get
+        End Property
+
+        Public Event M_NkyShainKyuyoKojoRowChanging As M_NkyShainKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyShainKyuyoKojoRowChanged As M_NkyShainKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyShainKyuyoKojoRowDeleting As M_NkyShainKyuyoKojoRowChangeEventHandler
+
+        Public Event M_NkyShainKyuyoKojoRowDeleted As M_NkyShainKyuyoKojoRowChangeEventHandler
+
+        Public Overloads Sub AddM_NkyShainKyuyoKojoRow(ByVal row As M_NkyShainKyuyoKojoRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddM_NkyShainKyuyoKojoRow(ByVal pKojo As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKeisanKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainKyuyoKojoRow
+            Dim rowM_NkyShainKyuyoKojoRow As M_NkyShainKyuyoKojoRow = CType(Me.NewRow(), M_NkyShainKyuyoKojoRow)
+            rowM_NkyShainKyuyoKojoRow.ItemArray = New Object() {pKojo, pJimushoID, pNaibuID, pKoumokuID, pKoumokuKbn, pKanriID, pTsuki, pKai, pKoumokuKeisanKbn, pStartYmd, pEndYmd, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
+            Me.Rows.Add(rowM_NkyShainKyuyoKojoRow)
+            Return rowM_NkyShainKyuyoKojoRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As M_NkyShainKyuyoKojoDataTable = CType(MyBase.Clone(), M_NkyShainKyuyoKojoDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New M_NkyShainKyuyoKojoDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnKojo = MyBase.Columns("Kojo")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnKoumokuID = MyBase.Columns("KoumokuID")
+            Me.columnKoumokuKbn = MyBase.Columns("KoumokuKbn")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnTsuki = MyBase.Columns("Tsuki")
+            Me.columnKai = MyBase.Columns("Kai")
+            Me.columnKoumokuKeisanKbn = MyBase.Columns("KoumokuKeisanKbn")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnKojo = New Global.System.Data.DataColumn("Kojo", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKojo)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
+            Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnTsuki = New Global.System.Data.DataColumn("Tsuki", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTsuki)
+            Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKai)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+        End Sub
+
+        Public Function NewM_NkyShainKyuyoKojoRow() As M_NkyShainKyuyoKojoRow
+            Return CType(Me.NewRow(), M_NkyShainKyuyoKojoRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New M_NkyShainKyuyoKojoRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(M_NkyShainKyuyoKojoRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent M_NkyShainKyuyoKojoRowChanged(Me, New M_NkyShainKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyShainKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent M_NkyShainKyuyoKojoRowChanging(Me, New M_NkyShainKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyShainKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent M_NkyShainKyuyoKojoRowDeleted(Me, New M_NkyShainKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyShainKyuyoKojoRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent M_NkyShainKyuyoKojoRowDeleting(Me, New M_NkyShainKyuyoKojoRowChangeEvent(CType(e.Row, M_NkyShainKyuyoKojoRow), e.Action))
+        End Sub
+
+        Public Sub RemoveM_NkyShainKyuyoKojoRow(ByVal row As M_NkyShainKyuyoKojoRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainKyuyoKojoRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableM_NkyShainKyuyoKojo As M_NkyShainKyuyoKojoDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableM_NkyShainKyuyoKojo = CType(Me.Table, M_NkyShainKyuyoKojoDataTable)
+        End Sub
+
+        Public Property NKojo() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = value
+            End Set
+        End Property
+
+        Public Property Kojo() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property Tsuki() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property Kai() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKeisanKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKeisanKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKojoNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KojoColumn)
+        End Function
+
+        Public Sub SetKojoNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn)
+        End Function
+
+        Public Sub SetKoumokuIDNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKbnNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.TsukiColumn)
+        End Function
+
+        Public Sub SetTsukiNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KaiColumn)
+        End Function
+
+        Public Sub SetKaiNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKeisanKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKeisanKbnNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainKyuyoKojoRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As M_NkyShainKyuyoKojoRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As M_NkyShainKyuyoKojoRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As M_NkyShainKyuyoKojoRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

@@ -1,0 +1,705 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyShainShoyoShikyuData
+    Inherits Global.System.Data.DataSet
+
+    Private tableM_NkyShainShoyoShikyu As M_NkyShainShoyoShikyuDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property M_NkyShainShoyoShikyu() As M_NkyShainShoyoShikyuDataTable
+        Get
+            Return Me.tableM_NkyShainShoyoShikyu
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyShainShoyoShikyuData = CType(MyBase.Clone(), NkyShainShoyoShikyuData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableM_NkyShainShoyoShikyu = CType(MyBase.Tables("M_NkyShainShoyoShikyu"), M_NkyShainShoyoShikyuDataTable)
+        If Me.tableM_NkyShainShoyoShikyu IsNot Nothing Then
+            Me.tableM_NkyShainShoyoShikyu.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyShainShoyoShikyuData"
+        Me.tableM_NkyShainShoyoShikyu = New M_NkyShainShoyoShikyuDataTable()
+        MyBase.Tables.Add(Me.tableM_NkyShainShoyoShikyu)
+    End Sub
+
+    Public Delegate Sub M_NkyShainShoyoShikyuRowChangeEventHandler(ByVal sender As Object, ByVal e As M_NkyShainShoyoShikyuRowChangeEvent)
+
+    Partial Public Class M_NkyShainShoyoShikyuDataTable
+        Inherits Global.System.Data.TypedTableBase(Of M_NkyShainShoyoShikyuRow)
+
+        Private columnKoumokuKeisanKbn As Global.System.Data.DataColumn
+
+        Private columnShikyu As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuID As Global.System.Data.DataColumn
+
+        Private columnTsuki As Global.System.Data.DataColumn
+
+        Private columnKai As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "M_NkyShainShoyoShikyu"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property KoumokuKeisanKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKeisanKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property ShikyuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShikyu
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property TsukiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTsuki
+            End Get
+        End Property
+
+        Public ReadOnly Property KaiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKai
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As M_NkyShainShoyoShikyuRow
+            Get
+                Return CType(Me.Rows(index), M_NkyShainShoyoShikyuRow)
+            End Get
+        End Property
+
+        Public Event M_NkyShainShoyoShikyuRowChanging As M_NkyShainShoyoShikyuRowChangeEventHandler
+
+        Public Event M_NkyShainShoyoShikyuRowChanged As M_NkyShainShoyoShikyuRowChangeEventHandler
+
+        Public Event M_NkyShainShoyoShikyuRowDeleting As M_NkyShainShoyoShikyuRowChangeEventHandler
+
+        Public Event M_NkyShainShoyoShikyuRowDeleted As M_NkyShainShoyoShikyuRowChangeEventHandler
+
+        Public Overloads Sub AddM_NkyShainShoyoShikyuRow(ByVal row As M_NkyShainShoyoShikyuRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddM_NkyShainShoyoShikyuRow(ByVal pKoumokuKeisanKbn As String, ByVal pShikyu As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainShoyoShikyuRow
+            Dim rowM_NkyShainShoyoShikyuRow As M_NkyShainShoyoShikyuRow = CType(Me.NewRow(), M_NkyShainShoyoShikyuRow)
+            rowM_NkyShainShoyoShikyuRow.ItemArray = New Object() {pKoumokuKeisanKbn, pShikyu, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pTsuki, pKai, pKanriID, pStartYmd, pEndYmd, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
+            Me.Rows.Add(rowM_NkyShainShoyoShikyuRow)
+            Return rowM_NkyShainShoyoShikyuRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As M_NkyShainShoyoShikyuDataTable = CType(MyBase.Clone(), M_NkyShainShoyoShikyuDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New M_NkyShainShoyoShikyuDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnKoumokuKeisanKbn = MyBase.Columns("KoumokuKeisanKbn")
+            Me.columnShikyu = MyBase.Columns("Shikyu")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnKoumokuKbn = MyBase.Columns("KoumokuKbn")
+            Me.columnKoumokuID = MyBase.Columns("KoumokuID")
+            Me.columnTsuki = MyBase.Columns("Tsuki")
+            Me.columnKai = MyBase.Columns("Kai")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
+            Me.columnShikyu = New Global.System.Data.DataColumn("Shikyu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShikyu)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
+            Me.columnTsuki = New Global.System.Data.DataColumn("Tsuki", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTsuki)
+            Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKai)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+        End Sub
+
+        Public Function NewM_NkyShainShoyoShikyuRow() As M_NkyShainShoyoShikyuRow
+            Return CType(Me.NewRow(), M_NkyShainShoyoShikyuRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New M_NkyShainShoyoShikyuRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(M_NkyShainShoyoShikyuRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent M_NkyShainShoyoShikyuRowChanged(Me, New M_NkyShainShoyoShikyuRowChangeEvent(CType(e.Row, M_NkyShainShoyoShikyuRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent M_NkyShainShoyoShikyuRowChanging(Me, New M_NkyShainShoyoShikyuRowChangeEvent(CType(e.Row, M_NkyShainShoyoShikyuRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent M_NkyShainShoyoShikyuRowDeleted(Me, New M_NkyShainShoyoShikyuRowChangeEvent(CType(e.Row, M_NkyShainShoyoShikyuRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent M_NkyShainShoyoShikyuRowDeleting(Me, New M_NkyShainShoyoShikyuRowChangeEvent(CType(e.Row, M_NkyShainShoyoShikyuRow), e.Action))
+        End Sub
+
+        Public Sub RemoveM_NkyShainShoyoShikyuRow(ByVal row As M_NkyShainShoyoShikyuRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainShoyoShikyuRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableM_NkyShainShoyoShikyu As M_NkyShainShoyoShikyuDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableM_NkyShainShoyoShikyu = CType(Me.Table, M_NkyShainShoyoShikyuDataTable)
+        End Sub
+
+        Public Property NKoumokuKeisanKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKeisanKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NShikyu() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = value
+            End Set
+        End Property
+
+        Public Property Shikyu() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property Tsuki() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property Kai() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoShikyu' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKoumokuKeisanKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKeisanKbnNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShikyuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn)
+        End Function
+
+        Public Sub SetShikyuNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKbnNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn)
+        End Function
+
+        Public Sub SetKoumokuIDNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.TsukiColumn)
+        End Function
+
+        Public Sub SetTsukiNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KaiColumn)
+        End Function
+
+        Public Sub SetKaiNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class M_NkyShainShoyoShikyuRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As M_NkyShainShoyoShikyuRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As M_NkyShainShoyoShikyuRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As M_NkyShainShoyoShikyuRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class

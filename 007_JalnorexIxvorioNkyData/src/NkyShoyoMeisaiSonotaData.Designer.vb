@@ -1,0 +1,816 @@
+' Typed DataSet members (tables, columns, typed rows) in the form the DataSet designer generates,
+' with the tables and columns that the SQL of the data access classes and the callers name.
+
+Partial Public Class NkyShoyoMeisaiSonotaData
+    Inherits Global.System.Data.DataSet
+
+    Private tableT_NkyShoyoMeisaiSonota As T_NkyShoyoMeisaiSonotaDataTable
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+
+    Public ReadOnly Property T_NkyShoyoMeisaiSonota() As T_NkyShoyoMeisaiSonotaDataTable
+        Get
+            Return Me.tableT_NkyShoyoMeisaiSonota
+        End Get
+    End Property
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As NkyShoyoMeisaiSonotaData = CType(MyBase.Clone(), NkyShoyoMeisaiSonotaData)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Friend Sub InitVars()
+        Me.tableT_NkyShoyoMeisaiSonota = CType(MyBase.Tables("T_NkyShoyoMeisaiSonota"), T_NkyShoyoMeisaiSonotaDataTable)
+        If Me.tableT_NkyShoyoMeisaiSonota IsNot Nothing Then
+            Me.tableT_NkyShoyoMeisaiSonota.InitVars()
+        End If
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "NkyShoyoMeisaiSonotaData"
+        Me.tableT_NkyShoyoMeisaiSonota = New T_NkyShoyoMeisaiSonotaDataTable()
+        MyBase.Tables.Add(Me.tableT_NkyShoyoMeisaiSonota)
+    End Sub
+
+    Public Delegate Sub T_NkyShoyoMeisaiSonotaRowChangeEventHandler(ByVal sender As Object, ByVal e As T_NkyShoyoMeisaiSonotaRowChangeEvent)
+
+    Partial Public Class T_NkyShoyoMeisaiSonotaDataTable
+        Inherits Global.System.Data.TypedTableBase(Of T_NkyShoyoMeisaiSonotaRow)
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnTsuki As Global.System.Data.DataColumn
+
+        Private columnKai As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnKoyouKbnID As Global.System.Data.DataColumn
+
+        Private columnKoumokuLayoutID As Global.System.Data.DataColumn
+
+        Private columnKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuID As Global.System.Data.DataColumn
+
+        Private columnKoumokuDisplayName As Global.System.Data.DataColumn
+
+        Private columnKoumokuSetteichi As Global.System.Data.DataColumn
+
+        Private columnKoumokuSetteichiKbn As Global.System.Data.DataColumn
+
+        Private columnKoumokuZokuseiCode As Global.System.Data.DataColumn
+
+        Private columnTitlePrintKbn As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "T_NkyShoyoMeisaiSonota"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property TsukiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTsuki
+            End Get
+        End Property
+
+        Public ReadOnly Property KaiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKai
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoyouKbnIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoyouKbnID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuLayoutIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuLayoutID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuDisplayNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuDisplayName
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuSetteichiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuSetteichi
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuSetteichiKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuSetteichiKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property KoumokuZokuseiCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKoumokuZokuseiCode
+            End Get
+        End Property
+
+        Public ReadOnly Property TitlePrintKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTitlePrintKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.Browsable(False)>
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As T_NkyShoyoMeisaiSonotaRow
+            Get
+                Return CType(Me.Rows(index), T_NkyShoyoMeisaiSonotaRow)
+            End Get
+        End Property
+
+        Public Event T_NkyShoyoMeisaiSonotaRowChanging As T_NkyShoyoMeisaiSonotaRowChangeEventHandler
+
+        Public Event T_NkyShoyoMeisaiSonotaRowChanged As T_NkyShoyoMeisaiSonotaRowChangeEventHandler
+
+        Public Event T_NkyShoyoMeisaiSonotaRowDeleting As T_NkyShoyoMeisaiSonotaRowChangeEventHandler
+
+        Public Event T_NkyShoyoMeisaiSonotaRowDeleted As T_NkyShoyoMeisaiSonotaRowChangeEventHandler
+
+        Public Overloads Sub AddT_NkyShoyoMeisaiSonotaRow(ByVal row As T_NkyShoyoMeisaiSonotaRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Overloads Function AddT_NkyShoyoMeisaiSonotaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyShoyoMeisaiSonotaRow
+            Dim rowT_NkyShoyoMeisaiSonotaRow As T_NkyShoyoMeisaiSonotaRow = CType(Me.NewRow(), T_NkyShoyoMeisaiSonotaRow)
+            rowT_NkyShoyoMeisaiSonotaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pTsuki, pKai, pKanriID, pKoyouKbnID, pKoumokuLayoutID, pKoumokuKbn, pKoumokuID, pKoumokuDisplayName, pKoumokuSetteichi, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pTitlePrintKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            Me.Rows.Add(rowT_NkyShoyoMeisaiSonotaRow)
+            Return rowT_NkyShoyoMeisaiSonotaRow
+        End Function
+
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As T_NkyShoyoMeisaiSonotaDataTable = CType(MyBase.Clone(), T_NkyShoyoMeisaiSonotaDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New T_NkyShoyoMeisaiSonotaDataTable()
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnTsuki = MyBase.Columns("Tsuki")
+            Me.columnKai = MyBase.Columns("Kai")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnKoyouKbnID = MyBase.Columns("KoyouKbnID")
+            Me.columnKoumokuLayoutID = MyBase.Columns("KoumokuLayoutID")
+            Me.columnKoumokuKbn = MyBase.Columns("KoumokuKbn")
+            Me.columnKoumokuID = MyBase.Columns("KoumokuID")
+            Me.columnKoumokuDisplayName = MyBase.Columns("KoumokuDisplayName")
+            Me.columnKoumokuSetteichi = MyBase.Columns("KoumokuSetteichi")
+            Me.columnKoumokuSetteichiKbn = MyBase.Columns("KoumokuSetteichiKbn")
+            Me.columnKoumokuZokuseiCode = MyBase.Columns("KoumokuZokuseiCode")
+            Me.columnTitlePrintKbn = MyBase.Columns("TitlePrintKbn")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnTsuki = New Global.System.Data.DataColumn("Tsuki", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTsuki)
+            Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKai)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnKoyouKbnID = New Global.System.Data.DataColumn("KoyouKbnID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoyouKbnID)
+            Me.columnKoumokuLayoutID = New Global.System.Data.DataColumn("KoumokuLayoutID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuLayoutID)
+            Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
+            Me.columnKoumokuDisplayName = New Global.System.Data.DataColumn("KoumokuDisplayName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuDisplayName)
+            Me.columnKoumokuSetteichi = New Global.System.Data.DataColumn("KoumokuSetteichi", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuSetteichi)
+            Me.columnKoumokuSetteichiKbn = New Global.System.Data.DataColumn("KoumokuSetteichiKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
+            Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
+            Me.columnTitlePrintKbn = New Global.System.Data.DataColumn("TitlePrintKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTitlePrintKbn)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+        End Sub
+
+        Public Function NewT_NkyShoyoMeisaiSonotaRow() As T_NkyShoyoMeisaiSonotaRow
+            Return CType(Me.NewRow(), T_NkyShoyoMeisaiSonotaRow)
+        End Function
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New T_NkyShoyoMeisaiSonotaRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(T_NkyShoyoMeisaiSonotaRow)
+        End Function
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent T_NkyShoyoMeisaiSonotaRowChanged(Me, New T_NkyShoyoMeisaiSonotaRowChangeEvent(CType(e.Row, T_NkyShoyoMeisaiSonotaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent T_NkyShoyoMeisaiSonotaRowChanging(Me, New T_NkyShoyoMeisaiSonotaRowChangeEvent(CType(e.Row, T_NkyShoyoMeisaiSonotaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent T_NkyShoyoMeisaiSonotaRowDeleted(Me, New T_NkyShoyoMeisaiSonotaRowChangeEvent(CType(e.Row, T_NkyShoyoMeisaiSonotaRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent T_NkyShoyoMeisaiSonotaRowDeleting(Me, New T_NkyShoyoMeisaiSonotaRowChangeEvent(CType(e.Row, T_NkyShoyoMeisaiSonotaRow), e.Action))
+        End Sub
+
+        Public Sub RemoveT_NkyShoyoMeisaiSonotaRow(ByVal row As T_NkyShoyoMeisaiSonotaRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+    End Class
+
+    Partial Public Class T_NkyShoyoMeisaiSonotaRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableT_NkyShoyoMeisaiSonota As T_NkyShoyoMeisaiSonotaDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableT_NkyShoyoMeisaiSonota = CType(Me.Table, T_NkyShoyoMeisaiSonotaDataTable)
+        End Sub
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property Tsuki() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property Kai() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoyouKbnID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoyouKbnID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuLayoutID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuLayoutID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuDisplayName() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuDisplayName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuSetteichi() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuSetteichi() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuSetteichiKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuSetteichiKbn() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NKoumokuZokuseiCode() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property KoumokuZokuseiCode() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NTitlePrintKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property TitlePrintKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiSonota' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiSonota' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn)
+        End Function
+
+        Public Sub SetTsukiNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn)
+        End Function
+
+        Public Sub SetKaiNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoyouKbnIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn)
+        End Function
+
+        Public Sub SetKoyouKbnIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuLayoutIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn)
+        End Function
+
+        Public Sub SetKoumokuLayoutIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuKbnNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn)
+        End Function
+
+        Public Sub SetKoumokuIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuDisplayNameNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn)
+        End Function
+
+        Public Sub SetKoumokuDisplayNameNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuSetteichiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn)
+        End Function
+
+        Public Sub SetKoumokuSetteichiNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuSetteichiKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+        End Function
+
+        Public Sub SetKoumokuSetteichiKbnNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoumokuZokuseiCodeNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+        End Function
+
+        Public Sub SetKoumokuZokuseiCodeNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTitlePrintKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn)
+        End Function
+
+        Public Sub SetTitlePrintKbnNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
+    Partial Public Class T_NkyShoyoMeisaiSonotaRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As T_NkyShoyoMeisaiSonotaRow
+
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As T_NkyShoyoMeisaiSonotaRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As T_NkyShoyoMeisaiSonotaRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+
+    End Class
+
+End Class
