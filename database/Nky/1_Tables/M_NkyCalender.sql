@@ -1,9 +1,9 @@
 CREATE TABLE [dbo].[M_NkyCalender] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [Tsuki] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KisanNissu] int NULL,
     [KisanNissuKbn] int NULL,
     [ShoteiRoudouNissu] int NULL,

@@ -1,8 +1,8 @@
 CREATE TABLE [dbo].[M_NkyCommonRyoritsu] (
     [JimushoID] varchar(10) NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [HokenShubetsu] int NULL,
-    [StartYmd] varchar(8) NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
     [ShoyoJyogen] decimal(18, 4) NULL,

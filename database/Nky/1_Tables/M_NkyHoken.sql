@@ -1,9 +1,9 @@
 CREATE TABLE [dbo].[M_NkyHoken] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [JigyoshoID] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KenpoKanyuKbn] int NULL,
     [KenpoKbn] int NULL,
     [KenpoJimushoCode] varchar(50) NULL,

@@ -1,8 +1,8 @@
 CREATE TABLE [dbo].[M_NkyHyojunHoushuKenpo] (
     [JimushoID] varchar(10) NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [KenpoToukyu] int NULL,
-    [StartYmd] varchar(8) NULL,
     [HoushuKagen] decimal(18, 4) NULL,
     [HoushuJyogen] decimal(18, 4) NULL,
     [HyojunHoushu] decimal(18, 4) NULL,

@@ -1,10 +1,10 @@
 CREATE TABLE [dbo].[M_NkyKoyouKbnCalender] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [KoyouKbnID] int NULL,
     [Tsuki] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KisanNissu] int NULL,
     [KisanNissuKbn] int NULL,
     [ShoteiRoudouNissu] int NULL,

@@ -1,8 +1,8 @@
 CREATE TABLE [dbo].[M_NkyKoyouRyoritsu] (
     [JimushoID] varchar(10) NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [JigyoshoKbn] int NULL,
-    [StartYmd] varchar(8) NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
     [LastUpdateUserID] varchar(80) NULL,

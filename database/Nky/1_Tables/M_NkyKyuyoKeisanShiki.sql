@@ -1,6 +1,7 @@
 CREATE TABLE [dbo].[M_NkyKyuyoKeisanShiki] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [ParameterEnzanshiKbn] varchar(10) NULL,
     [ParameterKbn] varchar(10) NULL,
@@ -11,7 +12,6 @@ CREATE TABLE [dbo].[M_NkyKyuyoKeisanShiki] (
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
     [KeisanShikiID] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KeisanShikiUseFlg] bit NULL DEFAULT (0),
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

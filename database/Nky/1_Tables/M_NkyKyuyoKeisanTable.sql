@@ -1,6 +1,7 @@
 CREATE TABLE [dbo].[M_NkyKyuyoKeisanTable] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [KisoKoumokuKbn] int NULL,
     [KisoKoumokuID] int NULL,
@@ -16,7 +17,6 @@ CREATE TABLE [dbo].[M_NkyKyuyoKeisanTable] (
     [KoumokuID] int NULL,
     [RankID] int NULL,
     [KeisanShikiID] int NULL,
-    [StartYmd] varchar(8) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [RowVersion] timestamp NOT NULL

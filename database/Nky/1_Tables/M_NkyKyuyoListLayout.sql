@@ -1,9 +1,9 @@
 CREATE TABLE [dbo].[M_NkyKyuyoListLayout] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [ListLayoutID] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
     [ConnectionKbn] int NULL,

@@ -1,8 +1,8 @@
 CREATE TABLE [dbo].[M_NkyKyuyoListLayoutGenpon] (
     [JimushoID] varchar(10) NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [ListLayoutID] int NULL,
-    [StartYmd] varchar(8) NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
     [ConnectionKbn] int NULL,

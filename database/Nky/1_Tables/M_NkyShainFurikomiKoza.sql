@@ -1,6 +1,7 @@
 CREATE TABLE [dbo].[M_NkyShainFurikomiKoza] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [BankCode] varchar(50) NULL,
     [FurikomiBankID] int NULL,
@@ -16,7 +17,6 @@ CREATE TABLE [dbo].[M_NkyShainFurikomiKoza] (
     [Furikomi] nvarchar(255) NULL,
     [KanriID] int NULL,
     [KyuyoShoyoKbn] varchar(10) NULL,
-    [StartYmd] varchar(8) NULL,
     [BankNameFurigana] nvarchar(255) NULL,
     [BankNameKbn] int NULL,
     [BankNameFuriganaKbn] int NULL,

@@ -22,9 +22,6 @@ CREATE TABLE [dbo].[M_NkyShainFuyosha] (
     [FuyoInfoYobiFieldChar] nvarchar(255) NULL,
     [FuyoInfoYobiFieldVachar] nvarchar(255) NULL,
     [FuyoInfoYobiFieldDatetime] datetime NULL,
-    [RowVersion] timestamp NOT NULL,
-    [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [FuyoSeikeiIchiJijitsu] decimal(18, 4) NULL,
     [FuyoKokugai30or70Kbn] bit NULL DEFAULT (0),
     [FuyoKokugaiRyugakuKbn] bit NULL DEFAULT (0),
@@ -34,6 +31,9 @@ CREATE TABLE [dbo].[M_NkyShainFuyosha] (
     [FuyoShotokuGaku] decimal(18, 4) NULL,
     [FuyoShotokuGakuRange] int NULL,
     [FuyoTokuteiSpecialKojoGaku] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     CONSTRAINT [PK_M_NkyShainFuyosha] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [FuyoID], [StartYmd])
 )
 GO

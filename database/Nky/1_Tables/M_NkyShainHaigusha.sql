@@ -14,10 +14,10 @@ CREATE TABLE [dbo].[M_NkyShainHaigusha] (
     [HaiRojinResultKbn] varchar(10) NULL,
     [HaiShogaiKbn] varchar(10) NULL,
     [HaiKokugaiFuyoKbn] bit NULL DEFAULT (0),
+    [HaiDoitsuSeikeiKbn] bit NULL DEFAULT (0),
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [HaiDoitsuSeikeiKbn] bit NULL DEFAULT (0),
     CONSTRAINT [PK_M_NkyShainHaigusha] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [StartYmd])
 )
 GO

@@ -1,4 +1,9 @@
 CREATE TABLE [dbo].[M_NkyShainInfo] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [KanriID] int NOT NULL,
+    [StartYmd] varchar(8) NOT NULL,
+    [EndYmd] varchar(8) NULL,
     [KotsuTsukinhiKoumokuKbn] varchar(10) NULL,
     [KotsuTsukinhiKoumokuID] int NULL,
     [KotsuTsukinhiJyogen] decimal(18, 4) NULL,
@@ -42,8 +47,6 @@ CREATE TABLE [dbo].[M_NkyShainInfo] (
     [ShainInfoYobiFieldChar] nvarchar(255) NULL,
     [ShainInfoYobiFieldVachar] nvarchar(255) NULL,
     [ShainInfoYobiFieldDatetime] datetime NULL,
-    [RowVersion] timestamp NOT NULL,
-    [LastUpdateUserID] varchar(80) NULL,
     [Tel] nvarchar(255) NULL,
     [JigyoshoCode] int NULL,
     [BukaCode] varchar(50) NULL,
@@ -68,13 +71,7 @@ CREATE TABLE [dbo].[M_NkyShainInfo] (
     [TsukinhiKoumokuID] int NULL,
     [TsukinhiJyogen] decimal(18, 4) NULL,
     [KotsuTsukinhi] decimal(18, 4) NULL,
-    [JimushoID] varchar(10) NOT NULL,
-    [NaibuID] int NOT NULL,
-    [KanriID] int NOT NULL,
-    [StartYmd] varchar(8) NOT NULL,
-    [EndYmd] varchar(8) NULL,
     [ShainCode] varchar(50) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [ShainName] nvarchar(255) NULL,
     [Birthday] datetime NULL,
     [ShainNameFurigana] nvarchar(255) NULL,
@@ -94,6 +91,9 @@ CREATE TABLE [dbo].[M_NkyShainInfo] (
     [SpecialKojoZan] decimal(18, 4) NULL,
     [BirthdayInputKbn] int NULL,
     [ChushajoDai] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     CONSTRAINT [PK_M_NkyShainInfo] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [StartYmd])
 )
 GO

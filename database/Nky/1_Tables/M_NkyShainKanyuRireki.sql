@@ -1,12 +1,12 @@
 CREATE TABLE [dbo].[M_NkyShainKanyuRireki] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [HihokenshaKbn] bit NULL DEFAULT (0),
     [ShikakuShutokuKbn] varchar(10) NULL,
     [KanriID] int NULL,
     [HokenShubetsu] int NULL,
-    [StartYmd] varchar(8) NULL,
     [RirekiUpdateKbn] varchar(10) NULL,
     [MeisaiComment] nvarchar(1000) NULL,
     [ListComment] nvarchar(1000) NULL,

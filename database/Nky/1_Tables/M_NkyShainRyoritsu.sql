@@ -1,11 +1,11 @@
 CREATE TABLE [dbo].[M_NkyShainRyoritsu] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [Hokenryo] decimal(18, 4) NULL,
     [KanriID] int NULL,
     [HokenShubetsu] int NULL,
-    [StartYmd] varchar(8) NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
     [SanteiHokenryo] decimal(18, 4) NULL,

@@ -9,10 +9,10 @@ CREATE TABLE [dbo].[M_NkyShainShoyoShikyubi] (
     [Shikyubi] datetime NULL,
     [ShikyubiKbn] bit NULL DEFAULT (0),
     [InputFlg] bit NULL DEFAULT (0),
+    [Genzeigaku] decimal(18, 4) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [Genzeigaku] decimal(18, 4) NULL,
     CONSTRAINT [PK_M_NkyShainShoyoShikyubi] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [Tsuki], [Kai], [StartYmd])
 )
 GO

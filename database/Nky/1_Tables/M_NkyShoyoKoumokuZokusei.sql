@@ -1,10 +1,10 @@
 CREATE TABLE [dbo].[M_NkyShoyoKoumokuZokusei] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
-    [StartYmd] varchar(8) NULL,
     [KoumokuZokuseiName] nvarchar(255) NULL,
     [Comment] nvarchar(1000) NULL,
     [LastUpdateUserID] varchar(80) NULL,

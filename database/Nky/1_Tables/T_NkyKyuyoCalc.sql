@@ -1,4 +1,9 @@
 CREATE TABLE [dbo].[T_NkyKyuyoCalc] (
+    [JimushoID] varchar(10) NOT NULL,
+    [NaibuID] int NOT NULL,
+    [Tsuki] int NOT NULL,
+    [Kai] int NOT NULL,
+    [KanriID] int NOT NULL,
     [Fuyosu] int NULL,
     [FuyosuChoseiKbn] bit NULL DEFAULT (0),
     [ChoseiMaeFuyosu] int NULL,
@@ -58,20 +63,15 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalc] (
     [KyuyoMeisaiYobiFieldChar] nvarchar(255) NULL,
     [KyuyoMeisaiYobiFieldVachar] nvarchar(255) NULL,
     [KyuyoMeisaiYobiFieldDatetime] datetime NULL,
-    [RowVersion] timestamp NOT NULL,
-    [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [GetsujiGenzeimaeRuikei] decimal(18, 4) NULL,
     [GetsujiGenzeimaeKojoZan] decimal(18, 4) NULL,
     [GetsujiGenzeimaeShotokuzei] decimal(18, 4) NULL,
     [GetsujiGenzeiGaku] decimal(18, 4) NULL,
     [GetsujiGenzeiZan] decimal(18, 4) NULL,
-    [JimushoID] varchar(10) NOT NULL,
-    [NaibuID] int NOT NULL,
-    [Tsuki] int NOT NULL,
-    [Kai] int NOT NULL,
-    [KanriID] int NOT NULL,
     [ShainCode] varchar(50) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     CONSTRAINT [PK_T_NkyKyuyoCalc] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID])
 )
 GO

@@ -63,10 +63,10 @@ CREATE TABLE [dbo].[T_NkyShahoSantei] (
     [Riyu] nvarchar(255) NULL,
     [KoteikyuHendouKbn] varchar(10) NULL,
     [KoteikyuHendouKbnChangeKbn] bit NULL DEFAULT (0),
+    [IntKenpoCode] int NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [IntKenpoCode] int NULL,
     CONSTRAINT [PK_T_NkyShahoSantei] PRIMARY KEY ([JimushoID], [NaibuID], [KanriID], [SanteiKaishiYm])
 )
 GO

@@ -51,14 +51,14 @@ CREATE TABLE [dbo].[T_NkyShoyoMeisai] (
     [ShoyoMeisaiYobiFieldChar] nvarchar(255) NULL,
     [ShoyoMeisaiYobiFieldVachar] nvarchar(255) NULL,
     [ShoyoMeisaiYobiFieldDatetime] datetime NULL,
-    [RowVersion] timestamp NOT NULL,
-    [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [GetsujiGenzeimaeRuikei] decimal(18, 4) NULL,
     [GetsujiGenzeimaeKojoZan] decimal(18, 4) NULL,
     [GetsujiGenzeimaeShotokuzei] decimal(18, 4) NULL,
     [GetsujiGenzeiGaku] decimal(18, 4) NULL,
     [GetsujiGenzeiZan] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     CONSTRAINT [PK_T_NkyShoyoMeisai] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID])
 )
 GO
