@@ -42,8 +42,9 @@ Public MustInherit Class ServiceGatewayBase
         Dim invokeArgs() As Object = Nothing
         If Not SelectMethod(logicType, methodName, callArgs, method, invokeArgs) Then
             Throw New MissingMethodException(String.Format( _
-                "The business logic class {0} has no public method {1} that takes the user context and {2} more argument(s) (called from {3}).", _
-                logicType.FullName, methodName, args.Length, Me.GetType().FullName))
+                "The business logic class {0} has no public method {1} that takes ({2}) (called from {3}).{4}", _
+                logicType.FullName, methodName, String.Join(", ", callArgs.Select(Function(a) If(a Is Nothing, "Nothing", a.GetType().Name))), _
+                Me.GetType().FullName, DescribeOverloads(logicType, methodName)))
         End If
 
         Dim logic As Object = Nothing
@@ -263,6 +264,16 @@ Public MustInherit Class ServiceGatewayBase
             Return -1
         End Try
         Return -1
+    End Function
+
+    Private Shared Function DescribeOverloads(ByVal logicType As Type, ByVal methodName As String) As String
+        Dim signatures As List(Of String) = logicType.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static). _
+            Where(Function(m) String.Equals(m.Name, methodName, StringComparison.OrdinalIgnoreCase)). _
+            Select(Function(m) m.Name & "(" & String.Join(", ", m.GetParameters().Select(Function(p) p.ParameterType.Name)) & ")").ToList()
+        If signatures.Count = 0 Then
+            Return String.Empty
+        End If
+        Return " It has: " & String.Join("; ", signatures) & "."
     End Function
 
     Private Shared Function IsParamArray(ByVal parameter As ParameterInfo) As Boolean
