@@ -718,6 +718,15 @@ Partial Public Class CNkyShotokuKakudaiOutputMeisaiData
             End Set
         End Property
 
+        Public Property NShoyoShikyubi10() As Object
+            Get
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column) = value
+            End Set
+        End Property
+
         Public Property ShoyoShikyubi10() As Date
             Get
                 Try
@@ -731,6 +740,15 @@ Partial Public Class CNkyShotokuKakudaiOutputMeisaiData
             End Set
         End Property
 
+        Public Property NShoyoShikyubi11() As Object
+            Get
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column) = value
+            End Set
+        End Property
+
         Public Property ShoyoShikyubi11() As Date
             Get
                 Try
@@ -741,6 +759,15 @@ Partial Public Class CNkyShotokuKakudaiOutputMeisaiData
             End Get
             Set(ByVal value As Date)
                 Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column) = value
+            End Set
+        End Property
+
+        Public Property NShoyoShikyubi12() As Object
+            Get
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column) = value
             End Set
         End Property
 

@@ -884,6 +884,38 @@ Partial Public Class CmmKomonsakiInfoData
             End Set
         End Property
 
+        Public Function IsZipCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn)
+        End Function
+
+        Public Sub SetZipCodeNull()
+            Me(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTel1Null() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.Tel1Column)
+        End Function
+
+        Public Sub SetTel1Null()
+            Me(Me.tableM_CmmKomonsakiInfo.Tel1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDaihyoshaZipCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn)
+        End Function
+
+        Public Sub SetDaihyoshaZipCodeNull()
+            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDaihyoshaTelNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn)
+        End Function
+
+        Public Sub SetDaihyoshaTelNull()
+            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn) = Global.System.Convert.DBNull
+        End Sub
+
     End Class
 
     Partial Public Class M_CmmKomonsakiInfoRowChangeEvent

@@ -49,6 +49,10 @@ Partial Public Class CmmKomonsakiRendoInfoData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_CmmKomonsakiRendoInfo"
@@ -72,6 +76,18 @@ Partial Public Class CmmKomonsakiRendoInfoData
         Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
             End Get
         End Property
 
@@ -100,9 +116,9 @@ Partial Public Class CmmKomonsakiRendoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmKomonsakiRendoInfoRow
+        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer) As M_CmmKomonsakiRendoInfoRow
             Dim rowM_CmmKomonsakiRendoInfoRow As M_CmmKomonsakiRendoInfoRow = CType(Me.NewRow(), M_CmmKomonsakiRendoInfoRow)
-            rowM_CmmKomonsakiRendoInfoRow.ItemArray = New Object() {pNkyNenchoAutoRendoKbn, pLastUpdateUserID, pLastUpdateTime}
+            rowM_CmmKomonsakiRendoInfoRow.ItemArray = New Object() {pNkyNenchoAutoRendoKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID}
             Me.Rows.Add(rowM_CmmKomonsakiRendoInfoRow)
             Return rowM_CmmKomonsakiRendoInfoRow
         End Function
@@ -121,6 +137,8 @@ Partial Public Class CmmKomonsakiRendoInfoData
             Me.columnNkyNenchoAutoRendoKbn = MyBase.Columns("NkyNenchoAutoRendoKbn")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
         End Sub
 
         Private Sub InitClass()
@@ -130,6 +148,10 @@ Partial Public Class CmmKomonsakiRendoInfoData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
         End Sub
 
         Public Function NewM_CmmKomonsakiRendoInfoRow() As M_CmmKomonsakiRendoInfoRow
@@ -238,6 +260,42 @@ Partial Public Class CmmKomonsakiRendoInfoData
             End Set
         End Property
 
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = value
+            End Set
+        End Property
+
         Public Function IsNkyNenchoAutoRendoKbnNull() As Boolean
             Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn)
         End Function
@@ -260,6 +318,22 @@ Partial Public Class CmmKomonsakiRendoInfoData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -43,6 +43,12 @@ Partial Public Class CmmKomonsakiValueData
     Partial Public Class M_CmmKomonsakiValueDataTable
         Inherits Global.System.Data.TypedTableBase(Of M_CmmKomonsakiValueRow)
 
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnKomonsakiID As Global.System.Data.DataColumn
+
+        Private columnCorporateID As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_CmmKomonsakiValue"
@@ -50,6 +56,24 @@ Partial Public Class CmmKomonsakiValueData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property KomonsakiIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKomonsakiID
+            End Get
+        End Property
+
+        Public ReadOnly Property CorporateIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCorporateID
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +100,22 @@ Partial Public Class CmmKomonsakiValueData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddM_CmmKomonsakiValueRow(ByVal pJimushoID As String, ByVal pKomonsakiID As String, ByVal pCorporateID As String) As M_CmmKomonsakiValueRow
+            Dim rowM_CmmKomonsakiValueRow As M_CmmKomonsakiValueRow = CType(Me.NewRow(), M_CmmKomonsakiValueRow)
+            rowM_CmmKomonsakiValueRow.ItemArray = New Object() {pJimushoID, pKomonsakiID, pCorporateID}
+            Me.Rows.Add(rowM_CmmKomonsakiValueRow)
+            Return rowM_CmmKomonsakiValueRow
+        End Function
+
+        Public Function FindByJimushoIDKomonsakiID(ByVal pJimushoID As String, ByVal pKomonsakiID As String) As M_CmmKomonsakiValueRow
+            For Each row As M_CmmKomonsakiValueRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKomonsakiID), CType(pKomonsakiID, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_CmmKomonsakiValueDataTable = CType(MyBase.Clone(), M_CmmKomonsakiValueDataTable)
             cln.InitVars()
@@ -87,9 +127,18 @@ Partial Public Class CmmKomonsakiValueData
         End Function
 
         Friend Sub InitVars()
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnKomonsakiID = MyBase.Columns("KomonsakiID")
+            Me.columnCorporateID = MyBase.Columns("CorporateID")
         End Sub
 
         Private Sub InitClass()
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnKomonsakiID = New Global.System.Data.DataColumn("KomonsakiID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKomonsakiID)
+            Me.columnCorporateID = New Global.System.Data.DataColumn("CorporateID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCorporateID)
         End Sub
 
         Public Function NewM_CmmKomonsakiValueRow() As M_CmmKomonsakiValueRow
@@ -138,6 +187,84 @@ Partial Public Class CmmKomonsakiValueData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableM_CmmKomonsakiValue = CType(Me.Table, M_CmmKomonsakiValueDataTable)
+        End Sub
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKomonsakiID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KomonsakiID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NCorporateID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = value
+            End Set
+        End Property
+
+        Public Property CorporateID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = value
+            End Set
+        End Property
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKomonsakiIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn)
+        End Function
+
+        Public Sub SetKomonsakiIDNull()
+            Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsCorporateIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.CorporateIDColumn)
+        End Function
+
+        Public Sub SetCorporateIDNull()
+            Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

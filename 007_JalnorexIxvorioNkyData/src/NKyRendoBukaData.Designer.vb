@@ -43,6 +43,8 @@ Partial Public Class NKyRendoBukaData
     Partial Public Class C_NKyRendoBukaDataTable
         Inherits Global.System.Data.TypedTableBase(Of C_NKyRendoBukaRow)
 
+        Private columnBukaName As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "C_NKyRendoBuka"
@@ -50,6 +52,12 @@ Partial Public Class NKyRendoBukaData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property BukaNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBukaName
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -87,9 +95,12 @@ Partial Public Class NKyRendoBukaData
         End Function
 
         Friend Sub InitVars()
+            Me.columnBukaName = MyBase.Columns("BukaName")
         End Sub
 
         Private Sub InitClass()
+            Me.columnBukaName = New Global.System.Data.DataColumn("BukaName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBukaName)
         End Sub
 
         Public Function NewC_NKyRendoBukaRow() As C_NKyRendoBukaRow
@@ -138,6 +149,32 @@ Partial Public Class NKyRendoBukaData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableC_NKyRendoBuka = CType(Me.Table, C_NKyRendoBukaDataTable)
+        End Sub
+
+        Public Property NBukaName() As Object
+            Get
+                Return Me(Me.tableC_NKyRendoBuka.BukaNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = value
+            End Set
+        End Property
+
+        Public Property BukaName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBuka.BukaNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsBukaNameNull() As Boolean
+            Return Me.IsNull(Me.tableC_NKyRendoBuka.BukaNameColumn)
+        End Function
+
+        Public Sub SetBukaNameNull()
+            Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

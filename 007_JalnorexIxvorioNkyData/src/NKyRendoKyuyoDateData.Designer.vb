@@ -43,6 +43,10 @@ Partial Public Class NKyRendoKyuyoDateData
     Partial Public Class C_NKyRendoKyuyoDateDataTable
         Inherits Global.System.Data.TypedTableBase(Of C_NKyRendoKyuyoDateRow)
 
+        Private columnKyuyoShoyoKbn As Global.System.Data.DataColumn
+
+        Private columnShikyuName As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "C_NKyRendoKyuyoDate"
@@ -50,6 +54,18 @@ Partial Public Class NKyRendoKyuyoDateData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property KyuyoShoyoKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKyuyoShoyoKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property ShikyuNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShikyuName
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +92,13 @@ Partial Public Class NKyRendoKyuyoDateData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddC_NKyRendoKyuyoDateRow(ByVal pKyuyoShoyoKbn As String, ByVal pShikyuName As String) As C_NKyRendoKyuyoDateRow
+            Dim rowC_NKyRendoKyuyoDateRow As C_NKyRendoKyuyoDateRow = CType(Me.NewRow(), C_NKyRendoKyuyoDateRow)
+            rowC_NKyRendoKyuyoDateRow.ItemArray = New Object() {pKyuyoShoyoKbn, pShikyuName}
+            Me.Rows.Add(rowC_NKyRendoKyuyoDateRow)
+            Return rowC_NKyRendoKyuyoDateRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As C_NKyRendoKyuyoDateDataTable = CType(MyBase.Clone(), C_NKyRendoKyuyoDateDataTable)
             cln.InitVars()
@@ -87,9 +110,15 @@ Partial Public Class NKyRendoKyuyoDateData
         End Function
 
         Friend Sub InitVars()
+            Me.columnKyuyoShoyoKbn = MyBase.Columns("KyuyoShoyoKbn")
+            Me.columnShikyuName = MyBase.Columns("ShikyuName")
         End Sub
 
         Private Sub InitClass()
+            Me.columnKyuyoShoyoKbn = New Global.System.Data.DataColumn("KyuyoShoyoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKyuyoShoyoKbn)
+            Me.columnShikyuName = New Global.System.Data.DataColumn("ShikyuName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShikyuName)
         End Sub
 
         Public Function NewC_NKyRendoKyuyoDateRow() As C_NKyRendoKyuyoDateRow
@@ -138,6 +167,58 @@ Partial Public Class NKyRendoKyuyoDateData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableC_NKyRendoKyuyoDate = CType(Me.Table, C_NKyRendoKyuyoDateDataTable)
+        End Sub
+
+        Public Property NKyuyoShoyoKbn() As Object
+            Get
+                Return Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property KyuyoShoyoKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NShikyuName() As Object
+            Get
+                Return Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = value
+            End Set
+        End Property
+
+        Public Property ShikyuName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKyuyoShoyoKbnNull() As Boolean
+            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn)
+        End Function
+
+        Public Sub SetKyuyoShoyoKbnNull()
+            Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShikyuNameNull() As Boolean
+            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn)
+        End Function
+
+        Public Sub SetShikyuNameNull()
+            Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

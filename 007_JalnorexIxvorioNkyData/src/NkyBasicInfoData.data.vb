@@ -1019,6 +1019,321 @@ Partial Public Class NkyBasicInfoData
 
     End Class
 
+    Partial Public Class M_NkyBasicInfoRow
+        Public Function IsNichiShoteiRoudouJikanNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn)
+        End Function
+
+        Public Sub SetNichiShoteiRoudouJikanNull()
+            Me(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiShoteiRoudouNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn)
+        End Function
+
+        Public Sub SetTsukiShoteiRoudouNissuNull()
+            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiShoteiRoudouJikanNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn)
+        End Function
+
+        Public Sub SetTsukiShoteiRoudouJikanNull()
+            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKoushinTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn)
+        End Function
+
+        Public Sub SetYuukyuKoushinTsukiNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuFuyoGendoNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn)
+        End Function
+
+        Public Sub SetYuukyuFuyoGendoNissuNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKoushinKaishiNenNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn)
+        End Function
+
+        Public Sub SetYuukyuKoushinKaishiNenNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKasanNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn)
+        End Function
+
+        Public Sub SetYuukyuKasanNissuNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKurikoshiNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn)
+        End Function
+
+        Public Sub SetYuukyuKurikoshiNissuNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuFuyoGendoNissuKeiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn)
+        End Function
+
+        Public Sub SetYuukyuFuyoGendoNissuKeiNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJikanYuukyuFuyoNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn)
+        End Function
+
+        Public Sub SetJikanYuukyuFuyoNissuNull()
+            Me(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKanzanJikanNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn)
+        End Function
+
+        Public Sub SetYuukyuKanzanJikanNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKijunDateNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn)
+        End Function
+
+        Public Sub SetYuukyuKijunDateNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuChutoNyushaDateFromNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn)
+        End Function
+
+        Public Sub SetYuukyuChutoNyushaDateFromNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuChutoNyushaDateToNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn)
+        End Function
+
+        Public Sub SetYuukyuChutoNyushaDateToNull()
+            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShahoSaishinKaishiYmNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn)
+        End Function
+
+        Public Sub SetShahoSaishinKaishiYmNull()
+            Me(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShahoSaishuJikkouYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn)
+        End Function
+
+        Public Sub SetShahoSaishuJikkouYmdNull()
+            Me(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoyoRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn)
+        End Function
+
+        Public Sub SetKoyoRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGaisanHokenryoNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn)
+        End Function
+
+        Public Sub SetGaisanHokenryoNull()
+            Me(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKakuteiRousaiRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn)
+        End Function
+
+        Public Sub SetKakuteiRousaiRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKakuteiKoyoRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn)
+        End Function
+
+        Public Sub SetKakuteiKoyoRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGaisanRousaiRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn)
+        End Function
+
+        Public Sub SetGaisanRousaiRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGaisanKoyoRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn)
+        End Function
+
+        Public Sub SetGaisanKoyoRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsAmanoImportFileNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.AmanoImportFileColumn)
+        End Function
+
+        Public Sub SetAmanoImportFileNull()
+            Me(Me.tableM_NkyBasicInfo.AmanoImportFileColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoZeimushoNameKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn)
+        End Function
+
+        Public Sub SetNofushoZeimushoNameKbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoNumberKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn)
+        End Function
+
+        Public Sub SetNofushoNumberKbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoAddress1KbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn)
+        End Function
+
+        Public Sub SetNofushoAddress1KbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoAddress2KbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn)
+        End Function
+
+        Public Sub SetNofushoAddress2KbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoNameKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn)
+        End Function
+
+        Public Sub SetNofushoNameKbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoZipcodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn)
+        End Function
+
+        Public Sub SetNofushoZipcodeNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoZipcodeKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn)
+        End Function
+
+        Public Sub SetNofushoZipcodeKbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoTelNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelColumn)
+        End Function
+
+        Public Sub SetNofushoTelNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoTelColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoTelKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn)
+        End Function
+
+        Public Sub SetNofushoTelKbnNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNofushoMiseisanGakuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn)
+        End Function
+
+        Public Sub SetNofushoMiseisanGakuNull()
+            Me(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBasicInfoYobiFieldIntNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn)
+        End Function
+
+        Public Sub SetBasicInfoYobiFieldIntNull()
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBasicInfoYobiFieldDecimalNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn)
+        End Function
+
+        Public Sub SetBasicInfoYobiFieldDecimalNull()
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBasicInfoYobiFieldVacharNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn)
+        End Function
+
+        Public Sub SetBasicInfoYobiFieldVacharNull()
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBasicInfoYobiFieldDatetimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn)
+        End Function
+
+        Public Sub SetBasicInfoYobiFieldDatetimeNull()
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsVer281DummyNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.Ver281DummyColumn)
+        End Function
+
+        Public Sub SetVer281DummyNull()
+            Me(Me.tableM_NkyBasicInfo.Ver281DummyColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsUpdateRyoritsuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn)
+        End Function
+
+        Public Sub SetUpdateRyoritsuNull()
+            Me(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
     Partial Public Class M_NkyBasicInfoRowChangeEvent
         Inherits Global.System.EventArgs
 

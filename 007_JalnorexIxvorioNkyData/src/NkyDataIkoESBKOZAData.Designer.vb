@@ -43,6 +43,18 @@ Partial Public Class NkyDataIkoESBKOZAData
     Partial Public Class ESBKOZADataTable
         Inherits Global.System.Data.TypedTableBase(Of ESBKOZARow)
 
+        Private columnBANKCODE As Global.System.Data.DataColumn
+
+        Private columnCAMPANYNUM As Global.System.Data.DataColumn
+
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnKOZANUM As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnYOKINKBN As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESBKOZA"
@@ -50,6 +62,42 @@ Partial Public Class NkyDataIkoESBKOZAData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property BANKCODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBANKCODE
+            End Get
+        End Property
+
+        Public ReadOnly Property CAMPANYNUMColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCAMPANYNUM
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property KOZANUMColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOZANUM
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property YOKINKBNColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnYOKINKBN
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +124,13 @@ Partial Public Class NkyDataIkoESBKOZAData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESBKOZARow(ByVal pBANKCODE As String, ByVal pCAMPANYNUM As Integer, ByVal pJimushoID As String, ByVal pKOZANUM As String, ByVal pNaibuID As Integer, ByVal pYOKINKBN As String) As ESBKOZARow
+            Dim rowESBKOZARow As ESBKOZARow = CType(Me.NewRow(), ESBKOZARow)
+            rowESBKOZARow.ItemArray = New Object() {pBANKCODE, pCAMPANYNUM, pJimushoID, pKOZANUM, pNaibuID, pYOKINKBN}
+            Me.Rows.Add(rowESBKOZARow)
+            Return rowESBKOZARow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESBKOZADataTable = CType(MyBase.Clone(), ESBKOZADataTable)
             cln.InitVars()
@@ -87,9 +142,27 @@ Partial Public Class NkyDataIkoESBKOZAData
         End Function
 
         Friend Sub InitVars()
+            Me.columnBANKCODE = MyBase.Columns("BANKCODE")
+            Me.columnCAMPANYNUM = MyBase.Columns("CAMPANYNUM")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnKOZANUM = MyBase.Columns("KOZANUM")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnYOKINKBN = MyBase.Columns("YOKINKBN")
         End Sub
 
         Private Sub InitClass()
+            Me.columnBANKCODE = New Global.System.Data.DataColumn("BANKCODE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBANKCODE)
+            Me.columnCAMPANYNUM = New Global.System.Data.DataColumn("CAMPANYNUM", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCAMPANYNUM)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnKOZANUM = New Global.System.Data.DataColumn("KOZANUM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOZANUM)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnYOKINKBN = New Global.System.Data.DataColumn("YOKINKBN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnYOKINKBN)
         End Sub
 
         Public Function NewESBKOZARow() As ESBKOZARow
@@ -138,6 +211,162 @@ Partial Public Class NkyDataIkoESBKOZAData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESBKOZA = CType(Me.Table, ESBKOZADataTable)
+        End Sub
+
+        Public Property NBANKCODE() As Object
+            Get
+                Return Me(Me.tableESBKOZA.BANKCODEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.BANKCODEColumn) = value
+            End Set
+        End Property
+
+        Public Property BANKCODE() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.BANKCODEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBKOZA.BANKCODEColumn) = value
+            End Set
+        End Property
+
+        Public Property NCAMPANYNUM() As Object
+            Get
+                Return Me(Me.tableESBKOZA.CAMPANYNUMColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.CAMPANYNUMColumn) = value
+            End Set
+        End Property
+
+        Public Property CAMPANYNUM() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESBKOZA.CAMPANYNUMColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableESBKOZA.CAMPANYNUMColumn) = value
+            End Set
+        End Property
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableESBKOZA.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBKOZA.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKOZANUM() As Object
+            Get
+                Return Me(Me.tableESBKOZA.KOZANUMColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.KOZANUMColumn) = value
+            End Set
+        End Property
+
+        Public Property KOZANUM() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.KOZANUMColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBKOZA.KOZANUMColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableESBKOZA.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESBKOZA.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableESBKOZA.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NYOKINKBN() As Object
+            Get
+                Return Me(Me.tableESBKOZA.YOKINKBNColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBKOZA.YOKINKBNColumn) = value
+            End Set
+        End Property
+
+        Public Property YOKINKBN() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.YOKINKBNColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBKOZA.YOKINKBNColumn) = value
+            End Set
+        End Property
+
+        Public Function IsBANKCODENull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.BANKCODEColumn)
+        End Function
+
+        Public Sub SetBANKCODENull()
+            Me(Me.tableESBKOZA.BANKCODEColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsCAMPANYNUMNull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.CAMPANYNUMColumn)
+        End Function
+
+        Public Sub SetCAMPANYNUMNull()
+            Me(Me.tableESBKOZA.CAMPANYNUMColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableESBKOZA.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOZANUMNull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.KOZANUMColumn)
+        End Function
+
+        Public Sub SetKOZANUMNull()
+            Me(Me.tableESBKOZA.KOZANUMColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableESBKOZA.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYOKINKBNNull() As Boolean
+            Return Me.IsNull(Me.tableESBKOZA.YOKINKBNColumn)
+        End Function
+
+        Public Sub SetYOKINKBNNull()
+            Me(Me.tableESBKOZA.YOKINKBNColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

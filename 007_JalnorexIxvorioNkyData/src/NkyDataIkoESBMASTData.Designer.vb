@@ -43,6 +43,16 @@ Partial Public Class NkyDataIkoESBMASTData
     Partial Public Class ESBMASTDataTable
         Inherits Global.System.Data.TypedTableBase(Of ESBMASTRow)
 
+        Private columnGCODE As Global.System.Data.DataColumn
+
+        Private columnGNAME1 As Global.System.Data.DataColumn
+
+        Private columnGNAME2 As Global.System.Data.DataColumn
+
+        Private columnGNAMEKANA1 As Global.System.Data.DataColumn
+
+        Private columnGNAMEKANA2 As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESBMAST"
@@ -50,6 +60,36 @@ Partial Public Class NkyDataIkoESBMASTData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property GCODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGCODE
+            End Get
+        End Property
+
+        Public ReadOnly Property GNAME1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGNAME1
+            End Get
+        End Property
+
+        Public ReadOnly Property GNAME2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGNAME2
+            End Get
+        End Property
+
+        Public ReadOnly Property GNAMEKANA1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGNAMEKANA1
+            End Get
+        End Property
+
+        Public ReadOnly Property GNAMEKANA2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGNAMEKANA2
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +116,13 @@ Partial Public Class NkyDataIkoESBMASTData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESBMASTRow(ByVal pGCODE As String, ByVal pGNAME1 As String, ByVal pGNAME2 As String, ByVal pGNAMEKANA1 As String, ByVal pGNAMEKANA2 As String) As ESBMASTRow
+            Dim rowESBMASTRow As ESBMASTRow = CType(Me.NewRow(), ESBMASTRow)
+            rowESBMASTRow.ItemArray = New Object() {pGCODE, pGNAME1, pGNAME2, pGNAMEKANA1, pGNAMEKANA2}
+            Me.Rows.Add(rowESBMASTRow)
+            Return rowESBMASTRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESBMASTDataTable = CType(MyBase.Clone(), ESBMASTDataTable)
             cln.InitVars()
@@ -87,9 +134,24 @@ Partial Public Class NkyDataIkoESBMASTData
         End Function
 
         Friend Sub InitVars()
+            Me.columnGCODE = MyBase.Columns("GCODE")
+            Me.columnGNAME1 = MyBase.Columns("GNAME1")
+            Me.columnGNAME2 = MyBase.Columns("GNAME2")
+            Me.columnGNAMEKANA1 = MyBase.Columns("GNAMEKANA1")
+            Me.columnGNAMEKANA2 = MyBase.Columns("GNAMEKANA2")
         End Sub
 
         Private Sub InitClass()
+            Me.columnGCODE = New Global.System.Data.DataColumn("GCODE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGCODE)
+            Me.columnGNAME1 = New Global.System.Data.DataColumn("GNAME1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGNAME1)
+            Me.columnGNAME2 = New Global.System.Data.DataColumn("GNAME2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGNAME2)
+            Me.columnGNAMEKANA1 = New Global.System.Data.DataColumn("GNAMEKANA1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGNAMEKANA1)
+            Me.columnGNAMEKANA2 = New Global.System.Data.DataColumn("GNAMEKANA2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGNAMEKANA2)
         End Sub
 
         Public Function NewESBMASTRow() As ESBMASTRow
@@ -138,6 +200,136 @@ Partial Public Class NkyDataIkoESBMASTData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESBMAST = CType(Me.Table, ESBMASTDataTable)
+        End Sub
+
+        Public Property NGCODE() As Object
+            Get
+                Return Me(Me.tableESBMAST.GCODEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBMAST.GCODEColumn) = value
+            End Set
+        End Property
+
+        Public Property GCODE() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GCODEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBMAST.GCODEColumn) = value
+            End Set
+        End Property
+
+        Public Property NGNAME1() As Object
+            Get
+                Return Me(Me.tableESBMAST.GNAME1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBMAST.GNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property GNAME1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBMAST.GNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property NGNAME2() As Object
+            Get
+                Return Me(Me.tableESBMAST.GNAME2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBMAST.GNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property GNAME2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBMAST.GNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property NGNAMEKANA1() As Object
+            Get
+                Return Me(Me.tableESBMAST.GNAMEKANA1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBMAST.GNAMEKANA1Column) = value
+            End Set
+        End Property
+
+        Public Property GNAMEKANA1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBMAST.GNAMEKANA1Column) = value
+            End Set
+        End Property
+
+        Public Property NGNAMEKANA2() As Object
+            Get
+                Return Me(Me.tableESBMAST.GNAMEKANA2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESBMAST.GNAMEKANA2Column) = value
+            End Set
+        End Property
+
+        Public Property GNAMEKANA2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESBMAST.GNAMEKANA2Column) = value
+            End Set
+        End Property
+
+        Public Function IsGCODENull() As Boolean
+            Return Me.IsNull(Me.tableESBMAST.GCODEColumn)
+        End Function
+
+        Public Sub SetGCODENull()
+            Me(Me.tableESBMAST.GCODEColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGNAME1Null() As Boolean
+            Return Me.IsNull(Me.tableESBMAST.GNAME1Column)
+        End Function
+
+        Public Sub SetGNAME1Null()
+            Me(Me.tableESBMAST.GNAME1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGNAME2Null() As Boolean
+            Return Me.IsNull(Me.tableESBMAST.GNAME2Column)
+        End Function
+
+        Public Sub SetGNAME2Null()
+            Me(Me.tableESBMAST.GNAME2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGNAMEKANA1Null() As Boolean
+            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA1Column)
+        End Function
+
+        Public Sub SetGNAMEKANA1Null()
+            Me(Me.tableESBMAST.GNAMEKANA1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsGNAMEKANA2Null() As Boolean
+            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA2Column)
+        End Function
+
+        Public Sub SetGNAMEKANA2Null()
+            Me(Me.tableESBMAST.GNAMEKANA2Column) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -43,6 +43,12 @@ Partial Public Class NkyDataIkoESHTBL2Data
     Partial Public Class ESHTBL2DataTable
         Inherits Global.System.Data.TypedTableBase(Of ESHTBL2Row)
 
+        Private columnHMANPERCENT As Global.System.Data.DataColumn
+
+        Private columnSTANDARDREWARDMONTHLYSUM_UNDER As Global.System.Data.DataColumn
+
+        Private columnSTANDARDREWARDMONTHLYSUM_UPPER As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESHTBL2"
@@ -50,6 +56,24 @@ Partial Public Class NkyDataIkoESHTBL2Data
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property HMANPERCENTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHMANPERCENT
+            End Get
+        End Property
+
+        Public ReadOnly Property STANDARDREWARDMONTHLYSUM_UNDERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSTANDARDREWARDMONTHLYSUM_UNDER
+            End Get
+        End Property
+
+        Public ReadOnly Property STANDARDREWARDMONTHLYSUM_UPPERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSTANDARDREWARDMONTHLYSUM_UPPER
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +100,13 @@ Partial Public Class NkyDataIkoESHTBL2Data
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESHTBL2Row(ByVal pHMANPERCENT As String, ByVal pSTANDARDREWARDMONTHLYSUM_UNDER As String, ByVal pSTANDARDREWARDMONTHLYSUM_UPPER As String) As ESHTBL2Row
+            Dim rowESHTBL2Row As ESHTBL2Row = CType(Me.NewRow(), ESHTBL2Row)
+            rowESHTBL2Row.ItemArray = New Object() {pHMANPERCENT, pSTANDARDREWARDMONTHLYSUM_UNDER, pSTANDARDREWARDMONTHLYSUM_UPPER}
+            Me.Rows.Add(rowESHTBL2Row)
+            Return rowESHTBL2Row
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESHTBL2DataTable = CType(MyBase.Clone(), ESHTBL2DataTable)
             cln.InitVars()
@@ -87,9 +118,18 @@ Partial Public Class NkyDataIkoESHTBL2Data
         End Function
 
         Friend Sub InitVars()
+            Me.columnHMANPERCENT = MyBase.Columns("HMANPERCENT")
+            Me.columnSTANDARDREWARDMONTHLYSUM_UNDER = MyBase.Columns("STANDARDREWARDMONTHLYSUM_UNDER")
+            Me.columnSTANDARDREWARDMONTHLYSUM_UPPER = MyBase.Columns("STANDARDREWARDMONTHLYSUM_UPPER")
         End Sub
 
         Private Sub InitClass()
+            Me.columnHMANPERCENT = New Global.System.Data.DataColumn("HMANPERCENT", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHMANPERCENT)
+            Me.columnSTANDARDREWARDMONTHLYSUM_UNDER = New Global.System.Data.DataColumn("STANDARDREWARDMONTHLYSUM_UNDER", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSTANDARDREWARDMONTHLYSUM_UNDER)
+            Me.columnSTANDARDREWARDMONTHLYSUM_UPPER = New Global.System.Data.DataColumn("STANDARDREWARDMONTHLYSUM_UPPER", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSTANDARDREWARDMONTHLYSUM_UPPER)
         End Sub
 
         Public Function NewESHTBL2Row() As ESHTBL2Row
@@ -138,6 +178,84 @@ Partial Public Class NkyDataIkoESHTBL2Data
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESHTBL2 = CType(Me.Table, ESHTBL2DataTable)
+        End Sub
+
+        Public Property NHMANPERCENT() As Object
+            Get
+                Return Me(Me.tableESHTBL2.HMANPERCENTColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESHTBL2.HMANPERCENTColumn) = value
+            End Set
+        End Property
+
+        Public Property HMANPERCENT() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.HMANPERCENTColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESHTBL2.HMANPERCENTColumn) = value
+            End Set
+        End Property
+
+        Public Property NSTANDARDREWARDMONTHLYSUM_UNDER() As Object
+            Get
+                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = value
+            End Set
+        End Property
+
+        Public Property STANDARDREWARDMONTHLYSUM_UNDER() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = value
+            End Set
+        End Property
+
+        Public Property NSTANDARDREWARDMONTHLYSUM_UPPER() As Object
+            Get
+                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = value
+            End Set
+        End Property
+
+        Public Property STANDARDREWARDMONTHLYSUM_UPPER() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = value
+            End Set
+        End Property
+
+        Public Function IsHMANPERCENTNull() As Boolean
+            Return Me.IsNull(Me.tableESHTBL2.HMANPERCENTColumn)
+        End Function
+
+        Public Sub SetHMANPERCENTNull()
+            Me(Me.tableESHTBL2.HMANPERCENTColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsSTANDARDREWARDMONTHLYSUM_UNDERNull() As Boolean
+            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn)
+        End Function
+
+        Public Sub SetSTANDARDREWARDMONTHLYSUM_UNDERNull()
+            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsSTANDARDREWARDMONTHLYSUM_UPPERNull() As Boolean
+            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn)
+        End Function
+
+        Public Sub SetSTANDARDREWARDMONTHLYSUM_UPPERNull()
+            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

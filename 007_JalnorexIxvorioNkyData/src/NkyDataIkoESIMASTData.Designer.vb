@@ -43,6 +43,14 @@ Partial Public Class NkyDataIkoESIMASTData
     Partial Public Class ESIMASTDataTable
         Inherits Global.System.Data.TypedTableBase(Of ESIMASTRow)
 
+        Private columnCODE As Global.System.Data.DataColumn
+
+        Private columnFUSYUROKBN As Global.System.Data.DataColumn
+
+        Private columnNAME As Global.System.Data.DataColumn
+
+        Private columnZANGYOKBN As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESIMAST"
@@ -50,6 +58,30 @@ Partial Public Class NkyDataIkoESIMASTData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property CODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCODE
+            End Get
+        End Property
+
+        Public ReadOnly Property FUSYUROKBNColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFUSYUROKBN
+            End Get
+        End Property
+
+        Public ReadOnly Property NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNAME
+            End Get
+        End Property
+
+        Public ReadOnly Property ZANGYOKBNColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnZANGYOKBN
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +108,13 @@ Partial Public Class NkyDataIkoESIMASTData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESIMASTRow(ByVal pCODE As String, ByVal pFUSYUROKBN As String, ByVal pNAME As String, ByVal pZANGYOKBN As String) As ESIMASTRow
+            Dim rowESIMASTRow As ESIMASTRow = CType(Me.NewRow(), ESIMASTRow)
+            rowESIMASTRow.ItemArray = New Object() {pCODE, pFUSYUROKBN, pNAME, pZANGYOKBN}
+            Me.Rows.Add(rowESIMASTRow)
+            Return rowESIMASTRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESIMASTDataTable = CType(MyBase.Clone(), ESIMASTDataTable)
             cln.InitVars()
@@ -87,9 +126,21 @@ Partial Public Class NkyDataIkoESIMASTData
         End Function
 
         Friend Sub InitVars()
+            Me.columnCODE = MyBase.Columns("CODE")
+            Me.columnFUSYUROKBN = MyBase.Columns("FUSYUROKBN")
+            Me.columnNAME = MyBase.Columns("NAME")
+            Me.columnZANGYOKBN = MyBase.Columns("ZANGYOKBN")
         End Sub
 
         Private Sub InitClass()
+            Me.columnCODE = New Global.System.Data.DataColumn("CODE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCODE)
+            Me.columnFUSYUROKBN = New Global.System.Data.DataColumn("FUSYUROKBN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFUSYUROKBN)
+            Me.columnNAME = New Global.System.Data.DataColumn("NAME", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNAME)
+            Me.columnZANGYOKBN = New Global.System.Data.DataColumn("ZANGYOKBN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnZANGYOKBN)
         End Sub
 
         Public Function NewESIMASTRow() As ESIMASTRow
@@ -138,6 +189,110 @@ Partial Public Class NkyDataIkoESIMASTData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESIMAST = CType(Me.Table, ESIMASTDataTable)
+        End Sub
+
+        Public Property NCODE() As Object
+            Get
+                Return Me(Me.tableESIMAST.CODEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESIMAST.CODEColumn) = value
+            End Set
+        End Property
+
+        Public Property CODE() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.CODEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESIMAST.CODEColumn) = value
+            End Set
+        End Property
+
+        Public Property NFUSYUROKBN() As Object
+            Get
+                Return Me(Me.tableESIMAST.FUSYUROKBNColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESIMAST.FUSYUROKBNColumn) = value
+            End Set
+        End Property
+
+        Public Property FUSYUROKBN() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.FUSYUROKBNColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESIMAST.FUSYUROKBNColumn) = value
+            End Set
+        End Property
+
+        Public Property NNAME() As Object
+            Get
+                Return Me(Me.tableESIMAST.NAMEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESIMAST.NAMEColumn) = value
+            End Set
+        End Property
+
+        Public Property NAME() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.NAMEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESIMAST.NAMEColumn) = value
+            End Set
+        End Property
+
+        Public Property NZANGYOKBN() As Object
+            Get
+                Return Me(Me.tableESIMAST.ZANGYOKBNColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESIMAST.ZANGYOKBNColumn) = value
+            End Set
+        End Property
+
+        Public Property ZANGYOKBN() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.ZANGYOKBNColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESIMAST.ZANGYOKBNColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCODENull() As Boolean
+            Return Me.IsNull(Me.tableESIMAST.CODEColumn)
+        End Function
+
+        Public Sub SetCODENull()
+            Me(Me.tableESIMAST.CODEColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsFUSYUROKBNNull() As Boolean
+            Return Me.IsNull(Me.tableESIMAST.FUSYUROKBNColumn)
+        End Function
+
+        Public Sub SetFUSYUROKBNNull()
+            Me(Me.tableESIMAST.FUSYUROKBNColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNAMENull() As Boolean
+            Return Me.IsNull(Me.tableESIMAST.NAMEColumn)
+        End Function
+
+        Public Sub SetNAMENull()
+            Me(Me.tableESIMAST.NAMEColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsZANGYOKBNNull() As Boolean
+            Return Me.IsNull(Me.tableESIMAST.ZANGYOKBNColumn)
+        End Function
+
+        Public Sub SetZANGYOKBNNull()
+            Me(Me.tableESIMAST.ZANGYOKBNColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -43,6 +43,30 @@ Partial Public Class NkyDataIkoESSTITBL2Data
     Partial Public Class ESSTITBL2DataTable
         Inherits Global.System.Data.TypedTableBase(Of ESSTITBL2Row)
 
+        Private columnKOJO_KOMOKUNAME1 As Global.System.Data.DataColumn
+
+        Private columnKOJO_KOMOKUNAME2 As Global.System.Data.DataColumn
+
+        Private columnKOJO_KOMOKUNAME3 As Global.System.Data.DataColumn
+
+        Private columnKOJO_KOMOKUNAME4 As Global.System.Data.DataColumn
+
+        Private columnKOYOKBN1 As Global.System.Data.DataColumn
+
+        Private columnKOYOKBN2 As Global.System.Data.DataColumn
+
+        Private columnKOYOKBN3 As Global.System.Data.DataColumn
+
+        Private columnKOYOKBN4 As Global.System.Data.DataColumn
+
+        Private columnTEATE_KOMOKUNAME1 As Global.System.Data.DataColumn
+
+        Private columnTEATE_KOMOKUNAME2 As Global.System.Data.DataColumn
+
+        Private columnTEATE_KOMOKUNAME3 As Global.System.Data.DataColumn
+
+        Private columnTEATE_KOMOKUNAME4 As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESSTITBL2"
@@ -50,6 +74,78 @@ Partial Public Class NkyDataIkoESSTITBL2Data
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property KOJO_KOMOKUNAME1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOJO_KOMOKUNAME1
+            End Get
+        End Property
+
+        Public ReadOnly Property KOJO_KOMOKUNAME2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOJO_KOMOKUNAME2
+            End Get
+        End Property
+
+        Public ReadOnly Property KOJO_KOMOKUNAME3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOJO_KOMOKUNAME3
+            End Get
+        End Property
+
+        Public ReadOnly Property KOJO_KOMOKUNAME4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOJO_KOMOKUNAME4
+            End Get
+        End Property
+
+        Public ReadOnly Property KOYOKBN1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOYOKBN1
+            End Get
+        End Property
+
+        Public ReadOnly Property KOYOKBN2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOYOKBN2
+            End Get
+        End Property
+
+        Public ReadOnly Property KOYOKBN3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOYOKBN3
+            End Get
+        End Property
+
+        Public ReadOnly Property KOYOKBN4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKOYOKBN4
+            End Get
+        End Property
+
+        Public ReadOnly Property TEATE_KOMOKUNAME1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTEATE_KOMOKUNAME1
+            End Get
+        End Property
+
+        Public ReadOnly Property TEATE_KOMOKUNAME2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTEATE_KOMOKUNAME2
+            End Get
+        End Property
+
+        Public ReadOnly Property TEATE_KOMOKUNAME3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTEATE_KOMOKUNAME3
+            End Get
+        End Property
+
+        Public ReadOnly Property TEATE_KOMOKUNAME4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTEATE_KOMOKUNAME4
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +172,13 @@ Partial Public Class NkyDataIkoESSTITBL2Data
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESSTITBL2Row(ByVal pKOJO_KOMOKUNAME1 As String, ByVal pKOJO_KOMOKUNAME2 As String, ByVal pKOJO_KOMOKUNAME3 As String, ByVal pKOJO_KOMOKUNAME4 As String, ByVal pKOYOKBN1 As String, ByVal pKOYOKBN2 As String, ByVal pKOYOKBN3 As String, ByVal pKOYOKBN4 As String, ByVal pTEATE_KOMOKUNAME1 As String, ByVal pTEATE_KOMOKUNAME2 As String, ByVal pTEATE_KOMOKUNAME3 As String, ByVal pTEATE_KOMOKUNAME4 As String) As ESSTITBL2Row
+            Dim rowESSTITBL2Row As ESSTITBL2Row = CType(Me.NewRow(), ESSTITBL2Row)
+            rowESSTITBL2Row.ItemArray = New Object() {pKOJO_KOMOKUNAME1, pKOJO_KOMOKUNAME2, pKOJO_KOMOKUNAME3, pKOJO_KOMOKUNAME4, pKOYOKBN1, pKOYOKBN2, pKOYOKBN3, pKOYOKBN4, pTEATE_KOMOKUNAME1, pTEATE_KOMOKUNAME2, pTEATE_KOMOKUNAME3, pTEATE_KOMOKUNAME4}
+            Me.Rows.Add(rowESSTITBL2Row)
+            Return rowESSTITBL2Row
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESSTITBL2DataTable = CType(MyBase.Clone(), ESSTITBL2DataTable)
             cln.InitVars()
@@ -87,9 +190,45 @@ Partial Public Class NkyDataIkoESSTITBL2Data
         End Function
 
         Friend Sub InitVars()
+            Me.columnKOJO_KOMOKUNAME1 = MyBase.Columns("KOJO_KOMOKUNAME1")
+            Me.columnKOJO_KOMOKUNAME2 = MyBase.Columns("KOJO_KOMOKUNAME2")
+            Me.columnKOJO_KOMOKUNAME3 = MyBase.Columns("KOJO_KOMOKUNAME3")
+            Me.columnKOJO_KOMOKUNAME4 = MyBase.Columns("KOJO_KOMOKUNAME4")
+            Me.columnKOYOKBN1 = MyBase.Columns("KOYOKBN1")
+            Me.columnKOYOKBN2 = MyBase.Columns("KOYOKBN2")
+            Me.columnKOYOKBN3 = MyBase.Columns("KOYOKBN3")
+            Me.columnKOYOKBN4 = MyBase.Columns("KOYOKBN4")
+            Me.columnTEATE_KOMOKUNAME1 = MyBase.Columns("TEATE_KOMOKUNAME1")
+            Me.columnTEATE_KOMOKUNAME2 = MyBase.Columns("TEATE_KOMOKUNAME2")
+            Me.columnTEATE_KOMOKUNAME3 = MyBase.Columns("TEATE_KOMOKUNAME3")
+            Me.columnTEATE_KOMOKUNAME4 = MyBase.Columns("TEATE_KOMOKUNAME4")
         End Sub
 
         Private Sub InitClass()
+            Me.columnKOJO_KOMOKUNAME1 = New Global.System.Data.DataColumn("KOJO_KOMOKUNAME1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOJO_KOMOKUNAME1)
+            Me.columnKOJO_KOMOKUNAME2 = New Global.System.Data.DataColumn("KOJO_KOMOKUNAME2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOJO_KOMOKUNAME2)
+            Me.columnKOJO_KOMOKUNAME3 = New Global.System.Data.DataColumn("KOJO_KOMOKUNAME3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOJO_KOMOKUNAME3)
+            Me.columnKOJO_KOMOKUNAME4 = New Global.System.Data.DataColumn("KOJO_KOMOKUNAME4", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOJO_KOMOKUNAME4)
+            Me.columnKOYOKBN1 = New Global.System.Data.DataColumn("KOYOKBN1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOYOKBN1)
+            Me.columnKOYOKBN2 = New Global.System.Data.DataColumn("KOYOKBN2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOYOKBN2)
+            Me.columnKOYOKBN3 = New Global.System.Data.DataColumn("KOYOKBN3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOYOKBN3)
+            Me.columnKOYOKBN4 = New Global.System.Data.DataColumn("KOYOKBN4", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKOYOKBN4)
+            Me.columnTEATE_KOMOKUNAME1 = New Global.System.Data.DataColumn("TEATE_KOMOKUNAME1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME1)
+            Me.columnTEATE_KOMOKUNAME2 = New Global.System.Data.DataColumn("TEATE_KOMOKUNAME2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME2)
+            Me.columnTEATE_KOMOKUNAME3 = New Global.System.Data.DataColumn("TEATE_KOMOKUNAME3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME3)
+            Me.columnTEATE_KOMOKUNAME4 = New Global.System.Data.DataColumn("TEATE_KOMOKUNAME4", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME4)
         End Sub
 
         Public Function NewESSTITBL2Row() As ESSTITBL2Row
@@ -138,6 +277,318 @@ Partial Public Class NkyDataIkoESSTITBL2Data
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESSTITBL2 = CType(Me.Table, ESSTITBL2DataTable)
+        End Sub
+
+        Public Property NKOJO_KOMOKUNAME1() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property KOJO_KOMOKUNAME1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property NKOJO_KOMOKUNAME2() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property KOJO_KOMOKUNAME2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property NKOJO_KOMOKUNAME3() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = value
+            End Set
+        End Property
+
+        Public Property KOJO_KOMOKUNAME3() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = value
+            End Set
+        End Property
+
+        Public Property NKOJO_KOMOKUNAME4() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = value
+            End Set
+        End Property
+
+        Public Property KOJO_KOMOKUNAME4() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = value
+            End Set
+        End Property
+
+        Public Property NKOYOKBN1() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOYOKBN1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOYOKBN1Column) = value
+            End Set
+        End Property
+
+        Public Property KOYOKBN1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOYOKBN1Column) = value
+            End Set
+        End Property
+
+        Public Property NKOYOKBN2() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOYOKBN2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOYOKBN2Column) = value
+            End Set
+        End Property
+
+        Public Property KOYOKBN2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOYOKBN2Column) = value
+            End Set
+        End Property
+
+        Public Property NKOYOKBN3() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOYOKBN3Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOYOKBN3Column) = value
+            End Set
+        End Property
+
+        Public Property KOYOKBN3() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN3Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOYOKBN3Column) = value
+            End Set
+        End Property
+
+        Public Property NKOYOKBN4() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.KOYOKBN4Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.KOYOKBN4Column) = value
+            End Set
+        End Property
+
+        Public Property KOYOKBN4() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN4Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.KOYOKBN4Column) = value
+            End Set
+        End Property
+
+        Public Property NTEATE_KOMOKUNAME1() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property TEATE_KOMOKUNAME1() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = value
+            End Set
+        End Property
+
+        Public Property NTEATE_KOMOKUNAME2() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property TEATE_KOMOKUNAME2() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = value
+            End Set
+        End Property
+
+        Public Property NTEATE_KOMOKUNAME3() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = value
+            End Set
+        End Property
+
+        Public Property TEATE_KOMOKUNAME3() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = value
+            End Set
+        End Property
+
+        Public Property NTEATE_KOMOKUNAME4() As Object
+            Get
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = value
+            End Set
+        End Property
+
+        Public Property TEATE_KOMOKUNAME4() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = value
+            End Set
+        End Property
+
+        Public Function IsKOJO_KOMOKUNAME1Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column)
+        End Function
+
+        Public Sub SetKOJO_KOMOKUNAME1Null()
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOJO_KOMOKUNAME2Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column)
+        End Function
+
+        Public Sub SetKOJO_KOMOKUNAME2Null()
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOJO_KOMOKUNAME3Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column)
+        End Function
+
+        Public Sub SetKOJO_KOMOKUNAME3Null()
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOJO_KOMOKUNAME4Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column)
+        End Function
+
+        Public Sub SetKOJO_KOMOKUNAME4Null()
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOYOKBN1Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN1Column)
+        End Function
+
+        Public Sub SetKOYOKBN1Null()
+            Me(Me.tableESSTITBL2.KOYOKBN1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOYOKBN2Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN2Column)
+        End Function
+
+        Public Sub SetKOYOKBN2Null()
+            Me(Me.tableESSTITBL2.KOYOKBN2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOYOKBN3Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN3Column)
+        End Function
+
+        Public Sub SetKOYOKBN3Null()
+            Me(Me.tableESSTITBL2.KOYOKBN3Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKOYOKBN4Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN4Column)
+        End Function
+
+        Public Sub SetKOYOKBN4Null()
+            Me(Me.tableESSTITBL2.KOYOKBN4Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTEATE_KOMOKUNAME1Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column)
+        End Function
+
+        Public Sub SetTEATE_KOMOKUNAME1Null()
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTEATE_KOMOKUNAME2Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column)
+        End Function
+
+        Public Sub SetTEATE_KOMOKUNAME2Null()
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTEATE_KOMOKUNAME3Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column)
+        End Function
+
+        Public Sub SetTEATE_KOMOKUNAME3Null()
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTEATE_KOMOKUNAME4Null() As Boolean
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column)
+        End Function
+
+        Public Sub SetTEATE_KOMOKUNAME4Null()
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = Global.System.Convert.DBNull
         End Sub
 
     End Class

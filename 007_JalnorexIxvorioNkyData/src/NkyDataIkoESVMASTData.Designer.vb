@@ -43,6 +43,10 @@ Partial Public Class NkyDataIkoESVMASTData
     Partial Public Class ESVMASTDataTable
         Inherits Global.System.Data.TypedTableBase(Of ESVMASTRow)
 
+        Private columnCODE As Global.System.Data.DataColumn
+
+        Private columnNAME As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "ESVMAST"
@@ -50,6 +54,18 @@ Partial Public Class NkyDataIkoESVMASTData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property CODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCODE
+            End Get
+        End Property
+
+        Public ReadOnly Property NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNAME
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +92,13 @@ Partial Public Class NkyDataIkoESVMASTData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddESVMASTRow(ByVal pCODE As String, ByVal pNAME As String) As ESVMASTRow
+            Dim rowESVMASTRow As ESVMASTRow = CType(Me.NewRow(), ESVMASTRow)
+            rowESVMASTRow.ItemArray = New Object() {pCODE, pNAME}
+            Me.Rows.Add(rowESVMASTRow)
+            Return rowESVMASTRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As ESVMASTDataTable = CType(MyBase.Clone(), ESVMASTDataTable)
             cln.InitVars()
@@ -87,9 +110,15 @@ Partial Public Class NkyDataIkoESVMASTData
         End Function
 
         Friend Sub InitVars()
+            Me.columnCODE = MyBase.Columns("CODE")
+            Me.columnNAME = MyBase.Columns("NAME")
         End Sub
 
         Private Sub InitClass()
+            Me.columnCODE = New Global.System.Data.DataColumn("CODE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCODE)
+            Me.columnNAME = New Global.System.Data.DataColumn("NAME", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNAME)
         End Sub
 
         Public Function NewESVMASTRow() As ESVMASTRow
@@ -138,6 +167,58 @@ Partial Public Class NkyDataIkoESVMASTData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableESVMAST = CType(Me.Table, ESVMASTDataTable)
+        End Sub
+
+        Public Property NCODE() As Object
+            Get
+                Return Me(Me.tableESVMAST.CODEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESVMAST.CODEColumn) = value
+            End Set
+        End Property
+
+        Public Property CODE() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.CODEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESVMAST.CODEColumn) = value
+            End Set
+        End Property
+
+        Public Property NNAME() As Object
+            Get
+                Return Me(Me.tableESVMAST.NAMEColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableESVMAST.NAMEColumn) = value
+            End Set
+        End Property
+
+        Public Property NAME() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.NAMEColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableESVMAST.NAMEColumn) = value
+            End Set
+        End Property
+
+        Public Function IsCODENull() As Boolean
+            Return Me.IsNull(Me.tableESVMAST.CODEColumn)
+        End Function
+
+        Public Sub SetCODENull()
+            Me(Me.tableESVMAST.CODEColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNAMENull() As Boolean
+            Return Me.IsNull(Me.tableESVMAST.NAMEColumn)
+        End Function
+
+        Public Sub SetNAMENull()
+            Me(Me.tableESVMAST.NAMEColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -720,6 +720,15 @@ Partial Public Class NkyGensenData
             Me.Rows.Add(row)
         End Sub
 
+        Public Function FindByJimushoIDNaibuIDKanriID(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer) As M_NkyGensenRow
+            For Each row As M_NkyGensenRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnNaibuID), CType(pNaibuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKanriID), CType(pKanriID, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyGensenDataTable = CType(MyBase.Clone(), M_NkyGensenDataTable)
             cln.InitVars()
@@ -729,6 +738,41 @@ Partial Public Class NkyGensenData
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New M_NkyGensenDataTable()
         End Function
+
+    End Class
+
+    Partial Public Class M_NkyGensenRow
+        Public Function IsKyojuKaishiYmd1Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd1Column)
+        End Function
+
+        Public Sub SetKyojuKaishiYmd1Null()
+            Me(Me.tableM_NkyGensen.KyojuKaishiYmd1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKyojuKaishiYmd2Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd2Column)
+        End Function
+
+        Public Sub SetKyojuKaishiYmd2Null()
+            Me(Me.tableM_NkyGensen.KyojuKaishiYmd2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShushokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyGensen.ShushokuYmdColumn)
+        End Function
+
+        Public Sub SetShushokuYmdNull()
+            Me(Me.tableM_NkyGensen.ShushokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTaishokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyGensen.TaishokuYmdColumn)
+        End Function
+
+        Public Sub SetTaishokuYmdNull()
+            Me(Me.tableM_NkyGensen.TaishokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
 
     End Class
 

@@ -49,6 +49,8 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Private columnAmanoFileColumn As Global.System.Data.DataColumn
 
+        Private columnAmanoListName As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoAmanoList"
@@ -72,6 +74,12 @@ Partial Public Class NkyKyuyoAmanoListData
         Public ReadOnly Property AmanoFileColumnColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnAmanoFileColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property AmanoListNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAmanoListName
             End Get
         End Property
 
@@ -100,9 +108,9 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String) As M_NkyKyuyoAmanoListRow
+        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String) As M_NkyKyuyoAmanoListRow
             Dim rowM_NkyKyuyoAmanoListRow As M_NkyKyuyoAmanoListRow = CType(Me.NewRow(), M_NkyKyuyoAmanoListRow)
-            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn}
+            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName}
             Me.Rows.Add(rowM_NkyKyuyoAmanoListRow)
             Return rowM_NkyKyuyoAmanoListRow
         End Function
@@ -121,6 +129,7 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.columnJimushoID = MyBase.Columns("JimushoID")
             Me.columnAmanoKoumokuID = MyBase.Columns("AmanoKoumokuID")
             Me.columnAmanoFileColumn = MyBase.Columns("AmanoFileColumn")
+            Me.columnAmanoListName = MyBase.Columns("AmanoListName")
         End Sub
 
         Private Sub InitClass()
@@ -130,6 +139,8 @@ Partial Public Class NkyKyuyoAmanoListData
             MyBase.Columns.Add(Me.columnAmanoKoumokuID)
             Me.columnAmanoFileColumn = New Global.System.Data.DataColumn("AmanoFileColumn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoFileColumn)
+            Me.columnAmanoListName = New Global.System.Data.DataColumn("AmanoListName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAmanoListName)
         End Sub
 
         Public Function NewM_NkyKyuyoAmanoListRow() As M_NkyKyuyoAmanoListRow
@@ -234,6 +245,24 @@ Partial Public Class NkyKyuyoAmanoListData
             End Set
         End Property
 
+        Public Property NAmanoListName() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = value
+            End Set
+        End Property
+
+        Public Property AmanoListName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn)
         End Function
@@ -256,6 +285,14 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Public Sub SetAmanoFileColumnNull()
             Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsAmanoListNameNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn)
+        End Function
+
+        Public Sub SetAmanoListNameNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -211,6 +211,15 @@ Partial Public Class NkyKyuyoKeisanShikiData
             Return rowM_NkyKyuyoKeisanShikiRow
         End Function
 
+        Public Function FindByJimushoIDNaibuIDKoyouKbnIDKoumokuKbnKoumokuIDKeisanShikiIDStartYmd(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKeisanShikiID As Integer, ByVal pStartYmd As String) As M_NkyKyuyoKeisanShikiRow
+            For Each row As M_NkyKyuyoKeisanShikiRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnNaibuID), CType(pNaibuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKoyouKbnID), CType(pKoyouKbnID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKoumokuKbn), CType(pKoumokuKbn, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKoumokuID), CType(pKoumokuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKeisanShikiID), CType(pKeisanShikiID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnStartYmd), CType(pStartYmd, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyKyuyoKeisanShikiDataTable = CType(MyBase.Clone(), M_NkyKyuyoKeisanShikiDataTable)
             cln.InitVars()

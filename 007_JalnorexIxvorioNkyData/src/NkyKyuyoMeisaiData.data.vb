@@ -937,12 +937,30 @@ Partial Public Class NkyKyuyoMeisaiData
             Me.tableT_NkyKyuyoMeisai = CType(Me.Table, T_NkyKyuyoMeisaiDataTable)
         End Sub
 
+        Public Property NShainCode() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn) = value
+            End Set
+        End Property
+
         Public Property ShainCode() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn))
             End Get
             Set(ByVal value As String)
                 Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn) = value
             End Set
         End Property
 
@@ -955,12 +973,30 @@ Partial Public Class NkyKyuyoMeisaiData
             End Set
         End Property
 
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.KaiColumn) = value
+            End Set
+        End Property
+
         Public Property Kai() As Integer
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.KaiColumn))
             End Get
             Set(ByVal value As Integer)
                 Me(Me.tableT_NkyKyuyoMeisai.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn) = value
             End Set
         End Property
 
@@ -973,12 +1009,30 @@ Partial Public Class NkyKyuyoMeisaiData
             End Set
         End Property
 
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn) = value
+            End Set
+        End Property
+
         Public Property JimushoID() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn))
             End Get
             Set(ByVal value As String)
                 Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn) = value
             End Set
         End Property
 
@@ -990,6 +1044,22 @@ Partial Public Class NkyKyuyoMeisaiData
                 Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn) = value
             End Set
         End Property
+
+        Public Function IsShikyubiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn)
+        End Function
+
+        Public Sub SetShikyubiNull()
+            Me(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKazeiTaishoNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn)
+        End Function
+
+        Public Sub SetKazeiTaishoNull()
+            Me(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn) = Global.System.Convert.DBNull
+        End Sub
 
     End Class
 

@@ -179,6 +179,15 @@ Partial Public Class NkyKyuyoShikyubiData
             Return rowM_NkyKyuyoShikyubiRow
         End Function
 
+        Public Function FindByJimushoIDNaibuIDShikyuKbnIDTsukiKaiStartYmd(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShikyuKbnID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pStartYmd As String) As M_NkyKyuyoShikyubiRow
+            For Each row As M_NkyKyuyoShikyubiRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnNaibuID), CType(pNaibuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnShikyuKbnID), CType(pShikyuKbnID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnTsuki), CType(pTsuki, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKai), CType(pKai, Object)) AndAlso Global.System.Object.Equals(row(Me.columnStartYmd), CType(pStartYmd, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyKyuyoShikyubiDataTable = CType(MyBase.Clone(), M_NkyKyuyoShikyubiDataTable)
             cln.InitVars()

@@ -43,6 +43,10 @@ Partial Public Class NkyNyushaMaeShainInfoData
     Partial Public Class C_NkyNyushaMaeShainInfoDataTable
         Inherits Global.System.Data.TypedTableBase(Of C_NkyNyushaMaeShainInfoRow)
 
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnMeisaiCount As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "C_NkyNyushaMaeShainInfo"
@@ -50,6 +54,18 @@ Partial Public Class NkyNyushaMaeShainInfoData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property MeisaiCountColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMeisaiCount
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +92,13 @@ Partial Public Class NkyNyushaMaeShainInfoData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddC_NkyNyushaMaeShainInfoRow(ByVal pKanriID As Integer, ByVal pMeisaiCount As Integer) As C_NkyNyushaMaeShainInfoRow
+            Dim rowC_NkyNyushaMaeShainInfoRow As C_NkyNyushaMaeShainInfoRow = CType(Me.NewRow(), C_NkyNyushaMaeShainInfoRow)
+            rowC_NkyNyushaMaeShainInfoRow.ItemArray = New Object() {pKanriID, pMeisaiCount}
+            Me.Rows.Add(rowC_NkyNyushaMaeShainInfoRow)
+            Return rowC_NkyNyushaMaeShainInfoRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As C_NkyNyushaMaeShainInfoDataTable = CType(MyBase.Clone(), C_NkyNyushaMaeShainInfoDataTable)
             cln.InitVars()
@@ -87,9 +110,15 @@ Partial Public Class NkyNyushaMaeShainInfoData
         End Function
 
         Friend Sub InitVars()
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnMeisaiCount = MyBase.Columns("MeisaiCount")
         End Sub
 
         Private Sub InitClass()
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnMeisaiCount = New Global.System.Data.DataColumn("MeisaiCount", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMeisaiCount)
         End Sub
 
         Public Function NewC_NkyNyushaMaeShainInfoRow() As C_NkyNyushaMaeShainInfoRow
@@ -138,6 +167,58 @@ Partial Public Class NkyNyushaMaeShainInfoData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableC_NkyNyushaMaeShainInfo = CType(Me.Table, C_NkyNyushaMaeShainInfoDataTable)
+        End Sub
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NMeisaiCount() As Object
+            Get
+                Return Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = value
+            End Set
+        End Property
+
+        Public Property MeisaiCount() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsMeisaiCountNull() As Boolean
+            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn)
+        End Function
+
+        Public Sub SetMeisaiCountNull()
+            Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -427,6 +427,89 @@ Partial Public Class NkyShainHokenData
 
     End Class
 
+    Partial Public Class M_NkyShainHokenRow
+        Public Function IsKenpoSoshitsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn)
+        End Function
+
+        Public Sub SetKenpoSoshitsuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKenpoCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoCodeColumn)
+        End Function
+
+        Public Sub SetKenpoCodeNull()
+            Me(Me.tableM_NkyShainHoken.KenpoCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaigoShutokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn)
+        End Function
+
+        Public Sub SetKaigoShutokuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaigoSoshitsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn)
+        End Function
+
+        Public Sub SetKaigoSoshitsuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenShutokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn)
+        End Function
+
+        Public Sub SetKounenShutokuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKounenSoshitsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn)
+        End Function
+
+        Public Sub SetKounenSoshitsuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinShutokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn)
+        End Function
+
+        Public Sub SetKikinShutokuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKikinSoshitsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn)
+        End Function
+
+        Public Sub SetKikinSoshitsuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoyouShutokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn)
+        End Function
+
+        Public Sub SetKoyouShutokuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKoyouSoshitsuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn)
+        End Function
+
+        Public Sub SetKoyouSoshitsuYmdNull()
+            Me(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+    End Class
+
     Partial Public Class M_NkyShainHokenRowChangeEvent
         Inherits Global.System.EventArgs
 

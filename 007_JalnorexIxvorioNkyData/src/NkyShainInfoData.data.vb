@@ -1179,6 +1179,24 @@ Partial Public Class NkyShainInfoData
             Me.tableM_NkyShainInfo = CType(Me.Table, M_NkyShainInfoDataTable)
         End Sub
 
+        Public Property NTel() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.TelColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.TelColumn) = value
+            End Set
+        End Property
+
+        Public Property NShainCode() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ShainCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = value
+            End Set
+        End Property
+
         Public Property ShainCode() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainCodeColumn))
@@ -1198,6 +1216,15 @@ Partial Public Class NkyShainInfoData
             End Get
             Set(ByVal value As Date)
                 Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.KanriIDColumn) = value
             End Set
         End Property
 
@@ -1228,6 +1255,15 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NShainNameFurigana() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = value
+            End Set
+        End Property
+
         Public Property ShainNameFurigana() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn))
@@ -1237,12 +1273,30 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NShainName() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ShainNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+            End Set
+        End Property
+
         Public Property ShainName() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameColumn))
             End Get
             Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+            End Set
+        End Property
+
+        Public Property NBirthday() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.BirthdayColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.BirthdayColumn) = value
             End Set
         End Property
 
@@ -1259,12 +1313,30 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NSeibetsu() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.SeibetsuColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+            End Set
+        End Property
+
         Public Property Seibetsu() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.SeibetsuColumn))
             End Get
             Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+            End Set
+        End Property
+
+        Public Property NZipCode() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ZipCodeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = value
             End Set
         End Property
 
@@ -1277,12 +1349,30 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NAddress1() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.Address1Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.Address1Column) = value
+            End Set
+        End Property
+
         Public Property Address1() As String
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1Column))
             End Get
             Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.Address1Column) = value
+            End Set
+        End Property
+
+        Public Property NAddress2() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.Address2Column)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.Address2Column) = value
             End Set
         End Property
 
@@ -1313,12 +1403,30 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NShainMyNumberID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+            End Set
+        End Property
+
         Public Property ShainMyNumberID() As Integer
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn))
             End Get
             Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NYakushokuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.YakushokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = value
             End Set
         End Property
 
@@ -1376,6 +1484,15 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NSpecialKojoGaku() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = value
+            End Set
+        End Property
+
         Public Property SpecialKojoGaku() As Decimal
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn))
@@ -1391,6 +1508,15 @@ Partial Public Class NkyShainInfoData
             End Get
             Set(ByVal value As Boolean)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NSpecialKojoZan() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = value
             End Set
         End Property
 
@@ -1412,6 +1538,15 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
+        Public Property NChushajoDai() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+            End Set
+        End Property
+
         Public Property ChushajoDai() As Integer
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
@@ -1420,6 +1555,198 @@ Partial Public Class NkyShainInfoData
                 Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
             End Set
         End Property
+
+        Public Function IsKotsuTsukinhiKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn)
+        End Function
+
+        Public Sub SetKotsuTsukinhiKoumokuKbnNull()
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKotsuTsukinhiKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn)
+        End Function
+
+        Public Sub SetKotsuTsukinhiKoumokuIDNull()
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKotsuTsukinhiJyogenNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn)
+        End Function
+
+        Public Sub SetKotsuTsukinhiJyogenNull()
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukinKbnIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKbnIDColumn)
+        End Function
+
+        Public Sub SetTsukinKbnIDNull()
+            Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKoushinTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn)
+        End Function
+
+        Public Sub SetYuukyuKoushinTsukiNull()
+            Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuFuyoGendoNissuKeiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn)
+        End Function
+
+        Public Sub SetYuukyuFuyoGendoNissuKeiNull()
+            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJikanYuukyuFuyoNissuNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn)
+        End Function
+
+        Public Sub SetJikanYuukyuFuyoNissuNull()
+            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKijunDate1Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column)
+        End Function
+
+        Public Sub SetYuukyuKijunDate1Null()
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKijunDate1KbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn)
+        End Function
+
+        Public Sub SetYuukyuKijunDate1KbnNull()
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsYuukyuKijunDate2Null() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column)
+        End Function
+
+        Public Sub SetYuukyuKijunDate2Null()
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTelNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TelColumn)
+        End Function
+
+        Public Sub SetTelNull()
+            Me(Me.tableM_NkyShainInfo.TelColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBukaCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BukaCodeColumn)
+        End Function
+
+        Public Sub SetBukaCodeNull()
+            Me(Me.tableM_NkyShainInfo.BukaCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNyushaYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NyushaYmdColumn)
+        End Function
+
+        Public Sub SetNyushaYmdNull()
+            Me(Me.tableM_NkyShainInfo.NyushaYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTaishokuYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TaishokuYmdColumn)
+        End Function
+
+        Public Sub SetTaishokuYmdNull()
+            Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKyushokuStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn)
+        End Function
+
+        Public Sub SetKyushokuStartYmdNull()
+            Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKyushokuEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn)
+        End Function
+
+        Public Sub SetKyushokuEndYmdNull()
+            Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukinhiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiColumn)
+        End Function
+
+        Public Sub SetTsukinhiNull()
+            Me(Me.tableM_NkyShainInfo.TsukinhiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukinhiKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn)
+        End Function
+
+        Public Sub SetTsukinhiKoumokuKbnNull()
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukinhiKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn)
+        End Function
+
+        Public Sub SetTsukinhiKoumokuIDNull()
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukinhiJyogenNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn)
+        End Function
+
+        Public Sub SetTsukinhiJyogenNull()
+            Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKotsuTsukinhiNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn)
+        End Function
+
+        Public Sub SetKotsuTsukinhiNull()
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsBirthdayNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayColumn)
+        End Function
+
+        Public Sub SetBirthdayNull()
+            Me(Me.tableM_NkyShainInfo.BirthdayColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsZipCodeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZipCodeColumn)
+        End Function
+
+        Public Sub SetZipCodeNull()
+            Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShainMyNumberIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+        End Function
+
+        Public Sub SetShainMyNumberIDNull()
+            Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = Global.System.Convert.DBNull
+        End Sub
 
     End Class
 

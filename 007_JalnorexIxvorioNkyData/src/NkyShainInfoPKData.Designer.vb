@@ -43,6 +43,14 @@ Partial Public Class NkyShainInfoPKData
     Partial Public Class M_NkyShainInfoPKDataTable
         Inherits Global.System.Data.TypedTableBase(Of M_NkyShainInfoPKRow)
 
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnNaibuID As Global.System.Data.DataColumn
+
+        Private columnStartYmd As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyShainInfoPK"
@@ -50,6 +58,30 @@ Partial Public Class NkyShainInfoPKData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property NaibuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNaibuID
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +108,13 @@ Partial Public Class NkyShainInfoPKData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddM_NkyShainInfoPKRow(ByVal pJimushoID As String, ByVal pKanriID As Integer, ByVal pNaibuID As Integer, ByVal pStartYmd As String) As M_NkyShainInfoPKRow
+            Dim rowM_NkyShainInfoPKRow As M_NkyShainInfoPKRow = CType(Me.NewRow(), M_NkyShainInfoPKRow)
+            rowM_NkyShainInfoPKRow.ItemArray = New Object() {pJimushoID, pKanriID, pNaibuID, pStartYmd}
+            Me.Rows.Add(rowM_NkyShainInfoPKRow)
+            Return rowM_NkyShainInfoPKRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyShainInfoPKDataTable = CType(MyBase.Clone(), M_NkyShainInfoPKDataTable)
             cln.InitVars()
@@ -87,9 +126,21 @@ Partial Public Class NkyShainInfoPKData
         End Function
 
         Friend Sub InitVars()
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
         End Sub
 
         Private Sub InitClass()
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
         End Sub
 
         Public Function NewM_NkyShainInfoPKRow() As M_NkyShainInfoPKRow
@@ -138,6 +189,110 @@ Partial Public Class NkyShainInfoPKData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableM_NkyShainInfoPK = CType(Me.Table, M_NkyShainInfoPKDataTable)
+        End Sub
+
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfoPK.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNaibuID() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NaibuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfoPK.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNaibuIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.NaibuIDColumn)
+        End Function
+
+        Public Sub SetNaibuIDNull()
+            Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -155,6 +155,15 @@ Partial Public Class NkyShikyuKbnData
             Return rowM_NkyShikyuKbnRow
         End Function
 
+        Public Function FindByJimushoIDNaibuIDShikyuKbnIDStartYmd(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShikyuKbnID As Integer, ByVal pStartYmd As String) As M_NkyShikyuKbnRow
+            For Each row As M_NkyShikyuKbnRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnNaibuID), CType(pNaibuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnShikyuKbnID), CType(pShikyuKbnID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnStartYmd), CType(pStartYmd, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyShikyuKbnDataTable = CType(MyBase.Clone(), M_NkyShikyuKbnDataTable)
             cln.InitVars()

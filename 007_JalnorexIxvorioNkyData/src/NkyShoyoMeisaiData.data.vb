@@ -11,6 +11,8 @@ Partial Public Class NkyShoyoMeisaiData
         Me.EndInit()
     End Sub
 
+    Public Const ID As String = "NkyShoyoMeisaiData"
+
     Public ReadOnly Property T_NkyShoyoMeisai() As T_NkyShoyoMeisaiDataTable
         Get
             Return Me.tableT_NkyShoyoMeisai
@@ -309,12 +311,30 @@ Partial Public Class NkyShoyoMeisaiData
             End Set
         End Property
 
+        Public Property NGetsujiGenzeimaeRuikei() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn) = value
+            End Set
+        End Property
+
         Public Property GetsujiGenzeimaeRuikei() As Decimal
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn))
             End Get
             Set(ByVal value As Decimal)
                 Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn) = value
+            End Set
+        End Property
+
+        Public Property NGetsujiGenzeimaeKojoZan() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn) = value
             End Set
         End Property
 
@@ -327,12 +347,30 @@ Partial Public Class NkyShoyoMeisaiData
             End Set
         End Property
 
+        Public Property NGetsujiGenzeimaeShotokuzei() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn) = value
+            End Set
+        End Property
+
         Public Property GetsujiGenzeimaeShotokuzei() As Decimal
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn))
             End Get
             Set(ByVal value As Decimal)
                 Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn) = value
+            End Set
+        End Property
+
+        Public Property NGetsujiGenzeiGaku() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn) = value
             End Set
         End Property
 
@@ -345,6 +383,15 @@ Partial Public Class NkyShoyoMeisaiData
             End Set
         End Property
 
+        Public Property NGetsujiGenzeiZan() As Object
+            Get
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn) = value
+            End Set
+        End Property
+
         Public Property GetsujiGenzeiZan() As Decimal
             Get
                 Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn))
@@ -353,6 +400,22 @@ Partial Public Class NkyShoyoMeisaiData
                 Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn) = value
             End Set
         End Property
+
+        Public Function IsShikyubiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.ShikyubiColumn)
+        End Function
+
+        Public Sub SetShikyubiNull()
+            Me(Me.tableT_NkyShoyoMeisai.ShikyubiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKazeiTaishoNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn)
+        End Function
+
+        Public Sub SetKazeiTaishoNull()
+            Me(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn) = Global.System.Convert.DBNull
+        End Sub
 
     End Class
 

@@ -13,6 +13,8 @@ Partial Public Class NkyShoyoMeisaiKojoData
         Me.EndInit()
     End Sub
 
+    Public Const ID As String = "NkyShoyoMeisaiKojoData"
+
     Public ReadOnly Property T_NkyShoyoMeisaiKojo() As T_NkyShoyoMeisaiKojoDataTable
         Get
             Return Me.tableT_NkyShoyoMeisaiKojo

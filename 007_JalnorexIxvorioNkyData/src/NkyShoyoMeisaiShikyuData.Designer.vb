@@ -13,6 +13,8 @@ Partial Public Class NkyShoyoMeisaiShikyuData
         Me.EndInit()
     End Sub
 
+    Public Const ID As String = "NkyShoyoMeisaiShikyuData"
+
     Public ReadOnly Property T_NkyShoyoMeisaiShikyu() As T_NkyShoyoMeisaiShikyuDataTable
         Get
             Return Me.tableT_NkyShoyoMeisaiShikyu

@@ -13,6 +13,8 @@ Partial Public Class NkyShoyoMeisaiSonotaData
         Me.EndInit()
     End Sub
 
+    Public Const ID As String = "NkyShoyoMeisaiSonotaData"
+
     Public ReadOnly Property T_NkyShoyoMeisaiSonota() As T_NkyShoyoMeisaiSonotaDataTable
         Get
             Return Me.tableT_NkyShoyoMeisaiSonota

@@ -43,6 +43,10 @@ Partial Public Class NkyTashokuShainInfoData
     Partial Public Class C_NkyTashokuShainInfoDataTable
         Inherits Global.System.Data.TypedTableBase(Of C_NkyTashokuShainInfoRow)
 
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnMeisaiCount As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "C_NkyTashokuShainInfo"
@@ -50,6 +54,18 @@ Partial Public Class NkyTashokuShainInfoData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property MeisaiCountColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMeisaiCount
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +92,13 @@ Partial Public Class NkyTashokuShainInfoData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddC_NkyTashokuShainInfoRow(ByVal pKanriID As Integer, ByVal pMeisaiCount As Integer) As C_NkyTashokuShainInfoRow
+            Dim rowC_NkyTashokuShainInfoRow As C_NkyTashokuShainInfoRow = CType(Me.NewRow(), C_NkyTashokuShainInfoRow)
+            rowC_NkyTashokuShainInfoRow.ItemArray = New Object() {pKanriID, pMeisaiCount}
+            Me.Rows.Add(rowC_NkyTashokuShainInfoRow)
+            Return rowC_NkyTashokuShainInfoRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As C_NkyTashokuShainInfoDataTable = CType(MyBase.Clone(), C_NkyTashokuShainInfoDataTable)
             cln.InitVars()
@@ -87,9 +110,15 @@ Partial Public Class NkyTashokuShainInfoData
         End Function
 
         Friend Sub InitVars()
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnMeisaiCount = MyBase.Columns("MeisaiCount")
         End Sub
 
         Private Sub InitClass()
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnMeisaiCount = New Global.System.Data.DataColumn("MeisaiCount", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMeisaiCount)
         End Sub
 
         Public Function NewC_NkyTashokuShainInfoRow() As C_NkyTashokuShainInfoRow
@@ -138,6 +167,58 @@ Partial Public Class NkyTashokuShainInfoData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableC_NkyTashokuShainInfo = CType(Me.Table, C_NkyTashokuShainInfoDataTable)
+        End Sub
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableC_NkyTashokuShainInfo.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyTashokuShainInfo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyTashokuShainInfo.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableC_NkyTashokuShainInfo.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NMeisaiCount() As Object
+            Get
+                Return Me(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn) = value
+            End Set
+        End Property
+
+        Public Property MeisaiCount() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn) = value
+            End Set
+        End Property
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableC_NkyTashokuShainInfo.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableC_NkyTashokuShainInfo.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsMeisaiCountNull() As Boolean
+            Return Me.IsNull(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn)
+        End Function
+
+        Public Sub SetMeisaiCountNull()
+            Me(Me.tableC_NkyTashokuShainInfo.MeisaiCountColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -43,6 +43,22 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
     Partial Public Class T_NkyTextConvertShoriChoiceItemDataTable
         Inherits Global.System.Data.TypedTableBase(Of T_NkyTextConvertShoriChoiceItemRow)
 
+        Private columnDataKoumokuColumn As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuID As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuTable As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuUpdateFlg As Global.System.Data.DataColumn
+
+        Private columnDataListMeisaiID As Global.System.Data.DataColumn
+
+        Private columnDataSubKoumokuID As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuName As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "T_NkyTextConvertShoriChoiceItem"
@@ -50,6 +66,54 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property DataKoumokuColumnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuTableColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuTable
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuUpdateFlgColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuUpdateFlg
+            End Get
+        End Property
+
+        Public ReadOnly Property DataListMeisaiIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataListMeisaiID
+            End Get
+        End Property
+
+        Public ReadOnly Property DataSubKoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataSubKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuName
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +140,13 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddT_NkyTextConvertShoriChoiceItemRow(ByVal pDataKoumokuColumn As String, ByVal pDataKoumokuID As Integer, ByVal pDataKoumokuKbn As String, ByVal pDataKoumokuTable As String, ByVal pDataKoumokuUpdateFlg As Boolean, ByVal pDataListMeisaiID As Integer, ByVal pDataSubKoumokuID As Integer, ByVal pDataKoumokuName As String) As T_NkyTextConvertShoriChoiceItemRow
+            Dim rowT_NkyTextConvertShoriChoiceItemRow As T_NkyTextConvertShoriChoiceItemRow = CType(Me.NewRow(), T_NkyTextConvertShoriChoiceItemRow)
+            rowT_NkyTextConvertShoriChoiceItemRow.ItemArray = New Object() {pDataKoumokuColumn, pDataKoumokuID, pDataKoumokuKbn, pDataKoumokuTable, pDataKoumokuUpdateFlg, pDataListMeisaiID, pDataSubKoumokuID, pDataKoumokuName}
+            Me.Rows.Add(rowT_NkyTextConvertShoriChoiceItemRow)
+            Return rowT_NkyTextConvertShoriChoiceItemRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As T_NkyTextConvertShoriChoiceItemDataTable = CType(MyBase.Clone(), T_NkyTextConvertShoriChoiceItemDataTable)
             cln.InitVars()
@@ -87,9 +158,33 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
         End Function
 
         Friend Sub InitVars()
+            Me.columnDataKoumokuColumn = MyBase.Columns("DataKoumokuColumn")
+            Me.columnDataKoumokuID = MyBase.Columns("DataKoumokuID")
+            Me.columnDataKoumokuKbn = MyBase.Columns("DataKoumokuKbn")
+            Me.columnDataKoumokuTable = MyBase.Columns("DataKoumokuTable")
+            Me.columnDataKoumokuUpdateFlg = MyBase.Columns("DataKoumokuUpdateFlg")
+            Me.columnDataListMeisaiID = MyBase.Columns("DataListMeisaiID")
+            Me.columnDataSubKoumokuID = MyBase.Columns("DataSubKoumokuID")
+            Me.columnDataKoumokuName = MyBase.Columns("DataKoumokuName")
         End Sub
 
         Private Sub InitClass()
+            Me.columnDataKoumokuColumn = New Global.System.Data.DataColumn("DataKoumokuColumn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuColumn)
+            Me.columnDataKoumokuID = New Global.System.Data.DataColumn("DataKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuID)
+            Me.columnDataKoumokuKbn = New Global.System.Data.DataColumn("DataKoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuKbn)
+            Me.columnDataKoumokuTable = New Global.System.Data.DataColumn("DataKoumokuTable", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuTable)
+            Me.columnDataKoumokuUpdateFlg = New Global.System.Data.DataColumn("DataKoumokuUpdateFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuUpdateFlg)
+            Me.columnDataListMeisaiID = New Global.System.Data.DataColumn("DataListMeisaiID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataListMeisaiID)
+            Me.columnDataSubKoumokuID = New Global.System.Data.DataColumn("DataSubKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataSubKoumokuID)
+            Me.columnDataKoumokuName = New Global.System.Data.DataColumn("DataKoumokuName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuName)
         End Sub
 
         Public Function NewT_NkyTextConvertShoriChoiceItemRow() As T_NkyTextConvertShoriChoiceItemRow
@@ -138,6 +233,214 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableT_NkyTextConvertShoriChoiceItem = CType(Me.Table, T_NkyTextConvertShoriChoiceItemDataTable)
+        End Sub
+
+        Public Property NDataKoumokuColumn() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuColumn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuTable() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuTable() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuUpdateFlg() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuUpdateFlg() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataListMeisaiID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataListMeisaiID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataSubKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataSubKoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuName() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuName() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDataKoumokuColumnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn)
+        End Function
+
+        Public Sub SetDataKoumokuColumnNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn)
+        End Function
+
+        Public Sub SetDataKoumokuIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn)
+        End Function
+
+        Public Sub SetDataKoumokuKbnNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuTableNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn)
+        End Function
+
+        Public Sub SetDataKoumokuTableNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuUpdateFlgNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn)
+        End Function
+
+        Public Sub SetDataKoumokuUpdateFlgNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataListMeisaiIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn)
+        End Function
+
+        Public Sub SetDataListMeisaiIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataSubKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn)
+        End Function
+
+        Public Sub SetDataSubKoumokuIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuNameNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn)
+        End Function
+
+        Public Sub SetDataKoumokuNameNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

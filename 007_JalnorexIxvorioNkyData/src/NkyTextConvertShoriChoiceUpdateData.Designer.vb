@@ -43,6 +43,28 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
     Partial Public Class T_NkyTextConvertShoriChoiceUpdateDataTable
         Inherits Global.System.Data.TypedTableBase(Of T_NkyTextConvertShoriChoiceUpdateRow)
 
+        Private columnDataKoumokuColumn As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuID As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuKbn As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuSetteichi As Global.System.Data.DataColumn
+
+        Private columnDataKoumokuTable As Global.System.Data.DataColumn
+
+        Private columnDataSubKoumokuID As Global.System.Data.DataColumn
+
+        Private columnDataUpdateID As Global.System.Data.DataColumn
+
+        Private columnKai As Global.System.Data.DataColumn
+
+        Private columnKanriID As Global.System.Data.DataColumn
+
+        Private columnNDataKoumokuSetteichi As Global.System.Data.DataColumn
+
+        Private columnTsuki As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "T_NkyTextConvertShoriChoiceUpdate"
@@ -50,6 +72,72 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
             Me.InitClass()
             Me.EndInit()
         End Sub
+
+        Public ReadOnly Property DataKoumokuColumnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuKbn
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuSetteichiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuSetteichi
+            End Get
+        End Property
+
+        Public ReadOnly Property DataKoumokuTableColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataKoumokuTable
+            End Get
+        End Property
+
+        Public ReadOnly Property DataSubKoumokuIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataSubKoumokuID
+            End Get
+        End Property
+
+        Public ReadOnly Property DataUpdateIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDataUpdateID
+            End Get
+        End Property
+
+        Public ReadOnly Property KaiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKai
+            End Get
+        End Property
+
+        Public ReadOnly Property KanriIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKanriID
+            End Get
+        End Property
+
+        Public ReadOnly Property NDataKoumokuSetteichiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNDataKoumokuSetteichi
+            End Get
+        End Property
+
+        Public ReadOnly Property TsukiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTsuki
+            End Get
+        End Property
 
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
@@ -76,6 +164,13 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
             Me.Rows.Add(row)
         End Sub
 
+        Public Overloads Function AddT_NkyTextConvertShoriChoiceUpdateRow(ByVal pDataKoumokuColumn As String, ByVal pDataKoumokuID As Integer, ByVal pDataKoumokuKbn As String, ByVal pDataKoumokuSetteichi As String, ByVal pDataKoumokuTable As String, ByVal pDataSubKoumokuID As Integer, ByVal pDataUpdateID As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pNDataKoumokuSetteichi As String, ByVal pTsuki As Integer) As T_NkyTextConvertShoriChoiceUpdateRow
+            Dim rowT_NkyTextConvertShoriChoiceUpdateRow As T_NkyTextConvertShoriChoiceUpdateRow = CType(Me.NewRow(), T_NkyTextConvertShoriChoiceUpdateRow)
+            rowT_NkyTextConvertShoriChoiceUpdateRow.ItemArray = New Object() {pDataKoumokuColumn, pDataKoumokuID, pDataKoumokuKbn, pDataKoumokuSetteichi, pDataKoumokuTable, pDataSubKoumokuID, pDataUpdateID, pKai, pKanriID, pNDataKoumokuSetteichi, pTsuki}
+            Me.Rows.Add(rowT_NkyTextConvertShoriChoiceUpdateRow)
+            Return rowT_NkyTextConvertShoriChoiceUpdateRow
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As T_NkyTextConvertShoriChoiceUpdateDataTable = CType(MyBase.Clone(), T_NkyTextConvertShoriChoiceUpdateDataTable)
             cln.InitVars()
@@ -87,9 +182,42 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
         End Function
 
         Friend Sub InitVars()
+            Me.columnDataKoumokuColumn = MyBase.Columns("DataKoumokuColumn")
+            Me.columnDataKoumokuID = MyBase.Columns("DataKoumokuID")
+            Me.columnDataKoumokuKbn = MyBase.Columns("DataKoumokuKbn")
+            Me.columnDataKoumokuSetteichi = MyBase.Columns("DataKoumokuSetteichi")
+            Me.columnDataKoumokuTable = MyBase.Columns("DataKoumokuTable")
+            Me.columnDataSubKoumokuID = MyBase.Columns("DataSubKoumokuID")
+            Me.columnDataUpdateID = MyBase.Columns("DataUpdateID")
+            Me.columnKai = MyBase.Columns("Kai")
+            Me.columnKanriID = MyBase.Columns("KanriID")
+            Me.columnNDataKoumokuSetteichi = MyBase.Columns("NDataKoumokuSetteichi")
+            Me.columnTsuki = MyBase.Columns("Tsuki")
         End Sub
 
         Private Sub InitClass()
+            Me.columnDataKoumokuColumn = New Global.System.Data.DataColumn("DataKoumokuColumn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuColumn)
+            Me.columnDataKoumokuID = New Global.System.Data.DataColumn("DataKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuID)
+            Me.columnDataKoumokuKbn = New Global.System.Data.DataColumn("DataKoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuKbn)
+            Me.columnDataKoumokuSetteichi = New Global.System.Data.DataColumn("DataKoumokuSetteichi", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuSetteichi)
+            Me.columnDataKoumokuTable = New Global.System.Data.DataColumn("DataKoumokuTable", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataKoumokuTable)
+            Me.columnDataSubKoumokuID = New Global.System.Data.DataColumn("DataSubKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataSubKoumokuID)
+            Me.columnDataUpdateID = New Global.System.Data.DataColumn("DataUpdateID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDataUpdateID)
+            Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKai)
+            Me.columnKanriID = New Global.System.Data.DataColumn("KanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKanriID)
+            Me.columnNDataKoumokuSetteichi = New Global.System.Data.DataColumn("NDataKoumokuSetteichi", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNDataKoumokuSetteichi)
+            Me.columnTsuki = New Global.System.Data.DataColumn("Tsuki", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTsuki)
         End Sub
 
         Public Function NewT_NkyTextConvertShoriChoiceUpdateRow() As T_NkyTextConvertShoriChoiceUpdateRow
@@ -138,6 +266,283 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             Me.tableT_NkyTextConvertShoriChoiceUpdate = CType(Me.Table, T_NkyTextConvertShoriChoiceUpdateDataTable)
+        End Sub
+
+        Public Property NDataKoumokuColumn() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuColumn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuKbn() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuSetteichi() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuTable() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = value
+            End Set
+        End Property
+
+        Public Property DataKoumokuTable() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataSubKoumokuID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataSubKoumokuID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataUpdateID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DataUpdateID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NKai() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property Kai() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NKanriID() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property KanriID() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NNDataKoumokuSetteichi() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property NDataKoumokuSetteichi() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = value
+            End Set
+        End Property
+
+        Public Property NTsuki() As Object
+            Get
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Property Tsuki() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = value
+            End Set
+        End Property
+
+        Public Function IsDataKoumokuColumnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn)
+        End Function
+
+        Public Sub SetDataKoumokuColumnNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn)
+        End Function
+
+        Public Sub SetDataKoumokuIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuKbnNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn)
+        End Function
+
+        Public Sub SetDataKoumokuKbnNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuSetteichiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn)
+        End Function
+
+        Public Sub SetDataKoumokuSetteichiNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataKoumokuTableNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn)
+        End Function
+
+        Public Sub SetDataKoumokuTableNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataSubKoumokuIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn)
+        End Function
+
+        Public Sub SetDataSubKoumokuIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsDataUpdateIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn)
+        End Function
+
+        Public Sub SetDataUpdateIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKaiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn)
+        End Function
+
+        Public Sub SetKaiNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKanriIDNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn)
+        End Function
+
+        Public Sub SetKanriIDNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNDataKoumokuSetteichiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn)
+        End Function
+
+        Public Sub SetNDataKoumokuSetteichiNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsTsukiNull() As Boolean
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn)
+        End Function
+
+        Public Sub SetTsukiNull()
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class
