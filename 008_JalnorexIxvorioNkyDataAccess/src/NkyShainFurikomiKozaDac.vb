@@ -52,7 +52,7 @@ Public Class NkyShainFurikomiKozaDac
 	''' <param name="NaibuID">内部ID</param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements INkyDac.SelectInfo
+	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements INkyDac.SelectInfo
 		'検索条件設定
 		Dim criteria As New ParameterCollection
 		' Reads every transfer account row of one employee in one office, across all KanriID
@@ -116,7 +116,7 @@ Public Class NkyShainFurikomiKozaDac
        ''' <param name="kyuyoShoyoKbn">給与賞与区分</param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-       Public Function SelectInfoShikinIdoGyosha(ByVal jimushoID As String, ByVal naibuID As Integer, ByVal kyuyoShoyoKbn As String, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal dataVersion As Integer = 0) As DataSet
+       Public Function SelectInfoShikinIdoGyosha(ByVal jimushoID As String, ByVal naibuID As Integer, ByVal kyuyoShoyoKbn As String, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal dataVersion As Integer = 0) As DataSet
            '検索条件設定
            Dim criteria As New ParameterCollection
            ' Lists the distinct banks whose BankCode falls inside any M_CmmBankCategory range
@@ -172,7 +172,7 @@ Public Class NkyShainFurikomiKozaDac
 	''' <param name="DS">更新対象データ</param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function InsertInfo(ByVal ds As DataSet, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0, Optional ByVal UserID As String = "") As Integer Implements INkyDac.InsertInfo
+	Public Function InsertInfo(ByVal ds As DataSet, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0, Optional ByVal UserID As String = "") As Integer Implements INkyDac.InsertInfo
 		' Inserts every row of the "M_NkyShainFurikomiKoza" table, one statement per row, and
 		' returns the sum of the affected counts. An empty table runs no SQL and returns 0.
 		Dim criteria As New ParameterCollection
@@ -314,7 +314,7 @@ Public Class NkyShainFurikomiKozaDac
 	''' <param name="NaibuID">内部ID</param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements INkyDac.DeleteInfo
+	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements INkyDac.DeleteInfo
 		'SQL文作成
 		Dim criteria As New ParameterCollection
 		' Removes every transfer account row of the employee in the office, across all KanriID

@@ -57,7 +57,7 @@ Public Class NkyShainFurikomiKozaShainDac
 	''' <returns>DataSet</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.SelectInfo
+	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.SelectInfo
 		' Same columns and order as NkyShainFurikomiKozaDac.SelectInfo, but limited to one
 		' KanriID. Keep the two column lists in step if the table changes.
 		Dim criteria As New ParameterCollection
@@ -173,7 +173,7 @@ Public Class NkyShainFurikomiKozaShainDac
 	''' <returns>削除件数</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.DeleteInfo
+	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.DeleteInfo
 		' SQL文作成
 		Dim sqlstr As String = ""
 		' Limited to one KanriID, so rows under other KanriID values of the same employee

@@ -54,7 +54,7 @@ Public Class NkyShainFuyoNinzuDac
 	''' <returns>DataSet</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements INkyDac.SelectInfo
+	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements INkyDac.SelectInfo
 		' The query text comes from GetSelectSQL, which receives the NkyShainFuyoNinzuData
 		' schema and this same criteria collection. For that reason both parameters are added
 		' before the call.
@@ -91,7 +91,7 @@ Public Class NkyShainFuyoNinzuDac
 	''' <returns>新規追加件数</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function InsertInfo(ByVal ds As DataSet, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0, Optional ByVal UserId As String = "") As Integer Implements INkyDac.InsertInfo
+	Public Function InsertInfo(ByVal ds As DataSet, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0, Optional ByVal UserId As String = "") As Integer Implements INkyDac.InsertInfo
 		' The INSERT and its parameter names are built from the DataSet schema, not from a
 		' fixed column list. Schema columns and table columns must therefore line up.
 		Dim sqlstr As String = ""
@@ -151,7 +151,7 @@ Public Class NkyShainFuyoNinzuDac
 	''' <returns>削除件数</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements INkyDac.DeleteInfo
+	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements INkyDac.DeleteInfo
 		Dim sqlstr As String = ""
 		Dim criteria As New ParameterCollection
 

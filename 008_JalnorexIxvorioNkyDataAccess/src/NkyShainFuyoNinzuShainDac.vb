@@ -56,7 +56,7 @@ Public Class NkyShainFuyoNinzuShainDac
 	''' <returns>DataSet</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.SelectInfo
+	Public Function SelectInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As DataSet Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.SelectInfo
 		' KanriID is among the criteria passed to GetSelectSQL, so the result covers only that
 		' one KanriID of the employee.
 		Dim strSql As New StringBuilder
@@ -140,7 +140,7 @@ Public Class NkyShainFuyoNinzuShainDac
 	''' <returns>削除件数</returns>
 	''' <remarks>
 	''' </remarks>
-	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As Data.SqlClient.SqlConnection = Nothing, Optional ByVal trans As Data.SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.DeleteInfo
+	Public Function DeleteInfo(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal KanriID As Integer, Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing, Optional ByVal DataVersion As Integer = 0) As Integer Implements Jalnorex.Ixvorio.Nky.DataAccess.INkyShainDac.DeleteInfo
 		'SQL文作成
 		Dim sqlstr As String = ""
 		' Deletes only the rows for this KanriID. NkyShainFuyoNinzuDac.DeleteInfo removes
