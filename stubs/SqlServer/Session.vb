@@ -71,7 +71,10 @@ Public Class Session
         _pg.Dispose()
     End Sub
 
+    Private Shared ReadOnly Trace As Boolean = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") = "1"
+
     Private Sub Pg(sql As String)
+        If Trace Then Console.Error.WriteLine("pg: " & sql)
         Using cmd As New NpgsqlCommand(sql, _pg)
             cmd.ExecuteNonQuery()
         End Using
@@ -348,6 +351,7 @@ Public Class Session
     End Function
 
     Private Function Scalar(sql As String) As Object
+        If Trace Then Console.Error.WriteLine("pg: " & sql)
         Dim result As Object = Nothing
         Guarded(Sub()
                     Using cmd As New NpgsqlCommand(sql, _pg)
@@ -456,6 +460,9 @@ Public Class Session
                  TypeOf s Is SetRowCountStatement, TypeOf s Is CreateSchemaStatement, TypeOf s Is GrantStatement,
                  TypeOf s Is SetCommandStatement
                 ' session options PostgreSQL has no use for
+            Case TypeOf s Is CreateDatabaseStatement
+                Catalog.Get(DirectCast(s, CreateDatabaseStatement).DatabaseName.Value)
+                Done(0, 0, False)
             Case TypeOf s Is ExecuteStatement
                 ExecExecute(DirectCast(s, ExecuteStatement))
             Case TypeOf s Is ProcedureStatementBody
@@ -610,6 +617,7 @@ Public Class Session
 
     ''' <summary>Runs a translated statement and sends its result sets or its row count.</summary>
     Private Sub RunQuery(sql As String, t As Translator, curCmd As Integer)
+        If Trace Then Console.Error.WriteLine("pg: " & sql)
         Guarded(Sub()
                     Using cmd As New NpgsqlCommand(sql, _pg)
                         Using rd = cmd.ExecuteReader()

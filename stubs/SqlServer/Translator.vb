@@ -97,7 +97,10 @@ Public Class Translator
     Private Shared Function NeedsRewrite(n As TSqlFragment) As Boolean
         If TypeOf n Is SelectStatement Then Return DirectCast(n, SelectStatement).Into IsNot Nothing
         If TypeOf n Is QuerySpecification Then Return DirectCast(n, QuerySpecification).TopRowFilter IsNot Nothing
-        If TypeOf n Is SelectScalarExpression Then Return DirectCast(n, SelectScalarExpression).ColumnName IsNot Nothing
+        If TypeOf n Is SelectScalarExpression Then
+            Dim e = DirectCast(n, SelectScalarExpression)
+            Return e.ColumnName IsNot Nothing OrElse Not TypeOf e.Expression Is ColumnReferenceExpression
+        End If
         If TypeOf n Is UnqualifiedJoin Then
             Dim t = DirectCast(n, UnqualifiedJoin).UnqualifiedJoinType
             Return t = UnqualifiedJoinType.CrossApply OrElse t = UnqualifiedJoinType.OuterApply
@@ -112,7 +115,16 @@ Public Class Translator
 
     Public Function EmitFragment(f As TSqlFragment) As String
         If f Is Nothing Then Return ""
-        Return EmitRange(f.FirstTokenIndex, f.LastTokenIndex)
+        Dim first = f.FirstTokenIndex
+        If TypeOf f Is ExistsPredicate Then
+            ' ScriptDom starts an EXISTS predicate at its subquery: take the keyword too
+            Dim k = first - 1
+            While k >= 0 AndAlso _tokens(k).TokenType = TSqlTokenType.WhiteSpace
+                k -= 1
+            End While
+            If k >= 0 AndAlso _tokens(k).TokenType = TSqlTokenType.Exists Then Return "EXISTS " & EmitRange(first, f.LastTokenIndex)
+        End If
+        Return EmitRange(first, f.LastTokenIndex)
     End Function
 
     Private Function EmitRange(first As Integer, last As Integer) As String
@@ -249,13 +261,16 @@ Public Class Translator
         If TypeOf f Is SelectStatement Then Return RewriteSelectInto(DirectCast(f, SelectStatement))
         If TypeOf f Is QuerySpecification Then
             Dim q = DirectCast(f, QuerySpecification)
+            Dim limit = EmitFragment(q.TopRowFilter.Expression)
             For k = q.TopRowFilter.FirstTokenIndex To q.TopRowFilter.LastTokenIndex
                 _skip.Add(k)
             Next
-            Return EmitFragment(q) & " LIMIT " & EmitFragment(q.TopRowFilter.Expression)
+            Return EmitFragment(q) & " LIMIT " & limit
         End If
         If TypeOf f Is SelectScalarExpression Then
             Dim s = DirectCast(f, SelectScalarExpression)
+            ' an expression without a name gives a column without a name, as in SQL Server
+            If s.ColumnName Is Nothing Then Return EmitFragment(s.Expression) & " AS ss_noname"
             Dim name = s.ColumnName.Value
             If s.ColumnName.Identifier IsNot Nothing Then name = s.ColumnName.Identifier.Value
             Aliases(name.ToLowerInvariant()) = name
@@ -313,6 +328,7 @@ Public Class Translator
             Case "NEWID" : Return "gen_random_uuid()"
             Case "OBJECT_ID" : Return "ss_object_id(" & Arg(a, 0) & ")"
             Case "OBJECTPROPERTY" : Return "1"
+            Case "DB_ID" : Return If(a.Count = 0, "ss_db_id(current_database())", "ss_db_id(" & Arg(a, 0) & ")")
             Case "ROUND"
                 If a.Count > 2 AndAlso Arg(a, 2) <> "0" Then Return "trunc((" & Arg(a, 0) & ")::numeric, " & Arg(a, 1) & ")"
                 Return "round((" & Arg(a, 0) & ")::numeric, " & Arg(a, 1) & ")"
@@ -321,6 +337,8 @@ Public Class Translator
             Case "STUFF" : Return "overlay(ss_str(" & Arg(a, 0) & ") placing " & Arg(a, 3) & " from " & Arg(a, 1) & " for " & Arg(a, 2) & ")"
             Case "CHAR", "NCHAR" : Return "chr(" & Arg(a, 0) & ")"
             Case "UNICODE" : Return "ascii(" & Arg(a, 0) & ")"
+            Case "COUNT" : Return "(" & EmitFragment(fc) & ")::integer"
+            Case "SUM" : Return "ss_sum" & EmitRange(fc.FunctionName.LastTokenIndex + 1, fc.LastTokenIndex)
             Case "COUNT_BIG" : Return "count(" & String.Join(", ", a.Select(Function(x) EmitFragment(x))) & If(a.Count = 0, "*", "") & ")"
             Case "SCOPE_IDENTITY", "IDENT_CURRENT" : Return "lastval()"
             Case "USER_NAME", "SUSER_SNAME", "SUSER_NAME", "HOST_NAME", "APP_NAME" : Return "'dbo'"

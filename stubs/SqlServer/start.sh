@@ -40,7 +40,7 @@ if listening "$port"; then
 fi
 rm -rf "$home/bin"
 dotnet build "$here/SqlServer.vbproj" -nologo -v q -o "$home/bin" >"$home/build.log" 2>&1 || { cat "$home/build.log"; exit 1; }
-nohup mono "$home/bin/SqlServerStandIn.exe" --port "$port" \
+SQLSERVER_TRACE="${SQLSERVER_TRACE:-}" nohup mono "$home/bin/SqlServerStandIn.exe" --port "$port" \
   --pg "Host=127.0.0.1;Port=$pgport;Username=postgres" >"$home/standin.log" 2>&1 </dev/null &
 echo $! >"$home/standin.pid"
 for _ in $(seq 1 120); do

@@ -132,3 +132,73 @@ CREATE OR REPLACE VIEW ss_sysobjects AS
   WHERE c.relkind IN ('r', 'v', 'p') AND n.nspname = 'public' AND c.relname NOT LIKE 'ss\_%'
   UNION ALL
   SELECT 1000000000 + id, name, kind, kind FROM ss_modules;
+CREATE OR REPLACE FUNCTION ss_db_id(text) RETURNS integer LANGUAGE sql STABLE AS
+$$ SELECT oid::integer FROM pg_database WHERE datname = lower($1) $$;
+
+-- SQL Server converts a string compared with a datetime or int to that type
+CREATE OR REPLACE FUNCTION ss_ts_text_eq(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 = ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_eq(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) = $2 $$;
+CREATE OR REPLACE FUNCTION ss_ts_text_ne(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <> ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_ne(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) <> $2 $$;
+CREATE OR REPLACE FUNCTION ss_ts_text_lt(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 < ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_lt(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) < $2 $$;
+CREATE OR REPLACE FUNCTION ss_ts_text_le(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <= ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_le(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) <= $2 $$;
+CREATE OR REPLACE FUNCTION ss_ts_text_gt(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 > ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_gt(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) > $2 $$;
+CREATE OR REPLACE FUNCTION ss_ts_text_ge(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 >= ss_dt($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_ts_ge(text, timestamp) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1) >= $2 $$;
+DO $$ BEGIN
+  IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '=' AND oprleft = 'timestamp'::regtype AND oprright = 'text'::regtype) THEN
+    CREATE OPERATOR = (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_eq);
+    CREATE OPERATOR = (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_eq);
+    CREATE OPERATOR <> (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_ne);
+    CREATE OPERATOR <> (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_ne);
+    CREATE OPERATOR < (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_lt);
+    CREATE OPERATOR < (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_lt);
+    CREATE OPERATOR <= (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_le);
+    CREATE OPERATOR <= (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_le);
+    CREATE OPERATOR > (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_gt);
+    CREATE OPERATOR > (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_gt);
+    CREATE OPERATOR >= (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = ss_ts_text_ge);
+    CREATE OPERATOR >= (LEFTARG = text, RIGHTARG = timestamp, FUNCTION = ss_text_ts_ge);
+  END IF;
+END $$;
+CREATE OR REPLACE FUNCTION ss_int_text_eq(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 = ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_eq(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) = $2 $$;
+CREATE OR REPLACE FUNCTION ss_int_text_ne(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <> ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_ne(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) <> $2 $$;
+CREATE OR REPLACE FUNCTION ss_int_text_lt(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 < ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_lt(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) < $2 $$;
+CREATE OR REPLACE FUNCTION ss_int_text_le(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <= ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_le(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) <= $2 $$;
+CREATE OR REPLACE FUNCTION ss_int_text_gt(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 > ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_gt(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) > $2 $$;
+CREATE OR REPLACE FUNCTION ss_int_text_ge(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 >= ss_toint($2) $$;
+CREATE OR REPLACE FUNCTION ss_text_int_ge(text, integer) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT ss_toint($1) >= $2 $$;
+DO $$ BEGIN
+  IF NOT EXISTS (SELECT 1 FROM pg_operator WHERE oprname = '=' AND oprleft = 'integer'::regtype AND oprright = 'text'::regtype) THEN
+    CREATE OPERATOR = (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_eq);
+    CREATE OPERATOR = (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_eq);
+    CREATE OPERATOR <> (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_ne);
+    CREATE OPERATOR <> (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_ne);
+    CREATE OPERATOR < (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_lt);
+    CREATE OPERATOR < (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_lt);
+    CREATE OPERATOR <= (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_le);
+    CREATE OPERATOR <= (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_le);
+    CREATE OPERATOR > (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_gt);
+    CREATE OPERATOR > (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_gt);
+    CREATE OPERATOR >= (LEFTARG = integer, RIGHTARG = text, FUNCTION = ss_int_text_ge);
+    CREATE OPERATOR >= (LEFTARG = text, RIGHTARG = integer, FUNCTION = ss_text_int_ge);
+  END IF;
+END $$;
+-- SUM keeps the type of its argument, as in SQL Server (int stays int)
+DO $$ BEGIN
+  IF NOT EXISTS (SELECT 1 FROM pg_proc WHERE proname = 'ss_sum') THEN
+    CREATE AGGREGATE ss_sum(integer) (SFUNC = int4pl, STYPE = integer);
+    CREATE AGGREGATE ss_sum(bigint) (SFUNC = int8pl, STYPE = bigint);
+    CREATE AGGREGATE ss_sum(numeric) (SFUNC = numeric_add, STYPE = numeric);
+    CREATE AGGREGATE ss_sum(double precision) (SFUNC = float8pl, STYPE = double precision);
+    CREATE AGGREGATE ss_sum(real) (SFUNC = float4pl, STYPE = real);
+  END IF;
+END $$;
