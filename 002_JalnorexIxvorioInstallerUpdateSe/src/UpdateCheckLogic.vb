@@ -226,7 +226,7 @@ Public Class UpdateCheckLogic
             'SQLアップデートバット実行
             If iniSQLFlg = "1" Then
                 Dim pr As New Process
-                pr.StartInfo.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory + "SQL\"
+                pr.StartInfo.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory + "SQL"
                 pr.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory + "SQL\SQLUpdate.bat"
                 If Not installMode = UpdateUtil.InstallMode.Normal Or installMode = UpdateUtil.InstallMode.NormalWithNoMutexNoCheck Then
                     pr.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -293,7 +293,7 @@ Public Class UpdateCheckLogic
                 Dim ePAPRootPath As String = RegUtil.GetSettingString("ePAPFolder", "SystemInfo")
                 Dim ps As New ProcessStartInfo
                 ps.FileName = ePAPRootPath + "System\" + "AutoBackupData.exe"
-                ps.WorkingDirectory = ePAPRootPath + "System\"
+                ps.WorkingDirectory = ePAPRootPath + "System"
                 Process.Start(ps)
 
                 Try
