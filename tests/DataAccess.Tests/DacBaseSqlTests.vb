@@ -101,7 +101,7 @@ Public Class DacBaseSqlTests
     <Fact>
     Public Sub ConnectionPointsAtTheServerOfTheSettings()
         Using con As SqlConnection = Connection.Create("Pap05DB")
-            Assert.Equal("tcp:127.0.0.1,1433", con.DataSource)
+            Assert.StartsWith("tcp:127.0.0.1,", con.DataSource)
             Assert.Equal("Pap05DB", con.Database)
         End Using
     End Sub

@@ -1,0 +1,160 @@
+''' <summary>
+''' DacBase against the SQL Server stand-in (stubs/SqlServer/start.sh, database/create.sh): each
+''' test works inside a transaction that it rolls back.
+''' </summary>
+<Collection("Pap05DB")>
+Public Class DacBaseServerTests
+    Implements IDisposable
+
+    Private Class PlainDac
+        Inherits DacBase
+    End Class
+
+    Private ReadOnly dac As New PlainDac
+    Private ReadOnly con As SqlConnection
+    Private ReadOnly trans As SqlTransaction
+    Private ReadOnly jimushoID As String = "T" & Guid.NewGuid().ToString("N").Substring(0, 9)
+
+    Public Sub New()
+        con = Connection.Create("Pap05DB")
+        con.Open()
+        trans = con.BeginTransaction()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        trans.Rollback()
+        con.Dispose()
+    End Sub
+
+    ''' <summary>An empty DataSet with the table M_NkyBuka as a typed DataSet of 007 declares it.</summary>
+    Private Shared Function NewBukaDataSet() As DataSet
+        Dim ds As New DataSet
+        Dim t As DataTable = ds.Tables.Add("M_NkyBuka")
+        t.Columns.Add("JimushoID", GetType(String))
+        t.Columns.Add("NaibuID", GetType(Integer))
+        t.Columns.Add("BukaID", GetType(Integer))
+        t.Columns.Add("StartYmd", GetType(String))
+        t.Columns.Add("EndYmd", GetType(String))
+        t.Columns.Add("BukaName", GetType(String))
+        t.Columns.Add("RowVersion", GetType(Byte()))
+        t.Columns.Add("LastUpdateUserID", GetType(String))
+        t.Columns.Add("LastUpdateTime", GetType(Date))
+        t.PrimaryKey = {t.Columns("JimushoID"), t.Columns("NaibuID"), t.Columns("BukaID"), t.Columns("StartYmd")}
+        Return ds
+    End Function
+
+    Private Function AddBuka(ByVal ds As DataSet, ByVal bukaID As Integer, ByVal name As String) As DataRow
+        Return ds.Tables("M_NkyBuka").Rows.Add(jimushoID, 1, bukaID, "20240401", "99991231", name, Nothing, "u", Date.Now)
+    End Function
+
+    Private Function SelectBuka() As DataSet
+        Dim params As New DacBase.ParameterCollection
+        params.Add("@JimushoID", jimushoID)
+        Return dac.ExecSelect(con, trans, dac.GetSelectSQL(NewBukaDataSet(), params, "M_NkyBuka") & "ORDER BY BukaID", params, AddressOf NewBukaDataSet, 0)
+    End Function
+
+    <Fact>
+    Public Sub InsertedRowsComeBackTypedInTheDataSetThatTheDelegateBuilds()
+        Dim ds As DataSet = NewBukaDataSet()
+        AddBuka(ds, 1, "総務")
+        AddBuka(ds, 2, "営業").Delete()
+        Dim dropped As DataRow = AddBuka(ds, 3, "経理")
+        ds.AcceptChanges()
+        dropped.Delete()
+
+        Assert.Equal(1, dac.ExecInsert(ds, "M_NkyBuka", "M_NkyBuka", con, trans, 0))
+
+        Dim result As DataSet = SelectBuka()
+        Dim row As DataRow = Assert.Single(result.Tables("M_NkyBuka").Rows.Cast(Of DataRow)())
+        Assert.Equal("総務", row("BukaName"))
+        Assert.IsType(Of Integer)(row("BukaID"))
+        Assert.IsType(Of Byte())(row("RowVersion"))
+    End Sub
+
+    <Fact>
+    Public Sub DataSetInsertWritesOnlyTheColumnsTheTargetHas()
+        Dim ds As DataSet = NewBukaDataSet()
+        ds.Tables(0).Columns.Add("BukaDisplayName", GetType(String))
+        AddBuka(ds, 1, "総務")
+
+        Assert.Equal(1, dac.ExecInsert(ds, "M_NkyBuka", "M_NkyBuka", con, trans, 0))
+    End Sub
+
+    <Fact>
+    Public Sub GeneratedInsertUpdateAndDeleteWorkWithTheParametersTheyName()
+        Dim ds As DataSet = NewBukaDataSet()
+        AddBuka(ds, 5, "総務")
+        Dim params As New DacBase.ParameterCollection
+        For Each name As String In dac.GetColumnInfos(ds, False, "M_NkyBuka")
+            If name <> "@LastUpdateTime" Then
+                params.Add(name, ds.Tables(0).Rows(0)(name.Substring(1)))
+            End If
+        Next
+        Assert.Equal(1, dac.ExecInsert(con, trans, dac.GetInsertSQL(ds, "M_NkyBuka"), params, 0))
+
+        params("@BukaName").Value = "人事"
+        Dim updated As Integer = dac.ExecUpdate(con, trans, dac.GetUpdateSQL(ds, "M_NkyBuka") & "WHERE JimushoID = @JimushoID AND BukaID = @BukaID", params, 0)
+        Assert.Equal(1, updated)
+        Assert.Equal("人事", SelectBuka().Tables(0).Rows(0)("BukaName"))
+
+        Dim keys As New DacBase.ParameterCollection
+        keys.Add("@JimushoID", jimushoID)
+        Assert.Equal(1, dac.ExecDelete(con, trans, dac.GetDeleteSQL("M_NkyBuka", keys), keys, 0))
+        Assert.Equal(0, CInt(dac.ExecScalar(con, trans, "SELECT COUNT(*) FROM M_NkyBuka WHERE JimushoID = @JimushoID", keys, 0)))
+    End Sub
+
+    <Fact>
+    Public Sub TableValuedParametersInsertAndUpdateInOneBatch()
+        Dim ds As DataSet = NewBukaDataSet()
+        AddBuka(ds, 1, "総務")
+        AddBuka(ds, 2, "営業")
+        Dim params As New DacBase.ParameterCollection
+        params.Add("@NkyBuka", ds.Tables(0), True, 0)
+        params.Add("@LastUpdateUserID", "batch")
+        dac.ExecInsert(con, trans, dac.GetInsertSqlForUserTableType(ds.Tables(0), "@NkyBuka", True), params, 0)
+
+        ds.Tables(0).Rows(1)("BukaName") = "営業部"
+        dac.ExecUpdate(con, trans, dac.GetUpdateSQLForUserTableType(ds.Tables(0), "@NkyBuka", True), params)
+
+        Dim rows As DataRowCollection = SelectBuka().Tables(0).Rows
+        Assert.Equal(2, rows.Count)
+        Assert.Equal("営業部", rows(1)("BukaName"))
+        Assert.Equal("batch", rows(0)("LastUpdateUserID"))
+    End Sub
+
+    <Fact>
+    Public Sub BatchSelectNamesEachResultTableByItsDatasetID()
+        Dim ds As DataSet = NewBukaDataSet()
+        AddBuka(ds, 1, "総務")
+        dac.ExecInsert(ds, "M_NkyBuka", "M_NkyBuka", con, trans, 0)
+        Dim params As New DacBase.ParameterCollection
+        params.Add("@JimushoID", jimushoID)
+        Dim list As New List(Of DacBaseSQLList) From {
+            New DacBaseSQLList With {.datasetID = "NkyBukaData", .sql = dac.GetSelectSQL(NewBukaDataSet(), params, "M_NkyBuka")},
+            New DacBaseSQLList With {.datasetID = "Count", .sql = "SELECT COUNT(*) AS N FROM M_NkyBuka WHERE JimushoID = @JimushoID"}}
+
+        Dim result As DataSet = dac.ExecBatchSelect(con, trans, CommandType.Text, list, params, 0)
+
+        Assert.Equal("総務", result.Tables("NkyBukaData").Rows(0)("BukaName"))
+        Assert.Equal(1, CInt(result.Tables("Count").Rows(0)("N")))
+    End Sub
+
+    <Fact>
+    Public Sub TempTableLastsAcrossCallsOnTheConnection()
+        dac.ExecScalar(con, trans, "SELECT TOP 0 JimushoID, NaibuID, BukaID INTO #keys FROM M_NkyBuka", New DacBase.ParameterCollection, 0)
+        Dim ds As New DataSet
+        ds.Tables.Add("keys").Columns.Add("JimushoID", GetType(String))
+        ds.Tables("keys").Columns.Add("BukaID", GetType(Integer))
+        ds.Tables("keys").Columns.Add("NaibuID", GetType(Integer))
+        ds.Tables("keys").Rows.Add(jimushoID, 7, 1)
+
+        Assert.Equal(1, dac.ExecInsert(ds, "keys", "#keys", con, trans, 0))
+        Assert.Equal(7, CInt(dac.ExecScalar(con, trans, "SELECT BukaID FROM #keys", New DacBase.ParameterCollection, 0)))
+    End Sub
+
+    <Fact>
+    Public Sub ServerErrorsReachTheCallerAsSqlException()
+        Assert.Throws(Of SqlException)(Function() dac.ExecSelect(con, trans, "SELECT * FROM M_NoSuchTable", New DacBase.ParameterCollection, AddressOf NewBukaDataSet, 0))
+    End Sub
+
+End Class
