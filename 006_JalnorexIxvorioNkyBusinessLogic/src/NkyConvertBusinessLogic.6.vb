@@ -235,7 +235,7 @@ Partial Public Class NkyConvertBusinessLogic
            Dim DataSubKoumokuID As Integer = 0
 
            'データ項目マスタの処置
-           For Each retVal() In datas
+           For Each retVal As Object() In datas
 
                DataKoumokuKbn = CType(retVal(0), String)
                DataKoumokuID = CType(retVal(1), Integer)

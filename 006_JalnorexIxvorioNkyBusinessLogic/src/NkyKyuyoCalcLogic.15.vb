@@ -7,7 +7,6 @@ Imports Jalnorex.Ixvorio.Nky.Data.NkyShainKyuyoTankaData
 Imports Jalnorex.Ixvorio.Nky.Data.NkyKyuyoKeisanShikiData
 Imports Jalnorex.Ixvorio.Nky.Data.NkyKyuyoKeisanUchiwakeData
 Imports Jalnorex.Ixvorio.Framework.Library.Attribute
-<ClassVersion("1.4.0")> _
 Partial Public Class NkyKyuyoCalcLogic
     Inherits Framework.BusinessLogic.BusinessLogicBase
 

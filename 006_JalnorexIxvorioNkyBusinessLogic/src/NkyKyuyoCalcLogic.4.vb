@@ -46,8 +46,8 @@ Partial Public Class NkyKyuyoCalcLogic
     Private Function CreateShotokuzeiCalcData(ByVal tekiyoDate As String, _
                                               ByVal kyuyoCalcData As T_NkyKyuyoMeisaiDataTable, _
                                               ByVal kakotsukiData As C_NkyKyuyoCalcHanteiDataTable, _
-                                              ByVal shainInfoData As M_NkyShainInfoDataTable, _
-                                              ByVal kyuyoKojoData As M_NkyKyuyoKojoDataTable, _
+                                              ByVal shainInfoData As NkyShainInfoData.M_NkyShainInfoDataTable, _
+                                              ByVal kyuyoKojoData As NkyKyuyoKojoData.M_NkyKyuyoKojoDataTable, _
                                               ByVal basicInfoData As M_NkyBasicInfoDataTable) _
                                               As CNkyKyuyoZeiCalcData
 

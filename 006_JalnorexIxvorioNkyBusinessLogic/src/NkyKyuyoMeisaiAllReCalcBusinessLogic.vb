@@ -209,7 +209,7 @@ Public Class NkyKyuyoMeisaiAllReCalcBusinessLogic
                     ' 追加対象者の一覧を取得する。
                     innerComKanriIDs = String.Join(",", (From row As NkyShainInfoData.M_NkyShainInfoRow In nkyKyuyoCalcData.ShainInfoData.M_NkyShainInfo _
                                                          Where row.KoyouKbnID = koyoKbnID _
-                                                         Select row.KanriID.ToString).ToArray())
+                                                         Select kanriIDText = row.KanriID.ToString()).ToArray())
 
                     ' A new DataSet is built per category. The tables are added as copies because
                     ' a DataTable can belong to only one DataSet and the originals stay in

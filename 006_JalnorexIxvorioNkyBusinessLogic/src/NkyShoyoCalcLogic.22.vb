@@ -325,7 +325,7 @@ Partial Public Class NkyShoyoCalcLogic
     ''' <returns>対象社員の前年基準の管理ID</returns>
     ''' <remarks></remarks>
     Private Function GetShainZennenKanriID(ByVal naibuID As Integer, ByVal kanriID As Integer, _
-                                     ByVal shainInfoData As M_NkyShainInfoDataTable) As Integer
+                                     ByVal shainInfoData As NkyShainInfoData.M_NkyShainInfoDataTable) As Integer
 
         ' Returns the first row with the same NaibuID but a different KanriID, in table order.
         ' Returns 0 when there is none.
