@@ -67,6 +67,8 @@ Partial Public Class NkyKyuyoShikyubiData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnNengetsuSe As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoShikyubi"
@@ -147,6 +149,12 @@ Partial Public Class NkyKyuyoShikyubiData
             End Get
         End Property
 
+        Public ReadOnly Property NengetsuSeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNengetsuSe
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -172,9 +180,9 @@ Partial Public Class NkyKyuyoShikyubiData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoShikyubiRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShikyuKbnID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pShikyubi As Date, ByVal pInputFlg As Boolean, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoShikyubiRow
+        Public Overloads Function AddM_NkyKyuyoShikyubiRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShikyuKbnID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pShikyubi As Date, ByVal pInputFlg As Boolean, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pNengetsuSe As String) As M_NkyKyuyoShikyubiRow
             Dim rowM_NkyKyuyoShikyubiRow As M_NkyKyuyoShikyubiRow = CType(Me.NewRow(), M_NkyKyuyoShikyubiRow)
-            rowM_NkyKyuyoShikyubiRow.ItemArray = New Object() {pJimushoID, pNaibuID, pShikyuKbnID, pTsuki, pKai, pStartYmd, pEndYmd, pShikyubi, pInputFlg, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyKyuyoShikyubiRow.ItemArray = New Object() {pJimushoID, pNaibuID, pShikyuKbnID, pTsuki, pKai, pStartYmd, pEndYmd, pShikyubi, pInputFlg, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pNengetsuSe}
             Me.Rows.Add(rowM_NkyKyuyoShikyubiRow)
             Return rowM_NkyKyuyoShikyubiRow
         End Function
@@ -211,6 +219,7 @@ Partial Public Class NkyKyuyoShikyubiData
             Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnNengetsuSe = MyBase.Columns("NengetsuSe")
         End Sub
 
         Private Sub InitClass()
@@ -238,6 +247,8 @@ Partial Public Class NkyKyuyoShikyubiData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnNengetsuSe = New Global.System.Data.DataColumn("NengetsuSe", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNengetsuSe)
         End Sub
 
         Public Function NewM_NkyKyuyoShikyubiRow() As M_NkyKyuyoShikyubiRow
@@ -516,6 +527,24 @@ Partial Public Class NkyKyuyoShikyubiData
             End Set
         End Property
 
+        Public Property NNengetsuSe() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = value
+            End Set
+        End Property
+
+        Public Property NengetsuSe() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn)
         End Function
@@ -610,6 +639,14 @@ Partial Public Class NkyKyuyoShikyubiData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNengetsuSeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn)
+        End Function
+
+        Public Sub SetNengetsuSeNull()
+            Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -219,6 +219,15 @@ Partial Public Class NkyShainRyoritsuData
             Return rowM_NkyShainRyoritsuRow
         End Function
 
+        Public Function FindByJimushoIDNaibuIDKanriIDHokenShubetsuStartYmd(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pHokenShubetsu As Integer, ByVal pStartYmd As String) As M_NkyShainRyoritsuRow
+            For Each row As M_NkyShainRyoritsuRow In Me.Rows
+                If row.RowState <> Global.System.Data.DataRowState.Deleted AndAlso Global.System.Object.Equals(row(Me.columnJimushoID), CType(pJimushoID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnNaibuID), CType(pNaibuID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnKanriID), CType(pKanriID, Object)) AndAlso Global.System.Object.Equals(row(Me.columnHokenShubetsu), CType(pHokenShubetsu, Object)) AndAlso Global.System.Object.Equals(row(Me.columnStartYmd), CType(pStartYmd, Object)) Then
+                    Return row
+                End If
+            Next
+            Return Nothing
+        End Function
+
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As M_NkyShainRyoritsuDataTable = CType(MyBase.Clone(), M_NkyShainRyoritsuDataTable)
             cln.InitVars()
