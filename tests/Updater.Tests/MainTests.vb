@@ -1,7 +1,12 @@
-Imports System.IO
-
 ''' <summary>The updater (002) run through its Main on a package folder made by each test.</summary>
+<Collection("Updater")>
 Public Class MainTests
+
+    Private ReadOnly m_Database As UpdaterDatabase
+
+    Public Sub New(ByVal database As UpdaterDatabase)
+        m_Database = database
+    End Sub
 
     ''' <summary>
     ''' The arguments choose the mode, which the updater logs. The sub-system is not installed, so
@@ -33,6 +38,34 @@ Public Class MainTests
             Assert.Equal(-3, package.Run("/qn", "1"))
             Assert.Contains(package.LogLines(), Function(l) l.EndsWith("エラー：サーバまたはスタンドアロン以外ではアップデートできません。"))
             Assert.Equal("4.15.3", Jalnorex.Ixvorio.Framework.Library.RegUtil.GetSettingString(UpdaterPackage.SubSystemID, "InstallInfo\InstallVersion"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUpdateIsAppliedToTheInstalledFolder()
+        Using package As New UpdaterPackage("4.15.5", "1")
+            package.Install("4.15.3")
+            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "2", "SystemInfo")
+            File.WriteAllText(Path.Combine(package.Folder, "JalnorexIxvorioInstallerUpdateSe.exe.config"),
+                "<configuration><connectionStrings><add name=""Pap05DB"" connectionString=""" & m_Database.ConnectionString & """ /></connectionStrings></configuration>")
+            UpdaterPackage.WriteFile(Path.Combine(package.Installed, "Newer.txt"), "installed", #1/1/2020#)
+            UpdaterPackage.WriteFile(Path.Combine(package.Folder, "ePAP", "Newer.txt"), "package", #1/1/2024#)
+            UpdaterPackage.WriteFile(Path.Combine(package.Installed, "Older.txt"), "installed", #1/1/2024#)
+            UpdaterPackage.WriteFile(Path.Combine(package.Folder, "ePAP", "Older.txt"), "package", #1/1/2020#)
+            UpdaterPackage.WriteFile(Path.Combine(package.Folder, "ePAP", "System", "Added.dll"), "package", #1/1/2024#)
+            UpdaterPackage.WriteScript(Path.Combine(package.Folder, "SQL", "SQLUpdate.bat"), "echo ran > ran.txt")
+            UpdaterPackage.WriteScript(Path.Combine(package.Installed, "System", "AutoBackupData.exe"), "exit 0")
+
+            Assert.Equal(0, package.Run("/qn", "1"))
+
+            Assert.Equal("package", File.ReadAllText(Path.Combine(package.Installed, "Newer.txt")))
+            Assert.Equal("installed", File.ReadAllText(Path.Combine(package.Installed, "Older.txt")))
+            Assert.True(File.Exists(Path.Combine(package.Installed, "System", "Added.dll")))
+            Assert.True(File.Exists(Path.Combine(package.Folder, "SQL", "ran.txt")))
+            Assert.Equal("4.15.5", Jalnorex.Ixvorio.Framework.Library.RegUtil.GetSettingString(UpdaterPackage.SubSystemID, "InstallInfo\InstallVersion"))
+            Dim history As DataTable = m_Database.Query("SELECT ModuleName, DocumentPath FROM M_FwkUpdateHistory WHERE JimushoID = 'Jalnorex00' AND SubSystemID = @p0 AND ModuleID = @p1", UpdaterPackage.SubSystemID, package.ModuleID)
+            Assert.Equal(1, history.Rows.Count)
+            Assert.Equal("テスト更新", history.Rows(0)("ModuleName"))
         End Using
     End Sub
 

@@ -61,6 +61,15 @@ Public Class UpdaterPackage
         File.SetLastWriteTime(filePath, time)
     End Sub
 
+    ''' <summary>Writes a shell script (this machine runs the package's .bat and .exe files as programs).</summary>
+    Public Shared Sub WriteScript(ByVal filePath As String, ByVal command As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(filePath))
+        File.WriteAllText(filePath, "#!/bin/sh" & vbLf & command & vbLf)
+        Using chmod As Process = Process.Start(New ProcessStartInfo("chmod", "+x """ & filePath & """") With {.UseShellExecute = False})
+            chmod.WaitForExit()
+        End Using
+    End Sub
+
     ''' <summary>The lines of today's updater log that belong to this package's module.</summary>
     Public Function LogLines() As String()
         Dim logPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) &

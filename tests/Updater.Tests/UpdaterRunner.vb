@@ -10,13 +10,17 @@ Imports System.Windows.Forms
 Public Class UpdaterRunner
     Inherits MarshalByRefObject
 
+    Private Const ConfigName As String = "JalnorexIxvorioInstallerUpdateSe.exe.config"
     Private m_Running As Boolean
 
-    ''' <summary>Runs the updater in a new domain on the package folder and returns its exit code.</summary>
+    ''' <summary>
+    ''' Runs the updater in a new domain on the package folder and returns its exit code. The settings
+    ''' are the package's JalnorexIxvorioInstallerUpdateSe.exe.config when it has one.
+    ''' </summary>
     Public Shared Function RunIn(ByVal packageFolder As String, ByVal ParamArray args As String()) As Integer
         Dim setup As New AppDomainSetup With {
             .ApplicationBase = packageFolder.TrimEnd("/"c) & "/",
-            .ConfigurationFile = Path.Combine(BinFolder, "JalnorexIxvorioInstallerUpdateSe.exe.config")}
+            .ConfigurationFile = Path.Combine(If(File.Exists(Path.Combine(packageFolder, ConfigName)), packageFolder, BinFolder), ConfigName)}
         Dim domain As AppDomain = AppDomain.CreateDomain("updater", Nothing, setup)
         Dim runner As UpdaterRunner = CType(domain.CreateInstanceFromAndUnwrap(GetType(UpdaterRunner).Assembly.Location, GetType(UpdaterRunner).FullName), UpdaterRunner)
         Return runner.Run(BinFolder, args)
