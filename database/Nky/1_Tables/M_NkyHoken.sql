@@ -26,6 +26,8 @@ CREATE TABLE [dbo].[M_NkyHoken] (
     [RouhoJimushoCode3] nvarchar(255) NULL,
     [RouhoJigyoshoKbn] int NULL,
     [RouhoHasuShori] int NULL,
+    [Chohyo] nvarchar(255) NULL,
+    [HokenKbn] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE())

@@ -13,6 +13,7 @@ CREATE TABLE [dbo].[M_NkyShainRyoritsu] (
     [KaishaHokenryo] decimal(18, 4) NULL,
     [KaishaHokenryoKbn] bit NULL DEFAULT (0),
     [Comment] nvarchar(1000) NULL,
+    [Chohyo] nvarchar(255) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [RowVersion] timestamp NOT NULL

@@ -13,6 +13,7 @@ CREATE TABLE [dbo].[M_NkyShainToukyuRireki] (
     [MikomiHoushuGenbutsu] decimal(18, 4) NULL,
     [RirekiUpdateKbn] varchar(10) NULL,
     [Comment] nvarchar(1000) NULL,
+    [ChohyoIppan] nvarchar(255) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
