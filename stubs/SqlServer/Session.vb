@@ -282,6 +282,19 @@ Public Class Session
         End Using
     End Function
 
+    Public Function TableColumns(table As String) As HashSet(Of String) Implements ITranslationContext.TableColumns
+        Dim result As New HashSet(Of String)
+        Using cmd As New NpgsqlCommand("SELECT attname FROM pg_attribute WHERE attrelid = to_regclass(quote_ident(@t)) AND attnum > 0 AND NOT attisdropped", _pg)
+            cmd.Parameters.AddWithValue("t", table.ToLowerInvariant())
+            Using rd = cmd.ExecuteReader()
+                While rd.Read()
+                    result.Add(rd.GetString(0))
+                End While
+            End Using
+        End Using
+        Return result
+    End Function
+
     Private Sub StoreModule(name As String, kind As String, stmt As TSqlStatement, replace As Boolean)
         Dim text As New StringBuilder()
         For i = stmt.FirstTokenIndex To stmt.LastTokenIndex

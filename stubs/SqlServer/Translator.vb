@@ -6,6 +6,7 @@
 Public Interface ITranslationContext
     Function VariableLiteral(name As String) As String
     Function FindModule(name As String, kind As String) As TSqlStatement
+    Function TableColumns(table As String) As HashSet(Of String)
     ReadOnly Property DatabaseName As String
 End Interface
 
@@ -29,6 +30,10 @@ Public Class Translator
     Private ReadOnly _rewrites As New Dictionary(Of Integer, List(Of TSqlFragment))
     Private ReadOnly _skip As New HashSet(Of Integer)
     Private ReadOnly _active As New HashSet(Of TSqlFragment)
+    ' UPDATE/DELETE … FROM: unqualified columns of the target, outside subqueries, name the FROM row
+    Private _qualifyColumns As HashSet(Of String)
+    Private _qualifyWith As String
+    Private ReadOnly _innerColumns As New HashSet(Of TSqlFragment)
     ''' <summary>Result column aliases as the query wrote them (lower case → as written).</summary>
     Public ReadOnly Aliases As New Dictionary(Of String, String)
     ''' <summary>Every name as the query wrote it (lower case → as written).</summary>
@@ -110,7 +115,9 @@ Public Class Translator
             TypeOf n Is IIfCall OrElse TypeOf n Is NamedTableReference OrElse TypeOf n Is SchemaObjectFunctionTableReference OrElse
             TypeOf n Is VariableTableReference OrElse TypeOf n Is UpdateSpecification OrElse TypeOf n Is DeleteSpecification OrElse
             TypeOf n Is InsertSpecification OrElse TypeOf n Is WithCtesAndXmlNamespaces OrElse TypeOf n Is SelectSetVariable OrElse
-            TypeOf n Is ParameterlessCall OrElse TypeOf n Is CoalesceExpression
+            TypeOf n Is ParameterlessCall OrElse TypeOf n Is CoalesceExpression OrElse
+            (TypeOf n Is ColumnReferenceExpression AndAlso DirectCast(n, ColumnReferenceExpression).MultiPartIdentifier IsNot Nothing AndAlso
+             DirectCast(n, ColumnReferenceExpression).MultiPartIdentifier.Count = 1)
     End Function
 
     Public Function EmitFragment(f As TSqlFragment) As String
@@ -275,6 +282,15 @@ Public Class Translator
             If s.ColumnName.Identifier IsNot Nothing Then name = s.ColumnName.Identifier.Value
             Aliases(name.ToLowerInvariant()) = name
             Return EmitFragment(s.Expression) & " AS " & QuoteIdent(name)
+        End If
+        If TypeOf f Is ColumnReferenceExpression Then
+            Dim c = DirectCast(f, ColumnReferenceExpression)
+            Dim name = c.MultiPartIdentifier.Identifiers(0).Value
+            If _qualifyColumns IsNot Nothing AndAlso Not _innerColumns.Contains(c) AndAlso _qualifyColumns.Contains(name.ToLowerInvariant()) Then
+                NoteName(name)
+                Return QuoteIdent(_qualifyWith) & "." & QuoteIdent(name)
+            End If
+            Return EmitFragment(f)
         End If
         If TypeOf f Is SelectSetVariable Then Return EmitFragment(DirectCast(f, SelectSetVariable).Expression)
         If TypeOf f Is UnqualifiedJoin Then
@@ -478,6 +494,9 @@ Public Class Translator
         Public Function FindModule(name As String, kind As String) As TSqlStatement Implements ITranslationContext.FindModule
             Return _outer.FindModule(name, kind)
         End Function
+        Public Function TableColumns(table As String) As HashSet(Of String) Implements ITranslationContext.TableColumns
+            Return _outer.TableColumns(table)
+        End Function
     End Class
 
     Private Function TargetText(t As TableReference) As String
@@ -524,15 +543,27 @@ Public Class Translator
     End Function
 
     ''' <summary>UPDATE/DELETE … FROM: the target joins its FROM row by ctid, as SQL Server updates the row the FROM found.</summary>
-    Private Function FromAndWhere(target As TableReference, from As FromClause, where As WhereClause, keyword As String, ByRef head As String) As String
+    Private Function FromAndWhere(owner As TSqlFragment, target As TableReference, from As FromClause, where As WhereClause, keyword As String, ByRef head As String) As String
         Dim named = TryCast(target, NamedTableReference)
+        Dim r0 = If(named Is Nothing OrElse from Is Nothing, Nothing, FindTarget(from.TableReferences, named.SchemaObject.BaseIdentifier.Value))
+        If r0 Is Nothing AndAlso named IsNot Nothing AndAlso from IsNot Nothing Then
+            ' the target table named once in FROM under an alias is that FROM row
+            Dim all As New List(Of NamedTableReference)
+            CollectNamed(from.TableReferences, all)
+            Dim same = all.Where(Function(n) String.Equals(n.SchemaObject.BaseIdentifier.Value, named.SchemaObject.BaseIdentifier.Value, StringComparison.OrdinalIgnoreCase)).ToList()
+            If same.Count = 1 Then r0 = same(0)
+        End If
+        If r0 IsNot Nothing Then
+            _qualifyColumns = _ctx.TableColumns(r0.SchemaObject.BaseIdentifier.Value)
+            _qualifyWith = If(r0.Alias IsNot Nothing, r0.Alias.Value, r0.SchemaObject.BaseIdentifier.Value)
+            owner.Accept(New InnerColumnCollector(_innerColumns))
+        End If
         Dim cond = If(where Is Nothing, Nothing, EmitFragment(where.SearchCondition))
         If from Is Nothing Then
             head = TargetText(target)
             Return If(cond Is Nothing, "", " WHERE " & cond)
         End If
         Dim fromText = String.Join(", ", from.TableReferences.Select(Function(r) EmitFragment(r)))
-        Dim r0 = If(named Is Nothing, Nothing, FindTarget(from.TableReferences, named.SchemaObject.BaseIdentifier.Value))
         If r0 Is Nothing Then
             head = TargetText(target)
             Return " " & keyword & " " & fromText & If(cond Is Nothing, "", " WHERE " & cond)
@@ -543,7 +574,37 @@ Public Class Translator
         Return " " & keyword & " " & fromText & " WHERE ss_target.ctid = " & QuoteIdent(refName) & ".ctid" & If(cond Is Nothing, "", " AND (" & cond & ")")
     End Function
 
+    Private Shared Sub CollectNamed(refs As IEnumerable(Of TableReference), into As List(Of NamedTableReference))
+        For Each r In refs
+            If TypeOf r Is NamedTableReference Then into.Add(DirectCast(r, NamedTableReference))
+            Dim j = TryCast(r, JoinTableReference)
+            If j IsNot Nothing Then CollectNamed({j.FirstTableReference, j.SecondTableReference}, into)
+            Dim p = TryCast(r, JoinParenthesisTableReference)
+            If p IsNot Nothing Then CollectNamed({p.Join}, into)
+        Next
+    End Sub
+
+    ''' <summary>Collects the column references inside subqueries (they name the subquery's own tables first).</summary>
+    Private Class InnerColumnCollector
+        Inherits TSqlFragmentVisitor
+        Private ReadOnly _into As HashSet(Of TSqlFragment)
+        Private _depth As Integer
+        Public Sub New(into As HashSet(Of TSqlFragment))
+            _into = into
+        End Sub
+        Public Overrides Sub ExplicitVisit(node As QuerySpecification)
+            _depth += 1
+            MyBase.ExplicitVisit(node)
+            _depth -= 1
+        End Sub
+        Public Overrides Sub Visit(node As ColumnReferenceExpression)
+            If _depth > 0 Then _into.Add(node)
+        End Sub
+    End Class
+
     Private Function RewriteUpdate(s As UpdateSpecification) As String
+        Dim head As String = Nothing
+        Dim rest = FromAndWhere(s, s.Target, s.FromClause, s.WhereClause, "FROM", head)
         Dim sets As New List(Of String)
         For Each sc In s.SetClauses
             Dim a = TryCast(sc, AssignmentSetClause)
@@ -558,14 +619,12 @@ Public Class Translator
             End Select
             sets.Add(col & " = " & v)
         Next
-        Dim head As String = Nothing
-        Dim rest = FromAndWhere(s.Target, s.FromClause, s.WhereClause, "FROM", head)
         Return "UPDATE " & head & " SET " & String.Join(", ", sets) & rest
     End Function
 
     Private Function RewriteDelete(s As DeleteSpecification) As String
         Dim head As String = Nothing
-        Dim rest = FromAndWhere(s.Target, s.FromClause, s.WhereClause, "USING", head)
+        Dim rest = FromAndWhere(s, s.Target, s.FromClause, s.WhereClause, "USING", head)
         Return "DELETE FROM " & head & rest
     End Function
 End Class

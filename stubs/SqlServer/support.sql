@@ -202,3 +202,4 @@ DO $$ BEGIN
     CREATE AGGREGATE ss_sum(real) (SFUNC = float4pl, STYPE = real);
   END IF;
 END $$;
+CREATE OR REPLACE FUNCTION ss_isnull(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, ss_dt($2)) $$;
