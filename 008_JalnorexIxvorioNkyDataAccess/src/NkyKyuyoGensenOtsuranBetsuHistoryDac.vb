@@ -95,21 +95,21 @@ Public Class NkyKyuyoGensenOtsuranBetsuHistoryDac
     Public Function SelectSql() As String Implements INkyBatchSelectDac.SelectSql
         ' The same query as SelectInfo, without bound values. The batch caller binds @JimushoID
         ' and @GyomuYmd. Keep the column list in step with SelectInfo.
-        Dim selectSQL As New System.Text.StringBuilder
-        selectSQL.Append("SELECT JimushoID ")
-        selectSQL.Append("      ,GyoID ")
-        selectSQL.Append("      ,StartYmd ")
-        selectSQL.Append("      ,EndYmd ")
-        selectSQL.Append("      ,ShahoKojoKagen ")
-        selectSQL.Append("      ,ShahoKojoJyogen ")
-        selectSQL.Append("      ,Gensen ")
-        selectSQL.Append("      ,RowVersion ")
-        selectSQL.Append("      ,LastUpdateUserID ")
-        selectSQL.Append("      ,LastUpdateTime ")
-        selectSQL.Append("FROM  M_NkyKyuyoGensenOtsuranBetsu ")
-        selectSQL.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
+        Dim selectSqlText As New System.Text.StringBuilder
+        selectSqlText.Append("SELECT JimushoID ")
+        selectSqlText.Append("      ,GyoID ")
+        selectSqlText.Append("      ,StartYmd ")
+        selectSqlText.Append("      ,EndYmd ")
+        selectSqlText.Append("      ,ShahoKojoKagen ")
+        selectSqlText.Append("      ,ShahoKojoJyogen ")
+        selectSqlText.Append("      ,Gensen ")
+        selectSqlText.Append("      ,RowVersion ")
+        selectSqlText.Append("      ,LastUpdateUserID ")
+        selectSqlText.Append("      ,LastUpdateTime ")
+        selectSqlText.Append("FROM  M_NkyKyuyoGensenOtsuranBetsu ")
+        selectSqlText.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
 
-        Return selectSQL.ToString()
+        Return selectSqlText.ToString()
 
     End Function
 

@@ -99,23 +99,23 @@ Public Class NkyKyuyoGensenOtsuranHistoryDac
     Public Function SelectSql() As String Implements INkyBatchSelectDac.SelectSql
         ' The same query as SelectInfo, but without bound values. The batch caller must supply
         ' @JimushoID and @GyomuYmd. Keep both copies in step when columns change.
-        Dim selectSQL As New System.Text.StringBuilder
-        selectSQL.Append("SELECT JimushoID ")
-        selectSQL.Append("      ,GyoID ")
-        selectSQL.Append("      ,StartYmd ")
-        selectSQL.Append("      ,EndYmd ")
-        selectSQL.Append("      ,ShahoKojo ")
-        selectSQL.Append("      ,Ritsu ")
-        selectSQL.Append("      ,Kasan ")
-        selectSQL.Append("      ,RowVersion ")
-        selectSQL.Append("      ,LastUpdateUserID ")
-        selectSQL.Append("      ,LastUpdateTime ")
-        selectSQL.Append("FROM  M_NkyKyuyoGensenOtsuran ")
-        selectSQL.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
+        Dim selectSqlText As New System.Text.StringBuilder
+        selectSqlText.Append("SELECT JimushoID ")
+        selectSqlText.Append("      ,GyoID ")
+        selectSqlText.Append("      ,StartYmd ")
+        selectSqlText.Append("      ,EndYmd ")
+        selectSqlText.Append("      ,ShahoKojo ")
+        selectSqlText.Append("      ,Ritsu ")
+        selectSqlText.Append("      ,Kasan ")
+        selectSqlText.Append("      ,RowVersion ")
+        selectSqlText.Append("      ,LastUpdateUserID ")
+        selectSqlText.Append("      ,LastUpdateTime ")
+        selectSqlText.Append("FROM  M_NkyKyuyoGensenOtsuran ")
+        selectSqlText.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
         ' Callers get the rows in GyoID order.
-        selectSQL.Append("  ORDER BY GyoID ")
+        selectSqlText.Append("  ORDER BY GyoID ")
 
-        Return selectSQL.ToString()
+        Return selectSqlText.ToString()
 
     End Function
 

@@ -85,20 +85,20 @@ Public Class NkyKyuyoGensenOtsuranKojoHistoryDac
     Public Function SelectSql() As String Implements INkyBatchSelectDac.SelectSql
         ' Unbound copy of the SelectInfo query for batch use. The caller binds @JimushoID and
         ' @GyomuYmd. Change it together with SelectInfo.
-        Dim selectSQL As New System.Text.StringBuilder
-        selectSQL.Append("SELECT JimushoID ")
-        selectSQL.Append("      ,GyoID ")
-        selectSQL.Append("      ,StartYmd ")
-        selectSQL.Append("      ,EndYmd ")
-        selectSQL.Append("      ,Kojo ")
-        selectSQL.Append("      ,RowVersion ")
-        selectSQL.Append("      ,LastUpdateUserID ")
-        selectSQL.Append("      ,LastUpdateTime ")
-        selectSQL.Append("FROM M_NkyKyuyoGensenOtsuranKojo ")
-        selectSQL.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
-        selectSQL.Append("  ORDER BY GyoID ")
+        Dim selectSqlText As New System.Text.StringBuilder
+        selectSqlText.Append("SELECT JimushoID ")
+        selectSqlText.Append("      ,GyoID ")
+        selectSqlText.Append("      ,StartYmd ")
+        selectSqlText.Append("      ,EndYmd ")
+        selectSqlText.Append("      ,Kojo ")
+        selectSqlText.Append("      ,RowVersion ")
+        selectSqlText.Append("      ,LastUpdateUserID ")
+        selectSqlText.Append("      ,LastUpdateTime ")
+        selectSqlText.Append("FROM M_NkyKyuyoGensenOtsuranKojo ")
+        selectSqlText.Append("  WHERE (JimushoID = @JimushoID) AND (@GyomuYmd BETWEEN StartYmd AND EndYmd) ")
+        selectSqlText.Append("  ORDER BY GyoID ")
 
-        Return selectSQL.ToString()
+        Return selectSqlText.ToString()
 
     End Function
 

@@ -210,7 +210,7 @@ Public Class NkyRishokuOutputResultDac
             dac.SelectInfo( _
                              userContext.JimushoID _
                            , userContext.Komonsaki.NaibuID _
-                           , SubSystemVersion:=userContext.SubSystemVersion _
+                           , DataVersion:=userContext.SubSystemVersion _
                            ) _
             )
 
@@ -230,7 +230,7 @@ Public Class NkyRishokuOutputResultDac
             dac.SelectInfo( _
                              userContext.JimushoID _
                            , userContext.ZennenNaibuID _
-                           , SubSystemVersion:=userContext.SubSystemVersion _
+                           , DataVersion:=userContext.SubSystemVersion _
                            ) _
             )
 
@@ -244,7 +244,7 @@ Public Class NkyRishokuOutputResultDac
             dac.SelectInfo( _
                              userContext.JimushoID _
                            , userContext.ZenZennenNaibuID _
-                           , SubSystemVersion:=userContext.SubSystemVersion _
+                           , DataVersion:=userContext.SubSystemVersion _
                            ) _
             )
 

@@ -142,7 +142,7 @@ Public Class NkyShainFurikomiKozaShainDac
 		
 		' The audit columns are written into the caller's DataSet before the insert, so the
 		' caller's rows stay changed even if the insert fails.
-		For Each dr As Data.DataRow In ds.Tables("M_NkyShainFurikomiKoza").Rows
+		For Each dr As DataRow In ds.Tables("M_NkyShainFurikomiKoza").Rows
 			dr("LastUpdateUserID") = userID
 			' The time comes from the application's local clock, not from GETDATE() as in
 			' NkyShainFurikomiKozaDac.InsertInfo, so the two insert paths can stamp times from

@@ -113,7 +113,7 @@ Public Class NkyShainFuyoNinzuShainDac
 		
 		' The audit columns are stamped onto the caller's rows before the insert and stay
 		' changed if it fails. The time is the application's local clock.
-		For Each dr As Data.DataRow In ds.Tables("M_NkyShainFuyoNinzu").Rows
+		For Each dr As DataRow In ds.Tables("M_NkyShainFuyoNinzu").Rows
 			dr("LastUpdateUserID") = userId
 			dr("LastUpdateTime") = System.DateTime.Now
 		Next

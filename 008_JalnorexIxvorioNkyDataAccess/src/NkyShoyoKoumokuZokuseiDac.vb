@@ -81,7 +81,7 @@ Public Class NkyShoyoKoumokuZokuseiDac
 
         ' One timestamp is taken before the loop so every row in this batch gets the same
         ' LastUpdateTime. It comes from the application clock, not the database's.
-        Dim LastUpdateTime As Date = DateTime.Now
+        Dim LastUpdateTime As Date = Date.Now
         For Each row As DataRow In ds.Tables("M_NkyShoyoKoumokuZokusei").Rows
             ' Writes the audit columns into the caller's own rows, so ds is changed by this call.
             row("LastUpdateUserID") = UserID

@@ -86,7 +86,7 @@ Public Class NkyShoyoLayoutDac
             row("LastUpdateUserID") = userID
             ' DateTime.Now is read once per row, so rows in one batch can carry slightly different
             ' times. The attribute class instead shares one timestamp per batch.
-            row("LastUpdateTime") = DateTime.Now
+            row("LastUpdateTime") = Date.Now
         Next
 
         If con Is Nothing Then

@@ -112,7 +112,7 @@ Public Class NkyShoyoTodokeResultDac
 
 		' Only the office and client IDs and the subsystem version are passed. There is no
 		' date filter, unlike the history lookups.
-		resultData.FindDataset(dac.TypeDataSetId).Merge(dac.SelectInfo(userContext.JimushoID, userContext.Komonsaki.NaibuID, Nothing, Nothing, Nothing, userContext.SubSystemVersion))
+		resultData.FindDataset(dac.TypeDataSetId).Merge(dac.SelectInfo(userContext.JimushoID, userContext.Komonsaki.NaibuID, Nothing, Nothing, userContext.SubSystemVersion))
 
 	End Sub
 
