@@ -9,7 +9,9 @@ Imports System.Text
 ''' <remarks>
 ''' The SQL that the helpers here generate names a table as "Table%NENDO%"; every Exec
 ''' member removes the %NENDO% placeholder before the SQL runs. dataVersion is accepted by
-''' every Exec member and does not change what runs.
+''' every Exec member and does not change what runs. ExecSelect is Shared (DACs also call it
+''' as DacBase.ExecSelect) and runs with DEFAULT_QUERY_TIMEOUT; the other Exec members use the
+''' instance's m_defaultTimeoutSec.
 ''' </remarks>
 <ClassVersion("1.0.0")>
 Partial Public MustInherit Class DacBase
@@ -36,7 +38,7 @@ Partial Public MustInherit Class DacBase
 
 #Region "ExecSelect"
     ''' <summary>Runs a SELECT on a connection of its own and fills the DataSet that getDs builds.</summary>
-    Public Function ExecSelect(ByVal sql As String, ByVal params As ParameterCollection, ByVal getDs As GetDataSet, Optional ByVal dataVersion As Integer = 0) As DataSet
+    Public Shared Function ExecSelect(ByVal sql As String, ByVal params As ParameterCollection, ByVal getDs As GetDataSet, Optional ByVal dataVersion As Integer = 0) As DataSet
         Using con As SqlConnection = OpenConnection()
             Return ExecSelect(con, Nothing, sql, params, getDs, dataVersion)
         End Using
@@ -47,7 +49,7 @@ Partial Public MustInherit Class DacBase
     ''' getDs builds: the n-th result set goes into the n-th table of the DataSet (further
     ''' result sets into new tables), its columns into the table's columns of the same name.
     ''' </summary>
-    Public Function ExecSelect(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal sql As String, ByVal params As ParameterCollection, ByVal getDs As GetDataSet, Optional ByVal dataVersion As Integer = 0) As DataSet
+    Public Shared Function ExecSelect(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal sql As String, ByVal params As ParameterCollection, ByVal getDs As GetDataSet, Optional ByVal dataVersion As Integer = 0) As DataSet
         Dim ds As DataSet = Nothing
         If getDs IsNot Nothing Then
             ds = getDs()
@@ -55,8 +57,8 @@ Partial Public MustInherit Class DacBase
         If ds Is Nothing Then
             ds = New DataSet
         End If
-        PrepareTableParameters(con, trans, params)
-        Using cmd As SqlCommand = CreateCommand(con, trans, CommandType.Text, sql, params)
+        PrepareTableParameters(con, trans, params, DEFAULT_QUERY_TIMEOUT)
+        Using cmd As SqlCommand = CreateCommand(con, trans, CommandType.Text, sql, params, DEFAULT_QUERY_TIMEOUT)
             Fill(cmd, ds, ds.Tables.Cast(Of DataTable).Select(Function(t) t.TableName).ToList())
         End Using
         Return ds
@@ -77,9 +79,9 @@ Partial Public MustInherit Class DacBase
     ''' </summary>
     Public Function ExecBatchSelect(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal commandType As CommandType, ByVal sqlList As List(Of DacBaseSQLList), ByVal params As ParameterCollection, Optional ByVal dataVersion As Integer = 0) As DataSet
         Dim ds As New DataSet
-        PrepareTableParameters(con, trans, params)
+        PrepareTableParameters(con, trans, params, m_defaultTimeoutSec)
         For Each item As DacBaseSQLList In sqlList
-            Using cmd As SqlCommand = CreateCommand(con, trans, commandType, item.sql, params)
+            Using cmd As SqlCommand = CreateCommand(con, trans, commandType, item.sql, params, m_defaultTimeoutSec)
                 Fill(cmd, ds, New List(Of String) From {item.datasetID})
             End Using
         Next
@@ -114,14 +116,14 @@ Partial Public MustInherit Class DacBase
     Public Function ExecInsert(ByVal ds As DataSet, ByVal tableName As String, ByVal mappingName As String, ByVal con As SqlConnection, ByVal trans As SqlTransaction, Optional ByVal dataVersion As Integer = 0) As Integer
         Dim table As DataTable = ds.Tables(tableName)
         Dim target As String = mappingName.Replace(NENDO, String.Empty)
-        Dim targetColumns As List(Of String) = ReadColumnNames(con, trans, target)
+        Dim targetColumns As List(Of String) = ReadColumnNames(con, trans, target, m_defaultTimeoutSec)
         Dim columns As New List(Of DataColumn)
         For Each col As DataColumn In table.Columns
             If Not IsRowVersion(col.ColumnName) AndAlso targetColumns.Exists(Function(n) String.Equals(n, col.ColumnName, StringComparison.OrdinalIgnoreCase)) Then
                 columns.Add(col)
             End If
         Next
-        Return InsertRows(con, trans, table, target, columns)
+        Return InsertRows(con, trans, table, target, columns, m_defaultTimeoutSec)
     End Function
 
     ''' <summary>Runs an UPDATE on a connection of its own; returns the number of rows changed.</summary>
@@ -163,8 +165,8 @@ Partial Public MustInherit Class DacBase
 
     ''' <summary>Runs a statement on the caller's connection and transaction; returns the first column of the first row (Nothing without rows).</summary>
     Public Function ExecScalar(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal sql As String, ByVal params As ParameterCollection, Optional ByVal dataVersion As Integer = 0) As Object
-        PrepareTableParameters(con, trans, params)
-        Using cmd As SqlCommand = CreateCommand(con, trans, CommandType.Text, sql, params)
+        PrepareTableParameters(con, trans, params, m_defaultTimeoutSec)
+        Using cmd As SqlCommand = CreateCommand(con, trans, CommandType.Text, sql, params, m_defaultTimeoutSec)
             Return cmd.ExecuteScalar()
         End Using
     End Function
@@ -319,8 +321,8 @@ Partial Public MustInherit Class DacBase
                 Return ExecNonQuery(ownCon, Nothing, commandType, sql, params)
             End Using
         End If
-        PrepareTableParameters(con, trans, params)
-        Using cmd As SqlCommand = CreateCommand(con, trans, commandType, sql, params)
+        PrepareTableParameters(con, trans, params, m_defaultTimeoutSec)
+        Using cmd As SqlCommand = CreateCommand(con, trans, commandType, sql, params, m_defaultTimeoutSec)
             Return cmd.ExecuteNonQuery()
         End Using
     End Function
@@ -329,10 +331,10 @@ Partial Public MustInherit Class DacBase
     ''' A command for the SQL (with %NENDO% removed) carrying a copy of every parameter except
     ''' the table-valued ones, whose rows are in session temp tables by then.
     ''' </summary>
-    Private Function CreateCommand(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal commandType As CommandType, ByVal sql As String, ByVal params As ParameterCollection) As SqlCommand
+    Private Shared Function CreateCommand(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal commandType As CommandType, ByVal sql As String, ByVal params As ParameterCollection, ByVal timeoutSec As Integer) As SqlCommand
         Dim cmd As New SqlCommand(sql.Replace(NENDO, String.Empty), con, trans)
         cmd.CommandType = commandType
-        cmd.CommandTimeout = m_defaultTimeoutSec
+        cmd.CommandTimeout = timeoutSec
         If params IsNot Nothing Then
             For Each param As SqlParameter In params.List
                 If Not params.IsTableType(param) Then
@@ -358,7 +360,7 @@ Partial Public MustInherit Class DacBase
     ''' made with the column types of the database table dt.TableName, which the generated
     ''' user-table-type SQL reads.
     ''' </summary>
-    Private Sub PrepareTableParameters(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal params As ParameterCollection)
+    Private Shared Sub PrepareTableParameters(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal params As ParameterCollection, ByVal timeoutSec As Integer)
         If params Is Nothing Then
             Return
         End If
@@ -375,14 +377,14 @@ Partial Public MustInherit Class DacBase
                 End If
             Next
             Dim names As String = String.Join(", ", columns.ConvertAll(Function(c) c.ColumnName))
-            RunText(con, trans, "IF OBJECT_ID('tempdb.." & tempName & "') IS NOT NULL DROP TABLE " & tempName)
-            RunText(con, trans, "SELECT TOP 0 " & names & " INTO " & tempName & " FROM " & dt.TableName)
-            InsertRows(con, trans, dt, tempName, columns)
+            RunText(con, trans, "IF OBJECT_ID('tempdb.." & tempName & "') IS NOT NULL DROP TABLE " & tempName, timeoutSec)
+            RunText(con, trans, "SELECT TOP 0 " & names & " INTO " & tempName & " FROM " & dt.TableName, timeoutSec)
+            InsertRows(con, trans, dt, tempName, columns, timeoutSec)
         Next
     End Sub
 
     ''' <summary>One parameterized INSERT per row (deleted rows left out); returns the rows inserted.</summary>
-    Private Function InsertRows(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal table As DataTable, ByVal target As String, ByVal columns As List(Of DataColumn)) As Integer
+    Private Shared Function InsertRows(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal table As DataTable, ByVal target As String, ByVal columns As List(Of DataColumn), ByVal timeoutSec As Integer) As Integer
         Dim names As New List(Of String)
         Dim values As New List(Of String)
         For i As Integer = 0 To columns.Count - 1
@@ -396,7 +398,7 @@ Partial Public MustInherit Class DacBase
                 Continue For
             End If
             Using cmd As New SqlCommand(sql, con, trans)
-                cmd.CommandTimeout = m_defaultTimeoutSec
+                cmd.CommandTimeout = timeoutSec
                 For i As Integer = 0 To columns.Count - 1
                     cmd.Parameters.Add(New SqlParameter("@p" & i.ToString(), If(row(columns(i)), DBNull.Value)))
                 Next
@@ -407,10 +409,10 @@ Partial Public MustInherit Class DacBase
     End Function
 
     ''' <summary>The column names of a database table (or temp table), read from an empty result.</summary>
-    Private Function ReadColumnNames(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal tableName As String) As List(Of String)
+    Private Shared Function ReadColumnNames(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal tableName As String, ByVal timeoutSec As Integer) As List(Of String)
         Dim names As New List(Of String)
         Using cmd As New SqlCommand("SELECT * FROM " & tableName & " WHERE 1 = 0", con, trans)
-            cmd.CommandTimeout = m_defaultTimeoutSec
+            cmd.CommandTimeout = timeoutSec
             Using reader As SqlDataReader = cmd.ExecuteReader()
                 For i As Integer = 0 To reader.FieldCount - 1
                     names.Add(reader.GetName(i))
@@ -420,9 +422,9 @@ Partial Public MustInherit Class DacBase
         Return names
     End Function
 
-    Private Sub RunText(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal sql As String)
+    Private Shared Sub RunText(ByVal con As SqlConnection, ByVal trans As SqlTransaction, ByVal sql As String, ByVal timeoutSec As Integer)
         Using cmd As New SqlCommand(sql, con, trans)
-            cmd.CommandTimeout = m_defaultTimeoutSec
+            cmd.CommandTimeout = timeoutSec
             cmd.ExecuteNonQuery()
         End Using
     End Sub
