@@ -1,9 +1,12 @@
 ''' <summary>
 ''' Creates a database of its own from the scripts under database/ on the SQL Server stand-in
-''' (started through stubs/SqlServer/start.sh when nothing answers yet), once for all tests.
-''' PAP05DB_SERVER overrides the server part of the connection string.
+''' on 127.0.0.1 at port SQLSERVER_PORT (default 1433), started through stubs/SqlServer/start.sh
+''' when it is not running yet, once for all tests. PAP05DB_SERVER (a connection string without
+''' Database=) names another server instead.
 ''' </summary>
 Public Class DatabaseFixture
+    Implements IDisposable
+
     Public ReadOnly Server As String
     Public ReadOnly DatabaseName As String = "Pap05DB_Test" & Process.GetCurrentProcess().Id
     Public ReadOnly CreateResult As Integer
@@ -13,9 +16,13 @@ Public Class DatabaseFixture
         Server = Environment.GetEnvironmentVariable("PAP05DB_SERVER")
         Dim root As String = RepoRoot()
         If String.IsNullOrEmpty(Server) Then
-            Server = "Server=tcp:127.0.0.1,1433;User ID=sa;Password=sa;Encrypt=false;Pooling=false"
-            Using p As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(root, "stubs", "SqlServer", "start.sh") & """") With {.UseShellExecute = False})
+            Dim port As String = If(Environment.GetEnvironmentVariable("SQLSERVER_PORT"), "1433")
+            Server = "Server=tcp:127.0.0.1," & port & ";User ID=sa;Password=sa;Encrypt=false;Pooling=false"
+            Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(root, "stubs", "SqlServer", "start.sh") & """") With {.UseShellExecute = False}
+            psi.EnvironmentVariables("SQLSERVER_PORT") = port
+            Using p As Process = Process.Start(psi)
                 p.WaitForExit()
+                If p.ExitCode <> 0 Then Throw New InvalidOperationException("start.sh failed: " & p.ExitCode)
             End Using
         End If
         Dim out As New StringWriter
@@ -30,6 +37,14 @@ Public Class DatabaseFixture
             Console.SetError(savedErr)
         End Try
         CreateOutput = out.ToString()
+    End Sub
+
+    ''' <summary>Drops the database of the tests.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using con As New SqlConnection(Server & ";Database=master")
+            con.Open()
+            Exec(con, "DROP DATABASE [" & DatabaseName & "]")
+        End Using
     End Sub
 
     Private Shared Function RepoRoot() As String
