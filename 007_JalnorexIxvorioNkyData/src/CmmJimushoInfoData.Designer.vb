@@ -316,7 +316,7 @@ Partial Public Class CmmJimushoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmJimushoInfoRow(ByVal pJimushoID As String, ByVal pZeirishiHoujinKbn As String, ByVal pShikibetsuNumber As String, ByVal pZeirishiName As String, ByVal pFurigana As String, ByVal pJimushoName As String, ByVal pZipCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pTel As String, ByVal pFax As String, ByVal pContactAddress1 As String, ByVal pContactAddress2 As String, ByVal pContactTel As String, ByVal pShozokuZeirishikai As String, ByVal pShibu As String, ByVal pZeirishiNumber As String, ByVal pHomePageAddress As String, ByVal pMailAddress As String, ByVal pTodofuken As String, ByVal pZeimushoCode As String, ByVal pZeimushoName As String, ByVal pZeirishiSelect As String, ByVal pZeirishiEntryKbn As String, ByVal pKanryoHyojiKbn As String, ByVal pExportFolderPath As String, ByVal pRiyoshaID As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmJimushoInfoRow
+        Public Overloads Function AddM_CmmJimushoInfoRow(ByVal pJimushoID As String, ByVal pZeirishiHoujinKbn As Integer, ByVal pShikibetsuNumber As String, ByVal pZeirishiName As String, ByVal pFurigana As String, ByVal pJimushoName As String, ByVal pZipCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pTel As String, ByVal pFax As String, ByVal pContactAddress1 As String, ByVal pContactAddress2 As String, ByVal pContactTel As String, ByVal pShozokuZeirishikai As Integer, ByVal pShibu As String, ByVal pZeirishiNumber As Integer, ByVal pHomePageAddress As String, ByVal pMailAddress As String, ByVal pTodofuken As String, ByVal pZeimushoCode As String, ByVal pZeimushoName As String, ByVal pZeirishiSelect As String, ByVal pZeirishiEntryKbn As Integer, ByVal pKanryoHyojiKbn As Integer, ByVal pExportFolderPath As String, ByVal pRiyoshaID As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmJimushoInfoRow
             Dim rowM_CmmJimushoInfoRow As M_CmmJimushoInfoRow = CType(Me.NewRow(), M_CmmJimushoInfoRow)
             rowM_CmmJimushoInfoRow.ItemArray = New Object() {pJimushoID, pZeirishiHoujinKbn, pShikibetsuNumber, pZeirishiName, pFurigana, pJimushoName, pZipCode, pAddress1, pAddress2, pTel, pFax, pContactAddress1, pContactAddress2, pContactTel, pShozokuZeirishikai, pShibu, pZeirishiNumber, pHomePageAddress, pMailAddress, pTodofuken, pZeimushoCode, pZeimushoName, pZeirishiSelect, pZeirishiEntryKbn, pKanryoHyojiKbn, pExportFolderPath, pRiyoshaID, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_CmmJimushoInfoRow)
@@ -369,7 +369,7 @@ Partial Public Class CmmJimushoInfoData
         Private Sub InitClass()
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
-            Me.columnZeirishiHoujinKbn = New Global.System.Data.DataColumn("ZeirishiHoujinKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnZeirishiHoujinKbn = New Global.System.Data.DataColumn("ZeirishiHoujinKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZeirishiHoujinKbn)
             Me.columnShikibetsuNumber = New Global.System.Data.DataColumn("ShikibetsuNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShikibetsuNumber)
@@ -395,11 +395,11 @@ Partial Public Class CmmJimushoInfoData
             MyBase.Columns.Add(Me.columnContactAddress2)
             Me.columnContactTel = New Global.System.Data.DataColumn("ContactTel", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContactTel)
-            Me.columnShozokuZeirishikai = New Global.System.Data.DataColumn("ShozokuZeirishikai", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShozokuZeirishikai = New Global.System.Data.DataColumn("ShozokuZeirishikai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShozokuZeirishikai)
             Me.columnShibu = New Global.System.Data.DataColumn("Shibu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShibu)
-            Me.columnZeirishiNumber = New Global.System.Data.DataColumn("ZeirishiNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnZeirishiNumber = New Global.System.Data.DataColumn("ZeirishiNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZeirishiNumber)
             Me.columnHomePageAddress = New Global.System.Data.DataColumn("HomePageAddress", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHomePageAddress)
@@ -413,9 +413,9 @@ Partial Public Class CmmJimushoInfoData
             MyBase.Columns.Add(Me.columnZeimushoName)
             Me.columnZeirishiSelect = New Global.System.Data.DataColumn("ZeirishiSelect", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZeirishiSelect)
-            Me.columnZeirishiEntryKbn = New Global.System.Data.DataColumn("ZeirishiEntryKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnZeirishiEntryKbn = New Global.System.Data.DataColumn("ZeirishiEntryKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZeirishiEntryKbn)
-            Me.columnKanryoHyojiKbn = New Global.System.Data.DataColumn("KanryoHyojiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKanryoHyojiKbn = New Global.System.Data.DataColumn("KanryoHyojiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKanryoHyojiKbn)
             Me.columnExportFolderPath = New Global.System.Data.DataColumn("ExportFolderPath", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnExportFolderPath)
@@ -504,11 +504,11 @@ Partial Public Class CmmJimushoInfoData
             End Set
         End Property
 
-        Public Property ZeirishiHoujinKbn() As String
+        Public Property ZeirishiHoujinKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn) = value
             End Set
         End Property
@@ -738,11 +738,11 @@ Partial Public Class CmmJimushoInfoData
             End Set
         End Property
 
-        Public Property ShozokuZeirishikai() As String
+        Public Property ShozokuZeirishikai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn) = value
             End Set
         End Property
@@ -774,11 +774,11 @@ Partial Public Class CmmJimushoInfoData
             End Set
         End Property
 
-        Public Property ZeirishiNumber() As String
+        Public Property ZeirishiNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn) = value
             End Set
         End Property
@@ -900,11 +900,11 @@ Partial Public Class CmmJimushoInfoData
             End Set
         End Property
 
-        Public Property ZeirishiEntryKbn() As String
+        Public Property ZeirishiEntryKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn) = value
             End Set
         End Property
@@ -918,11 +918,11 @@ Partial Public Class CmmJimushoInfoData
             End Set
         End Property
 
-        Public Property KanryoHyojiKbn() As String
+        Public Property KanryoHyojiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn) = value
             End Set
         End Property

@@ -140,7 +140,7 @@ Partial Public Class CmmKomokuGuideData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomokuGuideRow(ByVal pJimushoID As String, ByVal pKomokuGuideNumber As String, ByVal pGuideNumber As String, ByVal pKomokuGuideName As String, ByVal pGuideItem As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmKomokuGuideRow
+        Public Overloads Function AddM_CmmKomokuGuideRow(ByVal pJimushoID As String, ByVal pKomokuGuideNumber As Integer, ByVal pGuideNumber As Integer, ByVal pKomokuGuideName As String, ByVal pGuideItem As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmKomokuGuideRow
             Dim rowM_CmmKomokuGuideRow As M_CmmKomokuGuideRow = CType(Me.NewRow(), M_CmmKomokuGuideRow)
             rowM_CmmKomokuGuideRow.ItemArray = New Object() {pJimushoID, pKomokuGuideNumber, pGuideNumber, pKomokuGuideName, pGuideItem, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_CmmKomokuGuideRow)
@@ -171,9 +171,9 @@ Partial Public Class CmmKomokuGuideData
         Private Sub InitClass()
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
-            Me.columnKomokuGuideNumber = New Global.System.Data.DataColumn("KomokuGuideNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKomokuGuideNumber = New Global.System.Data.DataColumn("KomokuGuideNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKomokuGuideNumber)
-            Me.columnGuideNumber = New Global.System.Data.DataColumn("GuideNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnGuideNumber = New Global.System.Data.DataColumn("GuideNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGuideNumber)
             Me.columnKomokuGuideName = New Global.System.Data.DataColumn("KomokuGuideName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKomokuGuideName)
@@ -262,11 +262,11 @@ Partial Public Class CmmKomokuGuideData
             End Set
         End Property
 
-        Public Property KomokuGuideNumber() As String
+        Public Property KomokuGuideNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn) = value
             End Set
         End Property
@@ -280,11 +280,11 @@ Partial Public Class CmmKomokuGuideData
             End Set
         End Property
 
-        Public Property GuideNumber() As String
+        Public Property GuideNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn) = value
             End Set
         End Property

@@ -228,7 +228,7 @@ Partial Public Class CmmKomonsakiJigyoshoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomonsakiJigyoshoInfoRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoCode As Integer, ByVal pJigyoshoName As String, ByVal pTodofuken As String, ByVal pShikuchosonCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pTel As String, ByVal pJigyoNaiyo As String, ByVal pSekininshaName As String, ByVal pKankei As String, ByVal pTodofukenZeiJimushoCode As String, ByVal pTodofukenZeiJimushoName As String, ByVal pShikuchosonYakubaCode As String, ByVal pShikuchosonYakubaname As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmKomonsakiJigyoshoInfoRow
+        Public Overloads Function AddM_CmmKomonsakiJigyoshoInfoRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoCode As Integer, ByVal pJigyoshoName As String, ByVal pTodofuken As String, ByVal pShikuchosonCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pTel As String, ByVal pJigyoNaiyo As String, ByVal pSekininshaName As String, ByVal pKankei As Decimal, ByVal pTodofukenZeiJimushoCode As String, ByVal pTodofukenZeiJimushoName As String, ByVal pShikuchosonYakubaCode As String, ByVal pShikuchosonYakubaname As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmKomonsakiJigyoshoInfoRow
             Dim rowM_CmmKomonsakiJigyoshoInfoRow As M_CmmKomonsakiJigyoshoInfoRow = CType(Me.NewRow(), M_CmmKomonsakiJigyoshoInfoRow)
             rowM_CmmKomonsakiJigyoshoInfoRow.ItemArray = New Object() {pJimushoID, pNaibuID, pJigyoshoCode, pJigyoshoName, pTodofuken, pShikuchosonCode, pAddress1, pAddress2, pTel, pJigyoNaiyo, pSekininshaName, pKankei, pTodofukenZeiJimushoCode, pTodofukenZeiJimushoName, pShikuchosonYakubaCode, pShikuchosonYakubaname, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_CmmKomonsakiJigyoshoInfoRow)
@@ -290,7 +290,7 @@ Partial Public Class CmmKomonsakiJigyoshoInfoData
             MyBase.Columns.Add(Me.columnJigyoNaiyo)
             Me.columnSekininshaName = New Global.System.Data.DataColumn("SekininshaName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSekininshaName)
-            Me.columnKankei = New Global.System.Data.DataColumn("Kankei", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKankei = New Global.System.Data.DataColumn("Kankei", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKankei)
             Me.columnTodofukenZeiJimushoCode = New Global.System.Data.DataColumn("TodofukenZeiJimushoCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTodofukenZeiJimushoCode)
@@ -563,11 +563,11 @@ Partial Public Class CmmKomonsakiJigyoshoInfoData
             End Set
         End Property
 
-        Public Property Kankei() As String
+        Public Property Kankei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Decimal)
                 Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn) = value
             End Set
         End Property

@@ -53,6 +53,8 @@ Partial Public Class CmmKomonsakiRendoInfoData
 
         Private columnNaibuID As Global.System.Data.DataColumn
 
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_CmmKomonsakiRendoInfo"
@@ -91,6 +93,12 @@ Partial Public Class CmmKomonsakiRendoInfoData
             End Get
         End Property
 
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -116,9 +124,9 @@ Partial Public Class CmmKomonsakiRendoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer) As M_CmmKomonsakiRendoInfoRow
+        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pRowVersion As Byte()) As M_CmmKomonsakiRendoInfoRow
             Dim rowM_CmmKomonsakiRendoInfoRow As M_CmmKomonsakiRendoInfoRow = CType(Me.NewRow(), M_CmmKomonsakiRendoInfoRow)
-            rowM_CmmKomonsakiRendoInfoRow.ItemArray = New Object() {pNkyNenchoAutoRendoKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID}
+            rowM_CmmKomonsakiRendoInfoRow.ItemArray = New Object() {pNkyNenchoAutoRendoKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID, pRowVersion}
             Me.Rows.Add(rowM_CmmKomonsakiRendoInfoRow)
             Return rowM_CmmKomonsakiRendoInfoRow
         End Function
@@ -139,10 +147,11 @@ Partial Public Class CmmKomonsakiRendoInfoData
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnJimushoID = MyBase.Columns("JimushoID")
             Me.columnNaibuID = MyBase.Columns("NaibuID")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
-            Me.columnNkyNenchoAutoRendoKbn = New Global.System.Data.DataColumn("NkyNenchoAutoRendoKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnNkyNenchoAutoRendoKbn = New Global.System.Data.DataColumn("NkyNenchoAutoRendoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNkyNenchoAutoRendoKbn)
             Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
@@ -152,6 +161,8 @@ Partial Public Class CmmKomonsakiRendoInfoData
             MyBase.Columns.Add(Me.columnJimushoID)
             Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_CmmKomonsakiRendoInfoRow() As M_CmmKomonsakiRendoInfoRow
@@ -211,11 +222,11 @@ Partial Public Class CmmKomonsakiRendoInfoData
             End Set
         End Property
 
-        Public Property NkyNenchoAutoRendoKbn() As Boolean
+        Public Property NkyNenchoAutoRendoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn) = value
             End Set
         End Property
@@ -296,6 +307,28 @@ Partial Public Class CmmKomonsakiRendoInfoData
             End Set
         End Property
 
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiRendoInfo' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Function IsNkyNenchoAutoRendoKbnNull() As Boolean
             Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn)
         End Function
@@ -334,6 +367,14 @@ Partial Public Class CmmKomonsakiRendoInfoData
 
         Public Sub SetNaibuIDNull()
             Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -228,7 +228,7 @@ Partial Public Class NkyCalenderData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyCalenderRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKisanNissu As Integer, ByVal pKisanNissuKbn As Boolean, ByVal pShoteiRoudouNissu As Integer, ByVal pShoteiRoudouJikan As Decimal, ByVal pShoteiRoudouJikanKbn As Boolean, ByVal pShoteiKyujitsuNissu As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pMonth As String, ByVal pKisanDay As Integer, ByVal pShoteiRoudouDay As Integer, ByVal pShoteiRoudouTime As Decimal, ByVal pShoteiKyujitsuDay As Integer) As M_NkyCalenderRow
+        Public Overloads Function AddM_NkyCalenderRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKisanNissu As Integer, ByVal pKisanNissuKbn As Integer, ByVal pShoteiRoudouNissu As Integer, ByVal pShoteiRoudouJikan As Decimal, ByVal pShoteiRoudouJikanKbn As Integer, ByVal pShoteiKyujitsuNissu As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pMonth As String, ByVal pKisanDay As Integer, ByVal pShoteiRoudouDay As Integer, ByVal pShoteiRoudouTime As String, ByVal pShoteiKyujitsuDay As Integer) As M_NkyCalenderRow
             Dim rowM_NkyCalenderRow As M_NkyCalenderRow = CType(Me.NewRow(), M_NkyCalenderRow)
             rowM_NkyCalenderRow.ItemArray = New Object() {pJimushoID, pNaibuID, pTsuki, pStartYmd, pEndYmd, pKisanNissu, pKisanNissuKbn, pShoteiRoudouNissu, pShoteiRoudouJikan, pShoteiRoudouJikanKbn, pShoteiKyujitsuNissu, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pMonth, pKisanDay, pShoteiRoudouDay, pShoteiRoudouTime, pShoteiKyujitsuDay}
             Me.Rows.Add(rowM_NkyCalenderRow)
@@ -280,13 +280,13 @@ Partial Public Class NkyCalenderData
             MyBase.Columns.Add(Me.columnEndYmd)
             Me.columnKisanNissu = New Global.System.Data.DataColumn("KisanNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisanNissu)
-            Me.columnKisanNissuKbn = New Global.System.Data.DataColumn("KisanNissuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKisanNissuKbn = New Global.System.Data.DataColumn("KisanNissuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisanNissuKbn)
             Me.columnShoteiRoudouNissu = New Global.System.Data.DataColumn("ShoteiRoudouNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouNissu)
             Me.columnShoteiRoudouJikan = New Global.System.Data.DataColumn("ShoteiRoudouJikan", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouJikan)
-            Me.columnShoteiRoudouJikanKbn = New Global.System.Data.DataColumn("ShoteiRoudouJikanKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShoteiRoudouJikanKbn = New Global.System.Data.DataColumn("ShoteiRoudouJikanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouJikanKbn)
             Me.columnShoteiKyujitsuNissu = New Global.System.Data.DataColumn("ShoteiKyujitsuNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiKyujitsuNissu)
@@ -302,7 +302,7 @@ Partial Public Class NkyCalenderData
             MyBase.Columns.Add(Me.columnKisanDay)
             Me.columnShoteiRoudouDay = New Global.System.Data.DataColumn("ShoteiRoudouDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouDay)
-            Me.columnShoteiRoudouTime = New Global.System.Data.DataColumn("ShoteiRoudouTime", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShoteiRoudouTime = New Global.System.Data.DataColumn("ShoteiRoudouTime", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouTime)
             Me.columnShoteiKyujitsuDay = New Global.System.Data.DataColumn("ShoteiKyujitsuDay", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiKyujitsuDay)
@@ -473,11 +473,11 @@ Partial Public Class NkyCalenderData
             End Set
         End Property
 
-        Public Property KisanNissuKbn() As Boolean
+        Public Property KisanNissuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyCalender.KisanNissuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanNissuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyCalender.KisanNissuKbnColumn) = value
             End Set
         End Property
@@ -527,11 +527,11 @@ Partial Public Class NkyCalenderData
             End Set
         End Property
 
-        Public Property ShoteiRoudouJikanKbn() As Boolean
+        Public Property ShoteiRoudouJikanKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn) = value
             End Set
         End Property
@@ -679,11 +679,11 @@ Partial Public Class NkyCalenderData
             End Set
         End Property
 
-        Public Property ShoteiRoudouTime() As Decimal
+        Public Property ShoteiRoudouTime() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn))
             End Get
-            Set(ByVal value As Decimal)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn) = value
             End Set
         End Property

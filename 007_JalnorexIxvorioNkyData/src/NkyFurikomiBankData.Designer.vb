@@ -228,7 +228,7 @@ Partial Public Class NkyFurikomiBankData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyFurikomiBankRow(ByVal pFurikomiBankID As Integer, ByVal pBankCode As String, ByVal pBankName As String, ByVal pShitenName As String, ByVal pKozaShubetsu As String, ByVal pKozaCode As String, ByVal pKomonsakiName As String, ByVal pKomonsakiNameFurigana As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pBankNameFurigana As String, ByVal pShitenCode As String, ByVal pShitenNameFurigana As String, ByVal pFBCode As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyFurikomiBankRow
+        Public Overloads Function AddM_NkyFurikomiBankRow(ByVal pFurikomiBankID As Integer, ByVal pBankCode As String, ByVal pBankName As String, ByVal pShitenName As String, ByVal pKozaShubetsu As Integer, ByVal pKozaCode As String, ByVal pKomonsakiName As String, ByVal pKomonsakiNameFurigana As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pBankNameFurigana As String, ByVal pShitenCode As String, ByVal pShitenNameFurigana As String, ByVal pFBCode As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyFurikomiBankRow
             Dim rowM_NkyFurikomiBankRow As M_NkyFurikomiBankRow = CType(Me.NewRow(), M_NkyFurikomiBankRow)
             rowM_NkyFurikomiBankRow.ItemArray = New Object() {pFurikomiBankID, pBankCode, pBankName, pShitenName, pKozaShubetsu, pKozaCode, pKomonsakiName, pKomonsakiNameFurigana, pJimushoID, pNaibuID, pStartYmd, pEndYmd, pBankNameFurigana, pShitenCode, pShitenNameFurigana, pFBCode, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyFurikomiBankRow)
@@ -276,7 +276,7 @@ Partial Public Class NkyFurikomiBankData
             MyBase.Columns.Add(Me.columnBankName)
             Me.columnShitenName = New Global.System.Data.DataColumn("ShitenName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShitenName)
-            Me.columnKozaShubetsu = New Global.System.Data.DataColumn("KozaShubetsu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKozaShubetsu = New Global.System.Data.DataColumn("KozaShubetsu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKozaShubetsu)
             Me.columnKozaCode = New Global.System.Data.DataColumn("KozaCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKozaCode)
@@ -437,11 +437,11 @@ Partial Public Class NkyFurikomiBankData
             End Set
         End Property
 
-        Public Property KozaShubetsu() As String
+        Public Property KozaShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn) = value
             End Set
         End Property

@@ -103,6 +103,10 @@ Partial Public Class NkyHokenData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnChohyo As Global.System.Data.DataColumn
+
+        Private columnHokenKbn As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyHoken"
@@ -291,6 +295,18 @@ Partial Public Class NkyHokenData
             End Get
         End Property
 
+        Public ReadOnly Property ChohyoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChohyo
+            End Get
+        End Property
+
+        Public ReadOnly Property HokenKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHokenKbn
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -316,9 +332,9 @@ Partial Public Class NkyHokenData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyHokenRow(ByVal pKenpoSeiriCode1 As String, ByVal pKenpoSeiriCode2 As String, ByVal pKenpoJimushoCode As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKenpoKbn As String, ByVal pRouhoKanyuKbn As Boolean, ByVal pKenpoKanyuKbn As Boolean, ByVal pKenpoHasuShori As String, ByVal pKaigoShiteiKbn As String, ByVal pKounenKanyuKbn As Boolean, ByVal pKounenSeiriCode1 As String, ByVal pKounenSeiriCode2 As String, ByVal pKounenHasuShori As String, ByVal pKikinKanyuKbn As Boolean, ByVal pKikinCode As String, ByVal pKikinJimushoCode As String, ByVal pKikinSetsuritsuYmd As Date, ByVal pKikinHasuShori As String, ByVal pRouhoJimushoCode1 As String, ByVal pRouhoJimushoCode2 As String, ByVal pRouhoJimushoCode3 As String, ByVal pRouhoJigyoshoKbn As String, ByVal pRouhoHasuShori As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHokenRow
+        Public Overloads Function AddM_NkyHokenRow(ByVal pKenpoSeiriCode1 As String, ByVal pKenpoSeiriCode2 As String, ByVal pKenpoJimushoCode As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKenpoKbn As Integer, ByVal pRouhoKanyuKbn As Integer, ByVal pKenpoKanyuKbn As Integer, ByVal pKenpoHasuShori As Integer, ByVal pKaigoShiteiKbn As Integer, ByVal pKounenKanyuKbn As Integer, ByVal pKounenSeiriCode1 As String, ByVal pKounenSeiriCode2 As String, ByVal pKounenHasuShori As Integer, ByVal pKikinKanyuKbn As Integer, ByVal pKikinCode As String, ByVal pKikinJimushoCode As String, ByVal pKikinSetsuritsuYmd As Date, ByVal pKikinHasuShori As Integer, ByVal pRouhoJimushoCode1 As String, ByVal pRouhoJimushoCode2 As String, ByVal pRouhoJimushoCode3 As String, ByVal pRouhoJigyoshoKbn As Integer, ByVal pRouhoHasuShori As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pChohyo As String, ByVal pHokenKbn As String) As M_NkyHokenRow
             Dim rowM_NkyHokenRow As M_NkyHokenRow = CType(Me.NewRow(), M_NkyHokenRow)
-            rowM_NkyHokenRow.ItemArray = New Object() {pKenpoSeiriCode1, pKenpoSeiriCode2, pKenpoJimushoCode, pJimushoID, pNaibuID, pJigyoshoID, pStartYmd, pEndYmd, pKenpoKbn, pRouhoKanyuKbn, pKenpoKanyuKbn, pKenpoHasuShori, pKaigoShiteiKbn, pKounenKanyuKbn, pKounenSeiriCode1, pKounenSeiriCode2, pKounenHasuShori, pKikinKanyuKbn, pKikinCode, pKikinJimushoCode, pKikinSetsuritsuYmd, pKikinHasuShori, pRouhoJimushoCode1, pRouhoJimushoCode2, pRouhoJimushoCode3, pRouhoJigyoshoKbn, pRouhoHasuShori, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyHokenRow.ItemArray = New Object() {pKenpoSeiriCode1, pKenpoSeiriCode2, pKenpoJimushoCode, pJimushoID, pNaibuID, pJigyoshoID, pStartYmd, pEndYmd, pKenpoKbn, pRouhoKanyuKbn, pKenpoKanyuKbn, pKenpoHasuShori, pKaigoShiteiKbn, pKounenKanyuKbn, pKounenSeiriCode1, pKounenSeiriCode2, pKounenHasuShori, pKikinKanyuKbn, pKikinCode, pKikinJimushoCode, pKikinSetsuritsuYmd, pKikinHasuShori, pRouhoJimushoCode1, pRouhoJimushoCode2, pRouhoJimushoCode3, pRouhoJigyoshoKbn, pRouhoHasuShori, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pChohyo, pHokenKbn}
             Me.Rows.Add(rowM_NkyHokenRow)
             Return rowM_NkyHokenRow
         End Function
@@ -364,6 +380,8 @@ Partial Public Class NkyHokenData
             Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnChohyo = MyBase.Columns("Chohyo")
+            Me.columnHokenKbn = MyBase.Columns("HokenKbn")
         End Sub
 
         Private Sub InitClass()
@@ -383,25 +401,25 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
-            Me.columnKenpoKbn = New Global.System.Data.DataColumn("KenpoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKenpoKbn = New Global.System.Data.DataColumn("KenpoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKenpoKbn)
-            Me.columnRouhoKanyuKbn = New Global.System.Data.DataColumn("RouhoKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnRouhoKanyuKbn = New Global.System.Data.DataColumn("RouhoKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoKanyuKbn)
-            Me.columnKenpoKanyuKbn = New Global.System.Data.DataColumn("KenpoKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKenpoKanyuKbn = New Global.System.Data.DataColumn("KenpoKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKenpoKanyuKbn)
-            Me.columnKenpoHasuShori = New Global.System.Data.DataColumn("KenpoHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKenpoHasuShori = New Global.System.Data.DataColumn("KenpoHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKenpoHasuShori)
-            Me.columnKaigoShiteiKbn = New Global.System.Data.DataColumn("KaigoShiteiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKaigoShiteiKbn = New Global.System.Data.DataColumn("KaigoShiteiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKaigoShiteiKbn)
-            Me.columnKounenKanyuKbn = New Global.System.Data.DataColumn("KounenKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKounenKanyuKbn = New Global.System.Data.DataColumn("KounenKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKounenKanyuKbn)
             Me.columnKounenSeiriCode1 = New Global.System.Data.DataColumn("KounenSeiriCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKounenSeiriCode1)
             Me.columnKounenSeiriCode2 = New Global.System.Data.DataColumn("KounenSeiriCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKounenSeiriCode2)
-            Me.columnKounenHasuShori = New Global.System.Data.DataColumn("KounenHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKounenHasuShori = New Global.System.Data.DataColumn("KounenHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKounenHasuShori)
-            Me.columnKikinKanyuKbn = New Global.System.Data.DataColumn("KikinKanyuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKikinKanyuKbn = New Global.System.Data.DataColumn("KikinKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKikinKanyuKbn)
             Me.columnKikinCode = New Global.System.Data.DataColumn("KikinCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKikinCode)
@@ -409,7 +427,7 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnKikinJimushoCode)
             Me.columnKikinSetsuritsuYmd = New Global.System.Data.DataColumn("KikinSetsuritsuYmd", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKikinSetsuritsuYmd)
-            Me.columnKikinHasuShori = New Global.System.Data.DataColumn("KikinHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKikinHasuShori = New Global.System.Data.DataColumn("KikinHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKikinHasuShori)
             Me.columnRouhoJimushoCode1 = New Global.System.Data.DataColumn("RouhoJimushoCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoJimushoCode1)
@@ -417,9 +435,9 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnRouhoJimushoCode2)
             Me.columnRouhoJimushoCode3 = New Global.System.Data.DataColumn("RouhoJimushoCode3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoJimushoCode3)
-            Me.columnRouhoJigyoshoKbn = New Global.System.Data.DataColumn("RouhoJigyoshoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnRouhoJigyoshoKbn = New Global.System.Data.DataColumn("RouhoJigyoshoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoJigyoshoKbn)
-            Me.columnRouhoHasuShori = New Global.System.Data.DataColumn("RouhoHasuShori", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnRouhoHasuShori = New Global.System.Data.DataColumn("RouhoHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoHasuShori)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -427,6 +445,10 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnChohyo = New Global.System.Data.DataColumn("Chohyo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChohyo)
+            Me.columnHokenKbn = New Global.System.Data.DataColumn("HokenKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHokenKbn)
         End Sub
 
         Public Function NewM_NkyHokenRow() As M_NkyHokenRow
@@ -630,11 +652,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KenpoKbn() As String
+        Public Property KenpoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KenpoKbnColumn) = value
             End Set
         End Property
@@ -648,11 +670,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property RouhoKanyuKbn() As Boolean
+        Public Property RouhoKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = value
             End Set
         End Property
@@ -666,11 +688,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KenpoKanyuKbn() As Boolean
+        Public Property KenpoKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = value
             End Set
         End Property
@@ -684,11 +706,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KenpoHasuShori() As String
+        Public Property KenpoHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = value
             End Set
         End Property
@@ -702,11 +724,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KaigoShiteiKbn() As String
+        Public Property KaigoShiteiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = value
             End Set
         End Property
@@ -720,11 +742,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KounenKanyuKbn() As Boolean
+        Public Property KounenKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = value
             End Set
         End Property
@@ -774,11 +796,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KounenHasuShori() As String
+        Public Property KounenHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenHasuShoriColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = value
             End Set
         End Property
@@ -792,11 +814,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KikinKanyuKbn() As Boolean
+        Public Property KikinKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = value
             End Set
         End Property
@@ -868,11 +890,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property KikinHasuShori() As String
+        Public Property KikinHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinHasuShoriColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = value
             End Set
         End Property
@@ -940,11 +962,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property RouhoJigyoshoKbn() As String
+        Public Property RouhoJigyoshoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = value
             End Set
         End Property
@@ -958,11 +980,11 @@ Partial Public Class NkyHokenData
             End Set
         End Property
 
-        Public Property RouhoHasuShori() As String
+        Public Property RouhoHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = value
             End Set
         End Property
@@ -1026,6 +1048,42 @@ Partial Public Class NkyHokenData
             End Get
             Set(ByVal value As Date)
                 Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NChohyo() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.ChohyoColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.ChohyoColumn) = value
+            End Set
+        End Property
+
+        Public Property Chohyo() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.ChohyoColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.ChohyoColumn) = value
+            End Set
+        End Property
+
+        Public Property NHokenKbn() As Object
+            Get
+                Return Me(Me.tableM_NkyHoken.HokenKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyHoken.HokenKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property HokenKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.HokenKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyHoken.HokenKbnColumn) = value
             End Set
         End Property
 
@@ -1267,6 +1325,22 @@ Partial Public Class NkyHokenData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsChohyoNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.ChohyoColumn)
+        End Function
+
+        Public Sub SetChohyoNull()
+            Me(Me.tableM_NkyHoken.ChohyoColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsHokenKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyHoken.HokenKbnColumn)
+        End Function
+
+        Public Sub SetHokenKbnNull()
+            Me(Me.tableM_NkyHoken.HokenKbnColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

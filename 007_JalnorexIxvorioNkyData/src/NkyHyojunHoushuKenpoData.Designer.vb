@@ -164,7 +164,7 @@ Partial Public Class NkyHyojunHoushuKenpoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyHyojunHoushuKenpoRow(ByVal pJimushoID As String, ByVal pKenpoToukyu As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pHoushuKagen As Decimal, ByVal pHoushuJyogen As Decimal, ByVal pHyojunHoushu As Decimal, ByVal pToukyuKyokaiKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHyojunHoushuKenpoRow
+        Public Overloads Function AddM_NkyHyojunHoushuKenpoRow(ByVal pJimushoID As String, ByVal pKenpoToukyu As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pHoushuKagen As Decimal, ByVal pHoushuJyogen As Decimal, ByVal pHyojunHoushu As Decimal, ByVal pToukyuKyokaiKbn As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHyojunHoushuKenpoRow
             Dim rowM_NkyHyojunHoushuKenpoRow As M_NkyHyojunHoushuKenpoRow = CType(Me.NewRow(), M_NkyHyojunHoushuKenpoRow)
             rowM_NkyHyojunHoushuKenpoRow.ItemArray = New Object() {pJimushoID, pKenpoToukyu, pStartYmd, pEndYmd, pHoushuKagen, pHoushuJyogen, pHyojunHoushu, pToukyuKyokaiKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyHyojunHoushuKenpoRow)
@@ -210,7 +210,7 @@ Partial Public Class NkyHyojunHoushuKenpoData
             MyBase.Columns.Add(Me.columnHoushuJyogen)
             Me.columnHyojunHoushu = New Global.System.Data.DataColumn("HyojunHoushu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHyojunHoushu)
-            Me.columnToukyuKyokaiKbn = New Global.System.Data.DataColumn("ToukyuKyokaiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnToukyuKyokaiKbn = New Global.System.Data.DataColumn("ToukyuKyokaiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnToukyuKyokaiKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -403,11 +403,11 @@ Partial Public Class NkyHyojunHoushuKenpoData
             End Set
         End Property
 
-        Public Property ToukyuKyokaiKbn() As String
+        Public Property ToukyuKyokaiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn) = value
             End Set
         End Property

@@ -164,7 +164,7 @@ Partial Public Class NkyHyojunHoushuKounenData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyHyojunHoushuKounenRow(ByVal pJimushoID As String, ByVal pKounenToukyu As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pHoushuKagen As Decimal, ByVal pHoushuJyogen As Decimal, ByVal pHyojunHoushu As Decimal, ByVal pToukyuKyokaiKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHyojunHoushuKounenRow
+        Public Overloads Function AddM_NkyHyojunHoushuKounenRow(ByVal pJimushoID As String, ByVal pKounenToukyu As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pHoushuKagen As Decimal, ByVal pHoushuJyogen As Decimal, ByVal pHyojunHoushu As Decimal, ByVal pToukyuKyokaiKbn As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyHyojunHoushuKounenRow
             Dim rowM_NkyHyojunHoushuKounenRow As M_NkyHyojunHoushuKounenRow = CType(Me.NewRow(), M_NkyHyojunHoushuKounenRow)
             rowM_NkyHyojunHoushuKounenRow.ItemArray = New Object() {pJimushoID, pKounenToukyu, pStartYmd, pEndYmd, pHoushuKagen, pHoushuJyogen, pHyojunHoushu, pToukyuKyokaiKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyHyojunHoushuKounenRow)
@@ -210,7 +210,7 @@ Partial Public Class NkyHyojunHoushuKounenData
             MyBase.Columns.Add(Me.columnHoushuJyogen)
             Me.columnHyojunHoushu = New Global.System.Data.DataColumn("HyojunHoushu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHyojunHoushu)
-            Me.columnToukyuKyokaiKbn = New Global.System.Data.DataColumn("ToukyuKyokaiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnToukyuKyokaiKbn = New Global.System.Data.DataColumn("ToukyuKyokaiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnToukyuKyokaiKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -403,11 +403,11 @@ Partial Public Class NkyHyojunHoushuKounenData
             End Set
         End Property
 
-        Public Property ToukyuKyokaiKbn() As String
+        Public Property ToukyuKyokaiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn) = value
             End Set
         End Property

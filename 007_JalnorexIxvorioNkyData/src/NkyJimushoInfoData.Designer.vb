@@ -49,6 +49,12 @@ Partial Public Class NkyJimushoInfoData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnJimushoID As Global.System.Data.DataColumn
+
+        Private columnEndYmd As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyJimushoInfo"
@@ -72,6 +78,24 @@ Partial Public Class NkyJimushoInfoData
         Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property EndYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEndYmd
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
             End Get
         End Property
 
@@ -100,9 +124,9 @@ Partial Public Class NkyJimushoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyJimushoInfoRow(ByVal pKaniYoshikiKbn As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyJimushoInfoRow
+        Public Overloads Function AddM_NkyJimushoInfoRow(ByVal pKaniYoshikiKbn As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte()) As M_NkyJimushoInfoRow
             Dim rowM_NkyJimushoInfoRow As M_NkyJimushoInfoRow = CType(Me.NewRow(), M_NkyJimushoInfoRow)
-            rowM_NkyJimushoInfoRow.ItemArray = New Object() {pKaniYoshikiKbn, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyJimushoInfoRow.ItemArray = New Object() {pKaniYoshikiKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pEndYmd, pRowVersion}
             Me.Rows.Add(rowM_NkyJimushoInfoRow)
             Return rowM_NkyJimushoInfoRow
         End Function
@@ -121,6 +145,9 @@ Partial Public Class NkyJimushoInfoData
             Me.columnKaniYoshikiKbn = MyBase.Columns("KaniYoshikiKbn")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnEndYmd = MyBase.Columns("EndYmd")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -130,6 +157,12 @@ Partial Public Class NkyJimushoInfoData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyJimushoInfoRow() As M_NkyJimushoInfoRow
@@ -238,6 +271,64 @@ Partial Public Class NkyJimushoInfoData
             End Set
         End Property
 
+        Public Property NJimushoID() As Object
+            Get
+                Return Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property JimushoID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NEndYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyJimushoInfo.EndYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property EndYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.EndYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyJimushoInfo.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyJimushoInfo.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyJimushoInfo' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Function IsKaniYoshikiKbnNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn)
         End Function
@@ -260,6 +351,30 @@ Partial Public Class NkyJimushoInfoData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsJimushoIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.JimushoIDColumn)
+        End Function
+
+        Public Sub SetJimushoIDNull()
+            Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsEndYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.EndYmdColumn)
+        End Function
+
+        Public Sub SetEndYmdNull()
+            Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

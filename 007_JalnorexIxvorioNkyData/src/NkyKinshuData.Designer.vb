@@ -156,7 +156,7 @@ Partial Public Class NkyKinshuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKinshuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKinshuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKinshu As String, ByVal pKinshuUseFlg As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKinshuRow
+        Public Overloads Function AddM_NkyKinshuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKinshuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKinshu As Decimal, ByVal pKinshuUseFlg As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKinshuRow
             Dim rowM_NkyKinshuRow As M_NkyKinshuRow = CType(Me.NewRow(), M_NkyKinshuRow)
             rowM_NkyKinshuRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKinshuID, pStartYmd, pEndYmd, pKinshu, pKinshuUseFlg, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyKinshuRow)
@@ -197,7 +197,7 @@ Partial Public Class NkyKinshuData
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
-            Me.columnKinshu = New Global.System.Data.DataColumn("Kinshu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKinshu = New Global.System.Data.DataColumn("Kinshu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKinshu)
             Me.columnKinshuUseFlg = New Global.System.Data.DataColumn("KinshuUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKinshuUseFlg)
@@ -356,11 +356,11 @@ Partial Public Class NkyKinshuData
             End Set
         End Property
 
-        Public Property Kinshu() As String
+        Public Property Kinshu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.KinshuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKinshu.KinshuColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Decimal)
                 Me(Me.tableM_NkyKinshu.KinshuColumn) = value
             End Set
         End Property

@@ -196,7 +196,7 @@ Partial Public Class NkyKoyouKbnCalenderData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKoyouKbnCalenderRow(ByVal pShoteiRoudouNissu As Integer, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pTsuki As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKisanNissu As Integer, ByVal pKisanNissuKbn As Boolean, ByVal pShoteiRoudouJikan As Decimal, ByVal pShoteiRoudouJikanKbn As Boolean, ByVal pShoteiKyujitsuNissu As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKoyouKbnCalenderRow
+        Public Overloads Function AddM_NkyKoyouKbnCalenderRow(ByVal pShoteiRoudouNissu As Integer, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pTsuki As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKisanNissu As Integer, ByVal pKisanNissuKbn As Integer, ByVal pShoteiRoudouJikan As Decimal, ByVal pShoteiRoudouJikanKbn As Integer, ByVal pShoteiKyujitsuNissu As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKoyouKbnCalenderRow
             Dim rowM_NkyKoyouKbnCalenderRow As M_NkyKoyouKbnCalenderRow = CType(Me.NewRow(), M_NkyKoyouKbnCalenderRow)
             rowM_NkyKoyouKbnCalenderRow.ItemArray = New Object() {pShoteiRoudouNissu, pJimushoID, pNaibuID, pKoyouKbnID, pTsuki, pStartYmd, pEndYmd, pKisanNissu, pKisanNissuKbn, pShoteiRoudouJikan, pShoteiRoudouJikanKbn, pShoteiKyujitsuNissu, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKoyouKbnCalenderRow)
@@ -248,11 +248,11 @@ Partial Public Class NkyKoyouKbnCalenderData
             MyBase.Columns.Add(Me.columnEndYmd)
             Me.columnKisanNissu = New Global.System.Data.DataColumn("KisanNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisanNissu)
-            Me.columnKisanNissuKbn = New Global.System.Data.DataColumn("KisanNissuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKisanNissuKbn = New Global.System.Data.DataColumn("KisanNissuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisanNissuKbn)
             Me.columnShoteiRoudouJikan = New Global.System.Data.DataColumn("ShoteiRoudouJikan", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouJikan)
-            Me.columnShoteiRoudouJikanKbn = New Global.System.Data.DataColumn("ShoteiRoudouJikanKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShoteiRoudouJikanKbn = New Global.System.Data.DataColumn("ShoteiRoudouJikanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiRoudouJikanKbn)
             Me.columnShoteiKyujitsuNissu = New Global.System.Data.DataColumn("ShoteiKyujitsuNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShoteiKyujitsuNissu)
@@ -465,11 +465,11 @@ Partial Public Class NkyKoyouKbnCalenderData
             End Set
         End Property
 
-        Public Property KisanNissuKbn() As Boolean
+        Public Property KisanNissuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn) = value
             End Set
         End Property
@@ -501,11 +501,11 @@ Partial Public Class NkyKoyouKbnCalenderData
             End Set
         End Property
 
-        Public Property ShoteiRoudouJikanKbn() As Boolean
+        Public Property ShoteiRoudouJikanKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn) = value
             End Set
         End Property

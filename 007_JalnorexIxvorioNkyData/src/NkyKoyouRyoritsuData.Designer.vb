@@ -148,7 +148,7 @@ Partial Public Class NkyKoyouRyoritsuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKoyouRyoritsuRow(ByVal pJimushoID As String, ByVal pJigyoshoKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pZentaiRyoritsu As Decimal, ByVal pRyoritsu As Decimal, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKoyouRyoritsuRow
+        Public Overloads Function AddM_NkyKoyouRyoritsuRow(ByVal pJimushoID As String, ByVal pJigyoshoKbn As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pZentaiRyoritsu As Decimal, ByVal pRyoritsu As Decimal, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKoyouRyoritsuRow
             Dim rowM_NkyKoyouRyoritsuRow As M_NkyKoyouRyoritsuRow = CType(Me.NewRow(), M_NkyKoyouRyoritsuRow)
             rowM_NkyKoyouRyoritsuRow.ItemArray = New Object() {pJimushoID, pJigyoshoKbn, pStartYmd, pEndYmd, pZentaiRyoritsu, pRyoritsu, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKoyouRyoritsuRow)
@@ -180,7 +180,7 @@ Partial Public Class NkyKoyouRyoritsuData
         Private Sub InitClass()
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
-            Me.columnJigyoshoKbn = New Global.System.Data.DataColumn("JigyoshoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnJigyoshoKbn = New Global.System.Data.DataColumn("JigyoshoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJigyoshoKbn)
             Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartYmd)
@@ -273,11 +273,11 @@ Partial Public Class NkyKoyouRyoritsuData
             End Set
         End Property
 
-        Public Property JigyoshoKbn() As String
+        Public Property JigyoshoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn) = value
             End Set
         End Property

@@ -51,6 +51,12 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Private columnAmanoListName As Global.System.Data.DataColumn
 
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoAmanoList"
@@ -83,6 +89,24 @@ Partial Public Class NkyKyuyoAmanoListData
             End Get
         End Property
 
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -108,9 +132,9 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String) As M_NkyKyuyoAmanoListRow
+        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKyuyoAmanoListRow
             Dim rowM_NkyKyuyoAmanoListRow As M_NkyKyuyoAmanoListRow = CType(Me.NewRow(), M_NkyKyuyoAmanoListRow)
-            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName}
+            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyKyuyoAmanoListRow)
             Return rowM_NkyKyuyoAmanoListRow
         End Function
@@ -130,6 +154,9 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.columnAmanoKoumokuID = MyBase.Columns("AmanoKoumokuID")
             Me.columnAmanoFileColumn = MyBase.Columns("AmanoFileColumn")
             Me.columnAmanoListName = MyBase.Columns("AmanoListName")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -141,6 +168,12 @@ Partial Public Class NkyKyuyoAmanoListData
             MyBase.Columns.Add(Me.columnAmanoFileColumn)
             Me.columnAmanoListName = New Global.System.Data.DataColumn("AmanoListName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoListName)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyKyuyoAmanoListRow() As M_NkyKyuyoAmanoListRow
@@ -263,6 +296,68 @@ Partial Public Class NkyKyuyoAmanoListData
             End Set
         End Property
 
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn)
         End Function
@@ -293,6 +388,30 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Public Sub SetAmanoListNameNull()
             Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -75,6 +75,8 @@ Partial Public Class NkyKyuyoKeisanShikiData
 
         Private columnRowVersion As Global.System.Data.DataColumn
 
+        Private columnKeisanShikiUseFlg As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoKeisanShiki"
@@ -179,6 +181,12 @@ Partial Public Class NkyKyuyoKeisanShikiData
             End Get
         End Property
 
+        Public ReadOnly Property KeisanShikiUseFlgColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnKeisanShikiUseFlg
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -204,9 +212,9 @@ Partial Public Class NkyKyuyoKeisanShikiData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoKeisanShikiRow(ByVal pParameterEnzanshiKbn As String, ByVal pParameterKbn As String, ByVal pParameterKoteichi As Decimal, ByVal pParameterKoumokuKbn As String, ByVal pParameterKoumokuID As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKeisanShikiID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoyouKbnID As Integer, ByVal pRowVersion As Byte()) As M_NkyKyuyoKeisanShikiRow
+        Public Overloads Function AddM_NkyKyuyoKeisanShikiRow(ByVal pParameterEnzanshiKbn As String, ByVal pParameterKbn As String, ByVal pParameterKoteichi As Decimal, ByVal pParameterKoumokuKbn As String, ByVal pParameterKoumokuID As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKeisanShikiID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoyouKbnID As Integer, ByVal pRowVersion As Byte(), ByVal pKeisanShikiUseFlg As Boolean) As M_NkyKyuyoKeisanShikiRow
             Dim rowM_NkyKyuyoKeisanShikiRow As M_NkyKyuyoKeisanShikiRow = CType(Me.NewRow(), M_NkyKyuyoKeisanShikiRow)
-            rowM_NkyKyuyoKeisanShikiRow.ItemArray = New Object() {pParameterEnzanshiKbn, pParameterKbn, pParameterKoteichi, pParameterKoumokuKbn, pParameterKoumokuID, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pKeisanShikiID, pStartYmd, pEndYmd, pKoyouKbnID, pRowVersion}
+            rowM_NkyKyuyoKeisanShikiRow.ItemArray = New Object() {pParameterEnzanshiKbn, pParameterKbn, pParameterKoteichi, pParameterKoumokuKbn, pParameterKoumokuID, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pKeisanShikiID, pStartYmd, pEndYmd, pKoyouKbnID, pRowVersion, pKeisanShikiUseFlg}
             Me.Rows.Add(rowM_NkyKyuyoKeisanShikiRow)
             Return rowM_NkyKyuyoKeisanShikiRow
         End Function
@@ -247,6 +255,7 @@ Partial Public Class NkyKyuyoKeisanShikiData
             Me.columnEndYmd = MyBase.Columns("EndYmd")
             Me.columnKoyouKbnID = MyBase.Columns("KoyouKbnID")
             Me.columnRowVersion = MyBase.Columns("RowVersion")
+            Me.columnKeisanShikiUseFlg = MyBase.Columns("KeisanShikiUseFlg")
         End Sub
 
         Private Sub InitClass()
@@ -282,6 +291,8 @@ Partial Public Class NkyKyuyoKeisanShikiData
             MyBase.Columns.Add(Me.columnKoyouKbnID)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
+            Me.columnKeisanShikiUseFlg = New Global.System.Data.DataColumn("KeisanShikiUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKeisanShikiUseFlg)
         End Sub
 
         Public Function NewM_NkyKyuyoKeisanShikiRow() As M_NkyKyuyoKeisanShikiRow
@@ -628,6 +639,24 @@ Partial Public Class NkyKyuyoKeisanShikiData
             End Set
         End Property
 
+        Public Property NKeisanShikiUseFlg() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = value
+            End Set
+        End Property
+
+        Public Property KeisanShikiUseFlg() As Boolean
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn))
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = value
+            End Set
+        End Property
+
         Public Function IsParameterEnzanshiKbnNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn)
         End Function
@@ -754,6 +783,14 @@ Partial Public Class NkyKyuyoKeisanShikiData
 
         Public Sub SetRowVersionNull()
             Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsKeisanShikiUseFlgNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn)
+        End Function
+
+        Public Sub SetKeisanShikiUseFlgNull()
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

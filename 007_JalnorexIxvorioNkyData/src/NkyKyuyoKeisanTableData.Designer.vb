@@ -244,7 +244,7 @@ Partial Public Class NkyKyuyoKeisanTableData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoKeisanTableRow(ByVal pKisoKoumokuKbn As String, ByVal pKisoKoumokuID As Integer, ByVal pRankKagen As Decimal, ByVal pRankJyogen As Decimal, ByVal pParameterEnzanshiKbn As String, ByVal pParameterKbn As String, ByVal pParameterKoteichi As Decimal, ByVal pParameterKoumokuKbn As String, ByVal pParameterKoumokuID As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pRankID As Integer, ByVal pKeisanShikiID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte()) As M_NkyKyuyoKeisanTableRow
+        Public Overloads Function AddM_NkyKyuyoKeisanTableRow(ByVal pKisoKoumokuKbn As Integer, ByVal pKisoKoumokuID As Integer, ByVal pRankKagen As Decimal, ByVal pRankJyogen As Decimal, ByVal pParameterEnzanshiKbn As String, ByVal pParameterKbn As String, ByVal pParameterKoteichi As Decimal, ByVal pParameterKoumokuKbn As String, ByVal pParameterKoumokuID As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pRankID As Integer, ByVal pKeisanShikiID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte()) As M_NkyKyuyoKeisanTableRow
             Dim rowM_NkyKyuyoKeisanTableRow As M_NkyKyuyoKeisanTableRow = CType(Me.NewRow(), M_NkyKyuyoKeisanTableRow)
             rowM_NkyKyuyoKeisanTableRow.ItemArray = New Object() {pKisoKoumokuKbn, pKisoKoumokuID, pRankKagen, pRankJyogen, pParameterEnzanshiKbn, pParameterKbn, pParameterKoteichi, pParameterKoumokuKbn, pParameterKoumokuID, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID, pKoyouKbnID, pKoumokuKbn, pKoumokuID, pRankID, pKeisanShikiID, pStartYmd, pEndYmd, pRowVersion}
             Me.Rows.Add(rowM_NkyKyuyoKeisanTableRow)
@@ -286,7 +286,7 @@ Partial Public Class NkyKyuyoKeisanTableData
         End Sub
 
         Private Sub InitClass()
-            Me.columnKisoKoumokuKbn = New Global.System.Data.DataColumn("KisoKoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKisoKoumokuKbn = New Global.System.Data.DataColumn("KisoKoumokuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisoKoumokuKbn)
             Me.columnKisoKoumokuID = New Global.System.Data.DataColumn("KisoKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKisoKoumokuID)
@@ -387,11 +387,11 @@ Partial Public Class NkyKyuyoKeisanTableData
             End Set
         End Property
 
-        Public Property KisoKoumokuKbn() As String
+        Public Property KisoKoumokuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn) = value
             End Set
         End Property

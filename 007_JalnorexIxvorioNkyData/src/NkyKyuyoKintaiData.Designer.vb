@@ -220,7 +220,7 @@ Partial Public Class NkyKyuyoKintaiData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoKintaiRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuZokuseiCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuID As Integer, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKintaiInputKbn As String, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoKintaiRow
+        Public Overloads Function AddM_NkyKyuyoKintaiRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuZokuseiCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuID As Integer, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKintaiInputKbn As Integer, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoKintaiRow
             Dim rowM_NkyKyuyoKintaiRow As M_NkyKyuyoKintaiRow = CType(Me.NewRow(), M_NkyKyuyoKintaiRow)
             rowM_NkyKyuyoKintaiRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuZokuseiCode, pStartYmd, pEndYmd, pKoumokuID, pKoumokuName, pKoumokuUseFlg, pKintaiInputKbn, pKagenKbn, pTitlePrintKbn, pKeisanShikiUseFlg, pKeisanLevel, pHyojiJunjo, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoKintaiRow)
@@ -277,7 +277,7 @@ Partial Public Class NkyKyuyoKintaiData
             MyBase.Columns.Add(Me.columnKoumokuName)
             Me.columnKoumokuUseFlg = New Global.System.Data.DataColumn("KoumokuUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuUseFlg)
-            Me.columnKintaiInputKbn = New Global.System.Data.DataColumn("KintaiInputKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKintaiInputKbn = New Global.System.Data.DataColumn("KintaiInputKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKintaiInputKbn)
             Me.columnKagenKbn = New Global.System.Data.DataColumn("KagenKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKagenKbn)
@@ -516,11 +516,11 @@ Partial Public Class NkyKyuyoKintaiData
             End Set
         End Property
 
-        Public Property KintaiInputKbn() As String
+        Public Property KintaiInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn) = value
             End Set
         End Property

@@ -228,7 +228,7 @@ Partial Public Class NkyKyuyoKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoKojoRow(ByVal pKoumokuName As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuZokuseiCode As String, ByVal pKoteiHendouKbn As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoteigakuHendouKbn As String, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pKojoHasuShori As String, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoKojoRow
+        Public Overloads Function AddM_NkyKyuyoKojoRow(ByVal pKoumokuName As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuZokuseiCode As String, ByVal pKoteiHendouKbn As Integer, ByVal pKoumokuUseFlg As Boolean, ByVal pKoteigakuHendouKbn As String, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pKojoHasuShori As String, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoKojoRow
             Dim rowM_NkyKyuyoKojoRow As M_NkyKyuyoKojoRow = CType(Me.NewRow(), M_NkyKyuyoKojoRow)
             rowM_NkyKyuyoKojoRow.ItemArray = New Object() {pKoumokuName, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pKoumokuZokuseiCode, pKoteiHendouKbn, pKoumokuUseFlg, pKoteigakuHendouKbn, pTitlePrintKbn, pKeisanShikiUseFlg, pKeisanLevel, pKojoHasuShori, pHyojiJunjo, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoKojoRow)
@@ -284,7 +284,7 @@ Partial Public Class NkyKyuyoKojoData
             MyBase.Columns.Add(Me.columnEndYmd)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoteiHendouKbn = New Global.System.Data.DataColumn("KoteiHendouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoteiHendouKbn = New Global.System.Data.DataColumn("KoteiHendouKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoteiHendouKbn)
             Me.columnKoumokuUseFlg = New Global.System.Data.DataColumn("KoumokuUseFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuUseFlg)
@@ -509,11 +509,11 @@ Partial Public Class NkyKyuyoKojoData
             End Set
         End Property
 
-        Public Property KoteiHendouKbn() As String
+        Public Property KoteiHendouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = value
             End Set
         End Property

@@ -204,7 +204,7 @@ Partial Public Class NkyKyuyoListLayoutData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoListLayoutRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pListLayoutID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pConnectionKbn As Boolean, ByVal pOutputRowNumber As String, ByVal pTitleName As String, ByVal pNamePosisionKbn As String, ByVal pDataPosisionKbn As String, ByVal pAmiKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoListLayoutRow
+        Public Overloads Function AddM_NkyKyuyoListLayoutRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pListLayoutID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pConnectionKbn As Integer, ByVal pOutputRowNumber As Integer, ByVal pTitleName As String, ByVal pNamePosisionKbn As Integer, ByVal pDataPosisionKbn As Integer, ByVal pAmiKbn As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoListLayoutRow
             Dim rowM_NkyKyuyoListLayoutRow As M_NkyKyuyoListLayoutRow = CType(Me.NewRow(), M_NkyKyuyoListLayoutRow)
             rowM_NkyKyuyoListLayoutRow.ItemArray = New Object() {pJimushoID, pNaibuID, pListLayoutID, pStartYmd, pEndYmd, pKoumokuKbn, pKoumokuID, pConnectionKbn, pOutputRowNumber, pTitleName, pNamePosisionKbn, pDataPosisionKbn, pAmiKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoListLayoutRow)
@@ -255,17 +255,17 @@ Partial Public Class NkyKyuyoListLayoutData
             MyBase.Columns.Add(Me.columnKoumokuKbn)
             Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuID)
-            Me.columnConnectionKbn = New Global.System.Data.DataColumn("ConnectionKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnConnectionKbn = New Global.System.Data.DataColumn("ConnectionKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnConnectionKbn)
-            Me.columnOutputRowNumber = New Global.System.Data.DataColumn("OutputRowNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnOutputRowNumber = New Global.System.Data.DataColumn("OutputRowNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnOutputRowNumber)
             Me.columnTitleName = New Global.System.Data.DataColumn("TitleName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTitleName)
-            Me.columnNamePosisionKbn = New Global.System.Data.DataColumn("NamePosisionKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnNamePosisionKbn = New Global.System.Data.DataColumn("NamePosisionKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNamePosisionKbn)
-            Me.columnDataPosisionKbn = New Global.System.Data.DataColumn("DataPosisionKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnDataPosisionKbn = New Global.System.Data.DataColumn("DataPosisionKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDataPosisionKbn)
-            Me.columnAmiKbn = New Global.System.Data.DataColumn("AmiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnAmiKbn = New Global.System.Data.DataColumn("AmiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmiKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -458,11 +458,11 @@ Partial Public Class NkyKyuyoListLayoutData
             End Set
         End Property
 
-        Public Property ConnectionKbn() As Boolean
+        Public Property ConnectionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn) = value
             End Set
         End Property
@@ -476,11 +476,11 @@ Partial Public Class NkyKyuyoListLayoutData
             End Set
         End Property
 
-        Public Property OutputRowNumber() As String
+        Public Property OutputRowNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn) = value
             End Set
         End Property
@@ -512,11 +512,11 @@ Partial Public Class NkyKyuyoListLayoutData
             End Set
         End Property
 
-        Public Property NamePosisionKbn() As String
+        Public Property NamePosisionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn) = value
             End Set
         End Property
@@ -530,11 +530,11 @@ Partial Public Class NkyKyuyoListLayoutData
             End Set
         End Property
 
-        Public Property DataPosisionKbn() As String
+        Public Property DataPosisionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn) = value
             End Set
         End Property
@@ -548,11 +548,11 @@ Partial Public Class NkyKyuyoListLayoutData
             End Set
         End Property
 
-        Public Property AmiKbn() As String
+        Public Property AmiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn) = value
             End Set
         End Property

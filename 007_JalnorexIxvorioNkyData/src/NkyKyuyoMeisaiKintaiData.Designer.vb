@@ -236,7 +236,7 @@ Partial Public Class NkyKyuyoMeisaiKintaiData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyKyuyoMeisaiKintaiRow(ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKintaiInputKbn As String, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiKintaiRow
+        Public Overloads Function AddT_NkyKyuyoMeisaiKintaiRow(ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKintaiInputKbn As Integer, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiKintaiRow
             Dim rowT_NkyKyuyoMeisaiKintaiRow As T_NkyKyuyoMeisaiKintaiRow = CType(Me.NewRow(), T_NkyKyuyoMeisaiKintaiRow)
             rowT_NkyKyuyoMeisaiKintaiRow.ItemArray = New Object() {pKoumokuSetteichi, pJimushoID, pNaibuID, pKanriID, pKoumokuKbn, pKoumokuID, pTsuki, pKai, pKoyouKbnID, pKoumokuLayoutID, pKoumokuDisplayName, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKintaiInputKbn, pKagenKbn, pTitlePrintKbn, pKoumokuKeisanShiki, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyKyuyoMeisaiKintaiRow)
@@ -303,7 +303,7 @@ Partial Public Class NkyKyuyoMeisaiKintaiData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKintaiInputKbn = New Global.System.Data.DataColumn("KintaiInputKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKintaiInputKbn = New Global.System.Data.DataColumn("KintaiInputKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKintaiInputKbn)
             Me.columnKagenKbn = New Global.System.Data.DataColumn("KagenKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKagenKbn)
@@ -610,11 +610,11 @@ Partial Public Class NkyKyuyoMeisaiKintaiData
             End Set
         End Property
 
-        Public Property KintaiInputKbn() As String
+        Public Property KintaiInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn) = value
             End Set
         End Property

@@ -292,7 +292,7 @@ Partial Public Class NkyKyuyoShikyuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoShikyuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKagenKbn As String, ByVal pKazeiKbn As Boolean, ByVal pKoteiHendouKbn As String, ByVal pKoteigakuHendouKbn As String, ByVal pChinginShukeiKbn As String, ByVal pHoushuShukeiKbn As String, ByVal pZangyouFushurouKbn As String, ByVal pZangyouTankaKbn As Boolean, ByVal pFushurouTankaKbn As Boolean, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanTableUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pShikyuHasuShori As String, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoShikyuRow
+        Public Overloads Function AddM_NkyKyuyoShikyuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKagenKbn As String, ByVal pKazeiKbn As Boolean, ByVal pKoteiHendouKbn As Integer, ByVal pKoteigakuHendouKbn As String, ByVal pChinginShukeiKbn As String, ByVal pHoushuShukeiKbn As String, ByVal pZangyouFushurouKbn As Integer, ByVal pZangyouTankaKbn As Boolean, ByVal pFushurouTankaKbn As Boolean, ByVal pTitlePrintKbn As String, ByVal pKeisanShikiUseFlg As Boolean, ByVal pKeisanTableUseFlg As Boolean, ByVal pKeisanLevel As Integer, ByVal pShikyuHasuShori As String, ByVal pHyojiJunjo As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoShikyuRow
             Dim rowM_NkyKyuyoShikyuRow As M_NkyKyuyoShikyuRow = CType(Me.NewRow(), M_NkyKyuyoShikyuRow)
             rowM_NkyKyuyoShikyuRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pKoumokuName, pKoumokuUseFlg, pKoumokuZokuseiCode, pKagenKbn, pKazeiKbn, pKoteiHendouKbn, pKoteigakuHendouKbn, pChinginShukeiKbn, pHoushuShukeiKbn, pZangyouFushurouKbn, pZangyouTankaKbn, pFushurouTankaKbn, pTitlePrintKbn, pKeisanShikiUseFlg, pKeisanTableUseFlg, pKeisanLevel, pShikyuHasuShori, pHyojiJunjo, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoShikyuRow)
@@ -362,7 +362,7 @@ Partial Public Class NkyKyuyoShikyuData
             MyBase.Columns.Add(Me.columnKagenKbn)
             Me.columnKazeiKbn = New Global.System.Data.DataColumn("KazeiKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKazeiKbn)
-            Me.columnKoteiHendouKbn = New Global.System.Data.DataColumn("KoteiHendouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoteiHendouKbn = New Global.System.Data.DataColumn("KoteiHendouKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoteiHendouKbn)
             Me.columnKoteigakuHendouKbn = New Global.System.Data.DataColumn("KoteigakuHendouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoteigakuHendouKbn)
@@ -370,7 +370,7 @@ Partial Public Class NkyKyuyoShikyuData
             MyBase.Columns.Add(Me.columnChinginShukeiKbn)
             Me.columnHoushuShukeiKbn = New Global.System.Data.DataColumn("HoushuShukeiKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHoushuShukeiKbn)
-            Me.columnZangyouFushurouKbn = New Global.System.Data.DataColumn("ZangyouFushurouKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnZangyouFushurouKbn = New Global.System.Data.DataColumn("ZangyouFushurouKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZangyouFushurouKbn)
             Me.columnZangyouTankaKbn = New Global.System.Data.DataColumn("ZangyouTankaKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZangyouTankaKbn)
@@ -651,11 +651,11 @@ Partial Public Class NkyKyuyoShikyuData
             End Set
         End Property
 
-        Public Property KoteiHendouKbn() As String
+        Public Property KoteiHendouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn) = value
             End Set
         End Property
@@ -723,11 +723,11 @@ Partial Public Class NkyKyuyoShikyuData
             End Set
         End Property
 
-        Public Property ZangyouFushurouKbn() As String
+        Public Property ZangyouFushurouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn) = value
             End Set
         End Property

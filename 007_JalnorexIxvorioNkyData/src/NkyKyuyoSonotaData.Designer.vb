@@ -69,6 +69,8 @@ Partial Public Class NkyKyuyoSonotaData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoSonota"
@@ -155,6 +157,12 @@ Partial Public Class NkyKyuyoSonotaData
             End Get
         End Property
 
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -180,9 +188,9 @@ Partial Public Class NkyKyuyoSonotaData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoSonotaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pTitlePrintKbn As String, ByVal pHyojiJunjo As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoSonotaRow
+        Public Overloads Function AddM_NkyKyuyoSonotaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuName As String, ByVal pKoumokuUseFlg As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pTitlePrintKbn As String, ByVal pHyojiJunjo As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKyuyoSonotaRow
             Dim rowM_NkyKyuyoSonotaRow As M_NkyKyuyoSonotaRow = CType(Me.NewRow(), M_NkyKyuyoSonotaRow)
-            rowM_NkyKyuyoSonotaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pKoumokuName, pKoumokuUseFlg, pKoumokuZokuseiCode, pTitlePrintKbn, pHyojiJunjo, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyKyuyoSonotaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pKoumokuName, pKoumokuUseFlg, pKoumokuZokuseiCode, pTitlePrintKbn, pHyojiJunjo, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyKyuyoSonotaRow)
             Return rowM_NkyKyuyoSonotaRow
         End Function
@@ -211,6 +219,7 @@ Partial Public Class NkyKyuyoSonotaData
             Me.columnHyojiJunjo = MyBase.Columns("HyojiJunjo")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -240,6 +249,8 @@ Partial Public Class NkyKyuyoSonotaData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyKyuyoSonotaRow() As M_NkyKyuyoSonotaRow
@@ -528,6 +539,28 @@ Partial Public Class NkyKyuyoSonotaData
             End Set
         End Property
 
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoSonota' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoSonota.JimushoIDColumn)
         End Function
@@ -630,6 +663,14 @@ Partial Public Class NkyKyuyoSonotaData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -196,7 +196,7 @@ Partial Public Class NkyKyuyoYuukyuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoYuukyuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuZokuseiCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuID As Integer, ByVal pKoumokuName As String, ByVal pYuukyuInputKbn As String, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKoumokuUseFlg As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKyuyoYuukyuRow
+        Public Overloads Function AddM_NkyKyuyoYuukyuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuZokuseiCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuID As Integer, ByVal pKoumokuName As String, ByVal pYuukyuInputKbn As Integer, ByVal pKagenKbn As String, ByVal pTitlePrintKbn As String, ByVal pKoumokuUseFlg As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKyuyoYuukyuRow
             Dim rowM_NkyKyuyoYuukyuRow As M_NkyKyuyoYuukyuRow = CType(Me.NewRow(), M_NkyKyuyoYuukyuRow)
             rowM_NkyKyuyoYuukyuRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuZokuseiCode, pStartYmd, pEndYmd, pKoumokuID, pKoumokuName, pYuukyuInputKbn, pKagenKbn, pTitlePrintKbn, pKoumokuUseFlg, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyKyuyoYuukyuRow)
@@ -248,7 +248,7 @@ Partial Public Class NkyKyuyoYuukyuData
             MyBase.Columns.Add(Me.columnKoumokuID)
             Me.columnKoumokuName = New Global.System.Data.DataColumn("KoumokuName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuName)
-            Me.columnYuukyuInputKbn = New Global.System.Data.DataColumn("YuukyuInputKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnYuukyuInputKbn = New Global.System.Data.DataColumn("YuukyuInputKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnYuukyuInputKbn)
             Me.columnKagenKbn = New Global.System.Data.DataColumn("KagenKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKagenKbn)
@@ -465,11 +465,11 @@ Partial Public Class NkyKyuyoYuukyuData
             End Set
         End Property
 
-        Public Property YuukyuInputKbn() As String
+        Public Property YuukyuInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn) = value
             End Set
         End Property

@@ -292,7 +292,7 @@ Partial Public Class NkyShainFurikomiKozaData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainFurikomiKozaRow(ByVal pBankCode As String, ByVal pFurikomiBankID As Integer, ByVal pFurikomiKozaID As Integer, ByVal pBankName As String, ByVal pShitenCode As String, ByVal pShitenName As String, ByVal pKozaShubetsu As String, ByVal pKozaCode As String, ByVal pShitenNameFurigana As String, ByVal pKozaName As String, ByVal pKozaNameFurigana As String, ByVal pFurikomi As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKyuyoShoyoKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pBankNameKbn As String, ByVal pBankNameFurigana As String, ByVal pBankNameFuriganaKbn As String, ByVal pShitenCodeKbn As String, ByVal pShitenNameKbn As String, ByVal pShitenNameFuriganaKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainFurikomiKozaRow
+        Public Overloads Function AddM_NkyShainFurikomiKozaRow(ByVal pBankCode As String, ByVal pFurikomiBankID As Integer, ByVal pFurikomiKozaID As String, ByVal pBankName As String, ByVal pShitenCode As String, ByVal pShitenName As String, ByVal pKozaShubetsu As Integer, ByVal pKozaCode As String, ByVal pShitenNameFurigana As String, ByVal pKozaName As String, ByVal pKozaNameFurigana As String, ByVal pFurikomi As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKyuyoShoyoKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pBankNameKbn As Integer, ByVal pBankNameFurigana As String, ByVal pBankNameFuriganaKbn As Integer, ByVal pShitenCodeKbn As Integer, ByVal pShitenNameKbn As Integer, ByVal pShitenNameFuriganaKbn As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainFurikomiKozaRow
             Dim rowM_NkyShainFurikomiKozaRow As M_NkyShainFurikomiKozaRow = CType(Me.NewRow(), M_NkyShainFurikomiKozaRow)
             rowM_NkyShainFurikomiKozaRow.ItemArray = New Object() {pBankCode, pFurikomiBankID, pFurikomiKozaID, pBankName, pShitenCode, pShitenName, pKozaShubetsu, pKozaCode, pShitenNameFurigana, pKozaName, pKozaNameFurigana, pFurikomi, pJimushoID, pNaibuID, pKanriID, pKyuyoShoyoKbn, pStartYmd, pEndYmd, pBankNameKbn, pBankNameFurigana, pBankNameFuriganaKbn, pShitenCodeKbn, pShitenNameKbn, pShitenNameFuriganaKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyShainFurikomiKozaRow)
@@ -344,7 +344,7 @@ Partial Public Class NkyShainFurikomiKozaData
             MyBase.Columns.Add(Me.columnBankCode)
             Me.columnFurikomiBankID = New Global.System.Data.DataColumn("FurikomiBankID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFurikomiBankID)
-            Me.columnFurikomiKozaID = New Global.System.Data.DataColumn("FurikomiKozaID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnFurikomiKozaID = New Global.System.Data.DataColumn("FurikomiKozaID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFurikomiKozaID)
             Me.columnBankName = New Global.System.Data.DataColumn("BankName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBankName)
@@ -352,7 +352,7 @@ Partial Public Class NkyShainFurikomiKozaData
             MyBase.Columns.Add(Me.columnShitenCode)
             Me.columnShitenName = New Global.System.Data.DataColumn("ShitenName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShitenName)
-            Me.columnKozaShubetsu = New Global.System.Data.DataColumn("KozaShubetsu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKozaShubetsu = New Global.System.Data.DataColumn("KozaShubetsu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKozaShubetsu)
             Me.columnKozaCode = New Global.System.Data.DataColumn("KozaCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKozaCode)
@@ -376,17 +376,17 @@ Partial Public Class NkyShainFurikomiKozaData
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
-            Me.columnBankNameKbn = New Global.System.Data.DataColumn("BankNameKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnBankNameKbn = New Global.System.Data.DataColumn("BankNameKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBankNameKbn)
             Me.columnBankNameFurigana = New Global.System.Data.DataColumn("BankNameFurigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBankNameFurigana)
-            Me.columnBankNameFuriganaKbn = New Global.System.Data.DataColumn("BankNameFuriganaKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnBankNameFuriganaKbn = New Global.System.Data.DataColumn("BankNameFuriganaKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBankNameFuriganaKbn)
-            Me.columnShitenCodeKbn = New Global.System.Data.DataColumn("ShitenCodeKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShitenCodeKbn = New Global.System.Data.DataColumn("ShitenCodeKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShitenCodeKbn)
-            Me.columnShitenNameKbn = New Global.System.Data.DataColumn("ShitenNameKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShitenNameKbn = New Global.System.Data.DataColumn("ShitenNameKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShitenNameKbn)
-            Me.columnShitenNameFuriganaKbn = New Global.System.Data.DataColumn("ShitenNameFuriganaKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShitenNameFuriganaKbn = New Global.System.Data.DataColumn("ShitenNameFuriganaKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShitenNameFuriganaKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -489,11 +489,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property FurikomiKozaID() As Integer
+        Public Property FurikomiKozaID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = value
             End Set
         End Property
@@ -561,11 +561,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property KozaShubetsu() As String
+        Public Property KozaShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = value
             End Set
         End Property
@@ -777,11 +777,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property BankNameKbn() As String
+        Public Property BankNameKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = value
             End Set
         End Property
@@ -813,11 +813,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property BankNameFuriganaKbn() As String
+        Public Property BankNameFuriganaKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = value
             End Set
         End Property
@@ -831,11 +831,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property ShitenCodeKbn() As String
+        Public Property ShitenCodeKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = value
             End Set
         End Property
@@ -849,11 +849,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property ShitenNameKbn() As String
+        Public Property ShitenNameKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = value
             End Set
         End Property
@@ -867,11 +867,11 @@ Partial Public Class NkyShainFurikomiKozaData
             End Set
         End Property
 
-        Public Property ShitenNameFuriganaKbn() As String
+        Public Property ShitenNameFuriganaKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = value
             End Set
         End Property

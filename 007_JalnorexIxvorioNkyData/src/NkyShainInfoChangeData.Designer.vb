@@ -231,6 +231,8 @@ Partial Public Class NkyShainInfoChangeData
 
         Private columnChushajoDai As Global.System.Data.DataColumn
 
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyShainInfo"
@@ -803,6 +805,12 @@ Partial Public Class NkyShainInfoChangeData
             End Get
         End Property
 
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -828,9 +836,9 @@ Partial Public Class NkyShainInfoChangeData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainInfoRow(ByVal pShainCode As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pKanriID As Integer, ByVal pShikyuKbnID As Integer, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShortTimeWorkKbn As Boolean, ByVal pShainNameFurigana As String, ByVal pShainName As String, ByVal pBirthday As Date, ByVal pSeibetsu As String, ByVal pKounaiinKbn As Boolean, ByVal pZipCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pJigyoshoCode As Integer, ByVal pBukaCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pShainMyNumberID As Integer, ByVal pNenchoRendoTaishoKbn As Boolean, ByVal pShainStatus As String, ByVal pNyushaYmd As Date, ByVal pTaishokuYmd As Date, ByVal pKoyouKbnID As Integer, ByVal pYakushokuID As Integer, ByVal pShiharaiKbn As String, ByVal pZennenKanriID As Integer, ByVal pYuukyuFuyoKbn As Boolean, ByVal pYuukyuKoushinTsuki As Integer, ByVal pYuukyuMinusKbn As Boolean, ByVal pZenkaiYuukyuFuyoNissu As Integer, ByVal pYuukyuKasanNissu As Integer, ByVal pYuukyuFuyoGendoNissu As Integer, ByVal pYuukyuFuyoGendoNissuKei As Integer, ByVal pJikanYuukyuFuyoKbn As Boolean, ByVal pJikanYuukyuFuyoNissu As Integer, ByVal pShainMyNumberKomonsakiID As Integer, ByVal pAddress1Furigana As String, ByVal pAddress2Furigana As String, ByVal pTel As String, ByVal pKyushokuStartYmd As Date, ByVal pKyushokuEndYmd As Date, ByVal pBiko As String, ByVal pHonShogaiKbn As String, ByVal pHonKafuKbn As String, ByVal pHonGakuseiKbn As Boolean, ByVal pZeigakuhyoKbn As String, ByVal pTsukinhiKeisanKbn As String, ByVal pTsukinhi As Decimal, ByVal pTsukinhiKoumokuKbn As String, ByVal pTsukinhiKoumokuID As Integer, ByVal pTsukinhiJyogen As Decimal, ByVal pKotsuTsukinhi As Decimal, ByVal pKotsuTsukinhiKoumokuKbn As String, ByVal pKotsuTsukinhiKoumokuID As Integer, ByVal pKotsuTsukinhiJyogen As Decimal, ByVal pHendoTsukinhiInputKbn As Boolean, ByVal pTsukinKyori As Integer, ByVal pTsukinKbnID As Integer, ByVal pYuukyuKoushinKaishiNen As Integer, ByVal pYuukyuFurikaeKbn As Boolean, ByVal pYuukyuKurikoshiNissu As Integer, ByVal pYuukyuKijunDate1 As Date, ByVal pYuukyuKijunDate1Kbn As Boolean, ByVal pYuukyuKijunDate2 As Date, ByVal pCloudKyuyoKbn As Boolean, ByVal pTsudoiRiyoshaID As String, ByVal pNenchoCalcKbn As String, ByVal pNenchoCalcResultKbn As Boolean, ByVal pZenshokuKaishaName As String, ByVal pZenshokuTaishokuYmd As Date, ByVal pZenshokuSoshikyugaku As Decimal, ByVal pZenshokuShakaiHokenryo As Decimal, ByVal pZenshokuSanshutsuZeigaku As Decimal, ByVal pShahoShinkokuKojo As Decimal, ByVal pShahoShokiboShinkokuKojo As Decimal, ByVal pShahoShokiboKyuyoKojo As Decimal, ByVal pKisetsuHiyatoiKbn As String, ByVal pNenchoHaiKojoKbn As String, ByVal pNenchoHaiKojoKbnResult As String, ByVal pShainInfoYobiFieldBit As Boolean, ByVal pShainInfoYobiFieldInt As Integer, ByVal pShainInfoYobiFieldDecimal As Decimal, ByVal pShainInfoYobiFieldChar As String, ByVal pShainInfoYobiFieldVachar As String, ByVal pShainInfoYobiFieldDatetime As Date, ByVal pSpecialKojoTaishoKbn As Boolean, ByVal pSpecialKojoGaku As Decimal, ByVal pSpecialKojoGakuKbn As Boolean, ByVal pSpecialKojoZan As Decimal, ByVal pBirthdayInputKbn As Boolean, ByVal pChushajoDai As Integer) As M_NkyShainInfoRow
+        Public Overloads Function AddM_NkyShainInfoRow(ByVal pShainCode As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pKanriID As Integer, ByVal pShikyuKbnID As Integer, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pShortTimeWorkKbn As Boolean, ByVal pShainNameFurigana As String, ByVal pShainName As String, ByVal pBirthday As Date, ByVal pSeibetsu As String, ByVal pKounaiinKbn As Boolean, ByVal pZipCode As String, ByVal pAddress1 As String, ByVal pAddress2 As String, ByVal pJigyoshoCode As Integer, ByVal pBukaCode As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pShainMyNumberID As Integer, ByVal pNenchoRendoTaishoKbn As Boolean, ByVal pShainStatus As String, ByVal pNyushaYmd As Date, ByVal pTaishokuYmd As Date, ByVal pKoyouKbnID As Integer, ByVal pYakushokuID As Integer, ByVal pShiharaiKbn As String, ByVal pZennenKanriID As Integer, ByVal pYuukyuFuyoKbn As Boolean, ByVal pYuukyuKoushinTsuki As Integer, ByVal pYuukyuMinusKbn As Boolean, ByVal pZenkaiYuukyuFuyoNissu As Integer, ByVal pYuukyuKasanNissu As Integer, ByVal pYuukyuFuyoGendoNissu As Integer, ByVal pYuukyuFuyoGendoNissuKei As Integer, ByVal pJikanYuukyuFuyoKbn As Boolean, ByVal pJikanYuukyuFuyoNissu As Integer, ByVal pShainMyNumberKomonsakiID As String, ByVal pAddress1Furigana As String, ByVal pAddress2Furigana As String, ByVal pTel As String, ByVal pKyushokuStartYmd As Date, ByVal pKyushokuEndYmd As Date, ByVal pBiko As String, ByVal pHonShogaiKbn As String, ByVal pHonKafuKbn As String, ByVal pHonGakuseiKbn As Boolean, ByVal pZeigakuhyoKbn As String, ByVal pTsukinhiKeisanKbn As String, ByVal pTsukinhi As Decimal, ByVal pTsukinhiKoumokuKbn As String, ByVal pTsukinhiKoumokuID As Integer, ByVal pTsukinhiJyogen As Decimal, ByVal pKotsuTsukinhi As Decimal, ByVal pKotsuTsukinhiKoumokuKbn As String, ByVal pKotsuTsukinhiKoumokuID As Integer, ByVal pKotsuTsukinhiJyogen As Decimal, ByVal pHendoTsukinhiInputKbn As Boolean, ByVal pTsukinKyori As Integer, ByVal pTsukinKbnID As Integer, ByVal pYuukyuKoushinKaishiNen As Integer, ByVal pYuukyuFurikaeKbn As Boolean, ByVal pYuukyuKurikoshiNissu As Integer, ByVal pYuukyuKijunDate1 As Date, ByVal pYuukyuKijunDate1Kbn As Boolean, ByVal pYuukyuKijunDate2 As Date, ByVal pCloudKyuyoKbn As Boolean, ByVal pTsudoiRiyoshaID As String, ByVal pNenchoCalcKbn As String, ByVal pNenchoCalcResultKbn As Boolean, ByVal pZenshokuKaishaName As String, ByVal pZenshokuTaishokuYmd As Date, ByVal pZenshokuSoshikyugaku As Decimal, ByVal pZenshokuShakaiHokenryo As Decimal, ByVal pZenshokuSanshutsuZeigaku As Decimal, ByVal pShahoShinkokuKojo As Decimal, ByVal pShahoShokiboShinkokuKojo As Decimal, ByVal pShahoShokiboKyuyoKojo As Decimal, ByVal pKisetsuHiyatoiKbn As String, ByVal pNenchoHaiKojoKbn As String, ByVal pNenchoHaiKojoKbnResult As String, ByVal pShainInfoYobiFieldBit As Boolean, ByVal pShainInfoYobiFieldInt As Integer, ByVal pShainInfoYobiFieldDecimal As Decimal, ByVal pShainInfoYobiFieldChar As String, ByVal pShainInfoYobiFieldVachar As String, ByVal pShainInfoYobiFieldDatetime As Date, ByVal pSpecialKojoTaishoKbn As Integer, ByVal pSpecialKojoGaku As Decimal, ByVal pSpecialKojoGakuKbn As Integer, ByVal pSpecialKojoZan As Decimal, ByVal pBirthdayInputKbn As Integer, ByVal pChushajoDai As String, ByVal pRowVersion As Byte()) As M_NkyShainInfoRow
             Dim rowM_NkyShainInfoRow As M_NkyShainInfoRow = CType(Me.NewRow(), M_NkyShainInfoRow)
-            rowM_NkyShainInfoRow.ItemArray = New Object() {pShainCode, pLastUpdateUserID, pLastUpdateTime, pKanriID, pShikyuKbnID, pJimushoID, pNaibuID, pShortTimeWorkKbn, pShainNameFurigana, pShainName, pBirthday, pSeibetsu, pKounaiinKbn, pZipCode, pAddress1, pAddress2, pJigyoshoCode, pBukaCode, pStartYmd, pEndYmd, pShainMyNumberID, pNenchoRendoTaishoKbn, pShainStatus, pNyushaYmd, pTaishokuYmd, pKoyouKbnID, pYakushokuID, pShiharaiKbn, pZennenKanriID, pYuukyuFuyoKbn, pYuukyuKoushinTsuki, pYuukyuMinusKbn, pZenkaiYuukyuFuyoNissu, pYuukyuKasanNissu, pYuukyuFuyoGendoNissu, pYuukyuFuyoGendoNissuKei, pJikanYuukyuFuyoKbn, pJikanYuukyuFuyoNissu, pShainMyNumberKomonsakiID, pAddress1Furigana, pAddress2Furigana, pTel, pKyushokuStartYmd, pKyushokuEndYmd, pBiko, pHonShogaiKbn, pHonKafuKbn, pHonGakuseiKbn, pZeigakuhyoKbn, pTsukinhiKeisanKbn, pTsukinhi, pTsukinhiKoumokuKbn, pTsukinhiKoumokuID, pTsukinhiJyogen, pKotsuTsukinhi, pKotsuTsukinhiKoumokuKbn, pKotsuTsukinhiKoumokuID, pKotsuTsukinhiJyogen, pHendoTsukinhiInputKbn, pTsukinKyori, pTsukinKbnID, pYuukyuKoushinKaishiNen, pYuukyuFurikaeKbn, pYuukyuKurikoshiNissu, pYuukyuKijunDate1, pYuukyuKijunDate1Kbn, pYuukyuKijunDate2, pCloudKyuyoKbn, pTsudoiRiyoshaID, pNenchoCalcKbn, pNenchoCalcResultKbn, pZenshokuKaishaName, pZenshokuTaishokuYmd, pZenshokuSoshikyugaku, pZenshokuShakaiHokenryo, pZenshokuSanshutsuZeigaku, pShahoShinkokuKojo, pShahoShokiboShinkokuKojo, pShahoShokiboKyuyoKojo, pKisetsuHiyatoiKbn, pNenchoHaiKojoKbn, pNenchoHaiKojoKbnResult, pShainInfoYobiFieldBit, pShainInfoYobiFieldInt, pShainInfoYobiFieldDecimal, pShainInfoYobiFieldChar, pShainInfoYobiFieldVachar, pShainInfoYobiFieldDatetime, pSpecialKojoTaishoKbn, pSpecialKojoGaku, pSpecialKojoGakuKbn, pSpecialKojoZan, pBirthdayInputKbn, pChushajoDai}
+            rowM_NkyShainInfoRow.ItemArray = New Object() {pShainCode, pLastUpdateUserID, pLastUpdateTime, pKanriID, pShikyuKbnID, pJimushoID, pNaibuID, pShortTimeWorkKbn, pShainNameFurigana, pShainName, pBirthday, pSeibetsu, pKounaiinKbn, pZipCode, pAddress1, pAddress2, pJigyoshoCode, pBukaCode, pStartYmd, pEndYmd, pShainMyNumberID, pNenchoRendoTaishoKbn, pShainStatus, pNyushaYmd, pTaishokuYmd, pKoyouKbnID, pYakushokuID, pShiharaiKbn, pZennenKanriID, pYuukyuFuyoKbn, pYuukyuKoushinTsuki, pYuukyuMinusKbn, pZenkaiYuukyuFuyoNissu, pYuukyuKasanNissu, pYuukyuFuyoGendoNissu, pYuukyuFuyoGendoNissuKei, pJikanYuukyuFuyoKbn, pJikanYuukyuFuyoNissu, pShainMyNumberKomonsakiID, pAddress1Furigana, pAddress2Furigana, pTel, pKyushokuStartYmd, pKyushokuEndYmd, pBiko, pHonShogaiKbn, pHonKafuKbn, pHonGakuseiKbn, pZeigakuhyoKbn, pTsukinhiKeisanKbn, pTsukinhi, pTsukinhiKoumokuKbn, pTsukinhiKoumokuID, pTsukinhiJyogen, pKotsuTsukinhi, pKotsuTsukinhiKoumokuKbn, pKotsuTsukinhiKoumokuID, pKotsuTsukinhiJyogen, pHendoTsukinhiInputKbn, pTsukinKyori, pTsukinKbnID, pYuukyuKoushinKaishiNen, pYuukyuFurikaeKbn, pYuukyuKurikoshiNissu, pYuukyuKijunDate1, pYuukyuKijunDate1Kbn, pYuukyuKijunDate2, pCloudKyuyoKbn, pTsudoiRiyoshaID, pNenchoCalcKbn, pNenchoCalcResultKbn, pZenshokuKaishaName, pZenshokuTaishokuYmd, pZenshokuSoshikyugaku, pZenshokuShakaiHokenryo, pZenshokuSanshutsuZeigaku, pShahoShinkokuKojo, pShahoShokiboShinkokuKojo, pShahoShokiboKyuyoKojo, pKisetsuHiyatoiKbn, pNenchoHaiKojoKbn, pNenchoHaiKojoKbnResult, pShainInfoYobiFieldBit, pShainInfoYobiFieldInt, pShainInfoYobiFieldDecimal, pShainInfoYobiFieldChar, pShainInfoYobiFieldVachar, pShainInfoYobiFieldDatetime, pSpecialKojoTaishoKbn, pSpecialKojoGaku, pSpecialKojoGakuKbn, pSpecialKojoZan, pBirthdayInputKbn, pChushajoDai, pRowVersion}
             Me.Rows.Add(rowM_NkyShainInfoRow)
             Return rowM_NkyShainInfoRow
         End Function
@@ -940,6 +948,7 @@ Partial Public Class NkyShainInfoChangeData
             Me.columnSpecialKojoZan = MyBase.Columns("SpecialKojoZan")
             Me.columnBirthdayInputKbn = MyBase.Columns("BirthdayInputKbn")
             Me.columnChushajoDai = MyBase.Columns("ChushajoDai")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -1019,7 +1028,7 @@ Partial Public Class NkyShainInfoChangeData
             MyBase.Columns.Add(Me.columnJikanYuukyuFuyoKbn)
             Me.columnJikanYuukyuFuyoNissu = New Global.System.Data.DataColumn("JikanYuukyuFuyoNissu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJikanYuukyuFuyoNissu)
-            Me.columnShainMyNumberKomonsakiID = New Global.System.Data.DataColumn("ShainMyNumberKomonsakiID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShainMyNumberKomonsakiID = New Global.System.Data.DataColumn("ShainMyNumberKomonsakiID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShainMyNumberKomonsakiID)
             Me.columnAddress1Furigana = New Global.System.Data.DataColumn("Address1Furigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddress1Furigana)
@@ -1119,18 +1128,20 @@ Partial Public Class NkyShainInfoChangeData
             MyBase.Columns.Add(Me.columnShainInfoYobiFieldVachar)
             Me.columnShainInfoYobiFieldDatetime = New Global.System.Data.DataColumn("ShainInfoYobiFieldDatetime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShainInfoYobiFieldDatetime)
-            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoTaishoKbn)
             Me.columnSpecialKojoGaku = New Global.System.Data.DataColumn("SpecialKojoGaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoGaku)
-            Me.columnSpecialKojoGakuKbn = New Global.System.Data.DataColumn("SpecialKojoGakuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnSpecialKojoGakuKbn = New Global.System.Data.DataColumn("SpecialKojoGakuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoGakuKbn)
             Me.columnSpecialKojoZan = New Global.System.Data.DataColumn("SpecialKojoZan", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoZan)
-            Me.columnBirthdayInputKbn = New Global.System.Data.DataColumn("BirthdayInputKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnBirthdayInputKbn = New Global.System.Data.DataColumn("BirthdayInputKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBirthdayInputKbn)
-            Me.columnChushajoDai = New Global.System.Data.DataColumn("ChushajoDai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnChushajoDai = New Global.System.Data.DataColumn("ChushajoDai", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChushajoDai)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyShainInfoRow() As M_NkyShainInfoRow
@@ -1890,11 +1901,11 @@ Partial Public Class NkyShainInfoChangeData
             End Set
         End Property
 
-        Public Property ShainMyNumberKomonsakiID() As Integer
+        Public Property ShainMyNumberKomonsakiID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = value
             End Set
         End Property
@@ -2814,11 +2825,11 @@ Partial Public Class NkyShainInfoChangeData
             End Set
         End Property
 
-        Public Property SpecialKojoTaishoKbn() As Boolean
+        Public Property SpecialKojoTaishoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
             End Set
         End Property
@@ -2850,11 +2861,11 @@ Partial Public Class NkyShainInfoChangeData
             End Set
         End Property
 
-        Public Property SpecialKojoGakuKbn() As Boolean
+        Public Property SpecialKojoGakuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
             End Set
         End Property
@@ -2886,11 +2897,11 @@ Partial Public Class NkyShainInfoChangeData
             End Set
         End Property
 
-        Public Property BirthdayInputKbn() As Boolean
+        Public Property BirthdayInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = value
             End Set
         End Property
@@ -2904,12 +2915,34 @@ Partial Public Class NkyShainInfoChangeData
             End Set
         End Property
 
-        Public Property ChushajoDai() As Integer
+        Public Property ChushajoDai() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyShainInfo.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainInfo.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyShainInfo.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyShainInfo.RowVersionColumn) = value
             End Set
         End Property
 
@@ -3663,6 +3696,14 @@ Partial Public Class NkyShainInfoChangeData
 
         Public Sub SetChushajoDaiNull()
             Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainInfo.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyShainInfo.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -1115,23 +1115,23 @@ Partial Public Class NkyShainInfoData
             MyBase.Columns.Add(Me.columnYakushokuID)
             Me.columnZennenKanriID = New Global.System.Data.DataColumn("ZennenKanriID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZennenKanriID)
-            Me.columnShainMyNumberKomonsakiID = New Global.System.Data.DataColumn("ShainMyNumberKomonsakiID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShainMyNumberKomonsakiID = New Global.System.Data.DataColumn("ShainMyNumberKomonsakiID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShainMyNumberKomonsakiID)
             Me.columnAddress1Furigana = New Global.System.Data.DataColumn("Address1Furigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddress1Furigana)
             Me.columnAddress2Furigana = New Global.System.Data.DataColumn("Address2Furigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddress2Furigana)
-            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoTaishoKbn)
             Me.columnSpecialKojoGaku = New Global.System.Data.DataColumn("SpecialKojoGaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoGaku)
-            Me.columnSpecialKojoGakuKbn = New Global.System.Data.DataColumn("SpecialKojoGakuKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnSpecialKojoGakuKbn = New Global.System.Data.DataColumn("SpecialKojoGakuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoGakuKbn)
             Me.columnSpecialKojoZan = New Global.System.Data.DataColumn("SpecialKojoZan", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoZan)
-            Me.columnBirthdayInputKbn = New Global.System.Data.DataColumn("BirthdayInputKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnBirthdayInputKbn = New Global.System.Data.DataColumn("BirthdayInputKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBirthdayInputKbn)
-            Me.columnChushajoDai = New Global.System.Data.DataColumn("ChushajoDai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnChushajoDai = New Global.System.Data.DataColumn("ChushajoDai", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChushajoDai)
         End Sub
 
@@ -1448,11 +1448,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property ShainMyNumberKomonsakiID() As Integer
+        Public Property ShainMyNumberKomonsakiID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = value
             End Set
         End Property
@@ -1475,11 +1475,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property SpecialKojoTaishoKbn() As Boolean
+        Public Property SpecialKojoTaishoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
             End Set
         End Property
@@ -1502,11 +1502,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property SpecialKojoGakuKbn() As Boolean
+        Public Property SpecialKojoGakuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
             End Set
         End Property
@@ -1529,11 +1529,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property BirthdayInputKbn() As Boolean
+        Public Property BirthdayInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = value
             End Set
         End Property
@@ -1547,11 +1547,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property ChushajoDai() As Integer
+        Public Property ChushajoDai() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
             End Set
         End Property

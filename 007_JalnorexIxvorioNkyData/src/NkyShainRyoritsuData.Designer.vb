@@ -77,6 +77,8 @@ Partial Public Class NkyShainRyoritsuData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnChohyo As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyShainRyoritsu"
@@ -187,6 +189,12 @@ Partial Public Class NkyShainRyoritsuData
             End Get
         End Property
 
+        Public ReadOnly Property ChohyoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChohyo
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -212,9 +220,9 @@ Partial Public Class NkyShainRyoritsuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainRyoritsuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pHokenShubetsu As Integer, ByVal pEndYmd As String, ByVal pStartYmd As String, ByVal pZentaiRyoritsu As Decimal, ByVal pRyoritsu As Decimal, ByVal pSanteiHokenryo As Decimal, ByVal pHokenryo As Decimal, ByVal pHokenryoKbn As Boolean, ByVal pKaishaHokenryo As Decimal, ByVal pKaishaHokenryoKbn As Boolean, ByVal pComment As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainRyoritsuRow
+        Public Overloads Function AddM_NkyShainRyoritsuRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pHokenShubetsu As Integer, ByVal pEndYmd As String, ByVal pStartYmd As String, ByVal pZentaiRyoritsu As Decimal, ByVal pRyoritsu As Decimal, ByVal pSanteiHokenryo As Decimal, ByVal pHokenryo As Decimal, ByVal pHokenryoKbn As Boolean, ByVal pKaishaHokenryo As Decimal, ByVal pKaishaHokenryoKbn As Boolean, ByVal pComment As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pChohyo As String) As M_NkyShainRyoritsuRow
             Dim rowM_NkyShainRyoritsuRow As M_NkyShainRyoritsuRow = CType(Me.NewRow(), M_NkyShainRyoritsuRow)
-            rowM_NkyShainRyoritsuRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKanriID, pHokenShubetsu, pEndYmd, pStartYmd, pZentaiRyoritsu, pRyoritsu, pSanteiHokenryo, pHokenryo, pHokenryoKbn, pKaishaHokenryo, pKaishaHokenryoKbn, pComment, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyShainRyoritsuRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKanriID, pHokenShubetsu, pEndYmd, pStartYmd, pZentaiRyoritsu, pRyoritsu, pSanteiHokenryo, pHokenryo, pHokenryoKbn, pKaishaHokenryo, pKaishaHokenryoKbn, pComment, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pChohyo}
             Me.Rows.Add(rowM_NkyShainRyoritsuRow)
             Return rowM_NkyShainRyoritsuRow
         End Function
@@ -256,6 +264,7 @@ Partial Public Class NkyShainRyoritsuData
             Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnChohyo = MyBase.Columns("Chohyo")
         End Sub
 
         Private Sub InitClass()
@@ -293,6 +302,8 @@ Partial Public Class NkyShainRyoritsuData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnChohyo = New Global.System.Data.DataColumn("Chohyo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChohyo)
         End Sub
 
         Public Function NewM_NkyShainRyoritsuRow() As M_NkyShainRyoritsuRow
@@ -657,6 +668,24 @@ Partial Public Class NkyShainRyoritsuData
             End Set
         End Property
 
+        Public Property NChohyo() As Object
+            Get
+                Return Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = value
+            End Set
+        End Property
+
+        Public Property Chohyo() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyShainRyoritsu.JimushoIDColumn)
         End Function
@@ -791,6 +820,14 @@ Partial Public Class NkyShainRyoritsuData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsChohyoNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.ChohyoColumn)
+        End Function
+
+        Public Sub SetChohyoNull()
+            Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -204,7 +204,7 @@ Partial Public Class NkyShoyoGensenKouranData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShoyoGensenKouranRow(ByVal pJimushoID As String, ByVal pGyoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pGensenZeiRitsu As Decimal, ByVal pShahoKojoFuyo0 As Integer, ByVal pShahoKojoFuyo1 As Integer, ByVal pShahoKojoFuyo2 As Integer, ByVal pShahoKojoFuyo3 As Integer, ByVal pShahoKojoFuyo4 As Integer, ByVal pShahoKojoFuyo5 As Integer, ByVal pShahoKojoFuyo6 As Integer, ByVal pShahoKojoFuyo7 As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShoyoGensenKouranRow
+        Public Overloads Function AddM_NkyShoyoGensenKouranRow(ByVal pJimushoID As String, ByVal pGyoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pGensenZeiRitsu As Decimal, ByVal pShahoKojoFuyo0 As String, ByVal pShahoKojoFuyo1 As String, ByVal pShahoKojoFuyo2 As String, ByVal pShahoKojoFuyo3 As String, ByVal pShahoKojoFuyo4 As String, ByVal pShahoKojoFuyo5 As String, ByVal pShahoKojoFuyo6 As String, ByVal pShahoKojoFuyo7 As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShoyoGensenKouranRow
             Dim rowM_NkyShoyoGensenKouranRow As M_NkyShoyoGensenKouranRow = CType(Me.NewRow(), M_NkyShoyoGensenKouranRow)
             rowM_NkyShoyoGensenKouranRow.ItemArray = New Object() {pJimushoID, pGyoID, pStartYmd, pEndYmd, pGensenZeiRitsu, pShahoKojoFuyo0, pShahoKojoFuyo1, pShahoKojoFuyo2, pShahoKojoFuyo3, pShahoKojoFuyo4, pShahoKojoFuyo5, pShahoKojoFuyo6, pShahoKojoFuyo7, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyShoyoGensenKouranRow)
@@ -251,21 +251,21 @@ Partial Public Class NkyShoyoGensenKouranData
             MyBase.Columns.Add(Me.columnEndYmd)
             Me.columnGensenZeiRitsu = New Global.System.Data.DataColumn("GensenZeiRitsu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGensenZeiRitsu)
-            Me.columnShahoKojoFuyo0 = New Global.System.Data.DataColumn("ShahoKojoFuyo0", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo0 = New Global.System.Data.DataColumn("ShahoKojoFuyo0", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo0)
-            Me.columnShahoKojoFuyo1 = New Global.System.Data.DataColumn("ShahoKojoFuyo1", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo1 = New Global.System.Data.DataColumn("ShahoKojoFuyo1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo1)
-            Me.columnShahoKojoFuyo2 = New Global.System.Data.DataColumn("ShahoKojoFuyo2", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo2 = New Global.System.Data.DataColumn("ShahoKojoFuyo2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo2)
-            Me.columnShahoKojoFuyo3 = New Global.System.Data.DataColumn("ShahoKojoFuyo3", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo3 = New Global.System.Data.DataColumn("ShahoKojoFuyo3", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo3)
-            Me.columnShahoKojoFuyo4 = New Global.System.Data.DataColumn("ShahoKojoFuyo4", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo4 = New Global.System.Data.DataColumn("ShahoKojoFuyo4", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo4)
-            Me.columnShahoKojoFuyo5 = New Global.System.Data.DataColumn("ShahoKojoFuyo5", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo5 = New Global.System.Data.DataColumn("ShahoKojoFuyo5", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo5)
-            Me.columnShahoKojoFuyo6 = New Global.System.Data.DataColumn("ShahoKojoFuyo6", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo6 = New Global.System.Data.DataColumn("ShahoKojoFuyo6", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo6)
-            Me.columnShahoKojoFuyo7 = New Global.System.Data.DataColumn("ShahoKojoFuyo7", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnShahoKojoFuyo7 = New Global.System.Data.DataColumn("ShahoKojoFuyo7", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShahoKojoFuyo7)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -422,11 +422,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo0() As Integer
+        Public Property ShahoKojoFuyo0() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column) = value
             End Set
         End Property
@@ -440,11 +440,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo1() As Integer
+        Public Property ShahoKojoFuyo1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column) = value
             End Set
         End Property
@@ -458,11 +458,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo2() As Integer
+        Public Property ShahoKojoFuyo2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column) = value
             End Set
         End Property
@@ -476,11 +476,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo3() As Integer
+        Public Property ShahoKojoFuyo3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column) = value
             End Set
         End Property
@@ -494,11 +494,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo4() As Integer
+        Public Property ShahoKojoFuyo4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column) = value
             End Set
         End Property
@@ -512,11 +512,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo5() As Integer
+        Public Property ShahoKojoFuyo5() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column) = value
             End Set
         End Property
@@ -530,11 +530,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo6() As Integer
+        Public Property ShahoKojoFuyo6() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column) = value
             End Set
         End Property
@@ -548,11 +548,11 @@ Partial Public Class NkyShoyoGensenKouranData
             End Set
         End Property
 
-        Public Property ShahoKojoFuyo7() As Integer
+        Public Property ShahoKojoFuyo7() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column) = value
             End Set
         End Property
