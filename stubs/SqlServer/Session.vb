@@ -488,9 +488,19 @@ Public Class Session
                 StoreModule(f.Name.BaseIdentifier.Value, kind, s, Not TypeOf s Is CreateFunctionStatement)
                 Dim sel = TryCast(f.ReturnType, SelectFunctionReturnType)
                 If sel IsNot Nothing Then
-                    Dim t = NewTranslator()
-                    t.Translate(sel.SelectStatement)
-                    _catalog.Register(_pg, t.Aliases.Values)
+                    ' the result column names in the case the function gives them
+                    Dim pf As New Frame()
+                    For Each p In f.Parameters
+                        pf.Vars(p.VariableName.Value) = New SqlVar()
+                    Next
+                    _frames.Push(pf)
+                    Try
+                        Dim t = NewTranslator()
+                        t.Translate(sel.SelectStatement)
+                        _catalog.Register(_pg, t.Aliases.Values)
+                    Finally
+                        _frames.Pop()
+                    End Try
                 End If
                 Done(0, 0, False)
             Case TypeOf s Is CreateTypeTableStatement
