@@ -9,6 +9,9 @@ Imports Jalnorex.Ixvorio.Nky.Data
 Public Class NkyShainInfoInputBusinessLogicGW
     Inherits ServiceGatewayBase
 
+    ''' <summary>actionKbn of GetData that reads the employee headers (code, status, KanriID) of the client.</summary>
+    Public Const KIND_SHAININFO_INPUT As Integer = 5
+
 
     ''' <summary>
     ''' kanriID defaults to 0 and is always sent. An omitted ID therefore reaches the server as
