@@ -17,6 +17,9 @@ Public Class NkyGensenOutputCustomInfo
         ''' </summary>
         BukaShainCodeJun    '' 敔RER’ˆ
         ShainCodeJun        '' ’ˆ
+        ShozokuKbn = BukaShainCodeJun
+        ShainCodeJyunjyo = ShainCodeJun
+        KanaKijun
     End Enum
     ''' <summary>
     ''' ͈͎w
@@ -30,6 +33,10 @@ Public Class NkyGensenOutputCustomInfo
         ALL
         Range       '' ͈͎w
         Individual  '' ʎw
+        Syozoku = Range
+        Sentaku = Individual
+        SyuruiShitei = ALL
+        KanriIdShitei = Individual
     End Enum
     ''' <summary>
     ''' ˆ珇敾
