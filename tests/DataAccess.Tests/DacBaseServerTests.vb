@@ -81,48 +81,6 @@ Public Class DacBaseServerTests
     End Sub
 
     <Fact>
-    Public Sub GeneratedInsertUpdateAndDeleteWorkWithTheParametersTheyName()
-        Dim ds As DataSet = NewBukaDataSet()
-        AddBuka(ds, 5, "総務")
-        Dim params As New DacBase.ParameterCollection
-        For Each name As String In dac.GetColumnInfos(ds, False, "M_NkyBuka")
-            If name <> "@LastUpdateTime" Then
-                params.Add(name, ds.Tables(0).Rows(0)(name.Substring(1)))
-            End If
-        Next
-        Assert.Equal(1, dac.ExecInsert(con, trans, dac.GetInsertSQL(ds, "M_NkyBuka"), params, 0))
-
-        params("@BukaName").Value = "人事"
-        Dim updated As Integer = dac.ExecUpdate(con, trans, dac.GetUpdateSQL(ds, "M_NkyBuka") & "WHERE JimushoID = @JimushoID AND BukaID = @BukaID", params, 0)
-        Assert.Equal(1, updated)
-        Assert.Equal("人事", SelectBuka().Tables(0).Rows(0)("BukaName"))
-
-        Dim keys As New DacBase.ParameterCollection
-        keys.Add("@JimushoID", jimushoID)
-        Assert.Equal(1, dac.ExecDelete(con, trans, dac.GetDeleteSQL("M_NkyBuka", keys), keys, 0))
-        Assert.Equal(0, CInt(dac.ExecScalar(con, trans, "SELECT COUNT(*) FROM M_NkyBuka WHERE JimushoID = @JimushoID", keys, 0)))
-    End Sub
-
-    <Fact>
-    Public Sub TableValuedParametersInsertAndUpdateInOneBatch()
-        Dim ds As DataSet = NewBukaDataSet()
-        AddBuka(ds, 1, "総務")
-        AddBuka(ds, 2, "営業")
-        Dim params As New DacBase.ParameterCollection
-        params.Add("@NkyBuka", ds.Tables(0), True, 0)
-        params.Add("@LastUpdateUserID", "batch")
-        dac.ExecInsert(con, trans, dac.GetInsertSqlForUserTableType(ds.Tables(0), "@NkyBuka", True), params, 0)
-
-        ds.Tables(0).Rows(1)("BukaName") = "営業部"
-        dac.ExecUpdate(con, trans, dac.GetUpdateSQLForUserTableType(ds.Tables(0), "@NkyBuka", True), params)
-
-        Dim rows As DataRowCollection = SelectBuka().Tables(0).Rows
-        Assert.Equal(2, rows.Count)
-        Assert.Equal("営業部", rows(1)("BukaName"))
-        Assert.Equal("batch", rows(0)("LastUpdateUserID"))
-    End Sub
-
-    <Fact>
     Public Sub BatchSelectNamesEachResultTableByItsDatasetID()
         Dim ds As DataSet = NewBukaDataSet()
         AddBuka(ds, 1, "総務")

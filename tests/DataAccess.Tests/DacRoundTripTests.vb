@@ -1,0 +1,105 @@
+Imports Jalnorex.Ixvorio.Nky.Data
+Imports Jalnorex.Ixvorio.Nky.DataAccess
+
+''' <summary>
+''' DACs of 008 writing and reading Pap05DB on the SQL Server stand-in, one test per kind of
+''' statement that DacBase runs for them.
+''' </summary>
+<Collection("Pap05DB")>
+Public Class DacRoundTripTests
+    Implements IDisposable
+
+    Private ReadOnly con As SqlConnection
+    Private ReadOnly trans As SqlTransaction
+    Private ReadOnly jimushoID As String = "D" & Guid.NewGuid().ToString("N").Substring(0, 9)
+
+    Public Sub New()
+        con = Connection.Create("Pap05DB")
+        con.Open()
+        trans = con.BeginTransaction()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        trans.Rollback()
+        con.Dispose()
+    End Sub
+
+    Private Function NewMeisai(ByVal ds As NkyKyuyoMeisaiData, ByVal kanriID As Integer) As DataRow
+        Dim row As DataRow = ds.T_NkyKyuyoMeisai.NewRow()
+        row("JimushoID") = jimushoID
+        row("NaibuID") = 1
+        row("Tsuki") = 4
+        row("Kai") = 1
+        row("KanriID") = kanriID
+        row("TotalShikyu") = 250000D
+        ds.T_NkyKyuyoMeisai.Rows.Add(row)
+        Return row
+    End Function
+
+    <Fact>
+    Public Sub PayDetailGoesInAndOutThroughTheGeneratedStatements()
+        Dim dac As New NkyKyuyoMeisaiDac
+        Dim ds As New NkyKyuyoMeisaiData
+        NewMeisai(ds, 10)
+        NewMeisai(ds, 11)
+
+        Assert.Equal(2, dac.InsertInfo(ds, con, trans, 0, "clerk"))
+        Dim read As NkyKyuyoMeisaiData = CType(dac.SelectInfo(jimushoID, 1, con, trans), NkyKyuyoMeisaiData)
+        Assert.Equal(2, read.T_NkyKyuyoMeisai.Rows.Count)
+        Assert.Equal("clerk", read.T_NkyKyuyoMeisai.Rows(0)("LastUpdateUserID"))
+        Assert.Equal(250000D, CDec(read.T_NkyKyuyoMeisai.Rows(0)("TotalShikyu")))
+
+        read.T_NkyKyuyoMeisai.Rows(0)("TotalShikyu") = 260000D
+        read.T_NkyKyuyoMeisai.Rows.RemoveAt(1)
+        Assert.Equal(1, dac.UpdateInfo(read, con, trans, 0, "editor"))
+        Dim again As DataTable = CType(dac.SelectInfo(jimushoID, 1, con, trans), NkyKyuyoMeisaiData).T_NkyKyuyoMeisai
+        Assert.Equal({260000D, 250000D}, again.Rows.Cast(Of DataRow).OrderBy(Function(r) CInt(r("KanriID"))).Select(Function(r) CDec(r("TotalShikyu"))))
+
+        Assert.Equal(2, dac.GetCountInfo(jimushoID, 1, 4, con, trans))
+        Assert.Equal(2, dac.DeleteInfo(jimushoID, 1, con, trans))
+        Assert.Equal(0, dac.GetKyuyoMeisaiCountByNaibuID(jimushoID, 1, con, trans))
+    End Sub
+
+    <Fact>
+    Public Sub PayDetailDataSetInsertWritesTheRowsOfTheTable()
+        Dim dac As New NkyKyuyoMeisaiDac
+        Dim ds As New NkyKyuyoMeisaiData
+        NewMeisai(ds, 20)
+
+        Assert.Equal(1, dac.InsertInfo2(ds, con, trans, 0, "clerk"))
+        Assert.Equal(1, dac.GetCountInfo(jimushoID, 1, 4, con, trans))
+    End Sub
+
+    <Fact>
+    Public Sub BonusDetailInputIsSavedAsOneBatchFromTableValuedParameters()
+        Dim ctx As New NkyUserContextData
+        ctx.JimushoID = jimushoID
+        ctx.Komonsaki.NaibuID = 1
+        ctx.User.UserID = "input"
+        Dim result As New NkyShoyoMeisaiInputResultData
+        Dim row As DataRow = result.NkyShoyoMeisaiData.T_NkyShoyoMeisai.NewRow()
+        row("JimushoID") = jimushoID
+        row("NaibuID") = 1
+        row("Tsuki") = 7
+        row("Kai") = 1
+        row("KanriID") = 30
+        row("TotalShikyu") = 500000D
+        result.NkyShoyoMeisaiData.T_NkyShoyoMeisai.Rows.Add(row)
+        Dim dac As New NkyShoyoMeisaiInputResultDac
+        Try
+            dac.InsertData(ctx, result)
+
+            Dim read As DataTable = CType(New NkyShoyoMeisaiDac().SelectInfo(jimushoID, 1), NkyShoyoMeisaiData).T_NkyShoyoMeisai
+            Assert.Equal(30, CInt(Assert.Single(read.Rows.Cast(Of DataRow)())("KanriID")))
+            Assert.Equal("input", read.Rows(0)("LastUpdateUserID"))
+
+            row("TotalShikyu") = 510000D
+            dac.UpdateData(ctx, result)
+            read = CType(New NkyShoyoMeisaiDac().SelectInfo(jimushoID, 1), NkyShoyoMeisaiData).T_NkyShoyoMeisai
+            Assert.Equal(510000D, CDec(read.Rows(0)("TotalShikyu")))
+        Finally
+            Call New NkyShoyoMeisaiDac().DeleteInfo(jimushoID, 1)
+        End Try
+    End Sub
+
+End Class
