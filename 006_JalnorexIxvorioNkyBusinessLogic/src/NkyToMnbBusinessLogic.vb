@@ -72,22 +72,22 @@ Public Class NkyToMnbBusinessLogic
                 ' becomes 'O''Neil'. With no code given, an empty string is passed on as is.
                 shainCodes = String.Format("'{0}'", shainCode.Replace("'", "''"))
             End If
-            Dim shain As NkyShainInfoData = New NkyShainInfoDac().SelectInfo2(userContext.JimushoID, _
+            Dim shain As NkyShainInfoData = DirectCast(New NkyShainInfoDac().SelectInfo2(userContext.JimushoID, _
                                                                               naibuID, _
                                                                               shainCodes, _
-                                                                              Nothing, Nothing, 0)
-            haigusha = New NkyShainHaigushaDac().SelectInfo(userContext.JimushoID, _
+                                                                              Nothing, Nothing, 0), NkyShainInfoData)
+            haigusha = DirectCast(New NkyShainHaigushaDac().SelectInfo(userContext.JimushoID, _
                                                             naibuID, _
-                                                            Nothing, Nothing, 0)
-            fuyosha = New NkyShainFuyoshaDac().SelectInfo(userContext.JimushoID, _
+                                                            Nothing, Nothing, 0), NkyShainHaigushaData)
+            fuyosha = DirectCast(New NkyShainFuyoshaDac().SelectInfo(userContext.JimushoID, _
                                                           naibuID, _
-                                                          Nothing, Nothing, 0)
-            bukaBiko = New NkyBukaDac().SelectInfo(userContext.JimushoID, _
+                                                          Nothing, Nothing, 0), NkyShainFuyoshaData)
+            bukaBiko = DirectCast(New NkyBukaDac().SelectInfo(userContext.JimushoID, _
                                                    naibuID, _
-                                                   Nothing, Nothing, 0)
-            jigyosho = New NkyJigyoshoDac().SelectInfo(userContext.JimushoID, _
+                                                   Nothing, Nothing, 0), NkyBukaData)
+            jigyosho = DirectCast(New NkyJigyoshoDac().SelectInfo(userContext.JimushoID, _
                                                        naibuID, _
-                                                       Nothing, Nothing, 0)
+                                                       Nothing, Nothing, 0), NkyJigyoshoData)
 
             ' One output row per employee row. Spouse, dependent, department and office data
             ' are matched to it in memory after the five queries.
