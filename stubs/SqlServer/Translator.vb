@@ -115,7 +115,7 @@ Public Class Translator
             TypeOf n Is IIfCall OrElse TypeOf n Is NamedTableReference OrElse TypeOf n Is SchemaObjectFunctionTableReference OrElse
             TypeOf n Is VariableTableReference OrElse TypeOf n Is UpdateSpecification OrElse TypeOf n Is DeleteSpecification OrElse
             TypeOf n Is InsertSpecification OrElse TypeOf n Is WithCtesAndXmlNamespaces OrElse TypeOf n Is SelectSetVariable OrElse
-            TypeOf n Is ParameterlessCall OrElse TypeOf n Is CoalesceExpression OrElse
+            TypeOf n Is ParameterlessCall OrElse TypeOf n Is CoalesceExpression OrElse TypeOf n Is ExpressionWithSortOrder OrElse
             (TypeOf n Is ColumnReferenceExpression AndAlso DirectCast(n, ColumnReferenceExpression).MultiPartIdentifier IsNot Nothing AndAlso
              DirectCast(n, ColumnReferenceExpression).MultiPartIdentifier.Count = 1)
     End Function
@@ -260,7 +260,7 @@ Public Class Translator
         End If
         If TypeOf f Is ParameterlessCall Then
             Dim c = DirectCast(f, ParameterlessCall)
-            If c.ParameterlessCallType = ParameterlessCallType.CurrentTimestamp Then Return "clock_timestamp()::timestamp(3)"
+            If c.ParameterlessCallType = ParameterlessCallType.CurrentTimestamp Then Return "statement_timestamp()::timestamp(3)"
             If c.ParameterlessCallType = ParameterlessCallType.CurrentUser OrElse c.ParameterlessCallType = ParameterlessCallType.SessionUser OrElse
                c.ParameterlessCallType = ParameterlessCallType.SystemUser OrElse c.ParameterlessCallType = ParameterlessCallType.User Then Return "'dbo'"
             Return EmitFragment(f)
@@ -291,6 +291,11 @@ Public Class Translator
                 Return QuoteIdent(_qualifyWith) & "." & QuoteIdent(name)
             End If
             Return EmitFragment(f)
+        End If
+        If TypeOf f Is ExpressionWithSortOrder Then
+            ' SQL Server sorts NULL as the lowest value
+            Dim o = DirectCast(f, ExpressionWithSortOrder)
+            Return EmitFragment(o.Expression) & If(o.SortOrder = SortOrder.Descending, " DESC NULLS LAST", " ASC NULLS FIRST")
         End If
         If TypeOf f Is SelectSetVariable Then Return EmitFragment(DirectCast(f, SelectSetVariable).Expression)
         If TypeOf f Is UnqualifiedJoin Then
@@ -326,7 +331,7 @@ Public Class Translator
     Private Function RewriteFunction(fc As FunctionCall) As String
         Dim a = fc.Parameters
         Select Case fc.FunctionName.Value.ToUpperInvariant()
-            Case "GETDATE", "SYSDATETIME", "GETUTCDATE", "SYSUTCDATETIME" : Return "clock_timestamp()::timestamp(3)"
+            Case "GETDATE", "SYSDATETIME", "GETUTCDATE", "SYSUTCDATETIME" : Return "statement_timestamp()::timestamp(3)"
             Case "ISNULL" : Return "ss_isnull(" & Arg(a, 0) & ", " & Arg(a, 1) & ")"
             Case "LEN" : Return "ss_len(" & Arg(a, 0) & ")"
             Case "DATALENGTH" : Return "ss_datalength(ss_str(" & Arg(a, 0) & "))"

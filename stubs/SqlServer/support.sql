@@ -41,7 +41,7 @@ $$ SELECT timestamp '1900-01-01' + ($1 * interval '1 day') $$;
 CREATE OR REPLACE FUNCTION ss_dt(text) RETURNS timestamp LANGUAGE sql IMMUTABLE AS
 $$ SELECT CASE WHEN $1 IS NULL THEN NULL WHEN btrim($1) = '' THEN timestamp '1900-01-01'
   WHEN btrim($1) ~ '^\d{6}$' THEN to_timestamp(btrim($1) || '01', 'YYYYMMDD')::timestamp
-  ELSE btrim($1)::timestamp END $$;
+  ELSE timestamp_in(textout(btrim($1)), 0, -1) END $$;
 CREATE OR REPLACE FUNCTION ss_unit(text) RETURNS text LANGUAGE sql IMMUTABLE AS
 $$ SELECT CASE lower($1) WHEN 'yy' THEN 'year' WHEN 'yyyy' THEN 'year' WHEN 'year' THEN 'year'
   WHEN 'qq' THEN 'quarter' WHEN 'q' THEN 'quarter' WHEN 'quarter' THEN 'quarter'
@@ -104,7 +104,7 @@ $$ SELECT to_char($1, replace(replace(replace(replace(replace(replace(replace($2
 CREATE OR REPLACE FUNCTION ss_format(numeric, text) RETURNS text LANGUAGE sql IMMUTABLE AS
 $$ SELECT CASE WHEN $2 ~ '^[0#]+$' THEN lpad($1::text, length($2), '0') ELSE $1::text END $$;
 
-CREATE OR REPLACE FUNCTION ss_toint(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT btrim($1)::integer $$;
+CREATE OR REPLACE FUNCTION ss_toint(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT int4in(textout(btrim($1))) $$;
 CREATE OR REPLACE FUNCTION ss_toint(numeric) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT trunc($1)::integer $$;
 CREATE OR REPLACE FUNCTION ss_toint(double precision) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT trunc($1)::integer $$;
 CREATE OR REPLACE FUNCTION ss_toint(boolean) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT $1::integer $$;
@@ -203,3 +203,23 @@ DO $$ BEGIN
   END IF;
 END $$;
 CREATE OR REPLACE FUNCTION ss_isnull(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, ss_dt($2)) $$;
+-- INSERT/UPDATE of text into number, date and bit columns (INSERT … SELECT of parameters), as SQL Server converts
+CREATE OR REPLACE FUNCTION ss_tobool(text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT boolin(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_tonum(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT numeric_in(textout(btrim($1)), 0, -1) $$;
+CREATE OR REPLACE FUNCTION ss_tobigint(text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT int8in(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_tosmallint(text) RETURNS smallint LANGUAGE sql IMMUTABLE AS $$ SELECT int2in(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_tofloat(text) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$ SELECT float8in(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_todate(text) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1)::date $$;
+DO $$
+DECLARE
+  src text; t record;
+BEGIN
+  FOREACH src IN ARRAY ARRAY['text', 'varchar'] LOOP
+    FOR t IN SELECT * FROM (VALUES ('integer', 'ss_toint'), ('smallint', 'ss_tosmallint'), ('bigint', 'ss_tobigint'), ('numeric', 'ss_tonum'),
+                                   ('double precision', 'ss_tofloat'), ('timestamp', 'ss_dt'), ('date', 'ss_todate'), ('boolean', 'ss_tobool')) v(target, fn) LOOP
+      IF NOT EXISTS (SELECT 1 FROM pg_cast WHERE castsource = src::regtype AND casttarget = t.target::regtype) THEN
+        EXECUTE format('CREATE CAST (%s AS %s) WITH FUNCTION %s(text) AS ASSIGNMENT', src, t.target, t.fn);
+      END IF;
+    END LOOP;
+  END LOOP;
+END $$;
