@@ -26,9 +26,9 @@ CREATE TABLE [dbo].[M_CmmJimushoInfo] (
     [KanryoHyojiKbn] int NULL,
     [ExportFolderPath] nvarchar(1000) NULL,
     [RiyoshaID] varchar(50) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_CmmJimushoInfo] PRIMARY KEY ([JimushoID])
 )
 GO

@@ -4,8 +4,8 @@ CREATE TABLE [dbo].[M_CmmKomokuGuide] (
     [GuideNumber] int NULL,
     [KomokuGuideName] nvarchar(255) NULL,
     [GuideItem] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

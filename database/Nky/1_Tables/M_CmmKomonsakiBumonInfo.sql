@@ -5,8 +5,8 @@ CREATE TABLE [dbo].[M_CmmKomonsakiBumonInfo] (
     [BumonName] nvarchar(255) NULL,
     [BumonLevel] int NULL,
     [CommonhiBumon] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -15,8 +15,8 @@ CREATE TABLE [dbo].[M_CmmKomonsakiJigyoshoInfo] (
     [TodofukenZeiJimushoName] nvarchar(255) NULL,
     [ShikuchosonYakubaCode] varchar(50) NULL,
     [ShikuchosonYakubaname] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

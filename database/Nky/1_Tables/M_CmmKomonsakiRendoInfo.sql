@@ -2,8 +2,8 @@ CREATE TABLE [dbo].[M_CmmKomonsakiRendoInfo] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
     [NkyNenchoAutoRendoKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

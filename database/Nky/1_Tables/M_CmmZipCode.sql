@@ -6,8 +6,8 @@ CREATE TABLE [dbo].[M_CmmZipCode] (
     [Address] nvarchar(255) NULL,
     [FuriganaAddress] nvarchar(255) NULL,
     [Tel] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -11,9 +11,9 @@ CREATE TABLE [dbo].[M_NkyBankShiten] (
     [ShitenName] nvarchar(255) NULL,
     [ShitenNameFurigana] nvarchar(255) NULL,
     [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyBankShiten] PRIMARY KEY ([JimushoID], [NaibuID], [BankShitenID], [StartYmd])
 )
 GO

@@ -10,13 +10,13 @@ CREATE TABLE [dbo].[M_NkyCalender] (
     [ShoteiRoudouJikan] decimal(18, 4) NULL,
     [ShoteiRoudouJikanKbn] int NULL,
     [ShoteiKyujitsuNissu] int NULL,
+    [Month] nvarchar(255) NULL,
     [KisanDay] int NULL,
     [ShoteiRoudouDay] int NULL,
     [ShoteiRoudouTime] nvarchar(255) NULL,
     [ShoteiKyujitsuDay] int NULL,
-    [Month] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -4,16 +4,16 @@ CREATE TABLE [dbo].[M_NkyDataKoumoku] (
     [DataKoumokuID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [DataKoumokuKbn] varchar(10) NULL,
-    [DataSubKoumokuID] int NULL,
-    [DataKoumokuName] nvarchar(255) NULL,
     [DataKoumokuTable] nvarchar(255) NULL,
     [DataKoumokuColumn] nvarchar(255) NULL,
     [DataKoumokuUpdateFlg] bit NULL DEFAULT (0),
+    [DataKoumokuKbn] varchar(10) NULL,
+    [DataSubKoumokuID] int NULL,
+    [DataKoumokuName] nvarchar(255) NULL,
     [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyDataKoumoku] PRIMARY KEY ([JimushoID], [NaibuID], [DataKoumokuID], [StartYmd])
 )
 GO

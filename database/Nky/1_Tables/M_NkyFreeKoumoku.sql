@@ -7,9 +7,9 @@ CREATE TABLE [dbo].[M_NkyFreeKoumoku] (
     [FreeMidashiID] int NULL,
     [FreeKoumokuCode] int NULL,
     [FreeKoumokuName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyFreeKoumoku] PRIMARY KEY ([JimushoID], [NaibuID], [FreeKoumokuID], [StartYmd])
 )
 GO

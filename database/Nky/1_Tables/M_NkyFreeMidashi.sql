@@ -5,9 +5,9 @@ CREATE TABLE [dbo].[M_NkyFreeMidashi] (
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
     [FreeMidashiName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyFreeMidashi] PRIMARY KEY ([JimushoID], [NaibuID], [FreeMidashiID], [StartYmd])
 )
 GO

@@ -6,18 +6,18 @@ CREATE TABLE [dbo].[M_NkyFurikomiBank] (
     [EndYmd] varchar(8) NULL,
     [BankCode] varchar(50) NULL,
     [BankName] nvarchar(255) NULL,
-    [BankNameFurigana] nvarchar(255) NULL,
-    [ShitenCode] varchar(50) NULL,
     [ShitenName] nvarchar(255) NULL,
-    [ShitenNameFurigana] nvarchar(255) NULL,
     [KozaShubetsu] int NULL,
     [KozaCode] varchar(50) NULL,
     [KomonsakiName] nvarchar(255) NULL,
     [KomonsakiNameFurigana] nvarchar(255) NULL,
+    [BankNameFurigana] nvarchar(255) NULL,
+    [ShitenCode] varchar(50) NULL,
+    [ShitenNameFurigana] nvarchar(255) NULL,
     [FBCode] varchar(50) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyFurikomiBank] PRIMARY KEY ([JimushoID], [NaibuID], [FurikomiBankID], [StartYmd])
 )
 GO

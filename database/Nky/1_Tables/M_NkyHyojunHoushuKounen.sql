@@ -7,8 +7,8 @@ CREATE TABLE [dbo].[M_NkyHyojunHoushuKounen] (
     [HoushuJyogen] decimal(18, 4) NULL,
     [HyojunHoushu] decimal(18, 4) NULL,
     [ToukyuKyokaiKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -6,9 +6,9 @@ CREATE TABLE [dbo].[M_NkyKinshu] (
     [EndYmd] varchar(8) NULL,
     [Kinshu] decimal(18, 4) NULL,
     [KinshuUseFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKinshu] PRIMARY KEY ([JimushoID], [NaibuID], [KinshuID], [StartYmd])
 )
 GO

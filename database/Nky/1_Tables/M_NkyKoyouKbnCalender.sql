@@ -3,16 +3,16 @@ CREATE TABLE [dbo].[M_NkyKoyouKbnCalender] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
+    [ShoteiRoudouNissu] int NULL,
     [KoyouKbnID] int NULL,
     [Tsuki] int NULL,
     [KisanNissu] int NULL,
     [KisanNissuKbn] int NULL,
-    [ShoteiRoudouNissu] int NULL,
     [ShoteiRoudouJikan] decimal(18, 4) NULL,
     [ShoteiRoudouJikanKbn] int NULL,
     [ShoteiKyujitsuNissu] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

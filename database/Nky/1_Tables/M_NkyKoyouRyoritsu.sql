@@ -5,8 +5,8 @@ CREATE TABLE [dbo].[M_NkyKoyouRyoritsu] (
     [JigyoshoKbn] int NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -11,6 +11,7 @@ CREATE TABLE [dbo].[M_NkyKyuyoAmanoLayout] (
     [AmanoKoumokuID3] int NULL,
     [AmanoKoumokuID4] int NULL,
     [AmanoKoumokuID5] int NULL,
+    [NENDO] int NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

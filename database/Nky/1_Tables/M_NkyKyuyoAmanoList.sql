@@ -1,9 +1,12 @@
 CREATE TABLE [dbo].[M_NkyKyuyoAmanoList] (
     [JimushoID] varchar(10) NULL,
-    [AmanoFileColumn] nvarchar(255) NULL,
     [AmanoKoumokuID] int NULL,
+    [AmanoFileColumn] nvarchar(255) NULL,
+    [AmanoListName] nvarchar(255) NULL,
+    [AmanoKoumokuNumber] int NULL,
+    [NENDO] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

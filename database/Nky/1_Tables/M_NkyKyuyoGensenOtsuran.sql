@@ -6,9 +6,9 @@ CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuran] (
     [ShahoKojo] decimal(18, 4) NULL,
     [Ritsu] decimal(18, 6) NULL,
     [Kasan] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoGensenOtsuran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
 )
 GO

@@ -4,9 +4,9 @@ CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuranKojo] (
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
     [Kojo] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoGensenOtsuranKojo] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
 )
 GO

@@ -8,13 +8,13 @@ CREATE TABLE [dbo].[M_NkyKyuyoKeisanShiki] (
     [ParameterKoteichi] decimal(18, 4) NULL,
     [ParameterKoumokuKbn] varchar(10) NULL,
     [ParameterKoumokuID] int NULL,
-    [KoyouKbnID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
     [KeisanShikiID] int NULL,
+    [KoyouKbnID] int NULL,
     [KeisanShikiUseFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

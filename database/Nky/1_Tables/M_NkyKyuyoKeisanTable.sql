@@ -17,8 +17,8 @@ CREATE TABLE [dbo].[M_NkyKyuyoKeisanTable] (
     [KoumokuID] int NULL,
     [RankID] int NULL,
     [KeisanShikiID] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

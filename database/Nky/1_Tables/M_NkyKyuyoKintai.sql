@@ -5,18 +5,18 @@ CREATE TABLE [dbo].[M_NkyKyuyoKintai] (
     [KoumokuID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuName] nvarchar(255) NULL,
     [KoumokuUseFlg] bit NULL DEFAULT (0),
-    [HyojiJunjo] int NULL,
     [KintaiInputKbn] int NULL,
     [KagenKbn] varchar(10) NULL,
     [TitlePrintKbn] varchar(10) NULL,
     [KeisanShikiUseFlg] bit NULL DEFAULT (0),
     [KeisanLevel] int NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
+    [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoKintai] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

@@ -6,18 +6,18 @@ CREATE TABLE [dbo].[M_NkyKyuyoKojo] (
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
     [KoumokuName] nvarchar(255) NULL,
-    [KoumokuUseFlg] bit NULL DEFAULT (0),
-    [HyojiJunjo] int NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KoteiHendouKbn] int NULL,
+    [KoumokuUseFlg] bit NULL DEFAULT (0),
     [KoteigakuHendouKbn] varchar(10) NULL,
     [TitlePrintKbn] varchar(10) NULL,
     [KeisanShikiUseFlg] bit NULL DEFAULT (0),
     [KeisanLevel] int NULL,
     [KojoHasuShori] nvarchar(255) NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
+    [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoKojo] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

@@ -12,8 +12,8 @@ CREATE TABLE [dbo].[M_NkyKyuyoListLayout] (
     [NamePosisionKbn] int NULL,
     [DataPosisionKbn] int NULL,
     [AmiKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

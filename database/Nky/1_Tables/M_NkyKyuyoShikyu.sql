@@ -5,11 +5,11 @@ CREATE TABLE [dbo].[M_NkyKyuyoShikyu] (
     [KoumokuID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [KazeiKbn] varchar(10) NULL,
     [KoumokuName] nvarchar(255) NULL,
     [KoumokuUseFlg] bit NULL DEFAULT (0),
-    [HyojiJunjo] int NULL,
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KagenKbn] varchar(10) NULL,
+    [KazeiKbn] bit NULL DEFAULT (0),
     [KoteiHendouKbn] int NULL,
     [KoteigakuHendouKbn] varchar(10) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
@@ -22,10 +22,10 @@ CREATE TABLE [dbo].[M_NkyKyuyoShikyu] (
     [KeisanTableUseFlg] bit NULL DEFAULT (0),
     [KeisanLevel] int NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
+    [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoShikyu] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

@@ -5,8 +5,8 @@ CREATE TABLE [dbo].[M_NkyKyuyoShikyuDay] (
     [EndYmd] varchar(8) NULL,
     [KyuyoMonth] int NULL,
     [ShikyuDay] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

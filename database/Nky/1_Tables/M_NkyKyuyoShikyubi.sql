@@ -3,13 +3,14 @@ CREATE TABLE [dbo].[M_NkyKyuyoShikyubi] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [Shikyubi] datetime NULL,
+    [ShikyuKbnID] int NULL,
     [Tsuki] int NULL,
     [Kai] int NULL,
-    [ShikyuKbnID] int NULL,
+    [Shikyubi] datetime NULL,
     [InputFlg] bit NULL DEFAULT (0),
+    [NengetsuSe] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

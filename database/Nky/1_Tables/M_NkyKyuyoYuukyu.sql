@@ -5,15 +5,15 @@ CREATE TABLE [dbo].[M_NkyKyuyoYuukyu] (
     [KoumokuID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [KoumokuName] nvarchar(255) NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
+    [KoumokuName] nvarchar(255) NULL,
     [YuukyuInputKbn] int NULL,
     [KagenKbn] varchar(10) NULL,
     [TitlePrintKbn] varchar(10) NULL,
     [KoumokuUseFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyKyuyoYuukyu] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

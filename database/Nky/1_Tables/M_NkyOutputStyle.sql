@@ -8,8 +8,8 @@ CREATE TABLE [dbo].[M_NkyOutputStyle] (
     [OutputStyleName] nvarchar(255) NULL,
     [OutputStyleKbn] varchar(10) NULL,
     [OutputStyleValue] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

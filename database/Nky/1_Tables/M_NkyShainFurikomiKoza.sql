@@ -17,14 +17,14 @@ CREATE TABLE [dbo].[M_NkyShainFurikomiKoza] (
     [Furikomi] nvarchar(255) NULL,
     [KanriID] int NULL,
     [KyuyoShoyoKbn] varchar(10) NULL,
-    [BankNameFurigana] nvarchar(255) NULL,
     [BankNameKbn] int NULL,
+    [BankNameFurigana] nvarchar(255) NULL,
     [BankNameFuriganaKbn] int NULL,
     [ShitenCodeKbn] int NULL,
     [ShitenNameKbn] int NULL,
     [ShitenNameFuriganaKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

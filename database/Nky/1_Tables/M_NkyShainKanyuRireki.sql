@@ -4,14 +4,14 @@ CREATE TABLE [dbo].[M_NkyShainKanyuRireki] (
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [HihokenshaKbn] bit NULL DEFAULT (0),
-    [ShikakuShutokuKbn] varchar(10) NULL,
     [KanriID] int NULL,
     [HokenShubetsu] int NULL,
+    [ShikakuShutokuKbn] varchar(10) NULL,
     [RirekiUpdateKbn] varchar(10) NULL,
     [MeisaiComment] nvarchar(1000) NULL,
     [ListComment] nvarchar(1000) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

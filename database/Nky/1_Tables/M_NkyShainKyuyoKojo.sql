@@ -3,15 +3,15 @@ CREATE TABLE [dbo].[M_NkyShainKyuyoKojo] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
+    [Kojo] decimal(18, 4) NULL,
+    [KoumokuID] int NULL,
+    [KoumokuKbn] varchar(10) NULL,
     [KanriID] int NULL,
     [Tsuki] int NULL,
     [Kai] int NULL,
-    [KoumokuKbn] varchar(10) NULL,
-    [KoumokuID] int NULL,
-    [Kojo] decimal(18, 4) NULL,
     [KoumokuKeisanKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -3,15 +3,15 @@ CREATE TABLE [dbo].[M_NkyShainKyuyoTanka] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
+    [Tanka] decimal(18, 4) NULL,
     [KanriID] int NULL,
     [Tsuki] int NULL,
     [Kai] int NULL,
-    [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
-    [Tanka] decimal(18, 4) NULL,
+    [KoumokuKbn] varchar(10) NULL,
     [KoumokuKeisanKbn] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -3,19 +3,19 @@ CREATE TABLE [dbo].[M_NkyShainRyoritsu] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [Hokenryo] decimal(18, 4) NULL,
     [KanriID] int NULL,
     [HokenShubetsu] int NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
     [SanteiHokenryo] decimal(18, 4) NULL,
+    [Hokenryo] decimal(18, 4) NULL,
     [HokenryoKbn] bit NULL DEFAULT (0),
     [KaishaHokenryo] decimal(18, 4) NULL,
     [KaishaHokenryoKbn] bit NULL DEFAULT (0),
     [Comment] nvarchar(1000) NULL,
     [Chohyo] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -5,9 +5,9 @@ CREATE TABLE [dbo].[M_NkyShikyuKbn] (
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
     [ShikyuKbnName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShikyuKbn] PRIMARY KEY ([JimushoID], [NaibuID], [ShikyuKbnID], [StartYmd])
 )
 GO

@@ -6,9 +6,9 @@ CREATE TABLE [dbo].[M_NkyShiyouBank] (
     [EndYmd] varchar(8) NULL,
     [BankCode] varchar(50) NULL,
     [BankName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShiyouBank] PRIMARY KEY ([JimushoID], [NaibuID], [ShiyouBankID], [StartYmd])
 )
 GO

@@ -12,9 +12,9 @@ CREATE TABLE [dbo].[M_NkyShoyoGensenKouran] (
     [ShahoKojoFuyo5] nvarchar(255) NULL,
     [ShahoKojoFuyo6] nvarchar(255) NULL,
     [ShahoKojoFuyo7] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShoyoGensenKouran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
 )
 GO

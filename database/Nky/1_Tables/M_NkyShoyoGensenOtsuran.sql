@@ -5,9 +5,9 @@ CREATE TABLE [dbo].[M_NkyShoyoGensenOtsuran] (
     [EndYmd] varchar(8) NULL,
     [ShahoKojo] decimal(18, 4) NULL,
     [GensenZeiRitsu] decimal(18, 6) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShoyoGensenOtsuran] PRIMARY KEY ([JimushoID], [GyoID], [StartYmd])
 )
 GO

@@ -13,9 +13,9 @@ CREATE TABLE [dbo].[M_NkyShoyoKojo] (
     [KeisanShikiUseFlg] bit NULL DEFAULT (0),
     [KeisanLevel] int NULL,
     [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShoyoKojo] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

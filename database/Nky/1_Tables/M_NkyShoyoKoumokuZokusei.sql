@@ -7,8 +7,8 @@ CREATE TABLE [dbo].[M_NkyShoyoKoumokuZokusei] (
     [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuZokuseiName] nvarchar(255) NULL,
     [Comment] nvarchar(1000) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -9,9 +9,9 @@ CREATE TABLE [dbo].[M_NkyShoyoLayout] (
     [KoumokuID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuHyojiNameKbn] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShoyoLayout] PRIMARY KEY ([JimushoID], [NaibuID], [KoyouKbnID], [KoumokuLayoutID], [StartYmd])
 )
 GO

@@ -6,8 +6,8 @@ CREATE TABLE [dbo].[M_NkyShoyoShikyuDay] (
     [ShoyoKai] int NULL,
     [ShikyuDay] int NULL,
     [ShoyoName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

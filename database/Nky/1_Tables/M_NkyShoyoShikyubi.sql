@@ -9,8 +9,8 @@ CREATE TABLE [dbo].[M_NkyShoyoShikyubi] (
     [ShikyuKbnID] int NULL,
     [ShoyoName] nvarchar(255) NULL,
     [InputFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
-    [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL
+    [LastUpdateTime] datetime NULL DEFAULT (GETDATE())
 )
 GO

@@ -10,9 +10,9 @@ CREATE TABLE [dbo].[M_NkyShoyoSonota] (
     [KoumokuName] nvarchar(255) NULL,
     [KoumokuUseFlg] bit NULL DEFAULT (0),
     [HyojiJunjo] int NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyShoyoSonota] PRIMARY KEY ([JimushoID], [NaibuID], [KoumokuKbn], [KoumokuID], [StartYmd])
 )
 GO

@@ -9,9 +9,9 @@ CREATE TABLE [dbo].[M_NkyYakushoku] (
     [YakushokuCode] varchar(50) NULL,
     [ZangyouKeisanFlg] bit NULL DEFAULT (0),
     [FushurouKeisanFlg] bit NULL DEFAULT (0),
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_M_NkyYakushoku] PRIMARY KEY ([JimushoID], [NaibuID], [YakushokuID], [StartYmd])
 )
 GO

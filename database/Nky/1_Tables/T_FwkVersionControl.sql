@@ -1,7 +1,7 @@
 CREATE TABLE [dbo].[T_FwkVersionControl] (
     [JimushoID] varchar(10) NULL,
-    [SubSystemID] varchar(50) NULL,
     [Revision] nvarchar(255) NULL,
+    [SubSystemID] varchar(50) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
     [RowVersion] timestamp NOT NULL

@@ -3,9 +3,9 @@ CREATE TABLE [dbo].[T_NkyDataList] (
     [NaibuID] int NOT NULL,
     [DataListID] int NOT NULL,
     [DataListName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyDataList] PRIMARY KEY ([JimushoID], [NaibuID], [DataListID])
 )
 GO

@@ -7,9 +7,9 @@ CREATE TABLE [dbo].[T_NkyDataListMeisai] (
     [DataKoumokuID] int NULL,
     [DataSubKoumokuID] int NULL,
     [DataKoumokuName] nvarchar(255) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyDataListMeisai] PRIMARY KEY ([JimushoID], [NaibuID], [DataListID], [DataListMeisaiID])
 )
 GO

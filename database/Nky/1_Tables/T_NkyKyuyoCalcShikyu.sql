@@ -7,11 +7,11 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalcShikyu] (
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
     [KoumokuSetteichi] decimal(18, 4) NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuDisplayName] nvarchar(255) NULL,
-    [KoumokuLayoutID] int NULL,
     [KoyouKbnID] int NULL,
+    [KoumokuLayoutID] int NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuKeisanKbn] int NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
@@ -20,9 +20,9 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalcShikyu] (
     [HikazeiTaisho] decimal(18, 4) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
     [HoushuShukeiKbn] varchar(10) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyKyuyoCalcShikyu] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
 )
 GO

@@ -7,18 +7,18 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKintai] (
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
     [KoumokuSetteichi] decimal(18, 4) NULL,
-    [KoumokuDisplayName] nvarchar(255) NULL,
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
+    [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KintaiInputKbn] int NULL,
     [KagenKbn] varchar(10) NULL,
     [TitlePrintKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyKyuyoMeisaiKintai] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
 )
 GO

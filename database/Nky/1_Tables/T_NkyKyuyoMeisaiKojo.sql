@@ -7,18 +7,18 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKojo] (
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
     [KoumokuSetteichi] decimal(18, 4) NULL,
-    [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuLayoutID] int NULL,
     [KoyouKbnID] int NULL,
+    [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
+    [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuKeisanKbn] int NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [KojoHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyKyuyoMeisaiKojo] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
 )
 GO

@@ -13,9 +13,9 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiSonota] (
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
     [KoumokuZokuseiCode] varchar(50) NULL,
     [TitlePrintKbn] varchar(10) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyKyuyoMeisaiSonota] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
 )
 GO

@@ -18,9 +18,9 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiTanka] (
     [TankaHasuShoriKbn] varchar(10) NULL,
     [TitlePrintKbn] varchar(10) NULL,
     [Hikazei] decimal(18, 4) NULL,
+    [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
-    [RowVersion] timestamp NOT NULL,
     CONSTRAINT [PK_T_NkyKyuyoMeisaiTanka] PRIMARY KEY ([JimushoID], [NaibuID], [Tsuki], [Kai], [KanriID], [KoumokuKbn], [KoumokuID])
 )
 GO
