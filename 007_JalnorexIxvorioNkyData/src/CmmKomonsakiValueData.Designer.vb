@@ -49,6 +49,12 @@ Partial Public Class CmmKomonsakiValueData
 
         Private columnCorporateID As Global.System.Data.DataColumn
 
+        Private columnLastUpdateUserID As Global.System.Data.DataColumn
+
+        Private columnLastUpdateTime As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_CmmKomonsakiValue"
@@ -72,6 +78,24 @@ Partial Public Class CmmKomonsakiValueData
         Public ReadOnly Property CorporateIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCorporateID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateUserID
+            End Get
+        End Property
+
+        Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastUpdateTime
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
             End Get
         End Property
 
@@ -100,9 +124,9 @@ Partial Public Class CmmKomonsakiValueData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomonsakiValueRow(ByVal pJimushoID As String, ByVal pKomonsakiID As String, ByVal pCorporateID As String) As M_CmmKomonsakiValueRow
+        Public Overloads Function AddM_CmmKomonsakiValueRow(ByVal pJimushoID As String, ByVal pKomonsakiID As String, ByVal pCorporateID As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_CmmKomonsakiValueRow
             Dim rowM_CmmKomonsakiValueRow As M_CmmKomonsakiValueRow = CType(Me.NewRow(), M_CmmKomonsakiValueRow)
-            rowM_CmmKomonsakiValueRow.ItemArray = New Object() {pJimushoID, pKomonsakiID, pCorporateID}
+            rowM_CmmKomonsakiValueRow.ItemArray = New Object() {pJimushoID, pKomonsakiID, pCorporateID, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_CmmKomonsakiValueRow)
             Return rowM_CmmKomonsakiValueRow
         End Function
@@ -130,6 +154,9 @@ Partial Public Class CmmKomonsakiValueData
             Me.columnJimushoID = MyBase.Columns("JimushoID")
             Me.columnKomonsakiID = MyBase.Columns("KomonsakiID")
             Me.columnCorporateID = MyBase.Columns("CorporateID")
+            Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
+            Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -139,6 +166,12 @@ Partial Public Class CmmKomonsakiValueData
             MyBase.Columns.Add(Me.columnKomonsakiID)
             Me.columnCorporateID = New Global.System.Data.DataColumn("CorporateID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCorporateID)
+            Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateUserID)
+            Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_CmmKomonsakiValueRow() As M_CmmKomonsakiValueRow
@@ -243,6 +276,68 @@ Partial Public Class CmmKomonsakiValueData
             End Set
         End Property
 
+        Public Property NLastUpdateUserID() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateUserID() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = value
+            End Set
+        End Property
+
+        Public Property NLastUpdateTime() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property LastUpdateTime() As Date
+            Get
+                Try
+                    Return CType(Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn), Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiValue' にある列 'LastUpdateTime' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiValue' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_CmmKomonsakiValue.JimushoIDColumn)
         End Function
@@ -265,6 +360,30 @@ Partial Public Class CmmKomonsakiValueData
 
         Public Sub SetCorporateIDNull()
             Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateUserIDNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn)
+        End Function
+
+        Public Sub SetLastUpdateUserIDNull()
+            Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsLastUpdateTimeNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn)
+        End Function
+
+        Public Sub SetLastUpdateTimeNull()
+            Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -55,6 +55,8 @@ Partial Public Class CmmShikuchosonCodeData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnShikuchosonKbn As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_CmmShikuchosonCode"
@@ -99,6 +101,12 @@ Partial Public Class CmmShikuchosonCodeData
             End Get
         End Property
 
+        Public ReadOnly Property ShikuchosonKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnShikuchosonKbn
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -124,9 +132,9 @@ Partial Public Class CmmShikuchosonCodeData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmShikuchosonCodeRow(ByVal pTodofuken As String, ByVal pShikuchosonName As String, ByVal pShikuchosonCode As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_CmmShikuchosonCodeRow
+        Public Overloads Function AddM_CmmShikuchosonCodeRow(ByVal pTodofuken As String, ByVal pShikuchosonName As String, ByVal pShikuchosonCode As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pShikuchosonKbn As String) As M_CmmShikuchosonCodeRow
             Dim rowM_CmmShikuchosonCodeRow As M_CmmShikuchosonCodeRow = CType(Me.NewRow(), M_CmmShikuchosonCodeRow)
-            rowM_CmmShikuchosonCodeRow.ItemArray = New Object() {pTodofuken, pShikuchosonName, pShikuchosonCode, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            rowM_CmmShikuchosonCodeRow.ItemArray = New Object() {pTodofuken, pShikuchosonName, pShikuchosonCode, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pShikuchosonKbn}
             Me.Rows.Add(rowM_CmmShikuchosonCodeRow)
             Return rowM_CmmShikuchosonCodeRow
         End Function
@@ -148,6 +156,7 @@ Partial Public Class CmmShikuchosonCodeData
             Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnShikuchosonKbn = MyBase.Columns("ShikuchosonKbn")
         End Sub
 
         Private Sub InitClass()
@@ -163,6 +172,8 @@ Partial Public Class CmmShikuchosonCodeData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnShikuchosonKbn = New Global.System.Data.DataColumn("ShikuchosonKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnShikuchosonKbn)
         End Sub
 
         Public Function NewM_CmmShikuchosonCodeRow() As M_CmmShikuchosonCodeRow
@@ -329,6 +340,24 @@ Partial Public Class CmmShikuchosonCodeData
             End Set
         End Property
 
+        Public Property NShikuchosonKbn() As Object
+            Get
+                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = value
+            End Set
+        End Property
+
+        Public Property ShikuchosonKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = value
+            End Set
+        End Property
+
         Public Function IsTodofukenNull() As Boolean
             Return Me.IsNull(Me.tableM_CmmShikuchosonCode.TodofukenColumn)
         End Function
@@ -375,6 +404,14 @@ Partial Public Class CmmShikuchosonCodeData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsShikuchosonKbnNull() As Boolean
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn)
+        End Function
+
+        Public Sub SetShikuchosonKbnNull()
+            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -124,7 +124,7 @@ Partial Public Class NkyDataIkoESBKOZAData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddESBKOZARow(ByVal pBANKCODE As String, ByVal pCAMPANYNUM As Integer, ByVal pJimushoID As String, ByVal pKOZANUM As String, ByVal pNaibuID As Integer, ByVal pYOKINKBN As String) As ESBKOZARow
+        Public Overloads Function AddESBKOZARow(ByVal pBANKCODE As String, ByVal pCAMPANYNUM As String, ByVal pJimushoID As String, ByVal pKOZANUM As String, ByVal pNaibuID As Integer, ByVal pYOKINKBN As String) As ESBKOZARow
             Dim rowESBKOZARow As ESBKOZARow = CType(Me.NewRow(), ESBKOZARow)
             rowESBKOZARow.ItemArray = New Object() {pBANKCODE, pCAMPANYNUM, pJimushoID, pKOZANUM, pNaibuID, pYOKINKBN}
             Me.Rows.Add(rowESBKOZARow)
@@ -153,7 +153,7 @@ Partial Public Class NkyDataIkoESBKOZAData
         Private Sub InitClass()
             Me.columnBANKCODE = New Global.System.Data.DataColumn("BANKCODE", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnBANKCODE)
-            Me.columnCAMPANYNUM = New Global.System.Data.DataColumn("CAMPANYNUM", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnCAMPANYNUM = New Global.System.Data.DataColumn("CAMPANYNUM", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCAMPANYNUM)
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
@@ -240,11 +240,11 @@ Partial Public Class NkyDataIkoESBKOZAData
             End Set
         End Property
 
-        Public Property CAMPANYNUM() As Integer
+        Public Property CAMPANYNUM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESBKOZA.CAMPANYNUMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.CAMPANYNUMColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableESBKOZA.CAMPANYNUMColumn) = value
             End Set
         End Property

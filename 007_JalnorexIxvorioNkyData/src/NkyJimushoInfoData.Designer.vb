@@ -51,6 +51,8 @@ Partial Public Class NkyJimushoInfoData
 
         Private columnJimushoID As Global.System.Data.DataColumn
 
+        Private columnStartYmd As Global.System.Data.DataColumn
+
         Private columnEndYmd As Global.System.Data.DataColumn
 
         Private columnRowVersion As Global.System.Data.DataColumn
@@ -84,6 +86,12 @@ Partial Public Class NkyJimushoInfoData
         Public ReadOnly Property JimushoIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnJimushoID
+            End Get
+        End Property
+
+        Public ReadOnly Property StartYmdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStartYmd
             End Get
         End Property
 
@@ -124,9 +132,9 @@ Partial Public Class NkyJimushoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyJimushoInfoRow(ByVal pKaniYoshikiKbn As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte()) As M_NkyJimushoInfoRow
+        Public Overloads Function AddM_NkyJimushoInfoRow(ByVal pKaniYoshikiKbn As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte()) As M_NkyJimushoInfoRow
             Dim rowM_NkyJimushoInfoRow As M_NkyJimushoInfoRow = CType(Me.NewRow(), M_NkyJimushoInfoRow)
-            rowM_NkyJimushoInfoRow.ItemArray = New Object() {pKaniYoshikiKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pEndYmd, pRowVersion}
+            rowM_NkyJimushoInfoRow.ItemArray = New Object() {pKaniYoshikiKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pStartYmd, pEndYmd, pRowVersion}
             Me.Rows.Add(rowM_NkyJimushoInfoRow)
             Return rowM_NkyJimushoInfoRow
         End Function
@@ -146,6 +154,7 @@ Partial Public Class NkyJimushoInfoData
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnJimushoID = MyBase.Columns("JimushoID")
+            Me.columnStartYmd = MyBase.Columns("StartYmd")
             Me.columnEndYmd = MyBase.Columns("EndYmd")
             Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
@@ -159,6 +168,8 @@ Partial Public Class NkyJimushoInfoData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
@@ -289,6 +300,24 @@ Partial Public Class NkyJimushoInfoData
             End Set
         End Property
 
+        Public Property NStartYmd() As Object
+            Get
+                Return Me(Me.tableM_NkyJimushoInfo.StartYmdColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = value
+            End Set
+        End Property
+
+        Public Property StartYmd() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.StartYmdColumn))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = value
+            End Set
+        End Property
+
         Public Property NEndYmd() As Object
             Get
                 Return Me(Me.tableM_NkyJimushoInfo.EndYmdColumn)
@@ -359,6 +388,14 @@ Partial Public Class NkyJimushoInfoData
 
         Public Sub SetJimushoIDNull()
             Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsStartYmdNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.StartYmdColumn)
+        End Function
+
+        Public Sub SetStartYmdNull()
+            Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean

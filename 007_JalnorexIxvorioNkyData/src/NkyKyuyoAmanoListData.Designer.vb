@@ -51,11 +51,15 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Private columnAmanoListName As Global.System.Data.DataColumn
 
+        Private columnAmanoKoumokuNumber As Global.System.Data.DataColumn
+
+        Private columnNENDO As Global.System.Data.DataColumn
+
+        Private columnRowVersion As Global.System.Data.DataColumn
+
         Private columnLastUpdateUserID As Global.System.Data.DataColumn
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
-
-        Private columnRowVersion As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New()
@@ -89,6 +93,24 @@ Partial Public Class NkyKyuyoAmanoListData
             End Get
         End Property
 
+        Public ReadOnly Property AmanoKoumokuNumberColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAmanoKoumokuNumber
+            End Get
+        End Property
+
+        Public ReadOnly Property NENDOColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNENDO
+            End Get
+        End Property
+
+        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRowVersion
+            End Get
+        End Property
+
         Public ReadOnly Property LastUpdateUserIDColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnLastUpdateUserID
@@ -98,12 +120,6 @@ Partial Public Class NkyKyuyoAmanoListData
         Public ReadOnly Property LastUpdateTimeColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnLastUpdateTime
-            End Get
-        End Property
-
-        Public ReadOnly Property RowVersionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRowVersion
             End Get
         End Property
 
@@ -132,9 +148,9 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyKyuyoAmanoListRow
+        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String, ByVal pAmanoKoumokuNumber As Integer, ByVal pNENDO As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoAmanoListRow
             Dim rowM_NkyKyuyoAmanoListRow As M_NkyKyuyoAmanoListRow = CType(Me.NewRow(), M_NkyKyuyoAmanoListRow)
-            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
+            rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName, pAmanoKoumokuNumber, pNENDO, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoAmanoListRow)
             Return rowM_NkyKyuyoAmanoListRow
         End Function
@@ -154,9 +170,11 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.columnAmanoKoumokuID = MyBase.Columns("AmanoKoumokuID")
             Me.columnAmanoFileColumn = MyBase.Columns("AmanoFileColumn")
             Me.columnAmanoListName = MyBase.Columns("AmanoListName")
+            Me.columnAmanoKoumokuNumber = MyBase.Columns("AmanoKoumokuNumber")
+            Me.columnNENDO = MyBase.Columns("NENDO")
+            Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
-            Me.columnRowVersion = MyBase.Columns("RowVersion")
         End Sub
 
         Private Sub InitClass()
@@ -168,12 +186,16 @@ Partial Public Class NkyKyuyoAmanoListData
             MyBase.Columns.Add(Me.columnAmanoFileColumn)
             Me.columnAmanoListName = New Global.System.Data.DataColumn("AmanoListName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoListName)
+            Me.columnAmanoKoumokuNumber = New Global.System.Data.DataColumn("AmanoKoumokuNumber", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAmanoKoumokuNumber)
+            Me.columnNENDO = New Global.System.Data.DataColumn("NENDO", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNENDO)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
             Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
-            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyKyuyoAmanoListRow() As M_NkyKyuyoAmanoListRow
@@ -296,6 +318,64 @@ Partial Public Class NkyKyuyoAmanoListData
             End Set
         End Property
 
+        Public Property NAmanoKoumokuNumber() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = value
+            End Set
+        End Property
+
+        Public Property AmanoKoumokuNumber() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = value
+            End Set
+        End Property
+
+        Public Property NNENDO() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = value
+            End Set
+        End Property
+
+        Public Property NENDO() As Integer
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn))
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = value
+            End Set
+        End Property
+
+        Public Property NRowVersion() As Object
+            Get
+                Return Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+            End Get
+            Set(ByVal value As Object)
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+            End Set
+        End Property
+
+        Public Property RowVersion() As Byte()
+            Get
+                Try
+                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn), Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'RowVersion' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set(ByVal value As Byte())
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+            End Set
+        End Property
+
         Public Property NLastUpdateUserID() As Object
             Get
                 Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
@@ -336,28 +416,6 @@ Partial Public Class NkyKyuyoAmanoListData
             End Set
         End Property
 
-        Public Property NRowVersion() As Object
-            Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
-            End Get
-            Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
-            End Set
-        End Property
-
-        Public Property RowVersion() As Byte()
-            Get
-                Try
-                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn), Byte())
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'RowVersion' の値は DBNull です。", e)
-                End Try
-            End Get
-            Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
-            End Set
-        End Property
-
         Public Function IsJimushoIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn)
         End Function
@@ -390,6 +448,30 @@ Partial Public Class NkyKyuyoAmanoListData
             Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = Global.System.Convert.DBNull
         End Sub
 
+        Public Function IsAmanoKoumokuNumberNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn)
+        End Function
+
+        Public Sub SetAmanoKoumokuNumberNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsNENDONull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.NENDOColumn)
+        End Function
+
+        Public Sub SetNENDONull()
+            Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = Global.System.Convert.DBNull
+        End Sub
+
+        Public Function IsRowVersionNull() As Boolean
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+        End Function
+
+        Public Sub SetRowVersionNull()
+            Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = Global.System.Convert.DBNull
+        End Sub
+
         Public Function IsLastUpdateUserIDNull() As Boolean
             Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
         End Function
@@ -404,14 +486,6 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Public Sub SetLastUpdateTimeNull()
             Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = Global.System.Convert.DBNull
-        End Sub
-
-        Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
-        End Function
-
-        Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = Global.System.Convert.DBNull
         End Sub
 
     End Class
