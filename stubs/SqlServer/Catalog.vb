@@ -22,8 +22,31 @@ Public Class Catalog
     ''' <summary>The catalog of a database (created with the stand-in's support objects on first use).</summary>
     Public Shared Function [Get](database As String) As Catalog
         Dim key = database.ToLowerInvariant()
-        Return _byDb.GetOrAdd(key, Function(k) Open(k))
+        Dim c As Catalog = Nothing
+        If _byDb.TryGetValue(key, c) Then Return c
+        SyncLock _byDb
+            If Not _byDb.TryGetValue(key, c) Then
+                c = Open(key)
+                _byDb(key) = c
+            End If
+        End SyncLock
+        Return c
     End Function
+
+    ''' <summary>DROP DATABASE: the PostgreSQL database goes, with the sessions still in it.</summary>
+    Public Shared Sub Drop(database As String, ifExists As Boolean)
+        Dim key = database.ToLowerInvariant()
+        SyncLock _byDb
+            Dim c As Catalog = Nothing
+            _byDb.TryRemove(key, c)
+            Using admin As New NpgsqlConnection(PgConnectionString & ";Database=postgres;Pooling=false")
+                admin.Open()
+                Using cmd As New NpgsqlCommand("DROP DATABASE " & If(ifExists, "IF EXISTS ", "") & Translator.QuoteIdent(key) & " WITH (FORCE)", admin)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End SyncLock
+    End Sub
 
     Private Shared Function Open(db As String) As Catalog
         Dim c As New Catalog(db)

@@ -476,6 +476,15 @@ Public Class Session
             Case TypeOf s Is CreateDatabaseStatement
                 Catalog.Get(DirectCast(s, CreateDatabaseStatement).DatabaseName.Value)
                 Done(0, 0, False)
+            Case TypeOf s Is DropDatabaseStatement
+                Dim d = DirectCast(s, DropDatabaseStatement)
+                For Each n In d.Databases
+                    If String.Equals(n.Value, _dbName, StringComparison.OrdinalIgnoreCase) Then
+                        Throw New SqlError(3702, "Cannot drop database """ & n.Value & """ because it is currently in use.")
+                    End If
+                    Catalog.Drop(n.Value, d.IsIfExists)
+                Next
+                Done(0, 0, False)
             Case TypeOf s Is ExecuteStatement
                 ExecExecute(DirectCast(s, ExecuteStatement))
             Case TypeOf s Is ProcedureStatementBody
