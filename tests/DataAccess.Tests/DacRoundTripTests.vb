@@ -102,4 +102,26 @@ Public Class DacRoundTripTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SocialInsuranceProcedureRunsByNameInTheCallersTransaction()
+        Dim ds As New NkyShahoSanteiData
+        Dim row As DataRow = ds.T_NkyShahoSantei.NewRow()
+        row("JimushoID") = jimushoID
+        row("NaibuID") = 1
+        row("KanriID") = 5
+        row("SanteiKaishiYm") = "202404"
+        row("TekiyoKaishiYm") = "202409"
+        row("KinsenShiharai1") = 300000D
+        row("GenbutsuShiharai1") = 5000D
+        row("LastUpdateUserID") = "clerk"
+        row("LastUpdateTime") = Date.Now
+        ds.T_NkyShahoSantei.Rows.Add(row)
+        Assert.Equal(1, New NkyShahoSanteiDac().InsertInfo(ds, con, trans))
+
+        Call New NkyShahoCalcDac().UpdateData(jimushoID, 1, con, trans, 0, "20240901", "9")
+
+        Dim read As DataTable = CType(New NkyShahoSanteiDac().SelectInfo(jimushoID, 1, con, trans), NkyShahoSanteiData).T_NkyShahoSantei
+        Assert.Equal(305000D, CDec(Assert.Single(read.Rows.Cast(Of DataRow)())("ShiharaiGakuKei1")))
+    End Sub
+
 End Class
