@@ -150,6 +150,8 @@ Public Class Session
         Try
             action()
             Return True
+        Catch ex As ReturnSignal
+            Return True
         Catch ex As Exception
             Dim e = ToSqlError(ex)
             _lastError = e
@@ -182,7 +184,6 @@ Public Class Session
             End Select
             Return New SqlError(n, pe.MessageText & If(n = 50000, " (" & pe.SqlState & ")", ""))
         End If
-        If TypeOf ex Is ReturnSignal Then Return New SqlError(0, "")
         Return New SqlError(50000, ex.GetType().Name & ": " & ex.Message)
     End Function
 

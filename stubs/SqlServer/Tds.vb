@@ -423,10 +423,6 @@ Public Class TdsTokenWriter
         _w.Write(oldValue)
     End Sub
 
-    Private Shared Function BVarCharBody(s As String) As Byte()
-        Return Encoding.Unicode.GetBytes(s)
-    End Function
-
     Public Sub EnvChangeString(type As Byte, newValue As String, oldValue As String)
         _w.Write(CByte(&HE3))
         Dim nb = Encoding.Unicode.GetBytes(newValue)
