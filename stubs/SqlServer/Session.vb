@@ -257,7 +257,10 @@ Public Class Session
         If v Is Nothing OrElse TypeOf v Is DBNull Then Return "NULL"
         Dim inv = Globalization.CultureInfo.InvariantCulture
         Select Case True
-            Case TypeOf v Is String : Return "'" & CStr(v).Replace(ChrW(0), "").Replace("'", "''") & "'"
+            Case TypeOf v Is String
+                ' an empty string is text, which SQL Server reads as 0 or 1900-01-01 for number and date columns
+                If CStr(v).Length = 0 Then Return "''::text"
+                Return "'" & CStr(v).Replace(ChrW(0), "").Replace("'", "''") & "'"
             Case TypeOf v Is Boolean : Return If(CBool(v), "'1'", "'0'")
             Case TypeOf v Is Integer, TypeOf v Is Long, TypeOf v Is Short, TypeOf v Is Byte
                 Return Convert.ToString(v, inv)

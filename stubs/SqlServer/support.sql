@@ -104,7 +104,7 @@ $$ SELECT to_char($1, replace(replace(replace(replace(replace(replace(replace($2
 CREATE OR REPLACE FUNCTION ss_format(numeric, text) RETURNS text LANGUAGE sql IMMUTABLE AS
 $$ SELECT CASE WHEN $2 ~ '^[0#]+$' THEN lpad($1::text, length($2), '0') ELSE $1::text END $$;
 
-CREATE OR REPLACE FUNCTION ss_toint(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT int4in(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_toint(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN btrim($1) = '' THEN 0 ELSE int4in(textout(btrim($1))) END $$;
 CREATE OR REPLACE FUNCTION ss_toint(numeric) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT trunc($1)::integer $$;
 CREATE OR REPLACE FUNCTION ss_toint(double precision) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT trunc($1)::integer $$;
 CREATE OR REPLACE FUNCTION ss_toint(boolean) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT $1::integer $$;
@@ -206,8 +206,8 @@ CREATE OR REPLACE FUNCTION ss_isnull(timestamp, integer) RETURNS timestamp LANGU
 -- INSERT/UPDATE of text into number, date and bit columns (INSERT … SELECT of parameters), as SQL Server converts
 CREATE OR REPLACE FUNCTION ss_tobool(text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT boolin(textout(btrim($1))) $$;
 CREATE OR REPLACE FUNCTION ss_tonum(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT numeric_in(textout(btrim($1)), 0, -1) $$;
-CREATE OR REPLACE FUNCTION ss_tobigint(text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT int8in(textout(btrim($1))) $$;
-CREATE OR REPLACE FUNCTION ss_tosmallint(text) RETURNS smallint LANGUAGE sql IMMUTABLE AS $$ SELECT int2in(textout(btrim($1))) $$;
+CREATE OR REPLACE FUNCTION ss_tobigint(text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN btrim($1) = '' THEN 0 ELSE int8in(textout(btrim($1))) END $$;
+CREATE OR REPLACE FUNCTION ss_tosmallint(text) RETURNS smallint LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN btrim($1) = '' THEN 0 ELSE int2in(textout(btrim($1))) END $$;
 CREATE OR REPLACE FUNCTION ss_tofloat(text) RETURNS double precision LANGUAGE sql IMMUTABLE AS $$ SELECT float8in(textout(btrim($1))) $$;
 CREATE OR REPLACE FUNCTION ss_todate(text) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT ss_dt($1)::date $$;
 DO $$
