@@ -1,0 +1,36 @@
+-- The rows of M_NkyShainFuyoNinzu that the statements saving a screen's data pass as the table-valued
+-- parameter @NkyShainFuyoNinzu (all columns but RowVersion).
+CREATE TYPE [dbo].[TT_NkyShainFuyoNinzu] AS TABLE (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [KanriID] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [EndYmd] varchar(8) NULL,
+    [Fuyosu] int NULL,
+    [FuyosuKbn] bit NULL,
+    [GensenFuyosu] int NULL,
+    [GensenFuyosuKbn] bit NULL,
+    [FuyoTotal] int NULL,
+    [FuyoTotalKbn] bit NULL,
+    [FuyoTokuteisu] int NULL,
+    [FuyoTokuteisuKbn] bit NULL,
+    [FuyoRojinsu] int NULL,
+    [FuyoRojinsuKbn] bit NULL,
+    [FuyoRoshinsu] int NULL,
+    [FuyoRoshinsuKbn] bit NULL,
+    [FuyoRoshingaisu] int NULL,
+    [FuyoRoshingaisuKbn] bit NULL,
+    [FuyoShogaiTotal] int NULL,
+    [FuyoShogaiTotalKbn] bit NULL,
+    [FuyoShogaiTokuSu] int NULL,
+    [FuyoShogaiTokuSuKbn] bit NULL,
+    [FuyoShogaiDotokuSu] int NULL,
+    [FuyoShogaiDotokuSuKbn] bit NULL,
+    [Nenshosu] int NULL,
+    [NenshosuKbn] bit NULL,
+    [KojoTaishogai] int NULL,
+    [KojoTaishogaiKbn] bit NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL
+)
+GO

@@ -1,0 +1,18 @@
+-- The rows of M_NkyShainKyuyoShikyu that the statements saving a screen's data pass as the table-valued
+-- parameter @NkyShainKyuyoShikyu (all columns but RowVersion).
+CREATE TYPE [dbo].[TT_NkyShainKyuyoShikyu] AS TABLE (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [EndYmd] varchar(8) NULL,
+    [Shikyu] decimal(18, 4) NULL,
+    [KoumokuID] int NULL,
+    [KoumokuKbn] varchar(10) NULL,
+    [KanriID] int NULL,
+    [Tsuki] int NULL,
+    [Kai] int NULL,
+    [KoumokuKeisanKbn] int NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL
+)
+GO

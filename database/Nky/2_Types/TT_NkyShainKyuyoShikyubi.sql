@@ -1,0 +1,18 @@
+-- The rows of M_NkyShainKyuyoShikyubi that the statements saving a screen's data pass as the table-valued
+-- parameter @NkyShainKyuyoShikyubi (all columns but RowVersion).
+CREATE TYPE [dbo].[TT_NkyShainKyuyoShikyubi] AS TABLE (
+    [JimushoID] varchar(10) NULL,
+    [NaibuID] int NULL,
+    [KanriID] int NULL,
+    [Tsuki] int NULL,
+    [Kai] int NULL,
+    [StartYmd] varchar(8) NULL,
+    [EndYmd] varchar(8) NULL,
+    [Shikyubi] datetime NULL,
+    [ShikyubiKbn] bit NULL,
+    [InputFlg] bit NULL,
+    [Genzeigaku] decimal(18, 4) NULL,
+    [LastUpdateUserID] varchar(80) NULL,
+    [LastUpdateTime] datetime NULL
+)
+GO
