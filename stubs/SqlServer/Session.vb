@@ -7,6 +7,8 @@ Public Class SqlVar
     Public Type As DataTypeReference
     Public Value As Object
     Public IsTable As Boolean
+    ''' <summary>For a table variable or parameter: its temp table.</summary>
+    Public TableName As String
 End Class
 
 Public Class RpcParam
@@ -105,7 +107,18 @@ Public Class Session
                              _frames.Pop()
                          End Try
                      End Sub)
+        DropFunctionTables()
         Out.Done(&HFD, If(ok, 0, 2), 0, 0)
+    End Sub
+
+    Private Sub DropFunctionTables()
+        For Each t In _functionTables
+            Try
+                Guarded(Sub() Pg("DROP TABLE IF EXISTS " & t))
+            Catch ex As PostgresException
+            End Try
+        Next
+        _functionTables.Clear()
     End Sub
 
     Public Sub ExecRpc(name As String, params As List(Of RpcParam))
@@ -128,6 +141,7 @@ Public Class Session
                              rc = ExecProc(name, params.Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value)).ToList())
                          End If
                      End Sub)
+        DropFunctionTables()
         Out.ReturnStatus(rc)
         Out.Done(&HFE, If(ok, 0, 2), 0, 0)
     End Sub
@@ -221,7 +235,7 @@ Public Class Session
         If t IsNot Nothing Then
             CreateTvpTable(name, t)
             f.TempTables.Add(name)
-            f.Vars(name) = New SqlVar With {.IsTable = True}
+            f.Vars(name) = New SqlVar With {.IsTable = True, .TableName = name}
         Else
             f.Vars(name) = New SqlVar With {.Value = value}
         End If
@@ -247,7 +261,7 @@ Public Class Session
         If _frames.Count = 0 OrElse Not _frames.Peek().Vars.TryGetValue(name, v) Then
             Throw New SqlError(137, "Must declare the scalar variable """ & name & """.", 15)
         End If
-        If v.IsTable Then Return Translator.QuoteIdent(name)
+        If v.IsTable Then Return Translator.QuoteIdent(v.TableName)
         Return Literal(v.Value)
     End Function
 
@@ -297,6 +311,43 @@ Public Class Session
             End Using
         End Using
         Return result
+    End Function
+
+    Private Shared _nextFunctionTable As Integer
+    ' inside a function: its statements send no DONE tokens
+    Private _silent As Integer
+    Private ReadOnly _functionTables As New List(Of String)
+
+    ''' <summary>Runs a multi-statement table-valued function into a temp table (dropped after the request).</summary>
+    Public Function RunTableFunction(fn As FunctionStatementBody, args As List(Of String)) As String Implements ITranslationContext.RunTableFunction
+        Dim rt = DirectCast(fn.ReturnType, TableValuedFunctionReturnType).DeclareTableVariableBody
+        Dim table = "ss_tf_" & Threading.Interlocked.Increment(_nextFunctionTable)
+        Dim f As New Frame()
+        For i = 0 To fn.Parameters.Count - 1
+            Dim p = fn.Parameters(i)
+            f.Vars(p.VariableName.Value) = New SqlVar With {.Type = p.DataType,
+                .Value = Scalar("SELECT CAST((" & args(i) & ") AS " & Translator.PgType(p.DataType) & ")")}
+        Next
+        Guarded(Sub()
+                    For Each q In CreateTableSql(table, rt.Definition, True)
+                        Pg(q)
+                    Next
+                End Sub)
+        _functionTables.Add(table)
+        f.Vars(rt.VariableName.Value) = New SqlVar With {.IsTable = True, .TableName = table}
+        _frames.Push(f)
+        _depth += 1
+        _silent += 1
+        Try
+            ExecStatements(fn.StatementList.Statements)
+        Catch r As ReturnSignal
+        Finally
+            _silent -= 1
+            _depth -= 1
+            _frames.Pop()
+            DropTemps(f)
+        End Try
+        Return table
     End Function
 
     Private Sub StoreModule(name As String, kind As String, stmt As TSqlStatement, replace As Boolean)
@@ -350,6 +401,7 @@ Public Class Session
     End Sub
 
     Private Sub Done(curCmd As Integer, count As Long, counted As Boolean)
+        If _silent > 0 Then Return
         Out.Done(If(_depth > 0, CByte(&HFF), CByte(&HFD)), &H1 Or If(counted AndAlso Not _nocount, &H10, 0), curCmd, count)
     End Sub
 
@@ -407,7 +459,7 @@ Public Class Session
                 Dim name = d.VariableName.Value
                 RunDdl(CreateTableSql(name, d.Definition, True), Nothing)
                 _frames.Peek().TempTables.Add(name)
-                _frames.Peek().Vars(name) = New SqlVar With {.IsTable = True}
+                _frames.Peek().Vars(name) = New SqlVar With {.IsTable = True, .TableName = name}
             Case TypeOf s Is SetVariableStatement
                 Dim sv = DirectCast(s, SetVariableStatement)
                 SetVar(sv.Variable.Name, Eval(sv.Expression), sv.AssignmentKind)
@@ -499,6 +551,8 @@ Public Class Session
                 Dim f = DirectCast(s, FunctionStatementBody)
                 Dim kind = If(TypeOf f.ReturnType Is SelectFunctionReturnType, "IF", If(TypeOf f.ReturnType Is TableValuedFunctionReturnType, "TF", "FN"))
                 StoreModule(f.Name.BaseIdentifier.Value, kind, s, Not TypeOf s Is CreateFunctionStatement)
+                Dim tvf = TryCast(f.ReturnType, TableValuedFunctionReturnType)
+                If tvf IsNot Nothing Then _catalog.Register(_pg, tvf.DeclareTableVariableBody.Definition.ColumnDefinitions.Select(Function(c) c.ColumnIdentifier.Value))
                 Dim sel = TryCast(f.ReturnType, SelectFunctionReturnType)
                 If sel IsNot Nothing Then
                     ' the result column names in the case the function gives them

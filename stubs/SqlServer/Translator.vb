@@ -7,6 +7,7 @@ Public Interface ITranslationContext
     Function VariableLiteral(name As String) As String
     Function FindModule(name As String, kind As String) As TSqlStatement
     Function TableColumns(table As String) As HashSet(Of String)
+    Function RunTableFunction(fn As FunctionStatementBody, args As List(Of String)) As String
     ReadOnly Property DatabaseName As String
 End Interface
 
@@ -315,7 +316,7 @@ Public Class Translator
         End If
         If TypeOf f Is VariableTableReference Then
             Dim t = DirectCast(f, VariableTableReference)
-            Return QuoteIdent(t.Variable.Name) & If(t.Alias IsNot Nothing, " " & QuoteIdent(t.Alias.Value), "")
+            Return _ctx.VariableLiteral(t.Variable.Name) & If(t.Alias IsNot Nothing, " " & QuoteIdent(t.Alias.Value), "")
         End If
         If TypeOf f Is SchemaObjectFunctionTableReference Then Return RewriteTableFunction(DirectCast(f, SchemaObjectFunctionTableReference))
         If TypeOf f Is WithCtesAndXmlNamespaces Then
@@ -451,6 +452,21 @@ Public Class Translator
         Dim aliasName = If(t.Alias IsNot Nothing, t.Alias.Value, name)
         Dim fn = TryCast(_ctx.FindModule(name, "IF"), FunctionStatementBody)
         Dim ret = If(fn Is Nothing, Nothing, TryCast(fn.ReturnType, SelectFunctionReturnType))
+        If fn IsNot Nothing AndAlso TypeOf fn.ReturnType Is TableValuedFunctionReturnType Then
+            ' a multi-statement table-valued function: run now, its table read in place of the call
+            Dim values As New List(Of String)
+            For i = 0 To fn.Parameters.Count - 1
+                If i < t.Parameters.Count AndAlso Not (TypeOf t.Parameters(i) Is DefaultLiteral) Then
+                    values.Add(EmitFragment(t.Parameters(i)))
+                ElseIf fn.Parameters(i).Value IsNot Nothing Then
+                    values.Add(New Translator(_ctx).Translate(fn.Parameters(i).Value))
+                Else
+                    values.Add("NULL")
+                End If
+            Next
+            NoteName(aliasName)
+            Return QuoteIdent(_ctx.RunTableFunction(fn, values)) & " " & QuoteIdent(aliasName)
+        End If
         If ret Is Nothing Then
             Return QuoteIdent(name) & "(" & String.Join(", ", t.Parameters.Select(Function(p) EmitFragment(p))) & ") " & QuoteIdent(aliasName)
         End If
@@ -501,6 +517,9 @@ Public Class Translator
         End Function
         Public Function TableColumns(table As String) As HashSet(Of String) Implements ITranslationContext.TableColumns
             Return _outer.TableColumns(table)
+        End Function
+        Public Function RunTableFunction(fn As FunctionStatementBody, args As List(Of String)) As String Implements ITranslationContext.RunTableFunction
+            Return _outer.RunTableFunction(fn, args)
         End Function
     End Class
 

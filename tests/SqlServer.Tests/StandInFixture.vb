@@ -67,7 +67,11 @@ Public Class StandInFixture
             FurikomiKozaID int, BankCode varchar(4), BankName nvarchar(50))",
         "IF OBJECT_ID('M_CmmBankCategory') IS NOT NULL DROP TABLE M_CmmBankCategory",
         "CREATE TABLE M_CmmBankCategory (BankCategory nvarchar(50), BankKyodoCodeFrom varchar(4), BankKyodoCodeTo varchar(4))",
-        "DROP PROCEDURE IF EXISTS UP_TestShainName", "DROP TYPE IF EXISTS TT_ShainCode",
+        "DROP PROCEDURE IF EXISTS UP_TestShainName", "DROP TYPE IF EXISTS TT_ShainCode", "DROP FUNCTION IF EXISTS UF_TestShainMaster",
+        "CREATE FUNCTION [dbo].[UF_TestShainMaster] (@JimushoID varchar(10), @NaibuID int, @GyomuYmd varchar(8))
+         RETURNS TABLE AS RETURN (
+            SELECT KanriID, ShainCode, CONVERT(char(8), NyushaYmd, 112) AS NyushaYmd8
+              FROM M_NkyShainInfo WHERE JimushoID = @JimushoID AND NaibuID = @NaibuID AND @GyomuYmd BETWEEN StartYmd AND EndYmd)",
         "CREATE TYPE [dbo].[TT_ShainCode] AS TABLE (JimushoID varchar(10), NaibuID int, KanriID int, ShainCode varchar(50))",
         "CREATE PROCEDURE [dbo].[UP_TestShainName]
             @JimushoID varchar(10),

@@ -148,6 +148,16 @@ Public Class StandInTests
         Assert.Equal({"A01", "A02"}, _db.Query("SELECT ShainCode FROM M_NkyShainInfo ORDER BY KanriID").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
+    ''' <summary>The text-conversion DACs: select top 1 * from an inline table-valued function with parameters.</summary>
+    <Fact>
+    Public Sub TableValuedFunction_InTheFromClause()
+        Dim t = _db.Query("select top 1 * from UF_TestShainMaster(@JimushoID,@NaibuID,@GyomuYmd) order by KanriID desc",
+                          "@JimushoID", "J1", "@NaibuID", 1, "@GyomuYmd", "20240401")
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("S02", t.Rows(0)("ShainCode"))
+        Assert.Equal("20210401", t.Rows(0)("NyushaYmd8"))
+    End Sub
+
     ''' <summary>NkyShoyoMeisaiInputDac.GetShainList: an employee stays listed up to the second month after retirement
     ''' (DATEADD/DATEDIFF from 0, CONVERT style 112, LEFT on yyyyMM text).</summary>
     <Theory>
