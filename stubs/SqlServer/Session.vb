@@ -63,12 +63,6 @@ Public Class Session
         End Get
     End Property
 
-    Public ReadOnly Property Descriptor As Long
-        Get
-            Return _descriptor
-        End Get
-    End Property
-
     Public Sub Dispose() Implements IDisposable.Dispose
         _pg.Dispose()
     End Sub
@@ -122,23 +116,14 @@ Public Class Session
     End Sub
 
     Public Sub ExecRpc(name As String, params As List(Of RpcParam))
-        _depth = 1
+        _depth = 0
         Dim rc = 0
+        Dim args = params.Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value)).ToList()
         Dim ok = Run(Sub()
                          If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-                             Dim f As New Frame()
-                             For Each p In params.Skip(2)
-                                 AddParam(f, p.Name, p.Value)
-                             Next
-                             _frames.Push(f)
-                             Try
-                                 ExecText(CStr(params(0).Value))
-                             Finally
-                                 _frames.Pop()
-                                 DropTemps(f)
-                             End Try
+                             ExecuteSql(CStr(args(0).Value), args.Skip(2))
                          Else
-                             rc = ExecProc(name, params.Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value)).ToList())
+                             rc = ExecProc(name, args)
                          End If
                      End Sub)
         DropFunctionTables()
@@ -791,16 +776,7 @@ Public Class Session
         Dim spec = s.ExecuteSpecification
         Dim strList = TryCast(spec.ExecutableEntity, ExecutableStringList)
         If strList IsNot Nothing Then
-            Dim sql = String.Concat(strList.Strings.Select(Function(x) Convert.ToString(Eval(x))))
-            Dim f As New Frame()
-            _frames.Push(f)
-            _depth += 1
-            Try
-                ExecText(sql)
-            Finally
-                _depth -= 1
-                _frames.Pop()
-            End Try
+            ExecuteSql(String.Concat(strList.Strings.Select(Function(x) Convert.ToString(Eval(x)))), {})
             Return
         End If
         Dim pr = DirectCast(spec.ExecutableEntity, ExecutableProcedureReference)
@@ -811,28 +787,28 @@ Public Class Session
             args.Add(New KeyValuePair(Of String, Object)(If(p.Variable Is Nothing, Nothing, p.Variable.Name), v))
         Next
         If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-            Dim f As New Frame()
-            For Each a In args.Skip(2)
-                AddParam(f, a.Key, a.Value)
-            Next
-            _frames.Push(f)
-            _depth += 1
-            Try
-                ExecText(CStr(args(0).Value))
-            Finally
-                _depth -= 1
-                _frames.Pop()
-            End Try
+            ExecuteSql(CStr(args(0).Value), args.Skip(2))
             Return
         End If
+        Dim rc = ExecProc(name, args)
+        If spec.Variable IsNot Nothing Then SetVar(spec.Variable.Name, rc, AssignmentKind.Equals)
+    End Sub
+
+    ''' <summary>sp_executesql and EXEC('…'): the text with its parameters as variables; temp tables made in it end with it.</summary>
+    Private Sub ExecuteSql(sql As String, params As IEnumerable(Of KeyValuePair(Of String, Object)))
+        Dim f As New Frame()
+        For Each p In params
+            AddParam(f, p.Key, p.Value)
+        Next
+        _frames.Push(f)
         _depth += 1
-        Dim rc As Integer
         Try
-            rc = ExecProc(name, args)
+            ExecText(sql)
         Finally
             _depth -= 1
+            _frames.Pop()
+            DropTemps(f)
         End Try
-        If spec.Variable IsNot Nothing Then SetVar(spec.Variable.Name, rc, AssignmentKind.Equals)
     End Sub
 
     ''' <summary>Runs a stored procedure: its parameters bound by name or position, its body interpreted.</summary>
@@ -874,6 +850,7 @@ Public Class Session
             End If
         Next
         _frames.Push(f)
+        _depth += 1
         Dim saveNocount = _nocount
         Try
             ExecStatements(def.StatementList.Statements)
@@ -881,6 +858,7 @@ Public Class Session
         Catch r As ReturnSignal
             Return r.Value
         Finally
+            _depth -= 1
             _frames.Pop()
             _nocount = saveNocount
             DropTemps(f)
