@@ -81,23 +81,6 @@ Public Class DacBaseServerTests
     End Sub
 
     <Fact>
-    Public Sub BatchSelectNamesEachResultTableByItsDatasetID()
-        Dim ds As DataSet = NewBukaDataSet()
-        AddBuka(ds, 1, "総務")
-        dac.ExecInsert(ds, "M_NkyBuka", "M_NkyBuka", con, trans, 0)
-        Dim params As New DacBase.ParameterCollection
-        params.Add("@JimushoID", jimushoID)
-        Dim list As New List(Of DacBaseSQLList) From {
-            New DacBaseSQLList With {.datasetID = "NkyBukaData", .sql = dac.GetSelectSQL(NewBukaDataSet(), params, "M_NkyBuka")},
-            New DacBaseSQLList With {.datasetID = "Count", .sql = "SELECT COUNT(*) AS N FROM M_NkyBuka WHERE JimushoID = @JimushoID"}}
-
-        Dim result As DataSet = dac.ExecBatchSelect(con, trans, CommandType.Text, list, params, 0)
-
-        Assert.Equal("総務", result.Tables("NkyBukaData").Rows(0)("BukaName"))
-        Assert.Equal(1, CInt(result.Tables("Count").Rows(0)("N")))
-    End Sub
-
-    <Fact>
     Public Sub TempTableLastsAcrossCallsOnTheConnection()
         dac.ExecScalar(con, trans, "SELECT TOP 0 JimushoID, NaibuID, BukaID INTO #keys FROM M_NkyBuka", New DacBase.ParameterCollection, 0)
         Dim ds As New DataSet

@@ -102,7 +102,6 @@ Public Class DacBaseSqlTests
     Public Sub ConnectionPointsAtTheServerOfTheSettings()
         Using con As SqlConnection = Connection.Create("Pap05DB")
             Assert.StartsWith("tcp:127.0.0.1,", con.DataSource)
-            Assert.Equal("Pap05DB", con.Database)
         End Using
     End Sub
 

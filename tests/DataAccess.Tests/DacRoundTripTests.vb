@@ -124,4 +124,26 @@ Public Class DacRoundTripTests
         Assert.Equal(305000D, CDec(Assert.Single(read.Rows.Cast(Of DataRow)())("ShiharaiGakuKei1")))
     End Sub
 
+    <Fact>
+    Public Sub PayCalculationDataIsReadInOneBatchIntoTheTypedDataSets()
+        Dim ds As New NkyYakushokuData
+        Dim row As DataRow = ds.M_NkyYakushoku.NewRow()
+        row("JimushoID") = jimushoID
+        row("NaibuID") = 1
+        row("YakushokuID") = 3
+        row("StartYmd") = "20240401"
+        row("EndYmd") = "99991231"
+        row("YakushokuName") = "課長"
+        ds.M_NkyYakushoku.Rows.Add(row)
+        Assert.Equal(1, New NkyYakushokuDac().InsertInfo(ds, con, trans, 0, "clerk"))
+        Dim ctx As New NkyUserContextData
+        ctx.JimushoID = jimushoID
+        ctx.Komonsaki.NaibuID = 1
+        ctx.Komonsaki.FromJigyoNendo = #4/1/2024#
+
+        Dim result As NkyKyuyoCalcResultData = New NkyKyuyoCalcMeisaiInputDac().SelectCalcData(ctx, "1", 4, con, trans)
+
+        Assert.Equal("課長", Assert.Single(result.YakushokuData.M_NkyYakushoku.Rows.Cast(Of DataRow)())("YakushokuName"))
+    End Sub
+
 End Class

@@ -2,9 +2,9 @@ Imports System.Configuration
 Imports System.IO
 
 ''' <summary>
-''' Makes sure that the server of the "Pap05DB" connection string in App.config answers and holds
-''' the database: starts the SQL Server stand-in (stubs/SqlServer/start.sh) on that port when
-''' nothing answers, and creates the database with database/create.sh when it is not there.
+''' Gives the tests a fresh database on the server of the "Pap05DB" connection string in App.config:
+''' starts the SQL Server stand-in (stubs/SqlServer/start.sh) on that port when nothing answers,
+''' drops the database named there and creates it again with database/create.sh, once per test run.
 ''' </summary>
 Public Class ServerFixture
 
@@ -15,16 +15,12 @@ Public Class ServerFixture
         Dim root As String = RepoRoot()
         Run(Path.Combine(root, "stubs", "SqlServer", "start.sh"), "", "SQLSERVER_PORT", port)
         builder.InitialCatalog = "master"
-        Dim exists As Object
-        Using master As New SqlConnection(builder.ConnectionString), cmd As New SqlCommand("SELECT DB_ID(@name)", master)
+        Using master As New SqlConnection(builder.ConnectionString), cmd As New SqlCommand("DROP DATABASE IF EXISTS [" & database & "]", master)
             master.Open()
-            cmd.Parameters.AddWithValue("@name", database)
-            exists = cmd.ExecuteScalar()
+            cmd.ExecuteNonQuery()
         End Using
-        If exists Is Nothing OrElse IsDBNull(exists) Then
-            builder.Remove("Initial Catalog")
-            Run(Path.Combine(root, "database", "create.sh"), " --database " & database, "PAP05DB_SERVER", builder.ConnectionString)
-        End If
+        builder.Remove("Initial Catalog")
+        Run(Path.Combine(root, "database", "create.sh"), " --database " & database, "PAP05DB_SERVER", builder.ConnectionString)
     End Sub
 
     Private Shared Sub Run(ByVal script As String, ByVal arguments As String, ByVal variable As String, ByVal value As String)
