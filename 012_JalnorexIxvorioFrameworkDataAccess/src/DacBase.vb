@@ -1,5 +1,3 @@
-Imports System.Text
-
 ''' <summary>
 ''' Base class of the data access classes (DACs). It runs their SQL on the database
 ''' "Pap05DB", either on a connection and transaction that the caller passes or on a
