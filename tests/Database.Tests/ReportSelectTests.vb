@@ -140,14 +140,18 @@ Public Class ReportSelectTests
             Meisai(con, "N1", 1, "001", 5, #5/25/2024#, 310000D)
             Meisai(con, "N1", 2, "002", 4, #4/25/2024#, 200000D)
             Item(con, "Kintai", "N1", 1, 5, "6", 3, 2D)
+            For Each e In {New Object() {1, 2}, New Object() {2, 1}}
+                db.Exec(con, "INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, JigyoshoCode) " &
+                        "VALUES ('N1', 1, @p0, '20240401', '99991231', @p1)", e(0), e(1))
+            Next
             Dim kojin = db.Query(con, "EXEC UP_NkySelectNenkanKojin @JimushoID = 'N1', @NaibuID = 1, @GyomuDate = '20240531', " &
                                  "@JigyoshoCodeFrom = NULL, @JigyoshoCodeTo = NULL, @BukaCodeFrom = NULL, @BukaCodeTo = NULL, " &
                                  "@ShainCodeFrom = NULL, @ShainCodeTo = NULL, @TaishokuYmd = NULL, @ShikyubiFrom = '2024/04/01', " &
                                  "@ShikyubiTo = '2025/03/31', @x_KanriID = NULL")
             Assert.Equal(3, kojin.Rows.Count)
-            Assert.Equal(1, CInt(kojin.Rows(1)("KanriID")))
-            Assert.Equal(5, CInt(kojin.Rows(1)("ShikyuMonth")))
-            Assert.Equal(2D, CDec(kojin.Rows(1)("Yukyu02")))
+            Assert.Equal({2, 1, 1}, kojin.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("KanriID"))).ToArray())
+            Assert.Equal(5, CInt(kojin.Rows(2)("ShikyuMonth")))
+            Assert.Equal(2D, CDec(kojin.Rows(2)("Yukyu02")))
             Dim kaisya = db.Query(con, "EXEC UP_NkySelectNenkanKaisya @GyomuDate = '20240531', @JimushoID = 'N1', @NaibuID = 1, " &
                                   "@ShikyubiFrom = '2024/04/01', @ShikyubiTo = '2025/03/31', @JigyoshoCodeFrom = NULL, @JigyoshoCodeTo = NULL, " &
                                   "@BukaCodeFrom = NULL, @BukaCodeTo = NULL, @ShainCodeFrom = NULL, @ShainCodeTo = NULL, @x_KanriID = NULL")

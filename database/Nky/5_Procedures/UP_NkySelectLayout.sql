@@ -10,9 +10,11 @@
 --     ranges, of the employees listed in @x_KanriID ('10,20,30') and of those not retired on or
 --     before @TaishokuYmd; OutputValue<n> is the value of the item on output row n.
 --     @DataKbn '2' (company total): one row per month and pay date, with the sums of the values
---     and the number of employees in JigyoshoCode. Any other value: one row per statement, in
---     the order of @SortKey (0 employee, 1 department, 2 office, 3 employment kind,
---     4 employment kind and department).
+--     and the number of employees in JigyoshoCode. '1' (each employee's ledger): one row per
+--     statement, the statements of each employee together, employees in the order of the
+--     employee list (office, department and employee code of their latest master row). Any other
+--     value: one row per statement, in the order of @SortKey (0 employee, 1 department, 2 office,
+--     3 employment kind, 4 employment kind and department).
 CREATE PROCEDURE [dbo].[UP_NkySelectLayout]
     @JimushoID varchar(10),
     @NaibuID int,
@@ -72,6 +74,9 @@ BEGIN
     SELECT M.JimushoID, M.NaibuID, M.KanriID, M.Tsuki, M.Kai, M.Shikyubi,
            M.BukaCode, M.BukaName, M.YakushokuName, M.JigyoshoCode, M.JigyoshoName,
            M.KoyouKbnID, M.KoyouKbnName, M.ShainCode, M.ShainName,
+           (SELECT TOP 1 S.JigyoshoCode FROM M_NkyShainInfo S WHERE S.JimushoID = M.JimushoID AND S.NaibuID = M.NaibuID AND S.KanriID = M.KanriID ORDER BY S.StartYmd DESC) AS SortJigyosho,
+           (SELECT TOP 1 S.BukaCode FROM M_NkyShainInfo S WHERE S.JimushoID = M.JimushoID AND S.NaibuID = M.NaibuID AND S.KanriID = M.KanriID ORDER BY S.StartYmd DESC) AS SortBuka,
+           (SELECT TOP 1 S.ShainCode FROM M_NkyShainInfo S WHERE S.JimushoID = M.JimushoID AND S.NaibuID = M.NaibuID AND S.KanriID = M.KanriID ORDER BY S.StartYmd DESC) AS SortShain,
            MAX(CASE WHEN L.OutputRowNumber = 1 THEN V.KoumokuSetteichi END) AS OutputValue1,
            MAX(CASE WHEN L.OutputRowNumber = 2 THEN V.KoumokuSetteichi END) AS OutputValue2,
            MAX(CASE WHEN L.OutputRowNumber = 3 THEN V.KoumokuSetteichi END) AS OutputValue3,
@@ -332,7 +337,11 @@ BEGIN
            D.OutputValue69,
            D.OutputValue70
           FROM #Data D
-         ORDER BY CASE WHEN @SortKey IN (3, 4) THEN D.KoyouKbnID END,
+         ORDER BY CASE WHEN @DataKbn = '1' THEN D.SortJigyosho END,
+                  CASE WHEN @DataKbn = '1' THEN D.SortBuka END,
+                  CASE WHEN @DataKbn = '1' THEN D.SortShain END,
+                  CASE WHEN @DataKbn = '1' THEN D.KanriID END,
+                  CASE WHEN @SortKey IN (3, 4) THEN D.KoyouKbnID END,
                   CASE WHEN @SortKey IN (1, 4) THEN D.BukaCode END,
                   CASE WHEN @SortKey = 2 THEN D.JigyoshoCode END,
                   D.ShainCode, D.KanriID, D.Shikyubi, D.Kai

@@ -1,7 +1,9 @@
 -- The annual wage ledger of each employee (user-defined form): one row per salary statement
--- (T_NkyKyuyoMeisai) paid from @ShikyubiFrom to @ShikyubiTo, grouped by employee (ShainCode,
--- KanriID) and in pay-date order, for the employees within the office, department and employee
--- code ranges, listed in @x_KanriID ('10,20,30') and not retired on or before @TaishokuYmd.
+-- (T_NkyKyuyoMeisai) paid from @ShikyubiFrom to @ShikyubiTo, the statements of each employee
+-- together in pay-date order and the employees in the order of the employee list (office,
+-- department and employee code of their latest master row), for the employees within the
+-- office, department and employee code ranges, listed in @x_KanriID ('10,20,30') and not
+-- retired on or before @TaishokuYmd.
 -- The item columns follow the item masters valid on @GyomuDate (yyyyMMdd or yyyy/MM/dd; else
 -- today), as the form's titles do: ShikyuMonth<nn> the payment item shown at position nn
 -- (HyojiJunjo 1 to 8), Kintai<nn> the attendance item nn, Yukyu<nn> the paid-leave items in the
@@ -31,6 +33,9 @@ BEGIN
     SET @Ymd = COALESCE(NULLIF(REPLACE(@GyomuDate, '/', ''), ''), CONVERT(char(8), GETDATE(), 112))
 
     SELECT M.KanriID, M.Tsuki, M.Kai, M.Shikyubi, M.ShainCode,
+           (SELECT TOP 1 E.JigyoshoCode FROM M_NkyShainInfo E WHERE E.JimushoID = M.JimushoID AND E.NaibuID = M.NaibuID AND E.KanriID = M.KanriID ORDER BY E.StartYmd DESC) AS SortJigyosho,
+           (SELECT TOP 1 E.BukaCode FROM M_NkyShainInfo E WHERE E.JimushoID = M.JimushoID AND E.NaibuID = M.NaibuID AND E.KanriID = M.KanriID ORDER BY E.StartYmd DESC) AS SortBuka,
+           (SELECT TOP 1 E.ShainCode FROM M_NkyShainInfo E WHERE E.JimushoID = M.JimushoID AND E.NaibuID = M.NaibuID AND E.KanriID = M.KanriID ORDER BY E.StartYmd DESC) AS SortShain,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.KoumokuID = 1 THEN V.KoumokuSetteichi END) AS KihonKyuMonth,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.KoumokuID = 2 THEN V.KoumokuSetteichi END) AS TsukinHi,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 1 THEN V.KoumokuSetteichi END) AS ShikyuMonth01,
@@ -185,7 +190,7 @@ BEGIN
            D.Sonota2Month,
            1 AS ShainCount
       FROM #Data D
-     ORDER BY D.ShainCode, D.KanriID, D.Shikyubi, D.Kai
+     ORDER BY D.SortJigyosho, D.SortBuka, D.SortShain, D.KanriID, D.Shikyubi, D.Kai
 
     DROP TABLE #Data
 END
