@@ -580,7 +580,7 @@ Public Class NkyShahoShutokuKumiaiEdit
         Dim shainId As Integer
 
         ' マイナンバー出力
-        If kumiaiOutputStyle = STR_ONE AndAlso customInfo.MyNumberKbn <> NkyMyNumberKbn.NONE Then
+        If kumiaiOutputStyle = STR_ONE AndAlso customInfo.MyNumberKbn <> MyNumberKbn.None Then
 
             shainId = NullReplace.NInt(printDataSet.Tables(1).Rows(i)("ShainMyNumberID"))
             If customInfo.MyNumberList.ContainsKey(shainId) AndAlso Not String.Empty.Equals(customInfo.MyNumberList.Item(shainId)) Then
