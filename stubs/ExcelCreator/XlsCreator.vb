@@ -206,7 +206,8 @@ Namespace ExcelCreator
         End Function
 
         ''' <summary>The value of the (first) cell: Double, String, Boolean, or Nothing when empty.
-        ''' Setting writes numbers as numbers, dates as dates and anything else as text.</summary>
+        ''' Setting writes numbers as numbers, dates as dates and anything else as text; a cell
+        ''' formatted "@" takes every value as text.</summary>
         Public Property Value() As Object
             Get
                 Dim c As ICell = m_Owner.GetCell(m_Area.X1, m_Area.Y1)
@@ -222,6 +223,9 @@ Namespace ExcelCreator
                 For Each c As ICell In Cells()
                     If v Is Nothing OrElse TypeOf v Is DBNull Then
                         c.SetBlank()
+                    ElseIf c.CellStyle.GetDataFormatString() = "@" Then
+                        ' A cell formatted as text keeps what is written as text.
+                        c.SetCellValue(If(TypeOf v Is Date, CDate(v).ToString("yyyy/MM/dd"), v.ToString()))
                     ElseIf TypeOf v Is Date Then
                         c.SetCellValue(CDate(v))
                         If Not DateUtil.IsCellDateFormatted(c) Then

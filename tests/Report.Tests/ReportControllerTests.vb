@@ -1,0 +1,119 @@
+Imports System.Text
+Imports Jalnorex.Ixvorio.Nky.Data
+Imports NPOI.SS.UserModel
+
+''' <summary>
+''' Reports of 009 run as the screens start them: OutputInfoCollection.add + ReportController.ReportStart.
+''' </summary>
+Public Class ReportControllerTests
+    Implements IDisposable
+
+    Private ReadOnly m_Folder As String = Path.Combine(Path.GetTempPath(), "Report.Tests." & Guid.NewGuid().ToString("N"))
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(m_Folder) Then Directory.Delete(m_Folder, True)
+    End Sub
+
+    Private Shared Function Context() As UserContextData
+        Dim ctx As New UserContextData()
+        ctx.SubSystemID = "Nky"
+        ctx.Komonsaki = New KomonsakiSelectData()
+        ctx.Komonsaki.KomonsakiID = "000123"
+        ctx.Komonsaki.Name = "株式会社テスト商事"
+        Return ctx
+    End Function
+
+    ''' <summary>n bank branches as the bank master screen hands them over.</summary>
+    Private Shared Function Branches(ByVal n As Integer) As DataSet
+        Dim ds As New DataSet()
+        Dim t As DataTable = ds.Tables.Add("M_NkyBankShiten")
+        For Each c As String In {"bankCode", "bankName", "bankNameFurigana", "shitenCode", "shitenName", "shitenNameFurigana"}
+            t.Columns.Add(c)
+        Next
+        For i As Integer = 1 To n
+            t.Rows.Add(i.ToString("0000"), "銀行" & i, "ギンコウ" & i, i.ToString("000"), "支店" & i, "シテン" & i)
+        Next
+        Return ds
+    End Function
+
+    ''' <summary>The CSV output as (page, field) → text.</summary>
+    Private Shared Function ReadFields(ByVal file As String) As Dictionary(Of String, String)
+        Dim fields As New Dictionary(Of String, String)
+        For Each line As String In IO.File.ReadAllLines(file, Encoding.GetEncoding("Shift_JIS"))
+            Dim cells As String() = line.Split(","c)
+            fields(cells(0) & "|" & cells(1).Trim(""""c)) = cells(2).Trim(""""c)
+        Next
+        Return fields
+    End Function
+
+    <Fact>
+    Public Sub BankListFillsSlotsPageByPageWithRunningNumbers()
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkyBankEdit", 1, ReportSyurui.NkyBankEdit, Branches(41), Nothing)
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        controller.ReportStart(Context(), OutputSyurui.CSV, PrintSyurui.Normal, False, infos, False, False)
+
+        Dim fields As Dictionary(Of String, String) = ReadFields(controller.OutputFiles.Single())
+        ' 39 branches a page: 41 rows give two pages, the second holding rows 40 and 41 in slots 01 and 02.
+        Assert.Equal("株式会社テスト商事", fields("1|KaishaMei"))
+        Assert.Equal("1", fields("1|PageNo"))
+        Assert.Equal("0039", fields("1|BankCode-39"))
+        Assert.Equal("2", fields("2|PageNo"))
+        Assert.Equal("40", fields("2|No-01"))
+        Assert.Equal("支店41", fields("2|ShitenName-02"))
+        Assert.False(fields.ContainsKey("2|No-03"))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewWritesThePagesAsPdf()
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkyBankEdit", 1, ReportSyurui.Preview, Branches(0), Nothing)
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        controller.ReportStart(Context(), OutputSyurui.Preview, PrintSyurui.Preview, False, infos, False, False)
+
+        Dim head As Byte() = IO.File.ReadAllBytes(controller.OutputFiles.Single()).Take(5).ToArray()
+        Assert.Equal("%PDF-", Encoding.ASCII.GetString(head))
+    End Sub
+
+    <Fact>
+    Public Sub TextConvertListIsWrittenAsExcelBookOfText()
+        Dim data As New NkyTextConvertShoriChoiceData()
+        With data.T_NkyTextConvertShoriChoice
+            .Columns.Add("ShainCode", GetType(String))
+            .Columns.Add("Kingaku", GetType(Integer))
+            .Rows.Add("0007", 250000)
+            .Rows.Add("0012", 198000)
+        End With
+        Dim params As New NkyTextConvertShoriChoiceParamData() With {.DataListName = "基本給一覧", .KyuyoMonthFrom = 4, .KyuyoMonthTo = 6, .ShoyoKaiFrom = 1, .ShoyoKaiTo = 2}
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkyTextConvertShoriChoiceEdit", 1, ReportSyurui.CreateNew, data, params)
+        infos.OutputInfos(0).Items(0).ReportName = params.DataListName
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        controller.ReportStart(Context(), OutputSyurui.Excel, PrintSyurui.Direct, False, infos, False, False)
+
+        Dim file As String = controller.OutputFiles.Single()
+        Assert.Equal("基本給一覧.xls", Path.GetFileName(file))
+        Using fs As New FileStream(file, FileMode.Open, FileAccess.Read)
+            Dim sheet As ISheet = WorkbookFactory.Create(fs).GetSheetAt(0)
+            Assert.Equal("000123", sheet.GetRow(0).GetCell(0).StringCellValue)
+            Assert.Equal("給与月：4月～6月", sheet.GetRow(0).GetCell(3).StringCellValue)
+            Assert.Equal("Kingaku", sheet.GetRow(2).GetCell(1).StringCellValue)
+            ' The detail cells are formatted as text first, so amounts stay text.
+            Assert.Equal(CellType.String, sheet.GetRow(4).GetCell(1).CellType)
+            Assert.Equal("198000", sheet.GetRow(4).GetCell(1).StringCellValue)
+            Assert.Equal("0012", sheet.GetRow(4).GetCell(0).StringCellValue)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnknownEditClassIsReported()
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkyNoSuchEdit", 1, ReportSyurui.Report, New DataSet(), Nothing)
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        Assert.Throws(Of TypeLoadException)(Sub() controller.ReportStart(Context(), OutputSyurui.Preview, PrintSyurui.Preview, False, infos, False, False))
+    End Sub
+End Class
