@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Sets up this machine for the payroll program (Nky.exe): builds it and writes the registry
+# values under SystemInfo that the program reads (ePAPFolder, LocalType, CommonApiUrl, timeouts;
+# the values are the appSettings "SystemInfo.*" of src/App.config) and makes its ePAP folder.
+# Then: database/create.sh (SQL Server stand-in and Pap05DB, with the client of database/Start),
+# and start the program with
+#   MONO_IOMAP=all mono 018_JalnorexIxvorioNkyStart/src/bin/Debug/Nky.exe [JimushoID UserID KomonsakiID]
+set -euo pipefail
+here="$(cd "$(dirname "$0")" && pwd)"
+dotnet build "$here/src/JalnorexIxvorioNkyStart.vbproj" -nologo -v q >/dev/null || dotnet build "$here/src/JalnorexIxvorioNkyStart.vbproj" -nologo -v q
+MONO_IOMAP=all mono "$here/src/bin/Debug/Nky.exe" --setup

@@ -1,0 +1,34 @@
+Imports System.Configuration
+Imports System.IO
+Imports Jalnorex.Ixvorio.Framework.Library
+
+''' <summary>
+''' Writes the machine settings that the program reads from the registry (SystemInfo under
+''' RegUtil.RootKey), from the appSettings "SystemInfo.&lt;name&gt;" of Nky.exe.config, and makes
+''' the program's folder (ePAPFolder) with its subfolders.
+''' </summary>
+Public Module NkySetup
+
+    Private Const Prefix As String = "SystemInfo."
+
+    Public Sub Run()
+        For Each key As String In ConfigurationManager.AppSettings.AllKeys
+            If Not key.StartsWith(Prefix, StringComparison.Ordinal) Then
+                Continue For
+            End If
+            Dim name As String = key.Substring(Prefix.Length)
+            Dim value As String = ConfigurationManager.AppSettings(key)
+            If name = "ePAPFolder" Then
+                ' A relative folder is taken from the program's folder; the value ends in a
+                ' separator because the program appends subfolder names to it.
+                value = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, value)).TrimEnd("/"c, "\"c) & Path.DirectorySeparatorChar
+                For Each folder As String In {"Application", "Help", "Temp"}
+                    Directory.CreateDirectory(Path.Combine(value, folder))
+                Next
+            End If
+            RegUtil.SaveSettingString(name, value, "SystemInfo")
+            Console.WriteLine("SystemInfo\{0} = {1}", name, value)
+        Next
+    End Sub
+
+End Module

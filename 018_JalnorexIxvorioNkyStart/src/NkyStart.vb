@@ -1,0 +1,127 @@
+Imports System.Configuration
+Imports Jalnorex.Ixvorio.Framework.Data
+Imports Jalnorex.Ixvorio.Framework.DataAccess
+Imports Jalnorex.Ixvorio.Framework.UI
+Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
+
+''' <summary>
+''' Start of the payroll program: opens the menu (frmNkyMenu) of one office, user and client.
+''' </summary>
+''' <remarks>
+''' Nky.exe [JimushoID UserID KomonsakiID]; without arguments the three come from the
+''' appSettings of Nky.exe.config. Nky.exe --setup writes the machine's settings (registry
+''' SystemInfo) and ends.
+''' </remarks>
+Public Module NkyStart
+
+    ''' <summary>The subsystem of this program.</summary>
+    Public Const SubSystemID As String = "Nky"
+
+    <STAThread()>
+    Public Sub Main(ByVal args() As String)
+        If args.Length > 0 AndAlso args(0) = "--setup" Then
+            NkySetup.Run()
+            Return
+        End If
+
+        Application.EnableVisualStyles()
+        Dim menu As MenuBase = Nothing
+        Try
+            Dim ctx As UserContextData = CreateUserContext(Arg(args, 0, "JimushoID"), Arg(args, 1, "UserID"), Arg(args, 2, "KomonsakiID"))
+            menu = OpenMenu(ctx)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString(), "Nky", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Environment.ExitCode = 1
+            Return
+        End Try
+        ' The menu closes itself on Load when it cannot start (lock held, no data).
+        If menu.IsDisposed OrElse Not menu.Visible Then
+            Return
+        End If
+        Application.Run(menu)
+    End Sub
+
+    Private Function Arg(ByVal args() As String, ByVal index As Integer, ByVal settingName As String) As String
+        If args.Length > index Then
+            Return args(index)
+        End If
+        Return ConfigurationManager.AppSettings(settingName)
+    End Function
+
+    ''' <summary>
+    ''' Opens frmNkyMenu through the FormController for <paramref name="ctx"/>: the client's
+    ''' payroll data is created first where the client has none, and the menu is told that it
+    ''' is opened from the system (MenuIn), so that its start-up tasks run.
+    ''' </summary>
+    Public Function OpenMenu(ByVal ctx As UserContextData) As MenuBase
+        ' CreateKomonsaki leaves a client that has its payroll data as it is; it sets the
+        ' version of the context it is given to 0, so it gets a copy.
+        Dim createCtx As UserContextData = FormController.Instance.Copy2NewUserContext(ctx)
+        If Not New NkyCreateKomonsakiLogicGW().CreateKomonsaki(createCtx) Then
+            Throw New InvalidOperationException("The payroll data of client " & ctx.Komonsaki.KomonsakiID & " could not be created.")
+        End If
+
+        Dim menu As MenuBase = DirectCast(FormController.Instance.CreateForm("frmNkyMenu"), MenuBase)
+        menu.UserContext = ctx
+        menu.MenuIn = True
+        FormController.Instance.Open(menu)
+        Return menu
+    End Function
+
+    ''' <summary>
+    ''' The user context of <paramref name="userID"/> of office <paramref name="jimushoID"/>
+    ''' working on client <paramref name="komonsakiID"/>, from the rows of the office
+    ''' (M_CmmJimushoInfo), the user (M_FwkUserInfo) and the client's latest year that uses
+    ''' this subsystem (M_CmmKomonsakiInfo, M_CmmKomonsakiShoriKbn).
+    ''' </summary>
+    Public Function CreateUserContext(ByVal jimushoID As String, ByVal userID As String, ByVal komonsakiID As String) As UserContextData
+        If Rows("SELECT JimushoID FROM M_CmmJimushoInfo WHERE JimushoID = @JimushoID", "@JimushoID", jimushoID).Count = 0 Then
+            Throw New ArgumentException("There is no office " & jimushoID & ".")
+        End If
+        If Rows("SELECT UserID FROM M_FwkUserInfo WHERE JimushoID = @JimushoID AND UserID = @UserID", "@JimushoID", jimushoID, "@UserID", userID).Count = 0 Then
+            Throw New ArgumentException("Office " & jimushoID & " has no user " & userID & ".")
+        End If
+        Dim clients As DataRowCollection = Rows( _
+            "SELECT K.NaibuID, K.KomonsakiID, K.KomonsakiName, K.FromJigyoNendo, K.ToJigyoNendo, K.ShimebiMonth, K.ShimebiDay, " & _
+            "S.FromJigyoNendo AS SystemFromJigyoNendo, S.ToJigyoNendo AS SystemToJigyoNendo " & _
+            "FROM M_CmmKomonsakiInfo K " & _
+            "INNER JOIN M_CmmKomonsakiShoriKbn S ON S.JimushoID = K.JimushoID AND S.NaibuID = K.NaibuID AND S.SubSystemID = @SubSystemID AND S.SubSystemUseFlg = 1 " & _
+            "WHERE K.JimushoID = @JimushoID AND K.KomonsakiID = @KomonsakiID ORDER BY K.NaibuID DESC", _
+            "@JimushoID", jimushoID, "@KomonsakiID", komonsakiID, "@SubSystemID", SubSystemID)
+        If clients.Count = 0 Then
+            Throw New ArgumentException("Office " & jimushoID & " has no client " & komonsakiID & " that uses " & SubSystemID & ".")
+        End If
+
+        Dim row As DataRow = clients(0)
+        Dim ctx As New UserContextData
+        ctx.JimushoID = jimushoID
+        ctx.User.UserID = userID
+        ctx.User.GroupKbn = "0"
+        ctx.SubSystemID = SubSystemID
+        With ctx.Komonsaki
+            .NaibuID = NInt(row("NaibuID"))
+            .KomonsakiID = NStr(row("KomonsakiID"))
+            .Name = NStr(row("KomonsakiName"))
+            .FromBasicJigyoNendo = CDate(row("FromJigyoNendo"))
+            .ToBasicJigyoNendo = CDate(row("ToJigyoNendo"))
+            .FromJigyoNendo = CDate(row("SystemFromJigyoNendo"))
+            .ToJigyoNendo = CDate(row("SystemToJigyoNendo"))
+            .ShimebiMonth = NInt(row("ShimebiMonth"))
+            .ShimebiDay = NInt(row("ShimebiDay"))
+            .Kubun = Kubun.SAKI
+        End With
+        ' The data version of a year's payroll data is its year.
+        ctx.SubSystemVersion = ctx.Komonsaki.FromJigyoNendo.Year
+        Return ctx
+    End Function
+
+    ''' <summary>The rows of <paramref name="sql"/>, with the parameters given as name, value pairs.</summary>
+    Private Function Rows(ByVal sql As String, ByVal ParamArray nameValues() As Object) As DataRowCollection
+        Dim params As New DacBase.ParameterCollection
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            params.Add(CStr(nameValues(i)), nameValues(i + 1))
+        Next
+        Return DacBase.ExecSelect(sql, params, Function() New DataSet()).Tables(0).Rows
+    End Function
+
+End Module
