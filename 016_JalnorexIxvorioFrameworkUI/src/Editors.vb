@@ -1,0 +1,455 @@
+Imports GrapeCity.Win.Input
+
+' The company's input controls on the InputMan controls (GrapeCity.Win.Input stand-in). DBValue is
+' the value as it goes to and comes from the database: DBNull.Value when the control is empty.
+' SetError/ClearError mark a control whose input is wrong.
+
+''' <summary>What the input controls share: the error mark and the colours.</summary>
+Friend Module EditorColors
+    Public ReadOnly ErrorBackColor As Color = Color.FromArgb(255, 192, 192)
+
+    Public Function IsEmpty(ByVal value As Object) As Boolean
+        Return value Is Nothing OrElse value Is DBNull.Value OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0)
+    End Function
+End Module
+
+''' <summary>A text input.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexTextEditor
+    Inherits Edit
+
+    Private m_isError As Boolean
+    Private m_normalBackColor As Color = Color.Empty
+
+    Public Property DBValue As Object
+        Get
+            If String.IsNullOrEmpty(Me.Text) Then
+                Return DBNull.Value
+            End If
+            Return Me.Text
+        End Get
+        Set(ByVal value As Object)
+            Me.Text = If(EditorColors.IsEmpty(value), String.Empty, value.ToString())
+        End Set
+    End Property
+
+    Public Property DisabledBackColor As Color = SystemColors.Control
+    Public Property DisabledForeColor As Color = SystemColors.GrayText
+    Public Property FocusForeColor As Color = Color.Empty
+    Public Property MenuEqualizeEnabled As Boolean
+    Public Property IsSpaceAlign As Boolean
+    Public Property EqualizeLength As Integer
+
+    Public ReadOnly Property IsError As Boolean
+        Get
+            Return m_isError
+        End Get
+    End Property
+
+    Public Sub SetError()
+        If Not m_isError Then
+            m_normalBackColor = Me.BackColor
+            m_isError = True
+        End If
+        Me.BackColor = EditorColors.ErrorBackColor
+    End Sub
+
+    Public Sub ClearError()
+        If m_isError Then
+            m_isError = False
+            Me.BackColor = m_normalBackColor
+        End If
+    End Sub
+
+    Public Overloads Sub Clear()
+        Me.Text = String.Empty
+        ClearError()
+    End Sub
+
+    Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+        MyBase.OnEnabledChanged(e)
+        If Not Me.Enabled AndAlso DisabledBackColor <> Color.Empty Then
+            Me.BackColor = DisabledBackColor
+        End If
+    End Sub
+
+End Class
+
+''' <summary>
+''' A text input for a calculated value that the user may write over: IsOverWrite is True when
+''' the shown value is the user's own (OverWriteCheckedChanged tells when that changes).
+''' </summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexResultTextEditor
+    Inherits JalnorexTextEditor
+    Implements IResultEditor
+
+    Public Event OverWriteCheckedChanged()
+
+    Private m_isOverWrite As Boolean
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+    Private m_settingText As Boolean
+
+    Public Property UseOverWrite As Boolean = True
+    Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
+    Public Property UseOverWriteBackColor As Color = UIUtil.OverwriteBackColor
+    Public Property OverWriteForeColor As Color = Color.Black
+    Public Property UseOverWriteForeColor As Color = Color.Black
+    Public Property IsAddToZero As Boolean
+
+    Public Property IsOverWrite As Boolean
+        Get
+            Return m_isOverWrite
+        End Get
+        Set(ByVal value As Boolean)
+            If m_isOverWrite <> value Then
+                m_isOverWrite = value
+                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
+                RaiseEvent OverWriteCheckedChanged()
+            End If
+        End Set
+    End Property
+
+    Public Property ResultTextState As UIUtil.TextState Implements IResultEditor.ResultTextState
+        Get
+            Return m_state
+        End Get
+        Set(ByVal value As UIUtil.TextState)
+            m_state = value
+            Select Case value
+                Case UIUtil.TextState.Overwrite
+                    IsOverWrite = True
+                Case UIUtil.TextState.Athena, UIUtil.TextState.Init
+                    IsOverWrite = False
+            End Select
+            m_state = value
+            Me.BackColor = UIUtil.StateBackColor(value)
+        End Set
+    End Property
+
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        MyBase.OnTextChanged(e)
+        ' A change typed by the user makes the value the user's own.
+        If UseOverWrite AndAlso Me.Focused AndAlso Not m_settingText Then
+            IsOverWrite = True
+        End If
+    End Sub
+
+End Class
+
+''' <summary>A text input of several lines.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexMultiLineTextBox
+    Inherits JalnorexTextEditor
+
+    Public Sub New()
+        Me.Multiline = True
+    End Sub
+
+    ''' <summary>The most lines the text may have (0: any).</summary>
+    Public Property MaxRow As Integer
+    Public Property IsScaleChanging As Boolean
+
+    Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+        If e.KeyChar = ControlChars.Cr AndAlso MaxRow > 0 AndAlso Me.Lines.Length >= MaxRow Then
+            e.Handled = True
+            Exit Sub
+        End If
+        MyBase.OnKeyPress(e)
+    End Sub
+
+End Class
+
+''' <summary>A text input of several lines for a value that the user may write over.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexResultMultiLineTextBox
+    Inherits JalnorexResultTextEditor
+
+    Public Sub New()
+        Me.Multiline = True
+    End Sub
+
+    Public Property MaxRow As Integer
+    Public Property IsScaleChanging As Boolean
+
+End Class
+
+''' <summary>A number input.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexNumericEditor
+    Inherits Number
+
+    Private m_isError As Boolean
+    Private m_normalBackColor As Color = Color.Empty
+
+    Public Property DBValue As Object
+        Get
+            If Me.Value Is Nothing Then
+                Return DBNull.Value
+            End If
+            Return Me.Value.Value
+        End Get
+        Set(ByVal value As Object)
+            If EditorColors.IsEmpty(value) Then
+                Me.Value = Nothing
+            Else
+                Me.Value = CDec(value)
+            End If
+        End Set
+    End Property
+
+    Public ReadOnly Property IsError As Boolean
+        Get
+            Return m_isError
+        End Get
+    End Property
+
+    Public Sub SetError()
+        If Not m_isError Then
+            m_normalBackColor = Me.BackColor
+            m_isError = True
+        End If
+        Me.BackColor = EditorColors.ErrorBackColor
+    End Sub
+
+    Public Sub ClearError()
+        If m_isError Then
+            m_isError = False
+            Me.BackColor = m_normalBackColor
+        End If
+    End Sub
+
+    Public Overloads Sub Clear()
+        Me.Value = Nothing
+        ClearError()
+    End Sub
+
+End Class
+
+''' <summary>A number input for a calculated value that the user may write over.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexResultNumericEditor
+    Inherits JalnorexNumericEditor
+    Implements IResultEditor
+
+    Public Event OverWriteCheckedChanged()
+
+    Private m_isOverWrite As Boolean
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+
+    Public Property UseOverWrite As Boolean = True
+    Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
+
+    Public Property IsOverWrite As Boolean
+        Get
+            Return m_isOverWrite
+        End Get
+        Set(ByVal value As Boolean)
+            If m_isOverWrite <> value Then
+                m_isOverWrite = value
+                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
+                RaiseEvent OverWriteCheckedChanged()
+            End If
+        End Set
+    End Property
+
+    Public Property ResultTextState As UIUtil.TextState Implements IResultEditor.ResultTextState
+        Get
+            Return m_state
+        End Get
+        Set(ByVal value As UIUtil.TextState)
+            Select Case value
+                Case UIUtil.TextState.Overwrite
+                    IsOverWrite = True
+                Case UIUtil.TextState.Athena, UIUtil.TextState.Init
+                    IsOverWrite = False
+            End Select
+            m_state = value
+            Me.BackColor = UIUtil.StateBackColor(value)
+        End Set
+    End Property
+
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        MyBase.OnTextChanged(e)
+        If UseOverWrite AndAlso Me.Focused Then
+            IsOverWrite = True
+        End If
+    End Sub
+
+End Class
+
+''' <summary>A drop-down list; DBValue is the value of the chosen item.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexComboEditor
+    Inherits Combo
+
+    Private m_isError As Boolean
+    Private m_normalBackColor As Color = Color.Empty
+
+    Public Property DBValue As Object
+        Get
+            Dim item As ComboItem = Me.SelectedItem
+            If item IsNot Nothing AndAlso item.Value IsNot Nothing Then
+                Return item.Value
+            End If
+            If String.IsNullOrEmpty(Me.Value) Then
+                Return DBNull.Value
+            End If
+            Return Me.Value
+        End Get
+        Set(ByVal value As Object)
+            If EditorColors.IsEmpty(value) Then
+                Me.SelectedIndex = -1
+                Me.Value = String.Empty
+                Exit Property
+            End If
+            Dim index As Integer = FindObject(value.ToString())
+            If index >= 0 Then
+                Me.SelectedIndex = index
+            Else
+                Me.Value = value.ToString()
+            End If
+        End Set
+    End Property
+
+    Public Property MenuLeftEnabled As Boolean
+    Public Property MenuCenterEnabled As Boolean
+    Public Property MenuRightEnabled As Boolean
+
+    ''' <summary>The index of the item whose value is <paramref name="value"/> (-1: none).</summary>
+    Public Function FindObject(ByVal value As String) As Integer
+        For i As Integer = 0 To Me.Items.Count - 1
+            Dim v As Object = Me.Items(i).Value
+            If v IsNot Nothing AndAlso String.Equals(v.ToString(), value) Then
+                Return i
+            End If
+        Next
+        Return -1
+    End Function
+
+    Public ReadOnly Property IsError As Boolean
+        Get
+            Return m_isError
+        End Get
+    End Property
+
+    Public Sub SetError()
+        If Not m_isError Then
+            m_normalBackColor = Me.BackColor
+            m_isError = True
+        End If
+        Me.BackColor = EditorColors.ErrorBackColor
+    End Sub
+
+    Public Sub ClearError()
+        If m_isError Then
+            m_isError = False
+            Me.BackColor = m_normalBackColor
+        End If
+    End Sub
+
+    Public Overloads Sub Clear()
+        Me.SelectedIndex = -1
+        Me.Value = String.Empty
+        ClearError()
+    End Sub
+
+End Class
+
+''' <summary>A date input; DBValue is the date (DBNull.Value when empty).</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexDateTimeEditor
+    Inherits [Date]
+
+    Public Property DBValue As Object
+        Get
+            If Me.Value Is Nothing Then
+                Return DBNull.Value
+            End If
+            Return Me.Value.Value
+        End Get
+        Set(ByVal value As Object)
+            If EditorColors.IsEmpty(value) Then
+                Me.Value = Nothing
+            Else
+                Me.Value = New DateTimeEx(CDate(value))
+            End If
+        End Set
+    End Property
+
+End Class
+
+''' <summary>A masked input.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexMaskedEdit
+    Inherits Mask
+
+End Class
+
+''' <summary>A masked input for a value that the user may write over.</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexResultMaskedEdit
+    Inherits Mask
+    Implements IResultEditor
+
+    Public Event OverWriteCheckedChanged()
+
+    Private m_isOverWrite As Boolean
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+
+    Public Property UseOverWriteLiteralColor As Color = Color.Black
+
+    Public Property IsOverWrite As Boolean
+        Get
+            Return m_isOverWrite
+        End Get
+        Set(ByVal value As Boolean)
+            If m_isOverWrite <> value Then
+                m_isOverWrite = value
+                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                Me.BackColor = If(value, UIUtil.OverwriteBackColor, UIUtil.ActiveBackColor)
+                RaiseEvent OverWriteCheckedChanged()
+            End If
+        End Set
+    End Property
+
+    Public Property ResultTextState As UIUtil.TextState Implements IResultEditor.ResultTextState
+        Get
+            Return m_state
+        End Get
+        Set(ByVal value As UIUtil.TextState)
+            IsOverWrite = (value = UIUtil.TextState.Overwrite)
+            m_state = value
+        End Set
+    End Property
+
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        MyBase.OnTextChanged(e)
+        If Me.Focused Then
+            IsOverWrite = True
+        End If
+    End Sub
+
+End Class
+
+''' <summary>A list of items (several may be chosen).</summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexList
+    Inherits ListBox
+    Implements ISupportInitialize
+
+    Public Property SingleBorderColor As Color = Color.Gray
+    Public Property SortBy As TargetMember = TargetMember.Content
+    Public Property SortOrder As SortOrder = SortOrder.None
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        BeginUpdate()
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+        EndUpdate()
+    End Sub
+
+End Class

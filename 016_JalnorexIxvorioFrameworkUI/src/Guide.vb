@@ -1,0 +1,191 @@
+Imports GrapeCity.Win.ElTabelle
+
+''' <summary>
+''' A guide: a list of choices (a DataSet's first table) shown under the control or cell being
+''' typed in. Enter or a double click chooses the row (GuideClose with the row, True), Escape
+''' closes the guide (GuideClose with Nothing, False).
+''' </summary>
+<ClassVersion("1.0.0")>
+Public Class JalnorexGuide2
+    Inherits Component
+
+    ''' <summary>How a column of the guide is shown.</summary>
+    Public Class GuideColumnFormat
+        Public Property Name As String
+        Public Property ColumnWidth As Integer = 80
+        Public Property Visible As Boolean = True
+    End Class
+
+    ''' <summary>Where the guide opens.</summary>
+    Public Enum GuidePos
+        [Default] = 0
+        ArKn = 1
+    End Enum
+
+    Public Event GuideClose(ByVal SelectData As DataSet, ByVal IsOKClose As Boolean)
+
+    Private m_popup As Form
+    Private m_sheet As JalnorexSheetEx
+    Private m_data As DataSet
+
+    Public Sub New()
+    End Sub
+
+    Public Sub New(ByVal container As IContainer)
+        Me.New()
+        If container IsNot Nothing Then
+            container.Add(Me)
+        End If
+    End Sub
+
+    Public Property ParentForm As FormBase
+    Public Property TargetControl As Control
+    Public Property TargetWorkSheet As Sheet
+    Public Property TargetWorkSheetPosition As Position
+    Public Property NarrowWorkSheetPosition As Position
+    Public Property TargetMRowSheet As JalnorexMultiRowSheet
+    Public Property TargetMRowSheetPosition As MPosition
+    Public Property NarrowMRowSheetPosition As MPosition
+    Public Property ColumnFormats As GuideColumnFormat()
+    Public Property DataIndexTargetCode As Integer
+    Public Property DataIndexTargetName As Integer = 1
+    Public Property GuidePosition As GuidePos = GuidePos.Default
+    Public Property GuidePositionID As Integer
+    Public Property GuideTitle As String
+    Public Property GuideViewName As String
+    Public Property GuideSize As Size = New Size(320, 240)
+    Public Property GuideFormType As Integer
+    Public Property IsAddGuide As Boolean
+    Public Property IsNarrow As Boolean
+    Public Property IsViewConnect As Boolean
+
+    ''' <summary>The list of the guide.</summary>
+    Public ReadOnly Property DgdGuide As JalnorexSheetEx
+        Get
+            EnsurePopup()
+            Return m_sheet
+        End Get
+    End Property
+
+    ''' <summary>Shows <paramref name="data"/> in the guide.</summary>
+    Public Overridable Sub ShowGuide(ByVal data As DataSet)
+        DisplayGuide(data)
+    End Sub
+
+    ''' <summary>Fills the guide with the rows of <paramref name="data"/> and shows it.</summary>
+    Public Sub DisplayGuide(ByVal data As DataSet)
+        m_data = data
+        EnsurePopup()
+        Dim table As DataTable = If(data Is Nothing OrElse data.Tables.Count = 0, New DataTable(), data.Tables(0))
+        Dim columns As List(Of Integer) = VisibleColumns(table)
+        m_sheet.Redraw = False
+        m_sheet.MaxColumns = System.Math.Max(1, columns.Count)
+        m_sheet.MaxRows = table.Rows.Count
+        For c As Integer = 0 To columns.Count - 1
+            Dim format As GuideColumnFormat = FindFormat(table.Columns(columns(c)).ColumnName)
+            If format IsNot Nothing Then
+                m_sheet.Columns(c).Width = format.ColumnWidth
+            End If
+            For r As Integer = 0 To table.Rows.Count - 1
+                m_sheet.Cell(c, r).Value = If(table.Rows(r).IsNull(columns(c)), Nothing, table.Rows(r)(columns(c)).ToString())
+            Next
+        Next
+        m_sheet.Redraw = True
+        m_popup.Text = GuideTitle
+        m_popup.Size = GuideSize
+        Dim anchor As Control = If(TargetControl, If(CType(TargetWorkSheet, Control), TargetMRowSheet))
+        If anchor IsNot Nothing AndAlso anchor.IsHandleCreated Then
+            m_popup.Location = anchor.PointToScreen(New Point(0, anchor.Height))
+        End If
+        Dim owner As Form = If(CType(ParentForm, Form), If(anchor IsNot Nothing, anchor.FindForm(), Nothing))
+        If Not m_popup.Visible Then
+            If owner IsNot Nothing AndAlso owner.IsHandleCreated Then
+                m_popup.Show(owner)
+            Else
+                m_popup.Show()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>Closes the guide.</summary>
+    Public Sub DeleteGuide()
+        If m_popup IsNot Nothing AndAlso m_popup.Visible Then
+            m_popup.Hide()
+        End If
+    End Sub
+
+    Private Function VisibleColumns(ByVal table As DataTable) As List(Of Integer)
+        Dim result As New List(Of Integer)
+        For i As Integer = 0 To table.Columns.Count - 1
+            Dim format As GuideColumnFormat = FindFormat(table.Columns(i).ColumnName)
+            If ColumnFormats Is Nothing OrElse (format IsNot Nothing AndAlso format.Visible) Then
+                result.Add(i)
+            End If
+        Next
+        Return result
+    End Function
+
+    Private Function FindFormat(ByVal name As String) As GuideColumnFormat
+        If ColumnFormats Is Nothing Then
+            Return Nothing
+        End If
+        Return ColumnFormats.FirstOrDefault(Function(f) f IsNot Nothing AndAlso String.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    Private Sub EnsurePopup()
+        If m_popup IsNot Nothing Then
+            Exit Sub
+        End If
+        m_popup = New Form()
+        m_popup.FormBorderStyle = FormBorderStyle.SizableToolWindow
+        m_popup.ShowInTaskbar = False
+        m_popup.StartPosition = FormStartPosition.Manual
+        m_popup.KeyPreview = True
+        m_sheet = New JalnorexSheetEx()
+        m_sheet.Dock = DockStyle.Fill
+        m_popup.Controls.Add(m_sheet)
+        AddHandler m_sheet.DoubleClick, Sub() Choose()
+        AddHandler m_popup.KeyDown, AddressOf Popup_KeyDown
+        AddHandler m_popup.FormClosing, AddressOf Popup_FormClosing
+    End Sub
+
+    Private Sub Popup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            e.Handled = True
+            Choose()
+        ElseIf e.KeyCode = Keys.Escape Then
+            e.Handled = True
+            DeleteGuide()
+            RaiseEvent GuideClose(Nothing, False)
+        End If
+    End Sub
+
+    Private Sub Popup_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            DeleteGuide()
+            RaiseEvent GuideClose(Nothing, False)
+        End If
+    End Sub
+
+    ''' <summary>Hands the row of the active cell to GuideClose.</summary>
+    Private Sub Choose()
+        Dim row As Integer = m_sheet.ActivePosition.Row
+        If m_data Is Nothing OrElse m_data.Tables.Count = 0 OrElse row < 0 OrElse row >= m_data.Tables(0).Rows.Count Then
+            Exit Sub
+        End If
+        Dim selected As DataSet = m_data.Clone()
+        selected.Tables(0).ImportRow(m_data.Tables(0).Rows(row))
+        DeleteGuide()
+        RaiseEvent GuideClose(selected, True)
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso m_popup IsNot Nothing Then
+            m_popup.Dispose()
+            m_popup = Nothing
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+End Class
