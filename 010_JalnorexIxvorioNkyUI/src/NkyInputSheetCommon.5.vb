@@ -134,8 +134,7 @@ Partial Public Class NkyInputSheetCommon
      progress.Show(frm)
 
      'Excel用のオブジェクトを作成します。
-     objType = System.Type.GetTypeFromProgID("Excel.Application")
-     objApp = Activator.CreateInstance(objType)
+     objApp = CreateObject("Excel.Application")
      objBooks = objApp.GetType().InvokeMember("WorkBooks", Reflection.BindingFlags.GetProperty, Nothing, objApp, Nothing)
      objBook = objBooks.GetType().InvokeMember(name:="Open",
                                                invokeAttr:=Reflection.BindingFlags.InvokeMethod,

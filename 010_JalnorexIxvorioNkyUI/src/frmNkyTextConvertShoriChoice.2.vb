@@ -125,7 +125,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
                 ' エクセルファイルを選択した場合
                 If optFormatChoice1.Checked Then
                     ' Excelがインストールされていない場合
-                    If Type.GetTypeFromProgID("Excel.Application") Is Nothing Then
+                    If CreateObject("Excel.Application") Is Nothing Then
                         ' The choice is switched to CSV before returning, so the form is left
                         ' in a state that can pass the next check.
                         optFormatChoice2.Checked = True
@@ -292,7 +292,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
             Dim cellValues(,) As Object = Nothing
             Try
                 ' Excelをインスタンス化
-                xlApp = Activator.CreateInstance(Type.GetTypeFromProgID("Excel.Application"))
+                xlApp = CreateObject("Excel.Application")
 
                 ' Excelの操作対象ワークブックコレクションを取得
                 xlBooks = xlApp.GetType().InvokeMember( _
