@@ -59,7 +59,7 @@ Partial Public Class NkyConvertBusinessLogic
                ' negative payment always gives "1".
                If dr.TeikiShikyu > 0 Then
                    ShainInfoRow = (From row As Jalnorex.Ixvorio.Nky.Data.NkyShainInfoData.M_NkyShainInfoRow In ShainInfoTable _
-                                   Where dr.SyainID = row.SyainID).FirstOrDefault()
+                                   Where dr.KanriID = row.KanriID).FirstOrDefault()
 
                    If ShainInfoRow IsNot Nothing Then
 

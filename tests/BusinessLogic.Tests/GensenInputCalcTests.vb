@@ -98,7 +98,7 @@ Public Class GensenInputCalcTests
         ' 3,600,000 -> 3,600,000 x 0.8 - 540,000 = 2,340,000; 651,000 - 650,000 = 1,000.
         Dim ds As DataSet = CreateData({CDec(pay)}, 0D, 0D)
 
-        New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
+        Call New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
 
         Assert.Equal(CDec(expected), CDec(Gensen(ds)("ShotokuKojogoKingaku")))
     End Sub
@@ -108,7 +108,7 @@ Public Class GensenInputCalcTests
         ' Over 20,000,000 there is no year-end adjustment: the withheld tax stays as withheld.
         Dim ds As DataSet = CreateData({20000001D}, 0D, 4000000D)
 
-        New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
+        Call New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
 
         Assert.False(CBool(ds.Tables("M_NkyShainInfo").Rows(0)("NenchoCalcResultKbn")))
         Assert.Equal(0D, CDec(Gensen(ds)("NenchoNenzeigaku")))
@@ -123,7 +123,7 @@ Public Class GensenInputCalcTests
         ds.Tables("M_NkyShainHaigusha").Rows(0)("HaiKbn") = True
         Gensen(ds)("HaiGokeiShotoku") = 500000D
 
-        New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
+        Call New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
 
         Assert.Equal("1", CStr(ds.Tables("M_NkyShainInfo").Rows(0)("NenchoHaiKojoKbnResult")))
         Assert.Equal(260000D, CDec(Gensen(ds)("HaiTokubetsuKojo")))
@@ -136,7 +136,7 @@ Public Class GensenInputCalcTests
         Dim ds As DataSet = CreateData({3000000D}, 0D, 90000D)
         ds.Tables("M_NkyShainInfo").Rows(0)("ZeigakuhyoKbn") = "2"
 
-        New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
+        Call New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
 
         Assert.False(CBool(ds.Tables("M_NkyShainInfo").Rows(0)("NenchoCalcResultKbn")))
         Assert.Equal(90000D, CDec(Gensen(ds)("GensenChoshuZei")))

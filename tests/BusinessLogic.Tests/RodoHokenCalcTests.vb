@@ -51,7 +51,7 @@ Public Class RodoHokenCalcTests
         april.HiHokenshaKingaku = 280000D : april.HiHokenshaSu = 3
         april.YakuinHiHokenshaKingaku = 90000D : april.YakuinHiHokenshaSu = 1
 
-        New NkyRodoHokenInputBusinessLogic().CalcMeisaiRow(CreateContext(), ds, 4)
+        Call New NkyRodoHokenInputBusinessLogic().CalcMeisaiRow(CreateContext(), ds, 4)
 
         april = Meisai(ds, 4)
         Assert.Equal(450000D, april.RosaiHokenIppanRodoshaKingaku)
@@ -78,7 +78,7 @@ Public Class RodoHokenCalcTests
         bonus.YakuinHiHokenshaKingakuUwagaki = 30000D
         bonus.RosaiHokenIppanRodoshaSu = 7
 
-        New NkyRodoHokenInputBusinessLogic().CalcMeisaiRow(CreateContext(), ds, 13)
+        Call New NkyRodoHokenInputBusinessLogic().CalcMeisaiRow(CreateContext(), ds, 13)
 
         bonus = Meisai(ds, 13)
         Assert.Equal(200000D, bonus.RosaiHokenIppanRodoshaKingaku)
