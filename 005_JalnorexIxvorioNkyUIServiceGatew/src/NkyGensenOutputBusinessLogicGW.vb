@@ -27,7 +27,7 @@ Public Class NkyGensenOutputBusinessLogicGW
     Public Function SetPrintSettingData(ByVal userContext As NkyUserContextData, ByVal basicInfoData As NkyBasicInfoData) As DataSet
         ' The result must be NkyBasicInfoData or Nothing, or the cast throws
         ' InvalidCastException.
-        Return CType(Me.Invoke(userContext, "SetPrintSettingData"), NkyBasicInfoData)
+        Return CType(Me.Invoke(userContext, "SetPrintSettingData", basicInfoData), NkyBasicInfoData)
     End Function
 
 End Class
