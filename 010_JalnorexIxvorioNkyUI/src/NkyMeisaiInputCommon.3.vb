@@ -591,15 +591,5 @@ Partial Public Class NkyMeisaiInputCommon
     End Function
 #End Region
 
-#Region "キーイベントプロパティ"
-    ''' <summary>
-    ''' イベント発生元情報
-    ''' </summary>
-    ''' <value></value>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Public Property EventGenerationSource() As EnumEventGenerationSource
-
-#End Region
 
 End Class

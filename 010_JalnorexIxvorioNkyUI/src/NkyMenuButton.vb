@@ -222,7 +222,7 @@ Partial Public Class NKyMenuButton
         ' method has no Try, so a failing GetData propagates out of OnClick.
         dataHolder.SetUserContext(CType(Me.Parent.Parent.Parent.Parent, FormBase).UserContext)
 
-        Dim findRodoHokenSanteiData As NkyRodoHokenSanteiData = gwRodoHokenInput.GetData(dataHolder, 1)
+        Dim findRodoHokenSanteiData As NkyRodoHokenInputResultData = gwRodoHokenInput.GetData(dataHolder, 1)
 
         '　データが1件も無い場合
         If findRodoHokenSanteiData.NkyRodoHokenSanteiData.T_NkyRodoHokenSantei.Count = 0 Then

@@ -59,8 +59,6 @@ Partial Public Class frmNkyBasicHokenInfo
     ''' <summary>事業所データテーブル</summary>
     Private m_motoJigyoshoData As NkyJigyoshoData
 
-    ''' <summary>複写元の社員データ</summary>
-    Public Property NkyShainInfoData() As Jalnorex.Ixvorio.Nky.Data.NkyShainInfoData
 
     ''' <summary>社員情報テーブルデータ</summary>
     ''' <remarks>複製初期表示時に社員情報データ(詳細)から取得する</remarks>

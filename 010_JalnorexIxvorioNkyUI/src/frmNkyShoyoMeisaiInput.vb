@@ -80,10 +80,6 @@ Partial Public Class frmNkyShoyoMeisaiInput
     Friend WithEvents optKai5 As Framework.UI.JalnorexRadioButton
     Friend WithEvents txtComment As Framework.UI.JalnorexMultiLineTextBox
     Friend WithEvents txtShainCode As Framework.UI.JalnorexTextEditor
-    ''' <summary>
-    ''' ControlChars.CrLf puts the caption on two lines.
-    ''' </summary>
-    Private Const CONST_F5_KEY_TEXT As String = "ガイド" & ControlChars.CrLf & "表示"
 
     ''' <summary>
     ''' Field initializers run after MyBase.New and before the rest of the constructor body, so this

@@ -26,12 +26,6 @@ Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
 Partial Public Class frmNkyTextConvertPickupSetting
     Inherits frmNkyBase
 
-    Private NkyTextConvertResultData As Jalnorex.Ixvorio.Nky.Data.NkyTextConvertResultData
-    Private ShainI As DataSet
-    Private KyuyoI As DataSet
-    Private KyuyoM As DataSet
-    Private ShoyoM As DataSet
-    Private Item As DataSet
 
 #Region "Initialize Form"
 

@@ -7,22 +7,6 @@ Partial Public Class frmNkyTextConvertPickupSetting
 #Region "単位シート名の変数"
 #End Region
 
-    ''' <summary>NkyTextConvertResultData</summary>
-    Private Property NkyTextConvertResultData As NkyTextConvertResultData
-
-    ''' <summary>ShainI</summary>
-    Private Property ShainI As DataSet
-
-    ''' <summary>KyuyoI</summary>
-    Private Property KyuyoI As DataSet
-
-#Region "賞与データセット"
-    ''' <summary>KyuyoM</summary>
-    Private Property KyuyoM As DataSet
-
-    ''' <summary>ShoyoM</summary>
-    Private Property ShoyoM As DataSet
-#End Region
 
 #Region "マスタを読み込み"
 

@@ -1,9 +1,4 @@
 Namespace net.essamcloud.www
-<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.1099.0"),  _
- Global.System.SerializableAttribute(),  _
- Global.System.Diagnostics.DebuggerStepThroughAttribute(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://ws.cloud.jalnorex.com/")>  _
 Partial Public Class companyInfo
     Inherits resultData
     
@@ -90,11 +85,6 @@ Partial Public Class companyInfo
     End Property
 End Class
 
-<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.1099.0"),  _
- Global.System.SerializableAttribute(),  _
- Global.System.Diagnostics.DebuggerStepThroughAttribute(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://ws.cloud.jalnorex.com/")>  _
 Partial Public Class employeeType
     Inherits resultData
     
@@ -204,11 +194,6 @@ Partial Public Class employeeType
     End Property
 End Class
 
-<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.1099.0"),  _
- Global.System.SerializableAttribute(),  _
- Global.System.Diagnostics.DebuggerStepThroughAttribute(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://ws.cloud.jalnorex.com/")>  _
 Partial Public Class nenPdfData
     Inherits resultData
     
@@ -388,11 +373,6 @@ Public Class nenPdf
     End Property
 End Class
 
-<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.1099.0"),  _
- Global.System.SerializableAttribute(),  _
- Global.System.Diagnostics.DebuggerStepThroughAttribute(),  _
- Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
- Global.System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://ws.cloud.jalnorex.com/")>  _
 Partial Public Class companyList
     Inherits resultData
     

@@ -1,7 +1,7 @@
 Imports Jalnorex.Ixvorio.Nky.UI
-Namespace Global.Jalnorex.Ixvorio.Ralbedor.UI
-Partial Public Class frmRalbedorKyuyoLayoutInfo
-    Inherits frmRalbedorTreePageBase
+Namespace Global.Jalnorex.Ixvorio.Nky.UI
+Partial Public Class frmNkyKyuyoLayoutInfo
+    Inherits frmNkyTreePageBase
 
     '''<summary>
     '''デザイナーエラーを防ぐ
