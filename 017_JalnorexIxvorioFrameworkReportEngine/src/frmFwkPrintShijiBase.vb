@@ -271,12 +271,41 @@ Partial Public Class frmFwkPrintShijiBase
         ReportStartCalling(infos)
     End Sub
 
-    ''' <summary>Runs the reports with the output, print kind and duplex chosen in the dialog.</summary>
+    ''' <summary>Asks where to save a file of the output kind (PDF, Excel, CSV); Nothing when the user cancels.</summary>
+    Public Function ShowSaveFileDialog(ByVal fileName As String, ByVal kind As OutputSyurui) As String
+        Using dlg As New SaveFileDialog()
+            Select Case ReportController.OutputKindOf(kind)
+                Case OutputKind.Excel
+                    dlg.Filter = "Excel (*.xls;*.xlsx)|*.xls;*.xlsx"
+                    dlg.DefaultExt = "xls"
+                Case OutputKind.Csv
+                    dlg.Filter = "CSV (*.csv)|*.csv"
+                    dlg.DefaultExt = "csv"
+                Case Else
+                    dlg.Filter = "PDF (*.pdf)|*.pdf"
+                    dlg.DefaultExt = "pdf"
+            End Select
+            dlg.FileName = fileName
+            dlg.OverwritePrompt = True
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return Nothing
+            Return dlg.FileName
+        End Using
+    End Function
+
+    ''' <summary>Runs the reports with the output, print kind and duplex chosen in the dialog (PDF and
+    ''' Excel output ask where to save first).</summary>
     Public Sub ReportStartCalling(ByVal outputInfos As OutputInfoCollection)
         Dim controller As New ReportController(Me)
+        Dim kind As OutputSyurui = SelectedOutputSyurui()
+        If (kind = OutputSyurui.Pdf OrElse kind = OutputSyurui.Excel) AndAlso outputInfos.Count > 0 Then
+            Dim file As String = ShowSaveFileDialog(outputInfos.OutputInfos(0).Items(0).ReportName, kind)
+            If file Is Nothing Then Return
+            controller.OutputFileName = Path.Combine(Path.GetDirectoryName(file), Path.GetFileNameWithoutExtension(file))
+            controller.OutputFolder = Path.GetDirectoryName(file)
+        End If
         controller.IsPersonalInfoOutput = IsPersonalInfoOutput
         controller.PersonalInfoLogShori = Me.Text
-        controller.ReportStart(UserContext, SelectedOutputSyurui(), SelectedPrintSyurui(), True, outputInfos, False,
+        controller.ReportStart(UserContext, kind, SelectedPrintSyurui(), True, outputInfos, False,
                                optAutoDuplex.Checked OrElse optManualDuplex.Checked)
     End Sub
 
