@@ -132,16 +132,34 @@ Public NotInheritable Class HelpController
 
     ''' <summary>Opens the help of a screen (its HelpID, else its name).</summary>
     Public Sub ShowFormHelp(ByVal form As FormBase)
-        Dim subSystem As String = If(form.UserContext IsNot Nothing AndAlso Not String.IsNullOrEmpty(form.UserContext.SubSystemID), form.UserContext.SubSystemID, "Nky")
         Dim topic As String = If(String.IsNullOrEmpty(form.HelpID), form.Name, form.HelpID) & ".htm"
-        ShowHelp(form, PathInfo.GetHelpChmPath(False) & subSystem & ".chm", topic)
+        ShowHelp(form, HelpFile(form), topic)
+    End Sub
+
+    ''' <summary>Opens the help of a screen at the topic <paramref name="helpKey"/>.</summary>
+    Public Sub ShowTopic(ByVal form As FormBase, ByVal helpKey As String)
+        ShowHelp(form, HelpFile(form), helpKey & ".htm")
     End Sub
 
     ''' <summary>Switches the item help mode of a screen.</summary>
-    Public Sub ShowItemHelp(ByVal form As FormBase)
-        IsItemHelp = Not IsItemHelp
-        form.Cursor = If(IsItemHelp, Cursors.Help, Cursors.Default)
+    Public Sub ShowItemHelp(ByVal target As Control)
+        Dim form As FormBase = TryCast(If(TryCast(target, FormBase), target.FindForm()), FormBase)
+        If IsItemHelp AndAlso Not TypeOf target Is Form AndAlso form IsNot Nothing Then
+            ' In the item help mode a click on an item shows the screen's help at the item.
+            ShowHelp(form, HelpFile(form), If(String.IsNullOrEmpty(form.HelpID), form.Name, form.HelpID) & "_" & target.Name & ".htm")
+            IsItemHelp = False
+        Else
+            IsItemHelp = Not IsItemHelp
+        End If
+        If form IsNot Nothing Then
+            form.Cursor = If(IsItemHelp, Cursors.Help, Cursors.Default)
+        End If
     End Sub
+
+    Private Shared Function HelpFile(ByVal form As FormBase) As String
+        Dim subSystem As String = If(form.UserContext IsNot Nothing AndAlso Not String.IsNullOrEmpty(form.UserContext.SubSystemID), form.UserContext.SubSystemID, "Nky")
+        Return PathInfo.GetHelpChmPath(False) & subSystem & ".chm"
+    End Function
 
     ''' <summary>
     ''' Shows, on a menu page, the mark of the functions that were improved in this version

@@ -174,24 +174,52 @@ End Class
 Public Class JalnorexLine
     Inherits Control
 
-    ''' <summary>The direction of the line.</summary>
+    ''' <summary>
+    ''' The kind of line: a horizontal or vertical line (the screens name them in many ways), a
+    ''' dashed or double horizontal line, or a frame around the control.
+    ''' </summary>
     Public Enum LineTypes
         Horizontal = 0
         Horizon = 0
         Horizonal = 0
         Hirizontal = 0
+        Horizen = 0
         HorizonLine = 0
         HorizontalLine = 0
         H_Line = 0
+        LineH = 0
         LINE_TYPE_HORIZONTAL = 0
         Level = 0
         Bottom = 0
+        Line = 0
+        Solid = 0
+        StraightLine = 0
+        SLine = 0
+        ThinLines = 0
+        ShortLines = 0
         Vertical = 1
         Portrait = 1
         VerticalLine = 1
+        VertLine = 1
+        Virtical = 1
+        VirticalLine = 1
+        Perpendicular = 1
         V_Line = 1
+        LineV = 1
         LINE_TYPE_VERTICAL = 1
         Right = 1
+        Dash = 2
+        Dashed = 2
+        Dotted = 2
+        DLine = 3
+        solid_doubleline = 3
+        Corner = 4
+        AllLine = 4
+        TypeA = 4
+        TypeC = 4
+        Paper = 4
+        Drawing = 4
+        BackColorAndLeftRightLine = 4
     End Enum
 
     Private m_lineType As LineTypes = LineTypes.Horizontal
@@ -248,14 +276,20 @@ Public Class JalnorexLine
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
         Using pen As New Pen(m_lineColor, m_lineWidth)
-            pen.DashStyle = m_lineStyle
-            If m_lineType = LineTypes.Vertical Then
-                Dim x As Integer = Me.ClientSize.Width \ 2
-                e.Graphics.DrawLine(pen, x, 0, x, Me.ClientSize.Height)
-            Else
-                Dim y As Integer = Me.ClientSize.Height \ 2
-                e.Graphics.DrawLine(pen, 0, y, Me.ClientSize.Width, y)
-            End If
+            pen.DashStyle = If(m_lineType = LineTypes.Dash, Drawing2D.DashStyle.Dash, m_lineStyle)
+            Dim w As Integer = Me.ClientSize.Width
+            Dim h As Integer = Me.ClientSize.Height
+            Select Case m_lineType
+                Case LineTypes.Vertical
+                    e.Graphics.DrawLine(pen, w \ 2, 0, w \ 2, h)
+                Case LineTypes.DLine
+                    e.Graphics.DrawLine(pen, 0, h \ 2 - 1, w, h \ 2 - 1)
+                    e.Graphics.DrawLine(pen, 0, h \ 2 + 1, w, h \ 2 + 1)
+                Case LineTypes.Corner
+                    e.Graphics.DrawRectangle(pen, 0, 0, w - 1, h - 1)
+                Case Else
+                    e.Graphics.DrawLine(pen, 0, h \ 2, w, h \ 2)
+            End Select
         End Using
     End Sub
 

@@ -150,6 +150,7 @@ Public Class JalnorexMultiLineTextBox
     ''' <summary>The most lines the text may have (0: any).</summary>
     Public Property MaxRow As Integer
     Public Property IsScaleChanging As Boolean
+    Public Property AutoScrollMargin As Size
 
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         If e.KeyChar = ControlChars.Cr AndAlso MaxRow > 0 AndAlso Me.Lines.Length >= MaxRow Then
@@ -329,6 +330,29 @@ Public Class JalnorexComboEditor
         Return -1
     End Function
 
+    ''' <summary>
+    ''' The index of the first item after <paramref name="startIndex"/> whose content (or value,
+    ''' or description, as <paramref name="target"/> says) is <paramref name="s"/>; -1: none.
+    ''' </summary>
+    Public Overloads Function FindStringExact(ByVal s As String, ByVal startIndex As Integer, ByVal target As TargetMember) As Integer
+        For i As Integer = System.Math.Max(0, startIndex + 1) To Me.Items.Count - 1
+            Dim item As ComboItem = Me.Items(i)
+            Dim text As Object
+            Select Case target
+                Case TargetMember.Value
+                    text = item.Value
+                Case TargetMember.Description
+                    text = item.Description
+                Case Else
+                    text = item.Content
+            End Select
+            If text IsNot Nothing AndAlso String.Equals(text.ToString(), s) Then
+                Return i
+            End If
+        Next
+        Return -1
+    End Function
+
     Public ReadOnly Property IsError As Boolean
         Get
             Return m_isError
@@ -441,6 +465,7 @@ Public Class JalnorexList
     Implements ISupportInitialize
 
     Public Property SingleBorderColor As Color = Color.Gray
+    Public Property FlatStyle As FlatStyle = FlatStyle.Standard
     Public Property SortBy As TargetMember = TargetMember.Content
     Public Property SortOrder As SortOrder = SortOrder.None
 

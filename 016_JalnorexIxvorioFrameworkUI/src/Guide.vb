@@ -59,6 +59,16 @@ Public Class JalnorexGuide2
     Public Property IsNarrow As Boolean
     Public Property IsViewConnect As Boolean
 
+    ''' <summary>The font of the guide's list.</summary>
+    Public Property Font As Font
+        Get
+            Return DgdGuide.Font
+        End Get
+        Set(ByVal value As Font)
+            DgdGuide.Font = value
+        End Set
+    End Property
+
     ''' <summary>The list of the guide.</summary>
     Public ReadOnly Property DgdGuide As JalnorexSheetEx
         Get
@@ -107,12 +117,27 @@ Public Class JalnorexGuide2
         End If
     End Sub
 
-    ''' <summary>Closes the guide.</summary>
-    Public Sub DeleteGuide()
+    ''' <summary>Closes the guide; returns the row of the active cell (Nothing when the guide shows nothing).</summary>
+    Public Function DeleteGuide() As DataSet
+        Dim selected As DataSet = SelectedRow()
         If m_popup IsNot Nothing AndAlso m_popup.Visible Then
             m_popup.Hide()
         End If
-    End Sub
+        Return selected
+    End Function
+
+    Private Function SelectedRow() As DataSet
+        If m_sheet Is Nothing OrElse m_data Is Nothing OrElse m_data.Tables.Count = 0 Then
+            Return Nothing
+        End If
+        Dim row As Integer = m_sheet.ActivePosition.Row
+        If row < 0 OrElse row >= m_data.Tables(0).Rows.Count Then
+            Return Nothing
+        End If
+        Dim selected As DataSet = m_data.Clone()
+        selected.Tables(0).ImportRow(m_data.Tables(0).Rows(row))
+        Return selected
+    End Function
 
     Private Function VisibleColumns(ByVal table As DataTable) As List(Of Integer)
         Dim result As New List(Of Integer)
@@ -170,13 +195,10 @@ Public Class JalnorexGuide2
 
     ''' <summary>Hands the row of the active cell to GuideClose.</summary>
     Private Sub Choose()
-        Dim row As Integer = m_sheet.ActivePosition.Row
-        If m_data Is Nothing OrElse m_data.Tables.Count = 0 OrElse row < 0 OrElse row >= m_data.Tables(0).Rows.Count Then
+        Dim selected As DataSet = DeleteGuide()
+        If selected Is Nothing Then
             Exit Sub
         End If
-        Dim selected As DataSet = m_data.Clone()
-        selected.Tables(0).ImportRow(m_data.Tables(0).Rows(row))
-        DeleteGuide()
         RaiseEvent GuideClose(selected, True)
     End Sub
 

@@ -14,6 +14,14 @@ Public Class JalnorexMultiRowSheet
         End Get
     End Property
 
+    Public Property ScrollBars As ScrollBars = ScrollBars.Both
+
+    ''' <summary>The cell at a position of a record.</summary>
+    Default Public Overloads ReadOnly Property Item(ByVal position As MPosition) As Cell
+        Get
+            Return Me.GetMRow(position.MRow)(position.Column, position.Row)
+        End Get
+    End Property
     Public Property InvaridF2 As Boolean
     Public Property InvaridF4 As Boolean
     Public Property InvaridF5 As Boolean
@@ -60,13 +68,13 @@ Public Class YurikagoUtil
     End Sub
 
     ''' <summary>Opens the online manual of the subsystem.</summary>
-    Public Sub onLineManual(ByVal subSystemID As String)
+    Public Sub onLineManual(ByVal userContext As UserContextData)
         Dim url As String = RegUtil.GetSettingString("OnlineManualUrl", "SystemInfo")
         If String.IsNullOrEmpty(url) Then
             UIUtil.ShowInfomationMessage("オンラインマニュアルの接続先が設定されていません。")
             Exit Sub
         End If
-        Process.Start(url & NStr(subSystemID))
+        Process.Start(url & If(userContext Is Nothing, String.Empty, NStr(userContext.SubSystemID)))
     End Sub
 
     Private Shared Function SiteUrl(ByVal site As siteShuruiEnum) As String

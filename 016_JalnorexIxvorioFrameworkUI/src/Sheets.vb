@@ -41,6 +41,29 @@ Public Class JalnorexSheetEx
     Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
     Public Property UseOverWriteBackColor As Color = UIUtil.OverwriteBackColor
     Public Property UseOverWriteForeColor As Color = Color.Black
+    Public Property AutoScroll As Boolean = True
+
+    ''' <summary>Moves the cells of <paramref name="source"/> to <paramref name="destination"/>; the cells left behind are emptied.</summary>
+    Public Shadows Sub Move(ByVal source As Range, ByVal destination As Position, ByVal mode As DataTransferMode)
+        Dim values As New List(Of Object())
+        For r As Integer = source.TopRow To source.BottomRow
+            Dim row As New List(Of Object)
+            For c As Integer = source.LeftColumn To source.RightColumn
+                row.Add(Me.Cell(c, r).Value)
+            Next
+            values.Add(row.ToArray())
+        Next
+        Me.Clear(source, mode)
+        For r As Integer = 0 To values.Count - 1
+            For c As Integer = 0 To values(r).Length - 1
+                Dim col As Integer = destination.Column + c
+                Dim row As Integer = destination.Row + r
+                If col < Me.MaxColumns AndAlso row < Me.MaxRows Then
+                    Me.Cell(col, row).Value = values(r)(c)
+                End If
+            Next
+        Next
+    End Sub
 
     ''' <summary>The value of a cell for the database: DBNull.Value when the cell is empty.</summary>
     Public Function GetDBValue(ByVal position As Position) As Object
@@ -181,7 +204,13 @@ Public Class SheetController
     End Sub
 
     ''' <summary>Empties the rows <paramref name="fromRow"/>–<paramref name="toRow"/>.</summary>
-    Public Sub ClearRowsData(ByVal fromRow As Integer, ByVal toRow As Integer)
+    Public Sub ClearRowsData(Optional ByVal fromRow As Integer = 0, Optional ByVal toRow As Integer = -1)
+        If toRow < 0 Then
+            toRow = m_sheet.MaxRows - 1
+        End If
+        If toRow < fromRow Then
+            Exit Sub
+        End If
         m_sheet.Clear(New Range(0, fromRow, m_sheet.MaxColumns - 1, toRow), DataTransferMode.AllWithValue)
     End Sub
 
@@ -225,6 +254,14 @@ Public Class SheetController
         Dim form As FormBase = TryCast(m_sheet.FindForm(), FormBase)
         If form IsNot Nothing Then
             HelpController.Instance.ShowFormHelp(form)
+        End If
+    End Sub
+
+    ''' <summary>Shows the help topic <paramref name="helpKey"/> of the screen (a sheet, a row or a column of it).</summary>
+    Public Sub ShowCellHelp(ByVal helpKey As String)
+        Dim form As FormBase = TryCast(m_sheet.FindForm(), FormBase)
+        If form IsNot Nothing Then
+            HelpController.Instance.ShowTopic(form, helpKey)
         End If
     End Sub
 
