@@ -354,4 +354,8 @@ INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle
 INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('Nky_Wrn_ShainShikyubiNoEntry', 1, N'警告', N'支給日が登録されていない社員がいます。
 {ShainData}', 0, NULL, NULL, 'Setup')
 INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('Nky_Wrn_ShichosonName', 1, N'警告', N'市町村名を確認してください。', 0, NULL, NULL, 'Setup')
+INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('Cmm_MyNumberKengenNotErr', 0, N'エラー', N'マイナンバーを扱う権限がありません。', 0, NULL, NULL, 'Setup')
+INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('Con_NumberIDClear', 2, N'確認', N'マイナンバーの紐付けをクリアします。よろしいですか？', 0, NULL, NULL, 'Setup')
+INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('ID_Msg_ShoriEnd', 3, N'情報', N'処理が終了しました', 0, NULL, NULL, 'Setup')
+INSERT INTO [dbo].[M_FwkMessageInfo] ([MessageID], [MessageLevel], [MessageTitle], [MessageContents], [MessageIsHTML], [CustomBottomText1], [CustomBottomText2], [LastUpdateUserID]) VALUES ('Nky_Info_FBOutputFile', 3, N'情報', N'FBデータのファイルを出力しました。', 0, NULL, NULL, 'Setup')
 GO
