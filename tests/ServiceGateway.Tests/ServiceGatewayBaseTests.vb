@@ -21,6 +21,14 @@ Public Class ServiceGatewayBaseTests
     End Sub
 
     <Fact>
+    Public Sub ExceptionOfTheBusinessLogicReachesTheCallerAsThrown()
+        Dim context As UserContextData = NewUserContext()
+        context.User = Nothing
+
+        Assert.Throws(Of NullReferenceException)(Sub() Call New FwkUserInfoLogicGW().GetNkyUserSetteiMenuKbn(context))
+    End Sub
+
+    <Fact>
     Public Sub MissingBusinessLogicClassGivesAClearError()
         Dim ex As TypeLoadException = Assert.Throws(Of TypeLoadException)( _
             Sub() Global.Jalnorex.Ixvorio.Framework.UI.ServiceGateway.FwkNotWrittenLogicGW.CallIt(NewUserContext()))
