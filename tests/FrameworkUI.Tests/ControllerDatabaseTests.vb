@@ -1,0 +1,62 @@
+<Collection("Pap05DB_UI")>
+Public Class ExclusionControllerTests
+
+    Private Shared Function Parameters(ByVal holder As String) As ExclusionResultData.ExclusionParameters
+        Dim p As New ExclusionResultData.ExclusionParameters
+        p.ExclusionGuid = holder
+        p.JimushoID = "Jalnorex00"
+        p.UserID = "user01"
+        p.SubSystemID = "Nky"
+        p.DetailesFuncID = "NkyF"
+        p.NaibuID = 7
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub ALockHeldByOneHolderIsRefusedToASecondUntilReleased()
+        Dim controller As New ExclusionController()
+        Dim context As UserContextData = UIDatabase.NewUserContext()
+        Dim first As String = Guid.NewGuid().ToString()
+        Dim second As String = Guid.NewGuid().ToString()
+
+        Assert.True(controller.ExclusionRegister(context, Parameters(first), ExclusionResultData.ExclusionLevel.ItemValueEdit, False).CheckResult)
+        Assert.False(controller.ExclusionRegister(context, Parameters(second), ExclusionResultData.ExclusionLevel.ItemValueEdit, False).CheckResult)
+        Assert.False(controller.ExclusionCheck(context, Parameters(second), ExclusionResultData.ExclusionLevel.None, False).CheckResult)
+
+        Assert.True(controller.ExclusionRelease(context, Parameters(first), True))
+
+        Assert.True(controller.ExclusionCheck(context, Parameters(second), ExclusionResultData.ExclusionLevel.None, False).CheckResult)
+        Assert.True(controller.ExclusionRegister(context, Parameters(second), ExclusionResultData.ExclusionLevel.ItemValueEdit, False).CheckResult)
+        controller.ExclusionRelease(context, Parameters(second), True)
+    End Sub
+
+End Class
+
+<Collection("Pap05DB_UI")>
+Public Class AccessControllerTests
+
+    <Fact>
+    Public Sub WithoutALicenceRowNothingIsLicensed()
+        Dim context As UserContextData = UIDatabase.NewUserContext()
+        context.JimushoID = "NoLicence"
+
+        Assert.Equal(FwkConst.NkyuyoSetKbn.NotUse, AccessController.Instance.CheckNkyuyoSet(context))
+        Assert.Equal(FwkConst.LicenceFuncPermissionKbn.NO, AccessController.Instance.HasMyNumberLicenceFuncPermission(context, "user01"))
+        Assert.False(AccessController.Instance.HasPermission(context, New AccessControllerInfoData With {.UserID = "user01", .SubSystemID = "Nen"}).Valid)
+    End Sub
+
+    <Fact>
+    Public Sub ALicenceIsInForceUntilItsEnd()
+        Dim context As UserContextData = UIDatabase.NewUserContext()
+        context.JimushoID = "Licensed1"
+        UIDatabase.Execute("INSERT INTO M_FwkLicence (LicenceID, JimushoID, LicenceValue, ToKigen) VALUES (@id, @jimusho, '1', @end)", _
+                           "@id", "NkyuyoSet", "@jimusho", context.JimushoID, "@end", Date.Today.AddYears(1))
+        Assert.Equal(FwkConst.NkyuyoSetKbn.Use, AccessController.Instance.CheckNkyuyoSet(context))
+
+        context.JimushoID = "Expired1"
+        UIDatabase.Execute("INSERT INTO M_FwkLicence (LicenceID, JimushoID, LicenceValue, ToKigen) VALUES (@id, @jimusho, '1', @end)", _
+                           "@id", "NkyuyoSet", "@jimusho", context.JimushoID, "@end", Date.Today.AddDays(-1))
+        Assert.Equal(FwkConst.NkyuyoSetKbn.NotUse, AccessController.Instance.CheckNkyuyoSet(context))
+    End Sub
+
+End Class
