@@ -1,0 +1,59 @@
+''' <summary>
+''' A new employee's tables (NkyCreateShainLogic.CreateShain), as the employee screen's "add"
+''' builds them through NkyCreateShainLogicGW: template rows for the client and user of the context.
+''' </summary>
+Public Class CreateShainTests
+
+    Private Shared Function NewFilledRow(ByVal table As DataTable) As DataRow
+        Dim row As DataRow = table.NewRow()
+        For Each col As DataColumn In table.Columns
+            If col.ReadOnly Then Continue For
+            If col.DataType Is GetType(String) Then
+                row(col) = "0"
+            ElseIf col.DataType Is GetType(Boolean) Then
+                row(col) = False
+            ElseIf col.DataType Is GetType(Date) Then
+                row(col) = New Date(2024, 1, 1)
+            ElseIf col.DataType.IsValueType Then
+                row(col) = Convert.ChangeType(0, col.DataType)
+            End If
+        Next
+        Return row
+    End Function
+
+    <Fact>
+    Public Sub CreateShain_GivesOneEmployeeWithTheClientsDefaultsPayDatesAndMonthRows()
+        ' The client's basic info grants paid leave from month 4, and it pays salary on two
+        ' dates; the new employee takes month 4, gets one pay-date row per client pay date,
+        ' 12 monthly salary item rows and 5 bonus item rows, all under KanriID 0.
+        Dim data As New NkyShainInfoInputResultData()
+        Dim basic As DataRow = NewFilledRow(data.NkyBasicInfoData.M_NkyBasicInfo)
+        basic("YuukyuKoushinTsuki") = 4
+        data.NkyBasicInfoData.M_NkyBasicInfo.Rows.Add(basic)
+        For Each tsuki As Integer In {1, 2}
+            Dim shikyubi As DataRow = NewFilledRow(data.NkyKyuyoShikyubiData.M_NkyKyuyoShikyubi)
+            shikyubi("Tsuki") = tsuki
+            shikyubi("Kai") = 1
+            data.NkyKyuyoShikyubiData.M_NkyKyuyoShikyubi.Rows.Add(shikyubi)
+        Next
+        Dim context As New NkyUserContextData()
+        context.JimushoID = "Jalnorex00"
+        context.Komonsaki = New KomonsakiSelectData()
+        context.Komonsaki.NaibuID = 7
+        context.User = New UserData()
+
+        Dim result As NkyShainInfoInputResultData = New NkyCreateShainLogic().CreateShain(context, data)
+
+        Dim shain As DataRow = result.NkyShainInfoData.M_NkyShainInfo.Rows(0)
+        Assert.Equal(1, result.NkyShainInfoData.M_NkyShainInfo.Rows.Count)
+        Assert.Equal("Jalnorex00", CStr(shain("JimushoID")))
+        Assert.Equal(7, CInt(shain("NaibuID")))
+        Assert.Equal(0, CInt(shain("KanriID")))
+        Assert.Equal(4, CInt(shain("YuukyuKoushinTsuki")))
+        Assert.Equal(2, result.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows.Count)
+        Assert.Equal(12, result.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows.Count)
+        Assert.Equal(5, result.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows.Count)
+        Assert.Equal(5, result.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Count)
+    End Sub
+
+End Class
