@@ -1,0 +1,74 @@
+Imports Infragistics.Win.UltraWinTree
+
+''' <summary>A page that can refuse to be left.</summary>
+Public Class frmUiTestPage
+    Inherits TreePageBase2
+
+    Public KeepUser As Boolean
+    Public Shown As Integer
+    Public F5Count As Integer
+
+    Protected Overrides Function PageBeforeSelect() As Boolean
+        Return KeepUser
+    End Function
+
+    Protected Overrides Sub PageAfterSelect()
+        Shown += 1
+    End Sub
+
+    Private Sub Page_F5KeyDown() Handles Me.F5KeyDown
+        F5Count += 1
+    End Sub
+End Class
+
+Public Class frmUiTestPage2
+    Inherits frmUiTestPage
+End Class
+
+Public Class frmUiTestTreeInput
+    Inherits TreeInputBase2
+
+    Public Sub Build()
+        NodeAdd("root", "入力", "", Nothing, Nothing, NodeStyle.Default, CheckState.Indeterminate, Nothing, False)
+        NodeAdd("frmUiTestPage", "一", "frmUiTestPage", Nothing, Nothing, NodeStyle.Standard, CheckState.Checked, "root", True)
+        NodeAdd("frmUiTestPage2", "二", "frmUiTestPage2", Nothing, Nothing, NodeStyle.Standard, CheckState.Checked, "root", True)
+        CreateInstance()
+        treBase.ExpandAll()
+        treBase.Nodes(0).Nodes("frmUiTestPage").Selected = True
+    End Sub
+End Class
+
+Public Class TreeInputBaseTests
+
+    <Fact>
+    Public Sub ThePageOfASelectedNodeIsShownUnlessTheCurrentPageKeepsTheUser()
+        Using screen As New frmUiTestTreeInput()
+            screen.Show()
+            screen.Build()
+            Dim first As frmUiTestPage = DirectCast(screen.CurrentPage, frmUiTestPage)
+            Assert.IsType(Of frmUiTestPage)(first)
+            Assert.Equal(1, first.Shown)
+            Assert.False(first.IsLastPage)
+
+            first.KeepUser = True
+            screen.MoveNextPage()
+            Assert.Same(first, screen.CurrentPage)
+
+            first.KeepUser = False
+            screen.MoveNextPage()
+            Dim second As frmUiTestPage = DirectCast(screen.CurrentPage, frmUiTestPage)
+            Assert.IsType(Of frmUiTestPage2)(second)
+            Assert.True(second.IsLastPage)
+            Assert.True(second.Visible)
+            Assert.False(first.Visible)
+
+            ' A function key of the screen reaches the page that is shown, while the key is enabled.
+            screen.UclBaseFunctionControl.PerformKey(Keys.F5)
+            screen.UclBaseFunctionControl.F5Enabled = False
+            screen.UclBaseFunctionControl.PerformKey(Keys.F5)
+            Assert.Equal(1, second.F5Count)
+            Assert.Equal(0, first.F5Count)
+        End Using
+    End Sub
+
+End Class
