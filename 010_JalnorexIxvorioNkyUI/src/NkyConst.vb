@@ -6,7 +6,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 ''' <remarks>クラスバージョンをアセンブリバージョンの上2桁と
 ''' 一致させておくことで関連性を明確にしておく</remarks>
 <ClassVersion("12.1.0")>
-Public Class NkyConst
+Partial Public Class NkyConst
 
 #Region "共通固定値"
     Public Const Head_BackColor_N As String = "N"

@@ -79,7 +79,7 @@ Partial Public Class frmNkyShainBasicInfo
                 nkyShainInfoDatarow = CType(rowdata(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                 '社員コード
-                If processMode = ProcessMode.Modify Then
+                If processMode = NkyConst.MODE_UPDATE Then
                     '修正モードの場合のみ
                     If String.Empty.Equals(NStr(txtShainCode.Text.TrimEnd)) Then
                         ' The employee code is written only in Modify mode, so in other modes the

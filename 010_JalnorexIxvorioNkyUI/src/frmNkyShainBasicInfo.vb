@@ -80,7 +80,7 @@ Partial Public Class frmNkyShainBasicInfo
     Private tmpShainName As String
 
     ''' <summary>ガイドフラグ</summary>
-    Private guideFlg As Integer = 0
+    Private guideFlg As GuideKind = 0
     ''' <summary>
     ''' This starts as Nothing and is not created at declaration, unlike
     ''' nkyShainSearchDataHolder above.
