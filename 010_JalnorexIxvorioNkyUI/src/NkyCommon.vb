@@ -16,7 +16,7 @@ Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
 ''' </summary>
 ''' <remarks></remarks>
 <Jalnorex.Ixvorio.Framework.Library.Attribute.ClassVersion("11.3.0")>
-Public Class NkyCommon
+Partial Public Class NkyCommon
 
     Friend Const KOTEI_GUADE_FONT_FAMILY As String = "ＭＳ ゴシック"
     Friend Const KOTEI_GUADE_FONT_SIZE As Single = 11.0F

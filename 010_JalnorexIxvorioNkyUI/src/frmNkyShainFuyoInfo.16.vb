@@ -51,6 +51,14 @@ Partial Public Class frmNkyShainFuyoInfo
         FuyoDoKyoKbn
         FuyoShogaiKbn
         FuyoKokugaiFuyoKbn
+        ' The names that the row check of ValidatedShainFuyoInfo gives these columns.
+        Dokyo_kbn = FuyoDoKyoKbn
+        Shogaisha_kbn = FuyoShogaiKbn
+        Kokugai_kyoju = FuyoKokugaiFuyoKbn
+        Haigusya_kbn = FuyoTokuteiSpecialKojo
+        Rojin_kbn = FuyoTokuteiSpecialKojo
+        Toku_Miseki_Kaigo_kbn = FuyoAutoKbn
+        Miseki_Kaigo_kbn = FuyoAutoKbn
     End Enum
 
 #End Region
@@ -61,6 +69,8 @@ Partial Public Class frmNkyShainFuyoInfo
         All = 0
         [Override] = 1
         Fuyo = 2
+        Meisai = [Override]
+        Kyuyo = [Override]
     End Enum
 #End Region
 
