@@ -1,0 +1,51 @@
+Imports System.Configuration
+
+''' <summary>
+''' The start (018): the menu of the client that database/Start holds opens through the
+''' FormController with its pages and their buttons.
+''' </summary>
+<Collection("Pap05DB_NkyUI")>
+Public Class MenuStartTests
+
+    Private Shared Iterator Function MenuButtons(ByVal parent As Control) As IEnumerable(Of NKyMenuButton)
+        For Each child As Control In parent.Controls
+            Dim button As NKyMenuButton = TryCast(child, NKyMenuButton)
+            If button IsNot Nothing Then
+                Yield button
+            End If
+            For Each inner As NKyMenuButton In MenuButtons(child)
+                Yield inner
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub MenuOfTheSeededClientShowsItsPagesButtons()
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
+        Assert.Equal("株式会社サンプル商事", ctx.Komonsaki.Name)
+        Assert.Equal(2026, ctx.Komonsaki.FromJigyoNendo.Year)
+
+        Dim menu As MenuBase = NkyStart.OpenMenu(ctx)
+        Try
+            Assert.False(menu.IsDisposed)
+            Assert.True(menu.Visible)
+
+            ' Page 01 (事前登録) holds the company information button, which opens its screen by name.
+            Dim pageButton As Control = menu.Controls.Find("btnJizenToroku", True)(0)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pageButton, New Object() {EventArgs.Empty})
+            Dim tags As List(Of String) = MenuButtons(menu).Select(Function(b) CStr(b.Tag)).ToList()
+            Assert.Contains("frmNkyBasicInfoEntry", tags)
+            Assert.Contains("frmNkyShainInfoInput", tags)
+        Finally
+            FormController.Instance.AllClose()
+            menu.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnknownClientIsRefused()
+        Assert.Throws(Of ArgumentException)(Function() NkyStart.CreateUserContext("Jalnorex00", "admin", "9999"))
+    End Sub
+
+End Class

@@ -1,0 +1,43 @@
+Imports System.Configuration
+Imports System.Data.SqlClient
+Imports System.IO
+
+''' <summary>
+''' The database of the "Pap05DB" connection string in App.config: starts the SQL Server
+''' stand-in and creates the database from the scripts under database/ (with the client of
+''' database/Start) when it is not there, once for the tests of the collection.
+''' </summary>
+Public Class NkyUIDatabase
+
+    Public Sub New()
+        Dim builder As New SqlConnectionStringBuilder(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString)
+        Dim database As String = builder.InitialCatalog
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(root, "Ixvorio.sln"))
+            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(root, "stubs", "SqlServer", "start.sh") & """") With {.UseShellExecute = False}
+        psi.EnvironmentVariables("SQLSERVER_PORT") = builder.DataSource.Substring(builder.DataSource.LastIndexOf(","c) + 1)
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+        End Using
+
+        builder.InitialCatalog = "master"
+        Dim exists As Object
+        Using master As New SqlConnection(builder.ConnectionString), cmd As New SqlCommand("SELECT DB_ID(@name)", master)
+            master.Open()
+            cmd.Parameters.AddWithValue("@name", database)
+            exists = cmd.ExecuteScalar()
+        End Using
+        If exists Is Nothing OrElse IsDBNull(exists) Then
+            builder.Remove("Initial Catalog")
+            Global.Pap05DB.Scripts.Program.Main({"--server", builder.ConnectionString, "--database", database, "--dir", Path.Combine(root, "database")})
+        End If
+    End Sub
+
+End Class
+
+<CollectionDefinition("Pap05DB_NkyUI")>
+Public Class NkyUIDatabaseCollection
+    Implements ICollectionFixture(Of NkyUIDatabase)
+End Class
