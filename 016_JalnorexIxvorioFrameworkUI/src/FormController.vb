@@ -239,18 +239,27 @@ Public NotInheritable Class FormController
 
 #Region "user context"
 
-    ''' <summary>A copy of a user context that a child screen may change without touching its parent's.</summary>
+    ''' <summary>
+    ''' A copy of a user context (of its own class, with copies of its user and client) that a
+    ''' child screen may change without touching its parent's.
+    ''' </summary>
     Public Function Copy2NewUserContext(ByVal source As UserContextData) As UserContextData
         If source Is Nothing Then
             Return Nothing
         End If
-        Dim copy As New UserContextData()
-        For Each p As PropertyInfo In GetType(UserContextData).GetProperties(BindingFlags.Public Or BindingFlags.Instance)
-            If p.CanRead AndAlso p.CanWrite AndAlso p.GetIndexParameters().Length = 0 Then
-                p.SetValue(copy, p.GetValue(source, Nothing), Nothing)
-            End If
-        Next
+        Dim copy As UserContextData = DirectCast(MemberwiseCopy(source), UserContextData)
+        copy.User = DirectCast(MemberwiseCopy(source.User), UserData)
+        copy.Komonsaki = DirectCast(MemberwiseCopy(source.Komonsaki), KomonsakiSelectData)
         Return copy
+    End Function
+
+    Private Shared ReadOnly s_memberwiseClone As MethodInfo = GetType(Object).GetMethod("MemberwiseClone", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+    Private Shared Function MemberwiseCopy(ByVal source As Object) As Object
+        If source Is Nothing Then
+            Return Nothing
+        End If
+        Return s_memberwiseClone.Invoke(source, Nothing)
     End Function
 
 #End Region
