@@ -259,7 +259,8 @@ Public Class CloudServer
             New XElement(Soap + "Body",
                 New XElement(Soap + "Fault",
                     New XElement("faultcode", "S:" & code),
-                    New XElement("faultstring", message))))
+                    New XElement("faultstring", message),
+                    New XElement("detail"))))
         Write(ctx, 500, "text/xml; charset=utf-8", envelope)
     End Sub
 
