@@ -241,7 +241,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' Selects the source of the simple-format flag: the company basic settings or the loaded
     ''' pay statement.
     ''' </summary>
-    Friend ReadOnly Property KaniYoshiki(targetTable As String) As Boolean
+    Default Friend ReadOnly Property KaniYoshiki(targetTable As String) As Boolean
         Get
             Dim KaniYoshikiKbn As String
             If CONST_GET_KANIYOSHIKIKBN_BASIC.Equals(targetTable) Then
