@@ -164,6 +164,27 @@ Public Class FormBase
 
 #End Region
 
+#Region "personal information log"
+
+    ''' <summary>
+    ''' Writes down that the user output, printed or exported personal information on this
+    ''' screen (<paramref name="kind"/>), with the employees concerned (<paramref name="targets"/>:
+    ''' a DataTable or a list of their codes, Nothing for all) and two notes.
+    ''' </summary>
+    Public Sub RegistPersonalInfoLog(ByVal kind As FwkConst.PersonalInfoLogKbn, ByVal targets As Object, _
+                                     Optional ByVal memo1 As String = "", Optional ByVal memo2 As String = "")
+        Dim count As Integer = 0
+        If TypeOf targets Is DataTable Then
+            count = DirectCast(targets, DataTable).Rows.Count
+        ElseIf TypeOf targets Is ICollection Then
+            count = DirectCast(targets, ICollection).Count
+        End If
+        Dim formID As String = If(String.IsNullOrEmpty(Me.FormID), Me.Name, Me.FormID)
+        Call New FwkPersonalInfoLogLogicGW().RegistLog(Me.UserContext, formID, CInt(kind), count, NStr(memo1), NStr(memo2))
+    End Sub
+
+#End Region
+
 #Region "sheet edit helpers"
 
     ''' <summary>Commits the sheet's edit, moves the focus to <paramref name="focusControl"/> and stops drawing until SheetEditEnd.</summary>
@@ -191,6 +212,18 @@ Public Class FormBase
                                       Optional ByVal defaultRows As Integer = 0, Optional ByVal msgFlg As Boolean = True, _
                                       Optional ByVal deleteRow As Integer = 0) As Integer
         Return SheetEdit.DeleteRow(focusControl, sht, span, defaultRows, deleteRow)
+    End Function
+
+    ''' <summary>Deletes the active block; with <paramref name="sheetEditControl"/> False the caller runs SheetEditStrat/End itself.</summary>
+    Public Function DeleteRows(ByVal sheetEditControl As Boolean, ByVal focusControl As Control, ByVal sht As JalnorexSheetEx, ByVal span As Integer, _
+                               ByVal defaultRows As Integer, Optional ByVal msgFlg As Boolean = True) As Integer
+        Return SheetEdit.DeleteActiveRows(sheetEditControl, focusControl, sht, span, defaultRows)
+    End Function
+
+    ''' <summary>Deletes the active block and returns the row to go on with.</summary>
+    Public Function DeleteRows(ByVal focusControl As Control, ByVal sht As JalnorexSheetEx, ByVal span As Integer, _
+                               ByVal defaultRows As Integer, Optional ByVal msgFlg As Boolean = True) As Integer
+        Return SheetEdit.DeleteActiveRows(True, focusControl, sht, span, defaultRows)
     End Function
 
     ''' <summary>Clears the sheet and sizes it for <paramref name="dataCount"/> rows (at least the default count); ChangeSheetMaxRowEnd follows.</summary>
@@ -281,6 +314,31 @@ Friend Module SheetEdit
             End If
         End If
         EditEnd(sht, True)
+        Return delRow
+    End Function
+
+    Public Function DeleteActiveRows(ByVal sheetEditControl As Boolean, ByVal focusControl As Control, ByVal sht As JalnorexSheetEx, ByVal span As Integer, ByVal defaultRows As Integer) As Integer
+        If sheetEditControl Then
+            EditStart(focusControl, sht)
+        End If
+        Dim delRow As Integer = sht.ActivePosition.Row - sht.ActivePosition.Row Mod span
+        If delRow < sht.MaxRows - span Then
+            sht.Copy(New Range(0, delRow + span, sht.MaxColumns - 1, sht.MaxRows - 1), New Position(0, delRow), DataTransferMode.AllWithValue)
+        End If
+        If sht.MaxRows = defaultRows Then
+            ClearRow(sht, sht.MaxRows - span, span)
+        Else
+            sht.MaxRows -= span
+            If sheetEditControl Then
+                sht.Controller.InitCell()
+            End If
+            If sht.MaxRows - 1 < delRow Then
+                delRow -= 1
+            End If
+        End If
+        If sheetEditControl Then
+            EditEnd(sht, True)
+        End If
         Return delRow
     End Function
 

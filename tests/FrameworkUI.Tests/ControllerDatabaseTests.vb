@@ -60,3 +60,33 @@ Public Class AccessControllerTests
     End Sub
 
 End Class
+
+<Collection("Pap05DB_UI")>
+Public Class PersonalInfoLogTests
+
+    <Fact>
+    Public Sub AnOutputOfPersonalInformationIsWrittenDownWithTheScreenAndTheUser()
+        Dim screen As New frmUiTestScreen With {.Name = "frmUiTestScreen", .FormID = "frmUiLogTest"}
+        screen.UserContext = UIDatabase.NewUserContext()
+        Dim targets As New DataTable()
+        targets.Rows.Add()
+        targets.Rows.Add()
+
+        screen.RegistPersonalInfoLog(FwkConst.PersonalInfoLogKbn.Print, targets, "給与明細", "")
+
+        Using con As New SqlClient.SqlConnection(UIDatabase.ConnectionString), _
+              cmd As New SqlClient.SqlCommand("SELECT UserID, LogKbn, TargetCount, Memo1 FROM T_FwkPersonalInfoLog WHERE FormID = @FormID", con)
+            cmd.Parameters.AddWithValue("@FormID", "frmUiLogTest")
+            con.Open()
+            Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+                Assert.True(reader.Read())
+                Assert.Equal("user01", reader.GetString(0))
+                Assert.Equal(CInt(FwkConst.PersonalInfoLogKbn.Print), reader.GetInt32(1))
+                Assert.Equal(2, reader.GetInt32(2))
+                Assert.Equal("給与明細", reader.GetString(3))
+            End Using
+        End Using
+        screen.Dispose()
+    End Sub
+
+End Class
