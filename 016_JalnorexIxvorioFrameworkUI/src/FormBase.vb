@@ -48,6 +48,16 @@ Public Class FormBase
     ''' <summary>True: the screen shows or takes personal information.</summary>
     Public Property IsPersonalInfoInput As Boolean
 
+    ''' <summary>True: the screen cannot be made smaller than it was designed.</summary>
+    Public Property KeepSize As Boolean = True
+
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        If KeepSize AndAlso Not DesignMode AndAlso Me.TopLevel Then
+            Me.MinimumSize = Me.Size
+        End If
+        MyBase.OnLoad(e)
+    End Sub
+
     ''' <summary>True after the screen closed.</summary>
     Public ReadOnly Property IsClosed As Boolean
         Get
