@@ -308,15 +308,29 @@ Public Class UIUtil
 #Region "texts"
 
     ''' <summary>
-    ''' Checks a telephone number: digits, hyphens and brackets only; returns it trimmed, or
-    ''' String.Empty when it holds anything else.
+    ''' Writes a telephone number with hyphens: a number of digits only gets them (11 digits
+    ''' 3-4-4, 10 digits 2-4-4 for Tokyo and Osaka (03, 06), else 3-3-4); a number that has
+    ''' hyphens stays as it is. String.Empty when it holds anything but digits and hyphens.
     ''' </summary>
     Public Shared Function SetTelText(ByVal value As String) As String
         Dim text As String = NStr(value).Trim()
-        If Not System.Text.RegularExpressions.Regex.IsMatch(text, "^[0-9\-\(\)]*$") Then
+        If Not System.Text.RegularExpressions.Regex.IsMatch(text, "^[0-9\-]+$") Then
             Return String.Empty
         End If
-        Return text
+        If text.Contains("-") Then
+            Return text
+        End If
+        Select Case text.Length
+            Case 11
+                Return text.Substring(0, 3) & "-" & text.Substring(3, 4) & "-" & text.Substring(7)
+            Case 10
+                If text.StartsWith("03") OrElse text.StartsWith("06") Then
+                    Return text.Substring(0, 2) & "-" & text.Substring(2, 4) & "-" & text.Substring(6)
+                End If
+                Return text.Substring(0, 3) & "-" & text.Substring(3, 3) & "-" & text.Substring(6)
+            Case Else
+                Return text
+        End Select
     End Function
 
     ''' <summary>
