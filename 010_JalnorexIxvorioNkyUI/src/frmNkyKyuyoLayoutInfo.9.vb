@@ -42,79 +42,79 @@ Partial Public Class frmNkyKyuyoLayoutInfo
                 For i = 0 To .Length - 1
                     ' Pay types other than 1, 2 and 3 are skipped, so their rows never appear
                     ' in the list.
-                    Select Case .Item(i).KoyouKbnID
+                    Select Case NkyKyuyoLayoutRowAll(i).KoyouKbnID
                         '日給月給
                         Case 1
                             ' The layout ID ranges 111-136, 211-212, 222-223 and 317-329 are
                             ' the same for all three pay types. They must match the ranges in
                             ' DeleteKaniUnableItems, or the user is warned about different
                             ' items than the ones that get cleared.
-                            If (111 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 136) Then
+                            If (111 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 136) Then
                                 ' Rows with an empty display name are left out of the list,
                                 ' but DeleteKaniUnableItems still clears them.
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames1.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames1.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (211 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 212) Or (222 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 223) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (211 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 212) Or (222 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 223) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames1.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames1.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (317 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 329) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (317 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 329) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames1.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames1.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
                             '日給
                         Case 2
-                            If (111 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 136) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (111 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 136) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames2.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames2.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (211 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 212) Or (222 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 223) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (211 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 212) Or (222 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 223) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames2.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames2.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (317 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 329) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (317 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 329) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames2.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames2.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
                             '時給
                         Case 3
-                            If (111 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 136) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (111 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 136) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames3.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames3.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (211 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 212) Or (222 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 223) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (211 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 212) Or (222 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 223) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames3.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames3.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
 
-                            If (317 <= .Item(i).KoumokuLayoutID And .Item(i).KoumokuLayoutID <= 329) Then
-                                If .Item(i).KoumokuDisplayName <> "" Then
+                            If (317 <= NkyKyuyoLayoutRowAll(i).KoumokuLayoutID And NkyKyuyoLayoutRowAll(i).KoumokuLayoutID <= 329) Then
+                                If NkyKyuyoLayoutRowAll(i).KoumokuDisplayName <> "" Then
                                     '名称区分を取得
-                                    ctlNames3.Add("(" & GetKoumokuKbnName(.Item(i).KoumokuKbn) & ")" + .Item(i).KoumokuDisplayName)
+                                    ctlNames3.Add("(" & GetKoumokuKbnName(NkyKyuyoLayoutRowAll(i).KoumokuKbn) & ")" + NkyKyuyoLayoutRowAll(i).KoumokuDisplayName)
                                 End If
                             End If
                     End Select

@@ -41,7 +41,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 ' or converted. This era-year check runs only when an era is chosen and the
                 ' year is above 0. When it fails, the rows before i have already been written
                 ' and the rest are left as they were.
-                If ShainInfoInfo.Item(0).BirthdayInputKbn = False AndAlso 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))) AndAlso checkYear(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) + 1, nowYear) = False Then
+                If ShainInfoInfo(0).BirthdayInputKbn = False AndAlso 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))) AndAlso checkYear(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) + 1, nowYear) = False Then
                     Me.shtFuyoSha.ActivePosition = New Position(8, i + 1)
                     Me.elDateErrFlag = True
                     Me.shtFuyoSha.Focus()
@@ -50,8 +50,8 @@ Partial Public Class frmNkyShainFuyoInfo
                 ' A birthday is stored only when year, month and day are all above 0;
                 ' otherwise it is set to DBNull. In Christian-era mode the era column is not
                 ' consulted.
-                If (ShainInfoInfo.Item(0).BirthdayInputKbn OrElse 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i)))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(10, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(12, i))) Then
-                    If ShainInfoInfo.Item(0).BirthdayInputKbn Then
+                If (ShainInfoInfo(0).BirthdayInputKbn OrElse 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i)))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(10, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(12, i))) Then
+                    If ShainInfoInfo(0).BirthdayInputKbn Then
                         If Not ChristianEraCheckDate(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(10, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(12, i)))) Then
                             Me.elDateErrFlag = True
                             Return False
@@ -61,7 +61,7 @@ Partial Public Class frmNkyShainFuyoInfo
                         Return False
                     End If
                     Me.elDateErrFlag = False
-                    If ShainInfoInfo.Item(0).BirthdayInputKbn = False Then
+                    If ShainInfoInfo(0).BirthdayInputKbn = False Then
                         ' The era code, year, month and day are turned into a Christian-era
                         ' date here. With an era year of 5 this gives the fifth year of that
                         ' era.

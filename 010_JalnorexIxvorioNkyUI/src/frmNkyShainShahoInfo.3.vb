@@ -566,7 +566,7 @@ Partial Public Class frmNkyShainShahoInfo
     End Property
 
     '登級情報取得
-    Private ReadOnly Property NkyShainToukyuRireki2Info(ByVal startYMD As String) As NkyShainToukyuRirekiData.M_NkyShainToukyuRirekiRow()
+    Default Friend ReadOnly Property NkyShainToukyuRireki2Info(ByVal startYMD As String) As NkyShainToukyuRirekiData.M_NkyShainToukyuRirekiRow()
         Get
             ' This is an exact text match, so startYMD must use the same format as the
             ' STARTYMD column.

@@ -109,10 +109,10 @@ Partial Public Class frmNkyShainShahoInfo
     Private Function kosodateGakuCalc(ByVal hokenryoA As Decimal,
                   ByVal ryoritsu As Decimal, ByVal hokenSyubtuParam As String, ByVal kenpoHoushuParam As Decimal) As Decimal
         Dim ryoritsuB As Decimal = 0
-        If get_NkyRyoritsuInfo("8", "0").Length > 0 Then
+        If NkyRyoritsuInfo("8", "0").Length > 0 Then
             Dim i As Integer = 0
-            For i = 0 To get_NkyRyoritsuInfo("8", "0").Length - 1
-                With get_NkyRyoritsuInfo("8", "0")(i)
+            For i = 0 To NkyRyoritsuInfo("8", "0").Length - 1
+                With NkyRyoritsuInfo("8", "0")(i)
                     ryoritsuB = NullReplace.NDec(.NRyoritsu)
                     ryoritsu = ryoritsu + ryoritsuB
                 End With
