@@ -64,10 +64,10 @@ Partial Public Class frmNkyShainFurikomiInfo
             bankShitenTable = NkyCommon.GetBankShitenInfo(Me.bankShitenData, bankCode, shitenCode)
 
             'カーソル有りの場合
-            If Not String.Empty.Equals(furikomiBankID) AndAlso 0 < Me.Item(furikomiBankID).Length Then
-              For i = 0 To Me.Item(furikomiBankID).Length - 1
+            If Not String.Empty.Equals(furikomiBankID) AndAlso 0 < Me.NkyFurikomiBankInfo(furikomiBankID).Length Then
+              For i = 0 To Me.NkyFurikomiBankInfo(furikomiBankID).Length - 1
                 Dim furikomiBankData As Nky.Data.NkyFurikomiBankData.M_NkyFurikomiBankRow = _
-                Me.Item(furikomiBankID)(i)
+                Me.NkyFurikomiBankInfo(furikomiBankID)(i)
                 '銀行検索コントロール（一覧用）
                 Me.txtFurikomiBankID.DBValue = String.Concat(NullReplace.NStr(furikomiBankData.NBankCode).TrimEnd, _
                                                              NullReplace.NStr(furikomiBankData.NShitenCode).TrimEnd)
