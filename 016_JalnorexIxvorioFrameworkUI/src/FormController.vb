@@ -292,17 +292,18 @@ Public NotInheritable Class FormController
         For Each child As FormNode In node.Children.ToArray()
             CloseTree(child)
         Next
-        If Not node.Form.IsDisposed Then
-            If node.Form.Modal Then
-                node.Form.DialogResult = DialogResult.Cancel
-            End If
-            node.Form.Close()
-        End If
-        If Not node.Form.IsDisposed AndAlso node.Form.Visible AndAlso Not node.Form.Modal Then
-            ' The screen refused to close (its Closing handler cancelled).
+        Dim form As FormBase = node.Form
+        If form.IsDisposed OrElse Not form.IsHandleCreated Then
+            ' A screen that was never shown raises no FormClosed.
+            Remove(node)
             Exit Sub
         End If
-        Remove(node)
+        If form.Modal Then
+            form.DialogResult = DialogResult.Cancel
+        End If
+        ' FormClosed takes the screen out of the tree and tells its parent; a Closing handler
+        ' that cancels keeps it open and in the tree.
+        form.Close()
     End Sub
 
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
