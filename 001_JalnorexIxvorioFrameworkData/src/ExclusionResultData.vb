@@ -17,7 +17,7 @@ Public Class ExclusionResultData
     End Enum
 
     ''' <summary>排他の条件</summary>
-    Public Class ExclusionParameters
+    Public Structure ExclusionParameters
         Public Property JimushoID As String
         Public Property UserID As String
         Public Property SubSystemID As String
@@ -28,7 +28,7 @@ Public Class ExclusionResultData
         Public Property ToNendo As Date
         Public Property SystemFromNendo As Date
         Public Property SystemToNendo As Date
-    End Class
+    End Structure
 
     ''' <summary>True: 排他がかかっていない(登録できた)</summary>
     Public Property CheckResult As Boolean

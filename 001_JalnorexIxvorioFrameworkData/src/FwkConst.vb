@@ -41,6 +41,7 @@ Public Class FwkConst
         NonModalNewContext = 6
         FORM_OPEN_MODE_INPUT = 7
         Add = 8
+        Popup = 9
     End Enum
 
     ''' <summary>広場会員区分</summary>
@@ -174,6 +175,7 @@ Public Class FwkConst
         StandardGuide
         Searchable
         Detail
+        [String]
     End Enum
 
     ''' <summary>財務システム区分</summary>
