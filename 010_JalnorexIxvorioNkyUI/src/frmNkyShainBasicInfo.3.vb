@@ -400,7 +400,7 @@ Partial Public Class frmNkyShainBasicInfo
             If Not Me.PageSave() Then Exit Sub
 
             'データを登録する
-            Me.DataSave(NullReplace.NInt(inputForm.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0)(NkyShainInfoData.M_NkyShainInfo.KANRIID_FIELD)))
+            Me.DataSave(NullReplace.NInt(inputForm.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0)("KanriID")))
 
             '選択個人に該当する画面を選択する
             If Me.optShainSentaku1.Checked Then
@@ -603,7 +603,7 @@ Partial Public Class frmNkyShainBasicInfo
 
                 ' This local hides the kanriID field inside the With block. The report uses
                 ' the ID from the first employee row, not the page field.
-                Dim kanriID As Integer = NullReplace.NInt(inputForm.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0)(NkyShainInfoData.M_NkyShainInfo.KANRIID_FIELD))
+                Dim kanriID As Integer = NullReplace.NInt(inputForm.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0)("KanriID"))
                 .SetRowDataToReportData(da.Tables(0).Rows(0), kanriID, .NkyShainInfoInputData)
 
                 'レポートを出力するコントローラを生成

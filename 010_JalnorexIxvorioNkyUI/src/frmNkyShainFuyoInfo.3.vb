@@ -80,7 +80,7 @@ Partial Public Class frmNkyShainFuyoInfo
                                 End If
                                 pp = shtFuyoSha.ActivePosition
                                 Dim nBeforeRow As Integer = pp.Row
-                                Dim nAfterRow As Integer = NkyCommon.InsertFlexibleRow(btnAffirmation, shtFuyoSha)
+                                Dim nAfterRow As Integer = NkyCommon.InsertFlexibleRow(btnAffirmation, shtFuyoSha, 1)
 
                                 ' A new row is inserted at the cursor, so a 0 is inserted at the
                                 ' same index to keep the detail ID list aligned with the sheet
@@ -108,12 +108,12 @@ Partial Public Class frmNkyShainFuyoInfo
                                 shtFuyoSha.SetDBValue(New Position(19, nAfterRow), 0, False, False, "オーバーフローが発生しました。")    '障害者区分
                                 FuyoshaRow.FuyoKokugaiFuyoKbn = "0"
 
-                                FuyoShaCalc() '扶養者分計算
+                                FuyoShaCalc(False, 0) '扶養者分計算
                                 Me.SetFuyoInfo(chkFuyosuHyoji.Checked, True)
                                 ' NkyCommon.InsertFlexibleRow, the count update and SetFuyoInfo
                                 ' all run before this delete, so the totals are calculated with
                                 ' the preview row still present.
-                                nAfterRow = NkyCommon.DeleteFlexibleRow(btnAffirmation, shtFuyoSha, , , , 11)  ' プレビュー行を削除
+                                nAfterRow = NkyCommon.DeleteFlexibleRow(btnAffirmation, shtFuyoSha, 1, 10, , 11)  ' プレビュー行を削除
                                 ClearSheetErr()
 
                                 ' マイナンバー有無未入力の際は取得処理を行う

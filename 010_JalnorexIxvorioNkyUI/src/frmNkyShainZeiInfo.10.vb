@@ -272,7 +272,7 @@ Partial Public Class frmNkyShainZeiInfo
     Private Function KomokuChk() As Boolean
 
         Dim parent As frmNkyShainInfoInput = DirectCast(ParentForm, frmNkyShainInfoInput)
-        Dim ShainRows() As Data.DataRow
+        Dim ShainRows() As DataRow
 
         Try
 
