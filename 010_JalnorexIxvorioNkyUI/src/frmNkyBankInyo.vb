@@ -1106,7 +1106,7 @@ Public Class frmNkyBankInyo
                             ' becomes "0007" and "12" becomes "0012". Longer codes are kept as
                             ' they are. The string sort below then matches numeric order for codes
                             ' of up to four digits.
-                            strCode = Right("000" & strCode, 4)
+                            strCode = Microsoft.VisualBasic.Right("000" & strCode, 4)
                         End If
 
                         rowData("BankKyodoCode") = strCode

@@ -295,7 +295,7 @@ Partial Public Class frmNkyGensenInput
 
 
         Try
-            Dim p As EditBase = CType(sender, EditBase)
+            Dim p As GrapeCity.Win.Input.EditBase = CType(sender, GrapeCity.Win.Input.EditBase)
             ' Only edited fields recalculate. Modified is reset after CallCalc, so if CallCalc
             ' throws, the field stays marked and recalculates on the next Validated.
             If p.Modified Then
