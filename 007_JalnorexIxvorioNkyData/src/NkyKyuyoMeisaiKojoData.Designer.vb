@@ -236,7 +236,7 @@ Partial Public Class NkyKyuyoMeisaiKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyKyuyoMeisaiKojoRow(ByVal pTsuki As Integer, ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pKoumokuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiKojoRow
+        Public Overloads Function AddT_NkyKyuyoMeisaiKojoRow(ByVal pTsuki As Integer, ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pKoumokuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiKojoRow
             Dim rowT_NkyKyuyoMeisaiKojoRow As T_NkyKyuyoMeisaiKojoRow = CType(Me.NewRow(), T_NkyKyuyoMeisaiKojoRow)
             rowT_NkyKyuyoMeisaiKojoRow.ItemArray = New Object() {pTsuki, pKoumokuSetteichi, pJimushoID, pNaibuID, pKai, pKanriID, pKoumokuID, pKoyouKbnID, pKoumokuLayoutID, pKoumokuKbn, pKoumokuDisplayName, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pKojoHasuShori, pTitlePrintKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyKyuyoMeisaiKojoRow)
@@ -303,7 +303,7 @@ Partial Public Class NkyKyuyoMeisaiKojoData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
@@ -610,11 +610,11 @@ Partial Public Class NkyKyuyoMeisaiKojoData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

@@ -268,7 +268,7 @@ Partial Public Class NkyKyuyoMeisaiShikyuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyKyuyoMeisaiShikyuRow(ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pKoumokuKeisanShiki As String, ByVal pShikyuHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pKazeiTaisho As Decimal, ByVal pHikazeiTaisho As Decimal, ByVal pChinginShukeiKbn As String, ByVal pHoushuShukeiKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiShikyuRow
+        Public Overloads Function AddT_NkyKyuyoMeisaiShikyuRow(ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pShikyuHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pKazeiTaisho As Decimal, ByVal pHikazeiTaisho As Decimal, ByVal pChinginShukeiKbn As String, ByVal pHoushuShukeiKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiShikyuRow
             Dim rowT_NkyKyuyoMeisaiShikyuRow As T_NkyKyuyoMeisaiShikyuRow = CType(Me.NewRow(), T_NkyKyuyoMeisaiShikyuRow)
             rowT_NkyKyuyoMeisaiShikyuRow.ItemArray = New Object() {pKoumokuSetteichi, pJimushoID, pNaibuID, pKanriID, pKoyouKbnID, pKoumokuKbn, pKoumokuID, pTsuki, pKai, pKoumokuLayoutID, pKoumokuDisplayName, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pShikyuHasuShori, pTitlePrintKbn, pKazeiTaisho, pHikazeiTaisho, pChinginShukeiKbn, pHoushuShukeiKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyKyuyoMeisaiShikyuRow)
@@ -339,7 +339,7 @@ Partial Public Class NkyKyuyoMeisaiShikyuData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
@@ -654,11 +654,11 @@ Partial Public Class NkyKyuyoMeisaiShikyuData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

@@ -252,7 +252,7 @@ Partial Public Class NkyKyuyoMeisaiTankaData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyKyuyoMeisaiTankaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pKoumokuKeisanShiki As String, ByVal pTankaHasuShoriTanni As String, ByVal pTankaHasuShoriKbn As String, ByVal pTitlePrintKbn As String, ByVal pHikazei As Decimal, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiTankaRow
+        Public Overloads Function AddT_NkyKyuyoMeisaiTankaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pTankaHasuShoriTanni As String, ByVal pTankaHasuShoriKbn As String, ByVal pTitlePrintKbn As String, ByVal pHikazei As Decimal, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyKyuyoMeisaiTankaRow
             Dim rowT_NkyKyuyoMeisaiTankaRow As T_NkyKyuyoMeisaiTankaRow = CType(Me.NewRow(), T_NkyKyuyoMeisaiTankaRow)
             rowT_NkyKyuyoMeisaiTankaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKanriID, pTsuki, pKai, pKoumokuKbn, pKoumokuID, pKoyouKbnID, pKoumokuLayoutID, pKoumokuDisplayName, pKoumokuSetteichi, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pTankaHasuShoriTanni, pTankaHasuShoriKbn, pTitlePrintKbn, pHikazei, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyKyuyoMeisaiTankaRow)
@@ -321,7 +321,7 @@ Partial Public Class NkyKyuyoMeisaiTankaData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
@@ -632,11 +632,11 @@ Partial Public Class NkyKyuyoMeisaiTankaData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

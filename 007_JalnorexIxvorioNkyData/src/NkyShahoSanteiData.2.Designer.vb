@@ -143,6 +143,14 @@ Partial Public Class NkyShahoSanteiData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnIntKenpoCode = New Global.System.Data.DataColumn("IntKenpoCode", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIntKenpoCode)
+            Me.columnSanteiTaishogetsu = New Global.System.Data.DataColumn("SanteiTaishogetsu", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSanteiTaishogetsu)
+            Me.columnSanteiKijitsu = New Global.System.Data.DataColumn("SanteiKijitsu", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSanteiKijitsu)
+            Me.columnChohyo = New Global.System.Data.DataColumn("Chohyo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnChohyo)
+            Me.columnFuyoChohyo = New Global.System.Data.DataColumn("FuyoChohyo", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFuyoChohyo)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnJimushoID, Me.columnNaibuID, Me.columnKanriID, Me.columnSanteiKaishiYm}, true))
             Me.columnJimushoID.AllowDBNull = false
             Me.columnNaibuID.AllowDBNull = false

@@ -395,6 +395,58 @@ Partial Public Class NkyShahoSanteiData
             End Set
         End Property
         
+        Public Property SanteiTaishogetsu() As Integer
+            Get
+                Try 
+                    Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShahoSantei.SanteiTaishogetsuColumn.ColumnName))
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShahoSantei' にある列 'SanteiTaishogetsu' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_NkyShahoSantei.SanteiTaishogetsuColumn.ColumnName) = value
+            End Set
+        End Property
+        
+        Public Property SanteiKijitsu() As String
+            Get
+                Try 
+                    Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShahoSantei.SanteiKijitsuColumn.ColumnName))
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShahoSantei' にある列 'SanteiKijitsu' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_NkyShahoSantei.SanteiKijitsuColumn.ColumnName) = value
+            End Set
+        End Property
+        
+        Public Property Chohyo() As String
+            Get
+                Try 
+                    Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShahoSantei.ChohyoColumn.ColumnName))
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShahoSantei' にある列 'Chohyo' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_NkyShahoSantei.ChohyoColumn.ColumnName) = value
+            End Set
+        End Property
+        
+        Public Property FuyoChohyo() As String
+            Get
+                Try 
+                    Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShahoSantei.FuyoChohyoColumn.ColumnName))
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShahoSantei' にある列 'FuyoChohyo' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT_NkyShahoSantei.FuyoChohyoColumn.ColumnName) = value
+            End Set
+        End Property
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsTekiyoKaishiYmNull() As Boolean

@@ -143,6 +143,14 @@ Partial Public Class NkyShahoSanteiData
         
         Private columnIntKenpoCode As Global.System.Data.DataColumn
         
+        Private columnSanteiTaishogetsu As Global.System.Data.DataColumn
+        
+        Private columnSanteiKijitsu As Global.System.Data.DataColumn
+        
+        Private columnChohyo As Global.System.Data.DataColumn
+        
+        Private columnFuyoChohyo As Global.System.Data.DataColumn
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property GenbutsuShiharai1Column() As Global.System.Data.DataColumn
@@ -376,6 +384,38 @@ Partial Public Class NkyShahoSanteiData
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SanteiTaishogetsuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSanteiTaishogetsu
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property SanteiKijitsuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSanteiKijitsu
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ChohyoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnChohyo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property FuyoChohyoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFuyoChohyo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Browsable(false)>  _
         Public ReadOnly Property Count() As Integer
@@ -511,6 +551,10 @@ Partial Public Class NkyShahoSanteiData
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnIntKenpoCode = MyBase.Columns("IntKenpoCode")
+            Me.columnSanteiTaishogetsu = MyBase.Columns("SanteiTaishogetsu")
+            Me.columnSanteiKijitsu = MyBase.Columns("SanteiKijitsu")
+            Me.columnChohyo = MyBase.Columns("Chohyo")
+            Me.columnFuyoChohyo = MyBase.Columns("FuyoChohyo")
         End Sub
         
     End Class

@@ -1121,7 +1121,7 @@ Partial Public Class NkyShainInfoData
             MyBase.Columns.Add(Me.columnAddress1Furigana)
             Me.columnAddress2Furigana = New Global.System.Data.DataColumn("Address2Furigana", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddress2Furigana)
-            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnSpecialKojoTaishoKbn = New Global.System.Data.DataColumn("SpecialKojoTaishoKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoTaishoKbn)
             Me.columnSpecialKojoGaku = New Global.System.Data.DataColumn("SpecialKojoGaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSpecialKojoGaku)
@@ -1475,11 +1475,11 @@ Partial Public Class NkyShainInfoData
             End Set
         End Property
 
-        Public Property SpecialKojoTaishoKbn() As Integer
+        Public Property SpecialKojoTaishoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As Boolean)
                 Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
             End Set
         End Property

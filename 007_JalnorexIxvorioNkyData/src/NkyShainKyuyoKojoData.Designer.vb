@@ -188,7 +188,7 @@ Partial Public Class NkyShainKyuyoKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainKyuyoKojoRow(ByVal pKojo As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKeisanKbn As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainKyuyoKojoRow
+        Public Overloads Function AddM_NkyShainKyuyoKojoRow(ByVal pKojo As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKeisanKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainKyuyoKojoRow
             Dim rowM_NkyShainKyuyoKojoRow As M_NkyShainKyuyoKojoRow = CType(Me.NewRow(), M_NkyShainKyuyoKojoRow)
             rowM_NkyShainKyuyoKojoRow.ItemArray = New Object() {pKojo, pJimushoID, pNaibuID, pKoumokuID, pKoumokuKbn, pKanriID, pTsuki, pKai, pKoumokuKeisanKbn, pStartYmd, pEndYmd, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyShainKyuyoKojoRow)
@@ -248,7 +248,7 @@ Partial Public Class NkyShainKyuyoKojoData
             MyBase.Columns.Add(Me.columnTsuki)
             Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKai)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartYmd)
@@ -463,11 +463,11 @@ Partial Public Class NkyShainKyuyoKojoData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

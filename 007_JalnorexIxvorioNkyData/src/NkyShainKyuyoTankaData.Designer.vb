@@ -188,7 +188,7 @@ Partial Public Class NkyShainKyuyoTankaData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainKyuyoTankaRow(ByVal pTanka As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainKyuyoTankaRow
+        Public Overloads Function AddM_NkyShainKyuyoTankaRow(ByVal pTanka As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuKeisanKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainKyuyoTankaRow
             Dim rowM_NkyShainKyuyoTankaRow As M_NkyShainKyuyoTankaRow = CType(Me.NewRow(), M_NkyShainKyuyoTankaRow)
             rowM_NkyShainKyuyoTankaRow.ItemArray = New Object() {pTanka, pJimushoID, pNaibuID, pKanriID, pTsuki, pKai, pKoumokuID, pKoumokuKbn, pStartYmd, pEndYmd, pKoumokuKeisanKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyShainKyuyoTankaRow)
@@ -252,7 +252,7 @@ Partial Public Class NkyShainKyuyoTankaData
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRowVersion)
@@ -499,11 +499,11 @@ Partial Public Class NkyShainKyuyoTankaData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

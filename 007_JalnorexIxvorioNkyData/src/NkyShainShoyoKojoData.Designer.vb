@@ -188,7 +188,7 @@ Partial Public Class NkyShainShoyoKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainShoyoKojoRow(ByVal pKoumokuKeisanKbn As Integer, ByVal pKojo As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainShoyoKojoRow
+        Public Overloads Function AddM_NkyShainShoyoKojoRow(ByVal pKoumokuKeisanKbn As String, ByVal pKojo As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainShoyoKojoRow
             Dim rowM_NkyShainShoyoKojoRow As M_NkyShainShoyoKojoRow = CType(Me.NewRow(), M_NkyShainShoyoKojoRow)
             rowM_NkyShainShoyoKojoRow.ItemArray = New Object() {pKoumokuKeisanKbn, pKojo, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pTsuki, pKai, pKanriID, pStartYmd, pEndYmd, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyShainShoyoKojoRow)
@@ -232,7 +232,7 @@ Partial Public Class NkyShainShoyoKojoData
         End Sub
 
         Private Sub InitClass()
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKojo = New Global.System.Data.DataColumn("Kojo", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKojo)
@@ -319,11 +319,11 @@ Partial Public Class NkyShainShoyoKojoData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

@@ -188,7 +188,7 @@ Partial Public Class NkyShainShoyoShikyuData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainShoyoShikyuRow(ByVal pKoumokuKeisanKbn As Integer, ByVal pShikyu As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainShoyoShikyuRow
+        Public Overloads Function AddM_NkyShainShoyoShikyuRow(ByVal pKoumokuKeisanKbn As String, ByVal pShikyu As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyShainShoyoShikyuRow
             Dim rowM_NkyShainShoyoShikyuRow As M_NkyShainShoyoShikyuRow = CType(Me.NewRow(), M_NkyShainShoyoShikyuRow)
             rowM_NkyShainShoyoShikyuRow.ItemArray = New Object() {pKoumokuKeisanKbn, pShikyu, pJimushoID, pNaibuID, pKoumokuKbn, pKoumokuID, pTsuki, pKai, pKanriID, pStartYmd, pEndYmd, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
             Me.Rows.Add(rowM_NkyShainShoyoShikyuRow)
@@ -232,7 +232,7 @@ Partial Public Class NkyShainShoyoShikyuData
         End Sub
 
         Private Sub InitClass()
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnShikyu = New Global.System.Data.DataColumn("Shikyu", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnShikyu)
@@ -319,11 +319,11 @@ Partial Public Class NkyShainShoyoShikyuData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

@@ -236,7 +236,7 @@ Partial Public Class NkyShoyoCalcKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyShoyoCalcKojoRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyShoyoCalcKojoRow
+        Public Overloads Function AddT_NkyShoyoCalcKojoRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKanriID As Integer, ByVal pKoyouKbnID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichi As Decimal, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyShoyoCalcKojoRow
             Dim rowT_NkyShoyoCalcKojoRow As T_NkyShoyoCalcKojoRow = CType(Me.NewRow(), T_NkyShoyoCalcKojoRow)
             rowT_NkyShoyoCalcKojoRow.ItemArray = New Object() {pJimushoID, pNaibuID, pTsuki, pKai, pKanriID, pKoyouKbnID, pKoumokuLayoutID, pKoumokuKbn, pKoumokuID, pKoumokuDisplayName, pKoumokuSetteichi, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pKojoHasuShori, pTitlePrintKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyShoyoCalcKojoRow)
@@ -303,7 +303,7 @@ Partial Public Class NkyShoyoCalcKojoData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
@@ -610,11 +610,11 @@ Partial Public Class NkyShoyoCalcKojoData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

@@ -238,7 +238,7 @@ Partial Public Class NkyShoyoMeisaiKojoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddT_NkyShoyoMeisaiKojoRow(ByVal pKai As Integer, ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pKanriID As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoyouKbnID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As Integer, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyShoyoMeisaiKojoRow
+        Public Overloads Function AddT_NkyShoyoMeisaiKojoRow(ByVal pKai As Integer, ByVal pKoumokuSetteichi As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pTsuki As Integer, ByVal pKanriID As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuLayoutID As Integer, ByVal pKoumokuKbn As String, ByVal pKoyouKbnID As Integer, ByVal pKoumokuDisplayName As String, ByVal pKoumokuSetteichiKbn As Boolean, ByVal pKoumokuZokuseiCode As String, ByVal pKoumokuKeisanKbn As String, ByVal pKoumokuKeisanShiki As String, ByVal pKojoHasuShori As String, ByVal pTitlePrintKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As T_NkyShoyoMeisaiKojoRow
             Dim rowT_NkyShoyoMeisaiKojoRow As T_NkyShoyoMeisaiKojoRow = CType(Me.NewRow(), T_NkyShoyoMeisaiKojoRow)
             rowT_NkyShoyoMeisaiKojoRow.ItemArray = New Object() {pKai, pKoumokuSetteichi, pJimushoID, pNaibuID, pTsuki, pKanriID, pKoumokuID, pKoumokuLayoutID, pKoumokuKbn, pKoyouKbnID, pKoumokuDisplayName, pKoumokuSetteichiKbn, pKoumokuZokuseiCode, pKoumokuKeisanKbn, pKoumokuKeisanShiki, pKojoHasuShori, pTitlePrintKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowT_NkyShoyoMeisaiKojoRow)
@@ -305,7 +305,7 @@ Partial Public Class NkyShoyoMeisaiKojoData
             MyBase.Columns.Add(Me.columnKoumokuSetteichiKbn)
             Me.columnKoumokuZokuseiCode = New Global.System.Data.DataColumn("KoumokuZokuseiCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuZokuseiCode)
-            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnKoumokuKeisanShiki = New Global.System.Data.DataColumn("KoumokuKeisanShiki", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanShiki)
@@ -612,11 +612,11 @@ Partial Public Class NkyShoyoMeisaiKojoData
             End Set
         End Property
 
-        Public Property KoumokuKeisanKbn() As Integer
+        Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As String)
                 Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
             End Set
         End Property

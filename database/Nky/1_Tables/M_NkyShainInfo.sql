@@ -85,7 +85,7 @@ CREATE TABLE [dbo].[M_NkyShainInfo] (
     [ShainInfoYobiFieldChar] nvarchar(255) NULL,
     [ShainInfoYobiFieldVachar] nvarchar(255) NULL,
     [ShainInfoYobiFieldDatetime] datetime NULL,
-    [SpecialKojoTaishoKbn] int NULL,
+    [SpecialKojoTaishoKbn] bit NULL DEFAULT (0),
     [SpecialKojoGaku] decimal(18, 4) NULL,
     [SpecialKojoGakuKbn] int NULL,
     [SpecialKojoZan] decimal(18, 4) NULL,

@@ -9,7 +9,7 @@ CREATE TABLE [dbo].[M_NkyShainKyuyoKojo] (
     [KanriID] int NULL,
     [Tsuki] int NULL,
     [Kai] int NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE())

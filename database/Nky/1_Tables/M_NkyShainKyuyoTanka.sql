@@ -9,7 +9,7 @@ CREATE TABLE [dbo].[M_NkyShainKyuyoTanka] (
     [Kai] int NULL,
     [KoumokuID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE())

@@ -3,7 +3,7 @@ CREATE TABLE [dbo].[M_NkyShainShoyoKojo] (
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [Kojo] decimal(18, 4) NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,

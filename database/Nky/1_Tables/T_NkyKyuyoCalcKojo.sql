@@ -12,7 +12,7 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalcKojo] (
     [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
     [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [KojoHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,

@@ -12,7 +12,7 @@ CREATE TABLE [dbo].[T_NkyShoyoCalcShikyu] (
     [KoumokuSetteichi] decimal(18, 4) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
     [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,

@@ -14,7 +14,7 @@ CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiShikyu] AS TABLE (
     [KoumokuDisplayName] nvarchar(255) NULL,
     [KoumokuSetteichiKbn] bit NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,

@@ -14,7 +14,7 @@ CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiTanka] AS TABLE (
     [KoumokuSetteichi] decimal(18, 4) NULL,
     [KoumokuSetteichiKbn] bit NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [TankaHasuShoriTanni] nvarchar(255) NULL,
     [TankaHasuShoriKbn] varchar(10) NULL,

@@ -87,7 +87,7 @@ CREATE TYPE [dbo].[TT_NkyShainInfo] AS TABLE (
     [ShainInfoYobiFieldChar] nvarchar(255) NULL,
     [ShainInfoYobiFieldVachar] nvarchar(255) NULL,
     [ShainInfoYobiFieldDatetime] datetime NULL,
-    [SpecialKojoTaishoKbn] int NULL,
+    [SpecialKojoTaishoKbn] bit NULL,
     [SpecialKojoGaku] decimal(18, 4) NULL,
     [SpecialKojoGakuKbn] int NULL,
     [SpecialKojoZan] decimal(18, 4) NULL,

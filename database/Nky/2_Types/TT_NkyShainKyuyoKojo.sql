@@ -11,7 +11,7 @@ CREATE TYPE [dbo].[TT_NkyShainKyuyoKojo] AS TABLE (
     [KanriID] int NULL,
     [Tsuki] int NULL,
     [Kai] int NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )

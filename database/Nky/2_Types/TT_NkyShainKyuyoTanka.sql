@@ -11,7 +11,7 @@ CREATE TYPE [dbo].[TT_NkyShainKyuyoTanka] AS TABLE (
     [Kai] int NULL,
     [KoumokuID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
-    [KoumokuKeisanKbn] int NULL,
+    [KoumokuKeisanKbn] varchar(10) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )
