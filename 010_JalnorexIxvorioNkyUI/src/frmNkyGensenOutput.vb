@@ -633,7 +633,7 @@ Public Class frmNkyGensenOutput
             Dim commentInfoList As New List(Of nenPdfData)
             Dim dataInfoList As New List(Of nenPdf)
             Dim setNenPdfDataResult As New nenPdfData
-            Dim setResultData As New resultData
+            Dim setResultData As New net.essamcloud.www.resultData
             '年込捨データ用変数
             Dim setnenPdfData As nenPdfData
             Dim outputDataInfo As New DataSet()

@@ -494,7 +494,7 @@ Public Class frmNkyKinshuOutput
             Call Me.GetReportList(New String() {NKYKINSHU})
 
             '旧名:給与金種編集 新名:給与金種表
-            set_ChangeReportName("NkyKinshuEdit", "給与金種表")
+            ChangeReportName("NkyKinshuEdit") = "給与金種表"
 
             YobidasuMotoFormID = "frmNkyKinshuOutput" '呼び出し元フォームＩＤ
             YobidasuMotoType = "4" ''呼び出し元処理区分

@@ -11,7 +11,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 ''' </summary>
 ''' <remarks></remarks>
 <ClassVersionAttribute("11.3.0")> _
-Public Class frmSanteiGeppenOutput
+Partial Public Class frmSanteiGeppenOutput
     Inherits frmNkyOutputBase
 
 #Region "フィールド"
