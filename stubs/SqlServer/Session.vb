@@ -154,6 +154,7 @@ Public Class Session
         Catch ex As Exception
             Dim e = ToSqlError(ex)
             _lastError = e
+            If Trace Then Console.Error.WriteLine("error " & e.Number & ": " & e.Message)
             Out.Message(True, e.Number, e.Severity, e.Message, "", 1)
             Return False
         End Try
@@ -373,6 +374,7 @@ Public Class Session
     ' ---------- statements ----------
 
     Private Sub ExecText(sql As String)
+        If Trace Then Console.Error.WriteLine("tsql: " & sql)
         Dim script = Catalog.Parse(sql)
         For Each b In script.Batches
             ExecStatements(b.Statements)

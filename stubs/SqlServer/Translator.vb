@@ -35,6 +35,8 @@ Public Class Translator
     Private _qualifyColumns As HashSet(Of String)
     Private _qualifyWith As String
     Private ReadOnly _innerColumns As New HashSet(Of TSqlFragment)
+    ' ORDER BY of a UNION: items that name a column of the first SELECT → its position
+    Private ReadOnly _unionOrder As New Dictionary(Of TSqlFragment, Integer)
     ''' <summary>Result column aliases as the query wrote them (lower case → as written).</summary>
     Public ReadOnly Aliases As New Dictionary(Of String, String)
     ''' <summary>Every name as the query wrote it (lower case → as written).</summary>
@@ -77,6 +79,7 @@ Public Class Translator
         _tokens = fragment.ScriptTokenStream
         _rewrites.Clear()
         _skip.Clear()
+        _unionOrder.Clear()
         fragment.Accept(New Collector(Me))
         Return EmitFragment(fragment).Trim()
     End Function
@@ -89,6 +92,8 @@ Public Class Translator
         End Sub
         Public Overrides Sub Visit(node As TSqlFragment)
             If node.FirstTokenIndex < 0 Then Return
+            Dim qe = TryCast(node, QueryExpression)
+            If qe IsNot Nothing AndAlso Not TypeOf qe Is QuerySpecification AndAlso qe.OrderByClause IsNot Nothing Then _t.MapUnionOrder(qe)
             If Translator.NeedsRewrite(node) Then
                 Dim list As List(Of TSqlFragment) = Nothing
                 If Not _t._rewrites.TryGetValue(node.FirstTokenIndex, list) Then
@@ -99,6 +104,40 @@ Public Class Translator
             End If
         End Sub
     End Class
+
+    ''' <summary>SQL Server resolves the ORDER BY of a UNION against the first SELECT's list: an item that is
+    ''' one of its columns (a.Col as written there, or its name) sorts by that column's position.</summary>
+    Private Sub MapUnionOrder(qe As QueryExpression)
+        Dim first = qe
+        While Not TypeOf first Is QuerySpecification
+            If TypeOf first Is BinaryQueryExpression Then
+                first = DirectCast(first, BinaryQueryExpression).FirstQueryExpression
+            ElseIf TypeOf first Is QueryParenthesisExpression Then
+                first = DirectCast(first, QueryParenthesisExpression).QueryExpression
+            Else
+                Return
+            End If
+        End While
+        Dim elements = DirectCast(first, QuerySpecification).SelectElements
+        If elements.Any(Function(e) Not TypeOf e Is SelectScalarExpression) Then Return
+        For Each o In qe.OrderByClause.OrderByElements
+            Dim c = TryCast(o.Expression, ColumnReferenceExpression)
+            If c Is Nothing OrElse c.MultiPartIdentifier Is Nothing Then Continue For
+            Dim ids = c.MultiPartIdentifier.Identifiers.Select(Function(x) x.Value.ToLowerInvariant()).ToList()
+            For i = 0 To elements.Count - 1
+                Dim s = DirectCast(elements(i), SelectScalarExpression)
+                Dim aliasName = If(s.ColumnName Is Nothing, Nothing, If(s.ColumnName.Identifier IsNot Nothing, s.ColumnName.Identifier.Value, s.ColumnName.Value))
+                Dim col = TryCast(s.Expression, ColumnReferenceExpression)
+                Dim colIds = If(col Is Nothing OrElse col.MultiPartIdentifier Is Nothing, Nothing,
+                                col.MultiPartIdentifier.Identifiers.Select(Function(x) x.Value.ToLowerInvariant()).ToList())
+                If (ids.Count = 1 AndAlso aliasName IsNot Nothing AndAlso aliasName.ToLowerInvariant() = ids(0)) OrElse
+                   (colIds IsNot Nothing AndAlso (colIds.SequenceEqual(ids) OrElse (ids.Count = 1 AndAlso aliasName Is Nothing AndAlso colIds.Last() = ids(0)))) Then
+                    _unionOrder(o) = i + 1
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
 
     Private Shared Function NeedsRewrite(n As TSqlFragment) As Boolean
         If TypeOf n Is SelectStatement Then Return DirectCast(n, SelectStatement).Into IsNot Nothing
@@ -296,6 +335,8 @@ Public Class Translator
         If TypeOf f Is ExpressionWithSortOrder Then
             ' SQL Server sorts NULL as the lowest value
             Dim o = DirectCast(f, ExpressionWithSortOrder)
+            Dim position As Integer
+            If _unionOrder.TryGetValue(o, position) Then Return position & If(o.SortOrder = SortOrder.Descending, " DESC NULLS LAST", " ASC NULLS FIRST")
             Return EmitFragment(o.Expression) & If(o.SortOrder = SortOrder.Descending, " DESC NULLS LAST", " ASC NULLS FIRST")
         End If
         If TypeOf f Is SelectSetVariable Then Return EmitFragment(DirectCast(f, SelectSetVariable).Expression)

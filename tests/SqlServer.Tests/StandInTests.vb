@@ -223,6 +223,20 @@ Public Class StandInTests
         Assert.Equal("0510", t.Rows(0)("BankCode"))
     End Sub
 
+    ''' <summary>NkyKyuyoInfoOutputDac.SelectPrintData: the ORDER BY of a UNION of parenthesized SELECTs names a column
+    ''' of the first SELECT by its table alias (A.ShainCode, output as ShainCodeA), as SQL Server resolves it.</summary>
+    <Fact>
+    Public Sub Dac_UnionOrderBy_NamesTheFirstSelectsColumn()
+        Dim sql = "(SELECT A.JimushoID AS JimushoIDA, A.ShainCode AS ShainCodeA, '1' AS TableKbn FROM M_NkyShainInfo A " &
+                  "  WHERE A.JimushoID = @JimushoID AND A.KanriID = 2 ) " &
+                  "UNION (SELECT A.JimushoID AS JimushoIDA, A.ShainCode AS ShainCodeA, '3' AS TableKbn FROM M_NkyShainInfo A " &
+                  "  WHERE A.JimushoID = @JimushoID AND A.KanriID = 1 ) " &
+                  "  ORDER BY A.ShainCode ASC "
+        Dim t = _db.Query(sql, "@JimushoID", "J1")
+        Assert.Equal({"S01", "S02"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ShainCodeA"))))
+        Assert.Equal("3", t.Rows(0)("TableKbn"))
+    End Sub
+
     ''' <summary>UpdateDac (002): the sysobjects probe of a table.</summary>
     <Fact>
     Public Sub Dac_SysobjectsProbe()
