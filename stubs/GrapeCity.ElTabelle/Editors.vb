@@ -288,11 +288,41 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         End Function
     End Class
 
+    ''' <summary>The items of a SuperiorComboEditor.</summary>
+    Public Class ComboItemCollection
+        Inherits List(Of ComboItem)
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal items As IEnumerable(Of ComboItem))
+            MyBase.New(items)
+        End Sub
+        Public Overloads Sub Add(ByVal content As String)
+            Add(New ComboItem() With {.Content = content, .Value = content})
+        End Sub
+        Public Overloads Sub Add(ByVal image As Object, ByVal content As String, ByVal value As Object)
+            Add(New ComboItem() With {.Content = content, .Value = value})
+        End Sub
+    End Class
+
     ''' <summary>A drop-down list of items with a content, a description and a value; the cell keeps
     ''' the Value of the item picked and shows its Content.</summary>
     Public Class SuperiorComboEditor
         Inherits GridEditor
-        Public Property Items As New List(Of ComboItem)
+        Public Property Items As New ComboItemCollection()
+
+        ''' <summary>Index of the first item whose member (content, value or description) is the text; -1 if none.</summary>
+        Public Function FindStringExact(ByVal text As String, ByVal member As TargetMember) As Integer
+            For i As Integer = 0 To Items.Count - 1
+                Dim it As ComboItem = Items(i)
+                Dim v As Object = If(member = TargetMember.Value, it.Value, If(member = TargetMember.Description, CObj(it.Description), CObj(it.Content)))
+                If v IsNot Nothing AndAlso String.Equals(v.ToString(), text) Then Return i
+            Next
+            Return -1
+        End Function
+
+        Public Function FindStringExact(ByVal text As String) As Integer
+            Return FindStringExact(text, TargetMember.Content)
+        End Function
         Public Property DescriptionWidth As Integer
         Public Property DropDownItemsStyle As DropDownItemsStyle = DropDownItemsStyle.Normal
         Public Property DropDownWidth As Integer
@@ -349,7 +379,7 @@ Namespace GrapeCity.Win.ElTabelle.Editors
 
         Public Overrides Function Clone() As Object
             Dim c As SuperiorComboEditor = DirectCast(MyBase.Clone(), SuperiorComboEditor)
-            c.Items = New List(Of ComboItem)(Items)
+            c.Items = New ComboItemCollection(Items)
             Return c
         End Function
     End Class

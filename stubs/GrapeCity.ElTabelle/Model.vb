@@ -247,9 +247,10 @@ Namespace GrapeCity.Win.ElTabelle
         Private ReadOnly m_sheet As Sheet
         Private m_height As Integer = 18
 
-        Friend Sub New(ByVal sheet As Sheet, ByVal index As Integer)
+        Friend Sub New(ByVal sheet As Sheet, ByVal index As Integer, ByVal height As Integer)
             m_sheet = sheet
             Me.Index = index
+            m_height = height
         End Sub
 
         Public Property Index As Integer
@@ -313,7 +314,7 @@ Namespace GrapeCity.Win.ElTabelle
         Default Public ReadOnly Property Item(ByVal index As Integer) As Row
             Get
                 While List.Count <= index
-                    List.Add(New Row(m_sheet, List.Count) With {.Height = DefaultHeight})
+                    List.Add(New Row(m_sheet, List.Count, DefaultHeight))
                 End While
                 Return List(index)
             End Get

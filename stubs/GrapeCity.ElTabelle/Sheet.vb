@@ -480,7 +480,7 @@ Namespace GrapeCity.Win.ElTabelle
             Next
             Dim h As Integer = If(row < m_rows.List.Count, m_rows(row).Height, m_rows.DefaultHeight)
             For i As Integer = 0 To count - 1
-                If row <= m_rows.List.Count Then m_rows.List.Insert(Math.Min(row, m_rows.List.Count), New Row(Me, row) With {.Height = h})
+                If row <= m_rows.List.Count Then m_rows.List.Insert(Math.Min(row, m_rows.List.Count), New Row(Me, row, h))
             Next
             For i As Integer = 0 To m_rows.List.Count - 1
                 m_rows.List(i).Index = i
@@ -630,6 +630,9 @@ Namespace GrapeCity.Win.ElTabelle
             Dim leave As New LeaveCellEventArgs(ActivePosition, pos)
             OnLeaveCell(leave)
             If leave.Cancel Then Return False
+            If leave.NewPosition IsNot Nothing AndAlso Not leave.NewPosition.Equals(pos) Then
+                pos = New Position(Math.Min(Math.Max(0, leave.NewPosition.Column), m_maxColumns - 1), Math.Min(Math.Max(0, leave.NewPosition.Row), m_maxRows - 1))
+            End If
             Dim entering As New EnteringCellEventArgs(pos)
             OnEnteringCell(entering)
             If entering.Cancel Then Return False

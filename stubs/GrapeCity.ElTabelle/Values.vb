@@ -168,6 +168,7 @@ Namespace GrapeCity.Win.ElTabelle
         Public ReadOnly Property Position As Position
     End Class
 
+    ''' <summary>Raised before the active cell moves; Cancel keeps it, a new NewPosition redirects it.</summary>
     Public Class LeaveCellEventArgs
         Inherits CancelEventArgs
         Public Sub New(ByVal position As Position, ByVal newPosition As Position)
@@ -175,7 +176,7 @@ Namespace GrapeCity.Win.ElTabelle
             Me.NewPosition = newPosition
         End Sub
         Public ReadOnly Property Position As Position
-        Public ReadOnly Property NewPosition As Position
+        Public Property NewPosition As Position
     End Class
 
     Public Class EnteringCellEventArgs

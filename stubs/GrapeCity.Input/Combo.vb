@@ -37,7 +37,7 @@ Namespace GrapeCity.Win.Input
             Return Add(New ComboItem(content))
         End Function
 
-        Public Function Add(ByVal image As Object, ByVal content As String, ByVal value As String) As Integer
+        Public Function Add(ByVal image As Object, ByVal content As String, ByVal value As Object) As Integer
             Return Add(New ComboItem(image, content, value))
         End Function
 
@@ -268,17 +268,37 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Public Function FindString(ByVal s As String) As Integer
-            For i As Integer = 0 To m_items.Count - 1
-                If m_items(i).ToString().StartsWith(If(s, ""), StringComparison.CurrentCultureIgnoreCase) Then Return i
+            Return FindString(s, -1, TargetMember.Content)
+        End Function
+
+        ''' <summary>First item after startIndex whose member starts with the text; -1 if none.</summary>
+        Public Function FindString(ByVal s As String, ByVal startIndex As Integer, ByVal member As TargetMember) As Integer
+            For i As Integer = startIndex + 1 To m_items.Count - 1
+                If MemberText(m_items(i), member).StartsWith(If(s, ""), StringComparison.CurrentCultureIgnoreCase) Then Return i
             Next
             Return -1
         End Function
 
         Public Function FindStringExact(ByVal s As String) As Integer
-            For i As Integer = 0 To m_items.Count - 1
-                If String.Equals(m_items(i).ToString(), If(s, ""), StringComparison.CurrentCultureIgnoreCase) Then Return i
+            Return FindStringExact(s, -1, TargetMember.Content)
+        End Function
+
+        ''' <summary>First item after startIndex whose member is the text; -1 if none.</summary>
+        Public Function FindStringExact(ByVal s As String, ByVal startIndex As Integer, ByVal member As TargetMember) As Integer
+            For i As Integer = startIndex + 1 To m_items.Count - 1
+                If String.Equals(MemberText(m_items(i), member), If(s, ""), StringComparison.CurrentCultureIgnoreCase) Then Return i
             Next
             Return -1
+        End Function
+
+        Private Shared Function MemberText(ByVal item As ComboItem, ByVal member As TargetMember) As String
+            Dim v As Object
+            Select Case member
+                Case TargetMember.Value : v = item.Value
+                Case TargetMember.Description : v = item.Description
+                Case Else : v = item.Content
+            End Select
+            Return If(v Is Nothing, "", v.ToString())
         End Function
 
         Protected Overridable Sub OnSelectedIndexChanged(ByVal e As EventArgs)

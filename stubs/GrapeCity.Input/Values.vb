@@ -480,19 +480,19 @@ Namespace GrapeCity.Win.Input
             Me.Content = content
             Me.Value = content
         End Sub
-        Public Sub New(ByVal image As Object, ByVal content As String, ByVal value As String)
+        Public Sub New(ByVal image As Object, ByVal content As String, ByVal value As Object)
             Me.Image = image
             Me.Content = content
             Me.Value = value
         End Sub
-        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As String)
+        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As Object)
             Me.ImageIndex = imageIndex
             Me.Image = image
             Me.Content = content
             Me.Description = description
             Me.Value = value
         End Sub
-        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As String,
+        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As Object,
                        ByVal backColor As Color, ByVal visible As Boolean, ByVal foreColor As Color, ByVal tag As Object, ByVal enabled As Boolean)
             Me.New(imageIndex, image, content, description, value)
             Me.BackColor = backColor
@@ -513,7 +513,7 @@ Namespace GrapeCity.Win.Input
         Inherits ListItemBase
         Public Sub New()
         End Sub
-        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As String)
+        Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As Object)
             Me.ImageIndex = imageIndex
             Me.Image = image
             Me.Content = content

@@ -1,0 +1,54 @@
+Imports GrapeCity.Win.ElTabelle
+Imports GrapeCity.Win.ElTabelle.Editors
+
+''' <summary>The ElTabelle stand-in: cell values and a user's edit.</summary>
+Public Class SheetTests
+
+    ''' <summary>Lets a test type into the sheet as a user does.</summary>
+    Private Class TypingSheet
+        Inherits Sheet
+        Public Sub Type(ByVal c As Char)
+            OnKeyPress(New KeyPressEventArgs(c))
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub CellValueFollowsItsEditorType()
+        Using sht As New Sheet()
+            sht.MaxColumns = 3
+            sht.MaxRows = 2
+            sht.Columns(1).Editor = New NumberEditor() With {.DisplayFormat = New NumberFormat("#,##0", "", "", "-", "", "", "")}
+            sht(1, 0).Value = "1,234"
+            Assert.Equal(1234D, sht(1, 0).Value)
+            Assert.Equal("1,234", sht(1, 0).Text)
+            sht(0, 1).Value = 5
+            Assert.Equal("5", sht(0, 1).Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserEditRaisesValueChangedAndCellNotify()
+        Using f As New Form(), sht As New TypingSheet()
+            sht.MaxColumns = 2
+            sht.MaxRows = 2
+            sht.Columns(1).Editor = New NumberEditor() With {.MaxValue = 9D, .MinValue = 5D}
+            f.Controls.Add(sht)
+            f.Show()
+            sht.ActivePosition = New Position(1, 0)
+            Dim changed As Position = Nothing
+            Dim notes As New List(Of CellNotifyEvents)
+            AddHandler sht.ValueChanged, Sub(s, e) changed = e.Position
+            AddHandler sht.CellNotify, Sub(s, e) notes.Add(e.Name)
+            sht.Type("7"c)
+            sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
+            Assert.Equal(New Position(1, 0), changed)
+            Assert.Equal(7D, sht(1, 0).Value)
+            Assert.Contains(CellNotifyEvents.Changed, notes)
+            ' a number outside the editor's range leaves the old value
+            sht.Type("3"c)
+            sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
+            Assert.Equal(7D, sht(1, 0).Value)
+        End Using
+    End Sub
+
+End Class
