@@ -20,7 +20,7 @@ Public Class ServicesFixture
         Run(Path.Combine(RepoRoot, "stubs", "CloudService", "start.sh"), "CLOUDSERVICE_PORT", cloudPort)
         Run(Path.Combine(RepoRoot, "stubs", "CommonApi", "start.sh"), "COMMONAPI_PORT", apiPort)
         CloudServiceUrl = "http://127.0.0.1:" & cloudPort & "/"
-        CommonApiUrl = "http://127.0.0.1:" & apiPort & "/api/commonwebapi/"
+        CommonApiUrl = "http://127.0.0.1:" & apiPort & "/"
         SetSetting("CommonApiUrl", CommonApiUrl)
         SetSetting("FinTechApiRequestTimeout", "30000")
     End Sub
