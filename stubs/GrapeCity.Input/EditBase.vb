@@ -110,8 +110,12 @@ Namespace GrapeCity.Win.Input
         Protected Sub UpdateDropDownButton()
             Dim show As Boolean = HasDropDownButton AndAlso m_dropDown.Visible <> Visibility.Hidden
             If show AndAlso m_button Is Nothing Then
-                m_button = New Button() With {.Text = "▼", .Dock = DockStyle.Right, .Width = 16, .TabStop = False,
-                                              .FlatStyle = FlatStyle.System, .Cursor = Cursors.Default}
+                Dim arrow As New Bitmap(7, 4)
+                Using g As Graphics = Graphics.FromImage(arrow)
+                    g.FillPolygon(Brushes.Black, {New Point(0, 0), New Point(7, 0), New Point(3, 4)})
+                End Using
+                m_button = New Button() With {.Image = arrow, .Dock = DockStyle.Right, .Width = 16, .TabStop = False,
+                                              .FlatStyle = FlatStyle.Standard, .Cursor = Cursors.Default}
                 AddHandler m_button.Click, Sub(s, e)
                                                If Not [ReadOnly] AndAlso Enabled Then
                                                    Focus()
