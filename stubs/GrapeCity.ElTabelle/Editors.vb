@@ -53,6 +53,11 @@ Namespace GrapeCity.Win.ElTabelle.Editors
             Return True
         End Function
 
+        ''' <summary>Reads the text a user typed over a cell's old value (by default as TryParse).</summary>
+        Public Overridable Function TryParseEdit(ByVal text As String, ByVal oldValue As Object, ByRef value As Object) As Boolean
+            Return TryParse(text, value)
+        End Function
+
         ''' <summary>The text placed in the in-cell text box when editing starts.</summary>
         Public Overridable Function EditText(ByVal value As Object) As String
             Return FormatValue(value)
@@ -88,6 +93,31 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         Public Overrides Function TryParse(ByVal text As String, ByRef value As Object) As Boolean
             If MaxLength > 0 AndAlso text IsNot Nothing AndAlso text.Length > MaxLength Then text = text.Substring(0, MaxLength)
             Return MyBase.TryParse(text, value)
+        End Function
+    End Class
+
+    ''' <summary>The editor of a cell whose layout gave it none (the layout resources are missing):
+    ''' it keeps a value as the program set it (a number stays a number), and a user's text over a
+    ''' number is read as a number.</summary>
+    Friend Class GeneralEditor
+        Inherits TextEditor
+
+        Public Overrides Function ToCellValue(ByVal value As Object) As Object
+            If value Is Nothing OrElse TypeOf value Is DBNull Then Return Nothing
+            Return value
+        End Function
+
+        Public Overrides Function TryParseEdit(ByVal text As String, ByVal oldValue As Object, ByRef value As Object) As Boolean
+            Dim d As Decimal
+            If IsNumber(oldValue) AndAlso Decimal.TryParse(If(text, "").Replace(",", ""), NumberStyles.Number, CultureInfo.InvariantCulture, d) Then
+                value = d
+                Return True
+            End If
+            Return TryParse(text, value)
+        End Function
+
+        Friend Shared Function IsNumber(ByVal v As Object) As Boolean
+            Return TypeOf v Is Decimal OrElse TypeOf v Is Integer OrElse TypeOf v Is Long OrElse TypeOf v Is Double OrElse TypeOf v Is Short OrElse TypeOf v Is Single
         End Function
     End Class
 

@@ -22,7 +22,7 @@ Namespace GrapeCity.Win.ElTabelle
         Private ReadOnly m_cornerHeaders As HeaderCollection
         Private ReadOnly m_shortcuts As New SheetShortcutCollection()
         Private ReadOnly m_ime As New ImeHandler()
-        Private ReadOnly m_defaultEditor As New TextEditor()
+        Private ReadOnly m_defaultEditor As New GeneralEditor()
         Private m_maxRows As Integer = 10
         Private m_maxColumns As Integer = 5
         Private m_active As New Position(0, 0)
@@ -788,7 +788,7 @@ Namespace GrapeCity.Win.ElTabelle
             Dim text As String = EditText
             HideEditor()
             Dim v As Object = Nothing
-            Dim ok As Boolean = cl.Editor.TryParse(text, v)
+            Dim ok As Boolean = cl.Editor.TryParseEdit(text, cl.Value, v)
             Dim changed As Boolean = ok AndAlso Not Object.Equals(cl.Value, v)
             If changed Then
                 OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.BeforeValueCommit, pos))
@@ -1180,7 +1180,7 @@ Namespace GrapeCity.Win.ElTabelle
                 back = cl.EffectiveBackColor
                 text = cl.Text
                 If Not cl.ForeColor.IsEmpty Then fore = cl.ForeColor
-                If TypeOf cl.Editor Is NumberEditor Then align = StringAlignment.Far
+                If TypeOf cl.Editor Is NumberEditor OrElse (TypeOf cl.Editor Is GeneralEditor AndAlso GeneralEditor.IsNumber(cl.Value)) Then align = StringAlignment.Far
                 Select Case cl.AlignHorizontal
                     Case AlignHorizontal.Center : align = StringAlignment.Center
                     Case AlignHorizontal.Right : align = StringAlignment.Far

@@ -21,8 +21,12 @@ Public Class SheetTests
             sht(1, 0).Value = "1,234"
             Assert.Equal(1234D, sht(1, 0).Value)
             Assert.Equal("1,234", sht(1, 0).Text)
+            sht.Columns(0).Editor = New TextEditor()
             sht(0, 1).Value = 5
             Assert.Equal("5", sht(0, 1).Value)
+            ' a cell that no layout gave an editor keeps the value as the program set it
+            sht(2, 1).Value = 5D
+            Assert.Equal(5D, sht(2, 1).Value)
         End Using
     End Sub
 
