@@ -159,9 +159,9 @@ Partial Public Class frmShahoRevision
             If Not sender.Checked Then
                 Exit Sub
             End If
-            If optHyouziSyain2.Checked Then
+            If sender Is optHyouziSyain2 Then
                 hyojiShain = "SanteiKbn = 0"
-            ElseIf optHyouziSyain3.Checked Then
+            ElseIf sender Is optHyouziSyain3 Then
                 hyojiShain = "SanteiKbn = 1"
             Else
                 hyojiShain = String.Empty
@@ -179,9 +179,9 @@ Partial Public Class frmShahoRevision
             If Not sender.Checked Then
                 Exit Sub
             End If
-            If optHyouzizyun2.Checked Then
+            If sender Is optHyouzizyun2 Then
                 sortShaho = "BukaCode ASC, ShainCode ASC"
-            ElseIf optHyouzizyun3.Checked Then
+            ElseIf sender Is optHyouzizyun3 Then
                 sortShaho = "ShainCode ASC"
             Else
                 sortShaho = "IntKenpoCode ASC, BukaCode ASC, ShainCode ASC"
@@ -199,7 +199,7 @@ Partial Public Class frmShahoRevision
             If Not sender.Checked Then
                 Exit Sub
             End If
-            sortZigyou = If(optZigyou1.Checked, "JigyoshoCode ASC", String.Empty)
+            sortZigyou = If(sender Is optZigyou1, "JigyoshoCode ASC", String.Empty)
             Redisplay()
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
@@ -260,8 +260,8 @@ Partial Public Class frmShahoRevision
             Dim holder As New NkySanteiOutputDataHolder
             holder.ParentForm = Me
             holder.SanteiKaishiYm = Me.m_SanteiKaishiYm
-            holder.OutputSortJigyosyo = If(optZigyou1.Checked, "1", "0")
-            holder.OutputSelect = If(optHyouziSyain2.Checked, "1", If(optHyouziSyain3.Checked, "2", "0"))
+            holder.OutputSortJigyosyo = If(sortZigyou.Equals(String.Empty), "0", "1")
+            holder.OutputSelect = If(hyojiShain.Equals("SanteiKbn = 0"), "1", If(hyojiShain.Equals("SanteiKbn = 1"), "2", "0"))
             FormController.Instance.ShowDialog(FormController.Instance.CreateForm("frmSanteiGeppenOutput"), Me, holder)
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)

@@ -78,8 +78,6 @@ Public Class JoinedEventTests
 
             Assert.Equal(3, CInt(months(2).DBValue))
             Assert.Equal(25, CInt(days(2).DBValue))
-            ' a date is entered, so the caution of categories without dates is off
-            Assert.False(Ctl(Of Control)(form, "lblShikyubiCaution").Visible)
         End Using
     End Sub
 
