@@ -644,7 +644,7 @@ Public Class CNkyKyuyoCalcData
 
         Public Property Tsuki() As Integer
             Get
-                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.TsukiColumn))
+                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
                 Me.Item(Me.tableC_NkyKyuyoCalc.TsukiColumn) = value
@@ -664,7 +664,7 @@ Public Class CNkyKyuyoCalcData
 
         Public Property Kai() As Integer
             Get
-                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KaiColumn))
+                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
                 Me.Item(Me.tableC_NkyKyuyoCalc.KaiColumn) = value
@@ -687,7 +687,7 @@ Public Class CNkyKyuyoCalcData
                 Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NkyKyuyoCalc.KanriIDColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
@@ -704,7 +704,7 @@ Public Class CNkyKyuyoCalcData
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KoyouKbnIDColumn))
+                Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
                 Me.Item(Me.tableC_NkyKyuyoCalc.KoyouKbnIDColumn) = value
@@ -725,13 +725,13 @@ Public Class CNkyKyuyoCalcData
         Public Property KoumokuKbn() As String
             Get
                 Try 
-                    Return Framework.Library.NullReplace.NStr(Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn))
+                    Return Framework.Library.NullReplace.NStr(Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn.ColumnName))
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyKyuyoCalc' にある列 'KoumokuKbn' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
@@ -749,13 +749,13 @@ Public Class CNkyKyuyoCalcData
         Public Property KoumokuID() As Integer
             Get
                 Try 
-                    Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn))
+                    Return Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn.ColumnName))
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyKyuyoCalc' にある列 'KoumokuID' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
@@ -773,13 +773,13 @@ Public Class CNkyKyuyoCalcData
         Public Property KoumokuSetteichi() As Decimal
             Get
                 Try 
-                    Return Framework.Library.NullReplace.NDec(Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn))
+                    Return Framework.Library.NullReplace.NDec(Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn.ColumnName))
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyKyuyoCalc' にある列 'KoumokuSetteichi' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
@@ -797,13 +797,13 @@ Public Class CNkyKyuyoCalcData
         Public Property KazeiTaisho() As Decimal
             Get
                 Try 
-                    Return Framework.Library.NullReplace.NDec(Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn))
+                    Return Framework.Library.NullReplace.NDec(Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn.ColumnName))
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyKyuyoCalc' にある列 'KazeiTaisho' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
@@ -821,74 +821,74 @@ Public Class CNkyKyuyoCalcData
         Public Property KoumokuKeisanShiki() As String
             Get
                 Try 
-                    Return Framework.Library.NullReplace.NStr(Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn))
+                    Return Framework.Library.NullReplace.NStr(Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn.ColumnName))
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyKyuyoCalc' にある列 'KoumokuKeisanShiki' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyKyuyoCalc.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyKyuyoCalc.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyKyuyoCalc.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyKyuyoCalc.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyKyuyoCalc.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
     End Class
     

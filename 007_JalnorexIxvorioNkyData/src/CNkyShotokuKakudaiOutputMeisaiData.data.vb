@@ -708,79 +708,79 @@ Partial Public Class CNkyShotokuKakudaiOutputMeisaiData
         Public Property ShoyoShikyubi9() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi9Column), Date)
+                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi9Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyShotokuKakudaiOutputMeisai' にある列 'ShoyoShikyubi9' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi9Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi9Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoShikyubi10() As Object
             Get
-                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column)
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoShikyubi10() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column), Date)
+                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyShotokuKakudaiOutputMeisai' にある列 'ShoyoShikyubi10' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi10Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoShikyubi11() As Object
             Get
-                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column)
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoShikyubi11() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column), Date)
+                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyShotokuKakudaiOutputMeisai' にある列 'ShoyoShikyubi11' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi11Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoShikyubi12() As Object
             Get
-                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column)
+                Return Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoShikyubi12() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column), Date)
+                    Return CType(Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NkyShotokuKakudaiOutputMeisai' にある列 'ShoyoShikyubi12' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column) = value
+                Me(Me.tableC_NkyShotokuKakudaiOutputMeisai.ShoyoShikyubi12Column.ColumnName) = value
             End Set
         End Property
 

@@ -4,11 +4,11 @@
 Partial Public Class CNkyShoyoCalcHanteiData
     Partial Public Class C_NkyShoyoCalcHanteiRow
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyShoyoCalcHantei.KanriIDColumn)
+            Return Me.IsNull(Me.tableC_NkyShoyoCalcHantei.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableC_NkyShoyoCalcHantei.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyShoyoCalcHantei.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

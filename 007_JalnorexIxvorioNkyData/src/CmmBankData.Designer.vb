@@ -204,140 +204,140 @@ Partial Public Class CmmBankData
 
         Public Property NBankName() As Object
             Get
-                Return Me(Me.tableM_CmmBank.BankNameColumn)
+                Return Me(Me.tableM_CmmBank.BankNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmBank.BankNameColumn) = value
+                Me(Me.tableM_CmmBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.BankNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.BankNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmBank.BankNameColumn) = value
+                Me(Me.tableM_CmmBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankKyodoCode() As Object
             Get
-                Return Me(Me.tableM_CmmBank.BankKyodoCodeColumn)
+                Return Me(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmBank.BankKyodoCodeColumn) = value
+                Me(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankKyodoCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.BankKyodoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmBank.BankKyodoCodeColumn) = value
+                Me(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmBank.RowVersionColumn)
+                Return Me(Me.tableM_CmmBank.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmBank.RowVersionColumn) = value
+                Me(Me.tableM_CmmBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmBank.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmBank.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmBank' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmBank.RowVersionColumn) = value
+                Me(Me.tableM_CmmBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmBank.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmBank.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmBank.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmBank' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBankNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmBank.BankNameColumn)
+            Return Me.IsNull(Me.tableM_CmmBank.BankNameColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameNull()
-            Me(Me.tableM_CmmBank.BankNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmBank.BankNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankKyodoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmBank.BankKyodoCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBankKyodoCodeNull()
-            Me(Me.tableM_CmmBank.BankKyodoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmBank.BankKyodoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmBank.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmBank.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmBank.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmBank.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmBank.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmBank.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmBank.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmBank.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmBank.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmBank.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -479,790 +479,790 @@ Partial Public Class CmmJimushoInfoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeirishiHoujinKbn() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeirishiHoujinKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikibetsuNumber() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikibetsuNumber() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeirishiName() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeirishiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFurigana() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.FuriganaColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.FuriganaColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Furigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.FuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.FuriganaColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoName() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZipCode() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZipCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress1() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.Address1Column)
+                Return Me(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.Address1Column) = value
+                Me(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.Address1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.Address1Column) = value
+                Me(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress2() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.Address2Column)
+                Return Me(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.Address2Column) = value
+                Me(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.Address2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.Address2Column) = value
+                Me(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTel() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.TelColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.TelColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tel() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.TelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.TelColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFax() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.FaxColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.FaxColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Fax() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.FaxColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.FaxColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NContactAddress1() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column)
+                Return Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ContactAddress1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NContactAddress2() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column)
+                Return Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ContactAddress2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NContactTel() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ContactTelColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ContactTelColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ContactTel() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactTelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ContactTelColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShozokuZeirishikai() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShozokuZeirishikai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShibu() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ShibuColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ShibuColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Shibu() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ShibuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ShibuColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeirishiNumber() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeirishiNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHomePageAddress() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HomePageAddress() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NMailAddress() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.MailAddressColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.MailAddressColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property MailAddress() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.MailAddressColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.MailAddressColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofuken() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.TodofukenColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.TodofukenColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Todofuken() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.TodofukenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.TodofukenColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeimushoCode() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeimushoCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeimushoName() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeimushoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeirishiSelect() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeirishiSelect() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeirishiEntryKbn() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeirishiEntryKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanryoHyojiKbn() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanryoHyojiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NExportFolderPath() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ExportFolderPath() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRiyoshaID() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RiyoshaID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.RowVersionColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmJimushoInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmJimushoInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmJimushoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmJimushoInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeirishiHoujinKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName)
         End Function
 
         Public Sub SetZeirishiHoujinKbnNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeirishiHoujinKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikibetsuNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName)
         End Function
 
         Public Sub SetShikibetsuNumberNull()
-            Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ShikibetsuNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeirishiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName)
         End Function
 
         Public Sub SetZeirishiNameNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeirishiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.FuriganaColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetFuriganaNull()
-            Me(Me.tableM_CmmJimushoInfo.FuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.FuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.JimushoNameColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoNameNull()
-            Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.JimushoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZipCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZipCodeNull()
-            Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress1Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.Address1Column)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName)
         End Function
 
         Public Sub SetAddress1Null()
-            Me(Me.tableM_CmmJimushoInfo.Address1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.Address1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress2Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.Address2Column)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName)
         End Function
 
         Public Sub SetAddress2Null()
-            Me(Me.tableM_CmmJimushoInfo.Address2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.Address2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.TelColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName)
         End Function
 
         Public Sub SetTelNull()
-            Me(Me.tableM_CmmJimushoInfo.TelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.TelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFaxNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.FaxColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName)
         End Function
 
         Public Sub SetFaxNull()
-            Me(Me.tableM_CmmJimushoInfo.FaxColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.FaxColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsContactAddress1Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactAddress1Column)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName)
         End Function
 
         Public Sub SetContactAddress1Null()
-            Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ContactAddress1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsContactAddress2Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactAddress2Column)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName)
         End Function
 
         Public Sub SetContactAddress2Null()
-            Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ContactAddress2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsContactTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactTelColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName)
         End Function
 
         Public Sub SetContactTelNull()
-            Me(Me.tableM_CmmJimushoInfo.ContactTelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ContactTelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShozokuZeirishikaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName)
         End Function
 
         Public Sub SetShozokuZeirishikaiNull()
-            Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ShozokuZeirishikaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShibuNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShibuColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName)
         End Function
 
         Public Sub SetShibuNull()
-            Me(Me.tableM_CmmJimushoInfo.ShibuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ShibuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeirishiNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName)
         End Function
 
         Public Sub SetZeirishiNumberNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeirishiNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHomePageAddressNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.HomePageAddressColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName)
         End Function
 
         Public Sub SetHomePageAddressNull()
-            Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.HomePageAddressColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsMailAddressNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.MailAddressColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName)
         End Function
 
         Public Sub SetMailAddressNull()
-            Me(Me.tableM_CmmJimushoInfo.MailAddressColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.MailAddressColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.TodofukenColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenNull()
-            Me(Me.tableM_CmmJimushoInfo.TodofukenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.TodofukenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeimushoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZeimushoCodeNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeimushoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeimushoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName)
         End Function
 
         Public Sub SetZeimushoNameNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeimushoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeirishiSelectNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName)
         End Function
 
         Public Sub SetZeirishiSelectNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeirishiSelectColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeirishiEntryKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName)
         End Function
 
         Public Sub SetZeirishiEntryKbnNull()
-            Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ZeirishiEntryKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanryoHyojiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKanryoHyojiKbnNull()
-            Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.KanryoHyojiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsExportFolderPathNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName)
         End Function
 
         Public Sub SetExportFolderPathNull()
-            Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.ExportFolderPathColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRiyoshaIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName)
         End Function
 
         Public Sub SetRiyoshaIDNull()
-            Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.RiyoshaIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmJimushoInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmJimushoInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -237,218 +237,218 @@ Partial Public Class CmmKomokuGuideData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKomokuGuideNumber() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KomokuGuideNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGuideNumber() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GuideNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKomokuGuideName() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KomokuGuideName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGuideItem() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.GuideItemColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.GuideItemColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GuideItem() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.GuideItemColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomokuGuide.GuideItemColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.RowVersionColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomokuGuide.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomokuGuide' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomokuGuide.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomokuGuide' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKomokuGuideNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName)
         End Function
 
         Public Sub SetKomokuGuideNumberNull()
-            Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.KomokuGuideNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGuideNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.GuideNumberColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName)
         End Function
 
         Public Sub SetGuideNumberNull()
-            Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.GuideNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKomokuGuideNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName)
         End Function
 
         Public Sub SetKomokuGuideNameNull()
-            Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.KomokuGuideNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGuideItemNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.GuideItemColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName)
         End Function
 
         Public Sub SetGuideItemNull()
-            Me(Me.tableM_CmmKomokuGuide.GuideItemColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.GuideItemColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmKomokuGuide.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomokuGuide.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

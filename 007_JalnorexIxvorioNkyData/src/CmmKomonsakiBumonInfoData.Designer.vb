@@ -248,244 +248,244 @@ Partial Public Class CmmKomonsakiBumonInfoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBumonCode() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BumonCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBumonName() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BumonName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBumonLevel() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BumonLevel() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NCommonhiBumon() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CommonhiBumon() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiBumonInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiBumonInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBumonCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBumonCodeNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBumonNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName)
         End Function
 
         Public Sub SetBumonNameNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBumonLevelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName)
         End Function
 
         Public Sub SetBumonLevelNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.BumonLevelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCommonhiBumonNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName)
         End Function
 
         Public Sub SetCommonhiBumonNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.CommonhiBumonColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiBumonInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

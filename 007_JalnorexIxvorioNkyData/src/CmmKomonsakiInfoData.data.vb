@@ -797,123 +797,123 @@ Partial Public Class CmmKomonsakiInfoData
     Partial Public Class M_CmmKomonsakiInfoRow
         Public Property RiyoshaID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.RiyoshaIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.RiyoshaIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiInfo.RiyoshaIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.RiyoshaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JunzuruWariai() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_CmmKomonsakiInfo.JunzuruWariaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_CmmKomonsakiInfo.JunzuruWariaiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_CmmKomonsakiInfo.JunzuruWariaiColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.JunzuruWariaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoKbn6() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_CmmKomonsakiInfo.JigyoKbn6Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_CmmKomonsakiInfo.JigyoKbn6Column.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_CmmKomonsakiInfo.JigyoKbn6Column) = value
+                Me(Me.tableM_CmmKomonsakiInfo.JigyoKbn6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoName6() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.JigyoName6Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.JigyoName6Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiInfo.JigyoName6Column) = value
+                Me(Me.tableM_CmmKomonsakiInfo.JigyoName6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property HojinNumber() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.HojinNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.HojinNumberColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiInfo.HojinNumberColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.HojinNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NumberID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiInfo.NumberIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiInfo.NumberIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiInfo.NumberIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.NumberIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomonsakiInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomonsakiInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomonsakiInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomonsakiInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZipCodeNull()
-            Me(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiInfo.ZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTel1Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.Tel1Column)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.Tel1Column.ColumnName)
         End Function
 
         Public Sub SetTel1Null()
-            Me(Me.tableM_CmmKomonsakiInfo.Tel1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiInfo.Tel1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDaihyoshaZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetDaihyoshaZipCodeNull()
-            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDaihyoshaTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn.ColumnName)
         End Function
 
         Public Sub SetDaihyoshaTelNull()
-            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiInfo.DaihyoshaTelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

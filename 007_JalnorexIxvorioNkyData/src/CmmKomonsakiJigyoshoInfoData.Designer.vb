@@ -358,504 +358,504 @@ Partial Public Class CmmKomonsakiJigyoshoInfoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoCode() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoCode() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoName() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofuken() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Todofuken() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonCode() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress1() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress2() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTel() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tel() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoNaiyo() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoNaiyo() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSekininshaName() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SekininshaName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKankei() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kankei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofukenZeiJimushoCode() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TodofukenZeiJimushoCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofukenZeiJimushoName() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TodofukenZeiJimushoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonYakubaCode() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonYakubaCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonYakubaname() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonYakubaname() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiJigyoshoInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiJigyoshoInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoCodeNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoNameNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoshoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonCodeNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress1Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName)
         End Function
 
         Public Sub SetAddress1Null()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress2Null() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName)
         End Function
 
         Public Sub SetAddress2Null()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.Address2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName)
         End Function
 
         Public Sub SetTelNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoNaiyoNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoNaiyoNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.JigyoNaiyoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSekininshaNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName)
         End Function
 
         Public Sub SetSekininshaNameNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.SekininshaNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKankeiNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName)
         End Function
 
         Public Sub SetKankeiNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.KankeiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenZeiJimushoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenZeiJimushoCodeNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenZeiJimushoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenZeiJimushoNameNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.TodofukenZeiJimushoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonYakubaCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonYakubaCodeNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubaCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonYakubanameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonYakubanameNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.ShikuchosonYakubanameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiJigyoshoInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -215,166 +215,166 @@ Partial Public Class CmmKomonsakiRendoInfoData
 
         Public Property NNkyNenchoAutoRendoKbn() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NkyNenchoAutoRendoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiRendoInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn)
+                Return Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiRendoInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsNkyNenchoAutoRendoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNkyNenchoAutoRendoKbnNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiRendoInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

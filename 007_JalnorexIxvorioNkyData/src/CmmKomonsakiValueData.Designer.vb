@@ -224,166 +224,166 @@ Partial Public Class CmmKomonsakiValueData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKomonsakiID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KomonsakiID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NCorporateID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CorporateID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiValue' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn)
+                Return Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmKomonsakiValue' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = value
+                Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKomonsakiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName)
         End Function
 
         Public Sub SetKomonsakiIDNull()
-            Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.KomonsakiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCorporateIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.CorporateIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName)
         End Function
 
         Public Sub SetCorporateIDNull()
-            Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.CorporateIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmKomonsakiValue.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -226,192 +226,192 @@ Partial Public Class CmmShikuchosonCodeData
 
         Public Property NTodofuken() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Todofuken() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonName() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonCode() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmShikuchosonCode' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmShikuchosonCode' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikuchosonKbn() As Object
             Get
-                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn)
+                Return Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikuchosonKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = value
+                Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsTodofukenNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.TodofukenColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenNull()
-            Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.TodofukenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonNameNull()
-            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonCodeNull()
-            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikuchosonKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn)
+            Return Me.IsNull(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShikuchosonKbnNull()
-            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmShikuchosonCode.ShikuchosonKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -204,140 +204,140 @@ Partial Public Class CmmTodofukenCodeData
 
         Public Property NTodofukenCode() As Object
             Get
-                Return Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn)
+                Return Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TodofukenCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofukenName() As Object
             Get
-                Return Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn)
+                Return Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TodofukenName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmTodofukenCode.RowVersionColumn)
+                Return Me(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmTodofukenCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmTodofukenCode.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmTodofukenCode' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmTodofukenCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmTodofukenCode' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsTodofukenCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenCodeNull()
-            Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmTodofukenCode.TodofukenCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmTodofukenCode.TodofukenNameColumn)
+            Return Me.IsNull(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenNameNull()
-            Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmTodofukenCode.TodofukenNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmTodofukenCode.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmTodofukenCode.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmTodofukenCode.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmTodofukenCode.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmTodofukenCode.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

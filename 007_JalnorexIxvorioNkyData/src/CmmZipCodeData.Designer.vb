@@ -259,270 +259,270 @@ Partial Public Class CmmZipCodeData
 
         Public Property NRenban() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.RenbanColumn)
+                Return Me(Me.tableM_CmmZipCode.RenbanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.RenbanColumn) = value
+                Me(Me.tableM_CmmZipCode.RenbanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Renban() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmZipCode.RenbanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmZipCode.RenbanColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_CmmZipCode.RenbanColumn) = value
+                Me(Me.tableM_CmmZipCode.RenbanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZipCode() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.ZipCodeColumn)
+                Return Me(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.ZipCodeColumn) = value
+                Me(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZipCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.ZipCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.ZipCodeColumn) = value
+                Me(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTodofuken() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.TodofukenColumn)
+                Return Me(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.TodofukenColumn) = value
+                Me(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Todofuken() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.TodofukenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.TodofukenColumn) = value
+                Me(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddressCode() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.AddressCodeColumn)
+                Return Me(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.AddressCodeColumn) = value
+                Me(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AddressCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.AddressCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.AddressCodeColumn) = value
+                Me(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.AddressColumn)
+                Return Me(Me.tableM_CmmZipCode.AddressColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.AddressColumn) = value
+                Me(Me.tableM_CmmZipCode.AddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Address() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.AddressColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.AddressColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.AddressColumn) = value
+                Me(Me.tableM_CmmZipCode.AddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFuriganaAddress() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.FuriganaAddressColumn)
+                Return Me(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.FuriganaAddressColumn) = value
+                Me(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FuriganaAddress() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.FuriganaAddressColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.FuriganaAddressColumn) = value
+                Me(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTel() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.TelColumn)
+                Return Me(Me.tableM_CmmZipCode.TelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.TelColumn) = value
+                Me(Me.tableM_CmmZipCode.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tel() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.TelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.TelColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.TelColumn) = value
+                Me(Me.tableM_CmmZipCode.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.RowVersionColumn)
+                Return Me(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmZipCode.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmZipCode' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_CmmZipCode.RowVersionColumn) = value
+                Me(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn)
+                Return Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_CmmZipCode' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn) = value
+                Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsRenbanNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.RenbanColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.RenbanColumn.ColumnName)
         End Function
 
         Public Sub SetRenbanNull()
-            Me(Me.tableM_CmmZipCode.RenbanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.RenbanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.ZipCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZipCodeNull()
-            Me(Me.tableM_CmmZipCode.ZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.ZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTodofukenNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.TodofukenColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName)
         End Function
 
         Public Sub SetTodofukenNull()
-            Me(Me.tableM_CmmZipCode.TodofukenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.TodofukenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddressCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.AddressCodeColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName)
         End Function
 
         Public Sub SetAddressCodeNull()
-            Me(Me.tableM_CmmZipCode.AddressCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.AddressCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddressNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.AddressColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.AddressColumn.ColumnName)
         End Function
 
         Public Sub SetAddressNull()
-            Me(Me.tableM_CmmZipCode.AddressColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.AddressColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFuriganaAddressNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.FuriganaAddressColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName)
         End Function
 
         Public Sub SetFuriganaAddressNull()
-            Me(Me.tableM_CmmZipCode.FuriganaAddressColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.FuriganaAddressColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.TelColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.TelColumn.ColumnName)
         End Function
 
         Public Sub SetTelNull()
-            Me(Me.tableM_CmmZipCode.TelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.TelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_CmmZipCode.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_CmmZipCode.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_CmmZipCode.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

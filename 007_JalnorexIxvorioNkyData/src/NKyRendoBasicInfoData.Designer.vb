@@ -248,236 +248,236 @@ Partial Public Class NKyRendoBasicInfoData
 
         Public Property NShainKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoShikyuRangeFrom() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoShikyuRangeFrom() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoShikyuRangeTo() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoShikyuRangeTo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoShikyuRangeFrom() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoShikyuRangeFrom() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoShikyuRangeTo() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoShikyuRangeTo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNkyDataVersion() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NkyDataVersion() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastShikyuKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastShikyuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastShikyuTsukiKai() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastShikyuTsukiKai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastShotokuZeiIkoKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn)
+                Return Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastShotokuZeiIkoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn) = value
+                Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShainKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShainKbnNull()
-            Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.ShainKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoShikyuRangeFromNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoShikyuRangeFromNull()
-            Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeFromColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoShikyuRangeToNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoShikyuRangeToNull()
-            Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.KyuyoShikyuRangeToColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoShikyuRangeFromNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoShikyuRangeFromNull()
-            Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeFromColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoShikyuRangeToNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoShikyuRangeToNull()
-            Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.ShoyoShikyuRangeToColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNkyDataVersionNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName)
         End Function
 
         Public Sub SetNkyDataVersionNull()
-            Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.NkyDataVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastShikyuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetLastShikyuKbnNull()
-            Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.LastShikyuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastShikyuTsukiKaiNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName)
         End Function
 
         Public Sub SetLastShikyuTsukiKaiNull()
-            Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.LastShikyuTsukiKaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastShotokuZeiIkoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetLastShotokuZeiIkoKbnNull()
-            Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBasicInfo.LastShotokuZeiIkoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -153,28 +153,28 @@ Partial Public Class NKyRendoBukaData
 
         Public Property NBukaName() As Object
             Get
-                Return Me(Me.tableC_NKyRendoBuka.BukaNameColumn)
+                Return Me(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = value
+                Me(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BukaName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBuka.BukaNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = value
+                Me(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBukaNameNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoBuka.BukaNameColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName)
         End Function
 
         Public Sub SetBukaNameNull()
-            Me(Me.tableC_NKyRendoBuka.BukaNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoBuka.BukaNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

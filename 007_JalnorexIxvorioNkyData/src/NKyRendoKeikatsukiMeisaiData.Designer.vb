@@ -281,314 +281,314 @@ Partial Public Class NKyRendoKeikatsukiMeisaiData
 
         Public Property NShainCode() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NMeisaiID() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property MeisaiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoShoyoKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoShoyoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoTsukiKaiKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoTsukiKaiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShiKyuMonth() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShiKyuMonth() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShiKyuDay() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShiKyuDay() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSoshikyu() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Soshikyu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojo() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFuyosu() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Fuyosu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGenzeigaku() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Genzeigaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeigaku() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Zeigaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoZeiritsu() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn)
+                Return Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoZeiritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn) = value
+                Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShainCodeNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShainCodeNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShainCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsMeisaiIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName)
         End Function
 
         Public Sub SetMeisaiIDNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.MeisaiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoShoyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoShoyoKbnNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoShoyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoTsukiKaiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoTsukiKaiKbnNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.KyuyoTsukiKaiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShiKyuMonthNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName)
         End Function
 
         Public Sub SetShiKyuMonthNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuMonthColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShiKyuDayNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName)
         End Function
 
         Public Sub SetShiKyuDayNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShiKyuDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSoshikyuNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName)
         End Function
 
         Public Sub SetSoshikyuNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.SoshikyuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoKojoNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShahoKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFuyosuNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName)
         End Function
 
         Public Sub SetFuyosuNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.FuyosuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGenzeigakuNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName)
         End Function
 
         Public Sub SetGenzeigakuNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.GenzeigakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeigakuNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName)
         End Function
 
         Public Sub SetZeigakuNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ZeigakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoZeiritsuNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoZeiritsuNull()
-            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKeikatsukiMeisai.ShoyoZeiritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

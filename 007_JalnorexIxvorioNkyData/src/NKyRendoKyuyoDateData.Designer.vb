@@ -171,54 +171,54 @@ Partial Public Class NKyRendoKyuyoDateData
 
         Public Property NKyuyoShoyoKbn() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn)
+                Return Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoShoyoKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuName() As Object
             Get
-                Return Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn)
+                Return Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = value
+                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = value
+                Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKyuyoShoyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoShoyoKbnNull()
-            Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKyuyoDate.KyuyoShoyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuNameNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuNameNull()
-            Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoKyuyoDate.ShikyuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

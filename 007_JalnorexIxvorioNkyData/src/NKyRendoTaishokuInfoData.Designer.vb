@@ -193,106 +193,106 @@ Partial Public Class NKyRendoTaishokuInfoData
 
         Public Property NShainCode() As Object
             Get
-                Return Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn)
+                Return Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTaiShushokuYear() As Object
             Get
-                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn)
+                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TaiShushokuYear() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTaiShushokuMonth() As Object
             Get
-                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn)
+                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TaiShushokuMonth() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTaiShushokuDay() As Object
             Get
-                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn)
+                Return Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TaiShushokuDay() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn) = value
+                Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShainCodeNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShainCodeNull()
-            Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoTaishokuInfo.ShainCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaiShushokuYearNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName)
         End Function
 
         Public Sub SetTaiShushokuYearNull()
-            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuYearColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaiShushokuMonthNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName)
         End Function
 
         Public Sub SetTaiShushokuMonthNull()
-            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuMonthColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaiShushokuDayNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName)
         End Function
 
         Public Sub SetTaiShushokuDayNull()
-            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoTaishokuInfo.TaiShushokuDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

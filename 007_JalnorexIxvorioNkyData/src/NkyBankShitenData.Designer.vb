@@ -314,400 +314,400 @@ Partial Public Class NkyBankShitenData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.JimushoIDColumn)
+                Return Me(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.JimushoIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.JimushoIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.NaibuIDColumn)
+                Return Me(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.NaibuIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyBankShiten.NaibuIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankShitenID() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.BankShitenIDColumn)
+                Return Me(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.BankShitenIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankShitenID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.BankShitenIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyBankShiten.BankShitenIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.StartYmdColumn)
+                Return Me(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.StartYmdColumn) = value
+                Me(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.StartYmdColumn) = value
+                Me(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.EndYmdColumn)
+                Return Me(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.EndYmdColumn) = value
+                Me(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.EndYmdColumn) = value
+                Me(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankCode() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.BankCodeColumn)
+                Return Me(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.BankCodeColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.BankCodeColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankName() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.BankNameColumn)
+                Return Me(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.BankNameColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.BankNameColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn)
+                Return Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenCode() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.ShitenCodeColumn)
+                Return Me(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenName() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.ShitenNameColumn)
+                Return Me(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.ShitenNameColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.ShitenNameColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn)
+                Return Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.RowVersionColumn)
+                Return Me(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.RowVersionColumn) = value
+                Me(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyBankShiten.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyBankShiten' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyBankShiten.RowVersionColumn) = value
+                Me(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyBankShiten' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyBankShiten.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyBankShiten.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankShitenIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.BankShitenIDColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName)
         End Function
 
         Public Sub SetBankShitenIDNull()
-            Me(Me.tableM_NkyBankShiten.BankShitenIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.BankShitenIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyBankShiten.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyBankShiten.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.BankCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBankCodeNull()
-            Me(Me.tableM_NkyBankShiten.BankCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.BankCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.BankNameColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameNull()
-            Me(Me.tableM_NkyBankShiten.BankNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.BankNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.BankNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameFuriganaNull()
-            Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.BankNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShitenCodeNull()
-            Me(Me.tableM_NkyBankShiten.ShitenCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.ShitenCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenNameColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameNull()
-            Me(Me.tableM_NkyBankShiten.ShitenNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.ShitenNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameFuriganaNull()
-            Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.ShitenNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyBankShiten.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBankShiten.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBankShiten.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -1021,315 +1021,315 @@ Partial Public Class NkyBasicInfoData
 
     Partial Public Class M_NkyBasicInfoRow
         Public Function IsNichiShoteiRoudouJikanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn.ColumnName)
         End Function
 
         Public Sub SetNichiShoteiRoudouJikanNull()
-            Me(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NichiShoteiRoudouJikanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiShoteiRoudouNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiShoteiRoudouNissuNull()
-            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiShoteiRoudouJikanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiShoteiRoudouJikanNull()
-            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.TsukiShoteiRoudouJikanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKoushinTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKoushinTsukiNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinTsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoGendoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoGendoNissuNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKoushinKaishiNenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKoushinKaishiNenNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKoushinKaishiNenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKasanNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKasanNissuNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKasanNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKurikoshiNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKurikoshiNissuNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKurikoshiNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoGendoNissuKeiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoGendoNissuKeiNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJikanYuukyuFuyoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetJikanYuukyuFuyoNissuNull()
-            Me(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.JikanYuukyuFuyoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKanzanJikanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKanzanJikanNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKanzanJikanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDateNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDateNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuKijunDateColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuChutoNyushaDateFromNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuChutoNyushaDateFromNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateFromColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuChutoNyushaDateToNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuChutoNyushaDateToNull()
-            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.YuukyuChutoNyushaDateToColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoSaishinKaishiYmNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn.ColumnName)
         End Function
 
         Public Sub SetShahoSaishinKaishiYmNull()
-            Me(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.ShahoSaishinKaishiYmColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoSaishuJikkouYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn.ColumnName)
         End Function
 
         Public Sub SetShahoSaishuJikkouYmdNull()
-            Me(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.ShahoSaishuJikkouYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyoRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetKoyoRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.KoyoRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGaisanHokenryoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn.ColumnName)
         End Function
 
         Public Sub SetGaisanHokenryoNull()
-            Me(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.GaisanHokenryoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKakuteiRousaiRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetKakuteiRousaiRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.KakuteiRousaiRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKakuteiKoyoRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetKakuteiKoyoRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.KakuteiKoyoRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGaisanRousaiRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetGaisanRousaiRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.GaisanRousaiRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGaisanKoyoRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetGaisanKoyoRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.GaisanKoyoRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmanoImportFileNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.AmanoImportFileColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.AmanoImportFileColumn.ColumnName)
         End Function
 
         Public Sub SetAmanoImportFileNull()
-            Me(Me.tableM_NkyBasicInfo.AmanoImportFileColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.AmanoImportFileColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoZeimushoNameKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoZeimushoNameKbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoZeimushoNameKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoNumberKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoNumberKbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoNumberKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoAddress1KbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoAddress1KbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoAddress1KbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoAddress2KbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoAddress2KbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoAddress2KbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoNameKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoNameKbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoNameKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoZipcodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoZipcodeNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoZipcodeKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoZipcodeKbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoZipcodeKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoTelNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoTelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoTelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoTelKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoTelKbnNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoTelKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNofushoMiseisanGakuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn.ColumnName)
         End Function
 
         Public Sub SetNofushoMiseisanGakuNull()
-            Me(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.NofushoMiseisanGakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBasicInfoYobiFieldIntNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn.ColumnName)
         End Function
 
         Public Sub SetBasicInfoYobiFieldIntNull()
-            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldIntColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBasicInfoYobiFieldDecimalNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn.ColumnName)
         End Function
 
         Public Sub SetBasicInfoYobiFieldDecimalNull()
-            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDecimalColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBasicInfoYobiFieldVacharNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn.ColumnName)
         End Function
 
         Public Sub SetBasicInfoYobiFieldVacharNull()
-            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldVacharColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBasicInfoYobiFieldDatetimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn.ColumnName)
         End Function
 
         Public Sub SetBasicInfoYobiFieldDatetimeNull()
-            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.BasicInfoYobiFieldDatetimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsVer281DummyNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.Ver281DummyColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.Ver281DummyColumn.ColumnName)
         End Function
 
         Public Sub SetVer281DummyNull()
-            Me(Me.tableM_NkyBasicInfo.Ver281DummyColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.Ver281DummyColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsUpdateRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetUpdateRyoritsuNull()
-            Me(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyBasicInfo.UpdateRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -358,504 +358,504 @@ Partial Public Class NkyCalenderData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.JimushoIDColumn)
+                Return Me(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.JimushoIDColumn) = value
+                Me(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.JimushoIDColumn) = value
+                Me(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.NaibuIDColumn)
+                Return Me(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.NaibuIDColumn) = value
+                Me(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.NaibuIDColumn) = value
+                Me(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.TsukiColumn)
+                Return Me(Me.tableM_NkyCalender.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.TsukiColumn) = value
+                Me(Me.tableM_NkyCalender.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.TsukiColumn) = value
+                Me(Me.tableM_NkyCalender.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.StartYmdColumn)
+                Return Me(Me.tableM_NkyCalender.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.StartYmdColumn) = value
+                Me(Me.tableM_NkyCalender.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.StartYmdColumn) = value
+                Me(Me.tableM_NkyCalender.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.EndYmdColumn)
+                Return Me(Me.tableM_NkyCalender.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.EndYmdColumn) = value
+                Me(Me.tableM_NkyCalender.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.EndYmdColumn) = value
+                Me(Me.tableM_NkyCalender.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisanNissu() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.KisanNissuColumn)
+                Return Me(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.KisanNissuColumn) = value
+                Me(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisanNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.KisanNissuColumn) = value
+                Me(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisanNissuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.KisanNissuKbnColumn)
+                Return Me(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.KisanNissuKbnColumn) = value
+                Me(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisanNissuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanNissuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.KisanNissuKbnColumn) = value
+                Me(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouNissu() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouJikan() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouJikan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouJikanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouJikanKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiKyujitsuNissu() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiKyujitsuNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.RowVersionColumn)
+                Return Me(Me.tableM_NkyCalender.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.RowVersionColumn) = value
+                Me(Me.tableM_NkyCalender.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyCalender.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyCalender.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyCalender' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyCalender.RowVersionColumn) = value
+                Me(Me.tableM_NkyCalender.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyCalender.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyCalender' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyCalender.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NMonth() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.MonthColumn)
+                Return Me(Me.tableM_NkyCalender.MonthColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.MonthColumn) = value
+                Me(Me.tableM_NkyCalender.MonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Month() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.MonthColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.MonthColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.MonthColumn) = value
+                Me(Me.tableM_NkyCalender.MonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisanDay() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.KisanDayColumn)
+                Return Me(Me.tableM_NkyCalender.KisanDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.KisanDayColumn) = value
+                Me(Me.tableM_NkyCalender.KisanDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisanDay() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.KisanDayColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.KisanDayColumn) = value
+                Me(Me.tableM_NkyCalender.KisanDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouDay() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouDay() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouTime() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouTime() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiKyujitsuDay() As Object
             Get
-                Return Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn)
+                Return Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiKyujitsuDay() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn) = value
+                Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyCalender.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyCalender.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyCalender.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyCalender.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyCalender.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisanNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.KisanNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName)
         End Function
 
         Public Sub SetKisanNissuNull()
-            Me(Me.tableM_NkyCalender.KisanNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.KisanNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisanNissuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.KisanNissuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKisanNissuKbnNull()
-            Me(Me.tableM_NkyCalender.KisanNissuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.KisanNissuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouNissuNull()
-            Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiRoudouNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouJikanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouJikanNull()
-            Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiRoudouJikanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouJikanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouJikanKbnNull()
-            Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiKyujitsuNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiKyujitsuNissuNull()
-            Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiKyujitsuNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyCalender.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyCalender.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsMonthNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.MonthColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.MonthColumn.ColumnName)
         End Function
 
         Public Sub SetMonthNull()
-            Me(Me.tableM_NkyCalender.MonthColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.MonthColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisanDayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.KisanDayColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.KisanDayColumn.ColumnName)
         End Function
 
         Public Sub SetKisanDayNull()
-            Me(Me.tableM_NkyCalender.KisanDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.KisanDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouDayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouDayColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouDayNull()
-            Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiRoudouDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouTimeNull()
-            Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiRoudouTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiKyujitsuDayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn)
+            Return Me.IsNull(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiKyujitsuDayNull()
-            Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCalender.ShoteiKyujitsuDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -259,270 +259,270 @@ Partial Public Class NkyCommonRyoritsuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenShubetsu() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HokenShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZentaiRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZentaiRyoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Ryoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyCommonRyoritsu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyCommonRyoritsu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenShubetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName)
         End Function
 
         Public Sub SetHokenShubetsuNull()
-            Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.HokenShubetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZentaiRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetZentaiRyoritsuNull()
-            Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.ZentaiRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetRyoritsuNull()
-            Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.RyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoJyogenNull()
-            Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.ShoyoJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyCommonRyoritsu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -215,158 +215,158 @@ Partial Public Class NkyDataIkoESBKOZAData
 
         Public Property NBANKCODE() As Object
             Get
-                Return Me(Me.tableESBKOZA.BANKCODEColumn)
+                Return Me(Me.tableESBKOZA.BANKCODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.BANKCODEColumn) = value
+                Me(Me.tableESBKOZA.BANKCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BANKCODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.BANKCODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.BANKCODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBKOZA.BANKCODEColumn) = value
+                Me(Me.tableESBKOZA.BANKCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NCAMPANYNUM() As Object
             Get
-                Return Me(Me.tableESBKOZA.CAMPANYNUMColumn)
+                Return Me(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.CAMPANYNUMColumn) = value
+                Me(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CAMPANYNUM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.CAMPANYNUMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBKOZA.CAMPANYNUMColumn) = value
+                Me(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableESBKOZA.JimushoIDColumn)
+                Return Me(Me.tableESBKOZA.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.JimushoIDColumn) = value
+                Me(Me.tableESBKOZA.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBKOZA.JimushoIDColumn) = value
+                Me(Me.tableESBKOZA.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZANUM() As Object
             Get
-                Return Me(Me.tableESBKOZA.KOZANUMColumn)
+                Return Me(Me.tableESBKOZA.KOZANUMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.KOZANUMColumn) = value
+                Me(Me.tableESBKOZA.KOZANUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZANUM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.KOZANUMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.KOZANUMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBKOZA.KOZANUMColumn) = value
+                Me(Me.tableESBKOZA.KOZANUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableESBKOZA.NaibuIDColumn)
+                Return Me(Me.tableESBKOZA.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.NaibuIDColumn) = value
+                Me(Me.tableESBKOZA.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESBKOZA.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESBKOZA.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableESBKOZA.NaibuIDColumn) = value
+                Me(Me.tableESBKOZA.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYOKINKBN() As Object
             Get
-                Return Me(Me.tableESBKOZA.YOKINKBNColumn)
+                Return Me(Me.tableESBKOZA.YOKINKBNColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBKOZA.YOKINKBNColumn) = value
+                Me(Me.tableESBKOZA.YOKINKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YOKINKBN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.YOKINKBNColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBKOZA.YOKINKBNColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBKOZA.YOKINKBNColumn) = value
+                Me(Me.tableESBKOZA.YOKINKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBANKCODENull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.BANKCODEColumn)
+            Return Me.IsNull(Me.tableESBKOZA.BANKCODEColumn.ColumnName)
         End Function
 
         Public Sub SetBANKCODENull()
-            Me(Me.tableESBKOZA.BANKCODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.BANKCODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCAMPANYNUMNull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.CAMPANYNUMColumn)
+            Return Me.IsNull(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName)
         End Function
 
         Public Sub SetCAMPANYNUMNull()
-            Me(Me.tableESBKOZA.CAMPANYNUMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.CAMPANYNUMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.JimushoIDColumn)
+            Return Me.IsNull(Me.tableESBKOZA.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableESBKOZA.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZANUMNull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.KOZANUMColumn)
+            Return Me.IsNull(Me.tableESBKOZA.KOZANUMColumn.ColumnName)
         End Function
 
         Public Sub SetKOZANUMNull()
-            Me(Me.tableESBKOZA.KOZANUMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.KOZANUMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.NaibuIDColumn)
+            Return Me.IsNull(Me.tableESBKOZA.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableESBKOZA.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYOKINKBNNull() As Boolean
-            Return Me.IsNull(Me.tableESBKOZA.YOKINKBNColumn)
+            Return Me.IsNull(Me.tableESBKOZA.YOKINKBNColumn.ColumnName)
         End Function
 
         Public Sub SetYOKINKBNNull()
-            Me(Me.tableESBKOZA.YOKINKBNColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBKOZA.YOKINKBNColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -204,132 +204,132 @@ Partial Public Class NkyDataIkoESBMASTData
 
         Public Property NGCODE() As Object
             Get
-                Return Me(Me.tableESBMAST.GCODEColumn)
+                Return Me(Me.tableESBMAST.GCODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBMAST.GCODEColumn) = value
+                Me(Me.tableESBMAST.GCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GCODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GCODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GCODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBMAST.GCODEColumn) = value
+                Me(Me.tableESBMAST.GCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGNAME1() As Object
             Get
-                Return Me(Me.tableESBMAST.GNAME1Column)
+                Return Me(Me.tableESBMAST.GNAME1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBMAST.GNAME1Column) = value
+                Me(Me.tableESBMAST.GNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property GNAME1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBMAST.GNAME1Column) = value
+                Me(Me.tableESBMAST.GNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NGNAME2() As Object
             Get
-                Return Me(Me.tableESBMAST.GNAME2Column)
+                Return Me(Me.tableESBMAST.GNAME2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBMAST.GNAME2Column) = value
+                Me(Me.tableESBMAST.GNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property GNAME2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAME2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBMAST.GNAME2Column) = value
+                Me(Me.tableESBMAST.GNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NGNAMEKANA1() As Object
             Get
-                Return Me(Me.tableESBMAST.GNAMEKANA1Column)
+                Return Me(Me.tableESBMAST.GNAMEKANA1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBMAST.GNAMEKANA1Column) = value
+                Me(Me.tableESBMAST.GNAMEKANA1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property GNAMEKANA1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBMAST.GNAMEKANA1Column) = value
+                Me(Me.tableESBMAST.GNAMEKANA1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NGNAMEKANA2() As Object
             Get
-                Return Me(Me.tableESBMAST.GNAMEKANA2Column)
+                Return Me(Me.tableESBMAST.GNAMEKANA2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESBMAST.GNAMEKANA2Column) = value
+                Me(Me.tableESBMAST.GNAMEKANA2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property GNAMEKANA2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESBMAST.GNAMEKANA2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESBMAST.GNAMEKANA2Column) = value
+                Me(Me.tableESBMAST.GNAMEKANA2Column.ColumnName) = value
             End Set
         End Property
 
         Public Function IsGCODENull() As Boolean
-            Return Me.IsNull(Me.tableESBMAST.GCODEColumn)
+            Return Me.IsNull(Me.tableESBMAST.GCODEColumn.ColumnName)
         End Function
 
         Public Sub SetGCODENull()
-            Me(Me.tableESBMAST.GCODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESBMAST.GCODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGNAME1Null() As Boolean
-            Return Me.IsNull(Me.tableESBMAST.GNAME1Column)
+            Return Me.IsNull(Me.tableESBMAST.GNAME1Column.ColumnName)
         End Function
 
         Public Sub SetGNAME1Null()
-            Me(Me.tableESBMAST.GNAME1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESBMAST.GNAME1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGNAME2Null() As Boolean
-            Return Me.IsNull(Me.tableESBMAST.GNAME2Column)
+            Return Me.IsNull(Me.tableESBMAST.GNAME2Column.ColumnName)
         End Function
 
         Public Sub SetGNAME2Null()
-            Me(Me.tableESBMAST.GNAME2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESBMAST.GNAME2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGNAMEKANA1Null() As Boolean
-            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA1Column)
+            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA1Column.ColumnName)
         End Function
 
         Public Sub SetGNAMEKANA1Null()
-            Me(Me.tableESBMAST.GNAMEKANA1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESBMAST.GNAMEKANA1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGNAMEKANA2Null() As Boolean
-            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA2Column)
+            Return Me.IsNull(Me.tableESBMAST.GNAMEKANA2Column.ColumnName)
         End Function
 
         Public Sub SetGNAMEKANA2Null()
-            Me(Me.tableESBMAST.GNAMEKANA2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESBMAST.GNAMEKANA2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

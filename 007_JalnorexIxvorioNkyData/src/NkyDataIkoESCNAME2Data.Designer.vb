@@ -721,1354 +721,1354 @@ Partial Public Class NkyDataIkoESCNAME2Data
 
         Public Property NBAN() As Object
             Get
-                Return Me(Me.tableESCNAME2.BANColumn)
+                Return Me(Me.tableESCNAME2.BANColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.BANColumn) = value
+                Me(Me.tableESCNAME2.BANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BAN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.BANColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.BANColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.BANColumn) = value
+                Me(Me.tableESCNAME2.BANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NCOMMENT1() As Object
             Get
-                Return Me(Me.tableESCNAME2.COMMENT1Column)
+                Return Me(Me.tableESCNAME2.COMMENT1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.COMMENT1Column) = value
+                Me(Me.tableESCNAME2.COMMENT1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property COMMENT1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.COMMENT1Column) = value
+                Me(Me.tableESCNAME2.COMMENT1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NCOMMENT2() As Object
             Get
-                Return Me(Me.tableESCNAME2.COMMENT2Column)
+                Return Me(Me.tableESCNAME2.COMMENT2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.COMMENT2Column) = value
+                Me(Me.tableESCNAME2.COMMENT2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property COMMENT2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.COMMENT2Column) = value
+                Me(Me.tableESCNAME2.COMMENT2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NCOMMENT3() As Object
             Get
-                Return Me(Me.tableESCNAME2.COMMENT3Column)
+                Return Me(Me.tableESCNAME2.COMMENT3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.COMMENT3Column) = value
+                Me(Me.tableESCNAME2.COMMENT3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property COMMENT3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.COMMENT3Column) = value
+                Me(Me.tableESCNAME2.COMMENT3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NCOMMENT4() As Object
             Get
-                Return Me(Me.tableESCNAME2.COMMENT4Column)
+                Return Me(Me.tableESCNAME2.COMMENT4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.COMMENT4Column) = value
+                Me(Me.tableESCNAME2.COMMENT4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property COMMENT4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.COMMENT4Column) = value
+                Me(Me.tableESCNAME2.COMMENT4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NCOMMENT5() As Object
             Get
-                Return Me(Me.tableESCNAME2.COMMENT5Column)
+                Return Me(Me.tableESCNAME2.COMMENT5Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.COMMENT5Column) = value
+                Me(Me.tableESCNAME2.COMMENT5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property COMMENT5() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT5Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.COMMENT5Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.COMMENT5Column) = value
+                Me(Me.tableESCNAME2.COMMENT5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFREEMIDASHI1() As Object
             Get
-                Return Me(Me.tableESCNAME2.FREEMIDASHI1Column)
+                Return Me(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FREEMIDASHI1Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property FREEMIDASHI1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FREEMIDASHI1Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFREEMIDASHI2() As Object
             Get
-                Return Me(Me.tableESCNAME2.FREEMIDASHI2Column)
+                Return Me(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FREEMIDASHI2Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property FREEMIDASHI2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FREEMIDASHI2Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFREEMIDASHI3() As Object
             Get
-                Return Me(Me.tableESCNAME2.FREEMIDASHI3Column)
+                Return Me(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FREEMIDASHI3Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property FREEMIDASHI3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FREEMIDASHI3Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFREEMIDASHI4() As Object
             Get
-                Return Me(Me.tableESCNAME2.FREEMIDASHI4Column)
+                Return Me(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FREEMIDASHI4Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property FREEMIDASHI4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FREEMIDASHI4Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFREEMIDASHI5() As Object
             Get
-                Return Me(Me.tableESCNAME2.FREEMIDASHI5Column)
+                Return Me(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FREEMIDASHI5Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property FREEMIDASHI5() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI5Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FREEMIDASHI5Column) = value
+                Me(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NFURIGANA() As Object
             Get
-                Return Me(Me.tableESCNAME2.FURIGANAColumn)
+                Return Me(Me.tableESCNAME2.FURIGANAColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FURIGANAColumn) = value
+                Me(Me.tableESCNAME2.FURIGANAColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FURIGANA() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FURIGANAColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FURIGANAColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FURIGANAColumn) = value
+                Me(Me.tableESCNAME2.FURIGANAColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFUSYURO() As Object
             Get
-                Return Me(Me.tableESCNAME2.FUSYUROColumn)
+                Return Me(Me.tableESCNAME2.FUSYUROColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.FUSYUROColumn) = value
+                Me(Me.tableESCNAME2.FUSYUROColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FUSYURO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FUSYUROColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.FUSYUROColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.FUSYUROColumn) = value
+                Me(Me.tableESCNAME2.FUSYUROColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGETUKYU() As Object
             Get
-                Return Me(Me.tableESCNAME2.GETUKYUColumn)
+                Return Me(Me.tableESCNAME2.GETUKYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.GETUKYUColumn) = value
+                Me(Me.tableESCNAME2.GETUKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GETUKYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.GETUKYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.GETUKYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.GETUKYUColumn) = value
+                Me(Me.tableESCNAME2.GETUKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHASUBAN() As Object
             Get
-                Return Me(Me.tableESCNAME2.HASUBANColumn)
+                Return Me(Me.tableESCNAME2.HASUBANColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.HASUBANColumn) = value
+                Me(Me.tableESCNAME2.HASUBANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HASUBAN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.HASUBANColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.HASUBANColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.HASUBANColumn) = value
+                Me(Me.tableESCNAME2.HASUBANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableESCNAME2.JimushoIDColumn)
+                Return Me(Me.tableESCNAME2.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.JimushoIDColumn) = value
+                Me(Me.tableESCNAME2.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.JimushoIDColumn) = value
+                Me(Me.tableESCNAME2.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEISANHASU1() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEISANHASU1Column)
+                Return Me(Me.tableESCNAME2.KEISANHASU1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEISANHASU1Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KEISANHASU1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEISANHASU1Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEISANHASU2() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEISANHASU2Column)
+                Return Me(Me.tableESCNAME2.KEISANHASU2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEISANHASU2Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KEISANHASU2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEISANHASU2Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEISANHASU3() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEISANHASU3Column)
+                Return Me(Me.tableESCNAME2.KEISANHASU3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEISANHASU3Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KEISANHASU3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEISANHASU3Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEISANHASU4() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEISANHASU4Column)
+                Return Me(Me.tableESCNAME2.KEISANHASU4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEISANHASU4Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KEISANHASU4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEISANHASU4Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEISANHASU6() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEISANHASU6Column)
+                Return Me(Me.tableESCNAME2.KEISANHASU6Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEISANHASU6Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KEISANHASU6() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU6Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEISANHASU6Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEISANHASU6Column) = value
+                Me(Me.tableESCNAME2.KEISANHASU6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKEKKIN() As Object
             Get
-                Return Me(Me.tableESCNAME2.KEKKINColumn)
+                Return Me(Me.tableESCNAME2.KEKKINColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KEKKINColumn) = value
+                Me(Me.tableESCNAME2.KEKKINColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KEKKIN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEKKINColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KEKKINColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KEKKINColumn) = value
+                Me(Me.tableESCNAME2.KEKKINColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKENKOKU() As Object
             Get
-                Return Me(Me.tableESCNAME2.KENKOKUColumn)
+                Return Me(Me.tableESCNAME2.KENKOKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KENKOKUColumn) = value
+                Me(Me.tableESCNAME2.KENKOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KENKOKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KENKOKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KENKOKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KENKOKUColumn) = value
+                Me(Me.tableESCNAME2.KENKOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKNAME() As Object
             Get
-                Return Me(Me.tableESCNAME2.KNAMEColumn)
+                Return Me(Me.tableESCNAME2.KNAMEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KNAMEColumn) = value
+                Me(Me.tableESCNAME2.KNAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KNAME() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KNAMEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KNAMEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KNAMEColumn) = value
+                Me(Me.tableESCNAME2.KNAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOUSEIKU() As Object
             Get
-                Return Me(Me.tableESCNAME2.KOUSEIKUColumn)
+                Return Me(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.KOUSEIKUColumn) = value
+                Me(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOUSEIKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KOUSEIKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.KOUSEIKUColumn) = value
+                Me(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNITIKYU() As Object
             Get
-                Return Me(Me.tableESCNAME2.NITIKYUColumn)
+                Return Me(Me.tableESCNAME2.NITIKYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.NITIKYUColumn) = value
+                Me(Me.tableESCNAME2.NITIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NITIKYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.NITIKYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.NITIKYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.NITIKYUColumn) = value
+                Me(Me.tableESCNAME2.NITIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNKYUSYA() As Object
             Get
-                Return Me(Me.tableESCNAME2.NKYUSYAColumn)
+                Return Me(Me.tableESCNAME2.NKYUSYAColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.NKYUSYAColumn) = value
+                Me(Me.tableESCNAME2.NKYUSYAColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKYUSYA() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.NKYUSYAColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.NKYUSYAColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.NKYUSYAColumn) = value
+                Me(Me.tableESCNAME2.NKYUSYAColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableESCNAME2.NaibuIDColumn)
+                Return Me(Me.tableESCNAME2.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.NaibuIDColumn) = value
+                Me(Me.tableESCNAME2.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESCNAME2.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESCNAME2.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableESCNAME2.NaibuIDColumn) = value
+                Me(Me.tableESCNAME2.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSAN_GAITEATE() As Object
             Get
-                Return Me(Me.tableESCNAME2.SAN_GAITEATEColumn)
+                Return Me(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SAN_GAITEATEColumn) = value
+                Me(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SAN_GAITEATE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_GAITEATEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SAN_GAITEATEColumn) = value
+                Me(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSAN_GENTEATE() As Object
             Get
-                Return Me(Me.tableESCNAME2.SAN_GENTEATEColumn)
+                Return Me(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SAN_GENTEATEColumn) = value
+                Me(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SAN_GENTEATE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_GENTEATEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SAN_GENTEATEColumn) = value
+                Me(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSAN_KENHOKIGO() As Object
             Get
-                Return Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn)
+                Return Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn) = value
+                Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SAN_KENHOKIGO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn) = value
+                Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSAN_KENHOKIGO2() As Object
             Get
-                Return Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column)
+                Return Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column) = value
+                Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SAN_KENHOKIGO2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column) = value
+                Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSAN_KIKINKANYU() As Object
             Get
-                Return Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn)
+                Return Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn) = value
+                Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SAN_KIKINKANYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn) = value
+                Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSYOYOKIKAN() As Object
             Get
-                Return Me(Me.tableESCNAME2.SYOYOKIKANColumn)
+                Return Me(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.SYOYOKIKANColumn) = value
+                Me(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SYOYOKIKAN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SYOYOKIKANColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.SYOYOKIKANColumn) = value
+                Me(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYEAR() As Object
             Get
-                Return Me(Me.tableESCNAME2.YEARColumn)
+                Return Me(Me.tableESCNAME2.YEARColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YEARColumn) = value
+                Me(Me.tableESCNAME2.YEARColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YEAR() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YEARColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YEARColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YEARColumn) = value
+                Me(Me.tableESCNAME2.YEARColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_FUYOKU() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_FUYOKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_GENDO() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_GENDOColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_GENDOColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_GENDO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_GENDOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_GENDOColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_KASAN() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_KASANColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_KASANColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_KASAN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KASANColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_KASANColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_KOSINMM() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_KOSINMM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_KOSINYM() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_KOSINYM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_KURIKOSI() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_KURIKOSI() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYUKYU_MINUSKU() As Object
             Get
-                Return Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn)
+                Return Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YUKYU_MINUSKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn) = value
+                Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZAN() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANColumn)
+                Return Me(Me.tableESCNAME2.ZANColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANColumn) = value
+                Me(Me.tableESCNAME2.ZANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZAN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANColumn) = value
+                Me(Me.tableESCNAME2.ZANColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANHF() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANHFColumn)
+                Return Me(Me.tableESCNAME2.ZANHFColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANHFColumn) = value
+                Me(Me.tableESCNAME2.ZANHFColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANHF() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANHFColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANHFColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANHFColumn) = value
+                Me(Me.tableESCNAME2.ZANHFColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANHS() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANHSColumn)
+                Return Me(Me.tableESCNAME2.ZANHSColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANHSColumn) = value
+                Me(Me.tableESCNAME2.ZANHSColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANHS() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANHSColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANHSColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANHSColumn) = value
+                Me(Me.tableESCNAME2.ZANHSColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANKF() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANKFColumn)
+                Return Me(Me.tableESCNAME2.ZANKFColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANKFColumn) = value
+                Me(Me.tableESCNAME2.ZANKFColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANKF() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANKFColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANKFColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANKFColumn) = value
+                Me(Me.tableESCNAME2.ZANKFColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANKS() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANKSColumn)
+                Return Me(Me.tableESCNAME2.ZANKSColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANKSColumn) = value
+                Me(Me.tableESCNAME2.ZANKSColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANKS() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANKSColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANKSColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANKSColumn) = value
+                Me(Me.tableESCNAME2.ZANKSColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANNAME1() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANNAME1Column)
+                Return Me(Me.tableESCNAME2.ZANNAME1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANNAME1Column) = value
+                Me(Me.tableESCNAME2.ZANNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANNAME1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANNAME1Column) = value
+                Me(Me.tableESCNAME2.ZANNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANNAME2() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANNAME2Column)
+                Return Me(Me.tableESCNAME2.ZANNAME2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANNAME2Column) = value
+                Me(Me.tableESCNAME2.ZANNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANNAME2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANNAME2Column) = value
+                Me(Me.tableESCNAME2.ZANNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANNAME3() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANNAME3Column)
+                Return Me(Me.tableESCNAME2.ZANNAME3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANNAME3Column) = value
+                Me(Me.tableESCNAME2.ZANNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANNAME3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANNAME3Column) = value
+                Me(Me.tableESCNAME2.ZANNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANNAME4() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZANNAME4Column)
+                Return Me(Me.tableESCNAME2.ZANNAME4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZANNAME4Column) = value
+                Me(Me.tableESCNAME2.ZANNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANNAME4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZANNAME4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZANNAME4Column) = value
+                Me(Me.tableESCNAME2.ZANNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NZIKYU() As Object
             Get
-                Return Me(Me.tableESCNAME2.ZIKYUColumn)
+                Return Me(Me.tableESCNAME2.ZIKYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESCNAME2.ZIKYUColumn) = value
+                Me(Me.tableESCNAME2.ZIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZIKYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZIKYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESCNAME2.ZIKYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESCNAME2.ZIKYUColumn) = value
+                Me(Me.tableESCNAME2.ZIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBANNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.BANColumn)
+            Return Me.IsNull(Me.tableESCNAME2.BANColumn.ColumnName)
         End Function
 
         Public Sub SetBANNull()
-            Me(Me.tableESCNAME2.BANColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.BANColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCOMMENT1Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.COMMENT1Column)
+            Return Me.IsNull(Me.tableESCNAME2.COMMENT1Column.ColumnName)
         End Function
 
         Public Sub SetCOMMENT1Null()
-            Me(Me.tableESCNAME2.COMMENT1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.COMMENT1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCOMMENT2Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.COMMENT2Column)
+            Return Me.IsNull(Me.tableESCNAME2.COMMENT2Column.ColumnName)
         End Function
 
         Public Sub SetCOMMENT2Null()
-            Me(Me.tableESCNAME2.COMMENT2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.COMMENT2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCOMMENT3Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.COMMENT3Column)
+            Return Me.IsNull(Me.tableESCNAME2.COMMENT3Column.ColumnName)
         End Function
 
         Public Sub SetCOMMENT3Null()
-            Me(Me.tableESCNAME2.COMMENT3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.COMMENT3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCOMMENT4Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.COMMENT4Column)
+            Return Me.IsNull(Me.tableESCNAME2.COMMENT4Column.ColumnName)
         End Function
 
         Public Sub SetCOMMENT4Null()
-            Me(Me.tableESCNAME2.COMMENT4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.COMMENT4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCOMMENT5Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.COMMENT5Column)
+            Return Me.IsNull(Me.tableESCNAME2.COMMENT5Column.ColumnName)
         End Function
 
         Public Sub SetCOMMENT5Null()
-            Me(Me.tableESCNAME2.COMMENT5Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.COMMENT5Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFREEMIDASHI1Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI1Column)
+            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName)
         End Function
 
         Public Sub SetFREEMIDASHI1Null()
-            Me(Me.tableESCNAME2.FREEMIDASHI1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FREEMIDASHI1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFREEMIDASHI2Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI2Column)
+            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName)
         End Function
 
         Public Sub SetFREEMIDASHI2Null()
-            Me(Me.tableESCNAME2.FREEMIDASHI2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FREEMIDASHI2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFREEMIDASHI3Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI3Column)
+            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName)
         End Function
 
         Public Sub SetFREEMIDASHI3Null()
-            Me(Me.tableESCNAME2.FREEMIDASHI3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FREEMIDASHI3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFREEMIDASHI4Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI4Column)
+            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName)
         End Function
 
         Public Sub SetFREEMIDASHI4Null()
-            Me(Me.tableESCNAME2.FREEMIDASHI4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FREEMIDASHI4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFREEMIDASHI5Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI5Column)
+            Return Me.IsNull(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName)
         End Function
 
         Public Sub SetFREEMIDASHI5Null()
-            Me(Me.tableESCNAME2.FREEMIDASHI5Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FREEMIDASHI5Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFURIGANANull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FURIGANAColumn)
+            Return Me.IsNull(Me.tableESCNAME2.FURIGANAColumn.ColumnName)
         End Function
 
         Public Sub SetFURIGANANull()
-            Me(Me.tableESCNAME2.FURIGANAColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FURIGANAColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFUSYURONull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.FUSYUROColumn)
+            Return Me.IsNull(Me.tableESCNAME2.FUSYUROColumn.ColumnName)
         End Function
 
         Public Sub SetFUSYURONull()
-            Me(Me.tableESCNAME2.FUSYUROColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.FUSYUROColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGETUKYUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.GETUKYUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.GETUKYUColumn.ColumnName)
         End Function
 
         Public Sub SetGETUKYUNull()
-            Me(Me.tableESCNAME2.GETUKYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.GETUKYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHASUBANNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.HASUBANColumn)
+            Return Me.IsNull(Me.tableESCNAME2.HASUBANColumn.ColumnName)
         End Function
 
         Public Sub SetHASUBANNull()
-            Me(Me.tableESCNAME2.HASUBANColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.HASUBANColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.JimushoIDColumn)
+            Return Me.IsNull(Me.tableESCNAME2.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableESCNAME2.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEISANHASU1Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU1Column)
+            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU1Column.ColumnName)
         End Function
 
         Public Sub SetKEISANHASU1Null()
-            Me(Me.tableESCNAME2.KEISANHASU1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEISANHASU1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEISANHASU2Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU2Column)
+            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU2Column.ColumnName)
         End Function
 
         Public Sub SetKEISANHASU2Null()
-            Me(Me.tableESCNAME2.KEISANHASU2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEISANHASU2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEISANHASU3Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU3Column)
+            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU3Column.ColumnName)
         End Function
 
         Public Sub SetKEISANHASU3Null()
-            Me(Me.tableESCNAME2.KEISANHASU3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEISANHASU3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEISANHASU4Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU4Column)
+            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU4Column.ColumnName)
         End Function
 
         Public Sub SetKEISANHASU4Null()
-            Me(Me.tableESCNAME2.KEISANHASU4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEISANHASU4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEISANHASU6Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU6Column)
+            Return Me.IsNull(Me.tableESCNAME2.KEISANHASU6Column.ColumnName)
         End Function
 
         Public Sub SetKEISANHASU6Null()
-            Me(Me.tableESCNAME2.KEISANHASU6Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEISANHASU6Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKEKKINNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KEKKINColumn)
+            Return Me.IsNull(Me.tableESCNAME2.KEKKINColumn.ColumnName)
         End Function
 
         Public Sub SetKEKKINNull()
-            Me(Me.tableESCNAME2.KEKKINColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KEKKINColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKENKOKUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KENKOKUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.KENKOKUColumn.ColumnName)
         End Function
 
         Public Sub SetKENKOKUNull()
-            Me(Me.tableESCNAME2.KENKOKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KENKOKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKNAMENull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KNAMEColumn)
+            Return Me.IsNull(Me.tableESCNAME2.KNAMEColumn.ColumnName)
         End Function
 
         Public Sub SetKNAMENull()
-            Me(Me.tableESCNAME2.KNAMEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KNAMEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOUSEIKUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.KOUSEIKUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName)
         End Function
 
         Public Sub SetKOUSEIKUNull()
-            Me(Me.tableESCNAME2.KOUSEIKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.KOUSEIKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNITIKYUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.NITIKYUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.NITIKYUColumn.ColumnName)
         End Function
 
         Public Sub SetNITIKYUNull()
-            Me(Me.tableESCNAME2.NITIKYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.NITIKYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNKYUSYANull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.NKYUSYAColumn)
+            Return Me.IsNull(Me.tableESCNAME2.NKYUSYAColumn.ColumnName)
         End Function
 
         Public Sub SetNKYUSYANull()
-            Me(Me.tableESCNAME2.NKYUSYAColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.NKYUSYAColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.NaibuIDColumn)
+            Return Me.IsNull(Me.tableESCNAME2.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableESCNAME2.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSAN_GAITEATENull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SAN_GAITEATEColumn)
+            Return Me.IsNull(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName)
         End Function
 
         Public Sub SetSAN_GAITEATENull()
-            Me(Me.tableESCNAME2.SAN_GAITEATEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SAN_GAITEATEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSAN_GENTEATENull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SAN_GENTEATEColumn)
+            Return Me.IsNull(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName)
         End Function
 
         Public Sub SetSAN_GENTEATENull()
-            Me(Me.tableESCNAME2.SAN_GENTEATEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SAN_GENTEATEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSAN_KENHOKIGONull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SAN_KENHOKIGOColumn)
+            Return Me.IsNull(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName)
         End Function
 
         Public Sub SetSAN_KENHOKIGONull()
-            Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SAN_KENHOKIGOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSAN_KENHOKIGO2Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SAN_KENHOKIGO2Column)
+            Return Me.IsNull(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName)
         End Function
 
         Public Sub SetSAN_KENHOKIGO2Null()
-            Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SAN_KENHOKIGO2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSAN_KIKINKANYUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SAN_KIKINKANYUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName)
         End Function
 
         Public Sub SetSAN_KIKINKANYUNull()
-            Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SAN_KIKINKANYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSYOYOKIKANNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.SYOYOKIKANColumn)
+            Return Me.IsNull(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName)
         End Function
 
         Public Sub SetSYOYOKIKANNull()
-            Me(Me.tableESCNAME2.SYOYOKIKANColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.SYOYOKIKANColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYEARNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YEARColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YEARColumn.ColumnName)
         End Function
 
         Public Sub SetYEARNull()
-            Me(Me.tableESCNAME2.YEARColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YEARColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_FUYOKUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_FUYOKUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_FUYOKUNull()
-            Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_FUYOKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_GENDONull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_GENDOColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_GENDONull()
-            Me(Me.tableESCNAME2.YUKYU_GENDOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_GENDOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_KASANNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KASANColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_KASANNull()
-            Me(Me.tableESCNAME2.YUKYU_KASANColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_KASANColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_KOSINMMNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KOSINMMColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_KOSINMMNull()
-            Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_KOSINMMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_KOSINYMNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KOSINYMColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_KOSINYMNull()
-            Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_KOSINYMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_KURIKOSINull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KURIKOSIColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_KURIKOSINull()
-            Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_KURIKOSIColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYUKYU_MINUSKUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.YUKYU_MINUSKUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName)
         End Function
 
         Public Sub SetYUKYU_MINUSKUNull()
-            Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.YUKYU_MINUSKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZANColumn.ColumnName)
         End Function
 
         Public Sub SetZANNull()
-            Me(Me.tableESCNAME2.ZANColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANHFNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANHFColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZANHFColumn.ColumnName)
         End Function
 
         Public Sub SetZANHFNull()
-            Me(Me.tableESCNAME2.ZANHFColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANHFColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANHSNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANHSColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZANHSColumn.ColumnName)
         End Function
 
         Public Sub SetZANHSNull()
-            Me(Me.tableESCNAME2.ZANHSColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANHSColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANKFNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANKFColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZANKFColumn.ColumnName)
         End Function
 
         Public Sub SetZANKFNull()
-            Me(Me.tableESCNAME2.ZANKFColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANKFColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANKSNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANKSColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZANKSColumn.ColumnName)
         End Function
 
         Public Sub SetZANKSNull()
-            Me(Me.tableESCNAME2.ZANKSColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANKSColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANNAME1Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANNAME1Column)
+            Return Me.IsNull(Me.tableESCNAME2.ZANNAME1Column.ColumnName)
         End Function
 
         Public Sub SetZANNAME1Null()
-            Me(Me.tableESCNAME2.ZANNAME1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANNAME1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANNAME2Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANNAME2Column)
+            Return Me.IsNull(Me.tableESCNAME2.ZANNAME2Column.ColumnName)
         End Function
 
         Public Sub SetZANNAME2Null()
-            Me(Me.tableESCNAME2.ZANNAME2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANNAME2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANNAME3Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANNAME3Column)
+            Return Me.IsNull(Me.tableESCNAME2.ZANNAME3Column.ColumnName)
         End Function
 
         Public Sub SetZANNAME3Null()
-            Me(Me.tableESCNAME2.ZANNAME3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANNAME3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANNAME4Null() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZANNAME4Column)
+            Return Me.IsNull(Me.tableESCNAME2.ZANNAME4Column.ColumnName)
         End Function
 
         Public Sub SetZANNAME4Null()
-            Me(Me.tableESCNAME2.ZANNAME4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZANNAME4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZIKYUNull() As Boolean
-            Return Me.IsNull(Me.tableESCNAME2.ZIKYUColumn)
+            Return Me.IsNull(Me.tableESCNAME2.ZIKYUColumn.ColumnName)
         End Function
 
         Public Sub SetZIKYUNull()
-            Me(Me.tableESCNAME2.ZIKYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESCNAME2.ZIKYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -182,80 +182,80 @@ Partial Public Class NkyDataIkoESHTBL2Data
 
         Public Property NHMANPERCENT() As Object
             Get
-                Return Me(Me.tableESHTBL2.HMANPERCENTColumn)
+                Return Me(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESHTBL2.HMANPERCENTColumn) = value
+                Me(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HMANPERCENT() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.HMANPERCENTColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESHTBL2.HMANPERCENTColumn) = value
+                Me(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSTANDARDREWARDMONTHLYSUM_UNDER() As Object
             Get
-                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn)
+                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = value
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property STANDARDREWARDMONTHLYSUM_UNDER() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = value
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSTANDARDREWARDMONTHLYSUM_UPPER() As Object
             Get
-                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn)
+                Return Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = value
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property STANDARDREWARDMONTHLYSUM_UPPER() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = value
+                Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsHMANPERCENTNull() As Boolean
-            Return Me.IsNull(Me.tableESHTBL2.HMANPERCENTColumn)
+            Return Me.IsNull(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName)
         End Function
 
         Public Sub SetHMANPERCENTNull()
-            Me(Me.tableESHTBL2.HMANPERCENTColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESHTBL2.HMANPERCENTColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSTANDARDREWARDMONTHLYSUM_UNDERNull() As Boolean
-            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn)
+            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName)
         End Function
 
         Public Sub SetSTANDARDREWARDMONTHLYSUM_UNDERNull()
-            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UNDERColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSTANDARDREWARDMONTHLYSUM_UPPERNull() As Boolean
-            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn)
+            Return Me.IsNull(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName)
         End Function
 
         Public Sub SetSTANDARDREWARDMONTHLYSUM_UPPERNull()
-            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESHTBL2.STANDARDREWARDMONTHLYSUM_UPPERColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -193,106 +193,106 @@ Partial Public Class NkyDataIkoESIMASTData
 
         Public Property NCODE() As Object
             Get
-                Return Me(Me.tableESIMAST.CODEColumn)
+                Return Me(Me.tableESIMAST.CODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESIMAST.CODEColumn) = value
+                Me(Me.tableESIMAST.CODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.CODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.CODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESIMAST.CODEColumn) = value
+                Me(Me.tableESIMAST.CODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFUSYUROKBN() As Object
             Get
-                Return Me(Me.tableESIMAST.FUSYUROKBNColumn)
+                Return Me(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESIMAST.FUSYUROKBNColumn) = value
+                Me(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FUSYUROKBN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.FUSYUROKBNColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESIMAST.FUSYUROKBNColumn) = value
+                Me(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNAME() As Object
             Get
-                Return Me(Me.tableESIMAST.NAMEColumn)
+                Return Me(Me.tableESIMAST.NAMEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESIMAST.NAMEColumn) = value
+                Me(Me.tableESIMAST.NAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAME() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.NAMEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.NAMEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESIMAST.NAMEColumn) = value
+                Me(Me.tableESIMAST.NAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZANGYOKBN() As Object
             Get
-                Return Me(Me.tableESIMAST.ZANGYOKBNColumn)
+                Return Me(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESIMAST.ZANGYOKBNColumn) = value
+                Me(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZANGYOKBN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.ZANGYOKBNColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESIMAST.ZANGYOKBNColumn) = value
+                Me(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsCODENull() As Boolean
-            Return Me.IsNull(Me.tableESIMAST.CODEColumn)
+            Return Me.IsNull(Me.tableESIMAST.CODEColumn.ColumnName)
         End Function
 
         Public Sub SetCODENull()
-            Me(Me.tableESIMAST.CODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESIMAST.CODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFUSYUROKBNNull() As Boolean
-            Return Me.IsNull(Me.tableESIMAST.FUSYUROKBNColumn)
+            Return Me.IsNull(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName)
         End Function
 
         Public Sub SetFUSYUROKBNNull()
-            Me(Me.tableESIMAST.FUSYUROKBNColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESIMAST.FUSYUROKBNColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNAMENull() As Boolean
-            Return Me.IsNull(Me.tableESIMAST.NAMEColumn)
+            Return Me.IsNull(Me.tableESIMAST.NAMEColumn.ColumnName)
         End Function
 
         Public Sub SetNAMENull()
-            Me(Me.tableESIMAST.NAMEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESIMAST.NAMEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZANGYOKBNNull() As Boolean
-            Return Me.IsNull(Me.tableESIMAST.ZANGYOKBNColumn)
+            Return Me.IsNull(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName)
         End Function
 
         Public Sub SetZANGYOKBNNull()
-            Me(Me.tableESIMAST.ZANGYOKBNColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESIMAST.ZANGYOKBNColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

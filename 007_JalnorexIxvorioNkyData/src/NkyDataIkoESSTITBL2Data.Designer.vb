@@ -281,314 +281,314 @@ Partial Public Class NkyDataIkoESSTITBL2Data
 
         Public Property NKOJO_KOMOKUNAME1() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column)
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOJO_KOMOKUNAME1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOJO_KOMOKUNAME2() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column)
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOJO_KOMOKUNAME2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOJO_KOMOKUNAME3() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column)
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOJO_KOMOKUNAME3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOJO_KOMOKUNAME4() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column)
+                Return Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOJO_KOMOKUNAME4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = value
+                Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYOKBN1() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOYOKBN1Column)
+                Return Me(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOYOKBN1Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYOKBN1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOYOKBN1Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYOKBN2() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOYOKBN2Column)
+                Return Me(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOYOKBN2Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYOKBN2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOYOKBN2Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYOKBN3() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOYOKBN3Column)
+                Return Me(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOYOKBN3Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYOKBN3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOYOKBN3Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYOKBN4() As Object
             Get
-                Return Me(Me.tableESSTITBL2.KOYOKBN4Column)
+                Return Me(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.KOYOKBN4Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYOKBN4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.KOYOKBN4Column) = value
+                Me(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE_KOMOKUNAME1() As Object
             Get
-                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column)
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE_KOMOKUNAME1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE_KOMOKUNAME2() As Object
             Get
-                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column)
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE_KOMOKUNAME2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE_KOMOKUNAME3() As Object
             Get
-                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column)
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE_KOMOKUNAME3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE_KOMOKUNAME4() As Object
             Get
-                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column)
+                Return Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE_KOMOKUNAME4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = value
+                Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKOJO_KOMOKUNAME1Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName)
         End Function
 
         Public Sub SetKOJO_KOMOKUNAME1Null()
-            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOJO_KOMOKUNAME2Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName)
         End Function
 
         Public Sub SetKOJO_KOMOKUNAME2Null()
-            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOJO_KOMOKUNAME3Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName)
         End Function
 
         Public Sub SetKOJO_KOMOKUNAME3Null()
-            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOJO_KOMOKUNAME4Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName)
         End Function
 
         Public Sub SetKOJO_KOMOKUNAME4Null()
-            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOJO_KOMOKUNAME4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYOKBN1Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN1Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName)
         End Function
 
         Public Sub SetKOYOKBN1Null()
-            Me(Me.tableESSTITBL2.KOYOKBN1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOYOKBN1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYOKBN2Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN2Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName)
         End Function
 
         Public Sub SetKOYOKBN2Null()
-            Me(Me.tableESSTITBL2.KOYOKBN2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOYOKBN2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYOKBN3Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN3Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName)
         End Function
 
         Public Sub SetKOYOKBN3Null()
-            Me(Me.tableESSTITBL2.KOYOKBN3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOYOKBN3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYOKBN4Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN4Column)
+            Return Me.IsNull(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName)
         End Function
 
         Public Sub SetKOYOKBN4Null()
-            Me(Me.tableESSTITBL2.KOYOKBN4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.KOYOKBN4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE_KOMOKUNAME1Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column)
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName)
         End Function
 
         Public Sub SetTEATE_KOMOKUNAME1Null()
-            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE_KOMOKUNAME2Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column)
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName)
         End Function
 
         Public Sub SetTEATE_KOMOKUNAME2Null()
-            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE_KOMOKUNAME3Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column)
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName)
         End Function
 
         Public Sub SetTEATE_KOMOKUNAME3Null()
-            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE_KOMOKUNAME4Null() As Boolean
-            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column)
+            Return Me.IsNull(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName)
         End Function
 
         Public Sub SetTEATE_KOMOKUNAME4Null()
-            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSTITBL2.TEATE_KOMOKUNAME4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -435,678 +435,678 @@ Partial Public Class NkyDataIkoESSYOYO2Data
 
         Public Property NFUYO() As Object
             Get
-                Return Me(Me.tableESSYOYO2.FUYOColumn)
+                Return Me(Me.tableESSYOYO2.FUYOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.FUYOColumn) = value
+                Me(Me.tableESSYOYO2.FUYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FUYO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.FUYOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.FUYOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.FUYOColumn) = value
+                Me(Me.tableESSYOYO2.FUYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHASUKIN() As Object
             Get
-                Return Me(Me.tableESSYOYO2.HASUKINColumn)
+                Return Me(Me.tableESSYOYO2.HASUKINColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.HASUKINColumn) = value
+                Me(Me.tableESSYOYO2.HASUKINColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HASUKIN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.HASUKINColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.HASUKINColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.HASUKINColumn) = value
+                Me(Me.tableESSYOYO2.HASUKINColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKAIGO() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KAIGOColumn)
+                Return Me(Me.tableESSYOYO2.KAIGOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KAIGOColumn) = value
+                Me(Me.tableESSYOYO2.KAIGOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KAIGO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KAIGOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KAIGOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KAIGOColumn) = value
+                Me(Me.tableESSYOYO2.KAIGOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKENHO() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KENHOColumn)
+                Return Me(Me.tableESSYOYO2.KENHOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KENHOColumn) = value
+                Me(Me.tableESSYOYO2.KENHOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KENHO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KENHOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KENHOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KENHOColumn) = value
+                Me(Me.tableESSYOYO2.KENHOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOUNEN() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOUNENColumn)
+                Return Me(Me.tableESSYOYO2.KOUNENColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOUNENColumn) = value
+                Me(Me.tableESSYOYO2.KOUNENColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOUNEN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOUNENColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOUNENColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOUNENColumn) = value
+                Me(Me.tableESSYOYO2.KOUNENColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOUSEI() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOUSEIColumn)
+                Return Me(Me.tableESSYOYO2.KOUSEIColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOUSEIColumn) = value
+                Me(Me.tableESSYOYO2.KOUSEIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOUSEI() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOUSEIColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOUSEIColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOUSEIColumn) = value
+                Me(Me.tableESSYOYO2.KOUSEIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYO() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOYOColumn)
+                Return Me(Me.tableESSYOYO2.KOYOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOYOColumn) = value
+                Me(Me.tableESSYOYO2.KOYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOYOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOYOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOYOColumn) = value
+                Me(Me.tableESSYOYO2.KOYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOYOTAISYOGAKU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn)
+                Return Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn) = value
+                Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOYOTAISYOGAKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn) = value
+                Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZYO1() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOZYO1Column)
+                Return Me(Me.tableESSYOYO2.KOZYO1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOZYO1Column) = value
+                Me(Me.tableESSYOYO2.KOZYO1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZYO1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOZYO1Column) = value
+                Me(Me.tableESSYOYO2.KOZYO1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZYO2() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOZYO2Column)
+                Return Me(Me.tableESSYOYO2.KOZYO2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOZYO2Column) = value
+                Me(Me.tableESSYOYO2.KOZYO2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZYO2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOZYO2Column) = value
+                Me(Me.tableESSYOYO2.KOZYO2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZYO3() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOZYO3Column)
+                Return Me(Me.tableESSYOYO2.KOZYO3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOZYO3Column) = value
+                Me(Me.tableESSYOYO2.KOZYO3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZYO3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOZYO3Column) = value
+                Me(Me.tableESSYOYO2.KOZYO3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZYO4() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOZYO4Column)
+                Return Me(Me.tableESSYOYO2.KOZYO4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOZYO4Column) = value
+                Me(Me.tableESSYOYO2.KOZYO4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZYO4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYO4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOZYO4Column) = value
+                Me(Me.tableESSYOYO2.KOZYO4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOZYOGAKU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KOZYOGAKUColumn)
+                Return Me(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KOZYOGAKUColumn) = value
+                Me(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOZYOGAKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYOGAKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.KOZYOGAKUColumn) = value
+                Me(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableESSYOYO2.KaiColumn)
+                Return Me(Me.tableESSYOYO2.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.KaiColumn) = value
+                Me(Me.tableESSYOYO2.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESSYOYO2.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableESSYOYO2.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableESSYOYO2.KaiColumn) = value
+                Me(Me.tableESSYOYO2.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSASIHIKI() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SASIHIKIColumn)
+                Return Me(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SASIHIKIColumn) = value
+                Me(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SASIHIKI() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SASIHIKIColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SASIHIKIColumn) = value
+                Me(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSCODE() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SCODEColumn)
+                Return Me(Me.tableESSYOYO2.SCODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SCODEColumn) = value
+                Me(Me.tableESSYOYO2.SCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SCODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SCODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SCODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SCODEColumn) = value
+                Me(Me.tableESSYOYO2.SCODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSIKYU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SIKYUColumn)
+                Return Me(Me.tableESSYOYO2.SIKYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SIKYUColumn) = value
+                Me(Me.tableESSYOYO2.SIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SIKYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SIKYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SIKYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SIKYUColumn) = value
+                Me(Me.tableESSYOYO2.SIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSOSIKYU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SOSIKYUColumn)
+                Return Me(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SOSIKYUColumn) = value
+                Me(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SOSIKYU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SOSIKYUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SOSIKYUColumn) = value
+                Me(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSYOTOKU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SYOTOKUColumn)
+                Return Me(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SYOTOKUColumn) = value
+                Me(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SYOTOKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SYOTOKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SYOTOKUColumn) = value
+                Me(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSYOYO() As Object
             Get
-                Return Me(Me.tableESSYOYO2.SYOYOColumn)
+                Return Me(Me.tableESSYOYO2.SYOYOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.SYOYOColumn) = value
+                Me(Me.tableESSYOYO2.SYOYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SYOYO() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SYOYOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.SYOYOColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.SYOYOColumn) = value
+                Me(Me.tableESSYOYO2.SYOYOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE1() As Object
             Get
-                Return Me(Me.tableESSYOYO2.TEATE1Column)
+                Return Me(Me.tableESSYOYO2.TEATE1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.TEATE1Column) = value
+                Me(Me.tableESSYOYO2.TEATE1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.TEATE1Column) = value
+                Me(Me.tableESSYOYO2.TEATE1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE2() As Object
             Get
-                Return Me(Me.tableESSYOYO2.TEATE2Column)
+                Return Me(Me.tableESSYOYO2.TEATE2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.TEATE2Column) = value
+                Me(Me.tableESSYOYO2.TEATE2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.TEATE2Column) = value
+                Me(Me.tableESSYOYO2.TEATE2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE3() As Object
             Get
-                Return Me(Me.tableESSYOYO2.TEATE3Column)
+                Return Me(Me.tableESSYOYO2.TEATE3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.TEATE3Column) = value
+                Me(Me.tableESSYOYO2.TEATE3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.TEATE3Column) = value
+                Me(Me.tableESSYOYO2.TEATE3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEATE4() As Object
             Get
-                Return Me(Me.tableESSYOYO2.TEATE4Column)
+                Return Me(Me.tableESSYOYO2.TEATE4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.TEATE4Column) = value
+                Me(Me.tableESSYOYO2.TEATE4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property TEATE4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TEATE4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.TEATE4Column) = value
+                Me(Me.tableESSYOYO2.TEATE4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NTYOSEI() As Object
             Get
-                Return Me(Me.tableESSYOYO2.TYOSEIColumn)
+                Return Me(Me.tableESSYOYO2.TYOSEIColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.TYOSEIColumn) = value
+                Me(Me.tableESSYOYO2.TYOSEIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TYOSEI() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TYOSEIColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.TYOSEIColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.TYOSEIColumn) = value
+                Me(Me.tableESSYOYO2.TYOSEIColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZEIRITU() As Object
             Get
-                Return Me(Me.tableESSYOYO2.ZEIRITUColumn)
+                Return Me(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESSYOYO2.ZEIRITUColumn) = value
+                Me(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZEIRITU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.ZEIRITUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESSYOYO2.ZEIRITUColumn) = value
+                Me(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsFUYONull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.FUYOColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.FUYOColumn.ColumnName)
         End Function
 
         Public Sub SetFUYONull()
-            Me(Me.tableESSYOYO2.FUYOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.FUYOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHASUKINNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.HASUKINColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.HASUKINColumn.ColumnName)
         End Function
 
         Public Sub SetHASUKINNull()
-            Me(Me.tableESSYOYO2.HASUKINColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.HASUKINColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKAIGONull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KAIGOColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KAIGOColumn.ColumnName)
         End Function
 
         Public Sub SetKAIGONull()
-            Me(Me.tableESSYOYO2.KAIGOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KAIGOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKENHONull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KENHOColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KENHOColumn.ColumnName)
         End Function
 
         Public Sub SetKENHONull()
-            Me(Me.tableESSYOYO2.KENHOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KENHOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOUNENNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOUNENColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KOUNENColumn.ColumnName)
         End Function
 
         Public Sub SetKOUNENNull()
-            Me(Me.tableESSYOYO2.KOUNENColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOUNENColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOUSEINull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOUSEIColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KOUSEIColumn.ColumnName)
         End Function
 
         Public Sub SetKOUSEINull()
-            Me(Me.tableESSYOYO2.KOUSEIColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOUSEIColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYONull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOYOColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KOYOColumn.ColumnName)
         End Function
 
         Public Sub SetKOYONull()
-            Me(Me.tableESSYOYO2.KOYOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOYOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOYOTAISYOGAKUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName)
         End Function
 
         Public Sub SetKOYOTAISYOGAKUNull()
-            Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOYOTAISYOGAKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZYO1Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOZYO1Column)
+            Return Me.IsNull(Me.tableESSYOYO2.KOZYO1Column.ColumnName)
         End Function
 
         Public Sub SetKOZYO1Null()
-            Me(Me.tableESSYOYO2.KOZYO1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOZYO1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZYO2Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOZYO2Column)
+            Return Me.IsNull(Me.tableESSYOYO2.KOZYO2Column.ColumnName)
         End Function
 
         Public Sub SetKOZYO2Null()
-            Me(Me.tableESSYOYO2.KOZYO2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOZYO2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZYO3Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOZYO3Column)
+            Return Me.IsNull(Me.tableESSYOYO2.KOZYO3Column.ColumnName)
         End Function
 
         Public Sub SetKOZYO3Null()
-            Me(Me.tableESSYOYO2.KOZYO3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOZYO3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZYO4Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOZYO4Column)
+            Return Me.IsNull(Me.tableESSYOYO2.KOZYO4Column.ColumnName)
         End Function
 
         Public Sub SetKOZYO4Null()
-            Me(Me.tableESSYOYO2.KOZYO4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOZYO4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOZYOGAKUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KOZYOGAKUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName)
         End Function
 
         Public Sub SetKOZYOGAKUNull()
-            Me(Me.tableESSYOYO2.KOZYOGAKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KOZYOGAKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.KaiColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableESSYOYO2.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSASIHIKINull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SASIHIKIColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName)
         End Function
 
         Public Sub SetSASIHIKINull()
-            Me(Me.tableESSYOYO2.SASIHIKIColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SASIHIKIColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSCODENull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SCODEColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SCODEColumn.ColumnName)
         End Function
 
         Public Sub SetSCODENull()
-            Me(Me.tableESSYOYO2.SCODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SCODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSIKYUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SIKYUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SIKYUColumn.ColumnName)
         End Function
 
         Public Sub SetSIKYUNull()
-            Me(Me.tableESSYOYO2.SIKYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SIKYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSOSIKYUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SOSIKYUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName)
         End Function
 
         Public Sub SetSOSIKYUNull()
-            Me(Me.tableESSYOYO2.SOSIKYUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SOSIKYUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSYOTOKUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SYOTOKUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName)
         End Function
 
         Public Sub SetSYOTOKUNull()
-            Me(Me.tableESSYOYO2.SYOTOKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SYOTOKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSYOYONull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.SYOYOColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.SYOYOColumn.ColumnName)
         End Function
 
         Public Sub SetSYOYONull()
-            Me(Me.tableESSYOYO2.SYOYOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.SYOYOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE1Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.TEATE1Column)
+            Return Me.IsNull(Me.tableESSYOYO2.TEATE1Column.ColumnName)
         End Function
 
         Public Sub SetTEATE1Null()
-            Me(Me.tableESSYOYO2.TEATE1Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.TEATE1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE2Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.TEATE2Column)
+            Return Me.IsNull(Me.tableESSYOYO2.TEATE2Column.ColumnName)
         End Function
 
         Public Sub SetTEATE2Null()
-            Me(Me.tableESSYOYO2.TEATE2Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.TEATE2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE3Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.TEATE3Column)
+            Return Me.IsNull(Me.tableESSYOYO2.TEATE3Column.ColumnName)
         End Function
 
         Public Sub SetTEATE3Null()
-            Me(Me.tableESSYOYO2.TEATE3Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.TEATE3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEATE4Null() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.TEATE4Column)
+            Return Me.IsNull(Me.tableESSYOYO2.TEATE4Column.ColumnName)
         End Function
 
         Public Sub SetTEATE4Null()
-            Me(Me.tableESSYOYO2.TEATE4Column) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.TEATE4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTYOSEINull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.TYOSEIColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.TYOSEIColumn.ColumnName)
         End Function
 
         Public Sub SetTYOSEINull()
-            Me(Me.tableESSYOYO2.TYOSEIColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.TYOSEIColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZEIRITUNull() As Boolean
-            Return Me.IsNull(Me.tableESSYOYO2.ZEIRITUColumn)
+            Return Me.IsNull(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName)
         End Function
 
         Public Sub SetZEIRITUNull()
-            Me(Me.tableESSYOYO2.ZEIRITUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESSYOYO2.ZEIRITUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -171,54 +171,54 @@ Partial Public Class NkyDataIkoESVMASTData
 
         Public Property NCODE() As Object
             Get
-                Return Me(Me.tableESVMAST.CODEColumn)
+                Return Me(Me.tableESVMAST.CODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESVMAST.CODEColumn) = value
+                Me(Me.tableESVMAST.CODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.CODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.CODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESVMAST.CODEColumn) = value
+                Me(Me.tableESVMAST.CODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNAME() As Object
             Get
-                Return Me(Me.tableESVMAST.NAMEColumn)
+                Return Me(Me.tableESVMAST.NAMEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableESVMAST.NAMEColumn) = value
+                Me(Me.tableESVMAST.NAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAME() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.NAMEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableESVMAST.NAMEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableESVMAST.NAMEColumn) = value
+                Me(Me.tableESVMAST.NAMEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsCODENull() As Boolean
-            Return Me.IsNull(Me.tableESVMAST.CODEColumn)
+            Return Me.IsNull(Me.tableESVMAST.CODEColumn.ColumnName)
         End Function
 
         Public Sub SetCODENull()
-            Me(Me.tableESVMAST.CODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESVMAST.CODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNAMENull() As Boolean
-            Return Me.IsNull(Me.tableESVMAST.NAMEColumn)
+            Return Me.IsNull(Me.tableESVMAST.NAMEColumn.ColumnName)
         End Function
 
         Public Sub SetNAMENull()
-            Me(Me.tableESVMAST.NAMEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableESVMAST.NAMEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -501,834 +501,834 @@ Partial Public Class NkyDataIkoSANTEI2Data
 
         Public Property NBUKACODE() As Object
             Get
-                Return Me(Me.tableSANTEI2.BUKACODEColumn)
+                Return Me(Me.tableSANTEI2.BUKACODEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.BUKACODEColumn) = value
+                Me(Me.tableSANTEI2.BUKACODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BUKACODE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.BUKACODEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.BUKACODEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.BUKACODEColumn) = value
+                Me(Me.tableSANTEI2.BUKACODEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NCORRECTIONAVE() As Object
             Get
-                Return Me(Me.tableSANTEI2.CORRECTIONAVEColumn)
+                Return Me(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.CORRECTIONAVEColumn) = value
+                Me(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CORRECTIONAVE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.CORRECTIONAVEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.CORRECTIONAVEColumn) = value
+                Me(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJUZEN_KENPORANK() As Object
             Get
-                Return Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn)
+                Return Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JUZEN_KENPORANK() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJUZEN_KENPOSTANDARDMONTHRY() As Object
             Get
-                Return Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn)
+                Return Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JUZEN_KENPOSTANDARDMONTHRY() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJUZEN_KOSEIRANK() As Object
             Get
-                Return Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn)
+                Return Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JUZEN_KOSEIRANK() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJUZEN_KOSEISTANDARDMONTHRY() As Object
             Get
-                Return Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn)
+                Return Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JUZEN_KOSEISTANDARDMONTHRY() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKENPORANKDIFFERENCE() As Object
             Get
-                Return Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn)
+                Return Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn) = value
+                Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KENPORANKDIFFERENCE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn) = value
+                Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKETTEI_KENPORANK() As Object
             Get
-                Return Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn)
+                Return Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KETTEI_KENPORANK() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKETTEI_KENPOSTANDARDMONTHRY() As Object
             Get
-                Return Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn)
+                Return Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KETTEI_KENPOSTANDARDMONTHRY() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKETTEI_KOSEIRANK() As Object
             Get
-                Return Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn)
+                Return Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KETTEI_KOSEIRANK() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKETTEI_KOSEISTANDARDMONTHRY() As Object
             Get
-                Return Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn)
+                Return Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KETTEI_KOSEISTANDARDMONTHRY() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKOSEIRANKDIFFERENCE() As Object
             Get
-                Return Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn)
+                Return Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn) = value
+                Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KOSEIRANKDIFFERENCE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn) = value
+                Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOUTPUTKBN() As Object
             Get
-                Return Me(Me.tableSANTEI2.OUTPUTKBNColumn)
+                Return Me(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.OUTPUTKBNColumn) = value
+                Me(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OUTPUTKBN() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.OUTPUTKBNColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.OUTPUTKBNColumn) = value
+                Me(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSANTEISTARTMONTH() As Object
             Get
-                Return Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn)
+                Return Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn) = value
+                Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SANTEISTARTMONTH() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn) = value
+                Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICDAYS1() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICDAYS1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICDAYS2() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICDAYS2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICDAYS3() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICDAYS3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICMONTH1() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICMONTH1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICMONTH2() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICMONTH2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIBASICMONTH3() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIBASICMONTH3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIGAKU_KINSEN1() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIGAKU_KINSEN1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIGAKU_KINSEN2() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIGAKU_KINSEN2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIHARAIGAKU_KINSEN3() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column)
+                Return Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIHARAIGAKU_KINSEN3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column) = value
+                Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIKYUAVE() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIKYUAVEColumn)
+                Return Me(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIKYUAVEColumn) = value
+                Me(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIKYUAVE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUAVEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIKYUAVEColumn) = value
+                Me(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIKYUGAKU_GENBUTSU1() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column)
+                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIKYUGAKU_GENBUTSU1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIKYUGAKU_GENBUTSU2() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column)
+                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIKYUGAKU_GENBUTSU2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIKYUGAKU_GENBUTSU3() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column)
+                Return Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIKYUGAKU_GENBUTSU3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column) = value
+                Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NSHIKYUSUM() As Object
             Get
-                Return Me(Me.tableSANTEI2.SHIKYUSUMColumn)
+                Return Me(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SHIKYUSUMColumn) = value
+                Me(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SHIKYUSUM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUSUMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SHIKYUSUMColumn) = value
+                Me(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSOKYUSHIHARAIGAKU() As Object
             Get
-                Return Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn)
+                Return Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn) = value
+                Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SOKYUSHIHARAIGAKU() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn) = value
+                Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSYOKOKYUDIFFERENCEMONTHRY() As Object
             Get
-                Return Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn)
+                Return Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SYOKOKYUDIFFERENCEMONTHRY() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn) = value
+                Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTEKIYO_YM() As Object
             Get
-                Return Me(Me.tableSANTEI2.TEKIYO_YMColumn)
+                Return Me(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.TEKIYO_YMColumn) = value
+                Me(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TEKIYO_YM() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.TEKIYO_YMColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.TEKIYO_YMColumn) = value
+                Me(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTYPE() As Object
             Get
-                Return Me(Me.tableSANTEI2.TYPEColumn)
+                Return Me(Me.tableSANTEI2.TYPEColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableSANTEI2.TYPEColumn) = value
+                Me(Me.tableSANTEI2.TYPEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TYPE() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.TYPEColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableSANTEI2.TYPEColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableSANTEI2.TYPEColumn) = value
+                Me(Me.tableSANTEI2.TYPEColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBUKACODENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.BUKACODEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.BUKACODEColumn.ColumnName)
         End Function
 
         Public Sub SetBUKACODENull()
-            Me(Me.tableSANTEI2.BUKACODEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.BUKACODEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCORRECTIONAVENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.CORRECTIONAVEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName)
         End Function
 
         Public Sub SetCORRECTIONAVENull()
-            Me(Me.tableSANTEI2.CORRECTIONAVEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.CORRECTIONAVEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJUZEN_KENPORANKNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KENPORANKColumn)
+            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName)
         End Function
 
         Public Sub SetJUZEN_KENPORANKNull()
-            Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.JUZEN_KENPORANKColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJUZEN_KENPOSTANDARDMONTHRYNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn)
+            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName)
         End Function
 
         Public Sub SetJUZEN_KENPOSTANDARDMONTHRYNull()
-            Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.JUZEN_KENPOSTANDARDMONTHRYColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJUZEN_KOSEIRANKNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn)
+            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName)
         End Function
 
         Public Sub SetJUZEN_KOSEIRANKNull()
-            Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.JUZEN_KOSEIRANKColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJUZEN_KOSEISTANDARDMONTHRYNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn)
+            Return Me.IsNull(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName)
         End Function
 
         Public Sub SetJUZEN_KOSEISTANDARDMONTHRYNull()
-            Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.JUZEN_KOSEISTANDARDMONTHRYColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKENPORANKDIFFERENCENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName)
         End Function
 
         Public Sub SetKENPORANKDIFFERENCENull()
-            Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KENPORANKDIFFERENCEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKETTEI_KENPORANKNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KENPORANKColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName)
         End Function
 
         Public Sub SetKETTEI_KENPORANKNull()
-            Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KETTEI_KENPORANKColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKETTEI_KENPOSTANDARDMONTHRYNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName)
         End Function
 
         Public Sub SetKETTEI_KENPOSTANDARDMONTHRYNull()
-            Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KETTEI_KENPOSTANDARDMONTHRYColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKETTEI_KOSEIRANKNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName)
         End Function
 
         Public Sub SetKETTEI_KOSEIRANKNull()
-            Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KETTEI_KOSEIRANKColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKETTEI_KOSEISTANDARDMONTHRYNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName)
         End Function
 
         Public Sub SetKETTEI_KOSEISTANDARDMONTHRYNull()
-            Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KETTEI_KOSEISTANDARDMONTHRYColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKOSEIRANKDIFFERENCENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName)
         End Function
 
         Public Sub SetKOSEIRANKDIFFERENCENull()
-            Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.KOSEIRANKDIFFERENCEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOUTPUTKBNNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.OUTPUTKBNColumn)
+            Return Me.IsNull(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName)
         End Function
 
         Public Sub SetOUTPUTKBNNull()
-            Me(Me.tableSANTEI2.OUTPUTKBNColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.OUTPUTKBNColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSANTEISTARTMONTHNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SANTEISTARTMONTHColumn)
+            Return Me.IsNull(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName)
         End Function
 
         Public Sub SetSANTEISTARTMONTHNull()
-            Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SANTEISTARTMONTHColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICDAYS1Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICDAYS1Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICDAYS2Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICDAYS2Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICDAYS3Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICDAYS3Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICDAYS3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICMONTH1Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICMONTH1Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICMONTH2Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICMONTH2Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIBASICMONTH3Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIBASICMONTH3Null()
-            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIBASICMONTH3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIGAKU_KINSEN1Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIGAKU_KINSEN1Null()
-            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIGAKU_KINSEN2Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIGAKU_KINSEN2Null()
-            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIHARAIGAKU_KINSEN3Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName)
         End Function
 
         Public Sub SetSHIHARAIGAKU_KINSEN3Null()
-            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIHARAIGAKU_KINSEN3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIKYUAVENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIKYUAVEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName)
         End Function
 
         Public Sub SetSHIKYUAVENull()
-            Me(Me.tableSANTEI2.SHIKYUAVEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIKYUAVEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIKYUGAKU_GENBUTSU1Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName)
         End Function
 
         Public Sub SetSHIKYUGAKU_GENBUTSU1Null()
-            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIKYUGAKU_GENBUTSU2Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName)
         End Function
 
         Public Sub SetSHIKYUGAKU_GENBUTSU2Null()
-            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIKYUGAKU_GENBUTSU3Null() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column)
+            Return Me.IsNull(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName)
         End Function
 
         Public Sub SetSHIKYUGAKU_GENBUTSU3Null()
-            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIKYUGAKU_GENBUTSU3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSHIKYUSUMNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SHIKYUSUMColumn)
+            Return Me.IsNull(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName)
         End Function
 
         Public Sub SetSHIKYUSUMNull()
-            Me(Me.tableSANTEI2.SHIKYUSUMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SHIKYUSUMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSOKYUSHIHARAIGAKUNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn)
+            Return Me.IsNull(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName)
         End Function
 
         Public Sub SetSOKYUSHIHARAIGAKUNull()
-            Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SOKYUSHIHARAIGAKUColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSYOKOKYUDIFFERENCEMONTHRYNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn)
+            Return Me.IsNull(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName)
         End Function
 
         Public Sub SetSYOKOKYUDIFFERENCEMONTHRYNull()
-            Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.SYOKOKYUDIFFERENCEMONTHRYColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTEKIYO_YMNull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.TEKIYO_YMColumn)
+            Return Me.IsNull(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName)
         End Function
 
         Public Sub SetTEKIYO_YMNull()
-            Me(Me.tableSANTEI2.TEKIYO_YMColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.TEKIYO_YMColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTYPENull() As Boolean
-            Return Me.IsNull(Me.tableSANTEI2.TYPEColumn)
+            Return Me.IsNull(Me.tableSANTEI2.TYPEColumn.ColumnName)
         End Function
 
         Public Sub SetTYPENull()
-            Me(Me.tableSANTEI2.TYPEColumn) = Global.System.Convert.DBNull
+            Me(Me.tableSANTEI2.TYPEColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

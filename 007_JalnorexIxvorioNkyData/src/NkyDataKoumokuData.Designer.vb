@@ -314,400 +314,400 @@ Partial Public Class NkyDataKoumokuData
 
         Public Property NDataKoumokuTable() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuTable() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuColumn() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuColumn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuUpdateFlg() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuUpdateFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataSubKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataSubKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.StartYmdColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.EndYmdColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.RowVersionColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyDataKoumoku.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyDataKoumoku' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyDataKoumoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyDataKoumoku' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsDataKoumokuTableNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuTableNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuTableColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuColumnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuColumnNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuColumnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuUpdateFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuUpdateFlgNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuUpdateFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuKbnNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuIDNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataSubKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataSubKoumokuIDNull()
-            Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataSubKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyDataKoumoku.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyDataKoumoku.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuNameNull()
-            Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.DataKoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyDataKoumoku.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyDataKoumoku.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -226,192 +226,192 @@ Partial Public Class NkyDataListData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.JimushoIDColumn)
+                Return Me(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.JimushoIDColumn) = value
+                Me(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataList.JimushoIDColumn) = value
+                Me(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.NaibuIDColumn)
+                Return Me(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.NaibuIDColumn) = value
+                Me(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataList.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataList.NaibuIDColumn) = value
+                Me(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataListID() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.DataListIDColumn)
+                Return Me(Me.tableT_NkyDataList.DataListIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.DataListIDColumn) = value
+                Me(Me.tableT_NkyDataList.DataListIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataListID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataList.DataListIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataList.DataListIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataList.DataListIDColumn) = value
+                Me(Me.tableT_NkyDataList.DataListIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataListName() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.DataListNameColumn)
+                Return Me(Me.tableT_NkyDataList.DataListNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.DataListNameColumn) = value
+                Me(Me.tableT_NkyDataList.DataListNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataListName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.DataListNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.DataListNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataList.DataListNameColumn) = value
+                Me(Me.tableT_NkyDataList.DataListNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.RowVersionColumn)
+                Return Me(Me.tableT_NkyDataList.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.RowVersionColumn) = value
+                Me(Me.tableT_NkyDataList.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyDataList.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyDataList.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyDataList' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyDataList.RowVersionColumn) = value
+                Me(Me.tableT_NkyDataList.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyDataList.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataList.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyDataList.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyDataList' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyDataList.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyDataList.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyDataList.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataListIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.DataListIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.DataListIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataListIDNull()
-            Me(Me.tableT_NkyDataList.DataListIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.DataListIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataListNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.DataListNameColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.DataListNameColumn.ColumnName)
         End Function
 
         Public Sub SetDataListNameNull()
-            Me(Me.tableT_NkyDataList.DataListNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.DataListNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyDataList.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataList.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyDataList.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataList.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -270,296 +270,296 @@ Partial Public Class NkyDataListMeisaiData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataListID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataListIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataListIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataListID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataListIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataListMeisai.DataListIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataListMeisaiID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataListMeisaiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataSubKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataSubKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuName() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.RowVersionColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.RowVersionColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyDataListMeisai.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyDataListMeisai' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyDataListMeisai.RowVersionColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyDataListMeisai' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataListIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataListIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataListIDNull()
-            Me(Me.tableT_NkyDataListMeisai.DataListIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataListIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataListMeisaiIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataListMeisaiIDNull()
-            Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataListMeisaiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuKbnNull()
-            Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuIDNull()
-            Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataSubKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataSubKoumokuIDNull()
-            Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataSubKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuNameNull()
-            Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.DataKoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyDataListMeisai.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyDataListMeisai.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

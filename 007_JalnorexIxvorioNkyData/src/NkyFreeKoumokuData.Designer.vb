@@ -270,296 +270,296 @@ Partial Public Class NkyFreeKoumokuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFreeMidashiID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeMidashiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFreeKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFreeKoumokuCode() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeKoumokuCode() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFreeKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeKoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFreeKoumoku' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFreeKoumoku' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFreeMidashiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName)
         End Function
 
         Public Sub SetFreeMidashiIDNull()
-            Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.FreeMidashiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFreeKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetFreeKoumokuIDNull()
-            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFreeKoumokuCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName)
         End Function
 
         Public Sub SetFreeKoumokuCodeNull()
-            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFreeKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetFreeKoumokuNameNull()
-            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.FreeKoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeKoumoku.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -248,244 +248,244 @@ Partial Public Class NkyFreeMidashiData
 
         Public Property NFreeMidashiName() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeMidashiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFreeMidashiID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FreeMidashiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.StartYmdColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.StartYmdColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeMidashi.StartYmdColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.EndYmdColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.EndYmdColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeMidashi.EndYmdColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFreeMidashi' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyFreeMidashi.RowVersionColumn)
+                Return Me(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFreeMidashi.RowVersionColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFreeMidashi.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFreeMidashi' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyFreeMidashi.RowVersionColumn) = value
+                Me(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsFreeMidashiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName)
         End Function
 
         Public Sub SetFreeMidashiNameNull()
-            Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.FreeMidashiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFreeMidashiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName)
         End Function
 
         Public Sub SetFreeMidashiIDNull()
-            Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.FreeMidashiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyFreeMidashi.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyFreeMidashi.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFreeMidashi.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyFreeMidashi.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFreeMidashi.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -358,504 +358,504 @@ Partial Public Class NkyFurikomiBankData
 
         Public Property NFurikomiBankID() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FurikomiBankID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankCode() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.BankCodeColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.BankCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.BankCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankName() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.BankNameColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.BankNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.BankNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenName() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaShubetsu() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaCode() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKomonsakiName() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KomonsakiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKomonsakiNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KomonsakiNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.StartYmdColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.StartYmdColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.StartYmdColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.EndYmdColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.EndYmdColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.EndYmdColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenCode() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFBCode() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.FBCodeColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.FBCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FBCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.FBCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.FBCodeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.RowVersionColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.RowVersionColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFurikomiBank.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFurikomiBank' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyFurikomiBank.RowVersionColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyFurikomiBank' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsFurikomiBankIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName)
         End Function
 
         Public Sub SetFurikomiBankIDNull()
-            Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.FurikomiBankIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBankCodeNull()
-            Me(Me.tableM_NkyFurikomiBank.BankCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.BankCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankNameColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameNull()
-            Me(Me.tableM_NkyFurikomiBank.BankNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.BankNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenNameColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameNull()
-            Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.ShitenNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaShubetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName)
         End Function
 
         Public Sub SetKozaShubetsuNull()
-            Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.KozaShubetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KozaCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKozaCodeNull()
-            Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.KozaCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKomonsakiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName)
         End Function
 
         Public Sub SetKomonsakiNameNull()
-            Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.KomonsakiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKomonsakiNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetKomonsakiNameFuriganaNull()
-            Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.KomonsakiNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyFurikomiBank.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyFurikomiBank.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameFuriganaNull()
-            Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.BankNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShitenCodeNull()
-            Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.ShitenCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameFuriganaNull()
-            Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.ShitenNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFBCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.FBCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName)
         End Function
 
         Public Sub SetFBCodeNull()
-            Me(Me.tableM_NkyFurikomiBank.FBCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.FBCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyFurikomiBank.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyFurikomiBank.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -743,35 +743,35 @@ Partial Public Class NkyGensenData
 
     Partial Public Class M_NkyGensenRow
         Public Function IsKyojuKaishiYmd1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd1Column)
+            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd1Column.ColumnName)
         End Function
 
         Public Sub SetKyojuKaishiYmd1Null()
-            Me(Me.tableM_NkyGensen.KyojuKaishiYmd1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyGensen.KyojuKaishiYmd1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyojuKaishiYmd2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd2Column)
+            Return Me.IsNull(Me.tableM_NkyGensen.KyojuKaishiYmd2Column.ColumnName)
         End Function
 
         Public Sub SetKyojuKaishiYmd2Null()
-            Me(Me.tableM_NkyGensen.KyojuKaishiYmd2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyGensen.KyojuKaishiYmd2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShushokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyGensen.ShushokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyGensen.ShushokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetShushokuYmdNull()
-            Me(Me.tableM_NkyGensen.ShushokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyGensen.ShushokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaishokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyGensen.TaishokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyGensen.TaishokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetTaishokuYmdNull()
-            Me(Me.tableM_NkyGensen.TaishokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyGensen.TaishokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -501,846 +501,846 @@ Partial Public Class NkyHokenData
 
         Public Property NKenpoSeiriCode1() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column)
+                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = value
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoSeiriCode1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = value
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoSeiriCode2() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column)
+                Return Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = value
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoSeiriCode2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = value
+                Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoJimushoCode() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn)
+                Return Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoJimushoCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.JimushoIDColumn)
+                Return Me(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.NaibuIDColumn)
+                Return Me(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.NaibuIDColumn) = value
+                Me(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.NaibuIDColumn) = value
+                Me(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoID() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.JigyoshoIDColumn)
+                Return Me(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = value
+                Me(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.JigyoshoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = value
+                Me(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.StartYmdColumn)
+                Return Me(Me.tableM_NkyHoken.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.StartYmdColumn) = value
+                Me(Me.tableM_NkyHoken.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.StartYmdColumn) = value
+                Me(Me.tableM_NkyHoken.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.EndYmdColumn)
+                Return Me(Me.tableM_NkyHoken.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.EndYmdColumn) = value
+                Me(Me.tableM_NkyHoken.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.EndYmdColumn) = value
+                Me(Me.tableM_NkyHoken.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoKbnColumn)
+                Return Me(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KenpoKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoKanyuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn)
+                Return Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoKanyuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn)
+                Return Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn)
+                Return Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKaigoShiteiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn)
+                Return Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaigoShiteiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenKanyuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn)
+                Return Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenSeiriCode1() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KounenSeiriCode1Column)
+                Return Me(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = value
+                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenSeiriCode1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = value
+                Me(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenSeiriCode2() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KounenSeiriCode2Column)
+                Return Me(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = value
+                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenSeiriCode2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = value
+                Me(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KounenHasuShoriColumn)
+                Return Me(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinKanyuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn)
+                Return Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinKanyuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = value
+                Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinCode() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KikinCodeColumn)
+                Return Me(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KikinCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KikinCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinJimushoCode() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn)
+                Return Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinJimushoCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = value
+                Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinSetsuritsuYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn)
+                Return Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = value
+                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinSetsuritsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'KikinSetsuritsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = value
+                Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.KikinHasuShoriColumn)
+                Return Me(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoJimushoCode1() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column)
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoJimushoCode1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoJimushoCode2() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column)
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoJimushoCode2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoJimushoCode3() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column)
+                Return Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoJimushoCode3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = value
+                Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoJigyoshoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn)
+                Return Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoJigyoshoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRouhoHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn)
+                Return Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RouhoHasuShori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = value
+                Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.RowVersionColumn)
+                Return Me(Me.tableM_NkyHoken.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.RowVersionColumn) = value
+                Me(Me.tableM_NkyHoken.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHoken.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyHoken.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyHoken.RowVersionColumn) = value
+                Me(Me.tableM_NkyHoken.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHoken.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHoken' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChohyo() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.ChohyoColumn)
+                Return Me(Me.tableM_NkyHoken.ChohyoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.ChohyoColumn) = value
+                Me(Me.tableM_NkyHoken.ChohyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Chohyo() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.ChohyoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.ChohyoColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.ChohyoColumn) = value
+                Me(Me.tableM_NkyHoken.ChohyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHoken.HokenKbnColumn)
+                Return Me(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHoken.HokenKbnColumn) = value
+                Me(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HokenKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.HokenKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHoken.HokenKbnColumn) = value
+                Me(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKenpoSeiriCode1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode1Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName)
         End Function
 
         Public Sub SetKenpoSeiriCode1Null()
-            Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoSeiriCode1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoSeiriCode2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode2Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName)
         End Function
 
         Public Sub SetKenpoSeiriCode2Null()
-            Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoSeiriCode2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoJimushoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoJimushoCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoJimushoCodeNull()
-            Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoJimushoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyHoken.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyHoken.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.JigyoshoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoIDNull()
-            Me(Me.tableM_NkyHoken.JigyoshoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.JigyoshoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyHoken.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyHoken.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoKbnNull()
-            Me(Me.tableM_NkyHoken.KenpoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoKanyuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoKanyuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetRouhoKanyuKbnNull()
-            Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoKanyuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoKanyuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKanyuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoKanyuKbnNull()
-            Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoKanyuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KenpoHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoHasuShoriNull()
-            Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KenpoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaigoShiteiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KaigoShiteiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKaigoShiteiKbnNull()
-            Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KaigoShiteiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenKanyuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KounenKanyuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKounenKanyuKbnNull()
-            Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KounenKanyuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenSeiriCode1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode1Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName)
         End Function
 
         Public Sub SetKounenSeiriCode1Null()
-            Me(Me.tableM_NkyHoken.KounenSeiriCode1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KounenSeiriCode1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenSeiriCode2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode2Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName)
         End Function
 
         Public Sub SetKounenSeiriCode2Null()
-            Me(Me.tableM_NkyHoken.KounenSeiriCode2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KounenSeiriCode2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KounenHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKounenHasuShoriNull()
-            Me(Me.tableM_NkyHoken.KounenHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KounenHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinKanyuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KikinKanyuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKikinKanyuKbnNull()
-            Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KikinKanyuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KikinCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKikinCodeNull()
-            Me(Me.tableM_NkyHoken.KikinCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KikinCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinJimushoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KikinJimushoCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKikinJimushoCodeNull()
-            Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KikinJimushoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinSetsuritsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKikinSetsuritsuYmdNull()
-            Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KikinSetsuritsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.KikinHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKikinHasuShoriNull()
-            Me(Me.tableM_NkyHoken.KikinHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.KikinHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoJimushoCode1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode1Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName)
         End Function
 
         Public Sub SetRouhoJimushoCode1Null()
-            Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoJimushoCode2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode2Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName)
         End Function
 
         Public Sub SetRouhoJimushoCode2Null()
-            Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoJimushoCode3Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode3Column)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName)
         End Function
 
         Public Sub SetRouhoJimushoCode3Null()
-            Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoJimushoCode3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoJigyoshoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetRouhoJigyoshoKbnNull()
-            Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoJigyoshoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRouhoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RouhoHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetRouhoHasuShoriNull()
-            Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RouhoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyHoken.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyHoken.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChohyoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.ChohyoColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.ChohyoColumn.ColumnName)
         End Function
 
         Public Sub SetChohyoNull()
-            Me(Me.tableM_NkyHoken.ChohyoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.ChohyoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHoken.HokenKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHokenKbnNull()
-            Me(Me.tableM_NkyHoken.HokenKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHoken.HokenKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

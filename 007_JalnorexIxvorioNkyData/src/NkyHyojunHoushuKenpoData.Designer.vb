@@ -270,296 +270,296 @@ Partial Public Class NkyHyojunHoushuKenpoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoToukyu() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoToukyu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuKagen() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuKagen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojunHoushu() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojunHoushu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NToukyuKyokaiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ToukyuKyokaiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHyojunHoushuKenpo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHyojunHoushuKenpo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoToukyuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoToukyuNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.KenpoToukyuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuKagenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuKagenNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuKagenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuJyogenNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.HoushuJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojunHoushuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName)
         End Function
 
         Public Sub SetHyojunHoushuNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.HyojunHoushuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsToukyuKyokaiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetToukyuKyokaiKbnNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.ToukyuKyokaiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKenpo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -270,296 +270,296 @@ Partial Public Class NkyHyojunHoushuKounenData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenToukyu() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenToukyu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuKagen() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuKagen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojunHoushu() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojunHoushu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NToukyuKyokaiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ToukyuKyokaiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHyojunHoushuKounen' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyHyojunHoushuKounen' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenToukyuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName)
         End Function
 
         Public Sub SetKounenToukyuNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.KounenToukyuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuKagenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuKagenNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.HoushuKagenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuJyogenNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.HoushuJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojunHoushuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName)
         End Function
 
         Public Sub SetHyojunHoushuNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.HyojunHoushuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsToukyuKyokaiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetToukyuKyokaiKbnNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.ToukyuKyokaiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyHyojunHoushuKounen.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -270,296 +270,296 @@ Partial Public Class NkyJigyoshoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.JimushoIDColumn)
+                Return Me(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.JimushoIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.JimushoIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.NaibuIDColumn)
+                Return Me(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.NaibuIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyJigyosho.NaibuIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoID() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn)
+                Return Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoCode() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn)
+                Return Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoCode() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.StartYmdColumn)
+                Return Me(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.StartYmdColumn) = value
+                Me(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.StartYmdColumn) = value
+                Me(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.EndYmdColumn)
+                Return Me(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.EndYmdColumn) = value
+                Me(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.EndYmdColumn) = value
+                Me(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoName() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn)
+                Return Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoHyojiName() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn)
+                Return Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoHyojiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn) = value
+                Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.RowVersionColumn)
+                Return Me(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.RowVersionColumn) = value
+                Me(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyJigyosho.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyJigyosho' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyJigyosho.RowVersionColumn) = value
+                Me(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyJigyosho' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyJigyosho.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyJigyosho.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoIDNull()
-            Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.JigyoshoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoCodeNull()
-            Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.JigyoshoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyJigyosho.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyJigyosho.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoNameColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoNameNull()
-            Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.JigyoshoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoHyojiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoHyojiNameNull()
-            Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.JigyoshoHyojiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyJigyosho.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJigyosho.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJigyosho.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

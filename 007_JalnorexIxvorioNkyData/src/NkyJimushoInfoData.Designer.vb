@@ -226,192 +226,192 @@ Partial Public Class NkyJimushoInfoData
 
         Public Property NKaniYoshikiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaniYoshikiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyJimushoInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.StartYmdColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.EndYmdColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyJimushoInfo.RowVersionColumn)
+                Return Me(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyJimushoInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyJimushoInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = value
+                Me(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKaniYoshikiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKaniYoshikiKbnNull()
-            Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.KaniYoshikiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyJimushoInfo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyJimushoInfo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyJimushoInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyJimushoInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyJimushoInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -259,270 +259,270 @@ Partial Public Class NkyKinshuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKinshu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKinshu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKinshu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKinshuID() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.KinshuIDColumn)
+                Return Me(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.KinshuIDColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KinshuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKinshu.KinshuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKinshu.KinshuIDColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.StartYmdColumn)
+                Return Me(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKinshu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.EndYmdColumn)
+                Return Me(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKinshu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKinshu() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.KinshuColumn)
+                Return Me(Me.tableM_NkyKinshu.KinshuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.KinshuColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kinshu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKinshu.KinshuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKinshu.KinshuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKinshu.KinshuColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKinshuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn)
+                Return Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KinshuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn) = value
+                Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKinshu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKinshu.RowVersionColumn)
+                Return Me(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKinshu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKinshu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKinshu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKinshu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKinshu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKinshu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKinshuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKinshuIDNull()
-            Me(Me.tableM_NkyKinshu.KinshuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.KinshuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKinshu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKinshu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKinshuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuColumn.ColumnName)
         End Function
 
         Public Sub SetKinshuNull()
-            Me(Me.tableM_NkyKinshu.KinshuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.KinshuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKinshuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKinshuUseFlgNull()
-            Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.KinshuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKinshu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKinshu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKinshu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

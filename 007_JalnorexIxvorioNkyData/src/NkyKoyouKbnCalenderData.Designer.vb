@@ -314,400 +314,400 @@ Partial Public Class NkyKoyouKbnCalenderData
 
         Public Property NShoteiRoudouNissu() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisanNissu() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisanNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisanNissuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisanNissuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouJikan() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouJikan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiRoudouJikanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiRoudouJikanKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoteiKyujitsuNissu() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoteiKyujitsuNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKoyouKbnCalender' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKoyouKbnCalender' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShoteiRoudouNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouNissuNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisanNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName)
         End Function
 
         Public Sub SetKisanNissuNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisanNissuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKisanNissuKbnNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.KisanNissuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouJikanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouJikanNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiRoudouJikanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiRoudouJikanKbnNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiRoudouJikanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoteiKyujitsuNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName)
         End Function
 
         Public Sub SetShoteiKyujitsuNissuNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.ShoteiKyujitsuNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouKbnCalender.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

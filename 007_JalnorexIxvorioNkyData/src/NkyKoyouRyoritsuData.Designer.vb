@@ -248,244 +248,244 @@ Partial Public Class NkyKoyouRyoritsuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZentaiRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZentaiRyoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Ryoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKoyouRyoritsu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKoyouRyoritsu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoKbnNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.JigyoshoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZentaiRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetZentaiRyoritsuNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.ZentaiRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetRyoritsuNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.RyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKoyouRyoritsu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

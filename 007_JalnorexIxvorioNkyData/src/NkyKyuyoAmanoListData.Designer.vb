@@ -248,244 +248,244 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAmanoKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AmanoKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAmanoFileColumn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AmanoFileColumn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAmanoListName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AmanoListName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAmanoKoumokuNumber() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AmanoKoumokuNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNENDO() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NENDO() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoAmanoList' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmanoKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetAmanoKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmanoFileColumnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName)
         End Function
 
         Public Sub SetAmanoFileColumnNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmanoListNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName)
         End Function
 
         Public Sub SetAmanoListNameNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoListNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmanoKoumokuNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName)
         End Function
 
         Public Sub SetAmanoKoumokuNumberNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.AmanoKoumokuNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNENDONull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.NENDOColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName)
         End Function
 
         Public Sub SetNENDONull()
-            Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.NENDOColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -259,270 +259,270 @@ Partial Public Class NkyKyuyoGensenOtsuranData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRitsu() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Ritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKasan() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kasan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenOtsuran' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenOtsuran' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoKojoNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.ShahoKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRitsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName)
         End Function
 
         Public Sub SetRitsuNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.RitsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKasanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName)
         End Function
 
         Public Sub SetKasanNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.KasanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

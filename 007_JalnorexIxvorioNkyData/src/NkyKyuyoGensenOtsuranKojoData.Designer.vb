@@ -237,218 +237,218 @@ Partial Public Class NkyKyuyoGensenOtsuranKojoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenOtsuranKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenOtsuranKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName)
         End Function
 
         Public Sub SetKojoNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.KojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenOtsuranKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -259,270 +259,270 @@ Partial Public Class NkyKyuyoGensenTokurei1Data
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRitsu() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Ritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKasan() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kasan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenTokurei1' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenTokurei1' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoKojoNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.ShahoKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRitsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName)
         End Function
 
         Public Sub SetRitsuNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.RitsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKasanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName)
         End Function
 
         Public Sub SetKasanNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.KasanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei1.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

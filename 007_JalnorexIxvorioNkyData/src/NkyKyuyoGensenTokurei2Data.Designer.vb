@@ -237,218 +237,218 @@ Partial Public Class NkyKyuyoGensenTokurei2Data
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenTokurei2' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoGensenTokurei2' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName)
         End Function
 
         Public Sub SetKojoNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.KojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoGensenTokurei2.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -345,452 +345,452 @@ Partial Public Class NkyKyuyoKeisanShikiData
 
         Public Property NParameterEnzanshiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterEnzanshiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoteichi() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKeisanShiki' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKeisanShiki' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsParameterEnzanshiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterEnzanshiKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterEnzanshiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoteichiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoteichiNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.ParameterKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiUseFlgNull()
-            Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanShiki.KeisanShikiUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

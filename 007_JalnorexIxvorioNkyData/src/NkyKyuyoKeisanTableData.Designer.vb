@@ -380,556 +380,556 @@ Partial Public Class NkyKyuyoKeisanTableData
 
         Public Property NKisoKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisoKoumokuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisoKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisoKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRankKagen() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RankKagen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRankJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RankJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterEnzanshiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterEnzanshiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoteichi() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NParameterKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ParameterKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKeisanTable' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRankID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RankID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKeisanTable' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKisoKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKisoKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisoKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKisoKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KisoKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRankKagenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName)
         End Function
 
         Public Sub SetRankKagenNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.RankKagenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRankJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetRankJyogenNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.RankJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterEnzanshiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterEnzanshiKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterEnzanshiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoteichiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoteichiNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsParameterKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetParameterKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.ParameterKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRankIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName)
         End Function
 
         Public Sub SetRankIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.RankIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiIDNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.KeisanShikiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKeisanTable.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

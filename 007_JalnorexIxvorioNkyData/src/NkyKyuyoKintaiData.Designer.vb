@@ -347,478 +347,478 @@ Partial Public Class NkyKyuyoKintaiData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKintaiInputKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KintaiInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKagenKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KagenKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanLevel() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanLevel() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKintai' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKintai' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKintaiInputKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKintaiInputKbnNull()
-            Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KintaiInputKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKagenKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KagenKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKagenKbnNull()
-            Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KagenKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiUseFlgNull()
-            Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KeisanShikiUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanLevelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanLevelNull()
-            Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.KeisanLevelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKintai.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

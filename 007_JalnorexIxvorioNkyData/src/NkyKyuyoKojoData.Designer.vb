@@ -358,504 +358,504 @@ Partial Public Class NkyKyuyoKojoData
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoteiHendouKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoteiHendouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoteigakuHendouKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoteigakuHendouKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanLevel() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanLevel() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojoHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KojoHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoteiHendouKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoteiHendouKbnNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoteiHendouKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoteigakuHendouKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoteigakuHendouKbnNull()
-            Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KoteigakuHendouKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiUseFlgNull()
-            Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KeisanShikiUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanLevelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanLevelNull()
-            Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KeisanLevelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKojoHasuShoriNull()
-            Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.KojoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -270,296 +270,296 @@ Partial Public Class NkyKyuyoKoumokuZokuseiData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NComment() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Comment() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKoumokuZokusei' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoKoumokuZokusei' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiNameNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCommentNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName)
         End Function
 
         Public Sub SetCommentNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.CommentColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoKoumokuZokusei.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

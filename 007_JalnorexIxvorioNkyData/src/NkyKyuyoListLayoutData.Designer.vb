@@ -325,426 +325,426 @@ Partial Public Class NkyKyuyoListLayoutData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NListLayoutID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ListLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NConnectionKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ConnectionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputRowNumber() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputRowNumber() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitleName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitleName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNamePosisionKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NamePosisionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataPosisionKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataPosisionKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAmiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property AmiKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoListLayout' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoListLayout' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsListLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetListLayoutIDNull()
-            Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.ListLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsConnectionKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName)
         End Function
 
         Public Sub SetConnectionKbnNull()
-            Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.ConnectionKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputRowNumberNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName)
         End Function
 
         Public Sub SetOutputRowNumberNull()
-            Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.OutputRowNumberColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitleNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.TitleNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName)
         End Function
 
         Public Sub SetTitleNameNull()
-            Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.TitleNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNamePosisionKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNamePosisionKbnNull()
-            Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.NamePosisionKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataPosisionKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName)
         End Function
 
         Public Sub SetDataPosisionKbnNull()
-            Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.DataPosisionKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAmiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetAmiKbnNull()
-            Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.AmiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoListLayout.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

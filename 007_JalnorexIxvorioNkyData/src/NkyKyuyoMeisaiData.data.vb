@@ -939,126 +939,126 @@ Partial Public Class NkyKyuyoMeisaiData
 
         Public Property NShainCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisai.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShikyubiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn.ColumnName)
         End Function
 
         Public Sub SetShikyubiNull()
-            Me(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisai.ShikyubiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisai.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

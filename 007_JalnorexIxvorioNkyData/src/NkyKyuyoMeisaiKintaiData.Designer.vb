@@ -369,530 +369,530 @@ Partial Public Class NkyKyuyoMeisaiKintaiData
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKintaiInputKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KintaiInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKagenKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KagenKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiKintai' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiKintai' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKintaiInputKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKintaiInputKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KintaiInputKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKagenKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKagenKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KagenKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKintai.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -369,530 +369,530 @@ Partial Public Class NkyKyuyoMeisaiKojoData
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojoHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KojoHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKojoHasuShoriNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -413,634 +413,634 @@ Partial Public Class NkyKyuyoMeisaiShikyuData
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHikazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HikazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChinginShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChinginShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuHasuShoriNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHikazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetHikazeiTaishoNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChinginShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetChinginShukeiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuShukeiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -336,452 +336,452 @@ Partial Public Class NkyKyuyoMeisaiSonotaData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiSonota' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiSonota' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -391,582 +391,582 @@ Partial Public Class NkyKyuyoMeisaiTankaData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTankaHasuShoriTanni() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TankaHasuShoriTanni() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTankaHasuShoriKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TankaHasuShoriKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHikazei() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Hikazei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiTanka' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyKyuyoMeisaiTanka' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTankaHasuShoriTanniNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName)
         End Function
 
         Public Sub SetTankaHasuShoriTanniNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriTanniColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTankaHasuShoriKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTankaHasuShoriKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TankaHasuShoriKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHikazeiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName)
         End Function
 
         Public Sub SetHikazeiNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.HikazeiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyKyuyoMeisaiTanka.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -446,712 +446,712 @@ Partial Public Class NkyKyuyoShikyuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKagenKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KagenKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKazeiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KazeiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoteiHendouKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoteiHendouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoteigakuHendouKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoteigakuHendouKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChinginShukeiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChinginShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuShukeiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZangyouFushurouKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZangyouFushurouKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZangyouTankaKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZangyouTankaKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFushurouTankaKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FushurouTankaKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanTableUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanTableUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanLevel() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanLevel() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKagenKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKagenKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KagenKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KazeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoteiHendouKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoteiHendouKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoteiHendouKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoteigakuHendouKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoteigakuHendouKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KoteigakuHendouKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChinginShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetChinginShukeiKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.ChinginShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuShukeiKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.HoushuShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZangyouFushurouKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName)
         End Function
 
         Public Sub SetZangyouFushurouKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.ZangyouFushurouKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZangyouTankaKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName)
         End Function
 
         Public Sub SetZangyouTankaKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.ZangyouTankaKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFushurouTankaKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName)
         End Function
 
         Public Sub SetFushurouTankaKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.FushurouTankaKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiUseFlgNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KeisanShikiUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanTableUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanTableUseFlgNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KeisanTableUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanLevelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanLevelNull()
-            Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.KeisanLevelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuHasuShoriNull()
-            Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.ShikyuHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

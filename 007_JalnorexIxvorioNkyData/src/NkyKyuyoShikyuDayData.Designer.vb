@@ -248,244 +248,244 @@ Partial Public Class NkyKyuyoShikyuDayData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoMonth() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoMonth() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuDay() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuDay() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyuDay' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyuDay' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoMonthNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoMonthNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.KyuyoMonthColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuDayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuDayNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.ShikyuDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyuDay.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -301,352 +301,352 @@ Partial Public Class NkyKyuyoShikyubiData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyubi() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Shikyubi() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyubi' にある列 'Shikyubi' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NInputFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property InputFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyubi' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoShikyubi' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNengetsuSe() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn)
+                Return Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NengetsuSe() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = value
+                Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuKbnIDNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.ShikyuKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyubiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName)
         End Function
 
         Public Sub SetShikyubiNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.ShikyubiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsInputFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName)
         End Function
 
         Public Sub SetInputFlgNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.InputFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNengetsuSeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName)
         End Function
 
         Public Sub SetNengetsuSeNull()
-            Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoShikyubi.NengetsuSeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

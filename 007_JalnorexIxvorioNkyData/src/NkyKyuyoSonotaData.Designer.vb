@@ -303,374 +303,374 @@ Partial Public Class NkyKyuyoSonotaData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoSonota' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoSonota' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoSonota.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

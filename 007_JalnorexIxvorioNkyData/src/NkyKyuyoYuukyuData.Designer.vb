@@ -314,400 +314,400 @@ Partial Public Class NkyKyuyoYuukyuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuInputKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKagenKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KagenKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoYuukyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn)
+                Return Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyKyuyoYuukyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuInputKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuInputKbnNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.YuukyuInputKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKagenKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKagenKbnNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KagenKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyKyuyoYuukyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -171,54 +171,54 @@ Partial Public Class NkyNyushaMaeShainInfoData
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn)
+                Return Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = value
+                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = value
+                Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NMeisaiCount() As Object
             Get
-                Return Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn)
+                Return Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = value
+                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property MeisaiCount() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = value
+                Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn)
+            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyNyushaMaeShainInfo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsMeisaiCountNull() As Boolean
-            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn)
+            Return Me.IsNull(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName)
         End Function
 
         Public Sub SetMeisaiCountNull()
-            Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NkyNyushaMaeShainInfo.MeisaiCountColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -281,322 +281,322 @@ Partial Public Class NkyOutputStyleData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.JimushoIDColumn)
+                Return Me(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.JimushoIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.JimushoIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.NaibuIDColumn)
+                Return Me(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.NaibuIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyOutputStyle.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyOutputStyle.NaibuIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputStyleType() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn)
+                Return Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputStyleType() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputStyleCode() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn)
+                Return Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputStyleCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.StartYmdColumn)
+                Return Me(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.StartYmdColumn) = value
+                Me(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.StartYmdColumn) = value
+                Me(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.EndYmdColumn)
+                Return Me(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.EndYmdColumn) = value
+                Me(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.EndYmdColumn) = value
+                Me(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputStyleName() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn)
+                Return Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputStyleName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputStyleKbn() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn)
+                Return Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputStyleKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NOutputStyleValue() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn)
+                Return Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property OutputStyleValue() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn) = value
+                Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.RowVersionColumn)
+                Return Me(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.RowVersionColumn) = value
+                Me(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyOutputStyle.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyOutputStyle' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyOutputStyle.RowVersionColumn) = value
+                Me(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyOutputStyle' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyOutputStyle.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyOutputStyle.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputStyleTypeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName)
         End Function
 
         Public Sub SetOutputStyleTypeNull()
-            Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.OutputStyleTypeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputStyleCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName)
         End Function
 
         Public Sub SetOutputStyleCodeNull()
-            Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.OutputStyleCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyOutputStyle.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyOutputStyle.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputStyleNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleNameColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName)
         End Function
 
         Public Sub SetOutputStyleNameNull()
-            Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.OutputStyleNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputStyleKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName)
         End Function
 
         Public Sub SetOutputStyleKbnNull()
-            Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.OutputStyleKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsOutputStyleValueNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleValueColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName)
         End Function
 
         Public Sub SetOutputStyleValueNull()
-            Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.OutputStyleValueColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyOutputStyle.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyOutputStyle.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

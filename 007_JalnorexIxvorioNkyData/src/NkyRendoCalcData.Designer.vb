@@ -358,552 +358,552 @@ Partial Public Class NkyRendoCalcData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.JimushoIDColumn)
+                Return Me(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.JimushoIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoCalc.JimushoIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.NaibuIDColumn)
+                Return Me(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.NaibuIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoCalc.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoCalc.NaibuIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KanriIDColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KanriIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoCalc.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableC_NKyRendoCalc.KanriIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.StartYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.StartYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoCalc.StartYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoShutokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoShutokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KenpoShutokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKenpoSoshitsuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KenpoSoshitsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KenpoSoshitsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKaigoShutokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaigoShutokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KaigoShutokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKaigoSoshitsuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaigoSoshitsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KaigoSoshitsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenShutokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenShutokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KounenShutokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounenSoshitsuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounenSoshitsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KounenSoshitsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinShutokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinShutokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KikinShutokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKikinSoshitsuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KikinSoshitsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KikinSoshitsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouShutokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouShutokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KoyouShutokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouSoshitsuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouSoshitsuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'KoyouSoshitsuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn)
+                Return Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn) = value
+                Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn)
+                Return Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn) = value
+                Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn) = value
+                Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBirthday() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.BirthdayColumn)
+                Return Me(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.BirthdayColumn) = value
+                Me(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Birthday() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.BirthdayColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'Birthday' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.BirthdayColumn) = value
+                Me(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNyushaYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NyushaYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'NyushaYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTaishokuYmd() As Object
             Get
-                Return Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn)
+                Return Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TaishokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn), Date)
+                    Return CType(Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'C_NKyRendoCalc' にある列 'TaishokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn) = value
+                Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.JimushoIDColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableC_NKyRendoCalc.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.NaibuIDColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableC_NKyRendoCalc.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KanriIDColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableC_NKyRendoCalc.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.StartYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableC_NKyRendoCalc.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoShutokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KenpoShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoSoshitsuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KenpoSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaigoShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKaigoShutokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KaigoShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaigoSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKaigoSoshitsuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KaigoSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKounenShutokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KounenShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKounenSoshitsuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KounenSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKikinShutokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KikinShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKikinSoshitsuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KikinSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouShutokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KoyouShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouSoshitsuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.KoyouSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBirthdayNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.BirthdayColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName)
         End Function
 
         Public Sub SetBirthdayNull()
-            Me(Me.tableC_NKyRendoCalc.BirthdayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.BirthdayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNyushaYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.NyushaYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName)
         End Function
 
         Public Sub SetNyushaYmdNull()
-            Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.NyushaYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaishokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableC_NKyRendoCalc.TaishokuYmdColumn)
+            Return Me.IsNull(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetTaishokuYmdNull()
-            Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableC_NKyRendoCalc.TaishokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -446,712 +446,712 @@ Partial Public Class NkyShainFurikomiKozaData
 
         Public Property NBankCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFurikomiBankID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FurikomiBankID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFurikomiKozaID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FurikomiKozaID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankName() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenName() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaShubetsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaName() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKozaNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KozaNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFurikomi() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Furikomi() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyuyoShoyoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyuyoShoyoKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankNameKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankNameKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankNameFuriganaKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankNameFuriganaKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenCodeKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenCodeKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenNameKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenNameKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShitenNameFuriganaKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShitenNameFuriganaKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainFurikomiKoza' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainFurikomiKoza' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsBankCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBankCodeNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.BankCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFurikomiBankIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName)
         End Function
 
         Public Sub SetFurikomiBankIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiBankIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFurikomiKozaIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName)
         End Function
 
         Public Sub SetFurikomiKozaIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiKozaIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShitenCodeNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaShubetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName)
         End Function
 
         Public Sub SetKozaShubetsuNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaShubetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKozaCodeNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameFuriganaNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName)
         End Function
 
         Public Sub SetKozaNameNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKozaNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetKozaNameFuriganaNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KozaNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFurikomiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName)
         End Function
 
         Public Sub SetFurikomiNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.FurikomiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyuyoShoyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKyuyoShoyoKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.KyuyoShoyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameFuriganaNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameFuriganaKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameFuriganaKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.BankNameFuriganaKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenCodeKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShitenCodeKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenCodeKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShitenNameFuriganaKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShitenNameFuriganaKbnNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.ShitenNameFuriganaKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainFurikomiKoza.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

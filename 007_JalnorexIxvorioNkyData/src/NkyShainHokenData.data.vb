@@ -429,83 +429,83 @@ Partial Public Class NkyShainHokenData
 
     Partial Public Class M_NkyShainHokenRow
         Public Function IsKenpoSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoSoshitsuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KenpoSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKenpoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KenpoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKenpoCodeNull()
-            Me(Me.tableM_NkyShainHoken.KenpoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KenpoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaigoShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKaigoShutokuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KaigoShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaigoSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKaigoSoshitsuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KaigoSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKounenShutokuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KounenShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounenSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKounenSoshitsuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KounenSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKikinShutokuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KikinShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKikinSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKikinSoshitsuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KikinSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouShutokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouShutokuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KoyouShutokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouSoshitsuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouSoshitsuYmdNull()
-            Me(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainHoken.KoyouSoshitsuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

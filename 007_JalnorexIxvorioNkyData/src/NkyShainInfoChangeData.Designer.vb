@@ -1194,2516 +1194,2516 @@ Partial Public Class NkyShainInfoChangeData
 
         Public Property NShainCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShortTimeWorkKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShortTimeWorkKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainName() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainNameColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBirthday() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.BirthdayColumn)
+                Return Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.BirthdayColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Birthday() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.BirthdayColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'Birthday' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.BirthdayColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSeibetsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SeibetsuColumn)
+                Return Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Seibetsu() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.SeibetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKounaiinKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KounaiinKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZipCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZipCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZipCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZipCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress1() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address1Column)
+                Return Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address1Column) = value
+                Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address1Column) = value
+                Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress2() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address2Column)
+                Return Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address2Column) = value
+                Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address2Column) = value
+                Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NJigyoshoCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JigyoshoCode() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBukaCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.BukaCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.BukaCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BukaCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.BukaCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.BukaCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainMyNumberID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainMyNumberID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNenchoRendoTaishoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NenchoRendoTaishoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainStatus() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainStatusColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainStatusColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainStatus() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainStatusColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainStatusColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNyushaYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NyushaYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NyushaYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NyushaYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.NyushaYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'NyushaYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.NyushaYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTaishokuYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TaishokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'TaishokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYakushokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YakushokuIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YakushokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShiharaiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShiharaiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZennenKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZennenKanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuFuyoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuFuyoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKoushinTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKoushinTsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuMinusKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuMinusKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenkaiYuukyuFuyoNissu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenkaiYuukyuFuyoNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKasanNissu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKasanNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuFuyoGendoNissu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuFuyoGendoNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuFuyoGendoNissuKei() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuFuyoGendoNissuKei() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJikanYuukyuFuyoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JikanYuukyuFuyoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJikanYuukyuFuyoNissu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn)
+                Return Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JikanYuukyuFuyoNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainMyNumberKomonsakiID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainMyNumberKomonsakiID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress1Furigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn)
+                Return Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1Furigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress2Furigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn)
+                Return Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2Furigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTel() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TelColumn)
+                Return Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TelColumn) = value
+                Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tel() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.TelColumn) = value
+                Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyushokuStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyushokuStartYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'KyushokuStartYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKyushokuEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KyushokuEndYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'KyushokuEndYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBiko() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.BikoColumn)
+                Return Me(Me.tableM_NkyShainInfo.BikoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.BikoColumn) = value
+                Me(Me.tableM_NkyShainInfo.BikoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Biko() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.BikoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.BikoColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.BikoColumn) = value
+                Me(Me.tableM_NkyShainInfo.BikoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHonShogaiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HonShogaiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHonKafuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HonKafuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHonGakuseiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HonGakuseiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZeigakuhyoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZeigakuhyoKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinhiKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinhiKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinhi() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinhiColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinhiColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsukinhi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.TsukinhiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.TsukinhiColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinhiKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinhiKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinhiKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinhiKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinhiJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinhiJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKotsuTsukinhi() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn)
+                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KotsuTsukinhi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKotsuTsukinhiKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KotsuTsukinhiKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKotsuTsukinhiKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KotsuTsukinhiKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKotsuTsukinhiJyogen() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn)
+                Return Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KotsuTsukinhiJyogen() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn) = value
+                Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHendoTsukinhiInputKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HendoTsukinhiInputKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinKyori() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinKyori() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsukinKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsukinKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKoushinKaishiNen() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKoushinKaishiNen() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuFurikaeKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuFurikaeKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKurikoshiNissu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKurikoshiNissu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKijunDate1() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKijunDate1() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'YuukyuKijunDate1' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKijunDate1Kbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKijunDate1Kbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYuukyuKijunDate2() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column)
+                Return Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property YuukyuKijunDate2() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'YuukyuKijunDate2' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column) = value
+                Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NCloudKyuyoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property CloudKyuyoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsudoiRiyoshaID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TsudoiRiyoshaID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNenchoCalcKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NenchoCalcKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNenchoCalcResultKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NenchoCalcResultKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenshokuKaishaName() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenshokuKaishaName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenshokuTaishokuYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenshokuTaishokuYmd() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'ZenshokuTaishokuYmd' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenshokuSoshikyugaku() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenshokuSoshikyugaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenshokuShakaiHokenryo() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenshokuShakaiHokenryo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZenshokuSanshutsuZeigaku() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZenshokuSanshutsuZeigaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoShinkokuKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoShinkokuKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoShokiboShinkokuKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoShokiboShinkokuKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoShokiboKyuyoKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoShokiboKyuyoKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKisetsuHiyatoiKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KisetsuHiyatoiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNenchoHaiKojoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NenchoHaiKojoKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNenchoHaiKojoKbnResult() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn)
+                Return Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NenchoHaiKojoKbnResult() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn) = value
+                Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldBit() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldBit() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldInt() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldInt() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldDecimal() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldDecimal() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldChar() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldChar() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldVachar() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldVachar() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainInfoYobiFieldDatetime() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainInfoYobiFieldDatetime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'ShainInfoYobiFieldDatetime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoTaishoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoTaishoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoGaku() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoGaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoGakuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoGakuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoZan() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBirthdayInputKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn)
+                Return Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BirthdayInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChushajoDai() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn)
+                Return Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChushajoDai() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainInfo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShainCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName)
         End Function
 
         Public Sub SetShainCodeNull()
-            Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainInfo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuKbnIDNull()
-            Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShikyuKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainInfo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainInfo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShortTimeWorkKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShortTimeWorkKbnNull()
-            Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShortTimeWorkKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainNameFuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetShainNameFuriganaNull()
-            Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName)
         End Function
 
         Public Sub SetShainNameNull()
-            Me(Me.tableM_NkyShainInfo.ShainNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBirthdayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName)
         End Function
 
         Public Sub SetBirthdayNull()
-            Me(Me.tableM_NkyShainInfo.BirthdayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSeibetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.SeibetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName)
         End Function
 
         Public Sub SetSeibetsuNull()
-            Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKounaiinKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KounaiinKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKounaiinKbnNull()
-            Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KounaiinKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZipCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZipCodeNull()
-            Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.Address1Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.Address1Column.ColumnName)
         End Function
 
         Public Sub SetAddress1Null()
-            Me(Me.tableM_NkyShainInfo.Address1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.Address2Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.Address2Column.ColumnName)
         End Function
 
         Public Sub SetAddress2Null()
-            Me(Me.tableM_NkyShainInfo.Address2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJigyoshoCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.JigyoshoCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName)
         End Function
 
         Public Sub SetJigyoshoCodeNull()
-            Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.JigyoshoCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBukaCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BukaCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBukaCodeNull()
-            Me(Me.tableM_NkyShainInfo.BukaCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainInfo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainInfo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainMyNumberIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName)
         End Function
 
         Public Sub SetShainMyNumberIDNull()
-            Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNenchoRendoTaishoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNenchoRendoTaishoKbnNull()
-            Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NenchoRendoTaishoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainStatusNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainStatusColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName)
         End Function
 
         Public Sub SetShainStatusNull()
-            Me(Me.tableM_NkyShainInfo.ShainStatusColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainStatusColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNyushaYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NyushaYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName)
         End Function
 
         Public Sub SetNyushaYmdNull()
-            Me(Me.tableM_NkyShainInfo.NyushaYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaishokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TaishokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetTaishokuYmdNull()
-            Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYakushokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YakushokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetYakushokuIDNull()
-            Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShiharaiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShiharaiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShiharaiKbnNull()
-            Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShiharaiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZennenKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZennenKanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetZennenKanriIDNull()
-            Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoKbnNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuFuyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKoushinTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKoushinTsukiNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuMinusKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuMinusKbnNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuMinusKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenkaiYuukyuFuyoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetZenkaiYuukyuFuyoNissuNull()
-            Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenkaiYuukyuFuyoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKasanNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKasanNissuNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKasanNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoGendoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoGendoNissuNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoGendoNissuKeiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoGendoNissuKeiNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJikanYuukyuFuyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetJikanYuukyuFuyoKbnNull()
-            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJikanYuukyuFuyoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetJikanYuukyuFuyoNissuNull()
-            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainMyNumberKomonsakiIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName)
         End Function
 
         Public Sub SetShainMyNumberKomonsakiIDNull()
-            Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress1FuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.Address1FuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetAddress1FuriganaNull()
-            Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsAddress2FuriganaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.Address2FuriganaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName)
         End Function
 
         Public Sub SetAddress2FuriganaNull()
-            Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TelColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TelColumn.ColumnName)
         End Function
 
         Public Sub SetTelNull()
-            Me(Me.tableM_NkyShainInfo.TelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyushokuStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKyushokuStartYmdNull()
-            Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyushokuEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKyushokuEndYmdNull()
-            Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBikoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BikoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BikoColumn.ColumnName)
         End Function
 
         Public Sub SetBikoNull()
-            Me(Me.tableM_NkyShainInfo.BikoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BikoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHonShogaiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.HonShogaiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHonShogaiKbnNull()
-            Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.HonShogaiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHonKafuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.HonKafuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHonKafuKbnNull()
-            Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.HonKafuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHonGakuseiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHonGakuseiKbnNull()
-            Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.HonGakuseiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZeigakuhyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetZeigakuhyoKbnNull()
-            Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZeigakuhyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiKeisanKbnNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiKoumokuKbnNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiKoumokuIDNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiJyogenNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiKoumokuKbnNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiKoumokuIDNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiJyogenNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHendoTsukinhiInputKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHendoTsukinhiInputKbnNull()
-            Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.HendoTsukinhiInputKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinKyoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKyoriColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinKyoriNull()
-            Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinKyoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinKbnIDNull()
-            Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKoushinKaishiNenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKoushinKaishiNenNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKoushinKaishiNenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFurikaeKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFurikaeKbnNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuFurikaeKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKurikoshiNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKurikoshiNissuNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKurikoshiNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate1Null()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate1KbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate1KbnNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate2Null()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCloudKyuyoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetCloudKyuyoKbnNull()
-            Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.CloudKyuyoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsudoiRiyoshaIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName)
         End Function
 
         Public Sub SetTsudoiRiyoshaIDNull()
-            Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsudoiRiyoshaIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNenchoCalcKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNenchoCalcKbnNull()
-            Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NenchoCalcKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNenchoCalcResultKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNenchoCalcResultKbnNull()
-            Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NenchoCalcResultKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenshokuKaishaNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName)
         End Function
 
         Public Sub SetZenshokuKaishaNameNull()
-            Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenshokuKaishaNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenshokuTaishokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetZenshokuTaishokuYmdNull()
-            Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenshokuTaishokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenshokuSoshikyugakuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName)
         End Function
 
         Public Sub SetZenshokuSoshikyugakuNull()
-            Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenshokuSoshikyugakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenshokuShakaiHokenryoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName)
         End Function
 
         Public Sub SetZenshokuShakaiHokenryoNull()
-            Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenshokuShakaiHokenryoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZenshokuSanshutsuZeigakuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName)
         End Function
 
         Public Sub SetZenshokuSanshutsuZeigakuNull()
-            Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZenshokuSanshutsuZeigakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoShinkokuKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoShinkokuKojoNull()
-            Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShahoShinkokuKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoShokiboShinkokuKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoShokiboShinkokuKojoNull()
-            Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShahoShokiboShinkokuKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoShokiboKyuyoKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoShokiboKyuyoKojoNull()
-            Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShahoShokiboKyuyoKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKisetsuHiyatoiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKisetsuHiyatoiKbnNull()
-            Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KisetsuHiyatoiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNenchoHaiKojoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetNenchoHaiKojoKbnNull()
-            Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNenchoHaiKojoKbnResultNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName)
         End Function
 
         Public Sub SetNenchoHaiKojoKbnResultNull()
-            Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NenchoHaiKojoKbnResultColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldBitNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldBitNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldBitColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldIntNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldIntNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldIntColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldDecimalNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldDecimalNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDecimalColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldCharNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldCharNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldCharColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldVacharNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldVacharNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldVacharColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainInfoYobiFieldDatetimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName)
         End Function
 
         Public Sub SetShainInfoYobiFieldDatetimeNull()
-            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainInfoYobiFieldDatetimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSpecialKojoTaishoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetSpecialKojoTaishoKbnNull()
-            Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSpecialKojoGakuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName)
         End Function
 
         Public Sub SetSpecialKojoGakuNull()
-            Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSpecialKojoGakuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetSpecialKojoGakuKbnNull()
-            Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSpecialKojoZanNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoZanColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName)
         End Function
 
         Public Sub SetSpecialKojoZanNull()
-            Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBirthdayInputKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName)
         End Function
 
         Public Sub SetBirthdayInputKbnNull()
-            Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChushajoDaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ChushajoDaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName)
         End Function
 
         Public Sub SetChushajoDaiNull()
-            Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainInfo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -1181,571 +1181,571 @@ Partial Public Class NkyShainInfoData
 
         Public Property NTel() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.TelColumn)
+                Return Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.TelColumn) = value
+                Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainInfo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainNameFurigana() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainNameFurigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameFuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainName() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainNameColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainNameColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBirthday() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.BirthdayColumn)
+                Return Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.BirthdayColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Birthday() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainInfo.BirthdayColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainInfo' にある列 'Birthday' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainInfo.BirthdayColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSeibetsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SeibetsuColumn)
+                Return Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Seibetsu() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.SeibetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.SeibetsuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SeibetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZipCode() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ZipCodeColumn)
+                Return Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZipCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZipCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress1() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address1Column)
+                Return Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address1Column) = value
+                Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address1Column) = value
+                Me(Me.tableM_NkyShainInfo.Address1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NAddress2() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.Address2Column)
+                Return Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.Address2Column) = value
+                Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address2Column) = value
+                Me(Me.tableM_NkyShainInfo.Address2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainInfo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShainMyNumberID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainMyNumberID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYakushokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.YakushokuIDColumn)
+                Return Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YakushokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZennenKanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ZennenKanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShainMyNumberKomonsakiID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn) = value
+                Me(Me.tableM_NkyShainInfo.ShainMyNumberKomonsakiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Address1Furigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address1FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Address2Furigana() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn) = value
+                Me(Me.tableM_NkyShainInfo.Address2FuriganaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoTaishoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoTaishoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoGaku() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoGaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoGakuKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoGakuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSpecialKojoZan() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn)
+                Return Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SpecialKojoZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn) = value
+                Me(Me.tableM_NkyShainInfo.SpecialKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BirthdayInputKbn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn) = value
+                Me(Me.tableM_NkyShainInfo.BirthdayInputKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChushajoDai() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn)
+                Return Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChushajoDai() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn) = value
+                Me(Me.tableM_NkyShainInfo.ChushajoDaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKotsuTsukinhiKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiKoumokuKbnNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiKoumokuIDNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiJyogenNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinKbnIDNull()
-            Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKoushinTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKoushinTsukiNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKoushinTsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuFuyoGendoNissuKeiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuFuyoGendoNissuKeiNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuFuyoGendoNissuKeiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJikanYuukyuFuyoNissuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName)
         End Function
 
         Public Sub SetJikanYuukyuFuyoNissuNull()
-            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.JikanYuukyuFuyoNissuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate1Null()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate1KbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate1KbnNull()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate1KbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYuukyuKijunDate2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName)
         End Function
 
         Public Sub SetYuukyuKijunDate2Null()
-            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.YuukyuKijunDate2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TelColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TelColumn.ColumnName)
         End Function
 
         Public Sub SetTelNull()
-            Me(Me.tableM_NkyShainInfo.TelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBukaCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BukaCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBukaCodeNull()
-            Me(Me.tableM_NkyShainInfo.BukaCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BukaCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNyushaYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.NyushaYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName)
         End Function
 
         Public Sub SetNyushaYmdNull()
-            Me(Me.tableM_NkyShainInfo.NyushaYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.NyushaYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTaishokuYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TaishokuYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName)
         End Function
 
         Public Sub SetTaishokuYmdNull()
-            Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TaishokuYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyushokuStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKyushokuStartYmdNull()
-            Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KyushokuStartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKyushokuEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetKyushokuEndYmdNull()
-            Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KyushokuEndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiKoumokuKbnNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiKoumokuIDNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukinhiJyogenNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName)
         End Function
 
         Public Sub SetTsukinhiJyogenNull()
-            Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.TsukinhiJyogenColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKotsuTsukinhiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName)
         End Function
 
         Public Sub SetKotsuTsukinhiNull()
-            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.KotsuTsukinhiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBirthdayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName)
         End Function
 
         Public Sub SetBirthdayNull()
-            Me(Me.tableM_NkyShainInfo.BirthdayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.BirthdayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZipCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ZipCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName)
         End Function
 
         Public Sub SetZipCodeNull()
-            Me(Me.tableM_NkyShainInfo.ZipCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ZipCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShainMyNumberIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName)
         End Function
 
         Public Sub SetShainMyNumberIDNull()
-            Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfo.ShainMyNumberIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -193,106 +193,106 @@ Partial Public Class NkyShainInfoPKData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfoPK.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainInfoPK.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfoPK.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfoPK.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfoPK.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainInfoPK.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfoPK.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfoPK.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfoPK.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainInfoPK.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainInfoPK.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainInfoPK.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

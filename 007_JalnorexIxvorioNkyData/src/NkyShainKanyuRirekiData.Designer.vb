@@ -312,374 +312,374 @@ Partial Public Class NkyShainKanyuRirekiData
 
         Public Property NHihokenshaKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HihokenshaKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenShubetsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HokenShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikakuShutokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikakuShutokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRirekiUpdateKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RirekiUpdateKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NMeisaiComment() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property MeisaiComment() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NListComment() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ListComment() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKanyuRireki' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKanyuRireki' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsHihokenshaKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHihokenshaKbnNull()
-            Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.HihokenshaKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenShubetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName)
         End Function
 
         Public Sub SetHokenShubetsuNull()
-            Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.HokenShubetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikakuShutokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetShikakuShutokuKbnNull()
-            Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.ShikakuShutokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRirekiUpdateKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName)
         End Function
 
         Public Sub SetRirekiUpdateKbnNull()
-            Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.RirekiUpdateKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsMeisaiCommentNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName)
         End Function
 
         Public Sub SetMeisaiCommentNull()
-            Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.MeisaiCommentColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsListCommentNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.ListCommentColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName)
         End Function
 
         Public Sub SetListCommentNull()
-            Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.ListCommentColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKanyuRireki.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -312,374 +312,374 @@ Partial Public Class NkyShainKyuyoKojoData
 
         Public Property NKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName)
         End Function
 
         Public Sub SetKojoNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -312,374 +312,374 @@ Partial Public Class NkyShainKyuyoShikyuData
 
         Public Property NShikyu() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Shikyu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShikyuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.ShikyuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -312,374 +312,374 @@ Partial Public Class NkyShainKyuyoTankaData
 
         Public Property NTanka() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tanka() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoTanka' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainKyuyoTanka' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsTankaNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.TankaColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName)
         End Function
 
         Public Sub SetTankaNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.TankaColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainKyuyoTanka.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

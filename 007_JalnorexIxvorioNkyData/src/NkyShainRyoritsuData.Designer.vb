@@ -356,478 +356,478 @@ Partial Public Class NkyShainRyoritsuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenShubetsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HokenShubetsu() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZentaiRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZentaiRyoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRyoritsu() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Ryoritsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NSanteiHokenryo() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property SanteiHokenryo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenryo() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Hokenryo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHokenryoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HokenryoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKaishaHokenryo() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaishaHokenryo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKaishaHokenryoKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KaishaHokenryoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NComment() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.CommentColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.CommentColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Comment() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.CommentColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.CommentColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainRyoritsu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainRyoritsu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChohyo() As Object
             Get
-                Return Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn)
+                Return Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Chohyo() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = value
+                Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenShubetsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName)
         End Function
 
         Public Sub SetHokenShubetsuNull()
-            Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.HokenShubetsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZentaiRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetZentaiRyoritsuNull()
-            Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.ZentaiRyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRyoritsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.RyoritsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName)
         End Function
 
         Public Sub SetRyoritsuNull()
-            Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.RyoritsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsSanteiHokenryoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName)
         End Function
 
         Public Sub SetSanteiHokenryoNull()
-            Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.SanteiHokenryoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenryoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenryoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName)
         End Function
 
         Public Sub SetHokenryoNull()
-            Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.HokenryoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHokenryoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHokenryoKbnNull()
-            Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.HokenryoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaishaHokenryoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName)
         End Function
 
         Public Sub SetKaishaHokenryoNull()
-            Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaishaHokenryoKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKaishaHokenryoKbnNull()
-            Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.KaishaHokenryoKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCommentNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.CommentColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName)
         End Function
 
         Public Sub SetCommentNull()
-            Me(Me.tableM_NkyShainRyoritsu.CommentColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.CommentColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChohyoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.ChohyoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName)
         End Function
 
         Public Sub SetChohyoNull()
-            Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainRyoritsu.ChohyoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -312,374 +312,374 @@ Partial Public Class NkyShainShoyoKojoData
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KojoColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KojoColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoKojo.KojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainShoyoKojo.KojoColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KaiColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KaiColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoKojo.KaiColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName)
         End Function
 
         Public Sub SetKojoNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -312,374 +312,374 @@ Partial Public Class NkyShainShoyoShikyuData
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyu() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Shikyu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn)
+                Return Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShainShoyoShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = value
+                Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.ShikyuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -1042,97 +1042,97 @@ Public Class NkyShainShoyoShikyubiData
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.EndYmdColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsShikyubiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.ShikyubiColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.ShikyubiColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetShikyubiNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.ShikyubiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.ShikyubiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsShikyubiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.ShikyubiKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.ShikyubiKbnColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetShikyubiKbnNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.ShikyubiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.ShikyubiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsInputFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.InputFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.InputFlgColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetInputFlgNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.InputFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.InputFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.RowVersionColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.LastUpdateUserIDColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.LastUpdateTimeColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function IsGenzeigakuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.GenzeigakuColumn)
+            Return Me.IsNull(Me.tableM_NkyShainShoyoShikyubi.GenzeigakuColumn.ColumnName)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub SetGenzeigakuNull()
-            Me(Me.tableM_NkyShainShoyoShikyubi.GenzeigakuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShainShoyoShikyubi.GenzeigakuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
     End Class
     

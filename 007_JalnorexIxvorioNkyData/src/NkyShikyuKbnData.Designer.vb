@@ -257,244 +257,244 @@ Partial Public Class NkyShikyuKbnData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.StartYmdColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.StartYmdColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShikyuKbn.StartYmdColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.EndYmdColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.EndYmdColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShikyuKbn.EndYmdColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuKbnName() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuKbnName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.RowVersionColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.RowVersionColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShikyuKbn.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShikyuKbn' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShikyuKbn.RowVersionColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShikyuKbn' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuKbnIDNull()
-            Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.ShikyuKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShikyuKbn.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShikyuKbn.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuKbnNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuKbnNameNull()
-            Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.ShikyuKbnNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShikyuKbn.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShikyuKbn.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

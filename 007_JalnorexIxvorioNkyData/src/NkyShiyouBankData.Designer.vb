@@ -259,270 +259,270 @@ Partial Public Class NkyShiyouBankData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShiyouBank.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShiyouBank.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShiyouBankID() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn)
+                Return Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShiyouBankID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.StartYmdColumn)
+                Return Me(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.StartYmdColumn) = value
+                Me(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.StartYmdColumn) = value
+                Me(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.EndYmdColumn)
+                Return Me(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.EndYmdColumn) = value
+                Me(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.EndYmdColumn) = value
+                Me(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankCode() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.BankCodeColumn)
+                Return Me(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.BankCodeColumn) = value
+                Me(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.BankCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.BankCodeColumn) = value
+                Me(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NBankName() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.BankNameColumn)
+                Return Me(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.BankNameColumn) = value
+                Me(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property BankName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.BankNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.BankNameColumn) = value
+                Me(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.RowVersionColumn)
+                Return Me(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.RowVersionColumn) = value
+                Me(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShiyouBank.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShiyouBank' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShiyouBank.RowVersionColumn) = value
+                Me(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShiyouBank' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShiyouBank.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShiyouBank.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShiyouBankIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName)
         End Function
 
         Public Sub SetShiyouBankIDNull()
-            Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.ShiyouBankIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShiyouBank.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShiyouBank.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.BankCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName)
         End Function
 
         Public Sub SetBankCodeNull()
-            Me(Me.tableM_NkyShiyouBank.BankCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.BankCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsBankNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.BankNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName)
         End Function
 
         Public Sub SetBankNameNull()
-            Me(Me.tableM_NkyShiyouBank.BankNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.BankNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShiyouBank.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShiyouBank.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

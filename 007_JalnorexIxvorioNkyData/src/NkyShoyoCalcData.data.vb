@@ -305,58 +305,58 @@ Partial Public Class NkyShoyoCalcData
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalc.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoCalc.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalc' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoCalc.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeRuikei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeRuikeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeRuikeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeRuikeiColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeRuikeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeKojoZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeKojoZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeKojoZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeKojoZanColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeShotokuzei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeShotokuzeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeShotokuzeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeShotokuzeiColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeimaeShotokuzeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeiGaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiGakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiGakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiGakuColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeiZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiZanColumn) = value
+                Me(Me.tableT_NkyShoyoCalc.GetsujiGenzeiZanColumn.ColumnName) = value
             End Set
         End Property
 

@@ -369,530 +369,530 @@ Partial Public Class NkyShoyoCalcKojoData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojoHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KojoHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKojoHasuShoriNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.KojoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

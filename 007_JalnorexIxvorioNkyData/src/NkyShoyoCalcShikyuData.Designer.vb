@@ -413,634 +413,634 @@ Partial Public Class NkyShoyoCalcShikyuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHikazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HikazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChinginShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChinginShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuHasuShoriNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.ShikyuHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHikazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetHikazeiTaishoNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.HikazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChinginShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetChinginShukeiKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.ChinginShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuShukeiKbnNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.HoushuShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

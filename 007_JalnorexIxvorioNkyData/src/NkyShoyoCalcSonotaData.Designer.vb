@@ -336,452 +336,452 @@ Partial Public Class NkyShoyoCalcSonotaData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcSonota' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoCalcSonota' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoCalcSonota.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

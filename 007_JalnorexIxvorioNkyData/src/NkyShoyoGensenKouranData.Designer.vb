@@ -325,426 +325,426 @@ Partial Public Class NkyShoyoGensenKouranData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGensenZeiRitsu() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GensenZeiRitsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo0() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo0() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo1() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo1() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo2() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo2() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo3() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo3() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo4() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo4() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo5() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo5() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo6() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo6() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojoFuyo7() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojoFuyo7() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoGensenKouran' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoGensenKouran' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGensenZeiRitsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName)
         End Function
 
         Public Sub SetGensenZeiRitsuNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.GensenZeiRitsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo0Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo0Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo0Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo1Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo1Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo1Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo2Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo2Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo2Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo3Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo3Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo3Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo4Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo4Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo4Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo5Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo5Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo5Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo6Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo6Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo6Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoFuyo7Null() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName)
         End Function
 
         Public Sub SetShahoKojoFuyo7Null()
-            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.ShahoKojoFuyo7Column.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenKouran.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -248,244 +248,244 @@ Partial Public Class NkyShoyoGensenOtsuranData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGyoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GyoID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShahoKojo() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShahoKojo() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGensenZeiRitsu() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GensenZeiRitsu() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoGensenOtsuran' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoGensenOtsuran' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGyoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName)
         End Function
 
         Public Sub SetGyoIDNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.GyoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShahoKojoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName)
         End Function
 
         Public Sub SetShahoKojoNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.ShahoKojoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsGensenZeiRitsuNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName)
         End Function
 
         Public Sub SetGensenZeiRitsuNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.GensenZeiRitsuColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoGensenOtsuran.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -336,452 +336,452 @@ Partial Public Class NkyShoyoKojoData
 
         Public Property NKoumokuName() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojoHasuShori() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KojoHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanShikiUseFlg() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanShikiUseFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKeisanLevel() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KeisanLevel() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHyojiJunjo() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HyojiJunjo() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoKojo.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuNameNull()
-            Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKojoHasuShoriNull()
-            Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KojoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoKojo.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoKojo.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuUseFlgNull()
-            Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KoumokuUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanShikiUseFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanShikiUseFlgNull()
-            Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KeisanShikiUseFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKeisanLevelNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KeisanLevelColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName)
         End Function
 
         Public Sub SetKeisanLevelNull()
-            Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.KeisanLevelColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHyojiJunjoNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName)
         End Function
 
         Public Sub SetHyojiJunjoNull()
-            Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.HyojiJunjoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

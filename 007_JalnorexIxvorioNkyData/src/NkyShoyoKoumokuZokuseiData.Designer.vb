@@ -270,296 +270,296 @@ Partial Public Class NkyShoyoKoumokuZokuseiData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiName() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NComment() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Comment() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoKoumokuZokusei' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoKoumokuZokusei' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiNameNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.KoumokuZokuseiNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsCommentNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName)
         End Function
 
         Public Sub SetCommentNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.CommentColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoKoumokuZokusei.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -292,348 +292,348 @@ Partial Public Class NkyShoyoLayoutData
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuHyojiNameKbn() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuHyojiNameKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoLayout' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoLayout.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoLayout.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoLayout.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoLayout.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoLayout' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoLayout.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuHyojiNameKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuHyojiNameKbnNull()
-            Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoumokuHyojiNameKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoLayout.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoLayout.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoLayout.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoLayout.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoLayout.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

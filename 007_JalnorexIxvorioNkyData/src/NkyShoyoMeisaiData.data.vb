@@ -301,120 +301,120 @@ Partial Public Class NkyShoyoMeisaiData
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisai.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoMeisai.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisai' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoMeisai.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGetsujiGenzeimaeRuikei() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeRuikei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeRuikeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGetsujiGenzeimaeKojoZan() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn)
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeKojoZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeKojoZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGetsujiGenzeimaeShotokuzei() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeimaeShotokuzei() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeimaeShotokuzeiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGetsujiGenzeiGaku() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn)
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeiGaku() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiGakuColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NGetsujiGenzeiZan() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn)
+                Return Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property GetsujiGenzeiZan() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn) = value
+                Me(Me.tableT_NkyShoyoMeisai.GetsujiGenzeiZanColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShikyubiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.ShikyubiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.ShikyubiColumn.ColumnName)
         End Function
 
         Public Sub SetShikyubiNull()
-            Me(Me.tableT_NkyShoyoMeisai.ShikyubiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisai.ShikyubiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisai.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -371,530 +371,530 @@ Partial Public Class NkyShoyoMeisaiKojoData
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKojoHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KojoHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiKojo' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiKojo' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKojoHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetKojoHasuShoriNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.KojoHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiKojo.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -415,634 +415,634 @@ Partial Public Class NkyShoyoMeisaiShikyuData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKeisanShiki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKeisanShiki() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuHasuShori() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuHasuShori() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHikazeiTaisho() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HikazeiTaisho() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NChinginShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ChinginShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NHoushuShukeiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property HoushuShukeiKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiShikyu' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiShikyu' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKeisanShikiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKeisanShikiNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KoumokuKeisanShikiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuHasuShoriNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuHasuShoriNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.ShikyuHasuShoriColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetKazeiTaishoNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.KazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHikazeiTaishoNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName)
         End Function
 
         Public Sub SetHikazeiTaishoNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.HikazeiTaishoColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsChinginShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetChinginShukeiKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.ChinginShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsHoushuShukeiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetHoushuShukeiKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.HoushuShukeiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiShikyu.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -338,452 +338,452 @@ Partial Public Class NkyShoyoMeisaiSonotaData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoyouKbnID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoyouKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuLayoutID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuLayoutID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuDisplayName() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuDisplayName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichi() As Decimal
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As Decimal)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuSetteichiKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuSetteichiKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKoumokuZokuseiCode() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KoumokuZokuseiCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTitlePrintKbn() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property TitlePrintKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiSonota' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn)
+                Return Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'T_NkyShoyoMeisaiSonota' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = value
+                Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoyouKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoyouKbnIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoyouKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuLayoutIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuLayoutIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuLayoutIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuDisplayNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuDisplayNameNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuDisplayNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuSetteichiKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuSetteichiKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuSetteichiKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKoumokuZokuseiCodeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName)
         End Function
 
         Public Sub SetKoumokuZokuseiCodeNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.KoumokuZokuseiCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTitlePrintKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName)
         End Function
 
         Public Sub SetTitlePrintKbnNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.TitlePrintKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyShoyoMeisaiSonota.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

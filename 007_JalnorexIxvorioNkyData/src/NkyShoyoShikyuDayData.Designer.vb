@@ -259,270 +259,270 @@ Partial Public Class NkyShoyoShikyuDayData
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoKai() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoKai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuDay() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuDay() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoName() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoShikyuDay' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoShikyuDay' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoKaiNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.ShoyoKaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuDayNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuDayNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.ShikyuDayColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoNameNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.ShoyoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyuDay.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

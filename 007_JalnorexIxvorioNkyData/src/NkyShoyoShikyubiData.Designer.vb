@@ -292,352 +292,352 @@ Partial Public Class NkyShoyoShikyubiData
 
         Public Property NShikyubi() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Shikyubi() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoShikyubi' にある列 'Shikyubi' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.KaiColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.KaiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyubi.KaiColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShikyuKbnID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShikyuKbnID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NShoyoName() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ShoyoName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NInputFlg() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property InputFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoShikyubi' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn)
+                Return Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyShoyoShikyubi' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn) = value
+                Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsShikyubiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName)
         End Function
 
         Public Sub SetShikyubiNull()
-            Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.ShikyubiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.TsukiColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.KaiColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableM_NkyShoyoShikyubi.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShikyuKbnIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName)
         End Function
 
         Public Sub SetShikyuKbnIDNull()
-            Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.ShikyuKbnIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsShoyoNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName)
         End Function
 
         Public Sub SetShoyoNameNull()
-            Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.ShoyoNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsInputFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.InputFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName)
         End Function
 
         Public Sub SetInputFlgNull()
-            Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.InputFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyShoyoShikyubi.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -237,210 +237,210 @@ Partial Public Class NkyTextConvertShoriChoiceItemData
 
         Public Property NDataKoumokuColumn() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuColumn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuTable() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuTable() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuUpdateFlg() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuUpdateFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataListMeisaiID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataListMeisaiID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataSubKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataSubKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuName() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsDataKoumokuColumnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuColumnNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuColumnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuKbnNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuTableNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuTableNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuTableColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuUpdateFlgNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuUpdateFlgNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuUpdateFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataListMeisaiIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataListMeisaiIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataListMeisaiIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataSubKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataSubKoumokuIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataSubKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuNameNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceItem.DataKoumokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

@@ -270,279 +270,279 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
 
         Public Property NDataKoumokuColumn() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuColumn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuKbn() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuSetteichi() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuTable() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataKoumokuTable() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataSubKoumokuID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataSubKoumokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataUpdateID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property DataUpdateID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKai() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Kai() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NKanriID() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property KanriID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNDataKoumokuSetteichi() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NDataKoumokuSetteichi() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NTsuki() As Object
             Get
-                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn)
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property Tsuki() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = value
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsDataKoumokuColumnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuColumnNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuColumnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuKbnNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuSetteichiNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataKoumokuTableNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName)
         End Function
 
         Public Sub SetDataKoumokuTableNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuTableColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataSubKoumokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataSubKoumokuIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataSubKoumokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsDataUpdateIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName)
         End Function
 
         Public Sub SetDataUpdateIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataUpdateIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKaiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName)
         End Function
 
         Public Sub SetKaiNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KaiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsKanriIDNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName)
         End Function
 
         Public Sub SetKanriIDNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.KanriIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNDataKoumokuSetteichiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName)
         End Function
 
         Public Sub SetNDataKoumokuSetteichiNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsTsukiNull() As Boolean
-            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn)
+            Return Me.IsNull(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName)
         End Function
 
         Public Sub SetTsukiNull()
-            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn) = Global.System.Convert.DBNull
+            Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.TsukiColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class

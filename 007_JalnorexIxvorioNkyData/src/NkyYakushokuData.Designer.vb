@@ -292,348 +292,348 @@ Partial Public Class NkyYakushokuData
 
         Public Property NYakushokuName() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.YakushokuNameColumn)
+                Return Me(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.YakushokuNameColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuName() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuNameColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.YakushokuNameColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NJimushoID() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.JimushoIDColumn)
+                Return Me(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property JimushoID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.JimushoIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.JimushoIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NNaibuID() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.NaibuIDColumn)
+                Return Me(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NaibuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyYakushoku.NaibuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyYakushoku.NaibuIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYakushokuID() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.YakushokuIDColumn)
+                Return Me(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuID() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyYakushoku.YakushokuIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName))
             End Get
             Set(ByVal value As Integer)
-                Me(Me.tableM_NkyYakushoku.YakushokuIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NStartYmd() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.StartYmdColumn)
+                Return Me(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property StartYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.StartYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.StartYmdColumn) = value
+                Me(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NEndYmd() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.EndYmdColumn)
+                Return Me(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property EndYmd() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.EndYmdColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.EndYmdColumn) = value
+                Me(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYakushokuKbn() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn)
+                Return Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuKbn() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NYakushokuCode() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn)
+                Return Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property YakushokuCode() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn) = value
+                Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NZangyouKeisanFlg() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn)
+                Return Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn) = value
+                Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property ZangyouKeisanFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn) = value
+                Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NFushurouKeisanFlg() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn)
+                Return Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn) = value
+                Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property FushurouKeisanFlg() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName))
             End Get
             Set(ByVal value As Boolean)
-                Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn) = value
+                Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NRowVersion() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.RowVersionColumn)
+                Return Me(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property RowVersion() As Byte()
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyYakushoku.RowVersionColumn), Byte())
+                    Return CType(Me(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName), Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyYakushoku' にある列 'RowVersion' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Byte())
-                Me(Me.tableM_NkyYakushoku.RowVersionColumn) = value
+                Me(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateUserID() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn)
+                Return Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateUserID() As String
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName))
             End Get
             Set(ByVal value As String)
-                Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn) = value
+                Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property NLastUpdateTime() As Object
             Get
-                Return Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn)
+                Return Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName)
             End Get
             Set(ByVal value As Object)
-                Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Property LastUpdateTime() As Date
             Get
                 Try
-                    Return CType(Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn), Date)
+                    Return CType(Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName), Date)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("テーブル 'M_NkyYakushoku' にある列 'LastUpdateTime' の値は DBNull です。", e)
                 End Try
             End Get
             Set(ByVal value As Date)
-                Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn) = value
+                Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName) = value
             End Set
         End Property
 
         Public Function IsYakushokuNameNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuNameColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName)
         End Function
 
         Public Sub SetYakushokuNameNull()
-            Me(Me.tableM_NkyYakushoku.YakushokuNameColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.YakushokuNameColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsJimushoIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.JimushoIDColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName)
         End Function
 
         Public Sub SetJimushoIDNull()
-            Me(Me.tableM_NkyYakushoku.JimushoIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.JimushoIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsNaibuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.NaibuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName)
         End Function
 
         Public Sub SetNaibuIDNull()
-            Me(Me.tableM_NkyYakushoku.NaibuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.NaibuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYakushokuIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuIDColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName)
         End Function
 
         Public Sub SetYakushokuIDNull()
-            Me(Me.tableM_NkyYakushoku.YakushokuIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.YakushokuIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsStartYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.StartYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName)
         End Function
 
         Public Sub SetStartYmdNull()
-            Me(Me.tableM_NkyYakushoku.StartYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.StartYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsEndYmdNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.EndYmdColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName)
         End Function
 
         Public Sub SetEndYmdNull()
-            Me(Me.tableM_NkyYakushoku.EndYmdColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.EndYmdColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYakushokuKbnNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuKbnColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName)
         End Function
 
         Public Sub SetYakushokuKbnNull()
-            Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.YakushokuKbnColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsYakushokuCodeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuCodeColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName)
         End Function
 
         Public Sub SetYakushokuCodeNull()
-            Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.YakushokuCodeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsZangyouKeisanFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName)
         End Function
 
         Public Sub SetZangyouKeisanFlgNull()
-            Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.ZangyouKeisanFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsFushurouKeisanFlgNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName)
         End Function
 
         Public Sub SetFushurouKeisanFlgNull()
-            Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.FushurouKeisanFlgColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsRowVersionNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.RowVersionColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName)
         End Function
 
         Public Sub SetRowVersionNull()
-            Me(Me.tableM_NkyYakushoku.RowVersionColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.RowVersionColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateUserIDNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateUserIDNull()
-            Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.LastUpdateUserIDColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
         Public Function IsLastUpdateTimeNull() As Boolean
-            Return Me.IsNull(Me.tableM_NkyYakushoku.LastUpdateTimeColumn)
+            Return Me.IsNull(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName)
         End Function
 
         Public Sub SetLastUpdateTimeNull()
-            Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn) = Global.System.Convert.DBNull
+            Me(Me.tableM_NkyYakushoku.LastUpdateTimeColumn.ColumnName) = Global.System.Convert.DBNull
         End Sub
 
     End Class
