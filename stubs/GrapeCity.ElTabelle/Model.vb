@@ -133,7 +133,7 @@ Namespace GrapeCity.Win.ElTabelle
         ''' <summary>True when the cell, its column and its row all let it be edited.</summary>
         Public ReadOnly Property IsEditable As Boolean
             Get
-                Return IsActivatable AndAlso Not m_lock AndAlso Not Editor.ReadOnly AndAlso Not TypeOf Editor Is LabelEditor
+                Return IsActivatable AndAlso Not m_lock AndAlso Not m_sheet.Columns(Column).Lock AndAlso Not Editor.ReadOnly AndAlso Not TypeOf Editor Is LabelEditor
             End Get
         End Property
 

@@ -645,13 +645,20 @@ Namespace GrapeCity.Win.ElTabelle
             Return True
         End Function
 
+        ''' <summary>Moves by arrow; at the sheet's edge ExitOnArrows moves the focus out of the sheet.</summary>
         Private Sub MoveBy(ByVal dc As Integer, ByVal dr As Integer)
             Dim c As Integer = m_active.Column
             Dim r As Integer = m_active.Row
             Do
                 c += dc
                 r += dr
-                If c < 0 OrElse r < 0 OrElse c >= m_maxColumns OrElse r >= m_maxRows Then Return
+                If c < 0 OrElse r < 0 OrElse c >= m_maxColumns OrElse r >= m_maxRows Then
+                    If ExitOnArrows Then
+                        Dim root As Control = If(FindForm(), Parent)
+                        root?.SelectNextControl(Me, dc > 0 OrElse dr > 0, True, True, True)
+                    End If
+                    Return
+                End If
             Loop Until Cell(c, r).IsActivatable
             MoveTo(New Position(c, r), False)
         End Sub
