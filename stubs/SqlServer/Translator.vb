@@ -374,7 +374,12 @@ Public Class Translator
         Dim a = fc.Parameters
         Select Case fc.FunctionName.Value.ToUpperInvariant()
             Case "GETDATE", "SYSDATETIME", "GETUTCDATE", "SYSUTCDATETIME" : Return "statement_timestamp()::timestamp(3)"
-            Case "ISNULL" : Return "ss_isnull(" & Arg(a, 0) & ", " & Arg(a, 1) & ")"
+            Case "ISNULL"
+                ' a value inlined as a literal: NULL gives the replacement, any other constant itself
+                Dim first = Arg(a, 0)
+                If first.Equals("NULL", StringComparison.OrdinalIgnoreCase) Then Return "(" & Arg(a, 1) & ")"
+                If Text.RegularExpressions.Regex.IsMatch(first, "^('([^']|'')*'|-?[0-9.]+)$") Then Return first
+                Return "ss_isnull(" & first & ", " & Arg(a, 1) & ")"
             Case "LEN" : Return "ss_len(" & Arg(a, 0) & ")"
             Case "DATALENGTH" : Return "ss_datalength(ss_str(" & Arg(a, 0) & "))"
             Case "DATEADD" : Return "ss_dateadd('" & TokenText(a(0)) & "', " & Arg(a, 1) & ", ss_dt(" & Arg(a, 2) & "))"
