@@ -47,7 +47,7 @@ Public Class ReportController
 
     ''' <summary>Runs the reports and puts them out as outputSyurui says.</summary>
     Public Sub ReportStart(ByVal userContext As UserContextData, ByVal outputSyurui As OutputSyurui, ByVal printSyurui As PrintSyurui,
-                           ByVal isColor As Boolean, ByVal outputInfos As OutputInfoCollection, ByVal isEtax As Boolean, ByVal isDuplex As Boolean)
+                           ByVal isColor As Boolean, ByVal outputInfos As OutputInfoCollection, Optional ByVal isEtax As Boolean = False, Optional ByVal isDuplex As Boolean = False)
         Run(userContext, OutputKindOf(outputSyurui), printSyurui, isColor, isEtax, outputInfos)
     End Sub
 

@@ -70,6 +70,13 @@ Partial Public Class frmFwkPrintShijiBase
 
 #Region "properties"
 
+    ''' <summary>The report groups the dialog lists when it opens (GetReportList).</summary>
+    Public Property GroupCode() As String()
+
+    ''' <summary>ReportStartCallingAuto writes the pages as the PDF the cloud upload sends
+    ''' (Temp\Work\&lt;client&gt;\Nky\UpLoadPdf.pdf under the user's application data) instead of the chosen output.</summary>
+    Public Property IsPdfCloudUpload() As Boolean
+
     ''' <summary>The order the pages are put out in.</summary>
     Public Property OutputOrderDirection() As Direction = Direction.Vertical
 
@@ -190,6 +197,11 @@ Partial Public Class frmFwkPrintShijiBase
 
 #Region "report list"
 
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        If Not DesignMode AndAlso GroupCode IsNot Nothing AndAlso GroupCode.Length > 0 Then GetReportList(GroupCode)
+        MyBase.OnLoad(e)
+    End Sub
+
     ''' <summary>
     ''' Lists the reports of the codes, one copy each: a code that names an edit class lists that
     ''' class, any other code the edit classes "&lt;code&gt;Edit" and "&lt;code&gt;EditControl" that exist.
@@ -297,7 +309,11 @@ Partial Public Class frmFwkPrintShijiBase
     Public Sub ReportStartCalling(ByVal outputInfos As OutputInfoCollection)
         Dim controller As New ReportController(Me)
         Dim kind As OutputSyurui = SelectedOutputSyurui()
-        If (kind = OutputSyurui.Pdf OrElse kind = OutputSyurui.Excel) AndAlso outputInfos.Count > 0 Then
+        If IsPdfCloudUpload Then
+            kind = OutputSyurui.Pdf
+            controller.OutputFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),
+                "JalnorexSoftware", "ePAP", "Temp", "Work", UserContext.Komonsaki.KomonsakiID, "Nky", "UpLoadPdf")
+        ElseIf (kind = OutputSyurui.Pdf OrElse kind = OutputSyurui.Excel) AndAlso outputInfos.Count > 0 Then
             Dim file As String = ShowSaveFileDialog(outputInfos.OutputInfos(0).Items(0).ReportName, kind)
             If file Is Nothing Then Return
             controller.OutputFileName = Path.Combine(Path.GetDirectoryName(file), Path.GetFileNameWithoutExtension(file))

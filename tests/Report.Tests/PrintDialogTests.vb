@@ -48,4 +48,23 @@ Public Class PrintDialogTests
             IO.File.Delete(files(0))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CloudUploadWritesThePdfTheUploadReads()
+        Dim ctx As UserContextData = Context()
+        ctx.Komonsaki.KomonsakiID = "C" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim upload As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),
+            "JalnorexSoftware", "ePAP", "Temp", "Work", ctx.Komonsaki.KomonsakiID, "Nky", "UpLoadPdf.pdf")
+        Using frm As New frmFwkPrintShijiBase()
+            frm.UserContext = ctx
+            frm.IsPdfCloudUpload = True
+            Dim data As New PrintShijiDataInfo()
+            data.Add("NkyBankEdit", Branches(), Nothing)
+
+            frm.ReportStartCallingAuto(data)
+
+            Assert.Equal("%PDF-", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(upload).Take(5).ToArray()))
+        End Using
+        Directory.Delete(Path.GetDirectoryName(Path.GetDirectoryName(upload)), True)
+    End Sub
 End Class
