@@ -6,9 +6,10 @@ Partial Public Class NkyCreateKomonsakiLogic
     Inherits BusinessLogicBase
 
     ''' <summary>
-    ''' データ項目の作成: a new client is created at system version 0 (CreateKomonsaki sets
-    ''' SubSystemVersion to 0), and the version conversions (NkyConvertBusinessLogic) add its data
-    ''' items when it is first opened, so the new client's data item set starts empty.
+    ''' データ項目の作成: the default data item list that a new client gets is not in the files
+    ''' (the version conversions add single items to an existing list, and a new client is
+    ''' stamped with the last version, so none of them runs for it): the new client's data item
+    ''' set starts empty.
     ''' </summary>
     Friend Function CreateDataKoumoku(ByVal usercontext As UserContextData, ByVal ds As NkyDataKoumokuData) As NkyDataKoumokuData
         Return ds
