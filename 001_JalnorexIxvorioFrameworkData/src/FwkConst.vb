@@ -93,9 +93,10 @@ Public Class FwkConst
 
     ''' <summary>端末区分(レジストリ SystemInfo\LocalType)</summary>
     Public Enum LocalType
-        Server = 0
-        Client = 1
-        Same_Facility_General = 2
+        Server = 1
+        StandAlone = 2
+        Client = 3
+        Same_Facility_General = 4
     End Enum
 
     ''' <summary>マイナンバーのロック状態</summary>
