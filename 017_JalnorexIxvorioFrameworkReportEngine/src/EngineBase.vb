@@ -9,6 +9,9 @@ Public MustInherit Class EngineBase
     ''' <summary>The folder of the layout files (CoReports forms, Excel templates).</summary>
     Public Property LayoutFolder() As String = String.Empty
 
+    ''' <summary>The copies a print puts out.</summary>
+    Public Property Copies() As Integer = 1
+
     ''' <summary>The print position correction (mm) PositionSetting hands over for the pages that follow.</summary>
     Public Property OffsetX() As Decimal
     Public Property OffsetY() As Decimal

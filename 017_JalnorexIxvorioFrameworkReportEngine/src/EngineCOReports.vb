@@ -99,7 +99,7 @@ Public Class EngineCOReports
                 xls.CloseBook(True)
             Case Else
                 file = fileBase & ".pdf"
-                m_Draw.SavePdf(file)
+                m_Draw.SavePdf(file, If(kind = OutputKind.Print, Copies, 1))
         End Select
         If s_Current Is Me Then s_Current = Nothing
         Return file

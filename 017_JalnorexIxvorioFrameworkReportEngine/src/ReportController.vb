@@ -7,6 +7,8 @@ Imports Jalnorex.Ixvorio.Framework.Library
 ''' there, gives it an engine (Excel books for the editors that write through ExcelCreator or when
 ''' Excel output is asked for, CoReports layouts otherwise), lets it fill the pages, and puts them
 ''' out as the output kind says: preview (a PDF opened for the user), print, PDF, Excel or CSV.
+''' There is no printer here: a print is the PDF of the pages, the copies asked for, written to
+''' the folder Print under OutputFolder.
 ''' </summary>
 <ClassVersion("1.0.0")>
 Public Class ReportController
@@ -86,6 +88,7 @@ Public Class ReportController
                 OrElse info.ReportSyurui = ReportSyurui.ExcelReport OrElse WritesThroughExcelCreator(editType)
             Dim engine As EngineBase = If(useExcel, CType(New EngineExcel(), EngineBase), New CoReports2Engine())
             engine.LayoutFolder = LayoutFolderOf(userContext)
+            engine.Copies = Math.Max(1, info.Busu)
 
             For Each item As OutputInfoItem In info.Items
                 Dim edit As EditBase = CType(Activator.CreateInstance(editType), EditBase)

@@ -126,14 +126,16 @@ Namespace CoReportsU
             File.WriteAllText(fileName, sb.ToString(), New UTF8Encoding(False))
         End Sub
 
-        ''' <summary>Writes every page to a PDF file (a page whose objects do not fit runs on to further sheets).</summary>
-        Public Sub SavePdf(ByVal fileName As String)
+        ''' <summary>Writes every page to a PDF file (a page whose objects do not fit runs on to further
+        ''' sheets), the whole set as many times as copies says.</summary>
+        Public Sub SavePdf(ByVal fileName As String, Optional ByVal copies As Integer = 1)
             CjkFontResolver.Register()
             Using doc As New PdfDocument()
                 doc.Info.Title = If(m_Pages.Count > 0, m_Pages(0).FormName, "report")
                 Dim font As New XFont(CjkFontResolver.FamilyName, 8)
                 Dim head As New XFont(CjkFontResolver.FamilyName, 10)
                 If m_Pages.Count = 0 Then doc.AddPage()
+                For k As Integer = 1 To Math.Max(1, copies)
                 For i As Integer = 0 To m_Pages.Count - 1
                     Dim p As CrPage = m_Pages(i)
                     Dim lines As List(Of String) = PageLines(p)
@@ -156,6 +158,7 @@ Namespace CoReportsU
                             Loop
                         End Using
                     Loop While n < lines.Count
+                Next
                 Next
                 doc.Save(fileName)
             End Using
