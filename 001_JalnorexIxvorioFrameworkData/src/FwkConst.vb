@@ -130,6 +130,7 @@ Public Class FwkConst
         Tourokusyuly = 3
         Export = 4
         OutputRemoteCloud = 5
+        OutPutFile = 6
     End Enum
 
     ''' <summary>シートのヘルプ種別</summary>
