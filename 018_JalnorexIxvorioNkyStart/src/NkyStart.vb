@@ -17,6 +17,9 @@ Public Module NkyStart
     ''' <summary>The subsystem of this program.</summary>
     Public Const SubSystemID As String = "Nky"
 
+    ''' <summary>The assembly of the subsystem's screens (part 010).</summary>
+    Private Const ScreenAssembly As String = "JalnorexIxvorioNkyUI"
+
     <STAThread()>
     Public Sub Main(ByVal args() As String)
         If args.Length > 0 AndAlso args(0) = "--setup" Then
@@ -61,6 +64,9 @@ Public Module NkyStart
             Throw New InvalidOperationException("The payroll data of client " & ctx.Komonsaki.KomonsakiID & " could not be created.")
         End If
 
+        ' The screens of the subsystem (the menu and what it opens by name) are in its screen
+        ' assembly, which the FormController finds once it is loaded.
+        Reflection.Assembly.Load(ScreenAssembly)
         Dim menu As MenuBase = DirectCast(FormController.Instance.CreateForm("frmNkyMenu"), MenuBase)
         menu.UserContext = ctx
         menu.MenuIn = True
