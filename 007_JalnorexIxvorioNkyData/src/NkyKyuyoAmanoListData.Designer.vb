@@ -61,6 +61,8 @@ Partial Public Class NkyKyuyoAmanoListData
 
         Private columnLastUpdateTime As Global.System.Data.DataColumn
 
+        Private columnAmanoListKoyoKbn As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoAmanoList"
@@ -123,6 +125,12 @@ Partial Public Class NkyKyuyoAmanoListData
             End Get
         End Property
 
+        Public ReadOnly Property AmanoListKoyoKbnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAmanoListKoyoKbn
+            End Get
+        End Property
+
         <Global.System.ComponentModel.Browsable(False)>
         Public ReadOnly Property Count() As Integer
             Get
@@ -175,6 +183,7 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.columnRowVersion = MyBase.Columns("RowVersion")
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
+            Me.columnAmanoListKoyoKbn = MyBase.Columns("AmanoListKoyoKbn")
         End Sub
 
         Private Sub InitClass()
@@ -196,6 +205,8 @@ Partial Public Class NkyKyuyoAmanoListData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            Me.columnAmanoListKoyoKbn = New Global.System.Data.DataColumn("AmanoListKoyoKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAmanoListKoyoKbn)
         End Sub
 
         Public Function NewM_NkyKyuyoAmanoListRow() As M_NkyKyuyoAmanoListRow
@@ -413,6 +424,15 @@ Partial Public Class NkyKyuyoAmanoListData
             End Get
             Set(ByVal value As Date)
                 Me(Me.tableM_NkyKyuyoAmanoList.LastUpdateTimeColumn.ColumnName) = value
+            End Set
+        End Property
+
+        Public Property AmanoListKoyoKbn() As String
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoListKoyoKbnColumn.ColumnName))
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableM_NkyKyuyoAmanoList.AmanoListKoyoKbnColumn.ColumnName) = value
             End Set
         End Property
 

@@ -339,6 +339,8 @@ Public Class NkyShainKyuyoShikyubiData
         ' /// </summary>
         Private columnGenzeigaku As Global.System.Data.DataColumn
 
+        Private columnZengetsuzangaku As Global.System.Data.DataColumn
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Public Sub New()
@@ -486,6 +488,12 @@ Public Class NkyShainKyuyoShikyubiData
             End Get
         End Property
 
+        Public ReadOnly Property ZengetsuzangakuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnZengetsuzangaku
+            End Get
+        End Property
+
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"), _
          Global.System.ComponentModel.Browsable(False)> _
@@ -588,6 +596,7 @@ Public Class NkyShainKyuyoShikyubiData
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnGenzeigaku = MyBase.Columns("Genzeigaku")
+            Me.columnZengetsuzangaku = MyBase.Columns("Zengetsuzangaku")
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
@@ -621,6 +630,8 @@ Public Class NkyShainKyuyoShikyubiData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnGenzeigaku = New Global.System.Data.DataColumn("Genzeigaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGenzeigaku)
+            Me.columnZengetsuzangaku = New Global.System.Data.DataColumn("Zengetsuzangaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnZengetsuzangaku)
 
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnJimushoID, Me.columnNaibuID, Me.columnKanriID, Me.columnTsuki, Me.columnKai, Me.columnStartYmd}, True))
 
@@ -1213,6 +1224,15 @@ Public Class NkyShainKyuyoShikyubiData
             End Get
             Set(ByVal value As Decimal)
                 Me(Me.tableM_NkyShainKyuyoShikyubi.GenzeigakuColumn.ColumnName) = value
+            End Set
+        End Property
+
+        Public Property Zengetsuzangaku() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainKyuyoShikyubi.ZengetsuzangakuColumn.ColumnName))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableM_NkyShainKyuyoShikyubi.ZengetsuzangakuColumn.ColumnName) = value
             End Set
         End Property
 

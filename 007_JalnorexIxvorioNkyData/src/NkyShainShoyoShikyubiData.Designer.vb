@@ -299,6 +299,8 @@ Public Class NkyShainShoyoShikyubiData
         Private columnLastUpdateTime As Global.System.Data.DataColumn
         
         Private columnGenzeigaku As Global.System.Data.DataColumn
+
+        Private columnZengetsuzangaku As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -446,6 +448,12 @@ Public Class NkyShainShoyoShikyubiData
                 Return Me.columnGenzeigaku
             End Get
         End Property
+
+        Public ReadOnly Property ZengetsuzangakuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnZengetsuzangaku
+            End Get
+        End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
@@ -543,6 +551,7 @@ Public Class NkyShainShoyoShikyubiData
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnGenzeigaku = MyBase.Columns("Genzeigaku")
+            Me.columnZengetsuzangaku = MyBase.Columns("Zengetsuzangaku")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -576,6 +585,8 @@ Public Class NkyShainShoyoShikyubiData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnGenzeigaku = New Global.System.Data.DataColumn("Genzeigaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGenzeigaku)
+            Me.columnZengetsuzangaku = New Global.System.Data.DataColumn("Zengetsuzangaku", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnZengetsuzangaku)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnJimushoID, Me.columnNaibuID, Me.columnKanriID, Me.columnTsuki, Me.columnKai, Me.columnStartYmd}, true))
             Me.columnJimushoID.AllowDBNull = false
             Me.columnNaibuID.AllowDBNull = false
@@ -1036,6 +1047,15 @@ Public Class NkyShainShoyoShikyubiData
             End Get
             Set
                 Me.NGenzeigaku = value
+            End Set
+        End Property
+
+        Public Property Zengetsuzangaku() As Decimal
+            Get
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NDec(Me(Me.tableM_NkyShainShoyoShikyubi.ZengetsuzangakuColumn.ColumnName))
+            End Get
+            Set(ByVal value As Decimal)
+                Me(Me.tableM_NkyShainShoyoShikyubi.ZengetsuzangakuColumn.ColumnName) = value
             End Set
         End Property
         

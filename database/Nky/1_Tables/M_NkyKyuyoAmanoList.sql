@@ -3,6 +3,7 @@ CREATE TABLE [dbo].[M_NkyKyuyoAmanoList] (
     [AmanoKoumokuID] int NULL,
     [AmanoFileColumn] nvarchar(255) NULL,
     [AmanoListName] nvarchar(255) NULL,
+    [AmanoListKoyoKbn] varchar(10) NULL,
     [AmanoKoumokuNumber] int NULL,
     [NENDO] int NULL,
     [RowVersion] timestamp NOT NULL,

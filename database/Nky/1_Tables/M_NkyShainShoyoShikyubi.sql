@@ -10,6 +10,7 @@ CREATE TABLE [dbo].[M_NkyShainShoyoShikyubi] (
     [ShikyubiKbn] bit NULL DEFAULT (0),
     [InputFlg] bit NULL DEFAULT (0),
     [Genzeigaku] decimal(18, 4) NULL,
+    [Zengetsuzangaku] decimal(18, 4) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

@@ -12,6 +12,7 @@ CREATE TYPE [dbo].[TT_NkyShainShoyoShikyubi] AS TABLE (
     [ShikyubiKbn] bit NULL,
     [InputFlg] bit NULL,
     [Genzeigaku] decimal(18, 4) NULL,
+    [Zengetsuzangaku] decimal(18, 4) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )
