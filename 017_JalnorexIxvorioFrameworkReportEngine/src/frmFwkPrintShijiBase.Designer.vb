@@ -93,7 +93,7 @@ Partial Public Class frmFwkPrintShijiBase
         Me.JalnorexStatusBar1.Name = "JalnorexStatusBar1"
         Me.JalnorexStatusBar1.Dock = DockStyle.Bottom
         '
-        'ReportListSheet: edit class, report name, the copy columns, layout path, sheet
+        'ReportListSheet: edit class, layout path, sheet, report name, the copy columns
         '
         Me.shtReportList.Name = "shtReportList"
         Me.shtReportList.MaxColumns = 9

@@ -35,17 +35,18 @@ Partial Public Class frmFwkPrintShijiBase
         VerticalReverseFilenn = 14
     End Enum
 
-    ''' <summary>The columns of ReportListSheet.</summary>
+    ''' <summary>The columns of ReportListSheet (the screens read the edit class from column 0 and
+    ''' write the report name into column 3).</summary>
     Public Enum ColumnShurui
         ClassName = 0
-        ReportName = 1
-        Teishutsu = 2
-        Hikae = 3
-        JimushoHikae = 4
-        Jumen = 5
-        Maisu = 6
-        ReportPath = 7
-        Sheet = 8
+        ReportPath = 1
+        Sheet = 2
+        ReportName = 3
+        Teishutsu = 4
+        Hikae = 5
+        JimushoHikae = 6
+        Jumen = 7
+        Maisu = 8
     End Enum
 
     Public Event F1KeyDown()
@@ -176,11 +177,15 @@ Partial Public Class frmFwkPrintShijiBase
         End Get
     End Property
 
-    ''' <summary>The value of a column in the row of the edit class (0 when the class is not listed).</summary>
+    ''' <summary>The copies of a copy column (Teishutsu, Hikae, JimushoHikae, Jumen, Maisu) in the row of
+    ''' the edit class; the columns that hold no number (ClassName, ReportPath, Sheet, ReportName) give the copies
+    ''' of Maisu, as the screens ask whether a listed report is put out with them. 0 when the class is
+    ''' not listed.</summary>
     Public ReadOnly Property ReportListSheet(ByVal className As String, ByVal column As ColumnShurui) As Integer
         Get
             Dim row As Integer = FindReportRow(className)
             If row < 0 Then Return 0
+            If column < ColumnShurui.Teishutsu Then column = ColumnShurui.Maisu
             Return NInt(ReportListSheet(CInt(column), row).Value)
         End Get
     End Property
@@ -203,15 +208,30 @@ Partial Public Class frmFwkPrintShijiBase
     End Sub
 
     ''' <summary>
-    ''' Lists the reports of the codes, one copy each: a code that names an edit class lists that
-    ''' class, any other code the edit classes "&lt;code&gt;Edit" and "&lt;code&gt;EditControl" that exist.
+    ''' Lists the reports of the codes, one copy each: the reports of a code in the report list
+    ''' (M_FwkReportList, through FwkReportListLogicGW) in their order; a code without rows there
+    ''' lists the edit class it names, or else "&lt;code&gt;Edit" or "&lt;code&gt;EditControl" where it exists.
     ''' </summary>
     Public Sub GetReportList(ByVal ParamArray groupCodes As String())
+        Dim list As DataSet = New FwkReportListLogicGW().GetReportList(UserContext, groupCodes).ReportList
         Dim classes As New List(Of String)
+        Dim names As New List(Of String)
         For Each code As String In groupCodes
+            Dim found As Boolean = False
+            If list IsNot Nothing AndAlso list.Tables.Count > 0 Then
+                For Each row As DataRow In list.Tables(0).Rows
+                    If NStr(row("GroupCode")) = code Then
+                        classes.Add(NStr(row("ClassName")))
+                        names.Add(NStr(row("ReportName")))
+                        found = True
+                    End If
+                Next
+            End If
+            If found Then Continue For
             For Each name As String In {code, code & "Edit", code & "EditControl"}
                 If ReportController.FindEditType(name) IsNot Nothing AndAlso Not classes.Contains(name) Then
                     classes.Add(name)
+                    names.Add(name)
                     Exit For
                 End If
             Next
@@ -219,7 +239,7 @@ Partial Public Class frmFwkPrintShijiBase
         ReportListSheet.MaxRows = classes.Count
         For i As Integer = 0 To classes.Count - 1
             ReportListSheet(ColumnShurui.ClassName, i).Value = classes(i)
-            ReportListSheet(ColumnShurui.ReportName, i).Value = classes(i)
+            ReportListSheet(ColumnShurui.ReportName, i).Value = names(i)
             ReportListSheet(ColumnShurui.Maisu, i).Value = 1
         Next
     End Sub

@@ -2,6 +2,7 @@
 ''' The print dialog base of the output screens: the report list and ReportStartCallingAuto as
 ''' the screens call them.
 ''' </summary>
+<Collection("Pap05DB_Report")>
 Public Class PrintDialogTests
 
     Private Shared Function Context() As UserContextData
@@ -46,6 +47,36 @@ Public Class PrintDialogTests
             Dim files As String() = Directory.GetFiles(folder, name & "*.pdf")
             Assert.Single(files)
             IO.File.Delete(files(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GroupWithSeveralReportsListsThemFromTheDatabase()
+        ' A group of two reports, stored against their order; the kumiai group of the
+        ' standard-remuneration screen follows with its one report of the setup rows.
+        Dim code As String = "NkyTest" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using con As New SqlClient.SqlConnection(Configuration.ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString)
+            con.Open()
+            For Each report As Object() In {New Object() {2, "NkyJuminzeiUchiwakeEdit", "内訳"}, New Object() {1, "NkyJuminzeiEdit", "納付先計"}}
+                Using cmd As New SqlClient.SqlCommand("INSERT INTO M_FwkReportList (GroupCode, SortNo, ClassName, ReportName) VALUES (@GroupCode, @SortNo, @ClassName, @ReportName)", con)
+                    cmd.Parameters.AddWithValue("@GroupCode", code)
+                    cmd.Parameters.AddWithValue("@SortNo", report(0))
+                    cmd.Parameters.AddWithValue("@ClassName", report(1))
+                    cmd.Parameters.AddWithValue("@ReportName", report(2))
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Using frm As New frmFwkPrintShijiBase()
+            frm.UserContext = Context()
+
+            frm.GetReportList(code, "NkySanteiKisoKumiaiMyNumber")
+
+            Dim listed As New List(Of String)
+            For i As Integer = 0 To frm.ReportListSheet.MaxRows - 1
+                listed.Add(frm.ReportListSheet(0, i).Value & "/" & frm.ReportListSheet(3, i).Value)
+            Next
+            Assert.Equal({"NkyJuminzeiEdit/納付先計", "NkyJuminzeiUchiwakeEdit/内訳", "NkySanteiKisoTodokeKumiaiMyNumberEdit/算定基礎届（健康保険組合用）"}, listed)
         End Using
     End Sub
 
