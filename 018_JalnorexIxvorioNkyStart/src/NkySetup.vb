@@ -5,13 +5,19 @@ Imports Jalnorex.Ixvorio.Framework.Library
 ''' <summary>
 ''' Writes the machine settings that the program reads from the registry (SystemInfo under
 ''' RegUtil.RootKey), from the appSettings "SystemInfo.&lt;name&gt;" of Nky.exe.config, and makes
-''' the program's folder (ePAPFolder) with its subfolders.
+''' the program's folder (ePAPFolder) with its subfolders; puts the era table of DateUtil in place.
 ''' </summary>
 Public Module NkySetup
 
     Private Const Prefix As String = "SystemInfo."
 
     Public Sub Run()
+        ' The era table that DateUtil reads from the system folder ("\MelvoTo\ePAP" under
+        ' Environment.SystemDirectory, here the program's folder).
+        Dim eraFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MelvoTo", "ePAP")
+        Directory.CreateDirectory(eraFolder)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DateUtil.config"), Path.Combine(eraFolder, "DateUtil.config"), True)
+
         For Each key As String In ConfigurationManager.AppSettings.AllKeys
             If Not key.StartsWith(Prefix, StringComparison.Ordinal) Then
                 Continue For

@@ -27,6 +27,8 @@ Public Module NkyStart
             Return
         End If
 
+        ' The program works in its own folder (the system files it reads by relative names).
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Application.EnableVisualStyles()
         Dim menu As MenuBase = Nothing
         Try

@@ -5,6 +5,10 @@ Imports System.Reflection
 ''' </summary>
 Public Class JoinedEventTests
 
+    Public Sub New()
+        MachineFiles.EnsureDateUtilConfig()
+    End Sub
+
     Private Const Members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
     ''' <summary>A control of the form (the designer's Friend WithEvents members are properties).</summary>
