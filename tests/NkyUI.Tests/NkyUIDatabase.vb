@@ -4,8 +4,8 @@ Imports System.IO
 
 ''' <summary>
 ''' The database of the "Pap05DB" connection string in App.config: starts the SQL Server
-''' stand-in and creates the database from the scripts under database/ (with the client of
-''' database/Start) when it is not there, once for the tests of the collection.
+''' stand-in and creates the database afresh from the scripts under database/ (with the client
+''' of database/Start), once for the tests of the collection.
 ''' </summary>
 Public Class NkyUIDatabase
 
@@ -23,17 +23,21 @@ Public Class NkyUIDatabase
             p.WaitForExit()
         End Using
 
+        ' A database of its own for each run: one left by an earlier run (with its locks) is dropped.
         builder.InitialCatalog = "master"
         Dim exists As Object
         Using master As New SqlConnection(builder.ConnectionString), cmd As New SqlCommand("SELECT DB_ID(@name)", master)
             master.Open()
             cmd.Parameters.AddWithValue("@name", database)
             exists = cmd.ExecuteScalar()
+            If exists IsNot Nothing AndAlso Not IsDBNull(exists) Then
+                Using drop As New SqlCommand("DROP DATABASE [" & database.Replace("]", "]]") & "]", master)
+                    drop.ExecuteNonQuery()
+                End Using
+            End If
         End Using
-        If exists Is Nothing OrElse IsDBNull(exists) Then
-            builder.Remove("Initial Catalog")
-            Global.Pap05DB.Scripts.Program.Main({"--server", builder.ConnectionString, "--database", database, "--dir", Path.Combine(root, "database")})
-        End If
+        builder.Remove("Initial Catalog")
+        Global.Pap05DB.Scripts.Program.Main({"--server", builder.ConnectionString, "--database", database, "--dir", Path.Combine(root, "database")})
     End Sub
 
 End Class
