@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Sets up this machine for the payroll program (Nky.exe): builds it and writes the registry
 # values under SystemInfo that the program reads (ePAPFolder, LocalType, CommonApiUrl, timeouts;
-# the values are the appSettings "SystemInfo.*" of src/App.config) and makes its ePAP folder.
+# the values are the appSettings "SystemInfo.*" of src/App.config), makes its ePAP folder and puts
+# the era table of DateUtil (MelvoTo/ePAP/DateUtil.config) next to the program.
 # Then: database/create.sh (SQL Server stand-in and Pap05DB, with the client of database/Start),
 # and start the program with
 #   MONO_IOMAP=all mono 018_JalnorexIxvorioNkyStart/src/bin/Debug/Nky.exe [JimushoID UserID KomonsakiID]
