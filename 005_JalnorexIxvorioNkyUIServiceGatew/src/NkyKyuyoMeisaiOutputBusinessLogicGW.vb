@@ -13,12 +13,12 @@ Public Class NkyKyuyoMeisaiOutputBusinessLogicGW
     Public Function GetData(ByVal userContext As Framework.Data.UserContextData _
                             , ByVal initMonth As String _
                             , ByVal actionKbn As Integer _
-                            , ByVal nkyCommonSelectCustomInfo As NkyCommonSelectCustomInfo _
-                            , ByVal Tsuki As String _
-                            , ByVal SikyuubiFrom As String _
-                            , ByVal SikyuubiTo As String _
-                            , ByVal KoyouKbnID As String _
-                            , ByVal cloudKyuyoOutputKbn As String _
+                            , Optional ByVal nkyCommonSelectCustomInfo As NkyCommonSelectCustomInfo = Nothing _
+                            , Optional ByVal Tsuki As String = Nothing _
+                            , Optional ByVal SikyuubiFrom As String = Nothing _
+                            , Optional ByVal SikyuubiTo As String = Nothing _
+                            , Optional ByVal KoyouKbnID As String = Nothing _
+                            , Optional ByVal cloudKyuyoOutputKbn As String = Nothing _
                             ) As NkyKyuyoMeisaiOutputResultData
         ' Eight positional arguments follow the context. Several are strings in a row, so
         ' swapping the month, date-range or code values compiles silently.

@@ -12,13 +12,13 @@ Public Class NkyShoyoMeisaiOutputBusinessLogicGW
     '各種明細表の取得
     Public Function GetData(ByVal userContext As NkyUserContextData, _
                             ByVal actionKbn As Integer, _
-                            ByVal SubTitle As String, _
-                            ByVal Kai As String, _
-                            ByVal KobetuSikyubiFrom As String, _
-                            ByVal KobetuSikyubiTo As String, _
-                            ByVal KoyouKbnID As String, _
-                            ByVal CommonSelectCustomInfo As NkyCommonSelectCustomInfo, _
-                            ByVal cloudKyuyoOutputKbn As String) As NkyShoyoMeisaiOutputResultData
+                            Optional ByVal SubTitle As String = Nothing, _
+                            Optional ByVal Kai As String = Nothing, _
+                            Optional ByVal KobetuSikyubiFrom As String = Nothing, _
+                            Optional ByVal KobetuSikyubiTo As String = Nothing, _
+                            Optional ByVal KoyouKbnID As String = Nothing, _
+                            Optional ByVal CommonSelectCustomInfo As NkyCommonSelectCustomInfo = Nothing, _
+                            Optional ByVal cloudKyuyoOutputKbn As String = Nothing) As NkyShoyoMeisaiOutputResultData
         ' Eight arguments go by position. KobetuSikyubiFrom and KobetuSikyubiTo are both
         ' Strings, so swapping them compiles without error. cloudKyuyoOutputKbn is a String,
         ' not an Integer like actionKbn.

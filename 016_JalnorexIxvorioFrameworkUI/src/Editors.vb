@@ -469,6 +469,20 @@ Public Class JalnorexList
     Public Property SortBy As TargetMember = TargetMember.Content
     Public Property SortOrder As SortOrder = SortOrder.None
 
+    ''' <summary>The indexes of the items whose content (or value, or description, as <paramref name="target"/> says) is <paramref name="s"/>.</summary>
+    Public Overloads Function FindStringExact(ByVal s As String, ByVal target As TargetMember) As List(Of Integer)
+        Dim found As New List(Of Integer)
+        For i As Integer = 0 To Me.Items.Count - 1
+            Dim item As ListItemBase = TryCast(Me.Items(i), ListItemBase)
+            Dim text As Object = Me.Items(i)
+            If item IsNot Nothing Then
+                text = If(target = TargetMember.Value, item.Value, If(target = TargetMember.Description, item.Description, item.Content))
+            End If
+            If text IsNot Nothing AndAlso String.Equals(text.ToString(), s) Then found.Add(i)
+        Next
+        Return found
+    End Function
+
     Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         BeginUpdate()
     End Sub

@@ -157,11 +157,12 @@ Public Class FormBase
     End Sub
 
     ''' <summary>Shows an error message.</summary>
-    Public Function ShowErrorMessage(ByVal message As String, Optional ByVal ex As Exception = Nothing) As DialogResult
+    Public Function ShowErrorMessage(ByVal message As String, Optional ByVal ex As Exception = Nothing, Optional ByVal buttons As MessageBoxButtons = MessageBoxButtons.OK, _
+                                     Optional ByVal icon As MessageBoxIcon = MessageBoxIcon.Error, Optional ByVal isBig As Boolean = False) As DialogResult
         If ex Is Nothing Then
-            Return UIUtil.ShowErrorMessage(message)
+            Return UIUtil.ShowErrorMessage(message, buttons, icon, isBig)
         End If
-        Return UIUtil.ShowErrorMessage(message, ex)
+        Return UIUtil.ShowErrorMessage(message, ex, buttons, icon, isBig)
     End Function
 
     ''' <summary>Shows the message of an ID (UIUtil.ShowMessage).</summary>

@@ -249,6 +249,15 @@ Public Class SheetController
         Return New Position(range.LeftColumn, range.TopRow)
     End Function
 
+    ''' <summary>The cell a mouse event of the sheet is over; Position(-1, -1) when it is not over a cell.</summary>
+    Public Function GetClickedCell(ByVal e As MouseEventArgs) As Position
+        Dim range As Range = Nothing
+        If m_sheet.HitTest(e.Location, range) <> SheetArea.Cell Then
+            Return New Position(-1, -1)
+        End If
+        Return New Position(range.LeftColumn, range.TopRow)
+    End Function
+
     ''' <summary>Shows the help of the active cell (the screen's help).</summary>
     Public Sub ShowCellHelp()
         Dim form As FormBase = TryCast(m_sheet.FindForm(), FormBase)

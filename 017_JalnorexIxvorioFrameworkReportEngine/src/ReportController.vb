@@ -53,6 +53,12 @@ Public Class ReportController
         Run(userContext, OutputKindOf(outputSyurui), printSyurui, isColor, isEtax, outputInfos)
     End Sub
 
+    ''' <summary>The same with the apply date (yyyyMMdd) of the reports, which their OutputInfoItems already carry.</summary>
+    Public Sub ReportStart(ByVal userContext As UserContextData, ByVal outputSyurui As OutputSyurui, ByVal printSyurui As PrintSyurui,
+                           ByVal applyDate As String, ByVal isColor As Boolean, ByVal outputInfos As OutputInfoCollection)
+        ReportStart(userContext, outputSyurui, printSyurui, isColor, outputInfos)
+    End Sub
+
     ''' <summary>The output each OutputSyurui stands for.</summary>
     Public Shared Function OutputKindOf(ByVal outputSyurui As OutputSyurui) As OutputKind
         Select Case outputSyurui
