@@ -124,7 +124,7 @@ Partial Public Class CmmKomonsakiRendoInfoData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Integer, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pRowVersion As Byte()) As M_CmmKomonsakiRendoInfoRow
+        Public Overloads Function AddM_CmmKomonsakiRendoInfoRow(ByVal pNkyNenchoAutoRendoKbn As Boolean, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pRowVersion As Byte()) As M_CmmKomonsakiRendoInfoRow
             Dim rowM_CmmKomonsakiRendoInfoRow As M_CmmKomonsakiRendoInfoRow = CType(Me.NewRow(), M_CmmKomonsakiRendoInfoRow)
             rowM_CmmKomonsakiRendoInfoRow.ItemArray = New Object() {pNkyNenchoAutoRendoKbn, pLastUpdateUserID, pLastUpdateTime, pJimushoID, pNaibuID, pRowVersion}
             Me.Rows.Add(rowM_CmmKomonsakiRendoInfoRow)
@@ -151,7 +151,7 @@ Partial Public Class CmmKomonsakiRendoInfoData
         End Sub
 
         Private Sub InitClass()
-            Me.columnNkyNenchoAutoRendoKbn = New Global.System.Data.DataColumn("NkyNenchoAutoRendoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnNkyNenchoAutoRendoKbn = New Global.System.Data.DataColumn("NkyNenchoAutoRendoKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNkyNenchoAutoRendoKbn)
             Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
@@ -222,11 +222,11 @@ Partial Public Class CmmKomonsakiRendoInfoData
             End Set
         End Property
 
-        Public Property NkyNenchoAutoRendoKbn() As Integer
+        Public Property NkyNenchoAutoRendoKbn() As Boolean
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NBool(Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName))
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As Boolean)
                 Me(Me.tableM_CmmKomonsakiRendoInfo.NkyNenchoAutoRendoKbnColumn.ColumnName) = value
             End Set
         End Property

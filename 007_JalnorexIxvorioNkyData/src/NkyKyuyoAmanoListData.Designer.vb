@@ -156,7 +156,7 @@ Partial Public Class NkyKyuyoAmanoListData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As String, ByVal pAmanoListName As String, ByVal pAmanoKoumokuNumber As Integer, ByVal pNENDO As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoAmanoListRow
+        Public Overloads Function AddM_NkyKyuyoAmanoListRow(ByVal pJimushoID As String, ByVal pAmanoKoumokuID As Integer, ByVal pAmanoFileColumn As Integer, ByVal pAmanoListName As String, ByVal pAmanoKoumokuNumber As Integer, ByVal pNENDO As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyKyuyoAmanoListRow
             Dim rowM_NkyKyuyoAmanoListRow As M_NkyKyuyoAmanoListRow = CType(Me.NewRow(), M_NkyKyuyoAmanoListRow)
             rowM_NkyKyuyoAmanoListRow.ItemArray = New Object() {pJimushoID, pAmanoKoumokuID, pAmanoFileColumn, pAmanoListName, pAmanoKoumokuNumber, pNENDO, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyKyuyoAmanoListRow)
@@ -191,7 +191,7 @@ Partial Public Class NkyKyuyoAmanoListData
             MyBase.Columns.Add(Me.columnJimushoID)
             Me.columnAmanoKoumokuID = New Global.System.Data.DataColumn("AmanoKoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoKoumokuID)
-            Me.columnAmanoFileColumn = New Global.System.Data.DataColumn("AmanoFileColumn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnAmanoFileColumn = New Global.System.Data.DataColumn("AmanoFileColumn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoFileColumn)
             Me.columnAmanoListName = New Global.System.Data.DataColumn("AmanoListName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAmanoListName)
@@ -302,11 +302,11 @@ Partial Public Class NkyKyuyoAmanoListData
             End Set
         End Property
 
-        Public Property AmanoFileColumn() As String
+        Public Property AmanoFileColumn() As Integer
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName))
+                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NInt(Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName))
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 Me(Me.tableM_NkyKyuyoAmanoList.AmanoFileColumnColumn.ColumnName) = value
             End Set
         End Property

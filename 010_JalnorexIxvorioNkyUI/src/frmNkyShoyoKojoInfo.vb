@@ -107,7 +107,7 @@ Partial Public Class frmNkyShoyoKojoInfo
             With Me.ShoyoKojoYuuzaData(i)
                 ' Direct-input row i is on sheet row yoyakuLength + i.
                 If String.Empty.Equals(shtKojo(0, yoyakuLength + i).Text.TrimEnd) Then
-                    Me.SetShoyoLayoutData(.NKoumokuID.NInt())
+                    Me.SetShoyoLayoutData(NInt(.NKoumokuID))
                 End If
             End With
         Next
@@ -127,12 +127,12 @@ Partial Public Class frmNkyShoyoKojoInfo
         ' 予約項目
         For i As Integer = startRow To Me.ShoyoKojoYoyakuData.Length - 1
             With Me.ShoyoKojoYoyakuData(i)
-                koumokuKbn = .NKoumokuKbn.NStr().TrimEnd()
-                koumokuZokuseiCode = .NKoumokuZokuseiCode.NStr().TrimEnd()
+                koumokuKbn = NStr(.NKoumokuKbn).TrimEnd()
+                koumokuZokuseiCode = NStr(.NKoumokuZokuseiCode).TrimEnd()
                 If Me.ShoyoKoumokuZokuseiData.Length <> 0 Then
-                    Me.shtKojo.RowHeaders(i).Caption = Me.ShoyoKoumokuZokuseiData(0).NKoumokuZokuseiName.NStr().TrimEnd()
+                    Me.shtKojo.RowHeaders(i).Caption = NStr(Me.ShoyoKoumokuZokuseiData(0).NKoumokuZokuseiName).TrimEnd()
                 End If
-                Me.shtKojo.Controller.SetDBValue(New Position(0, i), .NKoumokuName.NStr())
+                Me.shtKojo.Controller.SetDBValue(New Position(0, i), NStr(.NKoumokuName))
                 ' The rounding code is swapped between data and sheet: stored "0" shows as "3"
                 ' and stored "3" shows as "0". Other codes pass through unchanged.
                 ' SaveShoyoKojoData applies the same swap back.
@@ -141,16 +141,16 @@ Partial Public Class frmNkyShoyoKojoInfo
                 ElseIf "3".Equals(.KojoHasuShori) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i), "0")
                 Else
-                    Me.shtKojo.Controller.SetDBValue(New Position(1, i), .NKojoHasuShori.NStr())
+                    Me.shtKojo.Controller.SetDBValue(New Position(1, i), NStr(.NKojoHasuShori))
                 End If
                 ' Title print flag "1" shows as checkbox 0 and "2" as 1. Any other value
                 ' leaves the cell untouched.
-                If "1".Equals(.NTitlePrintKbn.NStr()) Then
+                If "1".Equals(NStr(.NTitlePrintKbn)) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(2, i), 0)
-                ElseIf "2".Equals(.NTitlePrintKbn.NStr()) Then
+                ElseIf "2".Equals(NStr(.NTitlePrintKbn)) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(2, i), 1)
                 End If
-                Me.shtKojo.Controller.SetDBValue(New Position(3, i), .NHyojiJunjo.NInt())
+                Me.shtKojo.Controller.SetDBValue(New Position(3, i), NInt(.NHyojiJunjo))
                 ' Reserved rows keep a fixed order. Only direct-input rows may be reordered.
                 Me.shtKojo.Item(3, i).Enabled = False
             End With
@@ -160,20 +160,20 @@ Partial Public Class frmNkyShoyoKojoInfo
             With Me.ShoyoKojoYuuzaData(i)
                 ' Header is the order as two digits, e.g. order 3 gives "控除03".
                 Me.shtKojo.RowHeaders(i + Me.ShoyoKojoYoyakuData.Length).Caption = "控除" + .HyojiJunjo.ToString().PadLeft(2, "0"c)
-                Me.shtKojo.Controller.SetDBValue(New Position(0, i + Me.ShoyoKojoYoyakuData.Length), .NKoumokuName.NStr())
+                Me.shtKojo.Controller.SetDBValue(New Position(0, i + Me.ShoyoKojoYoyakuData.Length), NStr(.NKoumokuName))
                 If "0".Equals(.NKojoHasuShori) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i + Me.ShoyoKojoYoyakuData.Length), "3")
                 ElseIf "3".Equals(.NKojoHasuShori) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i + Me.ShoyoKojoYoyakuData.Length), "0")
                 Else
-                    Me.shtKojo.Controller.SetDBValue(New Position(1, i + Me.ShoyoKojoYoyakuData.Length), .NKojoHasuShori.NStr())
+                    Me.shtKojo.Controller.SetDBValue(New Position(1, i + Me.ShoyoKojoYoyakuData.Length), NStr(.NKojoHasuShori))
                 End If
-                If "1".Equals(.NTitlePrintKbn.NStr()) Then
+                If "1".Equals(NStr(.NTitlePrintKbn)) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(2, i + Me.ShoyoKojoYoyakuData.Length), 0)
-                ElseIf "2".Equals(.NTitlePrintKbn.NStr()) Then
+                ElseIf "2".Equals(NStr(.NTitlePrintKbn)) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(2, i + Me.ShoyoKojoYoyakuData.Length), 1)
                 End If
-                Me.shtKojo.Controller.SetDBValue(New Position(3, i + Me.ShoyoKojoYoyakuData.Length), .NHyojiJunjo.NInt())
+                Me.shtKojo.Controller.SetDBValue(New Position(3, i + Me.ShoyoKojoYoyakuData.Length), NInt(.NHyojiJunjo))
             End With
         Next
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class frmNkyShoyoKojoInfo
         tmpParent = DirectCast(Me.ParentForm, frmNkyShoyoInfoEntry)
         If pos.Column = 3 Then
             Dim selectRow As Integer = pos.Row - Me.ShoyoKojoYoyakuData.Length + 1
-            If Me.ShoyoKojoYuuzaData(selectRow - 1).HyojiJunjo() <> Me.shtKojo.Item(3, pos.Row).Text.TrimEnd.NInt() Then
+            If Me.ShoyoKojoYuuzaData(selectRow - 1).HyojiJunjo() <> NInt(Me.shtKojo.Item(3, pos.Row).Text.TrimEnd) Then
                 Dim prevNo As Integer = Me.ShoyoKojoYuuzaData(selectRow - 1).HyojiJunjo()
                 ' ChkErr runs before this in PageCheck and refills a blank order cell, so the
                 ' text is expected to be numeric here.
@@ -468,10 +468,10 @@ Partial Public Class frmNkyShoyoKojoInfo
         ' page. It compares reserved rows only, after TrimEnd.
         If Not isKoumokuCheck Then
             For i As Integer = 0 To Me.ShoyoKojoYoyakuData.Length - 1
-                Dim befKoumokuName As String = Me.shtKojo.GetDBValue(New Position(0, i)).NStr.TrimEnd
+                Dim befKoumokuName As String = NStr(Me.shtKojo.GetDBValue(New Position(0, i))).TrimEnd
 
                 For j As Integer = i + 1 To Me.ShoyoKojoYoyakuData.Length - 1
-                    Dim nowKoumokuName As String = Me.shtKojo.GetDBValue(New Position(0, j)).NStr.TrimEnd
+                    Dim nowKoumokuName As String = NStr(Me.shtKojo.GetDBValue(New Position(0, j))).TrimEnd
                     If befKoumokuName.Equals(nowKoumokuName) Then
                         Me.shtKojo.Controller.SetCellError(New Position(0, j))
                         UIUtil.ShowMessage(Me.UserContext, "Nky_Err_KojoNameChofuku", "", "", "", "", "", "")

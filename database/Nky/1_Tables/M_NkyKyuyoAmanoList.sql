@@ -1,7 +1,7 @@
 CREATE TABLE [dbo].[M_NkyKyuyoAmanoList] (
     [JimushoID] varchar(10) NULL,
     [AmanoKoumokuID] int NULL,
-    [AmanoFileColumn] nvarchar(255) NULL,
+    [AmanoFileColumn] int NULL,
     [AmanoListName] nvarchar(255) NULL,
     [AmanoListKoyoKbn] varchar(10) NULL,
     [AmanoKoumokuNumber] int NULL,
