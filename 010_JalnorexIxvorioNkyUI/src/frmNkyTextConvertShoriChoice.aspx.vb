@@ -360,7 +360,6 @@ Partial Public Class frmNkyTextConvertShoriChoice
                                 If (rowItem.DataKoumokuUpdateFlg = True AndAlso tokuteiCntr = False) OrElse shoyoCntr = True Then
 
                                     ' 取込項目の見出しに該当する列がある場合
-                                    SetItem4Update(rowItem)
 
                                     Dim strDataKoumokuSetteichi As String = String.Empty
                                     ' An empty or DBNull cell is stored as a null setting value,
