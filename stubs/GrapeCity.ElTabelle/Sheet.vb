@@ -56,6 +56,8 @@ Namespace GrapeCity.Win.ElTabelle
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or
                      ControlStyles.Selectable Or ControlStyles.ResizeRedraw, True)
             BackColor = SystemColors.Window
+            ' the cells' text has the sheet's own colour, not that of the container it sits in
+            ForeColor = SystemColors.WindowText
             m_columns = New ColumnCollection(Me)
             m_rows = New RowCollection(Me)
             m_columnHeaders = New HeaderCollection(Me)
@@ -949,6 +951,13 @@ Namespace GrapeCity.Win.ElTabelle
             MyBase.OnMouseWheel(e)
             Dim v As Integer = Math.Max(0, Math.Min(m_vScroll.Maximum, m_top - Math.Sign(e.Delta) * 3))
             If m_vScroll.Enabled Then m_vScroll.Value = Math.Min(v, Math.Max(0, m_vScroll.Maximum))
+        End Sub
+
+        ''' <summary>The focus going into the sheet's own edit box (Mono raises Enter on the sheet then)
+        ''' is no entering of the sheet.</summary>
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            If m_editing Then Return
+            MyBase.OnEnter(e)
         End Sub
 
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)

@@ -55,4 +55,30 @@ Public Class SheetTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TypedTextShowsInASheetInsideAContainerWithTransparentForeColor()
+        Using f As New Form(), pnl As New Panel() With {.ForeColor = Color.Transparent, .Size = New Size(300, 300)}, sht As New TypingSheet()
+            sht.MaxColumns = 2
+            sht.MaxRows = 3
+            sht.Size = New Size(250, 200)
+            pnl.Controls.Add(sht)
+            f.Controls.Add(pnl)
+            f.Show()
+            sht.Type("0"c)
+            sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.NextCell)
+            Assert.Equal("0", sht(0, 0).Text)
+            Dim b As Rectangle = sht.CellBounds(0, 0)
+            Using bmp As New Bitmap(sht.Width, sht.Height)
+                sht.DrawToBitmap(bmp, New Rectangle(Point.Empty, sht.Size))
+                Dim dark As Integer = 0
+                For x As Integer = b.Left + 2 To b.Right - 3
+                    For y As Integer = b.Top + 2 To b.Bottom - 3
+                        If bmp.GetPixel(x, y).GetBrightness() < 0.5F Then dark += 1
+                    Next
+                Next
+                Assert.True(dark > 0, "the cell's text is not painted")
+            End Using
+        End Using
+    End Sub
+
 End Class
