@@ -286,6 +286,12 @@ End Class
 Public Class JalnorexComboEditor
     Inherits Combo
 
+    ''' <summary>The designer's settings between BeginInit and EndInit raise no SelectedIndexChanged (the screen's handlers expect it only once the screen runs).</summary>
+    Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+        If IsInitializing Then Return
+        MyBase.OnSelectedIndexChanged(e)
+    End Sub
+
     Private m_isError As Boolean
     Private m_normalBackColor As Color = Color.Empty
 
@@ -386,6 +392,12 @@ End Class
 <ClassVersion("1.0.0")>
 Public Class JalnorexDateTimeEditor
     Inherits [Date]
+
+    ''' <summary>The designer's settings between BeginInit and EndInit raise no ValueChanged (the screen's handlers expect it only once the screen runs).</summary>
+    Protected Overrides Sub OnValueChanged(ByVal e As EventArgs)
+        If IsInitializing Then Return
+        MyBase.OnValueChanged(e)
+    End Sub
 
     Public Property DBValue As Object
         Get

@@ -202,7 +202,11 @@ Partial Public Class frmFwkPrintShijiBase
 
 #Region "report list"
 
+    ''' <summary>True from Load on: the screen has its user context and reads the report list at once.</summary>
+    Private m_hasLoaded As Boolean
+
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        m_hasLoaded = True
         If Not DesignMode AndAlso GroupCode IsNot Nothing AndAlso GroupCode.Length > 0 Then GetReportList(GroupCode)
         MyBase.OnLoad(e)
     End Sub
@@ -213,6 +217,12 @@ Partial Public Class frmFwkPrintShijiBase
     ''' lists the edit class it names, or else "&lt;code&gt;Edit" or "&lt;code&gt;EditControl" where it exists.
     ''' </summary>
     Public Sub GetReportList(ByVal ParamArray groupCodes As String())
+        ' While the screen is created (a designer setting whose handler asks for a list) it has no
+        ' user context yet: the codes are kept and listed at Load.
+        If Not m_hasLoaded AndAlso UserContext Is Nothing Then
+            GroupCode = groupCodes
+            Return
+        End If
         Dim list As DataSet = New FwkReportListLogicGW().GetReportList(UserContext, groupCodes).ReportList
         Dim classes As New List(Of String)
         Dim names As New List(Of String)

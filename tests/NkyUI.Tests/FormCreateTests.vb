@@ -1,0 +1,25 @@
+''' <summary>
+''' Issue 10: screens whose designer settings raise their handlers (a combo's selection, a date's
+''' value, a checked radio button that asks for the report list) are created by name as the
+''' menu creates them, before they have a user context.
+''' </summary>
+Public Class FormCreateTests
+
+    Public Sub New()
+        MachineFiles.EnsureDateUtilConfig()
+    End Sub
+
+    <Theory>
+    <InlineData("frmNkyNofushoInput")>
+    <InlineData("frmNkyNenchoInput")>
+    <InlineData("frmNkyShikyubiInput")>
+    <InlineData("frmNkySanteiOutput")>
+    Public Sub ScreenIsCreatedByName(ByVal formName As String)
+        Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
+        Using form As FormBase = FormController.Instance.CreateForm(formName)
+            Assert.Equal(formName, form.GetType().Name)
+            Assert.Null(form.UserContext)
+        End Using
+    End Sub
+
+End Class
