@@ -1,12 +1,14 @@
 Imports System.Configuration
+Imports System.Data.SqlClient
 Imports System.IO
 
 ''' <summary>
 ''' Gives the tests a fresh database on the server of the "Pap05DB" connection string in App.config:
 ''' starts the SQL Server stand-in (stubs/SqlServer/start.sh) on that port when nothing answers,
 ''' drops the database named there and creates it again with database/create.sh, once per test run.
+''' Linked into the test projects that need a fresh database.
 ''' </summary>
-Public Class ServerFixture
+Partial Public Class ServerFixture
 
     Public Sub New()
         Dim builder As New SqlConnectionStringBuilder(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString)
