@@ -1,4 +1,5 @@
 <Global.Jalnorex.Ixvorio.Framework.Library.Attribute.ClassVersionAttribute("11.3.0")> _
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmNkyJuminzeiOutput
     Inherits frmNkyOutputBase
 

@@ -1,5 +1,6 @@
 Imports Jalnorex.Ixvorio.Framework.UI.UIUtil
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmNkyShoyoInfoEntry
     Inherits frmNkyTreeInputBase
 

@@ -1,6 +1,7 @@
 Option Strict On
 Option Explicit On
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmNkyZeiritsuInfo
     Inherits Jalnorex.Ixvorio.Nky.UI.frmNkyTreeInputBase
 

@@ -22,4 +22,15 @@ Public Class FormCreateTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A screen with no constructor of its own (社員情報登録状況確認) builds its designer's controls.
+    ''' </summary>
+    <Fact>
+    Public Sub ScreenWithoutItsOwnConstructorBuildsItsControls()
+        Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
+        Using form As FormBase = FormController.Instance.CreateForm("frmNkyShainInputCheck")
+            Assert.Single(form.Controls.Find("shtShainCheck", True))
+        End Using
+    End Sub
+
 End Class
