@@ -561,7 +561,7 @@ Public Class frmNkyKyuyoListOutput
                 koumokuCD = NStr(styleRows(i).Item("OutputStyleCode"))
                 Select Case koumokuCD
                     Case "009" '出力形式の集計単位
-                        OutputStyleKbn = NStr(styleRows(i).Item(OUTPUTSTYLEKBN)).TrimEnd
+                        OutputStyleKbn = NStr(styleRows(i).Item(frmNkyKyuyoListOutput.OUTPUTSTYLEKBN)).TrimEnd
                         '出力様式区分
                         If "0".Equals(OutputStyleKbn) Then
                             Me.lblSyuukeiTanni.Text = "なし"
@@ -575,7 +575,7 @@ Public Class frmNkyKyuyoListOutput
                             Me.lblSyuukeiTanni.Text = "雇用区分・部課"
                         End If
                     Case "010" '集計項目（合計）のみ出力
-                        OutputStyleKbn = NStr(styleRows(i).Item(OUTPUTSTYLEKBN)).TrimEnd
+                        OutputStyleKbn = NStr(styleRows(i).Item(frmNkyKyuyoListOutput.OUTPUTSTYLEKBN)).TrimEnd
                         '出力様式区分
                         If "0".Equals(OutputStyleKbn) Then
                             Me.lblSyuukeiKoumokuNomi.Text = "しない"
@@ -583,7 +583,7 @@ Public Class frmNkyKyuyoListOutput
                             Me.lblSyuukeiKoumokuNomi.Text = "する"
                         End If
                     Case "011" '集計単位で改ページ
-                        OutputStyleKbn = NStr(styleRows(i).Item(OUTPUTSTYLEKBN)).TrimEnd
+                        OutputStyleKbn = NStr(styleRows(i).Item(frmNkyKyuyoListOutput.OUTPUTSTYLEKBN)).TrimEnd
                         '出力様式区分
                         If "0".Equals(OutputStyleKbn) Then
                             Me.lblSyuukeiTanniGai.Text = "しない"
@@ -592,7 +592,7 @@ Public Class frmNkyKyuyoListOutput
                         End If
 
                     Case "012" '合計行の網掛け
-                        OutputStyleKbn = NStr(styleRows(i).Item(OUTPUTSTYLEKBN)).TrimEnd
+                        OutputStyleKbn = NStr(styleRows(i).Item(frmNkyKyuyoListOutput.OUTPUTSTYLEKBN)).TrimEnd
                         '出力様式区分
                         If "0".Equals(OutputStyleKbn) Then
                             Me.lblGokeigyu.Text = "しない"

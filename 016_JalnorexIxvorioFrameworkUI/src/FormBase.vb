@@ -33,8 +33,8 @@ Public Class FormBase
     ''' <summary>The data handed over by the screen that opened this one.</summary>
     Public Property DataHolder As DataHolder
 
-    ''' <summary>The screen's ID (the help and the fixed guide are found by it).</summary>
-    Public Property FormID As String
+    ''' <summary>The screen's ID (the help and the fixed guide are found by it); its class name unless set.</summary>
+    Public Property FormID As String = Me.GetType().Name
 
     ''' <summary>The help topic of the screen.</summary>
     Public Property HelpID As String
