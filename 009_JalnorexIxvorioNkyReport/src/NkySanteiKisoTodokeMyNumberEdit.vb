@@ -601,7 +601,7 @@ Public Class NkySanteiKisoTodokeMyNumberEdit
 
                         Else
                             'レイヤ名を設定
-                            Report.LayerSet(LEIYA)
+                            Report.LayerSet(NkySanteiKisoTodokeMyNumberEdit.LEIYA)
                             '固定項目の出力
                             Report.Text("KenpoCode-" & NullReplace.NStr(intPerPage + 6).ToString.PadLeft(2, "0"c), _
                                         NullReplace.NStr(printData.Tables(1).Rows(intLoopCnt).Item("KenpoCode")))

@@ -195,7 +195,7 @@ Public Class TreeInputBase2
         Return node
     End Function
 
-    ''' <summary>Makes the pages of the nodes and puts them (hidden) in the page area.</summary>
+    ''' <summary>Makes the pages of the nodes, puts them (hidden) in the page area and shows the selected node's page.</summary>
     Public Sub CreateInstance()
         For Each node As UltraTreeNode In PageNodes()
             Dim info As PageInfo = Me.Info(node)
@@ -216,6 +216,10 @@ Public Class TreeInputBase2
             info.Page = page
             pnlBaseApp.Controls.Add(page)
         Next
+        ' The screens select their first node before the pages exist: show its page now.
+        If TypeOf treBase.SelectedNode Is UltraTreeNode Then
+            ShowPage(DirectCast(treBase.SelectedNode, UltraTreeNode))
+        End If
     End Sub
 
     Private Function FindNode(ByVal key As String) As UltraTreeNode

@@ -32,9 +32,10 @@ Public Class frmUiTestTreeInput
         NodeAdd("root", "入力", "", Nothing, Nothing, NodeStyle.Default, CheckState.Indeterminate, Nothing, False)
         NodeAdd("frmUiTestPage", "一", "frmUiTestPage", Nothing, Nothing, NodeStyle.Standard, CheckState.Checked, "root", True)
         NodeAdd("frmUiTestPage2", "二", "frmUiTestPage2", Nothing, Nothing, NodeStyle.Standard, CheckState.Checked, "root", True)
-        CreateInstance()
+        ' In the order of the program's screens: the first node is selected before the pages exist.
         treBase.ExpandAll()
         treBase.Nodes(0).Nodes("frmUiTestPage").Selected = True
+        CreateInstance()
     End Sub
 End Class
 

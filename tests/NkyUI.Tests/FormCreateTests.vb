@@ -33,4 +33,16 @@ Public Class FormCreateTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' 給与明細書出力, opened by its class name, lists its employees by cloud payslip use (mode 2).
+    ''' </summary>
+    <Fact>
+    Public Sub PayslipScreenListsEmployeesByCloudUse()
+        Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
+        Using form As FormBase = FormController.Instance.CreateForm("frmNkyKyuyoMeisaiOutput")
+            Dim displayMode As Reflection.MethodInfo = GetType(frmNkyOutputBase).GetMethod("DisplayMode", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Assert.Equal("2", displayMode.Invoke(form, Nothing))
+        End Using
+    End Sub
+
 End Class
