@@ -484,6 +484,7 @@ Namespace GrapeCity.Win.Input
             Me.Image = image
             Me.Content = content
             Me.Value = value
+            Me.Description = value
         End Sub
         Public Sub New(ByVal imageIndex As Integer, ByVal image As Object, ByVal content As String, ByVal description As String, ByVal value As Object)
             Me.ImageIndex = imageIndex

@@ -1,0 +1,46 @@
+Imports System.Reflection
+
+''' <summary>
+''' Jobs of menu page 04 (社会保険・労働保険・賃上げ促進税制) and of the menu header, as their screens run them.
+''' </summary>
+Public Class Page04Tests
+
+    Public Sub New()
+        MachineFiles.EnsureDateUtilConfig()
+        Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
+    End Sub
+
+    Private Const Members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    Private Shared Function Ctl(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, Members).GetValue(form, Nothing), T)
+    End Function
+
+    Private Shared Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, Members).SetValue(target, value)
+    End Sub
+
+    ''' <summary>
+    ''' J52 社会保険算定情報登録・訂正: choosing the start month (its YYYYMM key given as the item's
+    ''' third value) fills the three base-day months.
+    ''' </summary>
+    <Fact>
+    Public Sub ShahoInfoStartMonthFillsTheBaseDayMonths()
+        Using form As FormBase = FormController.Instance.CreateForm("frmShahoInfo")
+            Dim ctx As New UserContextData()
+            ctx.Komonsaki = New KomonsakiSelectData()
+            ctx.Komonsaki.FromJigyoNendo = New Date(2026, 1, 1)
+            form.UserContext = ctx
+            SetField(form, "m_NkyCalender", New Jalnorex.Ixvorio.Nky.Data.NkyCalenderData())
+            SetField(form, "m_PrevNkyCalender", New Jalnorex.Ixvorio.Nky.Data.NkyCalenderData())
+            Dim combo As JalnorexComboEditor = Ctl(Of JalnorexComboEditor)(form, "cboSanteiKaisiGetu")
+            combo.Items.Add(Nothing, "令和 8年 4月", "202604")
+
+            combo.SelectedIndex = combo.Items.Count - 1
+
+            Assert.Equal("4", Ctl(Of Control)(form, "txtKisoNisu1Getu").Text)
+            Assert.Equal("6", Ctl(Of Control)(form, "txtKisoNisu3Getu").Text)
+        End Using
+    End Sub
+
+End Class
