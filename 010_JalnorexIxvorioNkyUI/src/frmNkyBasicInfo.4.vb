@@ -245,7 +245,7 @@ Partial Public Class frmNkyBasicInfo
         ' If the month 1 payment falls in February and the payday on screen is below 30, both
         ' options stay selectable whatever the payment type is. For example, a payday of 25 with
         ' the month 1 date in February enables both.
-        If kyuyoShikyubi IsNot Nothing AndAlso IsDate(kyuyoShikyubi("Shikyubi")) Then
+        If kyuyoShikyubi IsNot Nothing AndAlso Information.IsDate(kyuyoShikyubi("Shikyubi")) Then
             If CDate(kyuyoShikyubi("Shikyubi")).Month = 2 Then
                 If NInt(Me.txtKyuyoShiharaiDay.Text) < 30 Then
                     Me.optJyuminChoshuKbn1.Enabled = True
