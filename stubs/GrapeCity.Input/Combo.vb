@@ -64,7 +64,8 @@ Namespace GrapeCity.Win.Input
 
         Public Sub Clear()
             m_items.Clear()
-            m_owner.ItemsChanged()
+            ' Like a Windows Forms combo: clearing the list deselects without SelectedIndexChanged.
+            m_owner.ItemsChanged(False)
         End Sub
 
         Public Function IndexOf(ByVal item As ComboItem) As Integer
@@ -155,11 +156,11 @@ Namespace GrapeCity.Win.Input
             End Set
         End Property
 
-        Private Sub SelectIndex(ByVal index As Integer, ByVal writeText As Boolean)
+        Private Sub SelectIndex(ByVal index As Integer, ByVal writeText As Boolean, Optional ByVal raiseChanged As Boolean = True)
             Dim changed As Boolean = index <> m_selectedIndex
             m_selectedIndex = index
             If writeText Then SetTextInternal(If(index >= 0, m_items(index).ToString(), If(m_style = ComboBoxStyle.DropDownList, "", Text)))
-            If changed Then OnSelectedIndexChanged(EventArgs.Empty)
+            If changed AndAlso raiseChanged Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
         Public Property SelectedItem As ComboItem
@@ -263,8 +264,8 @@ Namespace GrapeCity.Win.Input
             m_items.AddRange(items.ToArray())
         End Sub
 
-        Friend Sub ItemsChanged()
-            If m_selectedIndex >= m_items.Count Then SelectIndex(-1, True)
+        Friend Sub ItemsChanged(Optional ByVal raiseChanged As Boolean = True)
+            If m_selectedIndex >= m_items.Count Then SelectIndex(-1, True, raiseChanged)
         End Sub
 
         Public Function FindString(ByVal s As String) As Integer
