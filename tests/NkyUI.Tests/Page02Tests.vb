@@ -14,4 +14,15 @@ Public Class Page02Tests
         Assert.Equal("Jalnorex.Ixvorio.Nky.Report.NkyKyuyoMeisaiEdit", editType.FullName)
     End Sub
 
+    ''' <summary>
+    ''' J20 テキストファイルコンバート (.xls import): CreateObject("Excel.Application") makes the Excel
+    ''' stand-in beside the program, so the screen goes on to read the book instead of switching to CSV.
+    ''' </summary>
+    <Fact>
+    Public Sub ExcelApplicationIsCreatedBesideTheProgram()
+        Dim xlApp As Object = CreateObject("Excel.Application")
+        Assert.NotNull(xlApp)
+        Assert.Equal("Excel.Application", xlApp.GetType().FullName)
+    End Sub
+
 End Class
