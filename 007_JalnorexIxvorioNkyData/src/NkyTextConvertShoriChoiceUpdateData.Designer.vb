@@ -430,12 +430,12 @@ Partial Public Class NkyTextConvertShoriChoiceUpdateData
             End Set
         End Property
 
-        Public Property NDataKoumokuSetteichi() As String
+        Public Property NDataKoumokuSetteichi() As Object
             Get
-                Return Global.Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName))
+                Return Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName)
             End Get
-            Set(ByVal value As String)
-                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.NDataKoumokuSetteichiColumn.ColumnName) = value
+            Set(ByVal value As Object)
+                Me(Me.tableT_NkyTextConvertShoriChoiceUpdate.DataKoumokuSetteichiColumn.ColumnName) = value
             End Set
         End Property
 
