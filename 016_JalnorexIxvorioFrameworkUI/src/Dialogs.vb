@@ -93,6 +93,16 @@ Public Class JalnorexProgressDialog
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' The screens show one progress window again after closing and disposing it (around a guide
+    ''' they open in between): closing or disposing takes only its window away.
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If Not disposing Then MyBase.Dispose(disposing) : Return
+        Hide()
+        If IsHandleCreated Then DestroyHandle()
+    End Sub
+
 End Class
 
 ''' <summary>A progress window with a unit after the count and a cancel button (IsCancel).</summary>

@@ -23,19 +23,26 @@ Public Class Page01Tests
         End Try
     End Sub
 
-    ''' <summary>Closes each message the program shows while it is active and keeps its text.</summary>
+    ''' <summary>
+    ''' Closes each message the program shows while it is active and keeps its text; closes the
+    ''' dialogs of the names given too (as the user would with F12).
+    ''' </summary>
     Private NotInheritable Class MessageWatch
         Implements IDisposable
         Private ReadOnly m_timer As New Timer() With {.Interval = 100}
         Public ReadOnly Texts As New List(Of String)
-        Public Sub New()
+        Public ReadOnly Closed As New List(Of String)
+        Public Sub New(ByVal ParamArray dialogs() As String)
             AddHandler m_timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                        Dim dialog As frmFwkMessageInfo = TryCast(f, frmFwkMessageInfo)
-                        If dialog IsNot Nothing AndAlso dialog.Visible Then
-                            Texts.Add(dialog.MessageText)
-                            dialog.DialogResult = DialogResult.OK
+                        If Not f.Visible Then Continue For
+                        If TypeOf f Is frmFwkMessageInfo Then
+                            Texts.Add(DirectCast(f, frmFwkMessageInfo).MessageText)
+                            f.DialogResult = DialogResult.OK
+                        ElseIf dialogs.Contains(f.Name) AndAlso f.Modal Then
+                            Closed.Add(f.Name)
+                            f.DialogResult = DialogResult.Cancel
                         End If
                     Next
                 End Sub
@@ -46,11 +53,29 @@ Public Class Page01Tests
         End Sub
     End Class
 
-    ''' <summary>The menu of the client that database/Start holds (the screens are opened from it).</summary>
-    Private Shared Function OpenMenu() As MenuBase
-        Return NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
+    ''' <summary>Presses a function key on the screen's key bar.</summary>
+    Private Shared Sub PressKey(ByVal form As Control, ByVal key As Keys)
+        Dim bar As JalnorexFunctionControl = form.Controls.Find("uclBaseFunction", True).OfType(Of JalnorexFunctionControl)().First()
+        bar.PerformKey(key)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
+    ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
+    ''' </summary>
+    Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
+        Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
-    End Function
+        Try
+            Dim screen As FormBase = FormController.Instance.Open(formName, menu)
+            Application.DoEvents()
+            use(screen)
+        Finally
+            FormController.Instance.AllClose()
+            menu.Dispose()
+        End Try
+    End Sub
 
     Private Shared Sub SelectPage(ByVal entry As TreeInputBase2, ByVal key As String)
         entry.TreeControl.Nodes(0).Nodes(key).Selected = True
@@ -89,25 +114,36 @@ Public Class Page01Tests
     ''' </summary>
     <Fact>
     Public Sub ShoyoLayoutPageIsLeftForAnotherPage()
-        Dim menu As MenuBase = OpenMenu()
-        Try
-            Using watch As New MessageWatch()
-                Dim entry As TreeInputBase2 = DirectCast(FormController.Instance.Open("frmNkyShoyoInfoEntry", menu), TreeInputBase2)
-                Application.DoEvents()
-                SelectPage(entry, "frmNkyShoyoLayoutInfo")
-                Assert.Equal("frmNkyShoyoLayoutInfo", entry.CurrentPage.Name)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShoyoInfoEntry",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyShoyoLayoutInfo")
+                    Assert.Equal("frmNkyShoyoLayoutInfo", entry.CurrentPage.Name)
 
-                SelectPage(entry, "frmNkyShoyoShikyuInfo")
+                    SelectPage(entry, "frmNkyShoyoShikyuInfo")
 
-                Assert.Equal("frmNkyShoyoShikyuInfo", entry.CurrentPage.Name)
-                Assert.Empty(watch.Texts)
-            End Using
-        Finally
-            Using New MessageWatch()
-                FormController.Instance.AllClose()
-            End Using
-            menu.Dispose()
-        End Try
+                    Assert.Equal("frmNkyShoyoShikyuInfo", entry.CurrentPage.Name)
+                    Assert.Empty(watch.Texts)
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J15 市町村情報登録・訂正: F5 saves, opens the code guide and, once the guide is closed,
+    ''' reloads the sheet under its progress window (the same window shown a second time).
+    ''' </summary>
+    <Fact>
+    Public Sub ShichosonCodeGuideIsQuotedAndTheSheetReloaded()
+        Using watch As New MessageWatch("frmNkyShichosonInyo")
+            OnScreen("frmNkyShichosonInfoEntry",
+                Sub(screen)
+                    PressKey(screen, Keys.F5)
+
+                    Assert.Equal({"frmNkyShichosonInyo"}, watch.Closed)
+                    Assert.Empty(watch.Texts)
+                End Sub)
+        End Using
     End Sub
 
 End Class
