@@ -66,20 +66,20 @@ Public Class NkyCreateShainLogic
         Return ds
     End Function
 
-    ''' <summary>社員給与支給日: one row per pay date of the client's salary pay-date master.</summary>
+    ''' <summary>社員給与支給日: one row per pay date of the client's salary pay-date master, of the company setting (支給区分 0) a new employee starts with.</summary>
     Friend Function CreateShainKyuyoShikyubi(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoShikyubiData, ByVal kyuyoShikyubi As NkyKyuyoShikyubiData) As NkyShainKyuyoShikyubiData
         If kyuyoShikyubi IsNot Nothing Then
-            For Each master As DataRow In kyuyoShikyubi.M_NkyKyuyoShikyubi.Rows
+            For Each master As DataRow In kyuyoShikyubi.M_NkyKyuyoShikyubi.Select("ShikyuKbnID = 0")
                 CopySharedColumns(master, AddTemplateRow(usercontext, ds.M_NkyShainKyuyoShikyubi))
             Next
         End If
         Return ds
     End Function
 
-    ''' <summary>社員賞与支給日: one row per pay date of the client's bonus pay-date master.</summary>
+    ''' <summary>社員賞与支給日: one row per pay date of the client's bonus pay-date master, of the company setting (支給区分 0).</summary>
     Friend Function CreateShainShoyoShikyubi(ByVal usercontext As UserContextData, ByVal ds As NkyShainShoyoShikyubiData, ByVal shoyoShikyubi As NkyShoyoShikyubiData) As NkyShainShoyoShikyubiData
         If shoyoShikyubi IsNot Nothing Then
-            For Each master As DataRow In shoyoShikyubi.M_NkyShoyoShikyubi.Rows
+            For Each master As DataRow In shoyoShikyubi.M_NkyShoyoShikyubi.Select("ShikyuKbnID = 0")
                 CopySharedColumns(master, AddTemplateRow(usercontext, ds.M_NkyShainShoyoShikyubi))
             Next
         End If
