@@ -1133,6 +1133,7 @@ Partial Public Class NkyShainInfoData
             MyBase.Columns.Add(Me.columnBirthdayInputKbn)
             Me.columnChushajoDai = New Global.System.Data.DataColumn("ChushajoDai", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnChushajoDai)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnJimushoID, Me.columnNaibuID, Me.columnKanriID, Me.columnStartYmd}, True))
         End Sub
 
         Public Function NewM_NkyShainInfoRow() As M_NkyShainInfoRow

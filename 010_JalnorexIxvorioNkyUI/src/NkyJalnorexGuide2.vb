@@ -607,9 +607,8 @@ Friend Class NkyJalnorexGuide2
         mGuideData.Tables(0).Columns.Add("KoyouKbnName")
 
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            ' Rows with an empty name are left out of the list. The name must not be DBNull,
-            ' because CStr cannot convert DBNull and throws.
-            If CStr(ds.Tables(0).Rows(i).Item("KoyouKbnName")) <> "" Then
+            ' Rows with an empty name (null where the category is unused) are left out of the list.
+            If NStr(ds.Tables(0).Rows(i).Item("KoyouKbnName")) <> "" Then
                 Dim dr As DataRow
                 dr = mGuideData.Tables(0).NewRow()
 
@@ -634,9 +633,8 @@ Friend Class NkyJalnorexGuide2
         mGuideData.Tables(0).Columns.Add("ShikyuKbnName")
 
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            ' As for employment category, pay categories with an empty name are not offered,
-            ' and a DBNull name makes CStr throw.
-            If CStr(ds.Tables(0).Rows(i).Item("ShikyuKbnName")) <> "" Then
+            ' As for employment category, pay categories with an empty name are not offered.
+            If NStr(ds.Tables(0).Rows(i).Item("ShikyuKbnName")) <> "" Then
                 Dim dr As DataRow
                 dr = mGuideData.Tables(0).NewRow()
 

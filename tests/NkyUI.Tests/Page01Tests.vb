@@ -146,4 +146,52 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' J16 社員情報登録・訂正: saving the basic page compares the employee as loaded with the one
+    ''' edited, row by row through the employee key.
+    ''' </summary>
+    <Fact>
+    Public Sub EmployeeAsLoadedIsComparedWithTheEditedOne()
+        Dim loaded As New NkyShainInfoData()
+        loaded.EnforceConstraints = False
+        Dim shain As DataTable = loaded.Tables("M_NkyShainInfo")
+        Dim row As DataRow = shain.NewRow()
+        row("JimushoID") = "Jalnorex00" : row("NaibuID") = 1 : row("KanriID") = 1 : row("StartYmd") = "00000000"
+        row("ShainName") = "Yamada"
+        shain.Rows.Add(row)
+        Dim edited As NkyShainInfoData = CType(loaded.Copy(), NkyShainInfoData)
+        edited.Tables("M_NkyShainInfo").Rows(0)("ShainName") = "Suzuki"
+        Dim check As MethodInfo = GetType(NkyCommon).GetMethod("CheckChangedData", BindingFlags.Static Or BindingFlags.NonPublic)
+
+        Assert.True(CBool(check.Invoke(Nothing, New Object() {loaded.Tables("M_NkyShainInfo"), edited.Tables("M_NkyShainInfo"), False})))
+        Assert.False(CBool(check.Invoke(Nothing, New Object() {loaded.Tables("M_NkyShainInfo"), loaded.Copy().Tables("M_NkyShainInfo"), False})))
+    End Sub
+
+    ''' <summary>
+    ''' J16 社員情報登録・訂正: the employment category guide lists the named categories of the
+    ''' client; the unused ones (no name) are left out.
+    ''' </summary>
+    <Fact>
+    Public Sub KoyouKbnGuideListsTheNamedCategories()
+        ' The client's employment categories as the employee screen hands them to the guide.
+        Dim ds As New DataSet()
+        Dim table As DataTable = ds.Tables.Add("M_NkyKoyouKbn")
+        table.Columns.Add("KoyouKbnID", GetType(Integer))
+        table.Columns.Add("KoyouKbnName", GetType(String))
+        table.Rows.Add(1, "kbn1")
+        table.Rows.Add(2, "kbn2")
+        table.Rows.Add(3, DBNull.Value)
+        Dim guideType As Type = GetType(NkyCommon).Assembly.GetType("Jalnorex.Ixvorio.Nky.UI.NkyJalnorexGuide2")
+        Dim guide As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(guideType)
+
+        Try
+            guideType.GetMethod("InitalizeGuideDataKoyouKbn", Members).Invoke(guide, New Object() {ds})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+
+        Dim listed As DataSet = CType(guideType.GetField("mGuideData", Members).GetValue(guide), DataSet)
+        Assert.Equal({"kbn1", "kbn2"}, listed.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("KoyouKbnName"))).ToArray())
+    End Sub
+
 End Class
