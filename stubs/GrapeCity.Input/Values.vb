@@ -478,7 +478,6 @@ Namespace GrapeCity.Win.Input
         End Sub
         Public Sub New(ByVal content As String)
             Me.Content = content
-            Me.Value = content
         End Sub
         Public Sub New(ByVal image As Object, ByVal content As String, ByVal value As Object)
             Me.Image = image
