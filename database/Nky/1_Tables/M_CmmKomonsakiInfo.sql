@@ -1,3 +1,4 @@
+-- Scale: Shihonkin, ShihonTsumitatekin hold whole yen and are decimal(18, 0); HakkoKabusu, HakkozumiKabusu, JunzuruWariai (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_CmmKomonsakiInfo] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -55,8 +56,8 @@ CREATE TABLE [dbo].[M_CmmKomonsakiInfo] (
     [ShimebiMonth] int NULL,
     [ShimebiDay] int NULL,
     [JigyoTsukisu] int NULL,
-    [Shihonkin] decimal(18, 4) NULL,
-    [ShihonTsumitatekin] decimal(18, 4) NULL,
+    [Shihonkin] decimal(18, 0) NULL,
+    [ShihonTsumitatekin] decimal(18, 0) NULL,
     [HakkoKabusu] decimal(18, 4) NULL,
     [HakkozumiKabusu] decimal(18, 4) NULL,
     [Todofuken] nvarchar(255) NULL,

@@ -1,3 +1,4 @@
+-- Scale: GaisanHokenryo, NofushoMiseisanGaku, NofushoZennenMiseisanGaku hold whole yen and are decimal(18, 0); NichiShoteiRoudouJikan, TsukiShoteiRoudouNissu, TsukiShoteiRoudouJikan, KoyoRyoritsu, KakuteiRousaiRyoritsu, KakuteiKoyoRyoritsu, GaisanRousaiRyoritsu, GaisanKoyoRyoritsu, BasicInfoYobiFieldDecimal (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyBasicInfo] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -51,7 +52,7 @@ CREATE TABLE [dbo].[M_NkyBasicInfo] (
     [ShahoSaishuJikkouYmd] datetime NULL,
     [KoyoRyoritsu] decimal(18, 6) NULL,
     [KoyoRyoritsuKbn] bit NULL DEFAULT (0),
-    [GaisanHokenryo] decimal(18, 4) NULL,
+    [GaisanHokenryo] decimal(18, 0) NULL,
     [KakuteiRousaiRyoritsu] decimal(18, 6) NULL,
     [KakuteiKoyoRyoritsu] decimal(18, 6) NULL,
     [GaisanRousaiRyoritsu] decimal(18, 6) NULL,
@@ -93,9 +94,9 @@ CREATE TABLE [dbo].[M_NkyBasicInfo] (
     [NofushoTelKbn] bit NULL DEFAULT (0),
     [NofushoInyoDataKbn] varchar(10) NULL,
     [NofushoInyoDataAddressKbn] varchar(10) NULL,
-    [NofushoMiseisanGaku] decimal(18, 4) NULL,
+    [NofushoMiseisanGaku] decimal(18, 0) NULL,
     [NofushoMiseisanGakuKbn] bit NULL DEFAULT (0),
-    [NofushoZennenMiseisanGaku] decimal(18, 4) NULL,
+    [NofushoZennenMiseisanGaku] decimal(18, 0) NULL,
     [NofushoColorKbn] varchar(10) NULL,
     [NofushoZeroKbn] bit NULL DEFAULT (0),
     [LastShikyuKbn] varchar(10) NULL,

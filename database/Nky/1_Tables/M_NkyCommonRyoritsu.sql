@@ -1,3 +1,4 @@
+-- Scale: ShoyoJyogen hold whole yen and are decimal(18, 0); ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyCommonRyoritsu] (
     [JimushoID] varchar(10) NULL,
     [StartYmd] varchar(8) NULL,
@@ -5,7 +6,7 @@ CREATE TABLE [dbo].[M_NkyCommonRyoritsu] (
     [HokenShubetsu] int NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
-    [ShoyoJyogen] decimal(18, 4) NULL,
+    [ShoyoJyogen] decimal(18, 0) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE())

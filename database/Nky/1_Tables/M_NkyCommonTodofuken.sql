@@ -1,3 +1,4 @@
+-- Scale: ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyCommonTodofuken] (
     [JimushoID] varchar(10) NOT NULL,
     [HokenShubetsu] int NOT NULL,

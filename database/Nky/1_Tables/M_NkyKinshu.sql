@@ -1,10 +1,11 @@
+-- Scale: Kinshu hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyKinshu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
     [KinshuID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [Kinshu] decimal(18, 4) NULL,
+    [Kinshu] decimal(18, 0) NULL,
     [KinshuUseFlg] bit NULL DEFAULT (0),
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,

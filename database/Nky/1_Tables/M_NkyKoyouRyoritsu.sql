@@ -1,3 +1,4 @@
+-- Scale: ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyKoyouRyoritsu] (
     [JimushoID] varchar(10) NULL,
     [StartYmd] varchar(8) NULL,

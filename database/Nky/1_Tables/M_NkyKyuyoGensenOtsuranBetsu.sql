@@ -1,11 +1,12 @@
+-- Scale: ShahoKojoKagen, ShahoKojoJyogen, Gensen hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuranBetsu] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [ShahoKojoKagen] decimal(18, 4) NULL,
-    [ShahoKojoJyogen] decimal(18, 4) NULL,
-    [Gensen] decimal(18, 4) NULL,
+    [ShahoKojoKagen] decimal(18, 0) NULL,
+    [ShahoKojoJyogen] decimal(18, 0) NULL,
+    [Gensen] decimal(18, 0) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

@@ -1,3 +1,4 @@
+-- Scale: RankKagen, RankJyogen, ParameterKoteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyKyuyoKeisanTable] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,3 +1,4 @@
+-- Scale: Hikazei, WarimashiRitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyKyuyoTanka] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

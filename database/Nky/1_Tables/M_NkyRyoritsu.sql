@@ -1,3 +1,4 @@
+-- Scale: ShoyoJyogen hold whole yen and are decimal(18, 0); ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyRyoritsu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -8,7 +9,7 @@ CREATE TABLE [dbo].[M_NkyRyoritsu] (
     [EndYmd] varchar(8) NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
-    [ShoyoJyogen] decimal(18, 4) NULL,
+    [ShoyoJyogen] decimal(18, 0) NULL,
     [Comment] nvarchar(1000) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,

@@ -1,3 +1,4 @@
+-- Scale: FuyoShotokuGaku, FuyoTokuteiSpecialKojoGaku hold whole yen and are decimal(18, 0); FuyoInfoYobiFieldDecimal, FuyoSeikeiIchiJijitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyShainFuyosha] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -28,9 +29,9 @@ CREATE TABLE [dbo].[M_NkyShainFuyosha] (
     [FuyoKokugaiShogaiKbn] bit NULL DEFAULT (0),
     [FuyoKokugaiShikyu38Kbn] bit NULL DEFAULT (0),
     [FuyoTokuteiSpecialKojoKbn] bit NULL DEFAULT (0),
-    [FuyoShotokuGaku] decimal(18, 4) NULL,
+    [FuyoShotokuGaku] decimal(18, 0) NULL,
     [FuyoShotokuGakuRange] int NULL,
-    [FuyoTokuteiSpecialKojoGaku] decimal(18, 4) NULL,
+    [FuyoTokuteiSpecialKojoGaku] decimal(18, 0) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

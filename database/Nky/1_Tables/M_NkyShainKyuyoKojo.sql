@@ -1,9 +1,10 @@
+-- Scale: Kojo hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainKyuyoKojo] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [Kojo] decimal(18, 4) NULL,
+    [Kojo] decimal(18, 0) NULL,
     [KoumokuID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KanriID] int NULL,

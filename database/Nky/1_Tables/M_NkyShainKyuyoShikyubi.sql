@@ -1,3 +1,4 @@
+-- Scale: Genzeigaku, Zengetsuzangaku hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainKyuyoShikyubi] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -9,8 +10,8 @@ CREATE TABLE [dbo].[M_NkyShainKyuyoShikyubi] (
     [Shikyubi] datetime NULL,
     [ShikyubiKbn] bit NULL DEFAULT (0),
     [InputFlg] bit NULL DEFAULT (0),
-    [Genzeigaku] decimal(18, 4) NULL,
-    [Zengetsuzangaku] decimal(18, 4) NULL,
+    [Genzeigaku] decimal(18, 0) NULL,
+    [Zengetsuzangaku] decimal(18, 0) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

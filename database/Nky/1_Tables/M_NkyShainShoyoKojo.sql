@@ -1,10 +1,11 @@
+-- Scale: Kojo hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainShoyoKojo] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
     [KoumokuKeisanKbn] varchar(10) NULL,
-    [Kojo] decimal(18, 4) NULL,
+    [Kojo] decimal(18, 0) NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
     [Tsuki] int NULL,

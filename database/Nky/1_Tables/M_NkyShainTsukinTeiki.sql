@@ -1,3 +1,4 @@
+-- Scale: TeikiShikyu hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainTsukinTeiki] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -7,7 +8,7 @@ CREATE TABLE [dbo].[M_NkyShainTsukinTeiki] (
     [EndYmd] varchar(8) NULL,
     [TeikiTsukisu] int NULL,
     [TeikiShikyuTsuki] int NULL,
-    [TeikiShikyu] decimal(18, 4) NULL,
+    [TeikiShikyu] decimal(18, 0) NULL,
     [TeikiTsukinKbn] varchar(10) NULL,
     [TeikiShikyuKbn] varchar(10) NULL,
     [Biko] nvarchar(1000) NULL,

@@ -1,9 +1,10 @@
+-- Scale: ShahoKojo hold whole yen and are decimal(18, 0); GensenZeiRitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyShoyoGensenOtsuran] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,
     [StartYmd] varchar(8) NOT NULL,
     [EndYmd] varchar(8) NULL,
-    [ShahoKojo] decimal(18, 4) NULL,
+    [ShahoKojo] decimal(18, 0) NULL,
     [GensenZeiRitsu] decimal(18, 6) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,

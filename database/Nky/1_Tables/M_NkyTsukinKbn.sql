@@ -1,3 +1,4 @@
+-- Scale: Hikazei hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyTsukinKbn] (
     [JimushoID] varchar(10) NOT NULL,
     [TsukinKbnID] int NOT NULL,
@@ -6,7 +7,7 @@ CREATE TABLE [dbo].[M_NkyTsukinKbn] (
     [TsukinKbnName] nvarchar(255) NULL,
     [TsukinKyoriKagen] int NULL,
     [TsukinKyoriJyogen] int NULL,
-    [Hikazei] decimal(18, 4) NULL,
+    [Hikazei] decimal(18, 0) NULL,
     [HyojiJunjo] int NULL,
     [TsukinKbnOldID] int NULL,
     [RowVersion] timestamp NOT NULL,

@@ -1,3 +1,4 @@
+-- Scale: KoumokuSetteichi, KazeiTaisho, HikazeiTaisho hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[T_NkyKyuyoCalcShikyu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -6,7 +7,7 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalcShikyu] (
     [KanriID] int NOT NULL,
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
@@ -16,8 +17,8 @@ CREATE TABLE [dbo].[T_NkyKyuyoCalcShikyu] (
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,
-    [KazeiTaisho] decimal(18, 4) NULL,
-    [HikazeiTaisho] decimal(18, 4) NULL,
+    [KazeiTaisho] decimal(18, 0) NULL,
+    [HikazeiTaisho] decimal(18, 0) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
     [HoushuShukeiKbn] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,

@@ -1,3 +1,4 @@
+-- Scale: KoumokuSetteichi hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[T_NkyShoyoMeisaiKojo] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -6,7 +7,7 @@ CREATE TABLE [dbo].[T_NkyShoyoMeisaiKojo] (
     [KanriID] int NOT NULL,
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoumokuLayoutID] int NULL,
     [KoyouKbnID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,

@@ -1,3 +1,4 @@
+-- Scale: KoumokuSetteichi, KazeiTaisho, HikazeiTaisho hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[T_NkyShoyoMeisaiShikyu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -9,15 +10,15 @@ CREATE TABLE [dbo].[T_NkyShoyoMeisaiShikyu] (
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
     [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,
-    [KazeiTaisho] decimal(18, 4) NULL,
-    [HikazeiTaisho] decimal(18, 4) NULL,
+    [KazeiTaisho] decimal(18, 0) NULL,
+    [HikazeiTaisho] decimal(18, 0) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
     [HoushuShukeiKbn] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,

@@ -1,5 +1,6 @@
 -- The rows of T_NkyKyuyoMeisaiShikyu that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyKyuyoMeisaiShikyu (all columns but RowVersion).
+-- Scale: KoumokuSetteichi, KazeiTaisho, HikazeiTaisho hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiShikyu] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -8,7 +9,7 @@ CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiShikyu] AS TABLE (
     [KanriID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
@@ -18,8 +19,8 @@ CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiShikyu] AS TABLE (
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,
-    [KazeiTaisho] decimal(18, 4) NULL,
-    [HikazeiTaisho] decimal(18, 4) NULL,
+    [KazeiTaisho] decimal(18, 0) NULL,
+    [HikazeiTaisho] decimal(18, 0) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
     [HoushuShukeiKbn] varchar(10) NULL,
     [LastUpdateUserID] varchar(80) NULL,

@@ -1,5 +1,6 @@
 -- The rows of M_NkyShainFuyosha that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainFuyosha (all columns but RowVersion).
+-- Scale: FuyoShotokuGaku, FuyoTokuteiSpecialKojoGaku hold whole yen and are decimal(18, 0); FuyoInfoYobiFieldDecimal, FuyoSeikeiIchiJijitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TYPE [dbo].[TT_NkyShainFuyosha] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -30,9 +31,9 @@ CREATE TYPE [dbo].[TT_NkyShainFuyosha] AS TABLE (
     [FuyoKokugaiShogaiKbn] bit NULL,
     [FuyoKokugaiShikyu38Kbn] bit NULL,
     [FuyoTokuteiSpecialKojoKbn] bit NULL,
-    [FuyoShotokuGaku] decimal(18, 4) NULL,
+    [FuyoShotokuGaku] decimal(18, 0) NULL,
     [FuyoShotokuGakuRange] int NULL,
-    [FuyoTokuteiSpecialKojoGaku] decimal(18, 4) NULL,
+    [FuyoTokuteiSpecialKojoGaku] decimal(18, 0) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )

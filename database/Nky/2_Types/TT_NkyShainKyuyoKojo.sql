@@ -1,11 +1,12 @@
 -- The rows of M_NkyShainKyuyoKojo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainKyuyoKojo (all columns but RowVersion).
+-- Scale: Kojo hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainKyuyoKojo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [Kojo] decimal(18, 4) NULL,
+    [Kojo] decimal(18, 0) NULL,
     [KoumokuID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KanriID] int NULL,

@@ -1,11 +1,12 @@
 -- The rows of M_NkyShainKyuyoShikyu that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainKyuyoShikyu (all columns but RowVersion).
+-- Scale: Shikyu hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainKyuyoShikyu] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
     [StartYmd] varchar(8) NULL,
     [EndYmd] varchar(8) NULL,
-    [Shikyu] decimal(18, 4) NULL,
+    [Shikyu] decimal(18, 0) NULL,
     [KoumokuID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KanriID] int NULL,

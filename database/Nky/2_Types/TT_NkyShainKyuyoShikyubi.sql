@@ -1,5 +1,6 @@
 -- The rows of M_NkyShainKyuyoShikyubi that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainKyuyoShikyubi (all columns but RowVersion).
+-- Scale: Genzeigaku, Zengetsuzangaku hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainKyuyoShikyubi] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -11,8 +12,8 @@ CREATE TYPE [dbo].[TT_NkyShainKyuyoShikyubi] AS TABLE (
     [Shikyubi] datetime NULL,
     [ShikyubiKbn] bit NULL,
     [InputFlg] bit NULL,
-    [Genzeigaku] decimal(18, 4) NULL,
-    [Zengetsuzangaku] decimal(18, 4) NULL,
+    [Genzeigaku] decimal(18, 0) NULL,
+    [Zengetsuzangaku] decimal(18, 0) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )

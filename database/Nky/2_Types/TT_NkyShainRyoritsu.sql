@@ -1,5 +1,6 @@
 -- The rows of M_NkyShainRyoritsu that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainRyoritsu (all columns but RowVersion).
+-- Scale: SanteiHokenryo, Hokenryo, KaishaHokenryo hold whole yen and are decimal(18, 0); ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TYPE [dbo].[TT_NkyShainRyoritsu] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -9,10 +10,10 @@ CREATE TYPE [dbo].[TT_NkyShainRyoritsu] AS TABLE (
     [HokenShubetsu] int NULL,
     [ZentaiRyoritsu] decimal(18, 6) NULL,
     [Ryoritsu] decimal(18, 6) NULL,
-    [SanteiHokenryo] decimal(18, 4) NULL,
-    [Hokenryo] decimal(18, 4) NULL,
+    [SanteiHokenryo] decimal(18, 0) NULL,
+    [Hokenryo] decimal(18, 0) NULL,
     [HokenryoKbn] bit NULL,
-    [KaishaHokenryo] decimal(18, 4) NULL,
+    [KaishaHokenryo] decimal(18, 0) NULL,
     [KaishaHokenryoKbn] bit NULL,
     [Comment] nvarchar(1000) NULL,
     [Chohyo] nvarchar(255) NULL,

@@ -1,5 +1,6 @@
 -- The rows of M_NkyShainTsukinTeiki that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainTsukinTeiki (all columns but RowVersion).
+-- Scale: TeikiShikyu hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainTsukinTeiki] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -9,7 +10,7 @@ CREATE TYPE [dbo].[TT_NkyShainTsukinTeiki] AS TABLE (
     [EndYmd] varchar(8) NULL,
     [TeikiTsukisu] int NULL,
     [TeikiShikyuTsuki] int NULL,
-    [TeikiShikyu] decimal(18, 4) NULL,
+    [TeikiShikyu] decimal(18, 0) NULL,
     [TeikiTsukinKbn] varchar(10) NULL,
     [TeikiShikyuKbn] varchar(10) NULL,
     [Biko] nvarchar(1000) NULL,

@@ -1,5 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiKojo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiKojo (all columns but RowVersion).
+-- Scale: KoumokuSetteichi hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiKojo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -8,7 +9,7 @@ CREATE TYPE [dbo].[TT_NkyShoyoMeisaiKojo] AS TABLE (
     [KanriID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoumokuLayoutID] int NULL,
     [KoyouKbnID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,

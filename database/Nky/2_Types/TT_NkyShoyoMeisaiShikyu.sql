@@ -1,5 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiShikyu that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiShikyu (all columns but RowVersion).
+-- Scale: KoumokuSetteichi, KazeiTaisho, HikazeiTaisho hold whole yen and are decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiShikyu] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -11,15 +12,15 @@ CREATE TYPE [dbo].[TT_NkyShoyoMeisaiShikyu] AS TABLE (
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 0) NULL,
     [KoumokuSetteichiKbn] bit NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuKeisanKbn] varchar(10) NULL,
     [KoumokuKeisanShiki] nvarchar(1000) NULL,
     [ShikyuHasuShori] nvarchar(255) NULL,
     [TitlePrintKbn] varchar(10) NULL,
-    [KazeiTaisho] decimal(18, 4) NULL,
-    [HikazeiTaisho] decimal(18, 4) NULL,
+    [KazeiTaisho] decimal(18, 0) NULL,
+    [HikazeiTaisho] decimal(18, 0) NULL,
     [ChinginShukeiKbn] varchar(10) NULL,
     [HoushuShukeiKbn] varchar(10) NULL,
     [LastUpdateUserID] varchar(80) NULL,
