@@ -14,8 +14,8 @@ Public Class CsvUtilityTests
         table.Rows.Add("0002", DBNull.Value, 0)
         Dim util As New CsvUtility
 
-        Assert.True(util.SaveCsv(path, New CsvFormat, table).Result)
-        Dim loaded As CsvLoadResultData = util.LoadCsv(path, True, New CsvFormat)
+        Assert.True(util.SaveCsv(path, New CsvFormat With {.Enclosing = """"}, table).Result)
+        Dim loaded As CsvLoadResultData = util.LoadCsv(path, True, New CsvFormat With {.Enclosing = """"})
 
         Assert.True(loaded.Result)
         Assert.Equal(2, loaded.CsvData.Rows.Count)

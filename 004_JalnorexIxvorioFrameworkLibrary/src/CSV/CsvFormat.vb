@@ -9,8 +9,8 @@ Namespace Global.Framework.Library.CSV
         ''' <summary>区切り文字(既定 ",")</summary>
         Public Property Delimiter As String = ","
 
-        ''' <summary>項目を囲む文字(既定 """")。空文字列なら囲まない。</summary>
-        Public Property Enclosing As String = """"
+        ''' <summary>項目を囲む文字(既定は空文字列: 囲まない)。</summary>
+        Public Property Enclosing As String = ""
 
         ''' <summary>読み込む最初の行(1 から、既定 1)</summary>
         Public Property StartRow As Integer = 1
