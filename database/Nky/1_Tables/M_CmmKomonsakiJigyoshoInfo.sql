@@ -1,4 +1,4 @@
--- Scale: Kankei (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: Kankei (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_CmmKomonsakiJigyoshoInfo] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,4 +1,4 @@
--- Scale: ShoteiRoudouJikan (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: ShoteiRoudouJikan (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyCalender] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

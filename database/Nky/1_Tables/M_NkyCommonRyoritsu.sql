@@ -1,4 +1,4 @@
--- Scale: ShoyoJyogen hold whole yen and are decimal(18, 0); ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
+-- Scale: ShoyoJyogen holds whole yen and is decimal(18, 0); ZentaiRyoritsu, Ryoritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
 CREATE TABLE [dbo].[M_NkyCommonRyoritsu] (
     [JimushoID] varchar(10) NULL,
     [StartYmd] varchar(8) NULL,

@@ -1,4 +1,4 @@
--- Scale: Kinshu hold whole yen and are decimal(18, 0).
+-- Scale: Kinshu holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyKinshu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

@@ -1,4 +1,4 @@
--- Scale: Kojo hold whole yen and are decimal(18, 0).
+-- Scale: Kojo holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyKyuyoGensenOtsuranKojo] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,

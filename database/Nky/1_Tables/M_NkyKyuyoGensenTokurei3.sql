@@ -1,4 +1,4 @@
--- Scale: KazeiKyuyoShotoku, Kojo hold whole yen and are decimal(18, 0); Ritsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
+-- Scale: KazeiKyuyoShotoku, Kojo hold whole yen and are decimal(18, 0); Ritsu (hours, days, rates, unit prices, spare or unknown values) keeps its fractions.
 CREATE TABLE [dbo].[M_NkyKyuyoGensenTokurei3] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,

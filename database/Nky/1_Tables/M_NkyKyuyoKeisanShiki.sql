@@ -1,4 +1,4 @@
--- Scale: ParameterKoteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: ParameterKoteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyKyuyoKeisanShiki] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,4 +1,4 @@
--- Scale: ParameterKoteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: ParameterKoteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyKyuyoKeisanUchiwake] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

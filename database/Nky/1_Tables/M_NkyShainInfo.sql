@@ -1,4 +1,4 @@
--- Scale: Tsukinhi, TsukinhiJyogen, KotsuTsukinhi, KotsuTsukinhiJyogen, ZenshokuSoshikyugaku, ZenshokuShakaiHokenryo, ZenshokuSanshutsuZeigaku, ShahoShinkokuKojo, ShahoShokiboShinkokuKojo, ShahoShokiboKyuyoKojo, SpecialKojoGaku, SpecialKojoZan hold whole yen and are decimal(18, 0); ShainInfoYobiFieldDecimal (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
+-- Scale: Tsukinhi, TsukinhiJyogen, KotsuTsukinhi, KotsuTsukinhiJyogen, ZenshokuSoshikyugaku, ZenshokuShakaiHokenryo, ZenshokuSanshutsuZeigaku, ShahoShinkokuKojo, ShahoShokiboShinkokuKojo, ShahoShokiboKyuyoKojo, SpecialKojoGaku, SpecialKojoZan hold whole yen and are decimal(18, 0); ShainInfoYobiFieldDecimal (hours, days, rates, unit prices, spare or unknown values) keeps its fractions.
 CREATE TABLE [dbo].[M_NkyShainInfo] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

@@ -1,4 +1,4 @@
--- Scale: Shikyu hold whole yen and are decimal(18, 0).
+-- Scale: Shikyu holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainKyuyoShikyu] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,4 +1,4 @@
--- Scale: Kojo hold whole yen and are decimal(18, 0).
+-- Scale: Kojo holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainShoyoKojo] (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,4 +1,4 @@
--- Scale: TeikiShikyu hold whole yen and are decimal(18, 0).
+-- Scale: TeikiShikyu holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyShainTsukinTeiki] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

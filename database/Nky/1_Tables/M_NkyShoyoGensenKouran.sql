@@ -1,4 +1,4 @@
--- Scale: GensenZeiRitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: GensenZeiRitsu (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[M_NkyShoyoGensenKouran] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,

@@ -1,4 +1,4 @@
--- Scale: ShahoKojo hold whole yen and are decimal(18, 0); GensenZeiRitsu (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
+-- Scale: ShahoKojo holds whole yen and is decimal(18, 0); GensenZeiRitsu (hours, days, rates, unit prices, spare or unknown values) keeps its fractions.
 CREATE TABLE [dbo].[M_NkyShoyoGensenOtsuran] (
     [JimushoID] varchar(10) NOT NULL,
     [GyoID] int NOT NULL,

@@ -1,4 +1,4 @@
--- Scale: Hikazei hold whole yen and are decimal(18, 0).
+-- Scale: Hikazei holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[M_NkyTsukinKbn] (
     [JimushoID] varchar(10) NOT NULL,
     [TsukinKbnID] int NOT NULL,

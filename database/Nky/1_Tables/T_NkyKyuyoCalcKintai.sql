@@ -1,4 +1,4 @@
--- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TABLE [dbo].[T_NkyKyuyoCalcKintai] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

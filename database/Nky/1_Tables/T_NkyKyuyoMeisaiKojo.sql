@@ -1,4 +1,4 @@
--- Scale: KoumokuSetteichi hold whole yen and are decimal(18, 0).
+-- Scale: KoumokuSetteichi holds whole yen and is decimal(18, 0).
 CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKojo] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,

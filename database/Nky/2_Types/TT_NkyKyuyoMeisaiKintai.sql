@@ -1,6 +1,6 @@
 -- The rows of T_NkyKyuyoMeisaiKintai that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyKyuyoMeisaiKintai (all columns but RowVersion).
--- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TYPE [dbo].[TT_NkyKyuyoMeisaiKintai] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

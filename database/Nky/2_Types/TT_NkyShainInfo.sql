@@ -1,6 +1,6 @@
 -- The rows of M_NkyShainInfo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainInfo (all columns but RowVersion).
--- Scale: Tsukinhi, TsukinhiJyogen, KotsuTsukinhi, KotsuTsukinhiJyogen, ZenshokuSoshikyugaku, ZenshokuShakaiHokenryo, ZenshokuSanshutsuZeigaku, ShahoShinkokuKojo, ShahoShokiboShinkokuKojo, ShahoShokiboKyuyoKojo, SpecialKojoGaku, SpecialKojoZan hold whole yen and are decimal(18, 0); ShainInfoYobiFieldDecimal (hours, days, rates, unit prices, spare or unknown values) keep their fractions.
+-- Scale: Tsukinhi, TsukinhiJyogen, KotsuTsukinhi, KotsuTsukinhiJyogen, ZenshokuSoshikyugaku, ZenshokuShakaiHokenryo, ZenshokuSanshutsuZeigaku, ShahoShinkokuKojo, ShahoShokiboShinkokuKojo, ShahoShokiboKyuyoKojo, SpecialKojoGaku, SpecialKojoZan hold whole yen and are decimal(18, 0); ShainInfoYobiFieldDecimal (hours, days, rates, unit prices, spare or unknown values) keeps its fractions.
 CREATE TYPE [dbo].[TT_NkyShainInfo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

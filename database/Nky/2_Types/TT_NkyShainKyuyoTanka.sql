@@ -1,6 +1,6 @@
 -- The rows of M_NkyShainKyuyoTanka that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainKyuyoTanka (all columns but RowVersion).
--- Scale: Tanka (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: Tanka (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TYPE [dbo].[TT_NkyShainKyuyoTanka] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

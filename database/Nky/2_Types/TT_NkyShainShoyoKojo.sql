@@ -1,6 +1,6 @@
 -- The rows of M_NkyShainShoyoKojo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainShoyoKojo (all columns but RowVersion).
--- Scale: Kojo hold whole yen and are decimal(18, 0).
+-- Scale: Kojo holds whole yen and is decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainShoyoKojo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

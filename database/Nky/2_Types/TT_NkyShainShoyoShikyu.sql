@@ -1,6 +1,6 @@
 -- The rows of M_NkyShainShoyoShikyu that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainShoyoShikyu (all columns but RowVersion).
--- Scale: Shikyu hold whole yen and are decimal(18, 0).
+-- Scale: Shikyu holds whole yen and is decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainShoyoShikyu] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,6 +1,6 @@
 -- The rows of M_NkyShainTsukinTeiki that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShainTsukinTeiki (all columns but RowVersion).
--- Scale: TeikiShikyu hold whole yen and are decimal(18, 0).
+-- Scale: TeikiShikyu holds whole yen and is decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShainTsukinTeiki] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,6 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiKojo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiKojo (all columns but RowVersion).
--- Scale: KoumokuSetteichi hold whole yen and are decimal(18, 0).
+-- Scale: KoumokuSetteichi holds whole yen and is decimal(18, 0).
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiKojo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,

@@ -1,6 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiSonota that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiSonota (all columns but RowVersion).
--- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiSonota] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
