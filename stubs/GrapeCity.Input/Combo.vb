@@ -159,7 +159,7 @@ Namespace GrapeCity.Win.Input
         Private Sub SelectIndex(ByVal index As Integer, ByVal writeText As Boolean, Optional ByVal raiseChanged As Boolean = True)
             Dim changed As Boolean = index <> m_selectedIndex
             m_selectedIndex = index
-            If writeText Then SetTextInternal(If(index >= 0, m_items(index).ToString(), If(m_style = ComboBoxStyle.DropDownList, "", Text)))
+            If writeText Then SetTextInternal(If(index >= 0, m_items(index).ContentText, If(m_style = ComboBoxStyle.DropDownList, "", Text)))
             If changed AndAlso raiseChanged Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
@@ -312,7 +312,7 @@ Namespace GrapeCity.Win.Input
                 If Not [ReadOnly] Then
                     For n As Integer = 1 To m_items.Count
                         Dim i As Integer = (Math.Max(m_selectedIndex, 0) + n) Mod m_items.Count
-                        If m_items(i).ToString().StartsWith(e.KeyChar.ToString(), StringComparison.CurrentCultureIgnoreCase) Then
+                        If m_items(i).ContentText.StartsWith(e.KeyChar.ToString(), StringComparison.CurrentCultureIgnoreCase) Then
                             SelectIndex(i, True)
                             Exit For
                         End If
@@ -350,7 +350,7 @@ Namespace GrapeCity.Win.Input
             If m_items.Count = 0 Then Return
             Dim list As New ListBox() With {.IntegralHeight = False, .BorderStyle = BorderStyle.None, .Font = Font}
             For Each it As ComboItem In m_items
-                list.Items.Add(it.ToString())
+                list.Items.Add(it.ContentText)
             Next
             list.Width = If(DropDownWidth > 0, DropDownWidth, Width)
             list.Height = Math.Min(m_items.Count, Math.Max(1, MaxDropDownItems)) * list.ItemHeight + 4

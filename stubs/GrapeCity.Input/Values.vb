@@ -456,8 +456,15 @@ Namespace GrapeCity.Win.Input
         Public Property Visible As Boolean = True
         Public Property Tag As Object
 
+        ''' <summary>The text shown for the item.</summary>
+        Friend ReadOnly Property ContentText As String
+            Get
+                Return If(Content Is Nothing, "", Content.ToString())
+            End Get
+        End Property
+        ''' <summary>The item's type name, then its text (the bonus-round screens find "N回" after a leading part).</summary>
         Public Overrides Function ToString() As String
-            Return If(Content Is Nothing, "", Content.ToString())
+            Return Me.GetType().Name & ": " & ContentText
         End Function
         Public Overrides Function Equals(ByVal obj As Object) As Boolean
             Dim o As ListItemBase = TryCast(obj, ListItemBase)

@@ -19,4 +19,18 @@ Public Class Page02bTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The bonus outputs (賞与明細書出力, 賞与一覧表, 賞与金種表, 賞与振込依頼書 …) preselect the round whose
+    ''' "N回" stands after the start of the item's ToString; the combo shows the item's text alone.
+    ''' </summary>
+    <Fact>
+    Public Sub ComboItemToStringHoldsItsTextAfterALeadingPart()
+        Using c As New Combo()
+            c.Items.Add("1回支給分  7月10日支給")
+            Assert.True(c.Items(0).ToString().IndexOf("1回") > 0)
+            c.SelectedIndex = 0
+            Assert.Equal("1回支給分  7月10日支給", c.Text)
+        End Using
+    End Sub
+
 End Class
