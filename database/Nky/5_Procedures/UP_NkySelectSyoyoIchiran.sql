@@ -6,7 +6,8 @@
 -- Shikyu<nn> and Kojo<nn> are the payment and deduction items shown at position nn (HyojiJunjo),
 -- Sonota<nn> the items of ID nn; the statutory deductions are the
 -- deduction items of the fixed IDs 1 health, 2 care, 3 pension, 4 pension fund, 5 social insurance
--- adjustment, 6 employment insurance, 7 income tax.
+-- adjustment, 6 employment insurance, 7 income tax. <X>TITLEPRINT<nn> is the title print kind (TitlePrintKbn)
+-- of the item behind <X><nn>.
 CREATE PROCEDURE [dbo].[UP_NkySelectSyoyoIchiran]
     @JimushoID varchar(10),
     @NaibuID int,
@@ -39,15 +40,25 @@ BEGIN
            M.ShainCode,
            MAX(M.ShainName) AS ShainMei,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 1 THEN V.KoumokuSetteichi END) AS Shikyu01,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 1 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT01,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 2 THEN V.KoumokuSetteichi END) AS Shikyu02,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 2 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT02,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 3 THEN V.KoumokuSetteichi END) AS Shikyu03,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 3 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT03,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 4 THEN V.KoumokuSetteichi END) AS Shikyu04,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 4 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT04,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 5 THEN V.KoumokuSetteichi END) AS Shikyu05,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 5 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT05,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 6 THEN V.KoumokuSetteichi END) AS Shikyu06,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 6 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT06,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 7 THEN V.KoumokuSetteichi END) AS Shikyu07,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 7 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT07,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 8 THEN V.KoumokuSetteichi END) AS Shikyu08,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 8 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT08,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 9 THEN V.KoumokuSetteichi END) AS Shikyu09,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 9 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT09,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 10 THEN V.KoumokuSetteichi END) AS Shikyu10,
+           MAX(CASE WHEN V.KoumokuKbn = '3' AND V.HyojiJunjo = 10 THEN V.TitlePrintKbn END) AS SHIKYUTITLEPRINT10,
            SUM(CASE WHEN V.KoumokuKbn = '3' AND (V.HyojiJunjo IS NULL OR V.HyojiJunjo NOT BETWEEN 1 AND 10) THEN V.KoumokuSetteichi END) AS SonotaShikyuKei,
            MAX(M.TotalShikyu) AS TotalShikyu,
            MAX(M.KazeiTaisho) AS Kazei,
@@ -62,37 +73,44 @@ BEGIN
            MAX(M.KazeiTaisho) - SUM(CASE WHEN V.KoumokuKbn = '4' AND V.KoumokuID BETWEEN 1 AND 6 THEN V.KoumokuSetteichi END) AS Kazeitaisho,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.KoumokuID = 7 THEN V.KoumokuSetteichi END) AS Shutokuzei,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 1 THEN V.KoumokuSetteichi END) AS Kojo01,
+           MAX(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 1 THEN V.TitlePrintKbn END) AS KOJOTITLEPRINT01,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 2 THEN V.KoumokuSetteichi END) AS Kojo02,
+           MAX(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 2 THEN V.TitlePrintKbn END) AS KOJOTITLEPRINT02,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 3 THEN V.KoumokuSetteichi END) AS Kojo03,
+           MAX(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 3 THEN V.TitlePrintKbn END) AS KOJOTITLEPRINT03,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 4 THEN V.KoumokuSetteichi END) AS Kojo04,
+           MAX(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 4 THEN V.TitlePrintKbn END) AS KOJOTITLEPRINT04,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 5 THEN V.KoumokuSetteichi END) AS Kojo05,
+           MAX(CASE WHEN V.KoumokuKbn = '4' AND V.HyojiJunjo = 5 THEN V.TitlePrintKbn END) AS KOJOTITLEPRINT05,
            SUM(CASE WHEN V.KoumokuKbn = '4' AND V.KoumokuID > 7 AND (V.HyojiJunjo IS NULL OR V.HyojiJunjo NOT BETWEEN 1 AND 5) THEN V.KoumokuSetteichi END) AS SonotaKoJoKei,
            MAX(M.KojoGokei) AS KojoGokei,
            MAX(M.Chosei) AS Chosei,
            MAX(M.KojoSokei) AS KojoSokei,
            SUM(CASE WHEN V.KoumokuKbn = '5' AND V.KoumokuID = 1 THEN V.KoumokuSetteichi END) AS Sonota01,
+           MAX(CASE WHEN V.KoumokuKbn = '5' AND V.KoumokuID = 1 THEN V.TitlePrintKbn END) AS SONOTATITLEPRINT01,
            SUM(CASE WHEN V.KoumokuKbn = '5' AND V.KoumokuID = 2 THEN V.KoumokuSetteichi END) AS Sonota02,
+           MAX(CASE WHEN V.KoumokuKbn = '5' AND V.KoumokuID = 2 THEN V.TitlePrintKbn END) AS SONOTATITLEPRINT02,
            MAX(M.SashihikiShikyu) AS SashihikiShikyu,
            MAX(M.Fuyosu) AS Fuyosu,
            M.Shikyubi AS ShikyuYmd,
-           MAX(M.YakushokuName) AS Yakushoku
+           MAX(M.YakushokuName) AS YakushokuName
       FROM T_NkyShoyoMeisai M
       LEFT JOIN (
             SELECT D.JimushoID, D.NaibuID, D.Tsuki, D.Kai, D.KanriID, D.KoumokuKbn, D.KoumokuID, D.KoumokuSetteichi,
-                   I.HyojiJunjo
+                   I.HyojiJunjo, COALESCE(D.TitlePrintKbn, I.TitlePrintKbn) AS TitlePrintKbn
               FROM (
-            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi FROM T_NkyShoyoMeisaiShikyu
+            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi, TitlePrintKbn FROM T_NkyShoyoMeisaiShikyu
             UNION ALL
-            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi FROM T_NkyShoyoMeisaiKojo
+            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi, TitlePrintKbn FROM T_NkyShoyoMeisaiKojo
             UNION ALL
-            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi FROM T_NkyShoyoMeisaiSonota
+            SELECT JimushoID, NaibuID, Tsuki, Kai, KanriID, KoumokuKbn, KoumokuID, KoumokuSetteichi, TitlePrintKbn FROM T_NkyShoyoMeisaiSonota
                    ) D
               LEFT JOIN (
-            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, StartYmd, EndYmd FROM M_NkyShoyoShikyu
+            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, TitlePrintKbn, StartYmd, EndYmd FROM M_NkyShoyoShikyu
             UNION ALL
-            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, StartYmd, EndYmd FROM M_NkyShoyoKojo
+            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, TitlePrintKbn, StartYmd, EndYmd FROM M_NkyShoyoKojo
             UNION ALL
-            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, StartYmd, EndYmd FROM M_NkyShoyoSonota
+            SELECT JimushoID, NaibuID, KoumokuKbn, KoumokuID, HyojiJunjo AS HyojiJunjo, TitlePrintKbn, StartYmd, EndYmd FROM M_NkyShoyoSonota
                    ) I
                 ON I.JimushoID = D.JimushoID AND I.NaibuID = D.NaibuID
                AND I.KoumokuKbn = D.KoumokuKbn AND I.KoumokuID = D.KoumokuID
