@@ -1,4 +1,4 @@
--- Scale: KoumokuSetteichi, KazeiTaisho, HikazeiTaisho hold whole yen and are decimal(18, 0).
+-- Scale: KoumokuSetteichi is decimal(18, 3), yen and hours alike: 住民税FBデータ drops its last four characters (".000") to write whole yen. KazeiTaisho and HikazeiTaisho hold whole yen and are decimal(18, 0).
 CREATE TABLE [dbo].[T_NkyKyuyoMeisaiShikyu] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -7,7 +7,7 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiShikyu] (
     [KanriID] int NOT NULL,
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
-    [KoumokuSetteichi] decimal(18, 0) NULL,
+    [KoumokuSetteichi] decimal(18, 3) NULL,
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,

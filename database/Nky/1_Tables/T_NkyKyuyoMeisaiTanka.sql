@@ -1,4 +1,4 @@
--- Scale: KoumokuSetteichi, Hikazei (hours, days, rates, unit prices, spare or unknown values) keep their fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi is decimal(18, 3), yen and hours alike: 住民税FBデータ drops its last four characters (".000") to write whole yen.
 CREATE TABLE [dbo].[T_NkyKyuyoMeisaiTanka] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -10,7 +10,7 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiTanka] (
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 3) NULL,
     [KoumokuSetteichiKbn] bit NULL DEFAULT (0),
     [KoumokuZokuseiCode] varchar(50) NULL,
     [KoumokuKeisanKbn] varchar(10) NULL,

@@ -1,6 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiKojo that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiKojo (all columns but RowVersion).
--- Scale: KoumokuSetteichi holds whole yen and is decimal(18, 0).
+-- Scale: KoumokuSetteichi is decimal(18, 3), yen and hours alike: 住民税FBデータ drops its last four characters (".000") to write whole yen.
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiKojo] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -9,7 +9,7 @@ CREATE TYPE [dbo].[TT_NkyShoyoMeisaiKojo] AS TABLE (
     [KanriID] int NULL,
     [KoumokuKbn] varchar(10) NULL,
     [KoumokuID] int NULL,
-    [KoumokuSetteichi] decimal(18, 0) NULL,
+    [KoumokuSetteichi] decimal(18, 3) NULL,
     [KoumokuLayoutID] int NULL,
     [KoyouKbnID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,

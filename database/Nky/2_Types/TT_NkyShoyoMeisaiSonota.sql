@@ -1,6 +1,6 @@
 -- The rows of T_NkyShoyoMeisaiSonota that the statements saving a screen's data pass as the table-valued
 -- parameter @NkyShoyoMeisaiSonota (all columns but RowVersion).
--- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi is decimal(18, 3), yen and hours alike: 住民税FBデータ drops its last four characters (".000") to write whole yen.
 CREATE TYPE [dbo].[TT_NkyShoyoMeisaiSonota] AS TABLE (
     [JimushoID] varchar(10) NULL,
     [NaibuID] int NULL,
@@ -12,7 +12,7 @@ CREATE TYPE [dbo].[TT_NkyShoyoMeisaiSonota] AS TABLE (
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 3) NULL,
     [KoumokuSetteichiKbn] bit NULL,
     [KoumokuZokuseiCode] varchar(50) NULL,
     [TitlePrintKbn] varchar(10) NULL,
