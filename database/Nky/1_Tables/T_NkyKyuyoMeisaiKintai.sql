@@ -1,4 +1,4 @@
--- Scale: KoumokuSetteichi (hours, days, rates, unit prices, spare or unknown values) keeps its fractions; no whole-yen column here.
+-- Scale: KoumokuSetteichi is decimal(18, 3), yen and hours alike: 住民税FBデータ drops its last four characters (".000") to write whole yen.
 CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKintai] (
     [JimushoID] varchar(10) NOT NULL,
     [NaibuID] int NOT NULL,
@@ -7,7 +7,7 @@ CREATE TABLE [dbo].[T_NkyKyuyoMeisaiKintai] (
     [KanriID] int NOT NULL,
     [KoumokuKbn] varchar(10) NOT NULL,
     [KoumokuID] int NOT NULL,
-    [KoumokuSetteichi] decimal(18, 4) NULL,
+    [KoumokuSetteichi] decimal(18, 3) NULL,
     [KoyouKbnID] int NULL,
     [KoumokuLayoutID] int NULL,
     [KoumokuDisplayName] nvarchar(255) NULL,
