@@ -61,6 +61,9 @@ Public Class Page04UserMenuTests
             cmd.Parameters.AddWithValue("@MenuID", "mnuShahoInfo")
             con.Open()
             cmd.ExecuteNonQuery()
+            ' A menu that an earlier test of the collection disposed without closing still holds its lock.
+            cmd.CommandText = "DELETE FROM T_FwkExclusion"
+            cmd.ExecuteNonQuery()
         End Using
         Dim ctx As UserContextData = NkyStart.CreateUserContext("Jalnorex00", "admin", "0001")
         Dim menu As MenuBase = NkyStart.OpenMenu(ctx)
@@ -73,7 +76,14 @@ Public Class Page04UserMenuTests
             Assert.Equal("frmShahoInfo", CStr(slot.Tag))
         Finally
             FormController.Instance.AllClose()
+            FormController.Instance.Close(menu)
             menu.Dispose()
+            ' The menu's lock goes with it, for the next test of the collection that opens the menu.
+            Using con As New Data.SqlClient.SqlConnection(Configuration.ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
+                con.Open()
+                cmd.ExecuteNonQuery()
+            End Using
         End Try
     End Sub
 
