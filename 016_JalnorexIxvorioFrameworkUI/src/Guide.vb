@@ -9,12 +9,12 @@ Imports GrapeCity.Win.ElTabelle
 Public Class JalnorexGuide2
     Inherits Component
 
-    ''' <summary>How a column of the guide is shown.</summary>
-    Public Class GuideColumnFormat
-        Public Property Name As String
-        Public Property ColumnWidth As Integer = 80
-        Public Property Visible As Boolean = True
-    End Class
+    ''' <summary>How the column of the same index of the guide is shown (Name is its heading).</summary>
+    Public Structure GuideColumnFormat
+        Public Name As String
+        Public ColumnWidth As Integer
+        Public Visible As Boolean
+    End Structure
 
     ''' <summary>Where the guide opens.</summary>
     Public Enum GuidePos
@@ -92,9 +92,9 @@ Public Class JalnorexGuide2
         m_sheet.MaxColumns = System.Math.Max(1, columns.Count)
         m_sheet.MaxRows = table.Rows.Count
         For c As Integer = 0 To columns.Count - 1
-            Dim format As GuideColumnFormat = FindFormat(table.Columns(columns(c)).ColumnName)
-            If format IsNot Nothing Then
-                m_sheet.Columns(c).Width = format.ColumnWidth
+            If ColumnFormats IsNot Nothing AndAlso columns(c) < ColumnFormats.Length Then
+                m_sheet.Columns(c).Width = ColumnFormats(columns(c)).ColumnWidth
+                m_sheet.ColumnHeaders(c).Caption = ColumnFormats(columns(c)).Name
             End If
             For r As Integer = 0 To table.Rows.Count - 1
                 m_sheet.Cell(c, r).Value = If(table.Rows(r).IsNull(columns(c)), Nothing, table.Rows(r)(columns(c)).ToString())
@@ -142,19 +142,11 @@ Public Class JalnorexGuide2
     Private Function VisibleColumns(ByVal table As DataTable) As List(Of Integer)
         Dim result As New List(Of Integer)
         For i As Integer = 0 To table.Columns.Count - 1
-            Dim format As GuideColumnFormat = FindFormat(table.Columns(i).ColumnName)
-            If ColumnFormats Is Nothing OrElse (format IsNot Nothing AndAlso format.Visible) Then
+            If ColumnFormats Is Nothing OrElse (i < ColumnFormats.Length AndAlso ColumnFormats(i).Visible) Then
                 result.Add(i)
             End If
         Next
         Return result
-    End Function
-
-    Private Function FindFormat(ByVal name As String) As GuideColumnFormat
-        If ColumnFormats Is Nothing Then
-            Return Nothing
-        End If
-        Return ColumnFormats.FirstOrDefault(Function(f) f IsNot Nothing AndAlso String.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase))
     End Function
 
     Private Sub EnsurePopup()
