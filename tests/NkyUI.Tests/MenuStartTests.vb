@@ -21,6 +21,12 @@ Public Class MenuStartTests
 
     <Fact>
     Public Sub MenuOfTheSeededClientShowsItsPagesButtons()
+        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
+        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+              cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
         Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
         Assert.Equal("株式会社サンプル商事", ctx.Komonsaki.Name)
