@@ -66,11 +66,15 @@ Public Class Page01Tests
     ''' </summary>
     Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
         ' A menu that an earlier test of the collection disposed without closing still holds its lock.
-        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-              cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Try
+            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
+                con.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Data.SqlClient.SqlException
+            ' On a database just made no lock is there yet.
+        End Try
         Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
         Try
