@@ -21,6 +21,16 @@ Public Class MenuStartTests
 
     <Fact>
     Public Sub MenuOfTheSeededClientShowsItsPagesButtons()
+        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
+        Try
+            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
+                con.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Data.SqlClient.SqlException
+            ' On a database just made no lock is there yet.
+        End Try
         Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
         Assert.Equal("株式会社サンプル商事", ctx.Komonsaki.Name)
@@ -38,8 +48,7 @@ Public Class MenuStartTests
             Assert.Contains("frmNkyBasicInfoEntry", tags)
             Assert.Contains("frmNkyShainInfoInput", tags)
         Finally
-            ' Closed as the user closes it, so that its lock goes for the next test of the collection.
-            FormController.Instance.Close(menu)
+            FormController.Instance.AllClose()
             menu.Dispose()
         End Try
     End Sub

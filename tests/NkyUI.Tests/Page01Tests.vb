@@ -62,9 +62,19 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
-    ''' closes the menu with its screens afterwards (a watch of the caller answers any message meanwhile).
+    ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
     Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
+        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
+        Try
+            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
+                con.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Data.SqlClient.SqlException
+            ' On a database just made no lock is there yet.
+        End Try
         Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
         Try
@@ -72,8 +82,7 @@ Public Class Page01Tests
             Application.DoEvents()
             use(screen)
         Finally
-            ' Closed as the user closes it, so that its lock goes for the next test of the collection.
-            FormController.Instance.Close(menu)
+            FormController.Instance.AllClose()
             menu.Dispose()
         End Try
     End Sub
