@@ -95,6 +95,10 @@ Public NotInheritable Class FormController
         If current IsNot Nothing AndAlso form.UserContext Is Nothing Then
             form.UserContext = current.UserContext
         End If
+        If currentNode IsNot Nothing AndAlso currentNode Is m_root Then
+            ' The first screen is replaced: the new one becomes the first, not a child that closes with it.
+            m_root = Nothing
+        End If
         Register(form, parentForm, holder)
         form.Show()
         If current IsNot Nothing Then

@@ -5,7 +5,8 @@ Imports Jalnorex.Ixvorio.Framework.Library
 ''' <summary>
 ''' Writes the machine settings that the program reads from the registry (SystemInfo under
 ''' RegUtil.RootKey), from the appSettings "SystemInfo.&lt;name&gt;" of Nky.exe.config, and makes
-''' the program's folder (ePAPFolder) with its subfolders; puts the era table of DateUtil in place.
+''' the program's folder (ePAPFolder) with its subfolders and the data migration's CSV folder; puts
+''' the era table of DateUtil in place.
 ''' </summary>
 Public Module NkySetup
 
@@ -35,6 +36,8 @@ Public Module NkySetup
             RegUtil.SaveSettingString(name, value, "SystemInfo")
             Console.WriteLine("SystemInfo\{0} = {1}", name, value)
         Next
+        ' The folder that データ移行設定 writes the old program's data to as CSV (DataIko.ini).
+        Directory.CreateDirectory(Common.Iko.Data.IkoIniFileData.DataIkoIni.GetJalnorexOutDirectoryPath())
     End Sub
 
 End Module

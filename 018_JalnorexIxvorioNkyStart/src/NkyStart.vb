@@ -5,10 +5,11 @@ Imports Jalnorex.Ixvorio.Framework.UI
 Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
 
 ''' <summary>
-''' Start of the payroll program: opens the menu (frmNkyMenu) of one office, user and client.
+''' Start of the payroll program: opens the menu (frmNkyMenu) of one office, user and client,
+''' or a screen of the subsystem that the system around it opens by name.
 ''' </summary>
 ''' <remarks>
-''' Nky.exe [JimushoID UserID KomonsakiID]; without arguments the three come from the
+''' Nky.exe [--form FormName] [JimushoID UserID KomonsakiID]; without the three they come from the
 ''' appSettings of Nky.exe.config. Nky.exe --setup writes the machine's settings (registry
 ''' SystemInfo) and ends.
 ''' </remarks>
@@ -30,21 +31,48 @@ Public Module NkyStart
         ' The program works in its own folder (the system files it reads by relative names).
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Application.EnableVisualStyles()
-        Dim menu As MenuBase = Nothing
+        ' --form FormName: the screen of that name instead of the menu
+        Dim formName As String = Nothing
+        If args.Length > 1 AndAlso args(0) = "--form" Then
+            formName = args(1)
+            args = args.Skip(2).ToArray()
+        End If
+        Dim form As FormBase = Nothing
         Try
             Dim ctx As UserContextData = CreateUserContext(Arg(args, 0, "JimushoID"), Arg(args, 1, "UserID"), Arg(args, 2, "KomonsakiID"))
-            menu = OpenMenu(ctx)
+            form = OpenForm(ctx, If(formName, "frmNkyMenu"))
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Nky", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Environment.ExitCode = 1
             Return
         End Try
-        ' The menu closes itself on Load when it cannot start (lock held, no data).
-        If menu.IsDisposed OrElse Not menu.Visible Then
+        ' The screen closes itself on Load when it cannot start (lock held, no data).
+        If form.IsDisposed OrElse Not form.Visible Then
             Return
         End If
-        Application.Run(menu)
+        Application.Run(New StartContext(form))
     End Sub
+
+    ''' <summary>
+    ''' Runs while a first screen is open: a screen that takes the place of the first one
+    ''' (FormController.OpenReplace) goes on as the first.
+    ''' </summary>
+    Private Class StartContext
+        Inherits ApplicationContext
+
+        Public Sub New(ByVal form As Form)
+            MyBase.New(form)
+        End Sub
+
+        Protected Overrides Sub OnMainFormClosed(ByVal sender As Object, ByVal e As EventArgs)
+            Dim root As FormController.FormNode = FormController.Instance.RootNode
+            If root IsNot Nothing AndAlso root.Form IsNot sender AndAlso Not root.Form.IsDisposed Then
+                MainForm = root.Form
+            Else
+                MyBase.OnMainFormClosed(sender, e)
+            End If
+        End Sub
+    End Class
 
     Private Function Arg(ByVal args() As String, ByVal index As Integer, ByVal settingName As String) As String
         If args.Length > index Then
@@ -53,12 +81,18 @@ Public Module NkyStart
         Return ConfigurationManager.AppSettings(settingName)
     End Function
 
-    ''' <summary>
-    ''' Opens frmNkyMenu through the FormController for <paramref name="ctx"/>: the client's
-    ''' payroll data is created first where the client has none, and the menu is told that it
-    ''' is opened from the system (MenuIn), so that its start-up tasks run.
-    ''' </summary>
+    ''' <summary>Opens frmNkyMenu for <paramref name="ctx"/> (see <see cref="OpenForm"/>).</summary>
     Public Function OpenMenu(ByVal ctx As UserContextData) As MenuBase
+        Return DirectCast(OpenForm(ctx, "frmNkyMenu"), MenuBase)
+    End Function
+
+    ''' <summary>
+    ''' Opens the screen <paramref name="formName"/> through the FormController for
+    ''' <paramref name="ctx"/>: the client's payroll data is created first where the client has
+    ''' none, and a menu is told that it is opened from the system (MenuIn), so that its
+    ''' start-up tasks run.
+    ''' </summary>
+    Public Function OpenForm(ByVal ctx As UserContextData, ByVal formName As String) As FormBase
         ' CreateKomonsaki leaves a client that has its payroll data as it is; it sets the
         ' version of the context it is given to 0, so it gets a copy.
         Dim createCtx As UserContextData = FormController.Instance.Copy2NewUserContext(ctx)
@@ -69,24 +103,27 @@ Public Module NkyStart
         ' The screens of the subsystem (the menu and what it opens by name) are in its screen
         ' assembly, which the FormController finds once it is loaded.
         Reflection.Assembly.Load(ScreenAssembly)
-        Dim menu As MenuBase = DirectCast(FormController.Instance.CreateForm("frmNkyMenu"), MenuBase)
-        menu.UserContext = ctx
-        menu.MenuIn = True
-        FormController.Instance.Open(menu)
-        Return menu
+        Dim form As FormBase = FormController.Instance.CreateForm(formName)
+        form.UserContext = ctx
+        If TypeOf form Is MenuBase Then
+            DirectCast(form, MenuBase).MenuIn = True
+        End If
+        FormController.Instance.Open(form)
+        Return form
     End Function
 
     ''' <summary>
     ''' The user context of <paramref name="userID"/> of office <paramref name="jimushoID"/>
     ''' working on client <paramref name="komonsakiID"/>, from the rows of the office
-    ''' (M_CmmJimushoInfo), the user (M_FwkUserInfo) and the client's latest year that uses
-    ''' this subsystem (M_CmmKomonsakiInfo, M_CmmKomonsakiShoriKbn).
+    ''' (M_CmmJimushoInfo), the user with the group of the user's row (M_FwkUserInfo) and the
+    ''' client's latest year that uses this subsystem (M_CmmKomonsakiInfo, M_CmmKomonsakiShoriKbn).
     ''' </summary>
     Public Function CreateUserContext(ByVal jimushoID As String, ByVal userID As String, ByVal komonsakiID As String) As UserContextData
         If Rows("SELECT JimushoID FROM M_CmmJimushoInfo WHERE JimushoID = @JimushoID", "@JimushoID", jimushoID).Count = 0 Then
             Throw New ArgumentException("There is no office " & jimushoID & ".")
         End If
-        If Rows("SELECT UserID FROM M_FwkUserInfo WHERE JimushoID = @JimushoID AND UserID = @UserID", "@JimushoID", jimushoID, "@UserID", userID).Count = 0 Then
+        Dim users As DataRowCollection = Rows("SELECT UserID, GroupKbn FROM M_FwkUserInfo WHERE JimushoID = @JimushoID AND UserID = @UserID", "@JimushoID", jimushoID, "@UserID", userID)
+        If users.Count = 0 Then
             Throw New ArgumentException("Office " & jimushoID & " has no user " & userID & ".")
         End If
         Dim clients As DataRowCollection = Rows( _
@@ -104,7 +141,7 @@ Public Module NkyStart
         Dim ctx As New UserContextData
         ctx.JimushoID = jimushoID
         ctx.User.UserID = userID
-        ctx.User.GroupKbn = "0"
+        ctx.User.GroupKbn = NStr(users(0)("GroupKbn"))
         ctx.SubSystemID = SubSystemID
         With ctx.Komonsaki
             .NaibuID = NInt(row("NaibuID"))

@@ -43,6 +43,22 @@ Public Class FormControllerTests
     End Sub
 
     <Fact>
+    Public Sub AScreenThatTakesThePlaceOfTheFirstStaysOpenAsTheFirst()
+        Dim first As New frmUiTestParent()
+        first.UserContext = New UserContextData()
+        FormController.Instance.Open(first)
+        Dim replacement As FormBase = FormController.Instance.OpenReplace("frmUiTestScreen", first)
+        Try
+            Assert.True(first.IsDisposed)
+            Assert.True(replacement.Visible)
+            Assert.Same(first.UserContext, replacement.UserContext)
+            Assert.Same(replacement, FormController.Instance.RootNode.Form)
+        Finally
+            replacement.CloseMe()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AScreenThatNoAssemblyHoldsIsNotOpened()
         Assert.Throws(Of TypeLoadException)(Function() FormController.Instance.Open("frmNoSuchScreen", Nothing, Nothing))
     End Sub

@@ -2,7 +2,8 @@ Imports System.Configuration
 
 ''' <summary>
 ''' The start (018): the menu of the client that database/Start holds opens through the
-''' FormController with its pages and their buttons.
+''' FormController with its pages and their buttons; a screen named on the command line opens
+''' in its place; the user context takes the user's group from the user's row.
 ''' </summary>
 <Collection("Pap05DB_NkyUI")>
 Public Class MenuStartTests
@@ -51,6 +52,39 @@ Public Class MenuStartTests
             FormController.Instance.AllClose()
             menu.Dispose()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensTheNamedScreenForTheUsersContext()
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
+
+        ' Nky.exe --form frmNkyDataIkoSelect: データ移行設定, which no menu button opens
+        Dim form As FormBase = NkyStart.OpenForm(ctx, "frmNkyDataIkoSelect")
+        Try
+            Assert.IsType(Of frmNkyDataIkoSelect)(form)
+            Assert.True(form.Visible)
+            Assert.Same(ctx, form.UserContext)
+            Assert.Same(form, FormController.Instance.RootNode.Form)
+        Finally
+            FormController.Instance.Close(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserOfGroupOneGetsThatGroupInTheContext()
+        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+              cmd As New Data.SqlClient.SqlCommand("INSERT INTO M_FwkUserInfo (JimushoID, UserID, GroupKbn) VALUES (@JimushoID, @UserID, @GroupKbn)", con)
+            cmd.Parameters.AddWithValue("@JimushoID", ConfigurationManager.AppSettings("JimushoID"))
+            cmd.Parameters.AddWithValue("@UserID", "partner")
+            cmd.Parameters.AddWithValue("@GroupKbn", "1")
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), "partner", ConfigurationManager.AppSettings("KomonsakiID"))
+
+        Assert.Equal("1", ctx.User.GroupKbn)
     End Sub
 
     <Fact>
