@@ -73,16 +73,15 @@ Public Class JalnorexSheetEx
     ''' <summary>
     ''' Sets the value of a cell from the database (DBNull.Value or Nothing empties it);
     ''' <paramref name="isResult"/> marks a calculated value, <paramref name="isOverWrite"/> one
-    ''' the user wrote over (shown in OverWriteBackColor).
+    ''' the user wrote over (shown in OverWriteBackColor); <paramref name="overflowMessage"/> is the
+    ''' screens' text for a value too large for the cell, which the cells here always hold.
     ''' </summary>
     Public Sub SetDBValue(ByVal position As Position, ByVal value As Object, Optional ByVal isResult As Boolean = False, _
-                          Optional ByVal isOverWrite As Boolean = False, Optional ByVal format As String = Nothing)
+                          Optional ByVal isOverWrite As Boolean = False, Optional ByVal overflowMessage As String = Nothing)
         m_inSetValue = True
         Try
             If EditorColors.IsEmpty(value) Then
                 Me.Cell(position.Column, position.Row).Value = Nothing
-            ElseIf Not String.IsNullOrEmpty(format) AndAlso TypeOf value Is IFormattable Then
-                Me.Cell(position.Column, position.Row).Value = DirectCast(value, IFormattable).ToString(format, Nothing)
             Else
                 Me.Cell(position.Column, position.Row).Value = value
             End If

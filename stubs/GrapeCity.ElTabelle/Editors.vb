@@ -269,7 +269,9 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         End Function
     End Class
 
-    ''' <summary>A drop-down list of texts; the cell's value is the text picked or typed.</summary>
+    ''' <summary>A drop-down list of texts. A cell of a list that takes no typing (Editable False)
+    ''' keeps the index of the item picked and shows its text (the screens set and read such cells
+    ''' by index); a cell of an editable list keeps the text picked or typed.</summary>
     Public Class ComboBoxEditor
         Inherits GridEditor
         Public Property Items As New List(Of String)
@@ -282,12 +284,30 @@ Namespace GrapeCity.Win.ElTabelle.Editors
 
         Public Overrides Function ToCellValue(ByVal value As Object) As Object
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return Nothing
-            Return value.ToString()
+            If Editable Then Return value.ToString()
+            Dim index As Integer
+            If TypeOf value Is String Then
+                index = Items.IndexOf(DirectCast(value, String))
+                If index >= 0 Then Return index
+                If Integer.TryParse(DirectCast(value, String), index) Then Return index
+                Return Nothing
+            End If
+            Return Convert.ToInt32(value, CultureInfo.InvariantCulture)
+        End Function
+
+        Public Overrides Function FormatValue(ByVal value As Object) As String
+            If Not Editable AndAlso TypeOf value Is Integer Then
+                Dim index As Integer = DirectCast(value, Integer)
+                Return If(index >= 0 AndAlso index < Items.Count, Items(index), "")
+            End If
+            Return MyBase.FormatValue(value)
         End Function
 
         Public Overrides Function TryParse(ByVal text As String, ByRef value As Object) As Boolean
-            If Not Editable AndAlso Not String.IsNullOrEmpty(text) AndAlso Not Items.Contains(text) Then Return False
-            Return MyBase.TryParse(text, value)
+            If Editable OrElse String.IsNullOrEmpty(text) Then Return MyBase.TryParse(text, value)
+            If Not Items.Contains(text) Then Return False
+            value = Items.IndexOf(text)
+            Return True
         End Function
 
         Public Overrides Function Clone() As Object

@@ -3,8 +3,9 @@
 ' types (through the cell editors), formats, locks and colours; a user moves between cells, selects
 ' blocks and edits a cell in a TextBox or ComboBox laid over it, and the sheet raises LeaveCell,
 ' EnteringCell, EnteredCell, EnterEdit, LeaveEdit, ValueChanged and CellNotify as ElTabelle does.
-' Its layout comes from the designer's MaxColumns/MaxRows and the code; a missing layout resource
-' (Data = Nothing) leaves the sheet as it is.
+' Its layout comes from the form's resources (Data: the size, columns' captions, widths, hidden
+' state, editors and values), the designer's MaxColumns/MaxRows and the code; a missing layout
+' resource (Data = Nothing) leaves the sheet as it is.
 
 Imports GrapeCity.Win.ElTabelle.Editors
 
@@ -191,7 +192,8 @@ Namespace GrapeCity.Win.ElTabelle
 
         Public Property FreezeColumns As Integer
 
-        ''' <summary>The layout resource. A missing one (Nothing) leaves the sheet as it is.</summary>
+        ''' <summary>The layout resource: the size, and the columns' and cells' settings. A missing
+        ''' one (Nothing) leaves the sheet as it is.</summary>
         Public Property Data As SheetData
             Get
                 Dim d As New SheetData() With {.MaxColumns = m_maxColumns, .MaxRows = m_maxRows}
@@ -213,6 +215,25 @@ Namespace GrapeCity.Win.ElTabelle
                         m_columnHeaders(i).Caption = value.ColumnCaptions(i)
                     Next
                 End If
+                For Each it As SheetDataItem In value.Items
+                    Dim s As Dictionary(Of String, String) = it.Settings
+                    Dim ed As GridEditor = it.MakeEditor()
+                    If it.Row >= 0 Then
+                        If ed IsNot Nothing Then Cell(it.Column, it.Row).Editor = ed
+                        If s.ContainsKey("Value") Then Cell(it.Column, it.Row).Value = s("Value")
+                        Continue For
+                    End If
+                    If ed IsNot Nothing Then m_columns(it.Column).Editor = ed
+                    If s.ContainsKey("Caption") Then m_columnHeaders(it.Column).Caption = s("Caption")
+                    If s.ContainsKey("Width") Then m_columns(it.Column).Width = CInt(s("Width"))
+                    If s.ContainsKey("Hidden") Then m_columns(it.Column).Hidden = CBool(s("Hidden"))
+                    If s.ContainsKey("Values") Then
+                        Dim values As String() = s("Values").Split("|"c)
+                        For r As Integer = 0 To values.Length - 1
+                            Cell(it.Column, r).Value = values(r)
+                        Next
+                    End If
+                Next
             End Set
         End Property
 
@@ -800,8 +821,10 @@ Namespace GrapeCity.Win.ElTabelle
             Dim ok As Boolean = cl.Editor.TryParseEdit(text, cl.Value, v)
             Dim changed As Boolean = ok AndAlso Not Object.Equals(cl.Value, v)
             If changed Then
-                OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.BeforeValueCommit, pos))
+                ' the cell holds the value being committed while BeforeValueCommit is raised (its
+                ' handler reads the new value from the active cell and may set it)
                 cl.Value = v
+                OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.BeforeValueCommit, pos))
                 Modified = True
                 OnValueChanged(New ValueChangedEventArgs(New Range(pos.Column, pos.Row, pos.Column, pos.Row)))
                 OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Changed, pos))

@@ -119,14 +119,110 @@ Namespace GrapeCity.Win.ElTabelle
         Public Property LineStyle As BorderLineStyle
     End Class
 
-    ''' <summary>A sheet's layout as a designer resource carries it. The original layouts are not in
-    ''' the sources; this one keeps the size, the column widths and the header captions.</summary>
-    <Serializable>
+    ''' <summary>A sheet's layout as a form's resources carry it: the size, and settings of single
+    ''' columns and cells. A form's .resx holds it as text, a line a sheet, column or cell, read by
+    ''' its type converter:
+    ''' <code>
+    ''' MaxColumns=6; MaxRows=15
+    ''' Column 0: Caption=番号; Values=31|32|33
+    ''' Column 2-3: Hidden
+    ''' Cell 16,1: Editor=Combo; Items=|該当|非該当
+    ''' </code>
+    ''' Keys of a column or cell: Caption, Width, Hidden, Values (the cells of a column from row 0),
+    ''' and Editor (Text, Number, Date, Combo, Button, Label) with MaxLength, MinValue, MaxValue,
+    ''' Format, Items (texts divided by |), Editable and Text.</summary>
+    <Serializable, TypeConverter(GetType(SheetDataConverter))>
     Public Class SheetData
         Public Property MaxColumns As Integer = -1
         Public Property MaxRows As Integer = -1
         Public Property ColumnWidths As Integer()
         Public Property ColumnCaptions As String()
+        ''' <summary>Settings of columns and cells, in the order of the text.</summary>
+        Public ReadOnly Property Items As New List(Of SheetDataItem)
+
+        Public Shared Function Parse(ByVal text As String) As SheetData
+            Dim d As New SheetData()
+            For Each raw As String In text.Split({ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                Dim line As String = raw.Trim()
+                Dim target As String = ""
+                Dim colon As Integer = line.IndexOf(":"c)
+                If colon > 0 AndAlso (line.StartsWith("Column ") OrElse line.StartsWith("Cell ")) Then
+                    target = line.Substring(0, colon)
+                    line = line.Substring(colon + 1)
+                End If
+                Dim settings As New Dictionary(Of String, String)
+                For Each part As String In line.Split(";"c)
+                    Dim kv As String() = part.Split({"="c}, 2)
+                    If kv(0).Trim().Length > 0 Then settings(kv(0).Trim()) = If(kv.Length > 1, kv(1).Trim(), "True")
+                Next
+                If target.StartsWith("Column ") Then
+                    Dim span As String() = target.Substring(7).Split("-"c)
+                    For c As Integer = CInt(span(0)) To CInt(span(span.Length - 1))
+                        d.Items.Add(New SheetDataItem(c, -1, settings))
+                    Next
+                ElseIf target.StartsWith("Cell ") Then
+                    Dim at As String() = target.Substring(5).Split(","c)
+                    d.Items.Add(New SheetDataItem(CInt(at(0)), CInt(at(1)), settings))
+                Else
+                    If settings.ContainsKey("MaxColumns") Then d.MaxColumns = CInt(settings("MaxColumns"))
+                    If settings.ContainsKey("MaxRows") Then d.MaxRows = CInt(settings("MaxRows"))
+                End If
+            Next
+            Return d
+        End Function
+    End Class
+
+    ''' <summary>The settings of one column (Row -1) or cell of a SheetData.</summary>
+    <Serializable>
+    Public Class SheetDataItem
+        Public Sub New(ByVal column As Integer, ByVal row As Integer, ByVal settings As Dictionary(Of String, String))
+            Me.Column = column
+            Me.Row = row
+            Me.Settings = settings
+        End Sub
+        Public ReadOnly Property Column As Integer
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Settings As Dictionary(Of String, String)
+
+        ''' <summary>The editor that the settings name, or Nothing.</summary>
+        Public Function MakeEditor() As Editors.GridEditor
+            Dim s As Dictionary(Of String, String) = Settings
+            Dim name As String = Nothing
+            If Not s.TryGetValue("Editor", name) Then Return Nothing
+            Select Case name
+                Case "Text"
+                    Return New Editors.TextEditor() With {.MaxLength = If(s.ContainsKey("MaxLength"), CInt(s("MaxLength")), 0)}
+                Case "Number"
+                    Dim n As New Editors.NumberEditor()
+                    If s.ContainsKey("MinValue") Then n.MinValue = CDec(s("MinValue"))
+                    If s.ContainsKey("MaxValue") Then n.MaxValue = CDec(s("MaxValue"))
+                    If s.ContainsKey("Format") Then n.DisplayFormat = New Editors.NumberFormat(s("Format"), "", "", "-", "", "", "")
+                    Return n
+                Case "Date"
+                    Return New Editors.DateEditor()
+                Case "Combo"
+                    Dim c As New Editors.ComboBoxEditor() With {.Editable = s.ContainsKey("Editable") AndAlso CBool(s("Editable"))}
+                    If s.ContainsKey("Items") Then c.Items.AddRange(s("Items").Split("|"c))
+                    Return c
+                Case "Button"
+                    Return New Editors.ButtonEditor() With {.Text = If(s.ContainsKey("Text"), s("Text"), "")}
+                Case "Label"
+                    Return New Editors.LabelEditor()
+            End Select
+            Throw New FormatException("no sheet editor " & name)
+        End Function
+    End Class
+
+    ''' <summary>Reads a SheetData from its text (see SheetData).</summary>
+    Public Class SheetDataConverter
+        Inherits TypeConverter
+        Public Overrides Function CanConvertFrom(ByVal context As ITypeDescriptorContext, ByVal sourceType As Type) As Boolean
+            Return sourceType Is GetType(String) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+        Public Overrides Function ConvertFrom(ByVal context As ITypeDescriptorContext, ByVal culture As Globalization.CultureInfo, ByVal value As Object) As Object
+            If TypeOf value Is String Then Return SheetData.Parse(DirectCast(value, String))
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
     End Class
 
     ''' <summary>The record template of a multi-row sheet (columns and rows of one record).</summary>

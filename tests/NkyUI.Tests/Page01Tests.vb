@@ -161,6 +161,25 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J23 ユーザ設定メニュー登録・訂正: the screen opens with the slots of its sheet's layout (31–45
+    ''' and 51–65, the user menu's buttons) and finds each slot's stored choice by its number.
+    ''' </summary>
+    <Fact>
+    Public Sub UserMenuOpensWithItsSlots()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyUserSetteiMenu",
+                Sub(screen)
+                    Dim sheet As Sheet = screen.Controls.Find("shtUserSetteiMenu", True).OfType(Of Sheet)().First()
+                    Assert.Equal(15, sheet.MaxRows)
+                    Assert.Equal("31", sheet(0, 0).Text)
+                    Assert.Equal("65", sheet(3, 14).Text)
+                    Assert.True(sheet.Columns(2).Hidden)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' J16 社員情報登録・訂正: the employment category guide lists the named categories of the
     ''' client; the unused ones (no name) are left out.
     ''' </summary>
