@@ -27,7 +27,7 @@ Public Class Page01Tests
     ''' Closes each message the program shows while it is active and keeps its text; closes the
     ''' dialogs of the names given too (as the user would with F12).
     ''' </summary>
-    Private NotInheritable Class MessageWatch
+    Friend NotInheritable Class MessageWatch
         Implements IDisposable
         Private ReadOnly m_timer As New Timer() With {.Interval = 100}
         Public ReadOnly Texts As New List(Of String)
@@ -54,7 +54,7 @@ Public Class Page01Tests
     End Class
 
     ''' <summary>Presses a function key on the screen's key bar.</summary>
-    Private Shared Sub PressKey(ByVal form As Control, ByVal key As Keys)
+    Friend Shared Sub PressKey(ByVal form As Control, ByVal key As Keys)
         Dim bar As JalnorexFunctionControl = form.Controls.Find("uclBaseFunction", True).OfType(Of JalnorexFunctionControl)().First()
         bar.PerformKey(key)
         Application.DoEvents()
@@ -64,7 +64,7 @@ Public Class Page01Tests
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
     ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
-    Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
+    Friend Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
         ' A menu that an earlier test of the collection disposed without closing still holds its lock.
         Try
             Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
@@ -116,6 +116,39 @@ Public Class Page01Tests
 
             Assert.True(IsDBNull(payday("Shikyubi")))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' J07 会社情報登録・訂正 → 保険情報 → 履歴参照: adding a period splits the insurance row and the
+    ''' rate rows of the period before it alike (the rates are found by the key columns the history
+    ''' sheet keeps hidden).
+    ''' </summary>
+    <Fact>
+    Public Sub InsuranceHistoryAddSplitsInsuranceAndRates()
+        Dim hoken As New NkyHokenData()
+        hoken.EnforceConstraints = False
+        Dim hokenRows As DataTable = hoken.Tables("M_NkyHoken")
+        Dim h As DataRow = hokenRows.NewRow()
+        h("JigyoshoID") = 0 : h("StartYmd") = "00000000" : h("EndYmd") = "99999999"
+        hokenRows.Rows.Add(h)
+        Dim ryoritsu As New NkyRyoritsuData()
+        ryoritsu.EnforceConstraints = False
+        Dim rateRows As DataTable = ryoritsu.Tables("M_NkyRyoritsu")
+        Dim r As DataRow = rateRows.NewRow()
+        r("JigyoshoID") = 0 : r("StartYmd") = "00000000" : r("EndYmd") = "99999999"
+        rateRows.Rows.Add(r)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyBasicInfoEntry",
+                Sub(screen)
+                    Dim holder As New NkyHokenRirekiDataHolder() With {.ParentForm = screen, .TekiyoDay = "00000000", .HokenInfo = hoken, .RyoritsuInfo = ryoritsu}
+                    Dim history As FormBase = FormController.Instance.Open("frmNkyHokenRireki", screen, holder)
+                    Application.DoEvents()
+                    CallByName(history.Controls.Find("txtTekiyoKaishibi", True)(0), "DBValue", CallType.Let, New Date(2026, 4, 1))
+                    DirectCast(history.Controls.Find("btnAdd", True)(0), IButtonControl).PerformClick()
+                End Sub)
+        End Using
+        Assert.Equal({"00000000-20260331", "20260401-99999999"}, hokenRows.Select("", "StartYmd").Select(Function(x) x("StartYmd") & "-" & x("EndYmd")).ToArray())
+        Assert.Equal({"00000000-20260331", "20260401-99999999"}, rateRows.Select("", "StartYmd").Select(Function(x) x("StartYmd") & "-" & x("EndYmd")).ToArray())
     End Sub
 
     ''' <summary>

@@ -3,6 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Jobs of menu page 04 (社会保険・労働保険・賃上げ促進税制) and of the menu header, as their screens run them.
 ''' </summary>
+<Collection("Pap05DB_NkyUI")>
 Public Class Page04Tests
 
     Public Sub New()
@@ -40,6 +41,24 @@ Public Class Page04Tests
 
             Assert.Equal("4", Ctl(Of Control)(form, "txtKisoNisu1Getu").Text)
             Assert.Equal("6", Ctl(Of Control)(form, "txtKisoNisu3Getu").Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J52 社会保険算定情報登録・訂正: F8 (a new calculation) opens the revision screen, which takes
+    ''' the raise/cut list of its employees' second rows from its sheet's layout and computes.
+    ''' </summary>
+    <Fact>
+    Public Sub ShahoInfoF8OpensTheRevisionWithItsRaiseList()
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmShahoInfo",
+                Sub(screen)
+                    Page01Tests.PressKey(screen, Keys.F8)
+                    Dim revision As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.Name = "frmShahoRevision")
+                    Dim editor As GrapeCity.Win.ElTabelle.Editors.ComboBoxEditor = CType(revision.GetType().GetField("shoKoKyuEditor", Members).GetValue(revision), GrapeCity.Win.ElTabelle.Editors.ComboBoxEditor)
+                    Assert.Equal({"", "昇給", "降給"}, editor.Items.ToArray())
+                End Sub)
+            Assert.Empty(watch.Texts)
         End Using
     End Sub
 
