@@ -118,6 +118,16 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>The table of the set with one period of the company (JigyoshoID 0) over the year.</summary>
+    Private Shared Function OnePeriod(ByVal ds As DataSet, ByVal table As String) As DataTable
+        ds.EnforceConstraints = False
+        Dim rows As DataTable = ds.Tables(table)
+        Dim row As DataRow = rows.NewRow()
+        row("JigyoshoID") = 0 : row("StartYmd") = "00000000" : row("EndYmd") = "99999999"
+        rows.Rows.Add(row)
+        Return rows
+    End Function
+
     ''' <summary>
     ''' J07 会社情報登録・訂正 → 保険情報 → 履歴参照: adding a period splits the insurance row and the
     ''' rate rows of the period before it alike (the rates are found by the key columns the history
@@ -126,17 +136,9 @@ Public Class Page01Tests
     <Fact>
     Public Sub InsuranceHistoryAddSplitsInsuranceAndRates()
         Dim hoken As New NkyHokenData()
-        hoken.EnforceConstraints = False
-        Dim hokenRows As DataTable = hoken.Tables("M_NkyHoken")
-        Dim h As DataRow = hokenRows.NewRow()
-        h("JigyoshoID") = 0 : h("StartYmd") = "00000000" : h("EndYmd") = "99999999"
-        hokenRows.Rows.Add(h)
         Dim ryoritsu As New NkyRyoritsuData()
-        ryoritsu.EnforceConstraints = False
-        Dim rateRows As DataTable = ryoritsu.Tables("M_NkyRyoritsu")
-        Dim r As DataRow = rateRows.NewRow()
-        r("JigyoshoID") = 0 : r("StartYmd") = "00000000" : r("EndYmd") = "99999999"
-        rateRows.Rows.Add(r)
+        Dim hokenRows As DataTable = OnePeriod(hoken, "M_NkyHoken")
+        Dim rateRows As DataTable = OnePeriod(ryoritsu, "M_NkyRyoritsu")
         Using watch As New MessageWatch()
             OnScreen("frmNkyBasicInfoEntry",
                 Sub(screen)
