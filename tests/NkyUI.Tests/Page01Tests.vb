@@ -27,7 +27,7 @@ Public Class Page01Tests
     ''' Closes each message the program shows while it is active and keeps its text; closes the
     ''' dialogs of the names given too (as the user would with F12).
     ''' </summary>
-    Private NotInheritable Class MessageWatch
+    Friend NotInheritable Class MessageWatch
         Implements IDisposable
         Private ReadOnly m_timer As New Timer() With {.Interval = 100}
         Public ReadOnly Texts As New List(Of String)
@@ -54,7 +54,7 @@ Public Class Page01Tests
     End Class
 
     ''' <summary>Presses a function key on the screen's key bar.</summary>
-    Private Shared Sub PressKey(ByVal form As Control, ByVal key As Keys)
+    Friend Shared Sub PressKey(ByVal form As Control, ByVal key As Keys)
         Dim bar As JalnorexFunctionControl = form.Controls.Find("uclBaseFunction", True).OfType(Of JalnorexFunctionControl)().First()
         bar.PerformKey(key)
         Application.DoEvents()
@@ -64,7 +64,7 @@ Public Class Page01Tests
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
     ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
-    Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
+    Friend Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
         ' A menu that an earlier test of the collection disposed without closing still holds its lock.
         Try
             Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
@@ -118,6 +118,41 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>The table of the set with one period of the company (JigyoshoID 0) over the year.</summary>
+    Private Shared Function OnePeriod(ByVal ds As DataSet, ByVal table As String) As DataTable
+        ds.EnforceConstraints = False
+        Dim rows As DataTable = ds.Tables(table)
+        Dim row As DataRow = rows.NewRow()
+        row("JigyoshoID") = 0 : row("StartYmd") = "00000000" : row("EndYmd") = "99999999"
+        rows.Rows.Add(row)
+        Return rows
+    End Function
+
+    ''' <summary>
+    ''' J07 会社情報登録・訂正 → 保険情報 → 履歴参照: adding a period splits the insurance row and the
+    ''' rate rows of the period before it alike (the rates are found by the key columns the history
+    ''' sheet keeps hidden).
+    ''' </summary>
+    <Fact>
+    Public Sub InsuranceHistoryAddSplitsInsuranceAndRates()
+        Dim hoken As New NkyHokenData()
+        Dim ryoritsu As New NkyRyoritsuData()
+        Dim hokenRows As DataTable = OnePeriod(hoken, "M_NkyHoken")
+        Dim rateRows As DataTable = OnePeriod(ryoritsu, "M_NkyRyoritsu")
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyBasicInfoEntry",
+                Sub(screen)
+                    Dim holder As New NkyHokenRirekiDataHolder() With {.ParentForm = screen, .TekiyoDay = "00000000", .HokenInfo = hoken, .RyoritsuInfo = ryoritsu}
+                    Dim history As FormBase = FormController.Instance.Open("frmNkyHokenRireki", screen, holder)
+                    Application.DoEvents()
+                    CallByName(history.Controls.Find("txtTekiyoKaishibi", True)(0), "DBValue", CallType.Let, New Date(2026, 4, 1))
+                    DirectCast(history.Controls.Find("btnAdd", True)(0), IButtonControl).PerformClick()
+                End Sub)
+        End Using
+        Assert.Equal({"00000000-20260331", "20260401-99999999"}, hokenRows.Select("", "StartYmd").Select(Function(x) x("StartYmd") & "-" & x("EndYmd")).ToArray())
+        Assert.Equal({"00000000-20260331", "20260401-99999999"}, rateRows.Select("", "StartYmd").Select(Function(x) x("StartYmd") & "-" & x("EndYmd")).ToArray())
+    End Sub
+
     ''' <summary>
     ''' J11 賞与項目情報登録・訂正: the layout page, once its item lists are loaded, is left for
     ''' another page without a message (emptying its lists on leaving starts no reload).
@@ -158,6 +193,25 @@ Public Class Page01Tests
 
         Assert.True(CBool(check.Invoke(Nothing, New Object() {loaded.Tables("M_NkyShainInfo"), edited.Tables("M_NkyShainInfo"), False})))
         Assert.False(CBool(check.Invoke(Nothing, New Object() {loaded.Tables("M_NkyShainInfo"), loaded.Copy().Tables("M_NkyShainInfo"), False})))
+    End Sub
+
+    ''' <summary>
+    ''' J23 ユーザ設定メニュー登録・訂正: the screen opens with the slots of its sheet's layout (31–45
+    ''' and 51–65, the user menu's buttons) and finds each slot's stored choice by its number.
+    ''' </summary>
+    <Fact>
+    Public Sub UserMenuOpensWithItsSlots()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyUserSetteiMenu",
+                Sub(screen)
+                    Dim sheet As Sheet = screen.Controls.Find("shtUserSetteiMenu", True).OfType(Of Sheet)().First()
+                    Assert.Equal(15, sheet.MaxRows)
+                    Assert.Equal("31", sheet(0, 0).Text)
+                    Assert.Equal("65", sheet(3, 14).Text)
+                    Assert.True(sheet.Columns(2).Hidden)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
     End Sub
 
     ''' <summary>
