@@ -16,6 +16,8 @@ Public Class FormBase
     Public Sub New()
         Me.KeyPreview = True
         Me.StartPosition = FormStartPosition.CenterScreen
+        ' The designers' AutoScaleBaseSize was measured on their fonts, not on this machine's: keep the designed size.
+        Me.AutoScale = False
     End Sub
 
 #Region "properties"
@@ -104,6 +106,7 @@ Public Class FormBase
         If m_isClosed AndAlso Not Me.IsDisposed Then
             Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
+        If m_isClosed Then Exit Sub ' a screen closed while loading is not shown
         MyBase.OnShown(e)
     End Sub
 

@@ -1,3 +1,24 @@
+''' <summary>A menu as the designers make one: their AutoScaleBaseSize and the designed ClientSize.</summary>
+Public Class frmUiTestMenu
+    Inherits MenuBase
+    Public Sub New()
+        Me.AutoScaleBaseSize = New Drawing.Size(5, 12)
+        Me.ClientSize = New Drawing.Size(1016, 696)
+    End Sub
+End Class
+
+''' <summary>A menu whose Load is refused (as the menu lock refuses a start): it closes in its Load.</summary>
+Public Class frmUiTestRefusedMenu
+    Inherits frmUiTestMenu
+    Public ShownCount As Integer
+    Private Sub Me_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        CloseMe()
+    End Sub
+    Private Sub Me_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        ShownCount += 1
+    End Sub
+End Class
+
 ''' <summary>A screen of these tests, opened by its class name as the menu buttons do.</summary>
 Public Class frmUiTestScreen
     Inherits FormBase
@@ -41,6 +62,30 @@ Public Class FormControllerTests
             parent.CloseMe()
         End Try
     End Sub
+
+    ''' <summary>Issue 20: a screen keeps its designed size on this machine's fonts, and its function bar stays inside it.</summary>
+    <Fact>
+    Public Sub ScreenKeepsItsDesignedSizeAndItsFunctionBarStaysInside()
+        Using menu As New frmUiTestMenu()
+            menu.Show()
+            Assert.Equal(New Drawing.Size(1016, 696), menu.ClientSize)
+            Dim keys As Control() = menu.UclBaseFunctionControl.Controls.Cast(Of Control)().ToArray()
+            Assert.Equal(12, keys.Length)
+            Assert.All(keys, Sub(k) Assert.True(menu.PointToClient(k.PointToScreen(New Drawing.Point(k.Width, 0))).X <= menu.ClientSize.Width, k.Text & " lies past the right edge"))
+        End Using
+    End Sub
+
+    ''' <summary>Issue 20: a screen closed in its Load raises no Shown.</summary>
+    <Fact>
+    Public Sub AScreenClosedInItsLoadIsNotShown()
+        Dim menu As New frmUiTestRefusedMenu()
+        menu.Show()
+        Application.DoEvents()
+        Assert.True(menu.IsClosed)
+        Assert.Equal(0, menu.ShownCount)
+        menu.Dispose()
+    End Sub
+
 
     <Fact>
     Public Sub AScreenThatNoAssemblyHoldsIsNotOpened()
