@@ -117,32 +117,32 @@ Partial Public Class frmFwkPrintShijiBase
         '
         Me.JalnorexGroupBox1.Name = "JalnorexGroupBox1"
         Me.JalnorexGroupBox1.Text = "出力帳票"
-        Me.JalnorexGroupBox1.Location = New Point(8, 72)
-        Me.JalnorexGroupBox1.Size = New Size(472, 300)
+        Me.JalnorexGroupBox1.Location = New Point(5, 39)
+        Me.JalnorexGroupBox1.Size = New Size(480, 76)
         Me.JalnorexGroupBox1.Controls.Add(Me.wbkReportList)
         '
         'btnAllSelect / btnAllClear
         '
         Me.btnAllSelect.Name = "btnAllSelect"
         Me.btnAllSelect.Text = "全選択"
-        Me.btnAllSelect.Location = New Point(8, 378)
-        Me.btnAllSelect.Size = New Size(90, 26)
+        Me.btnAllSelect.Location = New Point(488, 39)
+        Me.btnAllSelect.Size = New Size(90, 24)
         Me.btnAllClear.Name = "btnAllClear"
         Me.btnAllClear.Text = "全解除"
-        Me.btnAllClear.Location = New Point(104, 378)
-        Me.btnAllClear.Size = New Size(90, 26)
+        Me.btnAllClear.Location = New Point(582, 39)
+        Me.btnAllClear.Size = New Size(90, 24)
         '
         'JalnorexPanel2
         '
         Me.JalnorexPanel2.Name = "JalnorexPanel2"
-        Me.JalnorexPanel2.Location = New Point(488, 72)
+        Me.JalnorexPanel2.Location = New Point(488, 66)
         Me.JalnorexPanel2.Size = New Size(524, 72)
         '
         'pnlOutputShurui
         '
         Me.pnlOutputShurui.Name = "pnlOutputShurui"
-        Me.pnlOutputShurui.Location = New Point(8, 412)
-        Me.pnlOutputShurui.Size = New Size(472, 28)
+        Me.pnlOutputShurui.Location = New Point(5, 144)
+        Me.pnlOutputShurui.Size = New Size(472, 24)
         Me.lblOutput.Name = "lblOutput"
         Me.lblOutput.Text = "出力"
         Me.lblOutput.Location = New Point(4, 4)
@@ -174,8 +174,8 @@ Partial Public Class frmFwkPrintShijiBase
         'pnlPrintShurui
         '
         Me.pnlPrintShurui.Name = "pnlPrintShurui"
-        Me.pnlPrintShurui.Location = New Point(8, 444)
-        Me.pnlPrintShurui.Size = New Size(472, 28)
+        Me.pnlPrintShurui.Location = New Point(512, 144)
+        Me.pnlPrintShurui.Size = New Size(472, 24)
         Me.lblPrint.Name = "lblPrint"
         Me.lblPrint.Text = "印刷種類"
         Me.lblPrint.Location = New Point(4, 4)
@@ -202,8 +202,8 @@ Partial Public Class frmFwkPrintShijiBase
         'JalnorexPanel1
         '
         Me.JalnorexPanel1.Name = "JalnorexPanel1"
-        Me.JalnorexPanel1.Location = New Point(8, 476)
-        Me.JalnorexPanel1.Size = New Size(472, 28)
+        Me.JalnorexPanel1.Location = New Point(5, 168)
+        Me.JalnorexPanel1.Size = New Size(472, 24)
         Me.lblMultiPage.Name = "lblMultiPage"
         Me.lblMultiPage.Text = "ページ"
         Me.lblMultiPage.Location = New Point(4, 4)
@@ -225,8 +225,8 @@ Partial Public Class frmFwkPrintShijiBase
         'pnlDuplex
         '
         Me.pnlDuplex.Name = "pnlDuplex"
-        Me.pnlDuplex.Location = New Point(8, 508)
-        Me.pnlDuplex.Size = New Size(472, 28)
+        Me.pnlDuplex.Location = New Point(512, 168)
+        Me.pnlDuplex.Size = New Size(472, 24)
         Me.lblDuplex.Name = "lblDuplex"
         Me.lblDuplex.Text = "両面印刷"
         Me.lblDuplex.Location = New Point(4, 4)
@@ -253,8 +253,8 @@ Partial Public Class frmFwkPrintShijiBase
         'pnlMyNumber
         '
         Me.pnlMyNumber.Name = "pnlMyNumber"
-        Me.pnlMyNumber.Location = New Point(8, 540)
-        Me.pnlMyNumber.Size = New Size(472, 28)
+        Me.pnlMyNumber.Location = New Point(5, 116)
+        Me.pnlMyNumber.Size = New Size(480, 28)
         Me.optOutput.Name = "optOutput"
         Me.optOutput.Text = "マイナンバーを出力"
         Me.optOutput.Location = New Point(4, 4)
