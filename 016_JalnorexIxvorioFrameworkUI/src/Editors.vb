@@ -281,7 +281,7 @@ Public Class JalnorexResultNumericEditor
 
 End Class
 
-''' <summary>A drop-down list; DBValue is the value of the chosen item.</summary>
+''' <summary>A drop-down list; DBValue is its text (the content of the chosen item, or the text typed).</summary>
 <ClassVersion("1.0.0")>
 Public Class JalnorexComboEditor
     Inherits Combo
@@ -297,10 +297,6 @@ Public Class JalnorexComboEditor
 
     Public Property DBValue As Object
         Get
-            Dim item As ComboItem = Me.SelectedItem
-            If item IsNot Nothing AndAlso item.Value IsNot Nothing Then
-                Return item.Value
-            End If
             If String.IsNullOrEmpty(Me.Value) Then
                 Return DBNull.Value
             End If

@@ -127,7 +127,7 @@ Public Class SheetController
 
     Public Function GetDBValue(ByVal position As Position) As Object
         Dim v As Object = m_sheet.Cell(position.Column, position.Row).Value
-        If EditorColors.IsEmpty(v) Then
+        If EditorColors.IsEmpty(v) OrElse (TypeOf m_sheet.Cell(position.Column, position.Row).Editor Is GrapeCity.Win.ElTabelle.Editors.SuperiorComboEditor AndAlso IsNumeric(v) AndAlso CInt(v) < 0) Then
             Return DBNull.Value
         End If
         Return v
