@@ -30,6 +30,7 @@ Namespace GrapeCity.Win.ElTabelle
         Public Property Editor As GridEditor
             Get
                 If m_editor IsNot Nothing Then Return m_editor
+                If Column < 0 Then Return m_sheet.DefaultEditor ' a cell left of the first column, which no column serves
                 Return m_sheet.Columns(Column).EffectiveEditor
             End Get
             Set(ByVal value As GridEditor)
@@ -147,7 +148,7 @@ Namespace GrapeCity.Win.ElTabelle
 
         Friend ReadOnly Property EffectiveBackColor As Color
             Get
-                If Not m_backColor.IsEmpty Then Return m_backColor
+                If Not m_backColor.IsEmpty Then Return Color.FromArgb(255, m_backColor) ' a sheet draws a cell's colour without its alpha
                 If Not m_sheet.Rows(Row).BackColor.IsEmpty Then Return m_sheet.Rows(Row).BackColor
                 If Not m_sheet.Columns(Column).BackColor.IsEmpty Then Return m_sheet.Columns(Column).BackColor
                 If Not (m_enabled AndAlso m_sheet.Columns(Column).Enabled AndAlso m_sheet.Rows(Row).Enabled) AndAlso Not m_sheet.DisabledBackColor.IsEmpty Then Return m_sheet.DisabledBackColor

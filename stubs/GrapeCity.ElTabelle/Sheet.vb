@@ -97,7 +97,7 @@ Namespace GrapeCity.Win.ElTabelle
         End Property
 
         Private Shared Function KeyOf(ByVal column As Integer, ByVal row As Integer) As Long
-            Return (CLng(row) << 32) Or CLng(CUInt(column))
+            Return (CLng(row) << 32) Or (CLng(column) And &HFFFFFFFFL)
         End Function
 
         ''' <summary>The cell at (column, row); a cell is made when first asked for.</summary>

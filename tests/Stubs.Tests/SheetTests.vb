@@ -81,4 +81,42 @@ Public Class SheetTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 20: typing into a cell that the page painted with a colour of alpha 0 (カレンダー情報)
+    ''' edits it, as the sheet draws that colour without its alpha.
+    ''' </summary>
+    <Fact>
+    Public Sub TypingIntoACellPaintedWithoutAlphaEditsIt()
+        Using f As New Form(), sht As New TypingSheet()
+            sht.MaxColumns = 2
+            sht.MaxRows = 1
+            sht.Columns(1).Editor = New NumberEditor()
+            sht(1, 0).BackColor = Color.FromArgb(0, 220, 210, 255)
+            f.Controls.Add(sht)
+            f.Show()
+            sht.ActivePosition = New Position(1, 0)
+            sht.Type("8"c)
+            sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
+            Assert.Equal(8D, sht(1, 0).Value)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 20: 給与単価情報 asks for the cell left of the one changed, also when that is the first
+    ''' column: the sheet gives a cell there, outside its columns, and keeps the columns as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCellLeftOfTheFirstColumnIsACellOutsideTheSheet()
+        Using sht As New Sheet()
+            sht.MaxColumns = 2
+            sht.MaxRows = 1
+            sht(0, 0).Value = 5000
+            sht(-1, 0).Enabled = False
+            sht(-1, 0).Text = "0"
+            Assert.Equal("0", sht(-1, 0).Text)
+            Assert.Equal(5000, sht(0, 0).Value)
+            Assert.True(sht(0, 0).Enabled)
+        End Using
+    End Sub
+
 End Class
