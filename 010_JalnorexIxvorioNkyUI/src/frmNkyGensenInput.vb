@@ -89,7 +89,7 @@ Partial Public Class frmNkyGensenInput
     Private _KanriIDList As List(Of Integer)
 
     ''' <summary>現在の検索対象のインデックス</summary>
-    Private _CurrentIndex As Integer
+    Private _CurrentIndex As Integer = -1
 
     ''' <summary>現在の管理ID</summary>
     Private _CurrentKanriID As Integer
