@@ -148,9 +148,9 @@ Partial Public Class NkyFreeMidashiData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyFreeMidashiRow(ByVal pFreeMidashiName As String, ByVal pFreeMidashiID As Integer, ByVal pNaibuID As Integer, ByVal pJimushoID As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pRowVersion As Byte()) As M_NkyFreeMidashiRow
+        Public Overloads Function AddM_NkyFreeMidashiRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pFreeMidashiID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pFreeMidashiName As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyFreeMidashiRow
             Dim rowM_NkyFreeMidashiRow As M_NkyFreeMidashiRow = CType(Me.NewRow(), M_NkyFreeMidashiRow)
-            rowM_NkyFreeMidashiRow.ItemArray = New Object() {pFreeMidashiName, pFreeMidashiID, pNaibuID, pJimushoID, pStartYmd, pEndYmd, pLastUpdateUserID, pLastUpdateTime, pRowVersion}
+            rowM_NkyFreeMidashiRow.ItemArray = New Object() {pJimushoID, pNaibuID, pFreeMidashiID, pStartYmd, pEndYmd, pFreeMidashiName, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyFreeMidashiRow)
             Return rowM_NkyFreeMidashiRow
         End Function
@@ -178,24 +178,24 @@ Partial Public Class NkyFreeMidashiData
         End Sub
 
         Private Sub InitClass()
-            Me.columnFreeMidashiName = New Global.System.Data.DataColumn("FreeMidashiName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFreeMidashiName)
-            Me.columnFreeMidashiID = New Global.System.Data.DataColumn("FreeMidashiID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFreeMidashiID)
-            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnNaibuID)
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
+            Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNaibuID)
+            Me.columnFreeMidashiID = New Global.System.Data.DataColumn("FreeMidashiID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFreeMidashiID)
             Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnFreeMidashiName = New Global.System.Data.DataColumn("FreeMidashiName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFreeMidashiName)
+            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRowVersion)
             Me.columnLastUpdateUserID = New Global.System.Data.DataColumn("LastUpdateUserID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
-            Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRowVersion)
         End Sub
 
         Public Function NewM_NkyFreeMidashiRow() As M_NkyFreeMidashiRow

@@ -332,9 +332,9 @@ Partial Public Class NkyHokenData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyHokenRow(ByVal pKenpoSeiriCode1 As String, ByVal pKenpoSeiriCode2 As String, ByVal pKenpoJimushoCode As String, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKenpoKbn As Integer, ByVal pRouhoKanyuKbn As Integer, ByVal pKenpoKanyuKbn As Integer, ByVal pKenpoHasuShori As Integer, ByVal pKaigoShiteiKbn As Integer, ByVal pKounenKanyuKbn As Integer, ByVal pKounenSeiriCode1 As String, ByVal pKounenSeiriCode2 As String, ByVal pKounenHasuShori As Integer, ByVal pKikinKanyuKbn As Integer, ByVal pKikinCode As String, ByVal pKikinJimushoCode As String, ByVal pKikinSetsuritsuYmd As Date, ByVal pKikinHasuShori As Integer, ByVal pRouhoJimushoCode1 As String, ByVal pRouhoJimushoCode2 As String, ByVal pRouhoJimushoCode3 As String, ByVal pRouhoJigyoshoKbn As Integer, ByVal pRouhoHasuShori As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pChohyo As String, ByVal pHokenKbn As String) As M_NkyHokenRow
+        Public Overloads Function AddM_NkyHokenRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pJigyoshoID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKenpoKanyuKbn As Integer, ByVal pKenpoKbn As Integer, ByVal pKenpoJimushoCode As String, ByVal pKenpoSeiriCode1 As String, ByVal pKenpoSeiriCode2 As String, ByVal pKenpoHasuShori As Integer, ByVal pKaigoShiteiKbn As Integer, ByVal pKounenKanyuKbn As Integer, ByVal pKounenSeiriCode1 As String, ByVal pKounenSeiriCode2 As String, ByVal pKounenHasuShori As Integer, ByVal pKikinKanyuKbn As Integer, ByVal pKikinCode As String, ByVal pKikinJimushoCode As String, ByVal pKikinSetsuritsuYmd As Date, ByVal pKikinHasuShori As Integer, ByVal pRouhoKanyuKbn As Integer, ByVal pRouhoJimushoCode1 As String, ByVal pRouhoJimushoCode2 As String, ByVal pRouhoJimushoCode3 As String, ByVal pRouhoJigyoshoKbn As Integer, ByVal pRouhoHasuShori As Integer, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date, ByVal pChohyo As String, ByVal pHokenKbn As String) As M_NkyHokenRow
             Dim rowM_NkyHokenRow As M_NkyHokenRow = CType(Me.NewRow(), M_NkyHokenRow)
-            rowM_NkyHokenRow.ItemArray = New Object() {pKenpoSeiriCode1, pKenpoSeiriCode2, pKenpoJimushoCode, pJimushoID, pNaibuID, pJigyoshoID, pStartYmd, pEndYmd, pKenpoKbn, pRouhoKanyuKbn, pKenpoKanyuKbn, pKenpoHasuShori, pKaigoShiteiKbn, pKounenKanyuKbn, pKounenSeiriCode1, pKounenSeiriCode2, pKounenHasuShori, pKikinKanyuKbn, pKikinCode, pKikinJimushoCode, pKikinSetsuritsuYmd, pKikinHasuShori, pRouhoJimushoCode1, pRouhoJimushoCode2, pRouhoJimushoCode3, pRouhoJigyoshoKbn, pRouhoHasuShori, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pChohyo, pHokenKbn}
+            rowM_NkyHokenRow.ItemArray = New Object() {pJimushoID, pNaibuID, pJigyoshoID, pStartYmd, pEndYmd, pKenpoKanyuKbn, pKenpoKbn, pKenpoJimushoCode, pKenpoSeiriCode1, pKenpoSeiriCode2, pKenpoHasuShori, pKaigoShiteiKbn, pKounenKanyuKbn, pKounenSeiriCode1, pKounenSeiriCode2, pKounenHasuShori, pKikinKanyuKbn, pKikinCode, pKikinJimushoCode, pKikinSetsuritsuYmd, pKikinHasuShori, pRouhoKanyuKbn, pRouhoJimushoCode1, pRouhoJimushoCode2, pRouhoJimushoCode3, pRouhoJigyoshoKbn, pRouhoHasuShori, pRowVersion, pLastUpdateUserID, pLastUpdateTime, pChohyo, pHokenKbn}
             Me.Rows.Add(rowM_NkyHokenRow)
             Return rowM_NkyHokenRow
         End Function
@@ -385,12 +385,6 @@ Partial Public Class NkyHokenData
         End Sub
 
         Private Sub InitClass()
-            Me.columnKenpoSeiriCode1 = New Global.System.Data.DataColumn("KenpoSeiriCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnKenpoSeiriCode1)
-            Me.columnKenpoSeiriCode2 = New Global.System.Data.DataColumn("KenpoSeiriCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnKenpoSeiriCode2)
-            Me.columnKenpoJimushoCode = New Global.System.Data.DataColumn("KenpoJimushoCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnKenpoJimushoCode)
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
             Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -401,12 +395,16 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
-            Me.columnKenpoKbn = New Global.System.Data.DataColumn("KenpoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnKenpoKbn)
-            Me.columnRouhoKanyuKbn = New Global.System.Data.DataColumn("RouhoKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRouhoKanyuKbn)
             Me.columnKenpoKanyuKbn = New Global.System.Data.DataColumn("KenpoKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKenpoKanyuKbn)
+            Me.columnKenpoKbn = New Global.System.Data.DataColumn("KenpoKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoKbn)
+            Me.columnKenpoJimushoCode = New Global.System.Data.DataColumn("KenpoJimushoCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoJimushoCode)
+            Me.columnKenpoSeiriCode1 = New Global.System.Data.DataColumn("KenpoSeiriCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoSeiriCode1)
+            Me.columnKenpoSeiriCode2 = New Global.System.Data.DataColumn("KenpoSeiriCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKenpoSeiriCode2)
             Me.columnKenpoHasuShori = New Global.System.Data.DataColumn("KenpoHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKenpoHasuShori)
             Me.columnKaigoShiteiKbn = New Global.System.Data.DataColumn("KaigoShiteiKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -429,6 +427,8 @@ Partial Public Class NkyHokenData
             MyBase.Columns.Add(Me.columnKikinSetsuritsuYmd)
             Me.columnKikinHasuShori = New Global.System.Data.DataColumn("KikinHasuShori", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKikinHasuShori)
+            Me.columnRouhoKanyuKbn = New Global.System.Data.DataColumn("RouhoKanyuKbn", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRouhoKanyuKbn)
             Me.columnRouhoJimushoCode1 = New Global.System.Data.DataColumn("RouhoJimushoCode1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRouhoJimushoCode1)
             Me.columnRouhoJimushoCode2 = New Global.System.Data.DataColumn("RouhoJimushoCode2", GetType(String), Nothing, Global.System.Data.MappingType.Element)

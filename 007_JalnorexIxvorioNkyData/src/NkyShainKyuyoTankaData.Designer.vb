@@ -188,9 +188,9 @@ Partial Public Class NkyShainKyuyoTankaData
             Me.Rows.Add(row)
         End Sub
 
-        Public Overloads Function AddM_NkyShainKyuyoTankaRow(ByVal pTanka As Decimal, ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuID As Integer, ByVal pKoumokuKbn As String, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pKoumokuKeisanKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainKyuyoTankaRow
+        Public Overloads Function AddM_NkyShainKyuyoTankaRow(ByVal pJimushoID As String, ByVal pNaibuID As Integer, ByVal pKanriID As Integer, ByVal pTsuki As Integer, ByVal pKai As Integer, ByVal pKoumokuKbn As String, ByVal pKoumokuID As Integer, ByVal pStartYmd As String, ByVal pEndYmd As String, ByVal pTanka As Decimal, ByVal pKoumokuKeisanKbn As String, ByVal pRowVersion As Byte(), ByVal pLastUpdateUserID As String, ByVal pLastUpdateTime As Date) As M_NkyShainKyuyoTankaRow
             Dim rowM_NkyShainKyuyoTankaRow As M_NkyShainKyuyoTankaRow = CType(Me.NewRow(), M_NkyShainKyuyoTankaRow)
-            rowM_NkyShainKyuyoTankaRow.ItemArray = New Object() {pTanka, pJimushoID, pNaibuID, pKanriID, pTsuki, pKai, pKoumokuID, pKoumokuKbn, pStartYmd, pEndYmd, pKoumokuKeisanKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
+            rowM_NkyShainKyuyoTankaRow.ItemArray = New Object() {pJimushoID, pNaibuID, pKanriID, pTsuki, pKai, pKoumokuKbn, pKoumokuID, pStartYmd, pEndYmd, pTanka, pKoumokuKeisanKbn, pRowVersion, pLastUpdateUserID, pLastUpdateTime}
             Me.Rows.Add(rowM_NkyShainKyuyoTankaRow)
             Return rowM_NkyShainKyuyoTankaRow
         End Function
@@ -232,8 +232,6 @@ Partial Public Class NkyShainKyuyoTankaData
         End Sub
 
         Private Sub InitClass()
-            Me.columnTanka = New Global.System.Data.DataColumn("Tanka", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTanka)
             Me.columnJimushoID = New Global.System.Data.DataColumn("JimushoID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnJimushoID)
             Me.columnNaibuID = New Global.System.Data.DataColumn("NaibuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
@@ -244,14 +242,16 @@ Partial Public Class NkyShainKyuyoTankaData
             MyBase.Columns.Add(Me.columnTsuki)
             Me.columnKai = New Global.System.Data.DataColumn("Kai", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKai)
-            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnKoumokuID)
             Me.columnKoumokuKbn = New Global.System.Data.DataColumn("KoumokuKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKbn)
+            Me.columnKoumokuID = New Global.System.Data.DataColumn("KoumokuID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnKoumokuID)
             Me.columnStartYmd = New Global.System.Data.DataColumn("StartYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnStartYmd)
             Me.columnEndYmd = New Global.System.Data.DataColumn("EndYmd", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnEndYmd)
+            Me.columnTanka = New Global.System.Data.DataColumn("Tanka", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTanka)
             Me.columnKoumokuKeisanKbn = New Global.System.Data.DataColumn("KoumokuKeisanKbn", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnKoumokuKeisanKbn)
             Me.columnRowVersion = New Global.System.Data.DataColumn("RowVersion", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
