@@ -83,12 +83,15 @@ Public Class FwkConst
         Kojin = 1
     End Enum
 
-    ''' <summary>ライセンス機能権限区分</summary>
+    ''' <summary>
+    ''' ライセンス機能権限区分. The screens read a refusal by different names (the menu Disable, the
+    ''' employee pages NO, 年調連動設定 DontHasLicencePermission): they are one value, so each refuses.
+    ''' </summary>
     Public Enum LicenceFuncPermissionKbn
         NO = 0
         Yes = 1
-        Disable = 2
-        DontHasLicencePermission = 3
+        Disable = NO
+        DontHasLicencePermission = NO
     End Enum
 
     ''' <summary>端末区分(レジストリ SystemInfo\LocalType)</summary>

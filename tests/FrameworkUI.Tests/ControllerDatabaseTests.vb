@@ -59,6 +59,27 @@ Public Class AccessControllerTests
         Assert.Equal(FwkConst.NkyuyoSetKbn.NotUse, AccessController.Instance.CheckNkyuyoSet(context))
     End Sub
 
+    ''' <summary>
+    ''' The My Number answer as its callers read it (menu SF5 off on Disable, employee pages off on
+    ''' NO, 年調連動設定 without permission on DontHasLicencePermission, テキストファイルコンバート on Yes):
+    ''' each refuses without the licence and with the licence but without the user's permission.
+    ''' </summary>
+    <Fact>
+    Public Sub MyNumberIsRefusedByEveryCallerUnlessLicensedAndPermitted()
+        Dim context As UserContextData = UIDatabase.NewUserContext()
+        context.JimushoID = "MyNumber1"
+        For Each licensed As Boolean In {False, True}
+            If licensed Then
+                UIDatabase.Execute("INSERT INTO M_FwkLicence (LicenceID, JimushoID, LicenceValue) VALUES ('MyNumber', @jimusho, '1')", "@jimusho", context.JimushoID)
+            End If
+            Dim answer As FwkConst.LicenceFuncPermissionKbn = AccessController.Instance.HasMyNumberLicenceFuncPermission(context, "user01")
+            Assert.True(answer = FwkConst.LicenceFuncPermissionKbn.Disable AndAlso answer = FwkConst.LicenceFuncPermissionKbn.NO AndAlso
+                        answer = FwkConst.LicenceFuncPermissionKbn.DontHasLicencePermission AndAlso answer <> FwkConst.LicenceFuncPermissionKbn.Yes)
+        Next
+        UIDatabase.Execute("INSERT INTO M_FwkUserPermission (JimushoID, UserID, SubSystemID, FuncID, Permission) VALUES (@jimusho, 'user01', 'Cmm', 'MyNumber', 1)", "@jimusho", context.JimushoID)
+        Assert.Equal(FwkConst.LicenceFuncPermissionKbn.Yes, AccessController.Instance.HasMyNumberLicenceFuncPermission(context, "user01"))
+    End Sub
+
 End Class
 
 <Collection("Pap05DB_UI")>

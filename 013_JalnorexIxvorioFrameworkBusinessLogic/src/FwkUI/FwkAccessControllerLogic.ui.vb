@@ -54,8 +54,8 @@ Partial Public Class FwkAccessControllerLogic
     End Function
 
     ''' <summary>
-    ''' Whether the user may use the My Number functions: NO without the My Number licence,
-    ''' DontHasLicencePermission with the licence but without the user's permission, Yes with both.
+    ''' Whether the user may use the My Number functions: Yes with the My Number licence and the
+    ''' user's permission; otherwise refused (NO, which is Disable and DontHasLicencePermission too).
     ''' </summary>
     Public Function HasMyNumberLicenceFuncPermission(ByVal userContext As UserContextData, ByVal userID As String) As FwkConst.LicenceFuncPermissionKbn
         If Not HasLicence(userContext, "MyNumber") Then
