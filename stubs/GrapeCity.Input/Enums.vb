@@ -259,10 +259,11 @@ Namespace GrapeCity.Win.Input
         StayInput = 4
     End Enum
 
+    ''' <summary>The member of a list item that a search compares (the screens pass 2 to find an item by its Value).</summary>
     Public Enum TargetMember
         Content = 0
-        Value = 1
-        Description = 2
+        Description = 1
+        Value = 2
         Item = 3
     End Enum
 
