@@ -96,6 +96,14 @@ Public Class FormBase
         FormController.Instance.Close(Me)
     End Sub
 
+    ''' <summary>
+    ''' What a closing screen validates: its active field, as Windows Forms does on close (Mono's
+    ''' Form calls this on close, which would validate every field again and run their handlers).
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Me.Validate(True)
+    End Function
+
     ''' <summary>Called when a screen this one opened has closed.</summary>
     Public Overridable Sub ChildFormClosed(ByVal childFormName As String)
     End Sub
