@@ -68,7 +68,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
             shtShainMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), Color.Empty)
             shtShainMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), Color.Empty)
             ' Column 6 holding "1" marks the item as assigned. Only columns 0 and 1 are painted.
-            If CStr(shtShainMst.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
+            If NStr(shtShainMst.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
                 shtShainMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), assignColor)
                 shtShainMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), assignColor)
             End If
@@ -77,7 +77,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
         For i As Integer = 0 To shtKyuyoMst.MaxRows - 1
             shtKyuyoMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), Color.Empty)
             shtKyuyoMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), Color.Empty)
-            If CStr(shtKyuyoMst.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
+            If NStr(shtKyuyoMst.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
                 shtKyuyoMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), assignColor)
                 shtKyuyoMst.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), assignColor)
             End If
@@ -86,7 +86,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
         For i As Integer = 0 To shtKyuyoData.MaxRows - 1
             shtKyuyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), Color.Empty)
             shtKyuyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), Color.Empty)
-            If CStr(shtKyuyoData.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
+            If NStr(shtKyuyoData.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
                 shtKyuyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), assignColor)
                 shtKyuyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), assignColor)
             End If
@@ -96,7 +96,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
         For i As Integer = 0 To shtShoyoData.MaxRows - 1
             shtShoyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), Color.Empty)
             shtShoyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), Color.Empty)
-            If CStr(shtShoyoData.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
+            If NStr(shtShoyoData.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, i))) = "1" Then
                 shtShoyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), assignColor)
                 shtShoyoData.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), assignColor)
             End If
