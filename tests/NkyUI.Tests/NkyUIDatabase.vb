@@ -40,6 +40,25 @@ Public Class NkyUIDatabase
         Global.Pap05DB.Scripts.Program.Main({"--server", builder.ConnectionString, "--database", database, "--dir", Path.Combine(root, "database")})
     End Sub
 
+    ''' <summary>Runs a statement of a test (values as parameters @p0, @p1, ...) on the database.</summary>
+    Public Shared Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
+        Using con As New SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), cmd As New SqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i.ToString(), values(i))
+            Next
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The first value of a query of a test on the database.</summary>
+    Public Shared Function Scalar(ByVal sql As String) As Object
+        Using con As New SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), cmd As New SqlCommand(sql, con)
+            con.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
 End Class
 
 <CollectionDefinition("Pap05DB_NkyUI")>

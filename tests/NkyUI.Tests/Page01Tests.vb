@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Jalnorex.Ixvorio.Nky.Data
 
 ''' <summary>
-''' Jobs of menu page 01 (事前登録処理), as their screens run them.
+''' Jobs of menu page 01 (事前登録処理), as their screens run them (and J68 of page 06).
 ''' </summary>
 <Collection("Pap05DB_NkyUI")>
 Public Class Page01Tests
@@ -15,9 +15,9 @@ Public Class Page01Tests
 
     Private Const Members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Private Shared Sub Invoke(ByVal target As Object, ByVal name As String)
+    Private Shared Sub Invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object)
         Try
-            target.GetType().GetMethod(name, Members).Invoke(target, Nothing)
+            target.GetType().GetMethod(name, Members).Invoke(target, args)
         Catch ex As TargetInvocationException
             Throw ex.InnerException
         End Try
@@ -40,9 +40,13 @@ Public Class Page01Tests
                         If TypeOf f Is frmFwkMessageInfo Then
                             Texts.Add(DirectCast(f, frmFwkMessageInfo).MessageText)
                             f.DialogResult = DialogResult.OK
-                        ElseIf dialogs.Contains(f.Name) AndAlso f.Modal Then
+                        ElseIf dialogs.Contains(f.Name) AndAlso f.Modal AndAlso Not Closed.Contains(f.Name) AndAlso
+                               Not Application.OpenForms.OfType(Of JalnorexProgressDialog)().Any(Function(p) p.Visible) Then
+                            ' once it has loaded (no progress shown), closed after the tick, so that
+                            ' messages of its closing are watched too
                             Closed.Add(f.Name)
-                            f.DialogResult = DialogResult.Cancel
+                            Dim dialog As Form = f
+                            f.BeginInvoke(New MethodInvoker(Sub() dialog.DialogResult = DialogResult.Cancel))
                         End If
                     Next
                 End Sub
@@ -64,7 +68,7 @@ Public Class Page01Tests
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
     ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
-    Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
+    Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase), Optional ByVal holder As DataHolder = Nothing)
         ' A menu that an earlier test of the collection disposed without closing still holds its lock.
         Try
             Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
@@ -78,7 +82,7 @@ Public Class Page01Tests
         Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
         Try
-            Dim screen As FormBase = FormController.Instance.Open(formName, menu)
+            Dim screen As FormBase = FormController.Instance.Open(formName, menu, holder)
             Application.DoEvents()
             use(screen)
         Finally
@@ -185,6 +189,124 @@ Public Class Page01Tests
 
         Dim listed As DataSet = CType(guideType.GetField("mGuideData", Members).GetValue(guide), DataSet)
         Assert.Equal({"kbn1", "kbn2"}, listed.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("KoyouKbnName"))).ToArray())
+    End Sub
+
+    ''' <summary>The working set of a screen (its field "data").</summary>
+    Private Shared Function ScreenData(ByVal screen As Form) As Object
+        Return screen.GetType().GetField("data", Members).GetValue(screen)
+    End Function
+
+    Private Shared Function Field(ByVal screen As Form, ByVal name As String) As Control
+        Return screen.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Two employees of the client of database/Start (codes 000001, 000002), as the employee screen saves them.</summary>
+    Private Shared Sub TwoEmployees()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        For Each table As String In {"M_NkyShainInfo", "M_NkyShainHaigusha", "M_NkyShainFuyoNinzu", "M_NkyGensen"}
+            NkyUIDatabase.Execute("DELETE FROM " & table & " WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        Next
+        For kanri As Integer = 1 To 2
+            NkyUIDatabase.Execute("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, ShainCode, ShainName, ShikyuKbnID, KoyouKbnID, ZeigakuhyoKbn, NenchoCalcKbn) " &
+                                  "VALUES (@p0, 1, @p1, '00000000', '99999999', @p2, @p3, 0, 1, '1', '0')", jimusho, kanri, kanri.ToString("000000"), "Shain " & kanri.ToString())
+            NkyUIDatabase.Execute("INSERT INTO M_NkyShainHaigusha (JimushoID, NaibuID, KanriID, StartYmd, EndYmd) VALUES (@p0, 1, @p1, '00000000', '99999999')", jimusho, kanri)
+            NkyUIDatabase.Execute("INSERT INTO M_NkyShainFuyoNinzu (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, Fuyosu) VALUES (@p0, 1, @p1, '00000000', '99999999', 0)", jimusho, kanri)
+            NkyUIDatabase.Execute("INSERT INTO M_NkyGensen (JimushoID, NaibuID, KanriID) VALUES (@p0, 1, @p1)", jimusho, kanri)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' J07 会社情報登録・訂正 → 保険情報 → 事業所毎の設定: closing the office insurance dialog copies
+    ''' the office's codes back into the company's insurance rows; the office keeps its period.
+    ''' </summary>
+    <Fact>
+    Public Sub OfficeInsuranceDialogKeepsTheOfficesPeriod()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        ' the client's payroll data first, as the start makes it (it would replace the insurance rows)
+        Call New ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(NkyStart.CreateUserContext(jimusho,
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
+        NkyUIDatabase.Execute("DELETE FROM M_NkyJigyosho WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyJigyosho (JimushoID, NaibuID, JigyoshoID, StartYmd, EndYmd, JigyoshoCode, JigyoshoName) VALUES (@p0, 1, 1, '00000000', '99999999', 1, 'Honsha')", jimusho)
+        NkyUIDatabase.Execute("DELETE FROM M_NkyHoken WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyHoken (JimushoID, NaibuID, JigyoshoID, StartYmd, EndYmd, KenpoKbn, KenpoJimushoCode, KenpoSeiriCode1, KenpoSeiriCode2) " &
+                              "VALUES (@p0, 1, 1, '00000000', '99999999', 0, '1234', 'AB', 'CD')", jimusho)
+        Using watch As New MessageWatch("frmNkyJigyoHoken")
+            OnScreen("frmNkyBasicInfoEntry",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyBasicHokenInfo")
+
+                    Invoke(entry.CurrentPage, "btnJimushoHoken_Click", Nothing, EventArgs.Empty)
+
+                    Dim hoken As DataRow = ScreenData(screen).NkyHokenData.M_NkyHoken.Select("JigyoshoID = 1")(0)
+                    Assert.Contains("frmNkyJigyoHoken", watch.Closed)
+                    Assert.Empty(watch.Texts)
+                    Assert.Equal("99999999", CStr(hoken("EndYmd")))
+                    Assert.Equal("1234", CStr(hoken("KenpoJimushoCode")))
+                End Sub, New NkyBasicInfoEntryDataHolder())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J11 給与項目情報登録・訂正 → 単価 → F6 単価計算式: the dialog opens on the item's rounding
+    ''' (its combos find the stored codes among their items) and closes with it.
+    ''' </summary>
+    <Fact>
+    Public Sub TankaFormulaDialogClosesWithItsRounding()
+        Using watch As New MessageWatch("frmNkyKyuyoTankaKeisan")
+            OnScreen("frmNkyKyuyoInfoEntry",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyKyuyoTankaInfo")
+
+                    Invoke(entry.CurrentPage, "frmNkyKyuyoTankaInfo_F6KeyDown")
+
+                    Assert.Contains("frmNkyKyuyoTankaKeisan", watch.Closed)
+                    Assert.Empty(watch.Texts)
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J19 社員コード変更: a code typed into 変更前 is changed on 確認, and a code that another
+    ''' employee has is refused (whether or not the employee search opens).
+    ''' </summary>
+    <Fact>
+    Public Sub ShainCodeIsChangedAndADuplicateRefused()
+        TwoEmployees()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainCodeChange",
+                Sub(screen)
+                    For Each change As String() In {New String() {"2", "10"}, New String() {"10", "1"}}
+                        Invoke(screen, "txtShainCodeBefor_Enter", Nothing, EventArgs.Empty)
+                        Field(screen, "txtShainCodeBefor").Text = change(0)
+                        Invoke(screen, "txtShainCodeBefor_Validating", Nothing, New ComponentModel.CancelEventArgs())
+                        Invoke(screen, "txtShainCodeBefor_Validated", Nothing, EventArgs.Empty)
+                        Field(screen, "txtShainCodeAfter").Text = change(1)
+                        Invoke(screen, "txtShainCodeAfter_Leave", Nothing, EventArgs.Empty)
+                        Invoke(screen, "btnAffirmation_Click", Nothing, EventArgs.Empty)
+                    Next
+                End Sub)
+            Assert.Contains("社員コードが重複しています。", watch.Texts)
+        End Using
+        Assert.Equal("000001", CStr(NkyUIDatabase.Scalar("SELECT ShainCode FROM M_NkyShainInfo WHERE NaibuID = 1 AND KanriID = 1")))
+        Assert.Equal("000010", CStr(NkyUIDatabase.Scalar("SELECT ShainCode FROM M_NkyShainInfo WHERE NaibuID = 1 AND KanriID = 2")))
+    End Sub
+
+    ''' <summary>
+    ''' J68 給与所得の源泉徴収票入力 (page 06): the screen opens on the first employee and saves
+    ''' every employee when it closes.
+    ''' </summary>
+    <Fact>
+    Public Sub GensenInputShowsTheFirstEmployee()
+        TwoEmployees()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyGensenInput",
+                Sub(screen)
+                    Assert.Equal("000001", Field(screen, "txtShainCode").Text)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
     End Sub
 
 End Class
