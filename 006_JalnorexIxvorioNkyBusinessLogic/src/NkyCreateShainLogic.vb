@@ -17,6 +17,8 @@ Public Class NkyCreateShainLogic
     Private Const KYUYO_TSUKI_COUNT As Integer = 12
     ''' <summary>Bonus payments a year (one row per payment).</summary>
     Private Const SHOYO_KAI_COUNT As Integer = 5
+    ''' <summary>Dependant slots of an employee (one row each).</summary>
+    Private Const FUYO_COUNT As Integer = 10
 
 #Region "社員情報一式"
 
@@ -57,6 +59,10 @@ Public Class NkyCreateShainLogic
         If basicInfo IsNot Nothing AndAlso basicInfo.M_NkyBasicInfo.Rows.Count > 0 Then
             CopySharedColumns(basicInfo.M_NkyBasicInfo.Rows(0), row)
         End If
+        ' 税額表区分, 本人障害者区分, 寡婦区分 and 通勤費計算区分 start at 0 (甲欄, 該当しない), as the data migration sets them for every employee.
+        For Each kbn As String In {"ZeigakuhyoKbn", "HonShogaiKbn", "HonKafuKbn", "TsukinhiKeisanKbn"}
+            row(kbn) = "0"
+        Next
         Return ds
     End Function
 
@@ -92,9 +98,11 @@ Public Class NkyCreateShainLogic
         Return ds
     End Function
 
-    ''' <summary>社員扶養者: one row.</summary>
+    ''' <summary>社員扶養者: one row per dependant slot (FuyoID 1 to 10), as the dependants page and the year-end linkage fill them.</summary>
     Friend Function CreateShainFuyosha(ByVal usercontext As UserContextData, ByVal ds As NkyShainFuyoshaData) As NkyShainFuyoshaData
-        AddTemplateRow(usercontext, ds.M_NkyShainFuyosha)
+        For fuyoID As Integer = 1 To FUYO_COUNT
+            AddTemplateRow(usercontext, ds.M_NkyShainFuyosha)("FuyoID") = fuyoID
+        Next
         Return ds
     End Function
 

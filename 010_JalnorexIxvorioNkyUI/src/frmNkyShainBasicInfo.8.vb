@@ -79,11 +79,10 @@ Partial Public Class frmNkyShainBasicInfo
                 nkyShainInfoDatarow = CType(rowdata(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                 '社員コード
-                If processMode = NkyConst.MODE_UPDATE Then
-                    '修正モードの場合のみ
+                If processMode = NkyConst.MODE_ADD Then
+                    ' Only a new employee takes the code of the box: in update mode the box
+                    ' selects the next employee, and the stored code is kept.
                     If String.Empty.Equals(NStr(txtShainCode.Text.TrimEnd)) Then
-                        ' The employee code is written only in Modify mode, so in other modes the
-                        ' stored code is kept.
                         nkyShainInfoDatarow.NShainCode = DBNull.Value
                     Else
                         nkyShainInfoDatarow.NShainCode = NStr(txtShainCode.Text.TrimEnd)

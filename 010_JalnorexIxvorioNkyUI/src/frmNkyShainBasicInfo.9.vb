@@ -772,6 +772,8 @@ Partial Public Class frmNkyShainBasicInfo
             ' shainKanriID is 0 when no row matched the code and status filter.
             Me.kanriID = shainKanriID
             frm.parKanriID = Me.kanriID
+            ' A new employee's code in add mode (no stored employee has it): the rows being entered stay.
+            If shainKanriID = 0 Then Exit Sub
 
             frm.GetShainData(shainKanriID, True)
 

@@ -51,13 +51,15 @@ Partial Public Class frmNkyShainFuyoInfo
         FuyoDoKyoKbn
         FuyoShogaiKbn
         FuyoKokugaiFuyoKbn
-        ' The names that the row check of ValidatedShainFuyoInfo gives these columns.
+        ' The names that the row check of ValidatedShainFuyoInfo gives these columns, by what a
+        ' row without a name holds as SetPageData fills it: 0 in 16 and 17, 1 ("none") in 18 and
+        ' 19, and in 3 and 15 the My Number state and the automatic category of every row.
         Dokyo_kbn = FuyoDoKyoKbn
         Shogaisha_kbn = FuyoShogaiKbn
-        Kokugai_kyoju = FuyoKokugaiFuyoKbn
-        Haigusya_kbn = FuyoTokuteiSpecialKojo
-        Rojin_kbn = FuyoTokuteiSpecialKojo
-        Toku_Miseki_Kaigo_kbn = FuyoAutoKbn
+        Kokugai_kyoju = FuyoTokuteiSpecialKojo
+        Haigusya_kbn = FuyoKokugaiFuyoKbn
+        Rojin_kbn = FuyoKokugaiFuyoKbn
+        Toku_Miseki_Kaigo_kbn = FuyoMyNumberState
         Miseki_Kaigo_kbn = FuyoAutoKbn
     End Enum
 

@@ -174,6 +174,58 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>A control of a page (the designer's Friend WithEvents members are properties).</summary>
+    Private Shared Function Ctl(Of T)(ByVal page As Control, ByVal name As String) As T
+        Return DirectCast(page.GetType().GetProperty(name, Members).GetValue(page, Nothing), T)
+    End Function
+
+    ''' <summary>
+    ''' J16 社員情報登録・訂正: a new employee is entered on the basic page (code, then name) and
+    ''' with two dependants on the dependants page, and the screen is closed with F12, which saves
+    ''' it: the code as entered, the dependants in the first two of the employee's ten slots.
+    ''' </summary>
+    <Fact>
+    Public Sub NewEmployeeIsSavedWithTwoDependants()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    Dim basic As Control = entry.CurrentPage
+                    Ctl(Of Control)(basic, "txtShainCode").Focus()
+                    Application.DoEvents()
+                    Ctl(Of Control)(basic, "txtShainCode").Text = "000201"
+                    Ctl(Of Control)(basic, "txtShainName").Focus()
+                    Application.DoEvents()
+                    Ctl(Of Control)(basic, "txtShainName").Text = "Fuyo Taro"
+                    Ctl(Of IButtonControl)(basic, "btnAffirmation").PerformClick()
+                    Application.DoEvents()
+                    Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtFuyoSha")
+                    sheet.Focus()
+                    For row As Integer = 0 To 1
+                        sheet.ActivePosition = New Position(0, row)
+                        sheet.EditState = True
+                        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = {"Fuyo Hanako", "Fuyo Jiro"}(row)
+                        sheet.EditState = False
+                        Application.DoEvents()
+                    Next
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+              cmd As New Data.SqlClient.SqlCommand("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @code AND f.FuyoName <> '' ORDER BY f.FuyoID", con)
+            cmd.Parameters.AddWithValue("@code", "000201")
+            con.Open()
+            Dim saved As New List(Of String)
+            Using r As Data.SqlClient.SqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    saved.Add(CStr(r(0)) & "/" & CStr(r(1)) & ":" & CStr(r(2)))
+                End While
+            End Using
+            Assert.Equal({"Fuyo Taro/1:Fuyo Hanako", "Fuyo Taro/2:Fuyo Jiro"}, saved.ToArray())
+        End Using
+    End Sub
+
     ''' <summary>
     ''' J16 社員情報登録・訂正: saving the basic page compares the employee as loaded with the one
     ''' edited, row by row through the employee key.
