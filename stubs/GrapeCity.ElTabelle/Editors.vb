@@ -240,7 +240,8 @@ Namespace GrapeCity.Win.ElTabelle.Editors
 
         Public Overrides Function FormatValue(ByVal value As Object) As String
             If value Is Nothing Then Return DisplayFormat.NullText
-            Return CDate(value).ToString(ToNetPattern(DisplayFormat.Pattern), CultureInfo.InvariantCulture)
+            ' The patterns are InputMan's (ggg = era name, e = year of the era, as ggge年M月).
+            Return New GrapeCity.Win.Input.DateFormat(DisplayFormat.Pattern, "", DisplayFormat.NullText).Format(CDate(value))
         End Function
 
         Public Overrides Function EditText(ByVal value As Object) As String
@@ -263,10 +264,6 @@ Namespace GrapeCity.Win.ElTabelle.Editors
             Return False
         End Function
 
-        Private Shared Function ToNetPattern(ByVal p As String) As String
-            If String.IsNullOrEmpty(p) Then Return "yyyy/MM/dd"
-            Return p.Replace("/", "'/'")
-        End Function
     End Class
 
     ''' <summary>A drop-down list of texts. A cell of a list that takes no typing (Editable False)
