@@ -88,7 +88,8 @@ Namespace GrapeCity.Win.ElTabelle
     ''' <summary>What a CellNotify event reports. A committed edit raises BeforeValueCommit,
     ''' Changed (= DependentsNotify), Leave and AfterLeave; picking a list item raises
     ''' SelectedIndexChanged (= ValueChanged); Esc raises CancelEdit; starting an edit ModeChange;
-    ''' a click on a button cell TrueClick.</summary>
+    ''' pressing a button cell ModeChange, then TrueClick. The numbers are those the screens
+    ''' compare and raise (BeforeValueCommit 9, ModeChange 10, AfterLeave 11).</summary>
     Public Enum CellNotifyEvents
         Changed = 0
         DependentsNotify = 0
@@ -96,9 +97,9 @@ Namespace GrapeCity.Win.ElTabelle
         ValueChanged = 2
         TrueClick = 3
         CancelEdit = 4
-        BeforeValueCommit = 6
         Leave = 7
-        ModeChange = 9
+        BeforeValueCommit = 9
+        ModeChange = 10
         AfterLeave = 11
     End Enum
 

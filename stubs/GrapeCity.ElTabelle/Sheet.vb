@@ -712,7 +712,7 @@ Namespace GrapeCity.Win.ElTabelle
             If Not cl.IsEditable OrElse Not Enabled Then Return
             Dim ed As GridEditor = cl.Editor
             If TypeOf ed Is ButtonEditor Then
-                OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.TrueClick, ActivePosition))
+                PressButton()
                 Return
             End If
             Dim e As New EnterEditEventArgs(ActivePosition)
@@ -743,6 +743,12 @@ Namespace GrapeCity.Win.ElTabelle
                 m_editBox.SelectionStart = m_editBox.TextLength
             End If
             OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.ModeChange, ActivePosition))
+        End Sub
+
+        ''' <summary>A button cell pressed: its edit mode starts (ModeChange) and, unless that closed the screen, it is clicked (TrueClick).</summary>
+        Private Sub PressButton()
+            OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.ModeChange, ActivePosition))
+            If Not IsDisposed Then OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.TrueClick, ActivePosition))
         End Sub
 
         Private Sub ShowCombo(ByVal cl As Cell, ByVal ed As GridEditor)
@@ -939,7 +945,7 @@ Namespace GrapeCity.Win.ElTabelle
                     If Not Cell(pos.Column, pos.Row).IsActivatable Then Return
                     If MoveTo(pos, (ModifierKeys And Keys.Shift) = Keys.Shift) Then m_mouseSelecting = True
                     If TypeOf ActiveCell.Editor Is ButtonEditor AndAlso ActiveCell.IsEditable AndAlso pos.Equals(m_active) Then
-                        OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.TrueClick, ActivePosition))
+                        PressButton()
                     End If
                 Case SheetArea.RowHeader, SheetArea.ColumnHeader, SheetArea.CornerHeader
                     If SelectableArea = SelectableArea.None Then Return

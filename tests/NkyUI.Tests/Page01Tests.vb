@@ -154,6 +154,32 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J07 会社情報登録・訂正 → 保険情報 → 履歴参照: pressing a period's 参照 button closes the
+    ''' history and hands that period over (the button raises the notify event the screen compares).
+    ''' </summary>
+    <Fact>
+    Public Sub InsuranceHistoryReferenceButtonHandsOverThePeriod()
+        Dim hoken As New NkyHokenData()
+        OnePeriod(hoken, "M_NkyHoken").Rows(0)("StartYmd") = "20260101"
+        Dim holder As New NkyHokenRirekiDataHolder() With {.TekiyoDay = "00000000", .HokenInfo = hoken, .RyoritsuInfo = New NkyRyoritsuData()}
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyBasicInfoEntry",
+                Sub(screen)
+                    holder.ParentForm = screen
+                    Dim history As FormBase = FormController.Instance.Open("frmNkyHokenRireki", screen, holder)
+                    Application.DoEvents()
+                    Dim sheet As Sheet = history.Controls.Find("shtRireki", True).OfType(Of Sheet)().First()
+                    sheet.Focus()
+                    sheet.ActivePosition = New Position(3, 0)
+                    sheet.EditState = True
+                    Application.DoEvents()
+                    Assert.False(history.Visible)
+                End Sub)
+        End Using
+        Assert.Equal("20260101", holder.TekiyoDay)
+    End Sub
+
+    ''' <summary>
     ''' J11 賞与項目情報登録・訂正: the layout page, once its item lists are loaded, is left for
     ''' another page without a message (emptying its lists on leaving starts no reload).
     ''' </summary>
