@@ -1235,6 +1235,8 @@ Namespace GrapeCity.Win.ElTabelle
                 If Not m_rows(r).BackColor.IsEmpty Then back = m_rows(r).BackColor Else If Not m_columns(c).BackColor.IsEmpty Then back = m_columns(c).BackColor
                 If TypeOf m_columns(c).EffectiveEditor Is NumberEditor Then align = StringAlignment.Far
             End If
+            Dim button As ButtonEditor = TryCast(If(cl IsNot Nothing, cl.Editor, m_columns(c).EffectiveEditor), ButtonEditor)
+            If button IsNot Nothing AndAlso text.Length = 0 Then text = button.Text : align = StringAlignment.Center
             If m_selection.Contains(c, r) AndAlso Not (m_selection.LeftColumn = m_selection.RightColumn AndAlso m_selection.TopRow = m_selection.BottomRow) Then
                 back = Color.FromArgb((back.R + 173) \ 2, (back.G + 216) \ 2, (back.B + 230) \ 2)
             End If

@@ -180,6 +180,23 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J11 給与項目情報登録・訂正 → 控除項目情報: the page lists all thirty deduction items of the
+    ''' client (its sheet's layout has a row for each; the bare grid showed ten).
+    ''' </summary>
+    <Fact>
+    Public Sub KojoItemPageListsAllDeductionItems()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyKyuyoInfoEntry",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyKyuyoKojoInfo")
+                    Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtKojo")
+                    Assert.Equal("控除22", sheet.RowHeaders(29).Caption)
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' J11 賞与項目情報登録・訂正: the layout page, once its item lists are loaded, is left for
     ''' another page without a message (emptying its lists on leaving starts no reload).
     ''' </summary>
