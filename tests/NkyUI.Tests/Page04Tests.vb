@@ -62,4 +62,21 @@ Public Class Page04Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' J57 労働保険算定表入力・出力: the table has its twelve months, three bonus rows and the total
+    ''' row over its seventeen columns (the bare grid held ten rows and five columns, so the total
+    ''' and the insured columns were lost).
+    ''' </summary>
+    <Fact>
+    Public Sub RodoHokenTableHasItsTotalRowAndColumns()
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmNkyRodoHokenInput",
+                Sub(screen)
+                    Dim sheet As Sheet = screen.Controls.Find("shtRodoHokenSantei", True).OfType(Of Sheet)().First()
+                    Assert.Equal("合計", sheet(0, 15).Text)
+                    Assert.Equal(17, sheet.MaxColumns)
+                End Sub)
+        End Using
+    End Sub
+
 End Class
