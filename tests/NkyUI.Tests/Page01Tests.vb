@@ -233,6 +233,7 @@ Public Class Page01Tests
     ''' </summary>
     <Fact>
     Public Sub NewEmployeeIsSavedWithTwoDependants()
+        NoEmployees()
         Using watch As New MessageWatch()
             OnScreen("frmNkyShainInfoInput",
                 Sub(screen)
@@ -349,12 +350,17 @@ Public Class Page01Tests
         Return screen.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>The client of database/Start without employees.</summary>
+    Private Shared Sub NoEmployees()
+        For Each table As String In {"M_NkyShainInfo", "M_NkyShainHaigusha", "M_NkyShainFuyoNinzu", "M_NkyShainFuyosha", "M_NkyGensen"}
+            NkyUIDatabase.Execute("DELETE FROM " & table & " WHERE JimushoID = @p0 AND NaibuID = 1", ConfigurationManager.AppSettings("JimushoID"))
+        Next
+    End Sub
+
     ''' <summary>Two employees of the client of database/Start (codes 000001, 000002), as the employee screen saves them.</summary>
     Private Shared Sub TwoEmployees()
         Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
-        For Each table As String In {"M_NkyShainInfo", "M_NkyShainHaigusha", "M_NkyShainFuyoNinzu", "M_NkyGensen"}
-            NkyUIDatabase.Execute("DELETE FROM " & table & " WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
-        Next
+        NoEmployees()
         For kanri As Integer = 1 To 2
             NkyUIDatabase.Execute("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, ShainCode, ShainName, ShikyuKbnID, KoyouKbnID, ZeigakuhyoKbn, NenchoCalcKbn) " &
                                   "VALUES (@p0, 1, @p1, '00000000', '99999999', @p2, @p3, 0, 1, '1', '0')", jimusho, kanri, kanri.ToString("000000"), "Shain " & kanri.ToString())
