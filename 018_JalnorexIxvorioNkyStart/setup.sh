@@ -2,7 +2,7 @@
 # Sets up this machine for the payroll program (Nky.exe): builds it and writes the registry
 # values under SystemInfo that the program reads (ePAPFolder, LocalType, CommonApiUrl, timeouts;
 # the values are the appSettings "SystemInfo.*" of src/App.config), makes its ePAP folder and puts
-# the era table of DateUtil (MelvoTo/ePAP/DateUtil.config) next to the program, and makes the
+# the era table of DateUtil where it reads it (/MelvoTo/ePAP/DateUtil.config here), and makes the
 # locale ja_JP.SJIS in src/bin/Debug/locale: under it Encoding.Default is Shift_JIS, the ANSI code
 # page the program writes its bank (FB) and CSV files in, and the culture is ja-JP.
 # Then: database/create.sh (SQL Server stand-in and Pap05DB, with the client of database/Start),

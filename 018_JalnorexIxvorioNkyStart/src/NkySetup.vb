@@ -12,11 +12,10 @@ Public Module NkySetup
     Private Const Prefix As String = "SystemInfo."
 
     Public Sub Run()
-        ' The era table that DateUtil reads from the system folder ("\MelvoTo\ePAP" under
-        ' Environment.SystemDirectory, here the program's folder).
-        Dim eraFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MelvoTo", "ePAP")
+        ' The era table, where DateUtil reads it (the system folder's "\MelvoTo\ePAP").
+        Dim eraFolder As String = Environment.SystemDirectory & "\MelvoTo\ePAP"
         Directory.CreateDirectory(eraFolder)
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DateUtil.config"), Path.Combine(eraFolder, "DateUtil.config"), True)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DateUtil.config"), eraFolder & "\DateUtil.config", True)
 
         For Each key As String In ConfigurationManager.AppSettings.AllKeys
             If Not key.StartsWith(Prefix, StringComparison.Ordinal) Then

@@ -6,7 +6,7 @@
 Public Class FormCreateTests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
     End Sub
 
     <Theory>

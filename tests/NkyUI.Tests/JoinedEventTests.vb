@@ -6,7 +6,7 @@ Imports System.Reflection
 Public Class JoinedEventTests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
     End Sub
 
     Private Const Members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public

@@ -5,7 +5,7 @@
 Public Class KyuyoShikyuInfoTests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
     End Sub
 
     <Fact>

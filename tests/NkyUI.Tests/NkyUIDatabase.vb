@@ -10,7 +10,7 @@ Imports System.IO
 Public Class NkyUIDatabase
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
         Dim builder As New SqlConnectionStringBuilder(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString)
         Dim database As String = builder.InitialCatalog
         Dim root As String = AppDomain.CurrentDomain.BaseDirectory

@@ -9,7 +9,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
 Public Class Page01Tests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
         Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
     End Sub
 

@@ -6,7 +6,7 @@ Imports System.Reflection
 Public Class Page04Tests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
         Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
     End Sub
 

@@ -6,7 +6,7 @@
 Public Class ZeiritsuInfoTests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
     End Sub
 
     <Fact>
