@@ -16,9 +16,12 @@ Public Class ExcelComTests
     Private ReadOnly m_Desktop As String = Path.Combine(Path.GetTempPath(), "excelcom-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly m_OldDesktop As String = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
     Private ReadOnly m_Context As New UserContextData()
+    Private ReadOnly m_OldEpapFolder As String = RegUtil.GetSettingString("ePAPFolder", "SystemInfo")
     Private m_TemplateFolder As String
 
     Public Sub New()
+        ' The ePAP folder of App.config, made and written to the registry as the program's setup does.
+        Jalnorex.Ixvorio.Nky.Start.NkySetup.Run()
         ' The folder dialog starts at the desktop: here a folder of the test's own.
         Directory.CreateDirectory(m_Desktop)
         Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", m_Desktop)
@@ -28,6 +31,7 @@ Public Class ExcelComTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", m_OldDesktop)
+        If m_OldEpapFolder IsNot Nothing Then RegUtil.SaveSettingString("ePAPFolder", m_OldEpapFolder, "SystemInfo")
         Directory.Delete(m_Desktop, True)
         If m_TemplateFolder IsNot Nothing AndAlso Directory.Exists(m_TemplateFolder) Then
             Directory.Delete(m_TemplateFolder, True)
