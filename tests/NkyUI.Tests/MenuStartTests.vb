@@ -21,16 +21,6 @@ Public Class MenuStartTests
 
     <Fact>
     Public Sub MenuOfTheSeededClientShowsItsPagesButtons()
-        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
-        Try
-            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
-                con.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-        Catch ex As Data.SqlClient.SqlException
-            ' On a database just made no lock is there yet.
-        End Try
         Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
         Assert.Equal("株式会社サンプル商事", ctx.Komonsaki.Name)
@@ -48,7 +38,7 @@ Public Class MenuStartTests
             Assert.Contains("frmNkyBasicInfoEntry", tags)
             Assert.Contains("frmNkyShainInfoInput", tags)
         Finally
-            FormController.Instance.AllClose()
+            FormController.Instance.Close(menu)
             menu.Dispose()
         End Try
     End Sub

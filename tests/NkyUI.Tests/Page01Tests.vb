@@ -25,7 +25,7 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' Closes each message the program shows while it is active and keeps its text; closes the
-    ''' dialogs of the names given too (as the user would with F12).
+    ''' dialogs of the names given too once they are loaded, no progress window showing (as the user would with F12).
     ''' </summary>
     Private NotInheritable Class MessageWatch
         Implements IDisposable
@@ -40,7 +40,8 @@ Public Class Page01Tests
                         If TypeOf f Is frmFwkMessageInfo Then
                             Texts.Add(DirectCast(f, frmFwkMessageInfo).MessageText)
                             f.DialogResult = DialogResult.OK
-                        ElseIf dialogs.Contains(f.Name) AndAlso f.Modal Then
+                        ElseIf dialogs.Contains(f.Name) AndAlso f.Modal AndAlso
+                               Not Application.OpenForms.OfType(Of JalnorexProgressDialog)().Any(Function(p) p.Visible) Then
                             Closed.Add(f.Name)
                             f.DialogResult = DialogResult.Cancel
                         End If
@@ -62,19 +63,9 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
-    ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
+    ''' closes the menu with its screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
     Private Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase))
-        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
-        Try
-            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
-                con.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-        Catch ex As Data.SqlClient.SqlException
-            ' On a database just made no lock is there yet.
-        End Try
         Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
         Try
@@ -82,7 +73,8 @@ Public Class Page01Tests
             Application.DoEvents()
             use(screen)
         Finally
-            FormController.Instance.AllClose()
+            ' Closed as the user closes it, so that its lock goes for the next test of the collection.
+            FormController.Instance.Close(menu)
             menu.Dispose()
         End Try
     End Sub
@@ -134,6 +126,23 @@ Public Class Page01Tests
                     SelectPage(entry, "frmNkyShoyoShikyuInfo")
 
                     Assert.Equal("frmNkyShoyoShikyuInfo", entry.CurrentPage.Name)
+                    Assert.Empty(watch.Texts)
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J15 市町村情報登録・訂正: F5 saves, opens the code guide and, once the guide is closed,
+    ''' reloads the sheet under its progress window (the same window shown a second time).
+    ''' </summary>
+    <Fact>
+    Public Sub ShichosonCodeGuideIsQuotedAndTheSheetReloaded()
+        Using watch As New MessageWatch("frmNkyShichosonInyo")
+            OnScreen("frmNkyShichosonInfoEntry",
+                Sub(screen)
+                    PressKey(screen, Keys.F5)
+
+                    Assert.Equal({"frmNkyShichosonInyo"}, watch.Closed)
                     Assert.Empty(watch.Texts)
                 End Sub)
         End Using

@@ -3,6 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Jobs of menu page 04 (社会保険・労働保険・賃上げ促進税制) and of the menu header, as their screens run them.
 ''' </summary>
+<Collection("Pap05DB_NkyUI")>
 Public Class Page04Tests
 
     Public Sub New()
@@ -41,6 +42,40 @@ Public Class Page04Tests
             Assert.Equal("4", Ctl(Of Control)(form, "txtKisoNisu1Getu").Text)
             Assert.Equal("6", Ctl(Of Control)(form, "txtKisoNisu3Getu").Text)
         End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' Page 00 ユーザ設定メニュー of the menu of the seeded client: a button chosen for it opens the
+''' screen of the page button it copies.
+''' </summary>
+<Collection("Pap05DB_NkyUI")>
+Public Class Page04UserMenuTests
+
+    <Fact>
+    Public Sub UserMenuButtonOpensTheScreenOfTheButtonItCopies()
+        Using con As New Data.SqlClient.SqlConnection(Configuration.ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
+              cmd As New Data.SqlClient.SqlCommand("INSERT INTO M_NkyUserSetteiMenu (JimushoID, MenuNumber, StartYmd, EndYmd, SelectMenuNumber, MenuID) " & _
+                                                   "VALUES (@JimushoID, 31, '00000000', '99999999', '431', @MenuID)", con)
+            cmd.Parameters.AddWithValue("@JimushoID", "Jalnorex00")
+            cmd.Parameters.AddWithValue("@MenuID", "mnuShahoInfo")
+            con.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim ctx As UserContextData = NkyStart.CreateUserContext("Jalnorex00", "admin", "0001")
+        Dim menu As MenuBase = NkyStart.OpenMenu(ctx)
+        Try
+            Dim pageButton As Control = menu.Controls.Find("btnUserCustom", True)(0)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pageButton, New Object() {EventArgs.Empty})
+
+            Dim slot As Control = menu.Controls.Find("btnFrmShahoInfo", True)(0)
+            Assert.Equal("31 社会保険算定情報登録・訂正", slot.Text)
+            Assert.Equal("frmShahoInfo", CStr(slot.Tag))
+        Finally
+            FormController.Instance.Close(menu)
+            menu.Dispose()
+        End Try
     End Sub
 
 End Class
