@@ -9,7 +9,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
 Public Class Page01Tests
 
     Public Sub New()
-        MachineFiles.EnsureDateUtilConfig()
+        NkySetup.Run()
         Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
     End Sub
 
@@ -25,7 +25,7 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' Closes each message the program shows while it is active and keeps its text; closes the
-    ''' dialogs of the names given too (as the user would with F12).
+    ''' dialogs of the names given too once they are loaded, no progress window showing (as the user would with F12).
     ''' </summary>
     Friend NotInheritable Class MessageWatch
         Implements IDisposable
@@ -66,19 +66,9 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' Opens the screen from the menu of the client that database/Start holds, hands it on, and
-    ''' closes all screens afterwards (a watch of the caller answers any message meanwhile).
+    ''' closes the menu with its screens afterwards (a watch of the caller answers any message meanwhile).
     ''' </summary>
     Friend Shared Sub OnScreen(ByVal formName As String, ByVal use As Action(Of FormBase), Optional ByVal holder As DataHolder = Nothing)
-        ' A menu that an earlier test of the collection disposed without closing still holds its lock.
-        Try
-            Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-                  cmd As New Data.SqlClient.SqlCommand("DELETE FROM T_FwkExclusion", con)
-                con.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-        Catch ex As Data.SqlClient.SqlException
-            ' On a database just made no lock is there yet.
-        End Try
         Dim menu As MenuBase = NkyStart.OpenMenu(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
             ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
         Try
@@ -86,7 +76,8 @@ Public Class Page01Tests
             Application.DoEvents()
             use(screen)
         Finally
-            FormController.Instance.AllClose()
+            ' Closed as the user closes it, so that its lock goes for the next test of the collection.
+            FormController.Instance.Close(menu)
             menu.Dispose()
         End Try
     End Sub
@@ -271,6 +262,23 @@ Public Class Page01Tests
                 End While
             End Using
             Assert.Equal({"Fuyo Taro/1:Fuyo Hanako", "Fuyo Taro/2:Fuyo Jiro"}, saved.ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J15 市町村情報登録・訂正: F5 saves, opens the code guide and, once the guide is closed,
+    ''' reloads the sheet under its progress window (the same window shown a second time).
+    ''' </summary>
+    <Fact>
+    Public Sub ShichosonCodeGuideIsQuotedAndTheSheetReloaded()
+        Using watch As New MessageWatch("frmNkyShichosonInyo")
+            OnScreen("frmNkyShichosonInfoEntry",
+                Sub(screen)
+                    PressKey(screen, Keys.F5)
+
+                    Assert.Equal({"frmNkyShichosonInyo"}, watch.Closed)
+                    Assert.Empty(watch.Texts)
+                End Sub)
         End Using
     End Sub
 
