@@ -99,8 +99,9 @@ Public Class FormBase
     End Sub
 
     ''' <summary>
-    ''' What a closing screen validates: its active field, as Windows Forms does on close (Mono's
-    ''' Form calls this on close, which would validate every field again and run their handlers).
+    ''' What a closing screen validates: Validate(True), as Windows Forms calls on close (Mono's Form
+    ''' calls this on close, which would validate every field again and run their handlers; Mono's
+    ''' Validate itself validates nothing).
     ''' </summary>
     Public Overrides Function ValidateChildren() As Boolean
         Return Me.Validate(True)
