@@ -351,8 +351,9 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         End Sub
     End Class
 
-    ''' <summary>A drop-down list of items with a content, a description and a value; the cell keeps
-    ''' the Value of the item picked and shows its Content.</summary>
+    ''' <summary>A drop-down list of items with a content, a description and a value; the cell shows
+    ''' the Content of the item picked and keeps its index in a list that takes no typing (Editable
+    ''' False: the screens set and read such cells by index, FindStringExact), its Value otherwise.</summary>
     Public Class SuperiorComboEditor
         Inherits GridEditor
         Public Property Items As New ComboItemCollection()
@@ -402,6 +403,7 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         End Function
 
         Public Overrides Function FormatValue(ByVal value As Object) As String
+            If Not Editable AndAlso TypeOf value Is Integer Then Return If(CInt(value) >= 0 AndAlso CInt(value) < Items.Count, Items(CInt(value)).Content, "")
             Dim it As ComboItem = FindByValue(value)
             If it IsNot Nothing Then Return it.Content
             Return MyBase.FormatValue(value)
@@ -414,7 +416,7 @@ Namespace GrapeCity.Win.ElTabelle.Editors
             End If
             Dim it As ComboItem = If(FindByContent(text), FindByValue(text))
             If it IsNot Nothing Then
-                value = KeyOf(it)
+                value = If(Editable, KeyOf(it), Items.IndexOf(it))
                 Return True
             End If
             If Editable Then

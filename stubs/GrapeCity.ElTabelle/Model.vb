@@ -46,10 +46,11 @@ Namespace GrapeCity.Win.ElTabelle
             End Get
         End Property
 
-        ''' <summary>The value in the type of the cell's editor (Decimal for numbers, Date for dates).</summary>
+        ''' <summary>The value in the type of the cell's editor (Decimal for numbers, Date for dates);
+        ''' while a list edits the cell, the item chosen in it.</summary>
         Public Property Value As Object
             Get
-                Return m_value
+                Return m_sheet.ListEditValue(Me, m_value)
             End Get
             Set(ByVal value As Object)
                 m_value = Editor.ToCellValue(value)
@@ -60,7 +61,7 @@ Namespace GrapeCity.Win.ElTabelle
         ''' <summary>The value as the cell shows it; setting it reads the text with the cell's editor.</summary>
         Public Property Text As String
             Get
-                Return Editor.FormatValue(m_value)
+                Return Editor.FormatValue(Value)
             End Get
             Set(ByVal value As String)
                 Dim v As Object = Nothing

@@ -792,6 +792,14 @@ Namespace GrapeCity.Win.ElTabelle
             m_editCombo.Focus()
         End Sub
 
+        ''' <summary>The value of a cell that a list is editing: the item chosen in it so far, as the
+        ''' screens read the active cell at SelectedIndexChanged, before the edit ends.</summary>
+        Friend Function ListEditValue(ByVal cl As Cell, ByVal value As Object) As Object
+            If Not m_editing OrElse m_editCombo Is Nothing OrElse Not m_editCombo.Visible OrElse Not cl.Position.Equals(m_editPos) Then Return value
+            Dim v As Object = Nothing
+            Return If(cl.Editor.TryParseEdit(m_editCombo.Text, value, v), v, value)
+        End Function
+
         Private Sub RepositionEditor()
             If Not m_editing OrElse m_editPos Is Nothing Then Return
             Dim r As Rectangle = CellBounds(m_editPos.Column, m_editPos.Row)

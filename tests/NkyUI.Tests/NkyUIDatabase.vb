@@ -51,6 +51,23 @@ Public Class NkyUIDatabase
         End Using
     End Sub
 
+    ''' <summary>The rows of a query of a test (values as parameters @p0, @p1, ...), each as its columns joined by "/".</summary>
+    Public Shared Function Rows(ByVal sql As String, ByVal ParamArray values() As Object) As String()
+        Dim found As New List(Of String)
+        Using con As New SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), cmd As New SqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i.ToString(), values(i))
+            Next
+            con.Open()
+            Using r As SqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    found.Add(String.Join("/", Enumerable.Range(0, r.FieldCount).Select(Function(c) CStr(r(c)))))
+                End While
+            End Using
+        End Using
+        Return found.ToArray()
+    End Function
+
     ''' <summary>The first value of a query of a test on the database.</summary>
     Public Shared Function Scalar(ByVal sql As String) As Object
         Using con As New SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), cmd As New SqlCommand(sql, con)

@@ -190,14 +190,52 @@ Public Class Page01Tests
     <Fact>
     Public Sub KojoItemPageListsAllDeductionItems()
         Using watch As New MessageWatch()
-            OnScreen("frmNkyKyuyoInfoEntry",
-                Sub(screen)
-                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
-                    SelectPage(entry, "frmNkyKyuyoKojoInfo")
-                    Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtKojo")
-                    Assert.Equal("控除22", sheet.RowHeaders(29).Caption)
-                End Sub)
+            OnSheet("frmNkyKyuyoInfoEntry", "frmNkyKyuyoKojoInfo", "shtKojo",
+                Sub(screen, sheet) Assert.Equal("控除22", sheet.RowHeaders(29).Caption))
         End Using
+    End Sub
+
+    ''' <summary>Opens the screen from the menu (as OnScreen) on its page and hands on the page's sheet.</summary>
+    Private Shared Sub OnSheet(ByVal formName As String, ByVal page As String, ByVal sheetName As String, ByVal use As Action(Of FormBase, Sheet))
+        OnScreen(formName,
+            Sub(screen)
+                Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                SelectPage(entry, page)
+                use(screen, Ctl(Of Sheet)(entry.CurrentPage, sheetName))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J11 給与項目情報登録・訂正 → 一覧レイアウト情報, on a client with no list layout: a user
+    ''' chooses a kind and an item in each row (the link cell opens once the item is chosen) and
+    ''' closes with F12; the items are saved by their IDs (the item cell keeps the item's index).
+    ''' </summary>
+    <Fact>
+    Public Sub ListLayoutSavesTheChosenItems()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyKyuyoListLayout WHERE JimushoID = @p0 AND NaibuID = 1", ConfigurationManager.AppSettings("JimushoID"))
+        Using watch As New MessageWatch()
+            OnSheet("frmNkyKyuyoInfoEntry", "frmNkyKyuyoListLayoutInfo", "shtLayout",
+                Sub(screen, sheet)
+                    sheet.Focus()
+                    Dim choose = Sub(column As Integer, row As Integer, text As String)
+                                     sheet.ActivePosition = New Position(column, row)
+                                     sheet.EditState = True
+                                     Dim list As ComboBox = sheet.Controls.OfType(Of ComboBox)().First(Function(c) c.Visible)
+                                     list.SelectedIndex = list.Items.IndexOf(text)
+                                     Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                     sheet.EditState = False
+                                 End Sub
+                    Dim items As String(,) = {{"支給", "支給 基本給"}, {"支給", "その他支給計"}, {"控除", "その他控除計"}}
+                    For row As Integer = 0 To 2
+                        choose(0, row, items(row, 0))
+                        choose(1, row, items(row, 1))
+                        Assert.True(sheet(2, row).Enabled)
+                    Next
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"3/1", "3/96", "4/98"}, NkyUIDatabase.Rows("SELECT KoumokuKbn, KoumokuID FROM M_NkyKyuyoListLayout WHERE NaibuID = 1 ORDER BY ListLayoutID"))
     End Sub
 
     ''' <summary>
@@ -260,18 +298,7 @@ Public Class Page01Tests
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
-        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-              cmd As New Data.SqlClient.SqlCommand("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @code AND f.FuyoName <> '' ORDER BY f.FuyoID", con)
-            cmd.Parameters.AddWithValue("@code", "000201")
-            con.Open()
-            Dim saved As New List(Of String)
-            Using r As Data.SqlClient.SqlDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    saved.Add(CStr(r(0)) & "/" & CStr(r(1)) & ":" & CStr(r(2)))
-                End While
-            End Using
-            Assert.Equal({"Fuyo Taro/1:Fuyo Hanako", "Fuyo Taro/2:Fuyo Jiro"}, saved.ToArray())
-        End Using
+        Assert.Equal({"Fuyo Taro/1/Fuyo Hanako", "Fuyo Taro/2/Fuyo Jiro"}, NkyUIDatabase.Rows("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @p0 AND f.FuyoName <> '' ORDER BY f.FuyoID", "000201"))
     End Sub
 
     ''' <summary>
