@@ -64,6 +64,25 @@ Partial Public Class frmNkyBasicCalendarInfo
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Keeps the page's input in the screen's data (before the page is left and when the screen
+    ''' closes): the input choice, the calendar shown (of the whole company or of the employment
+    ''' type of the tab) and the pay dates of the pay category shown.
+    ''' </summary>
+    Protected Overrides Function PageSave() As Boolean
+        BasicInfoData.M_NkyBasicInfo(0).CalenderInputKbn = If(optKoyouKbn.Checked, "1", "0")
+        If optKoyouKbn.Checked Then
+            GetKoyouKbnData()
+        Else
+            GetZenshaData()
+        End If
+        ' the category's selection handler writes its dates back before it shows them again
+        If m_shikyuKbnID IsNot Nothing Then
+            cboShikyuKbn_SelectedIndexChanged(cboShikyuKbn, EventArgs.Empty)
+        End If
+        Return True
+    End Function
+
 #End Region
 
 #Region "date helpers"

@@ -184,6 +184,31 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J07 会社情報登録・訂正 → カレンダー情報: the working days typed for January to March and the
+    ''' daily hours are kept when the screen closes with F12 (each month in its own row, the
+    ''' hours calculated from the days).
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarKeepsTheTypedWorkingDays()
+        Using watch As New MessageWatch()
+            OnSheet("frmNkyBasicInfoEntry", "frmNkyBasicCalendarInfo", "shtCalender",
+                Sub(screen, sheet)
+                    Dim page As Control = DirectCast(screen, TreeInputBase2).CurrentPage
+                    CallByName(Ctl(Of Control)(page, "txtShoteiRoudouTime"), "DBValue", CallType.Let, 8D)
+                    sheet.Focus()
+                    For row As Integer = 0 To 2
+                        sheet.ActivePosition = New Position(1, row)
+                        sheet.EditState = True
+                        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = (20 + row).ToString()
+                        sheet.EditState = False
+                    Next
+                    PressKey(screen, Keys.F12)
+                End Sub, New NkyBasicInfoEntryDataHolder())
+        End Using
+        Assert.Equal({"1/20/160", "2/21/168", "3/22/176"}, NkyUIDatabase.Rows("SELECT Tsuki, ShoteiRoudouNissu, CAST(ShoteiRoudouJikan AS int) FROM M_NkyCalender WHERE NaibuID = 1 AND Tsuki <= 3 ORDER BY Tsuki"))
+    End Sub
+
+    ''' <summary>
     ''' J11 給与項目情報登録・訂正 → 控除項目情報: the page lists all thirty deduction items of the
     ''' client (its sheet's layout has a row for each; the bare grid showed ten).
     ''' </summary>
@@ -196,13 +221,13 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>Opens the screen from the menu (as OnScreen) on its page and hands on the page's sheet.</summary>
-    Private Shared Sub OnSheet(ByVal formName As String, ByVal page As String, ByVal sheetName As String, ByVal use As Action(Of FormBase, Sheet))
+    Private Shared Sub OnSheet(ByVal formName As String, ByVal page As String, ByVal sheetName As String, ByVal use As Action(Of FormBase, Sheet), Optional ByVal holder As DataHolder = Nothing)
         OnScreen(formName,
             Sub(screen)
                 Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
                 SelectPage(entry, page)
                 use(screen, Ctl(Of Sheet)(entry.CurrentPage, sheetName))
-            End Sub)
+            End Sub, holder)
     End Sub
 
     ''' <summary>
