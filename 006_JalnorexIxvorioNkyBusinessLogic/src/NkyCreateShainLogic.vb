@@ -34,11 +34,11 @@ Public Class NkyCreateShainLogic
         resultData.NkyShainHaigushaData = CreateShainHaigusha(usercontext, New NkyShainHaigushaData)
         resultData.NkyShainFuyoshaData = CreateShainFuyosha(usercontext, New NkyShainFuyoshaData)
         resultData.NkyShainFuyoNinzuData = CreateShainFuyoNinzu(usercontext, New NkyShainFuyoNinzuData)
-        resultData.NkyShainKyuyoTankaData = CreateShainKyuyoTanka(usercontext, New NkyShainKyuyoTankaData, KYUYO_TSUKI_COUNT)
-        resultData.NkyShainKyuyoShikyuData = CreateShainKyuyoShikyu(usercontext, New NkyShainKyuyoShikyuData, KYUYO_TSUKI_COUNT)
-        resultData.NkyShainKyuyoKojoData = CreateShainKyuyoKojo(usercontext, New NkyShainKyuyoKojoData, KYUYO_TSUKI_COUNT)
-        resultData.NkyShainShoyoShikyuData = CreateShainShoyoShikyu(usercontext, New NkyShainShoyoShikyuData, SHOYO_KAI_COUNT)
-        resultData.NkyShainShoyoKojoData = CreateShainShoyoKojo(usercontext, New NkyShainShoyoKojoData, SHOYO_KAI_COUNT)
+        resultData.NkyShainKyuyoTankaData = CreateShainKyuyoTanka(usercontext, New NkyShainKyuyoTankaData, KYUYO_TSUKI_COUNT, resultData.NkyKyuyoTankaData)
+        resultData.NkyShainKyuyoShikyuData = CreateShainKyuyoShikyu(usercontext, New NkyShainKyuyoShikyuData, KYUYO_TSUKI_COUNT, resultData.NkyKyuyoShikyuData)
+        resultData.NkyShainKyuyoKojoData = CreateShainKyuyoKojo(usercontext, New NkyShainKyuyoKojoData, KYUYO_TSUKI_COUNT, resultData.NkyKyuyoKojoData)
+        resultData.NkyShainShoyoShikyuData = CreateShainShoyoShikyu(usercontext, New NkyShainShoyoShikyuData, SHOYO_KAI_COUNT, resultData.NkyShoyoShikyuData)
+        resultData.NkyShainShoyoKojoData = CreateShainShoyoKojo(usercontext, New NkyShainShoyoKojoData, SHOYO_KAI_COUNT, resultData.NkyShoyoKojoData)
         resultData.NkyShainHokenData = CreateShainHoken(usercontext, New NkyShainHokenData)
         resultData.NkyShainToukyuRirekiData = CreateShainToukyuRireki(usercontext, New NkyShainToukyuRirekiData)
         resultData.NkyShainKanyuRirekiData = CreateShainKanyuRireki(usercontext, New NkyShainKanyuRirekiData, resultData.NkyHokenData)
@@ -112,33 +112,37 @@ Public Class NkyCreateShainLogic
         Return ds
     End Function
 
-    ''' <summary>社員給与単価: one row per month (Tsuki 1 to tsukiCount).</summary>
-    Friend Function CreateShainKyuyoTanka(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoTankaData, ByVal tsukiCount As Integer) As NkyShainKyuyoTankaData
-        AddMonthRows(usercontext, ds.M_NkyShainKyuyoTanka, tsukiCount)
+    ''' <summary>社員給与単価: one row per month (Tsuki 1 to tsukiCount) and 単価 item of the client (items: its masters as the employee screen holds them; none: the items a new client gets).</summary>
+    Friend Function CreateShainKyuyoTanka(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoTankaData, ByVal tsukiCount As Integer, Optional ByVal items As NkyKyuyoTankaData = Nothing) As NkyShainKyuyoTankaData
+        AddMonthRows(usercontext, ds.M_NkyShainKyuyoTanka, tsukiCount, If(items, New NkyCreateKomonsakiLogic().CreateKyuyoTanka(usercontext, New NkyKyuyoTankaData())).M_NkyKyuyoTanka)
         Return ds
     End Function
 
-    ''' <summary>社員給与支給: one row per month (Tsuki 1 to tsukiCount).</summary>
-    Friend Function CreateShainKyuyoShikyu(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoShikyuData, ByVal tsukiCount As Integer) As NkyShainKyuyoShikyuData
-        AddMonthRows(usercontext, ds.M_NkyShainKyuyoShikyu, tsukiCount)
+    ''' <summary>社員給与支給: one row per month (Tsuki 1 to tsukiCount) and 支給 item of the client.</summary>
+    Friend Function CreateShainKyuyoShikyu(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoShikyuData, ByVal tsukiCount As Integer, Optional ByVal items As NkyKyuyoShikyuData = Nothing) As NkyShainKyuyoShikyuData
+        AddMonthRows(usercontext, ds.M_NkyShainKyuyoShikyu, tsukiCount, If(items, New NkyCreateKomonsakiLogic().CreateKyuyoShikyu(usercontext, New NkyKyuyoShikyuData())).M_NkyKyuyoShikyu)
+        ' 基本給 (item 1) is an amount typed in (計算区分 1), as the page saves its first row and the data migration gives every employee.
+        For Each row As DataRow In ds.M_NkyShainKyuyoShikyu.Select("KoumokuID = 1")
+            row("KoumokuKeisanKbn") = "1"
+        Next
         Return ds
     End Function
 
-    ''' <summary>社員給与控除: one row per month (Tsuki 1 to tsukiCount).</summary>
-    Friend Function CreateShainKyuyoKojo(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoKojoData, ByVal tsukiCount As Integer) As NkyShainKyuyoKojoData
-        AddMonthRows(usercontext, ds.M_NkyShainKyuyoKojo, tsukiCount)
+    ''' <summary>社員給与控除: one row per month (Tsuki 1 to tsukiCount) and 控除 item of the client.</summary>
+    Friend Function CreateShainKyuyoKojo(ByVal usercontext As UserContextData, ByVal ds As NkyShainKyuyoKojoData, ByVal tsukiCount As Integer, Optional ByVal items As NkyKyuyoKojoData = Nothing) As NkyShainKyuyoKojoData
+        AddMonthRows(usercontext, ds.M_NkyShainKyuyoKojo, tsukiCount, If(items, New NkyCreateKomonsakiLogic().CreateKyuyoKojo(usercontext, New NkyKyuyoKojoData())).M_NkyKyuyoKojo)
         Return ds
     End Function
 
-    ''' <summary>社員賞与支給: one row per bonus payment (Kai 1 to kaiCount).</summary>
-    Friend Function CreateShainShoyoShikyu(ByVal usercontext As UserContextData, ByVal ds As NkyShainShoyoShikyuData, ByVal kaiCount As Integer) As NkyShainShoyoShikyuData
-        AddKaiRows(usercontext, ds.M_NkyShainShoyoShikyu, kaiCount)
+    ''' <summary>社員賞与支給: one row per bonus payment (Kai 1 to kaiCount) and bonus 支給 item of the client.</summary>
+    Friend Function CreateShainShoyoShikyu(ByVal usercontext As UserContextData, ByVal ds As NkyShainShoyoShikyuData, ByVal kaiCount As Integer, Optional ByVal items As NkyShoyoShikyuData = Nothing) As NkyShainShoyoShikyuData
+        AddKaiRows(usercontext, ds.M_NkyShainShoyoShikyu, kaiCount, If(items, New NkyCreateKomonsakiLogic().CreateShoyoShikyu(usercontext, New NkyShoyoShikyuData())).M_NkyShoyoShikyu)
         Return ds
     End Function
 
-    ''' <summary>社員賞与控除: one row per bonus payment (Kai 1 to kaiCount).</summary>
-    Friend Function CreateShainShoyoKojo(ByVal usercontext As UserContextData, ByVal ds As NkyShainShoyoKojoData, ByVal kaiCount As Integer) As NkyShainShoyoKojoData
-        AddKaiRows(usercontext, ds.M_NkyShainShoyoKojo, kaiCount)
+    ''' <summary>社員賞与控除: one row per bonus payment (Kai 1 to kaiCount) and bonus 控除 item of the client.</summary>
+    Friend Function CreateShainShoyoKojo(ByVal usercontext As UserContextData, ByVal ds As NkyShainShoyoKojoData, ByVal kaiCount As Integer, Optional ByVal items As NkyShoyoKojoData = Nothing) As NkyShainShoyoKojoData
+        AddKaiRows(usercontext, ds.M_NkyShainShoyoKojo, kaiCount, If(items, New NkyCreateKomonsakiLogic().CreateShoyoKojo(usercontext, New NkyShoyoKojoData())).M_NkyShoyoKojo)
         Return ds
     End Function
 
@@ -277,22 +281,36 @@ Public Class NkyCreateShainLogic
 
 #Region "private"
 
-    ''' <summary>Adds one template row per month, Tsuki 1 to count.</summary>
-    Private Sub AddMonthRows(ByVal usercontext As UserContextData, ByVal table As DataTable, ByVal count As Integer)
+    ''' <summary>Adds one template row per month, Tsuki 1 to count, and item (the items a new client gets, NkyCreateKomonsakiLogic).</summary>
+    Private Sub AddMonthRows(ByVal usercontext As UserContextData, ByVal table As DataTable, ByVal count As Integer, ByVal items As DataTable)
         For tsuki As Integer = 1 To count
-            Dim row As DataRow = AddTemplateRow(usercontext, table)
-            SetIfColumn(row, "Tsuki", tsuki)
-            SetIfColumn(row, "Kai", 1)
+            For Each row As DataRow In AddItemRows(usercontext, table, items)
+                SetIfColumn(row, "Tsuki", tsuki)
+                SetIfColumn(row, "Kai", 1)
+            Next
         Next
     End Sub
 
-    ''' <summary>Adds one template row per bonus payment, Kai 1 to count.</summary>
-    Private Sub AddKaiRows(ByVal usercontext As UserContextData, ByVal table As DataTable, ByVal count As Integer)
+    ''' <summary>Adds one template row per bonus payment, Kai 1 to count, and item.</summary>
+    Private Sub AddKaiRows(ByVal usercontext As UserContextData, ByVal table As DataTable, ByVal count As Integer, ByVal items As DataTable)
         For kai As Integer = 1 To count
-            Dim row As DataRow = AddTemplateRow(usercontext, table)
-            SetIfColumn(row, "Kai", kai)
+            For Each row As DataRow In AddItemRows(usercontext, table, items)
+                SetIfColumn(row, "Kai", kai)
+            Next
         Next
     End Sub
+
+    ''' <summary>Adds one template row per item, with the item's KoumokuKbn and KoumokuID (the employee's pages and the data migration find an item's row by them).</summary>
+    Private Function AddItemRows(ByVal usercontext As UserContextData, ByVal table As DataTable, ByVal items As DataTable) As List(Of DataRow)
+        Dim rows As New List(Of DataRow)
+        For Each item As DataRow In items.Rows
+            Dim row As DataRow = AddTemplateRow(usercontext, table)
+            row("KoumokuKbn") = item("KoumokuKbn")
+            row("KoumokuID") = item("KoumokuID")
+            rows.Add(row)
+        Next
+        Return rows
+    End Function
 
     ''' <summary>
     ''' Adds a row to table with the keys of the user context, KanriID 0, the open period, the

@@ -23,9 +23,10 @@ Public Class CreateShainTests
 
     <Fact>
     Public Sub CreateShain_GivesOneEmployeeWithTheClientsDefaultsPayDatesAndMonthRows()
-        ' The client's basic info grants paid leave from month 4, and it pays salary on two
-        ' dates; the new employee takes month 4, gets one pay-date row per client pay date,
-        ' 12 monthly salary item rows and 5 bonus item rows, all under KanriID 0.
+        ' The client's basic info grants paid leave from month 4, it pays salary on two dates and
+        ' has the salary item 基本給 and a bonus deduction item; the new employee takes month 4,
+        ' gets one pay-date row per client pay date, a row of each item for each of the 12 months
+        ' and 5 bonus payments (基本給 an amount typed in), all under KanriID 0.
         Dim data As New NkyShainInfoInputResultData()
         Dim basic As DataRow = NewFilledRow(data.NkyBasicInfoData.M_NkyBasicInfo)
         basic("YuukyuKoushinTsuki") = 4
@@ -36,6 +37,12 @@ Public Class CreateShainTests
             shikyubi("Kai") = 1
             data.NkyKyuyoShikyubiData.M_NkyKyuyoShikyubi.Rows.Add(shikyubi)
         Next
+        Dim kihonkyu As DataRow = NewFilledRow(data.NkyKyuyoShikyuData.M_NkyKyuyoShikyu)
+        kihonkyu("KoumokuKbn") = "3" : kihonkyu("KoumokuID") = 1
+        data.NkyKyuyoShikyuData.M_NkyKyuyoShikyu.Rows.Add(kihonkyu)
+        Dim shoyoKojo As DataRow = NewFilledRow(data.NkyShoyoKojoData.M_NkyShoyoKojo)
+        shoyoKojo("KoumokuKbn") = "4" : shoyoKojo("KoumokuID") = 2
+        data.NkyShoyoKojoData.M_NkyShoyoKojo.Rows.Add(shoyoKojo)
         Dim context As New NkyUserContextData()
         context.JimushoID = "Jalnorex00"
         context.Komonsaki = New KomonsakiSelectData()
@@ -51,7 +58,9 @@ Public Class CreateShainTests
         Assert.Equal(0, CInt(shain("KanriID")))
         Assert.Equal(4, CInt(shain("YuukyuKoushinTsuki")))
         Assert.Equal(2, result.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows.Count)
+        Assert.Equal(12, result.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Select("KoumokuKbn = '3' AND KoumokuID = 1 AND KoumokuKeisanKbn = '1'").Length)
         Assert.Equal(12, result.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows.Count)
+        Assert.Equal(5, result.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Select("KoumokuKbn = '4' AND KoumokuID = 2").Length)
         Assert.Equal(5, result.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows.Count)
         Assert.Equal(5, result.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Count)
     End Sub

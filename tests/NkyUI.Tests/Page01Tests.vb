@@ -197,10 +197,7 @@ Public Class Page01Tests
                     CallByName(Ctl(Of Control)(page, "txtShoteiRoudouTime"), "DBValue", CallType.Let, 8D)
                     sheet.Focus()
                     For row As Integer = 0 To 2
-                        sheet.ActivePosition = New Position(1, row)
-                        sheet.EditState = True
-                        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = (20 + row).ToString()
-                        sheet.EditState = False
+                        TypeInto(sheet, 1, row, (20 + row).ToString())
                     Next
                     PressKey(screen, Keys.F12)
                 End Sub, New NkyBasicInfoEntryDataHolder())
@@ -300,30 +297,68 @@ Public Class Page01Tests
         Using watch As New MessageWatch()
             OnScreen("frmNkyShainInfoInput",
                 Sub(screen)
-                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
-                    Dim basic As Control = entry.CurrentPage
-                    Ctl(Of Control)(basic, "txtShainCode").Focus()
-                    Application.DoEvents()
-                    Ctl(Of Control)(basic, "txtShainCode").Text = "000201"
-                    Ctl(Of Control)(basic, "txtShainName").Focus()
-                    Application.DoEvents()
-                    Ctl(Of Control)(basic, "txtShainName").Text = "Fuyo Taro"
-                    Ctl(Of IButtonControl)(basic, "btnAffirmation").PerformClick()
-                    Application.DoEvents()
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000201", "Fuyo Taro")
                     Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtFuyoSha")
                     sheet.Focus()
                     For row As Integer = 0 To 1
-                        sheet.ActivePosition = New Position(0, row)
-                        sheet.EditState = True
-                        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = {"Fuyo Hanako", "Fuyo Jiro"}(row)
-                        sheet.EditState = False
-                        Application.DoEvents()
+                        TypeInto(sheet, 0, row, {"Fuyo Hanako", "Fuyo Jiro"}(row))
                     Next
                     PressKey(screen, Keys.F12)
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
         Assert.Equal({"Fuyo Taro/1/Fuyo Hanako", "Fuyo Taro/2/Fuyo Jiro"}, NkyUIDatabase.Rows("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @p0 AND f.FuyoName <> '' ORDER BY f.FuyoID", "000201"))
+    End Sub
+
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 給与単価情報: a new employee's 日給単価 and 基本給 typed on the page
+    ''' (each item has its rows in the new employee's data) are saved with F12, for the month shown
+    ''' and the months after it.
+    ''' </summary>
+    <Fact>
+    Public Sub NewEmployeeKeepsTheTypedUnitPriceAndBasePay()
+        NoEmployees()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000202", "Tanka Hanako")
+                    SelectPage(entry, "frmNkyShainTankaInfo")
+                    Dim tanka As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtTanka")
+                    tanka.Focus()
+                    TypeInto(tanka, 1, 0, "1000")
+                    Dim shikyu As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtShikyu")
+                    shikyu.Focus()
+                    TypeInto(shikyu, 1, 0, "250000")
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"1/1000", "12/1000"}, NkyUIDatabase.Rows("SELECT Tsuki, CAST(Tanka AS int) FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID = 1 AND Tsuki IN (1, 12) ORDER BY Tsuki"))
+        Assert.Equal({"1/250000", "12/250000"}, NkyUIDatabase.Rows("SELECT Tsuki, CAST(Shikyu AS int) FROM M_NkyShainKyuyoShikyu WHERE NaibuID = 1 AND KoumokuKbn = '3' AND KoumokuID = 1 AND Tsuki IN (1, 12) ORDER BY Tsuki"))
+    End Sub
+
+    ''' <summary>Enters a new employee on the basic page of the employee screen (code, name, 確認).</summary>
+    Private Shared Function NewEmployee(ByVal screen As FormBase, ByVal code As String, ByVal name As String) As TreeInputBase2
+        Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+        Dim basic As Control = entry.CurrentPage
+        Ctl(Of Control)(basic, "txtShainCode").Focus()
+        Application.DoEvents()
+        Ctl(Of Control)(basic, "txtShainCode").Text = code
+        Ctl(Of Control)(basic, "txtShainName").Focus()
+        Application.DoEvents()
+        Ctl(Of Control)(basic, "txtShainName").Text = name
+        Ctl(Of IButtonControl)(basic, "btnAffirmation").PerformClick()
+        Application.DoEvents()
+        Return entry
+    End Function
+
+    ''' <summary>Types a text into a cell of a sheet as a user does (the cell's edit box, then the end of the edit).</summary>
+    Private Shared Sub TypeInto(ByVal sheet As Sheet, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
+        sheet.ActivePosition = New Position(column, row)
+        sheet.EditState = True
+        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = text
+        sheet.EditState = False
+        Application.DoEvents()
     End Sub
 
     ''' <summary>
