@@ -284,8 +284,12 @@ Public Class TreeInputBase2
             Exit Sub
         End If
         Dim previous As TreePageBase2 = m_currentPage
+        Dim treeFocused As Boolean = treBase.Focused
         m_currentPage = info.Page
         m_currentPage.Visible = True
+        If treeFocused Then
+            treBase.Focus() ' the tree keeps the focus (a page that is shown takes none)
+        End If
         m_currentPage.BringToFront()
         If previous IsNot Nothing Then
             previous.Visible = False

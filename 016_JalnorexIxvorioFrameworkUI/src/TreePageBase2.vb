@@ -87,6 +87,18 @@ Public Class TreePageBase2
         End Get
     End Property
 
+    ''' <summary>
+    ''' A page shown inside its screen takes no focus, as on Windows (Mono's Form gives a form that is
+    ''' made visible the focus, its first field when none is active, whose Enter then ran before the
+    ''' page had loaded its data in PageAfterSelect): the page's 確認 button stands in for the field.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso Not TopLevel AndAlso ActiveControl Is Nothing Then
+            ActiveControl = btnAffirmation
+        End If
+        MyBase.SetVisibleCore(value)
+    End Sub
+
     ''' <summary>Called before the page is left: True keeps the user on the page.</summary>
     Protected Friend Overridable Function PageBeforeSelect() As Boolean
         Return False

@@ -7,6 +7,14 @@ Public Class frmUiTestPage
     Public KeepUser As Boolean
     Public Shown As Integer
     Public F5Count As Integer
+    ''' <summary>Times its first field was entered before the page was shown (PageAfterSelect).</summary>
+    Public EnteredUnshown As Integer
+
+    Public Sub New()
+        Dim field As New TextBox() With {.Name = "txtField", .TabIndex = 0}
+        AddHandler field.Enter, Sub() If Shown = 0 Then EnteredUnshown += 1
+        Controls.Add(field)
+    End Sub
 
     Protected Overrides Function PageBeforeSelect() As Boolean
         Return KeepUser
@@ -69,6 +77,27 @@ Public Class TreeInputBaseTests
             screen.UclBaseFunctionControl.PerformKey(Keys.F5)
             Assert.Equal(1, second.F5Count)
             Assert.Equal(0, first.F5Count)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 20: a page shown by its node takes no focus (Mono's Form gave the first field of a page
+    ''' that is made visible the focus, whose Enter ran before PageAfterSelect loaded the page; 社保情報
+    ''' showed Object reference not set): the page's fields are entered only after it is shown, and
+    ''' the tree keeps the focus.
+    ''' </summary>
+    <Fact>
+    Public Sub APageShownByItsNodeTakesNoFocusBeforeItIsShown()
+        Using screen As New frmUiTestTreeInput()
+            screen.Show()
+            screen.Build()
+            screen.TreeControl.Focus()
+            Application.DoEvents()
+            screen.TreeControl.Nodes(0).Nodes("frmUiTestPage2").Selected = True
+            Application.DoEvents()
+            Dim second As frmUiTestPage = DirectCast(screen.CurrentPage, frmUiTestPage)
+            Assert.Equal(0, second.EnteredUnshown)
+            Assert.True(screen.TreeControl.Focused)
         End Using
     End Sub
 
