@@ -50,7 +50,7 @@ Public Class NkyJigyoshoDac
         sql.Append("SELECT A.JimushoID ")
         sql.Append("      ,A.NaibuID ")
         sql.Append("      ,A.JigyoshoID ")
-        sql.Append("      ,C.ZentaiRyoritsu AS StartYmd ")
+        sql.Append("      ,A.StartYmd ")
         sql.Append("      ,A.EndYmd ")
         sql.Append("      ,A.JigyoshoCode ")
         sql.Append("      ,A.JigyoshoName ")

@@ -60,6 +60,35 @@ Public Class DacRoundTripTests
         Assert.Equal(0, dac.GetKyuyoMeisaiCountByNaibuID(jimushoID, 1, con, trans))
     End Sub
 
+    ''' <summary>
+    ''' Issue 20: an office read with its rate (HokenShubetsu 1) and written back as 会社情報登録・訂正
+    ''' saves it (delete, then insert of the rows read) keeps its period: StartYmd 00000000, not the
+    ''' rate (the office DAC read ZentaiRyoritsu as StartYmd, saved as '0.000000').
+    ''' </summary>
+    <Fact>
+    Public Sub OfficeWrittenBackAsReadKeepsItsPeriod()
+        Dim dac As New NkyJigyoshoDac
+        Dim offices As New NkyJigyoshoData
+        Dim office As DataRow = offices.M_NkyJigyosho.NewRow()
+        office("JimushoID") = jimushoID : office("NaibuID") = 1 : office("JigyoshoID") = 1
+        office("StartYmd") = "00000000" : office("EndYmd") = "99999999" : office("JigyoshoCode") = 1
+        offices.M_NkyJigyosho.Rows.Add(office)
+        dac.InsertInfo(offices, con, trans, 0, "clerk")
+        Dim rates As New NkyRyoritsuData
+        rates.EnforceConstraints = False
+        Dim rate As DataRow = rates.M_NkyRyoritsu.NewRow()
+        rate("JimushoID") = jimushoID : rate("NaibuID") = 1 : rate("JigyoshoID") = 1 : rate("HokenShubetsu") = 1 : rate("ShahoToukyu") = 0
+        rate("StartYmd") = "00000000" : rate("EndYmd") = "99999999" : rate("ZentaiRyoritsu") = 0.1D
+        rates.M_NkyRyoritsu.Rows.Add(rate)
+        Call New NkyRyoritsuDac().InsertInfo(rates, con, trans, 0, "clerk")
+
+        Dim read As DataSet = dac.SelectInfo(jimushoID, 1, con, trans)
+        dac.DeleteInfo(jimushoID, 1, con, trans)
+        dac.InsertInfo(read, con, trans, 0, "clerk")
+
+        Assert.Equal("00000000", CStr(CType(dac.SelectInfo(jimushoID, 1, con, trans), NkyJigyoshoData).M_NkyJigyosho.Rows(0)("StartYmd")))
+    End Sub
+
     <Fact>
     Public Sub PayDetailDataSetInsertWritesTheRowsOfTheTable()
         Dim dac As New NkyKyuyoMeisaiDac
