@@ -239,18 +239,10 @@ Public Class Page01Tests
             OnSheet("frmNkyKyuyoInfoEntry", "frmNkyKyuyoListLayoutInfo", "shtLayout",
                 Sub(screen, sheet)
                     sheet.Focus()
-                    Dim choose = Sub(column As Integer, row As Integer, text As String)
-                                     sheet.ActivePosition = New Position(column, row)
-                                     sheet.EditState = True
-                                     Dim list As ComboBox = sheet.Controls.OfType(Of ComboBox)().First(Function(c) c.Visible)
-                                     list.SelectedIndex = list.Items.IndexOf(text)
-                                     Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
-                                     sheet.EditState = False
-                                 End Sub
                     Dim items As String(,) = {{"支給", "支給 基本給"}, {"支給", "その他支給計"}, {"控除", "その他控除計"}}
                     For row As Integer = 0 To 2
-                        choose(0, row, items(row, 0))
-                        choose(1, row, items(row, 1))
+                        ChooseIn(sheet, 0, row, items(row, 0))
+                        ChooseIn(sheet, 1, row, items(row, 1))
                         Assert.True(sheet(2, row).Enabled)
                     Next
                     PressKey(screen, Keys.F12)
@@ -312,8 +304,9 @@ Public Class Page01Tests
 
     ''' <summary>
     ''' J16 社員情報登録・訂正 → 給与単価情報: a new employee's 日給単価 and 基本給 typed on the page
-    ''' (each item has its rows in the new employee's data) are saved with F12, for the month shown
-    ''' and the months after it.
+    ''' (each item has its rows in the new employee's data), and 平日普通 switched in its 単価入力 list
+    ''' from 任意 (calculated) to 固定 and typed, are saved with F12, for the month shown and the
+    ''' months after it.
     ''' </summary>
     <Fact>
     Public Sub NewEmployeeKeepsTheTypedUnitPriceAndBasePay()
@@ -326,6 +319,8 @@ Public Class Page01Tests
                     Dim tanka As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtTanka")
                     tanka.Focus()
                     TypeInto(tanka, 1, 0, "1000")
+                    ChooseIn(tanka, 2, 2, "固定")
+                    TypeInto(tanka, 1, 2, "1500")
                     Dim shikyu As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtShikyu")
                     shikyu.Focus()
                     TypeInto(shikyu, 1, 0, "250000")
@@ -333,7 +328,8 @@ Public Class Page01Tests
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
-        Assert.Equal({"1/1000", "12/1000"}, NkyUIDatabase.Rows("SELECT Tsuki, CAST(Tanka AS int) FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID = 1 AND Tsuki IN (1, 12) ORDER BY Tsuki"))
+        Assert.Equal({"1/1/1000", "1/12/1000", "3/1/1500", "3/12/1500"}, NkyUIDatabase.Rows("SELECT KoumokuID, Tsuki, CAST(Tanka AS int) FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID IN (1, 3) AND Tsuki IN (1, 12) ORDER BY KoumokuID, Tsuki"))
+        Assert.Equal("1", CStr(NkyUIDatabase.Scalar("SELECT KoumokuKeisanKbn FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID = 3 AND Tsuki = 12")))
         Assert.Equal({"1/250000", "12/250000"}, NkyUIDatabase.Rows("SELECT Tsuki, CAST(Shikyu AS int) FROM M_NkyShainKyuyoShikyu WHERE NaibuID = 1 AND KoumokuKbn = '3' AND KoumokuID = 1 AND Tsuki IN (1, 12) ORDER BY Tsuki"))
     End Sub
 
@@ -351,6 +347,16 @@ Public Class Page01Tests
         Application.DoEvents()
         Return entry
     End Function
+
+    ''' <summary>Chooses an item of a list cell of a sheet as a user does (the cell's list, then the end of the edit).</summary>
+    Private Shared Sub ChooseIn(ByVal sheet As Sheet, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
+        sheet.ActivePosition = New Position(column, row)
+        sheet.EditState = True
+        Dim list As ComboBox = sheet.Controls.OfType(Of ComboBox)().First(Function(c) c.Visible)
+        list.SelectedIndex = list.Items.IndexOf(text)
+        Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
+        sheet.EditState = False
+    End Sub
 
     ''' <summary>Types a text into a cell of a sheet as a user does (the cell's edit box, then the end of the edit).</summary>
     Private Shared Sub TypeInto(ByVal sheet As Sheet, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
