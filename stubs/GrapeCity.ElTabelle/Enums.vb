@@ -86,7 +86,7 @@ Namespace GrapeCity.Win.ElTabelle
     End Enum
 
     ''' <summary>What a CellNotify event reports. A committed edit raises BeforeValueCommit,
-    ''' Changed (= DependentsNotify), Leave and AfterLeave; picking a list item raises
+    ''' Changed (= DependentsNotify; of a list only), Leave and AfterLeave; picking a list item raises
     ''' SelectedIndexChanged (= ValueChanged); Esc raises CancelEdit; starting an edit ModeChange;
     ''' pressing a button cell ModeChange, then TrueClick. The numbers are those the screens
     ''' compare and raise (BeforeValueCommit 9, ModeChange 10, AfterLeave 11).</summary>

@@ -830,6 +830,7 @@ Namespace GrapeCity.Win.ElTabelle
             Dim pos As Position = m_editPos
             Dim cl As Cell = Cell(pos.Column, pos.Row)
             Dim text As String = EditText
+            Dim inList As Boolean = m_editCombo IsNot Nothing AndAlso m_editCombo.Visible
             HideEditor()
             Dim v As Object = Nothing
             Dim ok As Boolean = cl.Editor.TryParseEdit(text, cl.Value, v)
@@ -841,7 +842,9 @@ Namespace GrapeCity.Win.ElTabelle
                 OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.BeforeValueCommit, pos))
                 Modified = True
                 OnValueChanged(New ValueChangedEventArgs(New Range(pos.Column, pos.Row, pos.Column, pos.Row)))
-                OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Changed, pos))
+                ' a list tells its dependents of a new item; a typed text does not (the screens raise
+                ' that themselves on LeaveEdit where they need it)
+                If inList Then OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Changed, pos))
             End If
             OnLeaveEdit(New LeaveEditEventArgs(pos, False))
             OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Leave, pos))

@@ -306,7 +306,7 @@ Public Class Page01Tests
     ''' J16 社員情報登録・訂正 → 給与単価情報: a new employee's 日給単価 and 基本給 typed on the page
     ''' (each item has its rows in the new employee's data), and 平日普通 switched in its 単価入力 list
     ''' from 任意 (calculated) to 固定 and typed, are saved with F12, for the month shown and the
-    ''' months after it.
+    ''' months after it; a typed amount leaves its item's name (only a list tells its dependents).
     ''' </summary>
     <Fact>
     Public Sub NewEmployeeKeepsTheTypedUnitPriceAndBasePay()
@@ -324,6 +324,7 @@ Public Class Page01Tests
                     Dim shikyu As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtShikyu")
                     shikyu.Focus()
                     TypeInto(shikyu, 1, 0, "250000")
+                    Assert.Equal("基本給", shikyu(0, 0).Text)
                     PressKey(screen, Keys.F12)
                 End Sub)
             Assert.Empty(watch.Texts)

@@ -47,7 +47,7 @@ Public Class SheetTests
             sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
             Assert.Equal(New Position(1, 0), changed)
             Assert.Equal(7D, sht(1, 0).Value)
-            Assert.Contains(CellNotifyEvents.Changed, notes)
+            Assert.Contains(CellNotifyEvents.Leave, notes)
             ' a number outside the editor's range leaves the old value
             sht.Type("3"c)
             sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
