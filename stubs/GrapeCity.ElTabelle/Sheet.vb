@@ -792,6 +792,14 @@ Namespace GrapeCity.Win.ElTabelle
             m_editCombo.Focus()
         End Sub
 
+        ''' <summary>The value of a cell that a list is editing: the item chosen in it so far, as the
+        ''' screens read the active cell at SelectedIndexChanged, before the edit ends.</summary>
+        Friend Function ListEditValue(ByVal cl As Cell, ByVal value As Object) As Object
+            If Not m_editing OrElse m_editCombo Is Nothing OrElse Not m_editCombo.Visible OrElse Not cl.Position.Equals(m_editPos) Then Return value
+            Dim v As Object = Nothing
+            Return If(cl.Editor.TryParseEdit(m_editCombo.Text, value, v), v, value)
+        End Function
+
         Private Sub RepositionEditor()
             If Not m_editing OrElse m_editPos Is Nothing Then Return
             Dim r As Rectangle = CellBounds(m_editPos.Column, m_editPos.Row)
@@ -822,6 +830,7 @@ Namespace GrapeCity.Win.ElTabelle
             Dim pos As Position = m_editPos
             Dim cl As Cell = Cell(pos.Column, pos.Row)
             Dim text As String = EditText
+            Dim inList As Boolean = m_editCombo IsNot Nothing AndAlso m_editCombo.Visible
             HideEditor()
             Dim v As Object = Nothing
             Dim ok As Boolean = cl.Editor.TryParseEdit(text, cl.Value, v)
@@ -833,7 +842,9 @@ Namespace GrapeCity.Win.ElTabelle
                 OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.BeforeValueCommit, pos))
                 Modified = True
                 OnValueChanged(New ValueChangedEventArgs(New Range(pos.Column, pos.Row, pos.Column, pos.Row)))
-                OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Changed, pos))
+                ' a list tells its dependents of a new item; a typed text does not (the screens raise
+                ' that themselves on LeaveEdit where they need it)
+                If inList Then OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Changed, pos))
             End If
             OnLeaveEdit(New LeaveEditEventArgs(pos, False))
             OnCellNotify(New CellNotifyEventArgs(Me, CellNotifyEvents.Leave, pos))

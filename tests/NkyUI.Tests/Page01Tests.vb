@@ -175,20 +175,72 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J07 会社情報登録・訂正 → カレンダー情報: the working days typed for January to March and the
+    ''' daily hours are kept when the screen closes with F12 (each month in its own row, the
+    ''' hours calculated from the days).
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarKeepsTheTypedWorkingDays()
+        Using watch As New MessageWatch()
+            OnSheet("frmNkyBasicInfoEntry", "frmNkyBasicCalendarInfo", "shtCalender",
+                Sub(screen, sheet)
+                    Dim page As Control = DirectCast(screen, TreeInputBase2).CurrentPage
+                    CallByName(Ctl(Of Control)(page, "txtShoteiRoudouTime"), "DBValue", CallType.Let, 8D)
+                    sheet.Focus()
+                    For row As Integer = 0 To 2
+                        TypeInto(sheet, 1, row, (20 + row).ToString())
+                    Next
+                    PressKey(screen, Keys.F12)
+                End Sub, New NkyBasicInfoEntryDataHolder())
+        End Using
+        Assert.Equal({"1/20/160", "2/21/168", "3/22/176"}, NkyUIDatabase.Rows("SELECT Tsuki, ShoteiRoudouNissu, CAST(ShoteiRoudouJikan AS int) FROM M_NkyCalender WHERE NaibuID = 1 AND Tsuki <= 3 ORDER BY Tsuki"))
+    End Sub
+
+    ''' <summary>
     ''' J11 給与項目情報登録・訂正 → 控除項目情報: the page lists all thirty deduction items of the
     ''' client (its sheet's layout has a row for each; the bare grid showed ten).
     ''' </summary>
     <Fact>
     Public Sub KojoItemPageListsAllDeductionItems()
         Using watch As New MessageWatch()
-            OnScreen("frmNkyKyuyoInfoEntry",
-                Sub(screen)
-                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
-                    SelectPage(entry, "frmNkyKyuyoKojoInfo")
-                    Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtKojo")
-                    Assert.Equal("控除22", sheet.RowHeaders(29).Caption)
-                End Sub)
+            OnSheet("frmNkyKyuyoInfoEntry", "frmNkyKyuyoKojoInfo", "shtKojo",
+                Sub(screen, sheet) Assert.Equal("控除22", sheet.RowHeaders(29).Caption))
         End Using
+    End Sub
+
+    ''' <summary>Opens the screen from the menu (as OnScreen) on its page and hands on the page's sheet.</summary>
+    Private Shared Sub OnSheet(ByVal formName As String, ByVal page As String, ByVal sheetName As String, ByVal use As Action(Of FormBase, Sheet), Optional ByVal holder As DataHolder = Nothing)
+        OnScreen(formName,
+            Sub(screen)
+                Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                SelectPage(entry, page)
+                use(screen, Ctl(Of Sheet)(entry.CurrentPage, sheetName))
+            End Sub, holder)
+    End Sub
+
+    ''' <summary>
+    ''' J11 給与項目情報登録・訂正 → 一覧レイアウト情報, on a client with no list layout: a user
+    ''' chooses a kind and an item in each row (the link cell opens once the item is chosen) and
+    ''' closes with F12; the items are saved by their IDs (the item cell keeps the item's index).
+    ''' </summary>
+    <Fact>
+    Public Sub ListLayoutSavesTheChosenItems()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyKyuyoListLayout WHERE JimushoID = @p0 AND NaibuID = 1", ConfigurationManager.AppSettings("JimushoID"))
+        Using watch As New MessageWatch()
+            OnSheet("frmNkyKyuyoInfoEntry", "frmNkyKyuyoListLayoutInfo", "shtLayout",
+                Sub(screen, sheet)
+                    sheet.Focus()
+                    Dim items As String(,) = {{"支給", "支給 基本給"}, {"支給", "その他支給計"}, {"控除", "その他控除計"}}
+                    For row As Integer = 0 To 2
+                        ChooseIn(sheet, 0, row, items(row, 0))
+                        ChooseIn(sheet, 1, row, items(row, 1))
+                        Assert.True(sheet(2, row).Enabled)
+                    Next
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"3/1", "3/96", "4/98"}, NkyUIDatabase.Rows("SELECT KoumokuKbn, KoumokuID FROM M_NkyKyuyoListLayout WHERE NaibuID = 1 ORDER BY ListLayoutID"))
     End Sub
 
     ''' <summary>
@@ -228,41 +280,83 @@ Public Class Page01Tests
         Using watch As New MessageWatch()
             OnScreen("frmNkyShainInfoInput",
                 Sub(screen)
-                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
-                    Dim basic As Control = entry.CurrentPage
-                    Ctl(Of Control)(basic, "txtShainCode").Focus()
-                    Application.DoEvents()
-                    Ctl(Of Control)(basic, "txtShainCode").Text = "000201"
-                    Ctl(Of Control)(basic, "txtShainName").Focus()
-                    Application.DoEvents()
-                    Ctl(Of Control)(basic, "txtShainName").Text = "Fuyo Taro"
-                    Ctl(Of IButtonControl)(basic, "btnAffirmation").PerformClick()
-                    Application.DoEvents()
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000201", "Fuyo Taro")
                     Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtFuyoSha")
                     sheet.Focus()
                     For row As Integer = 0 To 1
-                        sheet.ActivePosition = New Position(0, row)
-                        sheet.EditState = True
-                        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = {"Fuyo Hanako", "Fuyo Jiro"}(row)
-                        sheet.EditState = False
-                        Application.DoEvents()
+                        TypeInto(sheet, 0, row, {"Fuyo Hanako", "Fuyo Jiro"}(row))
                     Next
                     PressKey(screen, Keys.F12)
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
-        Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
-              cmd As New Data.SqlClient.SqlCommand("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @code AND f.FuyoName <> '' ORDER BY f.FuyoID", con)
-            cmd.Parameters.AddWithValue("@code", "000201")
-            con.Open()
-            Dim saved As New List(Of String)
-            Using r As Data.SqlClient.SqlDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    saved.Add(CStr(r(0)) & "/" & CStr(r(1)) & ":" & CStr(r(2)))
-                End While
-            End Using
-            Assert.Equal({"Fuyo Taro/1:Fuyo Hanako", "Fuyo Taro/2:Fuyo Jiro"}, saved.ToArray())
+        Assert.Equal({"Fuyo Taro/1/Fuyo Hanako", "Fuyo Taro/2/Fuyo Jiro"}, NkyUIDatabase.Rows("SELECT s.ShainName, f.FuyoID, f.FuyoName FROM M_NkyShainFuyosha f JOIN M_NkyShainInfo s ON s.JimushoID = f.JimushoID AND s.NaibuID = f.NaibuID AND s.KanriID = f.KanriID WHERE s.ShainCode = @p0 AND f.FuyoName <> '' ORDER BY f.FuyoID", "000201"))
+    End Sub
+
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 給与単価情報: a new employee's 日給単価 and 基本給 typed on the page
+    ''' (each item has its rows in the new employee's data), and 平日普通 switched in its 単価入力 list
+    ''' from 任意 (calculated) to 固定 and typed, are saved with F12, for the month shown and the
+    ''' months after it; a typed amount leaves its item's name (only a list tells its dependents).
+    ''' </summary>
+    <Fact>
+    Public Sub NewEmployeeKeepsTheTypedUnitPriceAndBasePay()
+        NoEmployees()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000202", "Tanka Hanako")
+                    SelectPage(entry, "frmNkyShainTankaInfo")
+                    Dim tanka As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtTanka")
+                    tanka.Focus()
+                    TypeInto(tanka, 1, 0, "1000")
+                    ChooseIn(tanka, 2, 2, "固定")
+                    TypeInto(tanka, 1, 2, "1500")
+                    Dim shikyu As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtShikyu")
+                    shikyu.Focus()
+                    TypeInto(shikyu, 1, 0, "250000")
+                    Assert.Equal("基本給", shikyu(0, 0).Text)
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
         End Using
+        Assert.Equal({"1/1/1000", "1/12/1000", "3/1/1500", "3/12/1500"}, NkyUIDatabase.Rows("SELECT KoumokuID, Tsuki, CAST(Tanka AS int) FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID IN (1, 3) AND Tsuki IN (1, 12) ORDER BY KoumokuID, Tsuki"))
+        Assert.Equal("1", CStr(NkyUIDatabase.Scalar("SELECT KoumokuKeisanKbn FROM M_NkyShainKyuyoTanka WHERE NaibuID = 1 AND KoumokuKbn = '2' AND KoumokuID = 3 AND Tsuki = 12")))
+        Assert.Equal({"1/250000", "12/250000"}, NkyUIDatabase.Rows("SELECT Tsuki, CAST(Shikyu AS int) FROM M_NkyShainKyuyoShikyu WHERE NaibuID = 1 AND KoumokuKbn = '3' AND KoumokuID = 1 AND Tsuki IN (1, 12) ORDER BY Tsuki"))
+    End Sub
+
+    ''' <summary>Enters a new employee on the basic page of the employee screen (code, name, 確認).</summary>
+    Private Shared Function NewEmployee(ByVal screen As FormBase, ByVal code As String, ByVal name As String) As TreeInputBase2
+        Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+        Dim basic As Control = entry.CurrentPage
+        Ctl(Of Control)(basic, "txtShainCode").Focus()
+        Application.DoEvents()
+        Ctl(Of Control)(basic, "txtShainCode").Text = code
+        Ctl(Of Control)(basic, "txtShainName").Focus()
+        Application.DoEvents()
+        Ctl(Of Control)(basic, "txtShainName").Text = name
+        Ctl(Of IButtonControl)(basic, "btnAffirmation").PerformClick()
+        Application.DoEvents()
+        Return entry
+    End Function
+
+    ''' <summary>Chooses an item of a list cell of a sheet as a user does (the cell's list, then the end of the edit).</summary>
+    Private Shared Sub ChooseIn(ByVal sheet As Sheet, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
+        sheet.ActivePosition = New Position(column, row)
+        sheet.EditState = True
+        Dim list As ComboBox = sheet.Controls.OfType(Of ComboBox)().First(Function(c) c.Visible)
+        list.SelectedIndex = list.Items.IndexOf(text)
+        Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
+        sheet.EditState = False
+    End Sub
+
+    ''' <summary>Types a text into a cell of a sheet as a user does (the cell's edit box, then the end of the edit).</summary>
+    Private Shared Sub TypeInto(ByVal sheet As Sheet, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
+        sheet.ActivePosition = New Position(column, row)
+        sheet.EditState = True
+        sheet.Controls.OfType(Of TextBox)().First(Function(c) c.Visible).Text = text
+        sheet.EditState = False
+        Application.DoEvents()
     End Sub
 
     ''' <summary>
