@@ -68,6 +68,10 @@ Public Class AccessControllerTests
     Public Sub MyNumberIsRefusedByEveryCallerUnlessLicensedAndPermitted()
         Dim context As UserContextData = UIDatabase.NewUserContext()
         context.JimushoID = "MyNumber1"
+        ' the rows of an earlier run on the same database go first
+        For Each table As String In {"M_FwkLicence", "M_FwkUserPermission"}
+            UIDatabase.Execute("DELETE FROM " & table & " WHERE JimushoID = @jimusho", "@jimusho", context.JimushoID)
+        Next
         For Each licensed As Boolean In {False, True}
             If licensed Then
                 UIDatabase.Execute("INSERT INTO M_FwkLicence (LicenceID, JimushoID, LicenceValue) VALUES ('MyNumber', @jimusho, '1')", "@jimusho", context.JimushoID)
