@@ -112,10 +112,12 @@ Public Class FormBase
     End Sub
 
     Protected Overrides Sub OnShown(ByVal e As EventArgs)
-        If m_isClosed AndAlso Not Me.IsDisposed Then
-            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+        If m_isClosed Then
+            If Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            End If
+            Exit Sub ' a screen closed while loading is not shown
         End If
-        If m_isClosed Then Exit Sub ' a screen closed while loading is not shown
         MyBase.OnShown(e)
     End Sub
 

@@ -125,8 +125,9 @@ Public Class SheetController
     End Function
 
     Public Function GetDBValue(ByVal position As Position) As Object
-        Dim v As Object = m_sheet.Cell(position.Column, position.Row).Value
-        If EditorColors.IsEmpty(v) OrElse (TypeOf m_sheet.Cell(position.Column, position.Row).Editor Is GrapeCity.Win.ElTabelle.Editors.SuperiorComboEditor AndAlso IsNumeric(v) AndAlso CInt(v) < 0) Then
+        Dim cell As GrapeCity.Win.ElTabelle.Cell = m_sheet.Cell(position.Column, position.Row)
+        Dim v As Object = cell.Value
+        If EditorColors.IsEmpty(v) OrElse (TypeOf cell.Editor Is GrapeCity.Win.ElTabelle.Editors.SuperiorComboEditor AndAlso IsNumeric(v) AndAlso CInt(v) < 0) Then
             Return DBNull.Value
         End If
         Return v

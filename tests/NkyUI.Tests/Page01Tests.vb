@@ -448,10 +448,6 @@ Public Class Page01Tests
         Return screen.GetType().GetField("data", Members).GetValue(screen)
     End Function
 
-    Private Shared Function Field(ByVal screen As Form, ByVal name As String) As Control
-        Return screen.Controls.Find(name, True)(0)
-    End Function
-
     ''' <summary>The client of database/Start without employees.</summary>
     Private Shared Sub NoEmployees()
         For Each table As String In {"M_NkyShainInfo", "M_NkyShainHaigusha", "M_NkyShainFuyoNinzu", "M_NkyShainFuyosha", "M_NkyGensen"}
@@ -536,10 +532,10 @@ Public Class Page01Tests
                 Sub(screen)
                     For Each change As String() In {New String() {"2", "10"}, New String() {"10", "1"}}
                         Invoke(screen, "txtShainCodeBefor_Enter", Nothing, EventArgs.Empty)
-                        Field(screen, "txtShainCodeBefor").Text = change(0)
+                        Ctl(Of Control)(screen, "txtShainCodeBefor").Text = change(0)
                         Invoke(screen, "txtShainCodeBefor_Validating", Nothing, New ComponentModel.CancelEventArgs())
                         Invoke(screen, "txtShainCodeBefor_Validated", Nothing, EventArgs.Empty)
-                        Field(screen, "txtShainCodeAfter").Text = change(1)
+                        Ctl(Of Control)(screen, "txtShainCodeAfter").Text = change(1)
                         Invoke(screen, "txtShainCodeAfter_Leave", Nothing, EventArgs.Empty)
                         Invoke(screen, "btnAffirmation_Click", Nothing, EventArgs.Empty)
                     Next
@@ -560,7 +556,7 @@ Public Class Page01Tests
         Using watch As New MessageWatch()
             OnScreen("frmNkyGensenInput",
                 Sub(screen)
-                    Assert.Equal("000001", Field(screen, "txtShainCode").Text)
+                    Assert.Equal("000001", Ctl(Of Control)(screen, "txtShainCode").Text)
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
