@@ -7,6 +7,6 @@
 INSERT INTO [dbo].[M_CmmJimushoInfo] ([JimushoID], [JimushoName], [ZipCode], [Address1], [Tel], [LastUpdateUserID]) VALUES ('Jalnorex00', N'サンプル会計事務所', '100-0001', N'東京都千代田区千代田1-1', '03-0000-0000', 'Setup')
 INSERT INTO [dbo].[M_NkyJimushoInfo] ([JimushoID], [StartYmd], [EndYmd], [KaniYoshikiKbn], [LastUpdateUserID]) VALUES ('Jalnorex00', '00000000', '99999999', '1', 'Setup')
 INSERT INTO [dbo].[M_FwkUserInfo] ([JimushoID], [UserID], [NkyUserSetteiMenuKbn], [LastUpdateUserID]) VALUES ('Jalnorex00', 'admin', '0', 'Setup')
-INSERT INTO [dbo].[M_CmmKomonsakiInfo] ([JimushoID], [NaibuID], [KomonsakiID], [KomonsakiName], [HyojiName], [FromJigyoNendo], [ToJigyoNendo], [ZipCode], [Address1], [Address2], [Tel1], [ShimebiMonth], [ShimebiDay], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '0001', N'株式会社サンプル商事', N'サンプル商事', '2026-01-01', '2026-12-31', '160-0023', N'東京都新宿区西新宿2-8-1', N'', '03-1111-2222', 12, 31, 'Setup')
+INSERT INTO [dbo].[M_CmmKomonsakiInfo] ([JimushoID], [NaibuID], [KomonsakiID], [KomonsakiName], [HyojiName], [FromJigyoNendo], [ToJigyoNendo], [ZipCode], [Todofuken], [Address1], [Address2], [Tel1], [ShimebiMonth], [ShimebiDay], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '0001', N'株式会社サンプル商事', N'サンプル商事', '2026-01-01', '2026-12-31', '160-0023', N'東京都', N'東京都新宿区西新宿2-8-1', N'', '03-1111-2222', 12, 31, 'Setup')
 INSERT INTO [dbo].[M_CmmKomonsakiShoriKbn] ([JimushoID], [NaibuID], [FromJigyoNendo], [ToJigyoNendo], [SubSystemUseFlg], [SubSystemID], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '2026-01-01', '2026-12-31', 1, 'Nky', 'Setup')
 GO
