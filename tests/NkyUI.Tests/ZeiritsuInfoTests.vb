@@ -40,3 +40,29 @@ Public Class ZeiritsuInfoTests
     End Sub
 
 End Class
+
+''' <summary>
+''' 税率設定 on the database that the scripts make: every page opens on the shipped national rows
+''' and is left (each page's PageSave reads the first row of its table) without a message.
+''' </summary>
+<Collection("Pap05DB_NkyUI")>
+Public Class ZeiritsuInfoDatabaseTests
+
+    <Fact>
+    Public Sub EveryPageIsLeftOnTheShippedRows()
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmNkyZeiritsuInfo",
+                Sub(screen)
+                    Dim tree As Infragistics.Win.UltraWinTree.UltraTreeNode = DirectCast(screen, TreeInputBase2).TreeControl.Nodes(0)
+                    For Each key As String In {"frmNkyZeiritsuShotokuKojoInfo", "frmNkyZeiritsuKyuyoRateInfo", "frmNkyZeiritsuShoyoRateInfo",
+                                               "frmNkyZeiritsuOtsuKyuyoInfo", "frmNkyZeiritsuOtsuShoyoInfo", "frmNkyZeiritsuShahoInfo",
+                                               "frmNkyZeiritsuGetsugakuInfo", "frmNkyZeiritsuKotsuInfo"}
+                        tree.Nodes(key).Selected = True
+                        Application.DoEvents()
+                    Next
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+    End Sub
+
+End Class
