@@ -1,37 +1,43 @@
 -- The national reference rows that the screens read, for the office that Komonsaki.sql makes
 -- (JimushoID Jalnorex00): one period of each table, open-ended (EndYmd 99999999), no history, only
 -- the columns the readers take (税率設定 and its pages, 会社情報 → 社会保険 F7/F8, 社員情報 → 通勤手当,
--- 社会保険算定, the start's conversion). The figures are the published national tables of these periods:
---   M_NkyTsukinKbn                 20250401  非課税となる通勤手当 as revised in 令和7年11月 (from 令和7年4月 on), up to
---                                            20260331: 税率設定 reads the period in force at the client's year start and
---                                            follows it to the open one; 社員情報 shows its limit beside the new one
---                                  20260401  非課税となる通勤手当 (所得税法施行令 as revised for 令和8年4月 on): 1 交通機関又は
---                                            有料道路 150,000; 8 2km未満 (wholly taxed); 7,6,5,4,3,2,9,10,11,12,13 the eleven
---                                            distance bands by car etc. from 2km up to 95km以上; 14-24 the same bands with a
---                                            parking fee (駐), the limit raised by the 5,000 yen a month that the parking fee adds
---                                            at most. TsukinKbnOldID: the band that each one takes over from
---   M_NkyKyuyoGensenTokurei1       20200101  電子計算機等の特例 別表第一 (給与所得控除の額, monthly), lower bounds
+-- 社会保険算定, the start's conversion). Each table holds the latest period whose figures were at hand:
+--   M_NkyTsukinKbn                 20250401  非課税となる通勤手当 as revised by the 政令 of 令和7年11月19日 (from 令和7年4月 on):
+--                                            150,000; 2km未満 wholly taxed; 4,200 / 7,300 / 13,500 / 19,700 / 25,900 / 32,300 /
+--                                            38,700 (55km以上); up to 20260331, since 税率設定 reads the period in force at the
+--                                            client's year start and follows it to the open one, and 社員情報 and the pay
+--                                            calculation find the old category through TsukinKbnOldID
+--                                  20260401  the categories the program's own code names from 令和8年4月 on (IDs below 14 by
+--                                            distance, 14 and up with a parking fee): 1-9 as above, 9 now 55km以上65km未満;
+--                                            10-13 (65/75/85/95km bands: 45,700 / 52,700 / 59,600 / 66,400) are the 令和8年度
+--                                            税制改正大綱 of 財務省 as the press reported it, not a published table; 14-24 (駐) are
+--                                            not published figures either: each is its band's limit plus the at most 5,000 yen a
+--                                            month that the 大綱 adds for a parking fee. TsukinKbnOldID: the band each one takes over
+--   M_NkyKyuyoGensenTokurei1       20260101  電子計算機等の特例 令和8年分 別表第一 (給与所得控除の額, monthly), lower bounds
 --   M_NkyKyuyoGensenTokurei2       00000000  同 別表第二 (配偶者(特別)控除・扶養控除の額 31,667), the start that the page writes
---   M_NkyKyuyoGensenTokureiKiso    20200101  同 別表第三 (基礎控除の額), lower bounds
---   M_NkyKyuyoGensenTokurei3       20150101  同 別表第四 (税率), lower bounds
+--   M_NkyKyuyoGensenTokureiKiso    20260101  同 令和8年分 別表第三 (基礎控除の額 48,334 / 40,000 / 26,667 / 13,334 / 0), lower bounds
+--   M_NkyKyuyoGensenTokurei3       20260101  同 令和8年分 別表第四 (税率, unchanged since 平成27年分), lower bounds
+--                                            (these four from public transcriptions of the 令和8年分 特例, not the NTA's text)
 --   M_NkyKyuyoGensenOtsuran(Betsu) 20260101  給与所得の源泉徴収税額表 月額表 乙欄 (令和8年分): below 105,000 3.063%, the table
 --                                            from 105,000 to 740,000, then 740,000 and 1,710,000 with their rates
 --   M_NkyKyuyoGensenOtsuranKojo    20130101  乙欄 扶養親族等1人につき 1,610 (the start that the page writes)
---   M_NkyShoyoGensenKouran/Otsuran 20200101  賞与に対する源泉徴収税額の算出率の表 (甲欄: lower bounds of the previous month's
---                                            pay for 0-7 dependants; 乙欄)
+--   M_NkyShoyoGensenKouran/Otsuran 20200101  賞与に対する源泉徴収税額の算出率の表 令和2年分 (甲欄: lower bounds of the previous
+--                                            month's pay for 0-7 dependants; 乙欄); the 令和8年分 table was not at hand
 --   M_NkyCommonRyoritsu            00000000  (the start that the page writes) per mille, the insured's share: 健康保険 50.00
---                                            (協会けんぽ 平均 10.00%, 令和7年3月分から) with 標準賞与額 上限 5,730,000 a year;
---                                            介護保険 7.95 (1.59%); 厚生年金 91.50 (18.300%, 坑内員・船員 the same) with 上限
---                                            1,500,000 a month; 子ども・子育て支援金 1.15 (0.23%, 令和8年4月分から)
+--                                            (協会けんぽ 全国平均 10.00%, 令和7年3月分から) with 標準賞与額 上限 5,730,000 a year;
+--                                            介護保険 7.95 (1.59%, 令和7年3月分から); 厚生年金 91.50 (18.300%, 坑内員・船員 the same)
+--                                            with 上限 1,500,000 a month; 子ども・子育て支援金 1.15 (0.23%, 令和8年4月分から)
 --   M_NkyKoyouRyoritsu             20250401  雇用保険料率 令和7年度 per mille, whole and the worker's: 一般 14.5/5.5,
---                                            農林水産・清酒製造 16.5/6.5, 建設 17.5/6.5
+--                                            農林水産・清酒製造 16.5/6.5, 建設 17.5/6.5 (令和8年度 rates were not at hand)
 --   M_NkyHyojunHoshuKenpo          00000000  健康保険 標準報酬月額 50 grades (平成28年4月から), the start that the page writes
 --   M_NkyHyojunHoshuKounen         00000000  厚生年金保険 標準報酬月額 32 grades (令和2年9月から), the same
---   M_NkyCommonTodofuken           20250301  協会けんぽ 都道府県単位保険料率 (令和7年3月分から) and 介護保険料率, per mille, as
---                                            the web API stand-in's data file (stubs/CommonApi/todofuken.json, DataVersion
---                                            20250301) holds them, GetFileVersion 20250301
--- The 令和8年分 revisions of 別表第一 to 第四 and of the 賞与 table were not at hand: those tables hold the latest
--- period that was.
+--   M_NkyCommonTodofuken           20250301  協会けんぽ 都道府県単位保険料率 令和7年度 (令和7年3月分から; the 令和8年度 list was
+--                                            not at hand whole) and 介護保険料率 1.59%, per mille, GetFileVersion 20250301 as the
+--                                            web API stand-in's data file (stubs/CommonApi/todofuken.json, DataVersion 20250301).
+--                                            Checked against the published rates: 青森 9.85, 岩手 9.62, 福島 9.62, 東京 9.91,
+--                                            神奈川 9.92, 新潟 9.55, 大阪 10.24, 奈良 10.02, 徳島 10.47, 佐賀 10.78, 長崎 10.41,
+--                                            沖縄 9.44; the other prefectures' figures are those of the stand-in's data file,
+--                                            which calls them plain figures, not an official table
 INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [EndYmd], [TsukinKbnName], [TsukinKyoriKagen], [TsukinKyoriJyogen], [Hikazei], [HyojiJunjo], [TsukinKbnOldID], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20250401', '20260331', N'交通機関又は有料道路', NULL, NULL, 150000, 1, 1, 'Setup')
 INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [EndYmd], [TsukinKbnName], [TsukinKyoriKagen], [TsukinKyoriJyogen], [Hikazei], [HyojiJunjo], [TsukinKbnOldID], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20250401', '20260331', N'45km以上55km未満', 45, 55, 32300, 8, 2, 'Setup')
 INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [EndYmd], [TsukinKbnName], [TsukinKyoriKagen], [TsukinKyoriJyogen], [Hikazei], [HyojiJunjo], [TsukinKbnOldID], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20250401', '20260331', N'35km以上45km未満', 35, 45, 25900, 7, 3, 'Setup')
@@ -66,29 +72,28 @@ INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [End
 INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [EndYmd], [TsukinKbnName], [TsukinKyoriKagen], [TsukinKyoriJyogen], [Hikazei], [HyojiJunjo], [TsukinKbnOldID], [LastUpdateUserID]) VALUES ('Jalnorex00', 23, '20260401', '99999999', N'駐85km以上95km未満', 85, 95, 64600, 23, 12, 'Setup')
 INSERT INTO [dbo].[M_NkyTsukinKbn] ([JimushoID], [TsukinKbnID], [StartYmd], [EndYmd], [TsukinKbnName], [TsukinKyoriKagen], [TsukinKyoriJyogen], [Hikazei], [HyojiJunjo], [TsukinKbnOldID], [LastUpdateUserID]) VALUES ('Jalnorex00', 24, '20260401', '99999999', N'駐95km以上', 95, 999, 71400, 24, 13, 'Setup')
 GO
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20200101', '99999999', 0, 0, 45834, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20200101', '99999999', 135417, 40, -8333, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20200101', '99999999', 150000, 30, 6667, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20200101', '99999999', 300000, 20, 36667, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20200101', '99999999', 550000, 10, 91667, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 6, '20200101', '99999999', 708331, 0, 162500, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20260101', '99999999', 0, 0, 54167, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20260101', '99999999', 158334, 30, 6667, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20260101', '99999999', 300000, 20, 36667, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20260101', '99999999', 550000, 10, 91667, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei1] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20260101', '99999999', 708331, 0, 162500, 'Setup')
 GO
 INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei2] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '00000000', '99999999', 31667, 'Setup')
 INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei2] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '00000000', '99999999', 31667, 'Setup')
 GO
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20200101', '99999999', 0, 48334, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20200101', '99999999', 2162500, 40000, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20200101', '99999999', 2204167, 26667, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20200101', '99999999', 2245834, 13334, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20200101', '99999999', 2287501, 0, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20260101', '99999999', 0, 48334, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20260101', '99999999', 2120834, 40000, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20260101', '99999999', 2162500, 26667, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20260101', '99999999', 2204167, 13334, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokureiKiso] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20260101', '99999999', 2245834, 0, 'Setup')
 GO
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20150101', '99999999', 0, 5.105, 0, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20150101', '99999999', 162501, 10.21, 8296, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20150101', '99999999', 275001, 20.42, 36374, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20150101', '99999999', 579167, 23.483, 54113, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20150101', '99999999', 750001, 33.693, 130688, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 6, '20150101', '99999999', 1500001, 40.84, 237893, 'Setup')
-INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 7, '20150101', '99999999', 3333334, 45.945, 408061, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20260101', '99999999', 0, 5.105, 0, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20260101', '99999999', 162501, 10.21, 8296, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 3, '20260101', '99999999', 275001, 20.42, 36374, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 4, '20260101', '99999999', 579167, 23.483, 54113, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 5, '20260101', '99999999', 750001, 33.693, 130688, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 6, '20260101', '99999999', 1500001, 40.84, 237893, 'Setup')
+INSERT INTO [dbo].[M_NkyKyuyoGensenTokurei3] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [KazeiKyuyoShotoku], [Ritsu], [Kojo], [LastUpdateUserID]) VALUES ('Jalnorex00', 7, '20260101', '99999999', 3333334, 45.945, 408061, 'Setup')
 GO
 INSERT INTO [dbo].[M_NkyKyuyoGensenOtsuran] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, '20260101', '99999999', 105000, 3.063, 0, 'Setup')
 INSERT INTO [dbo].[M_NkyKyuyoGensenOtsuran] ([JimushoID], [GyoID], [StartYmd], [EndYmd], [ShahoKojo], [Ritsu], [Kasan], [LastUpdateUserID]) VALUES ('Jalnorex00', 2, '20260101', '99999999', 740000, 40.84, 259200, 'Setup')
@@ -452,7 +457,7 @@ INSERT INTO [dbo].[M_NkyHyojunHoushuKounen] ([JimushoID], [StartYmd], [EndYmd], 
 GO
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 1, '20250301', '99999999', N'北海道', 103.1, 51.55, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 2, '20250301', '99999999', N'青森県', 98.5, 49.25, '20250301', 'Setup')
-INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 3, '20250301', '99999999', N'岩手県', 95.1, 47.55, '20250301', 'Setup')
+INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 3, '20250301', '99999999', N'岩手県', 96.2, 48.1, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 4, '20250301', '99999999', N'宮城県', 101.0, 50.5, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 5, '20250301', '99999999', N'秋田県', 100.1, 50.05, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 6, '20250301', '99999999', N'山形県', 97.5, 48.75, '20250301', 'Setup')
@@ -478,7 +483,7 @@ INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [Todofuk
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 26, '20250301', '99999999', N'京都府', 100.3, 50.15, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 27, '20250301', '99999999', N'大阪府', 102.4, 51.2, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 28, '20250301', '99999999', N'兵庫県', 101.6, 50.8, '20250301', 'Setup')
-INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 29, '20250301', '99999999', N'奈良県', 102.2, 51.1, '20250301', 'Setup')
+INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 29, '20250301', '99999999', N'奈良県', 100.2, 50.1, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 30, '20250301', '99999999', N'和歌山県', 100.0, 50.0, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 31, '20250301', '99999999', N'鳥取県', 99.3, 49.65, '20250301', 'Setup')
 INSERT INTO [dbo].[M_NkyCommonTodofuken] ([JimushoID], [HokenShubetsu], [TodofukenID], [StartYmd], [EndYmd], [TodofukenName], [ZentaiRyoritsu], [Ryoritsu], [GetFileVersion], [LastUpdateUserID]) VALUES ('Jalnorex00', 1, 32, '20250301', '99999999', N'島根県', 99.4, 49.7, '20250301', 'Setup')
