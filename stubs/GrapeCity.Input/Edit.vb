@@ -98,9 +98,22 @@ Namespace GrapeCity.Win.Input
 
         Public Property PromptChar As Char = "_"c
 
+        ''' <summary>The text with the pattern's literals: a text set or typed without them gets them
+        ''' ("1600023" reads "160-0023"), as the screens store and print it.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = m_format.Fit(value)
+            End Set
+        End Property
+
+        ''' <summary>The input without the pattern's literals; Nothing when there is none.</summary>
         Public Property Value As String
             Get
-                Return Text
+                Dim v As String = m_format.Strip(Text)
+                Return If(v.Length = 0, Nothing, v)
             End Get
             Set(ByVal value As String)
                 Text = If(value, "")
@@ -120,6 +133,13 @@ Namespace GrapeCity.Win.Input
                 Return
             End If
             MyBase.OnKeyPress(e)
+            If e.Handled OrElse Char.IsControl(e.KeyChar) OrElse [ReadOnly] Then Return
+            ' the typed character goes in with the literals before it; the caret follows it
+            Dim start As Integer = SelectionStart
+            Dim typed As String = Text.Remove(start, SelectionLength).Insert(start, e.KeyChar)
+            Text = typed
+            SelectionStart = m_format.Fit(typed.Substring(0, start + 1)).Length
+            e.Handled = True
         End Sub
     End Class
 

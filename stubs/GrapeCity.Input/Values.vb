@@ -363,6 +363,57 @@ Namespace GrapeCity.Win.Input
             If Pattern.Contains("\D") AndAlso Char.IsDigit(c) Then Return True
             Return Pattern.Replace("\D", "").Replace("\W", "").Contains(c)
         End Function
+
+        ''' <summary>The text laid into the pattern, its literals put in where they belong (the "-" of
+        ''' "\D{3}-\D{4}": "1600023" is "160-0023"), as the control shows and gives its Text.</summary>
+        Public Function Fit(ByVal text As String) As String
+            Return Walk(text, True)
+        End Function
+
+        ''' <summary>The characters of the text that fill the pattern, without its literals.</summary>
+        Public Function Strip(ByVal text As String) As String
+            Return Walk(text, False)
+        End Function
+
+        Private Shared ReadOnly PartRx As New Regex("\\(.)(?:\{\s*(\d+)\s*(?:,\s*(\d+)\s*)?\})?|(.)")
+
+        Private Function Walk(ByVal text As String, ByVal withLiterals As Boolean) As String
+            If String.IsNullOrEmpty(text) OrElse Pattern.Length = 0 Then Return If(text, "")
+            Dim sb As New System.Text.StringBuilder()
+            Dim i As Integer = 0
+            For Each m As Match In PartRx.Matches(Pattern)
+                If i >= text.Length Then Exit For
+                If m.Groups(4).Success Then
+                    ' a literal: put in, and passed over where it was typed
+                    If text(i) = m.Groups(4).Value(0) Then i += 1
+                    If withLiterals Then sb.Append(m.Groups(4).Value)
+                    Continue For
+                End If
+                Dim min As Integer = If(m.Groups(2).Success, Integer.Parse(m.Groups(2).Value), 1)
+                Dim max As Integer = If(m.Groups(3).Success, Integer.Parse(m.Groups(3).Value), min)
+                Dim n As Integer = 0
+                While n < max AndAlso i < text.Length
+                    If IsOfClass(text(i), m.Groups(1).Value(0)) Then
+                        sb.Append(text(i))
+                        n += 1
+                    ElseIf n >= min Then
+                        ' a literal typed ends a part of varying length
+                        Exit While
+                    End If
+                    i += 1
+                End While
+            Next
+            Return sb.ToString()
+        End Function
+
+        Private Shared Function IsOfClass(ByVal c As Char, ByVal cls As Char) As Boolean
+            Select Case cls
+                Case "D"c : Return Char.IsDigit(c)
+                Case "A"c : Return c >= "A"c AndAlso c <= "Z"c
+                Case "a"c : Return c >= "a"c AndAlso c <= "z"c
+                Case Else : Return True
+            End Select
+        End Function
     End Class
 
     ''' <summary>A date as the date controls hold it.</summary>
