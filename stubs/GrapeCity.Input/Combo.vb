@@ -159,7 +159,9 @@ Namespace GrapeCity.Win.Input
         Private Sub SelectIndex(ByVal index As Integer, ByVal writeText As Boolean, Optional ByVal raiseChanged As Boolean = True)
             Dim changed As Boolean = index <> m_selectedIndex
             m_selectedIndex = index
-            If writeText Then SetTextInternal(If(index >= 0, m_items(index).ContentText, If(m_style = ComboBoxStyle.DropDownList, "", Text)))
+            ' like a Windows Forms combo: no selection set by the program clears the text too (the date
+            ' editors clear their era so; a text kept there showed 令和 with no era chosen)
+            If writeText Then SetTextInternal(If(index >= 0, m_items(index).ContentText, ""))
             If changed AndAlso raiseChanged Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
@@ -265,7 +267,7 @@ Namespace GrapeCity.Win.Input
         End Sub
 
         Friend Sub ItemsChanged(Optional ByVal raiseChanged As Boolean = True)
-            If m_selectedIndex >= m_items.Count Then SelectIndex(-1, True, raiseChanged)
+            If m_selectedIndex >= m_items.Count Then SelectIndex(-1, m_style = ComboBoxStyle.DropDownList, raiseChanged)
         End Sub
 
         Public Function FindString(ByVal s As String) As Integer

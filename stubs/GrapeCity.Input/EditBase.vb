@@ -28,6 +28,17 @@ Namespace GrapeCity.Win.Input
 
         Public Property ControlEffect As ControlEffect = ControlEffect.Sunken
 
+        ''' <summary>Always left to right: InputMan takes no RightToLeft from its container (the group
+        ''' boxes of the 資格取得日 ranges are set to Yes; taken over, their era lists showed 和令 and
+        ''' their year, month and day lay out of sight).</summary>
+        Public Overrides Property RightToLeft As Windows.Forms.RightToLeft
+            Get
+                Return Windows.Forms.RightToLeft.No
+            End Get
+            Set(ByVal value As Windows.Forms.RightToLeft)
+            End Set
+        End Property
+
         Public Property TextVAlign As AlignVertical = AlignVertical.Top
 
         Public Property TextHAlign As AlignHorizontal
