@@ -477,6 +477,19 @@ Public Class JalnorexList
     Public Property SortBy As TargetMember = TargetMember.Content
     Public Property SortOrder As SortOrder = SortOrder.None
 
+    Public Sub New()
+        Me.FormattingEnabled = True
+    End Sub
+
+    ''' <summary>An InputMan item shows its content (its ToString is its type name and its content).</summary>
+    Protected Overrides Sub OnFormat(ByVal e As ListControlConvertEventArgs)
+        Dim item As ListItemBase = TryCast(e.ListItem, ListItemBase)
+        If item IsNot Nothing Then
+            e.Value = If(item.Content, String.Empty)
+        End If
+        MyBase.OnFormat(e)
+    End Sub
+
     ''' <summary>The indexes of the items whose content (or value, or description, as <paramref name="target"/> says) is <paramref name="s"/>.</summary>
     Public Overloads Function FindStringExact(ByVal s As String, ByVal target As TargetMember) As List(Of Integer)
         Dim found As New List(Of Integer)
