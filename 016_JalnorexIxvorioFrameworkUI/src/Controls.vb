@@ -16,6 +16,12 @@ Public Class JalnorexLabel
         End Get
         Set(ByVal value As Boolean)
             m_justifyFull = value
+            ' spread over its width, the label keeps the width it is given: the screens were laid out on
+            ' Windows' narrower fonts, and grown to its text here デジタルマネー支払分の分割出力's label
+            ' lay over its own する option
+            If value Then
+                Me.AutoSize = False
+            End If
             Invalidate()
         End Set
     End Property
@@ -25,13 +31,14 @@ Public Class JalnorexLabel
             MyBase.OnPaint(e)
             Exit Sub
         End If
-        ' Each character gets an equal share of the width (均等割り付け).
+        ' Each character gets an equal share of the width (均等割り付け), closer together where the
+        ' text is wider than the label.
         Using back As New SolidBrush(Me.BackColor)
             e.Graphics.FillRectangle(back, Me.ClientRectangle)
         End Using
         Dim sizes As SizeF() = Me.Text.Select(Function(c) e.Graphics.MeasureString(c.ToString(), Me.Font)).ToArray()
         Dim total As Single = sizes.Sum(Function(s) s.Width)
-        Dim gap As Single = System.Math.Max(0.0F, (Me.ClientSize.Width - total) / (Me.Text.Length - 1))
+        Dim gap As Single = (Me.ClientSize.Width - total) / (Me.Text.Length - 1)
         Dim x As Single = 0
         Using fore As New SolidBrush(If(Me.Enabled, Me.ForeColor, SystemColors.GrayText))
             For i As Integer = 0 To Me.Text.Length - 1

@@ -37,7 +37,7 @@ Public Class JalnorexFunctionControl
     Private ReadOnly m_shiftTexts(KeyCount - 1) As String
     Private ReadOnly m_enabled(KeyCount - 1) As Boolean
     Private ReadOnly m_shiftEnabled(KeyCount - 1) As Boolean
-    Private ReadOnly m_buttons(KeyCount - 1) As Button
+    Private ReadOnly m_buttons(KeyCount - 1) As KeyButton
     Private ReadOnly m_shiftTimer As Timer
     Private m_showShift As Boolean
 
@@ -49,7 +49,7 @@ Public Class JalnorexFunctionControl
             m_shiftTexts(i) = String.Empty
             m_enabled(i) = True
             m_shiftEnabled(i) = True
-            Dim b As New Button()
+            Dim b As New KeyButton()
             b.TabStop = False
             b.Tag = i
             b.FlatStyle = FlatStyle.Standard
@@ -614,10 +614,58 @@ Public Class JalnorexFunctionControl
             End If
             Dim text As String = If(m_showShift, m_shiftTexts(i), m_texts(i))
             Dim enabled As Boolean = If(m_showShift, m_shiftEnabled(i), m_enabled(i))
-            m_buttons(i).Text = If(m_showShift, "SF", "F") & (i + 1).ToString() & Environment.NewLine & text
+            m_buttons(i).Caption = If(m_showShift, "SF", "F") & (i + 1).ToString() & vbLf & text
             m_buttons(i).Enabled = enabled AndAlso Not String.IsNullOrEmpty(text)
         Next
     End Sub
+
+    ''' <summary>
+    ''' A key of the bar: the key's name over the lines of its text, each line drawn in a font small
+    ''' enough that all of them fit the key (the button's own drawing left out the lines past its
+    ''' height: of 「F6 / 全社員 / 利用する」 only 全社員 showed, and of a text under the form's larger
+    ''' font none).
+    ''' </summary>
+    Private Class KeyButton
+        Inherits Button
+
+        Private m_caption As String = String.Empty
+
+        ''' <summary>What the key shows, its lines parted by line breaks; its Text stays empty.</summary>
+        Public Property Caption As String
+            Get
+                Return m_caption
+            End Get
+            Set(ByVal value As String)
+                If m_caption <> value Then
+                    m_caption = value
+                    Invalidate()
+                End If
+            End Set
+        End Property
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim lines As String() = m_caption.TrimEnd(ControlChars.Cr, ControlChars.Lf).Replace(vbCrLf, vbLf).Split(ControlChars.Lf)
+            Dim lineHeight As Integer = TextRenderer.MeasureText(e.Graphics, "F全", Me.Font).Height
+            Dim room As Integer = Me.ClientSize.Height - 4
+            Dim font As Font = Me.Font
+            If lines.Length * lineHeight > room Then
+                font = New Font(Me.Font.FontFamily, Me.Font.Size * room / (lines.Length * lineHeight), Me.Font.Style, Me.Font.Unit)
+                lineHeight = room \ lines.Length
+            End If
+            Dim color As Color = If(Me.Enabled, Me.ForeColor, SystemColors.GrayText)
+            Dim y As Integer = (Me.ClientSize.Height - lines.Length * lineHeight) \ 2
+            For Each line As String In lines
+                TextRenderer.DrawText(e.Graphics, line, font, New Rectangle(0, y, Me.ClientSize.Width, lineHeight), color,
+                                      TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix Or TextFormatFlags.NoPadding)
+                y += lineHeight
+            Next
+            If font IsNot Me.Font Then
+                font.Dispose()
+            End If
+        End Sub
+
+    End Class
 
 #End Region
 
