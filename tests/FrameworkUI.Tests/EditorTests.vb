@@ -39,4 +39,49 @@ Public Class EditorTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 27: the date editor (入社年月日 of 61) cleared for a new employee shows no era, where
+    ''' 令和 was left with none chosen and the date saved NULL; inside a group box set RightToLeft (the
+    ''' 資格取得日 of 04 → 62) its lists stay left to right, where the era read 和令.
+    ''' </summary>
+    <Fact>
+    Public Sub DateEditorClearedShowsNoEraAndStaysLeftToRight()
+        Using box As New GroupBox() With {.RightToLeft = RightToLeft.Yes}
+            Dim d As New JalnorexDateTimeEditor2()
+            box.Controls.Add(d)
+            d.DBValue = New Date(2025, 4, 1)
+            Assert.Equal("令和", d.cmbEra.Text)
+            d.DBValue = DBNull.Value
+            Assert.Equal(String.Empty, d.cmbEra.Text)
+            Assert.Equal(RightToLeft.No, d.cmbEra.RightToLeft)
+        End Using
+    End Sub
+
+    ''' <summary>Issue 27: the 選択一覧 of the output screens shows an item's text, not 「ListItem: …」.</summary>
+    <Fact>
+    Public Sub ListShowsTheTextOfItsItems()
+        Using lst As New JalnorexList()
+            lst.Items.Add(New GrapeCity.Win.Input.ListItem(0, Nothing, "000001:Yamada Taro", "Yamada Taro", "1"))
+            Assert.Equal("000001:Yamada Taro", lst.GetItemText(lst.Items(0)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue 27: a label spread over its width keeps the width the designer gave it, where on this
+    ''' machine's fonts 41's デジタルマネー支払分の分割出力 grew over its own する option.
+    ''' </summary>
+    <Fact>
+    Public Sub JustifiedLabelKeepsTheWidthItIsGiven()
+        Using box As New GroupBox()
+            Dim lbl As New JalnorexLabel()
+            lbl.AutoSize = True
+            lbl.Font = New Drawing.Font("MS UI Gothic", 9.75!)
+            lbl.JustifyFull = True
+            lbl.Size = New Drawing.Size(297, 15)
+            lbl.Text = "デジタルマネー支払分の分割出力　　　　　　　　　　　　："
+            box.Controls.Add(lbl)
+            Assert.Equal(New Drawing.Size(297, 15), lbl.Size)
+        End Using
+    End Sub
+
 End Class
