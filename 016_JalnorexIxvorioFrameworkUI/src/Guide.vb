@@ -2,8 +2,9 @@ Imports GrapeCity.Win.ElTabelle
 
 ''' <summary>
 ''' A guide: a list of choices (a DataSet's first table) shown under the control or cell being
-''' typed in. Enter or a double click chooses the row (GuideClose with the row, True), Escape
-''' closes the guide (GuideClose with Nothing, False).
+''' typed in. Enter or a double click chooses the row (GuideClose with the row, True, once the
+''' field has the focus again), Escape, the close box or leaving the field closes the guide
+''' (GuideClose with Nothing, False).
 ''' </summary>
 <ClassVersion("1.0.0")>
 Public Class JalnorexGuide2
@@ -27,6 +28,8 @@ Public Class JalnorexGuide2
     Private m_popup As Form
     Private m_sheet As JalnorexSheetEx
     Private m_data As DataSet
+    ''' <summary>The field the shown guide belongs to (its Leave closes the guide).</summary>
+    Private m_field As Control
 
     Public Sub New()
     End Sub
@@ -103,12 +106,13 @@ Public Class JalnorexGuide2
         m_sheet.Redraw = True
         m_popup.Text = GuideTitle
         m_popup.Size = GuideSize
-        Dim anchor As Control = If(TargetControl, If(CType(TargetWorkSheet, Control), TargetMRowSheet))
+        Dim anchor As Control = GuideField()
         If anchor IsNot Nothing AndAlso anchor.IsHandleCreated Then
             m_popup.Location = anchor.PointToScreen(New Point(0, anchor.Height))
         End If
         Dim owner As Form = If(CType(ParentForm, Form), If(anchor IsNot Nothing, anchor.FindForm(), Nothing))
         If Not m_popup.Visible Then
+            WatchField(anchor)
             If owner IsNot Nothing AndAlso owner.IsHandleCreated Then
                 m_popup.Show(owner)
             Else
@@ -120,11 +124,35 @@ Public Class JalnorexGuide2
     ''' <summary>Closes the guide; returns the row of the active cell (Nothing when the guide shows nothing).</summary>
     Public Function DeleteGuide() As DataSet
         Dim selected As DataSet = SelectedRow()
+        WatchField(Nothing)
         If m_popup IsNot Nothing AndAlso m_popup.Visible Then
             m_popup.Hide()
         End If
         Return selected
     End Function
+
+    ''' <summary>The control the guide is shown for.</summary>
+    Private Function GuideField() As Control
+        Return If(TargetControl, If(CType(TargetWorkSheet, Control), TargetMRowSheet))
+    End Function
+
+    Private Sub WatchField(ByVal field As Control)
+        If m_field IsNot Nothing Then
+            RemoveHandler m_field.Leave, AddressOf Field_Leave
+        End If
+        m_field = field
+        If m_field IsNot Nothing Then
+            AddHandler m_field.Leave, AddressOf Field_Leave
+        End If
+    End Sub
+
+    ''' <summary>The field was left for another field of its screen: the guide closes.</summary>
+    Private Sub Field_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        If m_popup IsNot Nothing AndAlso m_popup.Visible AndAlso Not m_popup.ContainsFocus Then
+            DeleteGuide()
+            RaiseEvent GuideClose(Nothing, False)
+        End If
+    End Sub
 
     Private Function SelectedRow() As DataSet
         If m_sheet Is Nothing OrElse m_data Is Nothing OrElse m_data.Tables.Count = 0 Then
@@ -185,17 +213,29 @@ Public Class JalnorexGuide2
         End If
     End Sub
 
-    ''' <summary>Hands the row of the active cell to GuideClose.</summary>
+    ''' <summary>
+    ''' Hands the row of the active cell to GuideClose, after giving the focus back to the field
+    ''' from the guide's list (the screens take a choice while their field has the focus).
+    ''' </summary>
     Private Sub Choose()
+        Dim field As Control = GuideField()
         Dim selected As DataSet = DeleteGuide()
         If selected Is Nothing Then
             Exit Sub
+        End If
+        If field IsNot Nothing AndAlso field.CanFocus Then
+            Dim screen As Form = TryCast(field.TopLevelControl, Form)
+            If screen IsNot Nothing Then
+                screen.Activate()
+            End If
+            field.Focus()
         End If
         RaiseEvent GuideClose(selected, True)
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso m_popup IsNot Nothing Then
+            WatchField(Nothing)
             m_popup.Dispose()
             m_popup = Nothing
         End If

@@ -28,4 +28,40 @@ Public Class GuideTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 27: a row chosen in the guide's list (here by a double click) reaches the screen with the
+    ''' focus back in the field the guide was shown for, where the screens take a choice; the guide closes.
+    ''' </summary>
+    <Fact>
+    Public Sub ARowChosenInTheListReachesTheScreenWithTheFocusBackInItsField()
+        Dim data As New DataSet()
+        Dim table As DataTable = data.Tables.Add()
+        table.Columns.Add("YakushokuCode")
+        table.Columns.Add("YakushokuName")
+        table.Rows.Add("1", "Bucho")
+        table.Rows.Add("2", "Kacho")
+
+        Using screen As New FormBase(), guide As New JalnorexGuide2()
+            Dim field As New TextBox()
+            screen.Controls.Add(field)
+            screen.Show()
+            field.Focus()
+            Dim chosen As String = Nothing
+            Dim fieldFocused As Boolean
+            AddHandler guide.GuideClose, Sub(row As DataSet, ok As Boolean)
+                                             chosen = CStr(row.Tables(0).Rows(0)(0))
+                                             fieldFocused = field.Focused
+                                         End Sub
+            guide.TargetControl = field
+            guide.DisplayGuide(data)
+            guide.DgdGuide.Focus()
+            guide.DgdGuide.ActivePosition = New GrapeCity.Win.ElTabelle.Position(0, 1)
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(guide.DgdGuide, {EventArgs.Empty})
+
+            Assert.Equal("2", chosen)
+            Assert.True(fieldFocused)
+            Assert.False(guide.DgdGuide.FindForm().Visible)
+        End Using
+    End Sub
+
 End Class
