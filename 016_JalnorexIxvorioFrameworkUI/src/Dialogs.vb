@@ -95,10 +95,11 @@ Public Class JalnorexProgressDialog
 
     ''' <summary>
     ''' The screens show one progress window again after closing and disposing it (around a guide
-    ''' they open in between): closing or disposing takes only its window away.
+    ''' they open in between): closing or disposing takes only its window away. From the finalizer
+    ''' (disposing False) nothing is done, as in FormBase.Dispose.
     ''' </summary>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If Not disposing Then MyBase.Dispose(disposing) : Return
+        If Not disposing Then Return
         Hide()
         If IsHandleCreated Then DestroyHandle()
     End Sub

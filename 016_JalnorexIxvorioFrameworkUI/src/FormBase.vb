@@ -126,6 +126,18 @@ Public Class FormBase
         MyBase.OnFormClosed(e)
     End Sub
 
+    ''' <summary>
+    ''' Disposing False comes from the finalizer of a screen never disposed (a dialog shown with
+    ''' ShowDialog): Windows Forms' Form does nothing then, Mono's leaves its owner and its owned
+    ''' windows and lays out their controls on the finalizer thread, with fonts that may already be
+    ''' finalized (GDI+ InvalidParameter ended the program). Only Dispose(True) runs Form's.
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            MyBase.Dispose(disposing)
+        End If
+    End Sub
+
 #End Region
 
 #Region "function keys"
