@@ -8,13 +8,17 @@ Partial Public Class NkyCreateKomonsakiLogic
     ''' <summary>
     ''' データ項目の作成: the data items that the version conversions (NkyConvertBusinessLogic) add
     ''' with their table and column, as they stand after the last version; a new client is
-    ''' stamped with the last version, so none of the conversions runs for it.
+    ''' stamped with the last version, so none of the conversions runs for it; and the employee's
+    ''' code and name, by which the conversion's import finds the employee (DataKoumokuColumn
+    ''' ShainCode, kept as it is) and checks the name.
     ''' </summary>
     Friend Function CreateDataKoumoku(ByVal usercontext As UserContextData, ByVal ds As NkyDataKoumokuData) As NkyDataKoumokuData
 
         'データ項目初期データ（区分、ID、サブID、名称、テーブル、カラム、更新フラグ、表示順）
         Dim lstData As String(,) =
-            {{"01", "33", "0", "クラウド給与明細利用区分", "M_NkyShainInfo", "CloudKyuyoKbn", "True", "56"},
+            {{"01", "1", "0", "社員コード", "M_NkyShainInfo", "ShainCode", "False", "1"},
+             {"01", "2", "0", "社員名", "M_NkyShainInfo", "ShainName", "True", "2"},
+             {"01", "33", "0", "クラウド給与明細利用区分", "M_NkyShainInfo", "CloudKyuyoKbn", "True", "56"},
              {"01", "34", "0", "短時間労働者区分", "M_NkyShainInfo", "ShortTimeWorkKbn", "True", "57"},
              {"01", "35", "0", "集い利用者ID", "M_NkyShainInfo", "TsudoiRiyoshaID", "True", "58"},
              {"02", "36", "0", "配偶者氏名フリガナ", "M_NkyShainHaigusha", "HaiNameFurigana", "True", "117"},

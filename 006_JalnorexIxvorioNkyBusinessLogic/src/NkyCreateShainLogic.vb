@@ -19,6 +19,8 @@ Public Class NkyCreateShainLogic
     Private Const SHOYO_KAI_COUNT As Integer = 5
     ''' <summary>Dependant slots of an employee (one row each).</summary>
     Private Const FUYO_COUNT As Integer = 10
+    ''' <summary>Commuter passes of an employee (one row each).</summary>
+    Private Const TSUKIN_TEIKI_COUNT As Integer = 5
 
 #Region "社員情報一式"
 
@@ -46,6 +48,7 @@ Public Class NkyCreateShainLogic
         resultData.NkyShainJyuminzeiData = CreateShainJyuminzei(usercontext, New NkyShainJyuminzeiData)
         resultData.NkyShainTsukinTeikiData = CreateShainTsukinTeiki(usercontext, New NkyShainTsukinTeikiData)
         resultData.NkyShainFurikomiKozaData = CreateShainFurikomiKoza(usercontext, New NkyShainFurikomiKozaData)
+        resultData.NkyGensenData = CreateGensen(usercontext, New NkyGensenData)
         Return resultData
     End Function
 
@@ -195,15 +198,29 @@ Public Class NkyCreateShainLogic
         Return ds
     End Function
 
-    ''' <summary>社員通勤定期: one row.</summary>
+    ''' <summary>社員通勤定期: one row per commuter pass (TsukinTeikiID 1 to 5), as the commuting page and the data migration fill them.</summary>
     Friend Function CreateShainTsukinTeiki(ByVal usercontext As UserContextData, ByVal ds As NkyShainTsukinTeikiData) As NkyShainTsukinTeikiData
-        AddTemplateRow(usercontext, ds.M_NkyShainTsukinTeiki)
+        For tsukinTeikiID As Integer = 1 To TSUKIN_TEIKI_COUNT
+            AddTemplateRow(usercontext, ds.M_NkyShainTsukinTeiki)("TsukinTeikiID") = tsukinTeikiID
+        Next
         Return ds
     End Function
 
-    ''' <summary>社員振込口座: one row.</summary>
+    ''' <summary>社員振込口座: accounts 1 and 2 (FurikomiKozaID) of the salary (KyuyoShoyoKbn 1) and of the bonus (2), as the account page, the bank transfer file and the text conversion find them.</summary>
     Friend Function CreateShainFurikomiKoza(ByVal usercontext As UserContextData, ByVal ds As NkyShainFurikomiKozaData) As NkyShainFurikomiKozaData
-        AddTemplateRow(usercontext, ds.M_NkyShainFurikomiKoza)
+        For Each kyuyoShoyoKbn As String In {"1", "2"}
+            For Each furikomiKozaID As String In {"1", "2"}
+                Dim row As DataRow = AddTemplateRow(usercontext, ds.M_NkyShainFurikomiKoza)
+                row("KyuyoShoyoKbn") = kyuyoShoyoKbn
+                row("FurikomiKozaID") = furikomiKozaID
+            Next
+        Next
+        Return ds
+    End Function
+
+    ''' <summary>源泉: one row, which the employee screen saves with the employee and 源泉徴収票入力 reads.</summary>
+    Friend Function CreateGensen(ByVal usercontext As UserContextData, ByVal ds As NkyGensenData) As NkyGensenData
+        AddTemplateRow(usercontext, ds.M_NkyGensen)
         Return ds
     End Function
 

@@ -268,7 +268,7 @@ Partial Public Class frmShahoRevision
         End Try
     End Sub
 
-    ''' <summary>Shift+F8 (従前改定一括削除): clears the month of the previous revision of every employee after a confirmation.</summary>
+    ''' <summary>Shift+F8 (従前改定一括削除): clears the month of the previous revision of every employee after a confirmation ("000000", which the page and the 算定月変一覧表 read as no month).</summary>
     Private Sub frmShahoRevision_SF8KeyDown() Handles Me.SF8KeyDown
         Try
             If Not uclBaseFunction.SF8Enabled Then
@@ -278,7 +278,7 @@ Partial Public Class frmShahoRevision
                 Exit Sub
             End If
             For Each row As NkyShahoSanteiData.T_NkyShahoSanteiRow In Me.t_NkyShahoSantei.T_NkyShahoSantei.Select()
-                row("JyuzenKaiteiTsuki") = DBNull.Value
+                row("JyuzenKaiteiTsuki") = "000000"
             Next
             SaiHyoji()
         Catch ex As Exception
