@@ -65,4 +65,38 @@ Public Class CreateShainTests
         Assert.Equal(5, result.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Count)
     End Sub
 
+    ''' <summary>A new employee of an empty client (no masters), as the employee screen's "add" makes one.</summary>
+    Private Shared Function NewEmployee() As NkyShainInfoInputResultData
+        Dim context As New NkyUserContextData()
+        context.JimushoID = "Jalnorex00"
+        context.Komonsaki = New KomonsakiSelectData()
+        context.User = New UserData()
+        Return New NkyCreateShainLogic().CreateShain(context, New NkyShainInfoInputResultData())
+    End Function
+
+    <Fact>
+    Public Sub CreateShain_GivesAccounts1And2OfSalaryAndBonusThatThePageWrites()
+        ' 振込情報 writes the rows with FurikomiKozaID 1 and 2 (and the bonus account by KyuyoShoyoKbn 2)
+        Dim koza As DataTable = NewEmployee().NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza
+        Assert.Equal(4, koza.Rows.Count)
+        For Each kbn As String In {"1", "2"}
+            For Each id As String In {"1", "2"}
+                Assert.Single(koza.Select("KyuyoShoyoKbn = '" & kbn & "' AND FurikomiKozaID = '" & id & "'"))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CreateShain_GivesPasses1To5ThatThePageWrites()
+        ' 通勤手当 maps the passes by TsukinTeikiID 1-5 to its sheet rows 0-4
+        Dim teiki As DataTable = NewEmployee().NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki
+        Assert.Equal({1, 2, 3, 4, 5}, teiki.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("TsukinTeikiID"))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CreateShain_GivesTheWithholdingRowOf源泉徴収票入力()
+        ' the employee screen saves M_NkyGensen with the employee; 源泉徴収票入力 reads its row
+        Assert.Equal(1, NewEmployee().NkyGensenData.M_NkyGensen.Rows.Count)
+    End Sub
+
 End Class

@@ -50,4 +50,17 @@ Public Class TextConvertTests
         Assert.Equal("ShortTimeWorkKbn", items(0).DataKoumokuColumn)
     End Sub
 
+    <Fact>
+    Public Sub NewClientsDataItemsHoldTheEmployeeCodeAndName()
+        ' the import finds its employee column by the one item whose column is ShainCode (GetShainCodeColumnNo)
+        db.Exec("INSERT INTO M_NkyJimushoInfo (JimushoID, StartYmd, EndYmd, KaniYoshikiKbn) VALUES ('TC2', '00000000', '99999999', '1')")
+        Dim context As New NkyUserContextData() With {.JimushoID = "TC2", .User = New UserData(),
+            .Komonsaki = New KomonsakiSelectData() With {.NaibuID = 1, .FromJigyoNendo = New Date(2026, 1, 1)}}
+        Assert.True(New NkyCreateKomonsakiLogic().CreateKomonsaki(context))
+
+        Dim items As DataTable = New NkyTextConvertPickupBusinessLogic().GetData(context).NkyDataKoumokuData.M_NkyDataKoumoku
+        Assert.Single(items.Select("DataKoumokuTable = 'M_NkyShainInfo' AND DataKoumokuColumn = 'ShainCode'"))
+        Assert.Single(items.Select("DataKoumokuTable = 'M_NkyShainInfo' AND DataKoumokuColumn = 'ShainName'"))
+    End Sub
+
 End Class
