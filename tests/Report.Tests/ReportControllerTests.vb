@@ -116,4 +116,30 @@ Public Class ReportControllerTests
 
         Assert.Throws(Of TypeLoadException)(Sub() controller.ReportStart(Context(), OutputSyurui.Preview, PrintSyurui.Preview, False, infos, False, False))
     End Sub
+
+    <Fact>
+    Public Sub SanteiGeppenListReadsTheMonthThatSF8LeavesAsNoMonth()
+        ' 社会保険算定情報 SF8 (従前改定一括削除) leaves JyuzenKaiteiTsuki "000000" on its rows
+        Dim santei As DataTable = New NkyShahoSanteiData().T_NkyShahoSantei.Copy()
+        For Each kaitei As String In {"000000", "202509"}
+            Dim row As DataRow = santei.NewRow()
+            row("JimushoID") = "J" : row("NaibuID") = 1 : row("KanriID") = santei.Rows.Count + 1 : row("SanteiKaishiYm") = "202604"
+            row("ShainCode") = "00000" & (santei.Rows.Count + 1) : row("ShainName") = "Yamada Taro" : row("JyuzenKaiteiTsuki") = kaitei
+            santei.Rows.Add(row)
+        Next
+        Dim data As New DataSet()
+        data.Tables.Add(santei)
+        data.Tables.Add("CustomInfo").Columns.AddRange({New DataColumn("PrintJimusyo"), New DataColumn("SanteiKaishiYm")})
+        data.Tables("CustomInfo").Rows.Add("0", " And SanteiKaishiYm = 202604")
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkySanteiGeppenEdit", 1, ReportSyurui.Report, data, Nothing)
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        controller.ReportStart(Context(), OutputSyurui.CSV, PrintSyurui.Normal, False, infos, False, False)
+
+        Dim fields As Dictionary(Of String, String) = ReadFields(controller.OutputFiles.Single())
+        Assert.Equal("000001", fields("1|SyainID-01"))
+        Assert.False(fields.ContainsKey("1|Kaitei-01"))
+        Assert.Equal("令和7年9月", fields("1|Kaitei-02"))
+    End Sub
 End Class
