@@ -131,7 +131,7 @@ Namespace GrapeCity.Win.ElTabelle
         Appearance = 2
     End Enum
 
-    ''' <summary>Actions that Sheet.KeyAction performs. Enter commits the edit without moving.</summary>
+    ''' <summary>Actions that Sheet.KeyAction performs. Enter and EnterCell commit the edit without moving.</summary>
     Public Enum KeyAction
         None = 0
         NextCell = 1

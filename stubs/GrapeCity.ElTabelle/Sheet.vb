@@ -83,7 +83,6 @@ Namespace GrapeCity.Win.ElTabelle
             m_shortcuts.Add(Keys.Shift Or Keys.Enter, Global.GrapeCity.Win.ElTabelle.KeyAction.ShiftTab)
             m_shortcuts.Add(Keys.Tab, Global.GrapeCity.Win.ElTabelle.KeyAction.NextCell)
             m_shortcuts.Add(Keys.Shift Or Keys.Tab, Global.GrapeCity.Win.ElTabelle.KeyAction.ShiftTab)
-            m_shortcuts.Add(Keys.F2, Global.GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
             m_shortcuts.Add(Keys.Delete, Global.GrapeCity.Win.ElTabelle.KeyAction.DeleteCellValue)
             m_shortcuts.Add(Keys.Control Or Keys.A, Global.GrapeCity.Win.ElTabelle.KeyAction.SelectAll)
             UpdateScrollBars()
@@ -572,7 +571,8 @@ Namespace GrapeCity.Win.ElTabelle
         ''' <summary>Performs a key action as if its key had been pressed.</summary>
         Public Sub KeyAction(ByVal action As KeyAction)
             Select Case action
-                Case Global.GrapeCity.Win.ElTabelle.KeyAction.Enter
+                Case Global.GrapeCity.Win.ElTabelle.KeyAction.Enter, Global.GrapeCity.Win.ElTabelle.KeyAction.EnterCell
+                    ' the screens call EnterCell (16) to commit a cell (編集を確定する), also before they fill the sheet
                     CommitEdit()
                 Case Global.GrapeCity.Win.ElTabelle.KeyAction.NextCell
                     CommitEdit()
@@ -604,8 +604,6 @@ Namespace GrapeCity.Win.ElTabelle
                 Case Global.GrapeCity.Win.ElTabelle.KeyAction.UnselectRange
                     SetSelection(New Range(m_active.Column, m_active.Row, m_active.Column, m_active.Row))
                     Invalidate()
-                Case Global.GrapeCity.Win.ElTabelle.KeyAction.EnterCell
-                    BeginEdit(Nothing)
             End Select
         End Sub
 
@@ -634,7 +632,9 @@ Namespace GrapeCity.Win.ElTabelle
 
         ' ================= moving =================
 
-        ''' <summary>Moves the active cell as a user does: LeaveCell (may cancel), EnteringCell, EnteredCell.</summary>
+        ''' <summary>Moves the active cell as a user does: LeaveCell (may cancel), EnteringCell, EnteredCell.
+        ''' A move while the sheet has no focus (a screen's KeyAction as it loads its sheet) leaves no
+        ''' cell of the user's and raises none of them.</summary>
         Protected Function MoveTo(ByVal pos As Position, ByVal extend As Boolean) As Boolean
             If m_maxColumns = 0 OrElse m_maxRows = 0 Then Return False
             pos = New Position(Math.Min(Math.Max(0, pos.Column), m_maxColumns - 1), Math.Min(Math.Max(0, pos.Row), m_maxRows - 1))
@@ -649,22 +649,25 @@ Namespace GrapeCity.Win.ElTabelle
                 Invalidate()
                 Return True
             End If
+            Dim byUser As Boolean = ContainsFocus
             CommitEdit()
-            Dim leave As New LeaveCellEventArgs(ActivePosition, pos)
-            OnLeaveCell(leave)
-            If leave.Cancel Then Return False
-            If leave.NewPosition IsNot Nothing AndAlso Not leave.NewPosition.Equals(pos) Then
-                pos = New Position(Math.Min(Math.Max(0, leave.NewPosition.Column), m_maxColumns - 1), Math.Min(Math.Max(0, leave.NewPosition.Row), m_maxRows - 1))
+            If byUser Then
+                Dim leave As New LeaveCellEventArgs(ActivePosition, pos)
+                OnLeaveCell(leave)
+                If leave.Cancel Then Return False
+                If leave.NewPosition IsNot Nothing AndAlso Not leave.NewPosition.Equals(pos) Then
+                    pos = New Position(Math.Min(Math.Max(0, leave.NewPosition.Column), m_maxColumns - 1), Math.Min(Math.Max(0, leave.NewPosition.Row), m_maxRows - 1))
+                End If
+                Dim entering As New EnteringCellEventArgs(pos)
+                OnEnteringCell(entering)
+                If entering.Cancel Then Return False
             End If
-            Dim entering As New EnteringCellEventArgs(pos)
-            OnEnteringCell(entering)
-            If entering.Cancel Then Return False
             m_active = New Position(pos.Column, pos.Row)
             m_anchor = m_active
             SetSelection(New Range(pos.Column, pos.Row, pos.Column, pos.Row))
             EnsureVisible(m_active)
             Invalidate()
-            OnEnteredCell(EventArgs.Empty)
+            If byUser Then OnEnteredCell(EventArgs.Empty)
             Return True
         End Function
 
@@ -924,6 +927,7 @@ Namespace GrapeCity.Win.ElTabelle
                 Case Keys.End : MoveTo(New Position(m_maxColumns - 1, m_active.Row), False)
                 Case Keys.PageDown : MoveTo(New Position(m_active.Column, m_active.Row + VisibleRowCount), False)
                 Case Keys.PageUp : MoveTo(New Position(m_active.Column, m_active.Row - VisibleRowCount), False)
+                Case Keys.F2 : BeginEdit(Nothing)
                 Case Else : Return
             End Select
             If target IsNot Nothing Then MoveTo(target, True)
