@@ -346,8 +346,10 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         Public Overloads Sub Add(ByVal content As String)
             Add(New ComboItem() With {.Content = content, .Value = content})
         End Sub
+        ''' <summary>An item added with a key keeps the key as its Value and its Description (the
+        ''' screens read an item's code from either).</summary>
         Public Overloads Sub Add(ByVal image As Object, ByVal content As String, ByVal value As Object)
-            Add(New ComboItem() With {.Content = content, .Value = value})
+            Add(New ComboItem() With {.Content = content, .Value = value, .Description = value?.ToString()})
         End Sub
     End Class
 
