@@ -16,6 +16,10 @@ Public Class BasicFreeInfoTests
     <Fact>
     Public Sub OpenedPageKeepsTheFirstHeadingsItems()
         Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        ' the client's payroll data as the program's start makes it for a new client (which would
+        ' otherwise make it over the rows below)
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(jimusho, ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
+        Assert.True(New Jalnorex.Ixvorio.Nky.UI.ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(ctx))
         NkyUIDatabase.Execute("DELETE FROM M_NkyFreeKoumoku WHERE JimushoID = @p0; DELETE FROM M_NkyFreeMidashi WHERE JimushoID = @p0", jimusho)
         NkyUIDatabase.Execute("INSERT INTO M_NkyFreeMidashi (JimushoID, NaibuID, FreeMidashiID, StartYmd, EndYmd, FreeMidashiName) VALUES (@p0, 1, 1, '00000000', '99999999', @p1)", jimusho, "Shikaku")
         NkyUIDatabase.Execute("INSERT INTO M_NkyFreeKoumoku (JimushoID, NaibuID, FreeMidashiID, FreeKoumokuID, StartYmd, EndYmd, FreeKoumokuCode, FreeKoumokuName) VALUES (@p0, 1, 1, 1, '00000000', '99999999', 0, @p1), (@p0, 1, 1, 2, '00000000', '99999999', 0, @p2)", jimusho, "Boki", "Eiken")

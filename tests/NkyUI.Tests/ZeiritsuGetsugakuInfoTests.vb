@@ -1,7 +1,9 @@
 ''' <summary>
 ''' 税率設定 → 標準報酬月額表 (frmNkyZeiritsuGetsugakuInfo): the page ends the sheet's edit
-''' (KeyAction 16) before it fills the sheet with the grades of the screen's table.
+''' (KeyAction 16) before it fills the sheet with the grades of the screen's table. With the
+''' database's tests, as the screen's user context (read on saving) reaches the database.
 ''' </summary>
+<Collection("Pap05DB_NkyUI")>
 Public Class ZeiritsuGetsugakuInfoTests
 
     Public Sub New()
