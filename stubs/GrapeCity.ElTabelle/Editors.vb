@@ -441,12 +441,20 @@ Namespace GrapeCity.Win.ElTabelle.Editors
         Public Property Text As String = ""
     End Class
 
-    ''' <summary>A cell that only shows its text.</summary>
+    ''' <summary>A cell that only shows its text; an empty cell shows the editor's Text, which
+    ''' clearing the cells leaves (fixed text such as a date's 年, 月 and 日).</summary>
     Public Class LabelEditor
         Inherits GridEditor
         Public Sub New()
             [ReadOnly] = True
         End Sub
+
+        Public Property Text As String = ""
+
+        Public Overrides Function FormatValue(ByVal value As Object) As String
+            Dim s As String = MyBase.FormatValue(value)
+            Return If(s.Length = 0, Text, s)
+        End Function
     End Class
 
 End Namespace

@@ -1249,6 +1249,7 @@ Namespace GrapeCity.Win.ElTabelle
             Else
                 If Not m_rows(r).BackColor.IsEmpty Then back = m_rows(r).BackColor Else If Not m_columns(c).BackColor.IsEmpty Then back = m_columns(c).BackColor
                 If TypeOf m_columns(c).EffectiveEditor Is NumberEditor Then align = StringAlignment.Far
+                If TypeOf m_columns(c).EffectiveEditor Is LabelEditor Then text = m_columns(c).EffectiveEditor.FormatValue(Nothing)
             End If
             Dim button As ButtonEditor = TryCast(If(cl IsNot Nothing, cl.Editor, m_columns(c).EffectiveEditor), ButtonEditor)
             If button IsNot Nothing AndAlso text.Length = 0 Then text = button.Text : align = StringAlignment.Center

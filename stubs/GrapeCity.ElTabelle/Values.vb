@@ -207,7 +207,7 @@ Namespace GrapeCity.Win.ElTabelle
                 Case "Button"
                     Return New Editors.ButtonEditor() With {.Text = If(s.ContainsKey("Text"), s("Text"), "")}
                 Case "Label"
-                    Return New Editors.LabelEditor()
+                    Return New Editors.LabelEditor() With {.Text = If(s.ContainsKey("Text"), s("Text"), "")}
             End Select
             Throw New FormatException("no sheet editor " & name)
         End Function

@@ -562,4 +562,22 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 扶養情報: the dependants' 年, 月 and 日 columns show their text after
+    ''' the page has cleared its sheet to show the employee.
+    ''' </summary>
+    <Fact>
+    Public Sub DependantsBirthdayColumnsKeepTheirText()
+        NoEmployees()
+        Dim texts As String() = Nothing
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim sheet As Sheet = Ctl(Of Sheet)(NewEmployee(screen, "000202", "Fuyo Saburo").CurrentPage, "shtFuyoSha")
+                    texts = {sheet(9, 9).Text, sheet(11, 9).Text, sheet(13, 9).Text}
+                End Sub)
+        End Using
+        Assert.Equal({"年", "月", "日"}, texts)
+    End Sub
+
 End Class
