@@ -445,15 +445,13 @@ Namespace GrapeCity.Win.ElTabelle
             Copy(source, destination, DataTransferMode.All)
         End Sub
 
-        ''' <summary>The selected blocks (one here: the selection), or the whole sheet for All.</summary>
+        ''' <summary>The selected blocks (one here: the selection; All: the selected blocks of every kind).</summary>
         Public Function GetBlocks() As Range()
             Return GetBlocks(BlocksType.Selection)
         End Function
 
         Public Function GetBlocks(ByVal type As BlocksType) As Range()
             Select Case type
-                Case BlocksType.All
-                    Return {New Range(0, 0, Math.Max(0, m_maxColumns - 1), Math.Max(0, m_maxRows - 1))}
                 Case BlocksType.Row
                     Return {New Range(0, m_selection.TopRow, Math.Max(0, m_maxColumns - 1), m_selection.BottomRow, RangeStyle.Rows)}
                 Case Else

@@ -119,4 +119,19 @@ Public Class SheetTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 27: 71 テキストファイルコンバート → 項目選択's 削除 (like the 振込 sheets' delete) takes
+    ''' the rows of GetBlocks(BlocksType.All): the selected blocks, not the whole sheet.
+    ''' </summary>
+    <Fact>
+    Public Sub AllBlocksAreTheSelectedOnes()
+        Using sht As New Sheet()
+            sht.MaxColumns = 6
+            sht.MaxRows = 3
+            sht.ActivePosition = New Position(0, 1)
+            Dim block As Range = sht.GetBlocks(BlocksType.All).Single()
+            Assert.Equal({1, 1}, {block.TopRow, block.BottomRow})
+        End Using
+    End Sub
+
 End Class
