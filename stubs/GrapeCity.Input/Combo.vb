@@ -199,14 +199,6 @@ Namespace GrapeCity.Win.Input
             Set(ByVal value As String)
                 Dim v As String = If(value, "")
                 Dim i As Integer = FindStringExact(v)
-                If i < 0 Then
-                    For j As Integer = 0 To m_items.Count - 1
-                        If Object.Equals(If(m_items(j).Value, "").ToString(), v) AndAlso v.Length > 0 Then
-                            i = j
-                            Exit For
-                        End If
-                    Next
-                End If
                 If i >= 0 Then
                     SelectIndex(i, True)
                 Else
@@ -282,8 +274,11 @@ Namespace GrapeCity.Win.Input
             Return -1
         End Function
 
+        ''' <summary>First item whose content is the text, else the first whose value (key) is it; -1 if none.</summary>
         Public Function FindStringExact(ByVal s As String) As Integer
-            Return FindStringExact(s, -1, TargetMember.Content)
+            Dim i As Integer = FindStringExact(s, -1, TargetMember.Content)
+            If i < 0 AndAlso Not String.IsNullOrEmpty(s) Then i = FindStringExact(s, -1, TargetMember.Value)
+            Return i
         End Function
 
         ''' <summary>First item after startIndex whose member is the text; -1 if none.</summary>
@@ -342,7 +337,7 @@ Namespace GrapeCity.Win.Input
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             If Not Updating AndAlso m_style <> ComboBoxStyle.DropDownList Then
-                Dim i As Integer = FindStringExact(Text)
+                Dim i As Integer = FindStringExact(Text, -1, TargetMember.Content)
                 If i <> m_selectedIndex Then SelectIndex(i, False)
             End If
             MyBase.OnTextChanged(e)

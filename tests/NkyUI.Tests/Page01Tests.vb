@@ -580,4 +580,25 @@ Public Class Page01Tests
         Assert.Equal({"年", "月", "日"}, texts)
     End Sub
 
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 通勤手当情報: an employee's stored 通勤区分 is chosen again in its list
+    ''' (the page finds it by its ID, the item's key), so that F12 keeps it.
+    ''' </summary>
+    <Fact>
+    Public Sub TsukinCategoryIsShownAgain()
+        TwoEmployees()
+        NkyUIDatabase.Execute("UPDATE M_NkyShainInfo SET TsukinKbnID = @p0 WHERE NaibuID = 1 AND KanriID = 1", 7)
+        Dim chosen As Object = Nothing
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyShainTsukinInfo")
+                    Dim combo As GrapeCity.Win.Input.Combo = Ctl(Of GrapeCity.Win.Input.Combo)(entry.CurrentPage, "cboTsukinKbnID")
+                    chosen = If(combo.SelectedItem Is Nothing, Nothing, combo.SelectedItem.Value)
+                End Sub)
+        End Using
+        Assert.Equal("7", CStr(chosen))
+    End Sub
+
 End Class
