@@ -30,6 +30,8 @@ Public Class JalnorexGuide2
     Private m_data As DataSet
     ''' <summary>The field the shown guide belongs to (its Leave closes the guide).</summary>
     Private m_field As Control
+    ''' <summary>The field and its containers, whose hiding (a page left for another) closes the guide too.</summary>
+    Private ReadOnly m_watched As New List(Of Control)
 
     Public Sub New()
     End Sub
@@ -140,13 +142,23 @@ Public Class JalnorexGuide2
         If m_field IsNot Nothing Then
             RemoveHandler m_field.Leave, AddressOf Field_Leave
         End If
+        For Each watched As Control In m_watched
+            RemoveHandler watched.VisibleChanged, AddressOf Field_Leave
+        Next
+        m_watched.Clear()
         m_field = field
         If m_field IsNot Nothing Then
             AddHandler m_field.Leave, AddressOf Field_Leave
         End If
+        ' Hiding the field's page raises neither its Leave nor (on Mono) its own VisibleChanged.
+        Do While field IsNot Nothing
+            AddHandler field.VisibleChanged, AddressOf Field_Leave
+            m_watched.Add(field)
+            field = field.Parent
+        Loop
     End Sub
 
-    ''' <summary>The field was left for another field of its screen: the guide closes.</summary>
+    ''' <summary>The field was left for another field of its screen, or hidden with its page: the guide closes.</summary>
     Private Sub Field_Leave(ByVal sender As Object, ByVal e As EventArgs)
         If m_popup IsNot Nothing AndAlso m_popup.Visible AndAlso Not m_popup.ContainsFocus Then
             DeleteGuide()

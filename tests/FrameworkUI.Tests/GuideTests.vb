@@ -64,4 +64,29 @@ Public Class GuideTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 27: a guide left open closes when its field's page is hidden for another page (the
+    ''' field gets no Leave then).
+    ''' </summary>
+    <Fact>
+    Public Sub GuideClosesWhenItsFieldsPageIsHidden()
+        Dim data As New DataSet()
+        data.Tables.Add().Columns.Add("BankCode")
+        Using screen As New FormBase(), guide As New JalnorexGuide2()
+            Dim page As New Panel()
+            Dim field As New TextBox()
+            page.Controls.Add(field)
+            screen.Controls.Add(page)
+            screen.Show()
+            field.Focus()
+            guide.TargetControl = field
+            guide.DisplayGuide(data)
+            field.Focus() ' the screen has the focus again, as when the user clicks its tree
+
+            page.Visible = False
+
+            Assert.False(guide.DgdGuide.FindForm().Visible)
+        End Using
+    End Sub
+
 End Class
