@@ -158,9 +158,12 @@ Public Class JalnorexGuide2
         Loop
     End Sub
 
-    ''' <summary>The field was left for another field of its screen, or hidden with its page: the guide closes.</summary>
+    ''' <summary>
+    ''' The field was left for another field of its screen, or hidden with its page: the guide closes, also
+    ''' when its list has the focus (the guide is a form of its own, so going into it raises no Leave).
+    ''' </summary>
     Private Sub Field_Leave(ByVal sender As Object, ByVal e As EventArgs)
-        If m_popup IsNot Nothing AndAlso m_popup.Visible AndAlso Not m_popup.ContainsFocus Then
+        If m_popup IsNot Nothing AndAlso m_popup.Visible Then
             DeleteGuide()
             RaiseEvent GuideClose(Nothing, False)
         End If

@@ -89,4 +89,25 @@ Public Class GuideTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 27: a guide whose list has the focus (Mono's Form.Show gives it to the list when the field
+    ''' is reached with Tab) closes when the user goes to another field of its screen.
+    ''' </summary>
+    <Fact>
+    Public Sub GuideClosesWhenAnotherFieldIsChosenWhileItsListHasTheFocus()
+        Using screen As New FormBase(), guide As New JalnorexGuide2()
+            Dim field As New TextBox(), other As New TextBox()
+            screen.Controls.AddRange({field, other})
+            screen.Show()
+            field.Focus()
+            guide.TargetControl = field
+            guide.DisplayGuide(New DataSet())
+            guide.DgdGuide.Focus()
+
+            other.Focus()
+
+            Assert.False(guide.DgdGuide.FindForm().Visible)
+        End Using
+    End Sub
+
 End Class
