@@ -162,6 +162,9 @@ Namespace GrapeCity.Win.Input
             ' like a Windows Forms combo: no selection set by the program clears the text too (the date
             ' editors clear their era so; a text kept there showed 令和 with no era chosen)
             If writeText Then SetTextInternal(If(index >= 0, m_items(index).ContentText, ""))
+            ' an item chosen while the combo has no focus shows its text selected whole, so that SelectedText
+            ' replaces it (社員情報 sets the era so on each showing; inserted, 令和令和 read 和令)
+            If index >= 0 AndAlso Not Focused Then SelectAll()
             If changed AndAlso raiseChanged Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 

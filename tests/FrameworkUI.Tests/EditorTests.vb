@@ -84,4 +84,14 @@ Public Class EditorTests
         End Using
     End Sub
 
+    ''' <summary>Issue 27: 社員情報 presets the era of an empty date editor with SelectedText each time its page is shown; shown again it reads 令和, not 令和令和 (seen as 和令).</summary>
+    <Fact>
+    Public Sub DateEditorEraPresetTwiceStaysOneEra()
+        Using d As New JalnorexDateTimeEditor2()
+            d.cmbEra.SelectedText = "令和"
+            d.cmbEra.SelectedText = "令和"
+            Assert.Equal("令和", d.Era)
+        End Using
+    End Sub
+
 End Class
