@@ -65,7 +65,7 @@ Public Class NkyDssRendoLogic
 
         Dim nengoCollection As JapaneseEraInfo
         Dim eraUtil As New DateUtil
-        nengoCollection = eraUtil.JapaneseEraInfoCollectionInfo(3)
+        nengoCollection = eraUtil.JapaneseEraInfoCollectionInfo(eraUtil.JapaneseEraInfoCollectionCount - 1)
 
         Dim appendData As String = String.Empty
         If kikanKbn = DssTokusetuKikanKbn.Hankisin Then
