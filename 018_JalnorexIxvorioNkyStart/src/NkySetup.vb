@@ -6,7 +6,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
 ''' Writes the machine settings that the program reads from the registry (SystemInfo under
 ''' RegUtil.RootKey), from the appSettings "SystemInfo.&lt;name&gt;" of Nky.exe.config, and makes
 ''' the program's folder (ePAPFolder) with its subfolders and the data migration's CSV folder; puts
-''' the era table of DateUtil in place.
+''' the My Number module stand-in in its Application folder and the era table of DateUtil in place.
 ''' </summary>
 Public Module NkySetup
 
@@ -31,6 +31,8 @@ Public Module NkySetup
                 For Each folder As String In {"Application", "Help", "Temp"}
                     Directory.CreateDirectory(Path.Combine(value, folder))
                 Next
+                ' The My Number module (stubs/Number), which the My Number reset loads from Application.
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Number.BusinessLogic.dll"), Path.Combine(value, "Application", "Number.BusinessLogic.dll"), True)
             End If
             RegUtil.SaveSettingString(name, value, "SystemInfo")
             Console.WriteLine("SystemInfo\{0} = {1}", name, value)
