@@ -106,13 +106,13 @@ Partial Public Class NkyConvertBusinessLogic
 
 
         'マスタ削除対象外の値を一旦全てリストに保存する
-        HassoTaishoGensen = ds.Tables("M_NkyShainInfo").AsEnumerable.Where(Function(s) s("TaishokuYmd").ToString.Substring(0, 6) <> userContext.SysDate.Substring(0, 6)).Select(Function(x) CType(x("KanriID"), Integer)).ToList
+        HassoTaishoGensen = ds.Tables("M_NkyShainInfo").AsEnumerable.Where(Function(s) If(IsDBNull(s("TaishokuYmd")), "", CDate(s("TaishokuYmd")).ToString("yyyyMM")) <> userContext.SysDate.Substring(0, 6)).Select(Function(x) CType(x("KanriID"), Integer)).ToList
 
         '控除組数分だけ、源泉データのレコードを発生させる
         For Each rec As Integer In HassoTaishoGensen
             ' One withholding row is added for each KanriID in HassoTaishoGensen. Employees whose
-            ' TaishokuYmd falls in the same year-month as SysDate are left out. Both strings need
-            ' at least six characters, or Substring throws.
+            ' TaishokuYmd falls in the same year-month as SysDate are left out; those without a
+            ' TaishokuYmd are kept.
             dr = ds.Tables("M_NkyGensen").NewRow
             dr("JimushoID") = userContext.JimushoID
             dr("NaibuID") = userContext.Komonsaki.NaibuID

@@ -163,6 +163,7 @@ Partial Public Class NkyDataIkoESBKOZAData
             MyBase.Columns.Add(Me.columnNaibuID)
             Me.columnYOKINKBN = New Global.System.Data.DataColumn("YOKINKBN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnYOKINKBN)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,BANKCODE,YOKINKBN,KOZANUM,CAMPANYNUM")
         End Sub
 
         Public Function NewESBKOZARow() As ESBKOZARow

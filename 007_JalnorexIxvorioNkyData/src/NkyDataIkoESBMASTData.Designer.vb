@@ -152,6 +152,7 @@ Partial Public Class NkyDataIkoESBMASTData
             MyBase.Columns.Add(Me.columnGNAMEKANA1)
             Me.columnGNAMEKANA2 = New Global.System.Data.DataColumn("GNAMEKANA2", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnGNAMEKANA2)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,GCODE,GNAME1,GNAMEKANA1,GNAME2,GNAMEKANA2")
         End Sub
 
         Public Function NewESBMASTRow() As ESBMASTRow

@@ -130,6 +130,7 @@ Partial Public Class NkyDataIkoESHTBL2Data
             MyBase.Columns.Add(Me.columnSTANDARDREWARDMONTHLYSUM_UNDER)
             Me.columnSTANDARDREWARDMONTHLYSUM_UPPER = New Global.System.Data.DataColumn("STANDARDREWARDMONTHLYSUM_UPPER", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnSTANDARDREWARDMONTHLYSUM_UPPER)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,HMANPERCENT,HWOMANPERCENT,STANDARDREWARDMONTHLYSUM_UNDER,STANDARDREWARDMONTHLYSUM_UPPER,DAMY,YEAR,MONTH,DAY")
         End Sub
 
         Public Function NewESHTBL2Row() As ESHTBL2Row

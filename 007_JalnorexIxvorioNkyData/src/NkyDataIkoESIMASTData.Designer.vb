@@ -141,6 +141,7 @@ Partial Public Class NkyDataIkoESIMASTData
             MyBase.Columns.Add(Me.columnNAME)
             Me.columnZANGYOKBN = New Global.System.Data.DataColumn("ZANGYOKBN", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZANGYOKBN)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,CODE,NAME,ZANGYOKBN,FUSYUROKBN,DAMY1")
         End Sub
 
         Public Function NewESIMASTRow() As ESIMASTRow

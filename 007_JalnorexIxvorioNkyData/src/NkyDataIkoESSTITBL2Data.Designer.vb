@@ -229,6 +229,7 @@ Partial Public Class NkyDataIkoESSTITBL2Data
             MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME3)
             Me.columnTEATE_KOMOKUNAME4 = New Global.System.Data.DataColumn("TEATE_KOMOKUNAME4", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTEATE_KOMOKUNAME4)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,TEATE_KOMOKUNAME1,TEATE_KOMOKUNAME2,TEATE_KOMOKUNAME3,TEATE_KOMOKUNAME4,DAMY1,KOJO_KOMOKUNAME1,KOJO_KOMOKUNAME2,KOJO_KOMOKUNAME3,KOJO_KOMOKUNAME4,KOYOKBN1,KOYOKBN2,KOYOKBN3,KOYOKBN4,DAMY2")
         End Sub
 
         Public Function NewESSTITBL2Row() As ESSTITBL2Row

@@ -383,6 +383,7 @@ Partial Public Class NkyDataIkoESSYOYO2Data
             MyBase.Columns.Add(Me.columnTYOSEI)
             Me.columnZEIRITU = New Global.System.Data.DataColumn("ZEIRITU", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnZEIRITU)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,Tsuki,Kai,SCODE,SNO,KOYOKU,TH,DAMY1,SIKYU,SYOYO,TEATE1,TEATE2,TEATE3,TEATE4,TOKUGEN,KOZYO1,KOZYO2,KOZYO3,KOZYO4,DAMY2,KENHOKUBUN,KOUSEIKUBUN,SOSIKYU,KENHO,KOUSEI,KOYO,SYOTOKU,KOZYOGAKU,TYOSEI,HASUKIN,SASIHIKI,FUYO,IRAIBUNKC,FURIBUNKC,ZEIRITU,DAMY3,HYOJUN,KOUNEN,KAIGO,KOYOTAISYOGAKU")
         End Sub
 
         Public Function NewESSYOYO2Row() As ESSYOYO2Row

@@ -119,6 +119,7 @@ Partial Public Class NkyDataIkoESVMASTData
             MyBase.Columns.Add(Me.columnCODE)
             Me.columnNAME = New Global.System.Data.DataColumn("NAME", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNAME)
+            NkyDataIkoCsvLayout.Arrange(Me, "JimushoID,NaibuID,CODE,NAME,DAMI")
         End Sub
 
         Public Function NewESVMASTRow() As ESVMASTRow

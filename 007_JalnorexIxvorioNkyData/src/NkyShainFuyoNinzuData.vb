@@ -1006,6 +1006,8 @@ Public Class NkyShainFuyoNinzuData
             MyBase.Columns.Add(Me.columnLastUpdateUserID)
             Me.columnLastUpdateTime = New Global.System.Data.DataColumn("LastUpdateTime", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnLastUpdateTime)
+            ' The withholding dependants' management flag that the conversion of 2017/12/19 (NkyConvertBusinessLogic.Convert20171219) reads.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("GenzeifutanSeiryuKbnKanri", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             ' The True argument makes these four columns the table's primary key, which Rows.Find
             ' relies on. While EnforceConstraints is on, adding or editing a row so that it
             ' repeats an existing set of all four key values throws ConstraintException.

@@ -646,6 +646,8 @@ Public Class NkyShainHaigushaData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnHaiDoitsuSeikeiKbn = New Global.System.Data.DataColumn("HaiDoitsuSeikeiKbn", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHaiDoitsuSeikeiKbn)
+            ' The spouse's year-end adjustment flag that the conversion of 2017/12/19 (NkyConvertBusinessLogic.Convert20171219) reads.
+            MyBase.Columns.Add(New Global.System.Data.DataColumn("HaiKubunKanri", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnJimushoID, Me.columnNaibuID, Me.columnKanriID, Me.columnStartYmd}, true))
             Me.columnJimushoID.AllowDBNull = false
             Me.columnNaibuID.AllowDBNull = false

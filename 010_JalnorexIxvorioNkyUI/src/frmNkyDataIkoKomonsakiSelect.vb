@@ -297,9 +297,9 @@ Public Class frmNkyDataIkoKomonsakiSelect
         Dim imsRet As DialogResult = Framework.UI.UIUtil.ShowInfomationMessage("顧問先情報の出力が完了しました。", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, False)
         If imsRet = DialogResult.OK Then
             ExclusionRelease()
-            Framework.UI.FormController.Instance.OpenReplace("frmCmmIkoNkyKomonsakiTorikomi", Me, Nothing)
-            ' Set after opening the import screen, so Closing does not show the first form again.
+            ' Set before the import screen takes this one's place (OpenReplace closes it), so Closing does not show the first form again.
             transitionFlg = True
+            Framework.UI.FormController.Instance.OpenReplace("frmCmmIkoNkyKomonsakiTorikomi", Me, Nothing)
             Me.IsSilentClose = True
             Me.Close()
         Else

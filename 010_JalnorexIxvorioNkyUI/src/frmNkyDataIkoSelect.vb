@@ -119,11 +119,11 @@ Partial Public Class frmNkyDataIkoSelect
         ' Hands the lock parameters to the next form, which then owns the lock and its release.
         ikoDataHolder.ExParam = ExParam
         '画面遷移
-        Jalnorex.Ixvorio.Framework.UI.FormController.Instance.OpenReplace("frmNkyDataIkoKomonsakiSelect", Me, ikoDataHolder)
         'フォームの移動
         transitionFlg = True   '移動するときTrue
-        ' transitionFlg is set before Close, so the Closing handler keeps the lock. The next form
-        ' receives it through ExParam in the holder.
+        ' transitionFlg is set before OpenReplace closes this form, so the Closing handler keeps the
+        ' lock. The next form receives it through ExParam in the holder.
+        Jalnorex.Ixvorio.Framework.UI.FormController.Instance.OpenReplace("frmNkyDataIkoKomonsakiSelect", Me, ikoDataHolder)
         IsSilentClose = True
         Me.Close()
     End Sub

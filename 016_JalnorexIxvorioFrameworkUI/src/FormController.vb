@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Opens, replaces and closes the screens of the program and keeps them as a tree: each
 ''' screen is a node under the screen that opened it. A screen is named by its class name (the
-''' menu buttons' Tag), and its class is looked up in the loaded assemblies.
+''' menu buttons' Tag), and its class is looked up in the loaded assemblies, then in the screen
+''' assemblies (*.UI.dll) of the installation's program folder (PathInfo.GetUIAssemblyPath).
 ''' </summary>
 <ClassVersion("1.0.0")>
 Public NotInheritable Class FormController
@@ -122,6 +123,16 @@ Public NotInheritable Class FormController
     ''' <summary>Makes a screen of class <paramref name="formName"/> (the class name, with or without its namespace).</summary>
     Public Function CreateForm(ByVal formName As String) As FormBase
         Dim t As Type = FindFormType(formName)
+        If t Is Nothing Then
+            ' A screen of another subsystem: its assembly (*.UI.dll) is in the installation's program folder.
+            Dim folder As String = PathInfo.GetUIAssemblyPath(False)
+            If IO.Directory.Exists(folder) Then
+                For Each dll As String In IO.Directory.GetFiles(folder, "*.UI.dll")
+                    Assembly.LoadFrom(dll)
+                Next
+                t = FindFormType(formName)
+            End If
+        End If
         If t Is Nothing Then
             Throw New TypeLoadException(String.Format("The screen {0} is not in any loaded assembly.", formName))
         End If

@@ -1,7 +1,8 @@
 ' Stand-in for the e-Tax menu of the electronic filing subsystem (Dss.UI.dll, frmDssMenuEtax), which
 ' the framework's e-Tax button (JalnorexDssMenu) makes by name from the ePAP Application folder. It
 ' does only the filing subsystem's call back into this program: its one button makes the payment
-' slip (納付書) data through the program's IEtaxDataControl with the SubSystemID "NkyNofusho".
+' slip (納付書) data through the program's IEtaxDataControl with the SubSystemID "NkyNofusho", and
+' the menu closes.
 Imports Jalnorex.Ixvorio.Framework.Data
 Imports Jalnorex.Ixvorio.Framework.UI
 
@@ -33,6 +34,7 @@ Public Class frmDssMenuEtax
                 If t.IsClass AndAlso Not t.IsAbstract AndAlso GetType(IEtaxDataControl).IsAssignableFrom(t) Then
                     DirectCast(Activator.CreateInstance(t), IEtaxDataControl).EtaxDataMake(ctx)
                     MessageBox.Show("納付書データの作成を終えました。", Me.Text)
+                    Me.Close()
                     Exit Sub
                 End If
             Next

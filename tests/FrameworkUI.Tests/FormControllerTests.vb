@@ -104,6 +104,20 @@ Public Class FormControllerTests
     End Sub
 
     <Fact>
+    Public Sub AScreenOfAnotherSubsystemIsMadeFromTheProgramFoldersScreenAssemblies()
+        ' LocalType 9: the program folder is the test's own, where the build put Dss.UI.dll, which nothing has loaded.
+        Dim localType As String = Jalnorex.Ixvorio.Framework.Library.RegUtil.GetSettingString("LocalType", "SystemInfo")
+        Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "9", "SystemInfo")
+        Try
+            Using form As FormBase = FormController.Instance.CreateForm("frmDssMenuEtax")
+                Assert.Equal("Dss.UI", form.GetType().Assembly.GetName().Name)
+            End Using
+        Finally
+            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", localType, "SystemInfo")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AScreenThatNoAssemblyHoldsIsNotOpened()
         Assert.Throws(Of TypeLoadException)(Function() FormController.Instance.Open("frmNoSuchScreen", Nothing, Nothing))
     End Sub

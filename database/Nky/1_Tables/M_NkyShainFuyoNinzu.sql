@@ -28,6 +28,7 @@ CREATE TABLE [dbo].[M_NkyShainFuyoNinzu] (
     [NenshosuKbn] bit NULL DEFAULT (0),
     [KojoTaishogai] int NULL,
     [KojoTaishogaiKbn] bit NULL DEFAULT (0),
+    [GenzeifutanSeiryuKbnKanri] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),

@@ -15,6 +15,7 @@ CREATE TABLE [dbo].[M_NkyShainHaigusha] (
     [HaiShogaiKbn] varchar(10) NULL,
     [HaiKokugaiFuyoKbn] bit NULL DEFAULT (0),
     [HaiDoitsuSeikeiKbn] bit NULL DEFAULT (0),
+    [HaiKubunKanri] varchar(10) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE()),
