@@ -113,7 +113,7 @@ Public Class FormControllerTests
                 Assert.Equal("Dss.UI", form.GetType().Assembly.GetName().Name)
             End Using
         Finally
-            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", localType, "SystemInfo")
+            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", If(localType, ""), "SystemInfo")
         End Try
     End Sub
 
