@@ -316,6 +316,7 @@ Partial Public Class frmNkyShainFurikomiInfo
                 ' stored, without TrimEnd or a separator.
                 If 0 < guiDr1.Length Then
                     txtShitenName.Text = Framework.Library.NullReplace.NStr(guiDr1(0)("BankName")) + Framework.Library.NullReplace.NStr(guiDr1(0)("ShitenName"))
+                    furikomiBankID = Framework.Library.NullReplace.NInt(guiDr1(0)("FurikomiBankID"))
                 Else
                     ' An ID with no matching row is cleared the same way as one of the wrong
                     ' length, including the account code entered for it.

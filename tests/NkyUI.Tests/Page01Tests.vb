@@ -601,4 +601,36 @@ Public Class Page01Tests
         Assert.Equal("7", CStr(chosen))
     End Sub
 
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 振込情報: a 振込元銀行 typed as its bank and branch code takes that
+    ''' account's ID, which F12 saves with the employee's accounts.
+    ''' </summary>
+    <Fact>
+    Public Sub TypedFurikomiBankIsSaved()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        ' the client's payroll data first, as the start makes it (it would replace the paying accounts)
+        Call New ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(NkyStart.CreateUserContext(jimusho,
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
+        NoEmployees()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyFurikomiBank (JimushoID, NaibuID, FurikomiBankID, StartYmd, EndYmd, BankCode, BankName, ShitenCode, ShitenName) " &
+                              "VALUES (@p0, 1, 5, '00000000', '99999999', '0001', 'Mizuho', '001', 'Honten')", jimusho)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000203", "Furikomi Taro")
+                    SelectPage(entry, "frmNkyShainFurikomiInfo")
+                    Dim bank As Control = Ctl(Of Control)(entry.CurrentPage, "txtFurikomiBankID")
+                    bank.Focus()
+                    Application.DoEvents()
+                    bank.Text = "0001001"
+                    Ctl(Of Control)(entry.CurrentPage, "txtBankCode1").Focus()
+                    Application.DoEvents()
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"5"}, NkyUIDatabase.Rows("SELECT DISTINCT FurikomiBankID FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", jimusho))
+    End Sub
+
 End Class
