@@ -12,11 +12,5 @@ set -euo pipefail
 here="$(cd "$(dirname "$0")" && pwd)"
 dotnet build "$here/src/JalnorexIxvorioNkyStart.vbproj" -nologo -v q >/dev/null || dotnet build "$here/src/JalnorexIxvorioNkyStart.vbproj" -nologo -v q
 MONO_IOMAP=all mono "$here/src/bin/Debug/Nky.exe" --setup
-# The stand-ins of the other subsystems' screens that the program opens by name, in the Application
-# folder of the ePAP folder (SystemInfo.ePAPFolder of src/App.config), where the framework loads them.
-for p in Dss CmmIko; do
-  dotnet build "$here/../stubs/$p/$p.vbproj" -nologo -v q >/dev/null || dotnet build "$here/../stubs/$p/$p.vbproj" -nologo -v q
-done
-cp "$here/../stubs/Dss/bin/Debug/Dss.UI.dll" "$here/../stubs/CmmIko/bin/Debug/Cmm.UI.dll" "$here/src/bin/Debug/ePAP/Application/"
 mkdir -p "$here/src/bin/Debug/locale"
 localedef --no-warnings=ascii -f SHIFT_JIS -i ja_JP "$here/src/bin/Debug/locale/ja_JP.SJIS"

@@ -6,7 +6,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
 ''' Writes the machine settings that the program reads from the registry (SystemInfo under
 ''' RegUtil.RootKey), from the appSettings "SystemInfo.&lt;name&gt;" of Nky.exe.config, and makes
 ''' the program's folder (ePAPFolder) with its subfolders and the data migration's CSV folder; puts
-''' the My Number module stand-in in its Application folder and the era table of DateUtil in place.
+''' the other subsystems' stand-ins in its Application folder and the era table of DateUtil in place.
 ''' </summary>
 Public Module NkySetup
 
@@ -31,8 +31,11 @@ Public Module NkySetup
                 For Each folder As String In {"Application", "Help", "Temp"}
                     Directory.CreateDirectory(Path.Combine(value, folder))
                 Next
-                ' The My Number module (stubs/Number), which the My Number reset loads from Application.
-                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Number.BusinessLogic.dll"), Path.Combine(value, "Application", "Number.BusinessLogic.dll"), True)
+                ' The other subsystems' assemblies that the program loads from Application: the My Number
+                ' module (stubs/Number), the e-Tax menu (stubs/Dss) and the migration import (stubs/CmmIko).
+                For Each dll As String In {"Number.BusinessLogic.dll", "Dss.UI.dll", "Cmm.UI.dll"}
+                    File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dll), Path.Combine(value, "Application", dll), True)
+                Next
             End If
             RegUtil.SaveSettingString(name, value, "SystemInfo")
             Console.WriteLine("SystemInfo\{0} = {1}", name, value)
