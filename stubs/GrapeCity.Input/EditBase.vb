@@ -207,4 +207,16 @@ Namespace GrapeCity.Win.Input
 
     End Class
 
+    ''' <summary>The drop-down of a list or calendar. Closed, it gives the keyboard back: Mono's
+    ''' ToolStripDropDown.Close keeps it, and the keys typed next go nowhere until a click falls
+    ''' outside where the drop-down was.</summary>
+    Friend Class DropDownPopup
+        Inherits ToolStripDropDown
+
+        Protected Overrides Sub OnClosed(ByVal e As ToolStripDropDownClosedEventArgs)
+            MyBase.OnClosed(e)
+            If Items.Count > 0 Then OnItemClicked(New ToolStripItemClickedEventArgs(Items(0)))
+        End Sub
+    End Class
+
 End Namespace

@@ -53,4 +53,18 @@ Public Class InputTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ComboListGivesTheKeysBackWhenClosed()
+        ' while Mono's Application.keyboard_capture is set, the keys go to it and no field gets them
+        Dim capture = GetType(Application).GetField("keyboard_capture", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        Using f As New Form(), c As New Combo()
+            c.Items.Add("1")
+            f.Controls.Add(c)
+            f.Show()
+            CType(c.Controls(0), Button).PerformClick()
+            CType(capture.GetValue(Nothing), ToolStripDropDown).Close()
+            Assert.Null(capture.GetValue(Nothing))
+        End Using
+    End Sub
+
 End Class
