@@ -8,9 +8,10 @@ Partial Public Class NkyCreateKomonsakiLogic
     ''' <summary>
     ''' データ項目の作成: the data items that the version conversions (NkyConvertBusinessLogic) add
     ''' with their table and column, as they stand after the last version; a new client is
-    ''' stamped with the last version, so none of the conversions runs for it; and the employee's
-    ''' code and name, by which the conversion's import finds the employee (DataKoumokuColumn
-    ''' ShainCode, kept as it is) and checks the name.
+    ''' stamped with the last version, so none of the conversions runs for it; those that they
+    ''' rename (区分 42, 02/5, 02/6), which they read for a client of データ移行; and the
+    ''' employee's code and name, by which the conversion's import finds the employee
+    ''' (DataKoumokuColumn ShainCode, kept as it is) and checks the name.
     ''' </summary>
     Friend Function CreateDataKoumoku(ByVal usercontext As UserContextData, ByVal ds As NkyDataKoumokuData) As NkyDataKoumokuData
 
@@ -21,6 +22,8 @@ Partial Public Class NkyCreateKomonsakiLogic
              {"01", "33", "0", "クラウド給与明細利用区分", "M_NkyShainInfo", "CloudKyuyoKbn", "True", "56"},
              {"01", "34", "0", "短時間労働者区分", "M_NkyShainInfo", "ShortTimeWorkKbn", "True", "57"},
              {"01", "35", "0", "集い利用者ID", "M_NkyShainInfo", "TsudoiRiyoshaID", "True", "58"},
+             {"02", "5", "0", "寡婦・ひとり親区分コード", "M_NkyShainInfo", "HonKafuKbn", "True", "5"},
+             {"02", "6", "0", "寡婦・ひとり親区分", "M_NkyShainInfo", "HonKafuKbn", "False", "6"},
              {"02", "36", "0", "配偶者氏名フリガナ", "M_NkyShainHaigusha", "HaiNameFurigana", "True", "117"},
              {"02", "37", "1", "扶養者１氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", "True", "118"},
              {"02", "37", "2", "扶養者２氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", "True", "119"},
@@ -80,7 +83,8 @@ Partial Public Class NkyCreateKomonsakiLogic
              {"40", "5", "0", "労働保険区分コード", "T_NkyShoyoMeisai", "RodoHokenKbn", "True", "5"},
              {"40", "6", "0", "労働保険区分", "T_NkyShoyoMeisai", "RodoHokenKbn", "False", "6"},
              {"40", "7", "0", "労災保険対象者区分コード", "T_NkyShoyoMeisai", "RosaiHokenKbn", "True", "7"},
-             {"40", "8", "0", "労災保険対象者区分", "T_NkyShoyoMeisai", "RosaiHokenKbn", "False", "8"}}
+             {"40", "8", "0", "労災保険対象者区分", "T_NkyShoyoMeisai", "RosaiHokenKbn", "False", "8"},
+             {"42", "1", "0", "住民税宛名番号", "M_NkyShainJyuminzei", "JyuminzeiKojinCode", "True", "1"}}
 
         For i As Integer = 0 To lstData.GetLength(0) - 1
             Dim dr As NkyDataKoumokuData.M_NkyDataKoumokuRow = ds.M_NkyDataKoumoku.NewM_NkyDataKoumokuRow

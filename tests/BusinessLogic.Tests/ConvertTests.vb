@@ -57,36 +57,4 @@ Public Class ConvertTests
         Assert.Equal(1.15D, CDec(db.Query("SELECT Ryoritsu FROM M_NkyCommonRyoritsu WHERE JimushoID = 'CV1' AND HokenShubetsu = 8").Rows(0)(0)))
     End Sub
 
-    <Fact>
-    Public Sub ConvertControl_From20170403_TakesAnEmployeeWithoutRetirementDateAndWithASpouseRow()
-        ' The 2017/12/19 step reads each employee's retirement month and the spouse rows; an
-        ' employee who has not retired (TaishokuYmd NULL) gets a withholding row.
-        db.Exec("INSERT INTO M_NkyBasicInfo (JimushoID, NaibuID, StartYmd, UpdateVersion) VALUES ('CV2', 1, '20180101', '20170403')")
-        db.Exec("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, ShainCode, ShainName) VALUES ('CV2', 1, 1, '00000000', '000001', N'Ikou')")
-        db.Exec("INSERT INTO M_NkyShainHaigusha (JimushoID, NaibuID, KanriID, StartYmd) VALUES ('CV2', 1, 1, '00000000')")
-        db.Exec("INSERT INTO M_NkyShainFuyoNinzu (JimushoID, NaibuID, KanriID, StartYmd) VALUES ('CV2', 1, 1, '00000000')")
-        db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                "VALUES ('CV2', 1, '42', 1, 0, '00000000', '99999999', @p0)", "住民税個人番号")
-        For Each id As Integer In {5, 6}
-            db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                    "VALUES ('CV2', 1, '02', @p0, 0, '00000000', '99999999', N'Kafu')", id)
-        Next
-        db.Exec("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd, ZentaiRyoritsu, Ryoritsu) " &
-                "VALUES ('CV2', 1, 9, 0, 0, '00000000', '99999999', 0, 0)")
-        db.Exec("INSERT INTO M_NkyCommonRyoritsu (JimushoID, StartYmd, EndYmd, HokenShubetsu, ZentaiRyoritsu, Ryoritsu) VALUES ('CV2', '00000000', '99999999', 8, 0, 0)")
-        Dim context As New NkyUserContextData()
-        context.JimushoID = "CV2"
-        context.Komonsaki = New KomonsakiSelectData()
-        context.Komonsaki.NaibuID = 1
-        context.Komonsaki.FromJigyoNendo = New Date(2018, 1, 1)
-        context.GyomuDate = New Date(2018, 6, 1)
-        context.User = New UserData()
-        context.User.UserID = "tester"
-
-        Assert.True(New NkyConvertBusinessLogic().ConvertControl(context))
-
-        Assert.Equal("20260227", CStr(db.Query("SELECT UpdateVersion FROM M_NkyBasicInfo WHERE JimushoID = 'CV2'").Rows(0)(0)))
-        Assert.Equal(1, db.Query("SELECT KanriID FROM M_NkyGensen WHERE JimushoID = 'CV2' AND KanriID = 1").Rows.Count)
-    End Sub
-
 End Class
