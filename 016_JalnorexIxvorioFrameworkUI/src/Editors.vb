@@ -20,6 +20,7 @@ Public Class JalnorexTextEditor
 
     Private m_isError As Boolean
     Private m_normalBackColor As Color = Color.Empty
+    Private m_enabledBackColor As Color = Color.Empty
 
     Public Property DBValue As Object
         Get
@@ -66,10 +67,18 @@ Public Class JalnorexTextEditor
         ClearError()
     End Sub
 
+    ''' <summary>
+    ''' Disabled, the editor shows DisabledBackColor; enabled again, the colour it had before. Mono
+    ''' disables each open form while a message box is up, and tells the editor once for each.
+    ''' </summary>
     Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
         MyBase.OnEnabledChanged(e)
         If Not Me.Enabled AndAlso DisabledBackColor <> Color.Empty Then
+            If m_enabledBackColor = Color.Empty Then m_enabledBackColor = Me.BackColor
             Me.BackColor = DisabledBackColor
+        ElseIf Me.Enabled AndAlso m_enabledBackColor <> Color.Empty Then
+            Me.BackColor = m_enabledBackColor
+            m_enabledBackColor = Color.Empty
         End If
     End Sub
 

@@ -21,6 +21,27 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
+    ''' A text editor on a page shows its disabled colour while its screen and page are disabled
+    ''' (Mono disables each open form while a message box is up, and tells the editor of each) and its
+    ''' own colour again after; 61's fields stayed grey after any message.
+    ''' </summary>
+    <Fact>
+    Public Sub TextEditorGetsItsColourBackWhenItsScreenIsEnabledAgain()
+        Using f As New Form(), txt As New JalnorexTextEditor() With {.BackColor = Drawing.Color.White}
+            Dim page As New Form() With {.TopLevel = False, .Visible = True}
+            f.Controls.Add(page)
+            page.Controls.Add(txt)
+            f.Show()
+            f.Enabled = False
+            page.Enabled = False
+            Assert.Equal(txt.DisabledBackColor, txt.BackColor)
+            page.Enabled = True
+            f.Enabled = True
+            Assert.Equal(Drawing.Color.White, txt.BackColor)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Issue 20: a combo cell that the page filled with FindStringExact of an item that is not
     ''' there (-1, as 一覧レイアウト情報 does for a row with no item) gives DBNull, as an empty cell does.
     ''' </summary>
