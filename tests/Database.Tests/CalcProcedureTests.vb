@@ -122,6 +122,7 @@ Public Class CalcProcedureTests
             Assert.Equal(2, h.Rows.Count)
             Assert.Equal("20240831", CStr(h.Rows(0)("EndYmd")))
             Assert.Equal("20240901", CStr(h.Rows(1)("StartYmd")))
+            Assert.Equal("99999999", CStr(h.Rows(1)("EndYmd")))
             Assert.Equal(2, CInt(h.Rows(1)("KenpoToukyu")))
         End Using
     End Sub

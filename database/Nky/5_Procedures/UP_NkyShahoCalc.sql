@@ -115,7 +115,7 @@ BEGIN
 
         INSERT INTO M_NkyShainToukyuRireki (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, KenpoHoushu, KounenHoushu,
                                             KenpoToukyu, KounenToukyu, HeikinHoushu, RirekiUpdateKbn, LastUpdateUserID, LastUpdateTime)
-        SELECT @JimushoID, @NaibuID, T.KanriID, T.StartYmd, '99991231', T.KetteiKenpoHoushu, T.KetteiKounenHoushu,
+        SELECT @JimushoID, @NaibuID, T.KanriID, T.StartYmd, '99999999', T.KetteiKenpoHoushu, T.KetteiKounenHoushu,
                T.KetteiKenpoToukyu, T.KetteiKounenToukyu, T.HeikinHoushu, @RirekiUpdateKbn, @UpdateUserID, GETDATE()
           FROM #Toukyu T
 
