@@ -331,7 +331,8 @@ Public Class NkyCreateShainLogic
 
     ''' <summary>
     ''' Adds a row to table with the keys of the user context, KanriID 0, the open period, the
-    ''' updating user and time, and a zero/empty/False value in each other column that may not be null.
+    ''' updating user and time, and a zero/empty/False value in each other column that may not be null;
+    ''' a check (Boolean) column is False, its table's default, which an insert of the row would not take.
     ''' </summary>
     Private Function AddTemplateRow(ByVal usercontext As UserContextData, ByVal table As DataTable) As DataRow
         Dim row As DataRow = table.NewRow()
@@ -355,7 +356,7 @@ Public Class NkyCreateShainLogic
                 Case "LastUpdateTime"
                     row(col) = Date.Now
                 Case Else
-                    If Not col.AllowDBNull AndAlso (col.DefaultValue Is Nothing OrElse col.DefaultValue Is DBNull.Value) Then
+                    If (Not col.AllowDBNull OrElse col.DataType Is GetType(Boolean)) AndAlso (col.DefaultValue Is Nothing OrElse col.DefaultValue Is DBNull.Value) Then
                         row(col) = EmptyValue(col.DataType)
                     End If
             End Select

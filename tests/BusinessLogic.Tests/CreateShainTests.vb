@@ -87,6 +87,13 @@ Public Class CreateShainTests
     End Sub
 
     <Fact>
+    Public Sub CreateShain_GivesUncheckedInsuranceNotificationChecks()
+        ' オフィスステーション's employee data reads the 二以上事業所 checks with CBool: False, not NULL
+        Dim hoken As DataRow = NewEmployee().NkyShainHokenData.M_NkyShainHoken.Rows(0)
+        Assert.False(CBool(hoken("ShutokuMoreThanTwo")))
+    End Sub
+
+    <Fact>
     Public Sub CreateShain_GivesPasses1To5ThatThePageWrites()
         ' 通勤手当 maps the passes by TsukinTeikiID 1-5 to its sheet rows 0-4
         Dim teiki As DataTable = NewEmployee().NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki
