@@ -23,7 +23,7 @@ Partial Public Class NkyNofushoTokurei
 #End Region
 
 #Region "コントロールイベント"
-    Private Sub MyLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MyLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The handler is attached on load, so the parent form must already be available here.
             AddHandler ParentNofushoInputForm.UclBaseFunctionControl.F5KeyDown, AddressOf MyF5KeyDown
@@ -87,7 +87,7 @@ Partial Public Class NkyNofushoTokurei
         End Try
     End Sub
 
-    Private Sub MyVisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MyVisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Try
             If m_HasLoaded = False Then Exit Sub
 

@@ -1,0 +1,36 @@
+''' <summary>
+''' 納付書入力・出力 (page 05 → 31), 半期特例用: the page loaded in its form saves a half when the
+''' form closes.
+''' </summary>
+<Collection("Pap05DB_NkyUI")>
+Public Class NofushoTokureiTests
+
+    Public Sub New()
+        NkySetup.Run()
+        Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
+    End Sub
+
+    <Fact>
+    Public Sub TokureiPageSavesTheFirstHalf()
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmNkyNofushoInput",
+                Sub(screen)
+                    DirectCast(screen.Controls.Find("optInputMethod1", True)(0), RadioButton).Checked = True
+                    ' the monthly page holds fields of the same names
+                    Dim page As Control = screen.Controls.Find("uclTokurei", True)(0)
+                    Dim find As Func(Of String, Control) = Function(name) page.Controls.Find(name, True)(0)
+                    DirectCast(find("optShukeiKknKami"), RadioButton).Checked = True
+                    DirectCast(find("cboShukeiKknFrom"), JalnorexComboEditor).SelectedIndex = 1
+                    DirectCast(find("cboShukeiKknTo"), JalnorexComboEditor).SelectedIndex = 6
+                    DirectCast(find("txtKyuyoJinin"), JalnorexNumericEditor).DBValue = 3
+                    DirectCast(find("txtKyuyoShikyu"), JalnorexNumericEditor).DBValue = 5400000
+                    DirectCast(find("txtKyuyoZei"), JalnorexNumericEditor).DBValue = 180000
+                    Page01Tests.PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"1/1/1/6"}, NkyUIDatabase.Rows("SELECT NofushoKbn, NofushoEntryKikan, NofushoEntryFromMonth, NofushoEntryToMonth FROM M_NkyBasicInfo WHERE NaibuID = 1"))
+        Assert.Equal({"1/3/5400000/180000"}, NkyUIDatabase.Rows("SELECT MonthIndex, KyuyoJinin, KyuyoShikyu, KyuyoZei FROM M_NkyNofusho WHERE NaibuID = 1 AND KyuyoShoyoKbn = '1'"))
+    End Sub
+
+End Class
