@@ -623,12 +623,17 @@ Public Class JalnorexFunctionControl
     ''' A key of the bar: the key's name over the lines of its text, each line drawn in a font small
     ''' enough that all of them fit the key (the button's own drawing left out the lines past its
     ''' height: of 「F6 / 全社員 / 利用する」 only 全社員 showed, and of a text under the form's larger
-    ''' font none).
+    ''' font none). It takes no focus when clicked: the pages enable some keys only while a sheet
+    ''' has the focus, and a key that took it was disabled by its own click.
     ''' </summary>
     Private Class KeyButton
         Inherits Button
 
         Private m_caption As String = String.Empty
+
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
 
         ''' <summary>What the key shows, its lines parted by line breaks; its Text stays empty.</summary>
         Public Property Caption As String
