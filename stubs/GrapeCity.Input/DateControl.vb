@@ -126,6 +126,7 @@ Namespace GrapeCity.Win.Input
                                              popup.Close()
                                              Value = New DateTimeEx(ev.Start)
                                              m_calendar.SelectedDate = Value
+                                             Focus()
                                          End Sub
             popup.Show(Me, New Point(0, Height))
             cal.Focus()
