@@ -259,6 +259,13 @@ Namespace Infragistics.Win.Misc
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            ' Mono takes the mouse for the button after the press has moved the focus, also when a
+            ' message shown on the way (a Leave handler's) took the release: then the next click
+            ' anywhere came here. Windows takes nothing once the button is up again; neither do we.
+            If (Control.MouseButtons And e.Button) = MouseButtons.None Then
+                Capture = False
+                Return
+            End If
             MyBase.OnMouseDown(e)
             If AutoRepeat AndAlso e.Button = MouseButtons.Left Then
                 If m_repeat Is Nothing Then m_repeat = New Timer()
