@@ -205,6 +205,16 @@ Namespace GrapeCity.Win.Input
             Return MyBase.ProcessDialogKey(keyData)
         End Function
 
+        ''' <summary>As the button of the Infragistics stand-in: a press whose focus move showed a
+        ''' message (a Leave handler's) that took the release keeps no hold on the mouse.</summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If (Control.MouseButtons And e.Button) = MouseButtons.None Then
+                Capture = False
+                Return
+            End If
+            MyBase.OnMouseDown(e)
+        End Sub
+
     End Class
 
     ''' <summary>The drop-down of a list or calendar. Closed, it gives the keyboard back: Mono's
