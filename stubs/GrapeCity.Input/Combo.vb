@@ -356,7 +356,7 @@ Namespace GrapeCity.Win.Input
             list.Height = Math.Min(m_items.Count, Math.Max(1, MaxDropDownItems)) * list.ItemHeight + 4
             If m_selectedIndex >= 0 Then list.SelectedIndex = m_selectedIndex
             Dim host As New ToolStripControlHost(list) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = list.Size}
-            Dim popup As New DropDownPopup() With {.Padding = Padding.Empty}
+            Dim popup As New DropDownPopup() With {.Padding = Padding.Empty, .Opener = Me}
             popup.Items.Add(host)
             Dim choose As Action = Sub()
                                        Dim i As Integer = list.SelectedIndex

@@ -120,7 +120,7 @@ Namespace GrapeCity.Win.Input
             Dim start As Date = If(Current(), If(m_calendar.FocusDate IsNot Nothing, m_calendar.FocusDate.Value, Date.Today))
             cal.SetDate(start)
             Dim host As New ToolStripControlHost(cal) With {.Margin = Padding.Empty, .Padding = Padding.Empty}
-            Dim popup As New DropDownPopup() With {.Padding = Padding.Empty}
+            Dim popup As New DropDownPopup() With {.Padding = Padding.Empty, .Opener = Me}
             popup.Items.Add(host)
             AddHandler cal.DateSelected, Sub(s, ev)
                                              popup.Close()

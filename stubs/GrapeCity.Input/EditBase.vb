@@ -223,9 +223,14 @@ Namespace GrapeCity.Win.Input
     Friend Class DropDownPopup
         Inherits ToolStripDropDown
 
+        ''' <summary>The field that opened it: closed by Escape, it gives the field the keys back (Mono
+        ''' left them with the hidden list or calendar).</summary>
+        Public Property Opener As Control
+
         Protected Overrides Sub OnClosed(ByVal e As ToolStripDropDownClosedEventArgs)
             MyBase.OnClosed(e)
             If Items.Count > 0 Then OnItemClicked(New ToolStripItemClickedEventArgs(Items(0)))
+            If e.CloseReason = ToolStripDropDownCloseReason.Keyboard AndAlso Opener IsNot Nothing Then Opener.Focus()
         End Sub
     End Class
 

@@ -4,12 +4,15 @@ Imports GrapeCity.Win.Input
 Public Class DateCalendarTests
 
     <Fact>
-    Public Sub CalendarGivesTheKeysBackWhenADateIsChosen()
+    Public Sub CalendarGivesTheKeysBackWhenClosedByEscapeOrADateIsChosen()
         ' the focus left on the hidden calendar takes the keys, and no field gets them
         Dim capture = GetType(Application).GetField("keyboard_capture", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
         Using f As New Form(), d As New [Date]()
             f.Controls.Add(d)
             f.Show()
+            CType(d.Controls(0), Button).PerformClick()
+            CType(capture.GetValue(Nothing), ToolStripDropDown).Close(ToolStripDropDownCloseReason.Keyboard)
+            Assert.True(d.Focused)
             CType(d.Controls(0), Button).PerformClick()
             Dim cal = CType(CType(capture.GetValue(Nothing), ToolStripDropDown).Items(0), ToolStripControlHost).Control
             Dim day As New DateRangeEventArgs(#1/25/2026#, #1/25/2026#)
