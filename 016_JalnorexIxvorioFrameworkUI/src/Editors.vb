@@ -385,9 +385,9 @@ Public Class JalnorexComboEditor
         End If
     End Sub
 
+    ''' <summary>Clears the text and the selection (SelectedIndex -1): no item is chosen, a blank one neither.</summary>
     Public Overloads Sub Clear()
         Me.SelectedIndex = -1
-        Me.Value = String.Empty
         ClearError()
     End Sub
 

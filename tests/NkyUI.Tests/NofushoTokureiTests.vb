@@ -30,7 +30,33 @@ Public Class NofushoTokureiTests
             Assert.Empty(watch.Texts)
         End Using
         Assert.Equal({"1/1/1/6"}, NkyUIDatabase.Rows("SELECT NofushoKbn, NofushoEntryKikan, NofushoEntryFromMonth, NofushoEntryToMonth FROM M_NkyBasicInfo WHERE NaibuID = 1"))
-        Assert.Equal({"1/3/5400000/180000"}, NkyUIDatabase.Rows("SELECT MonthIndex, KyuyoJinin, KyuyoShikyu, KyuyoZei FROM M_NkyNofusho WHERE NaibuID = 1 AND KyuyoShoyoKbn = '1'"))
+        Assert.Equal({"1/3/5400000/180000"}, NkyUIDatabase.Rows("SELECT MonthIndex, KyuyoJinin, KyuyoShikyu, KyuyoZei FROM M_NkyNofusho WHERE NaibuID = 1 AND KyuyoShoyoKbn = '1' AND MonthIndex = 1"))
+    End Sub
+
+    ''' <summary>
+    ''' 上期 typed, then 下期 (persons 4 and 5), F12; opened again on 下期 and closed: the first half
+    ''' keeps its months and figures.
+    ''' </summary>
+    <Fact>
+    Public Sub TokureiPageKeepsTheFirstHalfWhenTheSecondIsTyped()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyNofusho WHERE NaibuID = 1")
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmNkyNofushoInput",
+                Sub(screen)
+                    DirectCast(screen.Controls.Find("optInputMethod1", True)(0), RadioButton).Checked = True
+                    Dim page As Control = screen.Controls.Find("uclTokurei", True)(0)
+                    For Each half As String In {"Kami", "Shimo"}
+                        DirectCast(page.Controls.Find("optShukeiKkn" & half, True)(0), RadioButton).Checked = True
+                        DirectCast(page.Controls.Find("cboShukeiKknFrom", True)(0), JalnorexComboEditor).SelectedIndex = 1
+                        DirectCast(page.Controls.Find("cboShukeiKknTo", True)(0), JalnorexComboEditor).SelectedIndex = 6
+                        DirectCast(page.Controls.Find("txtKyuyoJinin", True)(0), JalnorexNumericEditor).DBValue = half.Length
+                    Next
+                    Page01Tests.PressKey(screen, Keys.F12)
+                End Sub)
+            Page01Tests.OnScreen("frmNkyNofushoInput", Sub(screen) Page01Tests.PressKey(screen, Keys.F12))
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"1/1/6/4", "2/7/12/5"}, NkyUIDatabase.Rows("SELECT MonthIndex, COALESCE(KikanFrom, 0), COALESCE(KikanTo, 0), COALESCE(KyuyoJinin, 0) FROM M_NkyNofusho WHERE NaibuID = 1 AND KyuyoShoyoKbn = '1' ORDER BY MonthIndex"))
     End Sub
 
 End Class
