@@ -1,22 +1,10 @@
 Public Class ButtonTests
 
-    ''' <summary>A button pressed as the mouse presses it.</summary>
-    Private Class PressedButton
-        Inherits JalnorexButton
-
-        Public Sub Press()
-            WndProc(Message.Create(Handle, &H201, New IntPtr(1), New IntPtr(&H80008)))
-        End Sub
-    End Class
-
-    ''' <summary>A text editor pressed as the mouse presses it.</summary>
-    Private Class PressedEditor
-        Inherits JalnorexTextEditor
-
-        Public Sub Press()
-            WndProc(Message.Create(Handle, &H201, New IntPtr(1), New IntPtr(&H80008)))
-        End Sub
-    End Class
+    ''' <summary>Presses the control as the mouse presses it.</summary>
+    Private Shared Sub Press(ByVal target As Control)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(target, {Message.Create(target.Handle, &H201, New IntPtr(1), New IntPtr(&H80008))})
+    End Sub
 
     ''' <summary>
     ''' Issue 37: 61's 確認 pressed while the code field held an unknown code: the field's Leave
@@ -26,7 +14,7 @@ Public Class ButtonTests
     ''' </summary>
     <Fact>
     Public Sub ButtonAndEditorKeepNoMouseAfterAMessageShownAsTheyWerePressed()
-        Using f As New Form(), txt As New JalnorexTextEditor(), btn As New PressedButton(), ed As New PressedEditor(),
+        Using f As New Form(), txt As New JalnorexTextEditor(), btn As New JalnorexButton(), ed As New JalnorexTextEditor(),
               answer As New Timer() With {.Interval = 50}
             Dim shown As Boolean
             AddHandler txt.Leave, Sub() UIUtil.ShowErrorMessage("社員コードが存在しません。")
@@ -41,12 +29,12 @@ Public Class ButtonTests
             f.Show()
             txt.Focus()
             answer.Start()
-            btn.Press()
+            Press(btn)
             Assert.True(shown)
             Assert.False(btn.Capture)
             txt.Focus()
             shown = False
-            ed.Press()
+            Press(ed)
             Assert.True(shown)
             Assert.False(ed.Capture)
         End Using
