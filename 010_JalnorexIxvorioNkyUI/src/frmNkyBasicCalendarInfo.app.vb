@@ -27,7 +27,7 @@ Partial Public Class frmNkyBasicCalendarInfo
             End If
             Dim basicInfo As NkyBasicInfoData.M_NkyBasicInfoRow = BasicInfoData.M_NkyBasicInfo(0)
 
-            cboShikyuKbn.Clear()
+            cboShikyuKbn.Items.Clear()
             For Each row As NkyShikyuKbnData.M_NkyShikyuKbnRow In _
                 m_ParentForm.NkyBasicInfoResultData.NkyShikyuKbnData.M_NkyShikyuKbn.Select("TRIM(ISNULL(ShikyuKbnName,'')) <> ''", "ShikyuKbnID")
                 Dim item As New GrapeCity.Win.Input.ComboItem()

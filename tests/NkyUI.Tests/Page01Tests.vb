@@ -197,6 +197,28 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J07 会社情報登録・訂正: カレンダー情報 shown a second time (after 有休情報) lists each pay
+    ''' category (支給区分) once, without a message.
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarShownAgainListsEachPayCategoryOnce()
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyBasicInfoEntry",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyBasicCalendarInfo")
+                    Dim first As String() = Ctl(Of JalnorexComboEditor)(entry.CurrentPage, "cboShikyuKbn").Items.Cast(Of GrapeCity.Win.Input.ComboItem)().Select(Function(i) CStr(i.Content)).ToArray()
+                    SelectPage(entry, "frmNkyBasicYukyuInfo")
+                    SelectPage(entry, "frmNkyBasicCalendarInfo")
+
+                    Assert.NotEmpty(first)
+                    Assert.Equal(first, Ctl(Of JalnorexComboEditor)(entry.CurrentPage, "cboShikyuKbn").Items.Cast(Of GrapeCity.Win.Input.ComboItem)().Select(Function(i) CStr(i.Content)).ToArray())
+                    Assert.Empty(watch.Texts)
+                End Sub, New NkyBasicInfoEntryDataHolder())
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' J11 給与項目情報登録・訂正 → 控除項目情報: the page lists all thirty deduction items of the
     ''' client (its sheet's layout has a row for each; the bare grid showed ten).
     ''' </summary>
