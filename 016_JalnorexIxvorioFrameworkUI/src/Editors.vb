@@ -96,6 +96,7 @@ Public Class JalnorexResultTextEditor
     Public Event OverWriteCheckedChanged()
 
     Private m_isOverWrite As Boolean
+    Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Init
     Private m_settingText As Boolean
 
@@ -117,6 +118,7 @@ Public Class JalnorexResultTextEditor
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
                 RaiseEvent OverWriteCheckedChanged()
             End If
+            Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
     End Property
 
@@ -136,6 +138,12 @@ Public Class JalnorexResultTextEditor
             Me.BackColor = UIUtil.StateBackColor(value)
         End Set
     End Property
+
+    ''' <summary>The ReadOnly that the designer or the page sets; the override (IsOverWrite) lifts it while on.</summary>
+    Protected Overrides Sub OnReadOnlyChanged(ByVal e As EventArgs)
+        If Me.ReadOnly OrElse Not m_isOverWrite Then m_readOnly = Me.ReadOnly
+        MyBase.OnReadOnlyChanged(e)
+    End Sub
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
@@ -246,6 +254,7 @@ Public Class JalnorexResultNumericEditor
     Public Event OverWriteCheckedChanged()
 
     Private m_isOverWrite As Boolean
+    Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Init
 
     Public Property UseOverWrite As Boolean = True
@@ -262,6 +271,7 @@ Public Class JalnorexResultNumericEditor
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
                 RaiseEvent OverWriteCheckedChanged()
             End If
+            Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
     End Property
 
@@ -280,6 +290,12 @@ Public Class JalnorexResultNumericEditor
             Me.BackColor = UIUtil.StateBackColor(value)
         End Set
     End Property
+
+    ''' <summary>The ReadOnly that the designer or the page sets; the override (IsOverWrite) lifts it while on.</summary>
+    Protected Overrides Sub OnReadOnlyChanged(ByVal e As EventArgs)
+        If Me.ReadOnly OrElse Not m_isOverWrite Then m_readOnly = Me.ReadOnly
+        MyBase.OnReadOnlyChanged(e)
+    End Sub
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
@@ -438,6 +454,7 @@ Public Class JalnorexResultMaskedEdit
     Public Event OverWriteCheckedChanged()
 
     Private m_isOverWrite As Boolean
+    Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Init
 
     Public Property UseOverWriteLiteralColor As Color = Color.Black
@@ -453,6 +470,7 @@ Public Class JalnorexResultMaskedEdit
                 Me.BackColor = If(value, UIUtil.OverwriteBackColor, UIUtil.ActiveBackColor)
                 RaiseEvent OverWriteCheckedChanged()
             End If
+            Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
     End Property
 
@@ -465,6 +483,12 @@ Public Class JalnorexResultMaskedEdit
             m_state = value
         End Set
     End Property
+
+    ''' <summary>The ReadOnly that the designer or the page sets; the override (IsOverWrite) lifts it while on.</summary>
+    Protected Overrides Sub OnReadOnlyChanged(ByVal e As EventArgs)
+        If Me.ReadOnly OrElse Not m_isOverWrite Then m_readOnly = Me.ReadOnly
+        MyBase.OnReadOnlyChanged(e)
+    End Sub
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)

@@ -601,6 +601,16 @@ Public Class Page01Tests
         Assert.Equal("7", CStr(chosen))
     End Sub
 
+    ''' <summary>Enters a new employee on the employee screen and puts the focus on a field of its 振込情報 page.</summary>
+    Private Shared Function FurikomiField(ByVal screen As FormBase, ByVal code As String, ByVal name As String, ByVal field As String) As Control
+        Dim entry As TreeInputBase2 = NewEmployee(screen, code, name)
+        SelectPage(entry, "frmNkyShainFurikomiInfo")
+        Dim txt As Control = Ctl(Of Control)(entry.CurrentPage, field)
+        txt.Focus()
+        Application.DoEvents()
+        Return txt
+    End Function
+
     ''' <summary>
     ''' J16 社員情報登録・訂正 → 振込情報: a 振込元銀行 typed as its bank and branch code takes that
     ''' account's ID, which F12 saves with the employee's accounts.
@@ -618,19 +628,39 @@ Public Class Page01Tests
         Using watch As New MessageWatch()
             OnScreen("frmNkyShainInfoInput",
                 Sub(screen)
-                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000203", "Furikomi Taro")
-                    SelectPage(entry, "frmNkyShainFurikomiInfo")
-                    Dim bank As Control = Ctl(Of Control)(entry.CurrentPage, "txtFurikomiBankID")
-                    bank.Focus()
-                    Application.DoEvents()
+                    Dim bank As Control = FurikomiField(screen, "000203", "Furikomi Taro", "txtFurikomiBankID")
                     bank.Text = "0001001"
-                    Ctl(Of Control)(entry.CurrentPage, "txtBankCode1").Focus()
+                    Ctl(Of Control)(DirectCast(screen, TreeInputBase2).CurrentPage, "txtBankCode1").Focus()
                     Application.DoEvents()
                     PressKey(screen, Keys.F12)
                 End Sub)
             Assert.Empty(watch.Texts)
         End Using
         Assert.Equal({"5"}, NkyUIDatabase.Rows("SELECT DISTINCT FurikomiBankID FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", jimusho))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 40: J16 → 振込情報: 支店コード, read-only by its designer, takes a branch code typed
+    ''' after F5 上書切替 turned its override on, and F12 saves it with its flag.
+    ''' </summary>
+    <Fact>
+    Public Sub OverriddenShitenCodeTakesTheTypedCode()
+        NoEmployees()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", ConfigurationManager.AppSettings("JimushoID"))
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim shiten As Control = FurikomiField(screen, "000204", "Shiten Taro", "txtShitenCode1")
+                    PressKey(screen, Keys.F5)
+                    For Each c As Char In "100"
+                        GetType(Control).GetMethod("WndProc", Members).Invoke(shiten, {Message.Create(shiten.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                    Next
+                    Assert.Equal("100", shiten.Text)
+                    PressKey(screen, Keys.F12)
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"100/1"}, NkyUIDatabase.Rows("SELECT ShitenCode, ShitenCodeKbn FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1 AND KyuyoShoyoKbn = '1' AND FurikomiKozaID = '1'", ConfigurationManager.AppSettings("JimushoID")))
     End Sub
 
 End Class
