@@ -69,6 +69,8 @@ Partial Public Class NkyKyuyoShikyubiData
 
         Private columnNengetsuSe As Global.System.Data.DataColumn
 
+        Private columnBANGOU As Global.System.Data.DataColumn
+
         Public Sub New()
             MyBase.New()
             Me.TableName = "M_NkyKyuyoShikyubi"
@@ -220,6 +222,7 @@ Partial Public Class NkyKyuyoShikyubiData
             Me.columnLastUpdateUserID = MyBase.Columns("LastUpdateUserID")
             Me.columnLastUpdateTime = MyBase.Columns("LastUpdateTime")
             Me.columnNengetsuSe = MyBase.Columns("NengetsuSe")
+            Me.columnBANGOU = MyBase.Columns("BANGOU")
         End Sub
 
         Private Sub InitClass()
@@ -249,6 +252,8 @@ Partial Public Class NkyKyuyoShikyubiData
             MyBase.Columns.Add(Me.columnLastUpdateTime)
             Me.columnNengetsuSe = New Global.System.Data.DataColumn("NengetsuSe", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNengetsuSe)
+            Me.columnBANGOU = New Global.System.Data.DataColumn("BANGOU", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBANGOU)
         End Sub
 
         Public Function NewM_NkyKyuyoShikyubiRow() As M_NkyKyuyoShikyubiRow

@@ -1,6 +1,8 @@
+Imports System.Configuration
+
 ''' <summary>
-''' 納付書入力・出力 (page 05 → 31), 半期特例用: the page loaded in its form saves a half when the
-''' form closes.
+''' 納付書入力・出力 (page 05 → 31), 半期特例用: the page loaded in its form saves a half when the form
+''' closes, and its 集計 totals a half.
 ''' </summary>
 <Collection("Pap05DB_NkyUI")>
 Public Class NofushoTokureiTests
@@ -10,18 +12,26 @@ Public Class NofushoTokureiTests
         Reflection.Assembly.Load("JalnorexIxvorioNkyUI")
     End Sub
 
+    ''' <summary>
+    ''' 半期特例用 chosen on the screen, the half (Kami or Shimo) with its six months; gives the finder
+    ''' of the page's fields (the monthly page holds fields of the same names).
+    ''' </summary>
+    Private Shared Function WholeHalf(ByVal screen As Control, ByVal half As String) As Func(Of String, Control)
+        DirectCast(screen.Controls.Find("optInputMethod1", True)(0), RadioButton).Checked = True
+        Dim page As Control = screen.Controls.Find("uclTokurei", True)(0)
+        Dim find As Func(Of String, Control) = Function(name) page.Controls.Find(name, True)(0)
+        DirectCast(find("optShukeiKkn" & half), RadioButton).Checked = True
+        DirectCast(find("cboShukeiKknFrom"), JalnorexComboEditor).SelectedIndex = 1
+        DirectCast(find("cboShukeiKknTo"), JalnorexComboEditor).SelectedIndex = 6
+        Return find
+    End Function
+
     <Fact>
     Public Sub TokureiPageSavesTheFirstHalf()
         Using watch As New Page01Tests.MessageWatch()
             Page01Tests.OnScreen("frmNkyNofushoInput",
                 Sub(screen)
-                    DirectCast(screen.Controls.Find("optInputMethod1", True)(0), RadioButton).Checked = True
-                    ' the monthly page holds fields of the same names
-                    Dim page As Control = screen.Controls.Find("uclTokurei", True)(0)
-                    Dim find As Func(Of String, Control) = Function(name) page.Controls.Find(name, True)(0)
-                    DirectCast(find("optShukeiKknKami"), RadioButton).Checked = True
-                    DirectCast(find("cboShukeiKknFrom"), JalnorexComboEditor).SelectedIndex = 1
-                    DirectCast(find("cboShukeiKknTo"), JalnorexComboEditor).SelectedIndex = 6
+                    Dim find As Func(Of String, Control) = WholeHalf(screen, "Kami")
                     DirectCast(find("txtKyuyoJinin"), JalnorexNumericEditor).DBValue = 3
                     DirectCast(find("txtKyuyoShikyu"), JalnorexNumericEditor).DBValue = 5400000
                     DirectCast(find("txtKyuyoZei"), JalnorexNumericEditor).DBValue = 180000
@@ -57,6 +67,30 @@ Public Class NofushoTokureiTests
             Assert.Empty(watch.Texts)
         End Using
         Assert.Equal({"1/1/6/4", "2/7/12/5"}, NkyUIDatabase.Rows("SELECT MonthIndex, COALESCE(KikanFrom, 0), COALESCE(KikanTo, 0), COALESCE(KyuyoJinin, 0) FROM M_NkyNofusho WHERE NaibuID = 1 AND KyuyoShoyoKbn = '1' ORDER BY MonthIndex"))
+    End Sub
+
+    ''' <summary>
+    ''' 下期 7 ~ 12 with 超過税額 typed, 集計 on the client's pay-date rows (as the program's start
+    ''' makes them) and no payslips: the page asks for the pay dates, as the monthly page does, and
+    ''' 本税 stays 0.
+    ''' </summary>
+    <Fact>
+    Public Sub TokureiTotalOnThePayDatesAsksForThemWithoutPayslips()
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
+        Assert.True(New Jalnorex.Ixvorio.Nky.UI.ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(ctx))
+        Dim honzei As Object = Nothing
+        Using watch As New Page01Tests.MessageWatch()
+            Page01Tests.OnScreen("frmNkyNofushoInput",
+                Sub(screen)
+                    Dim find As Func(Of String, Control) = WholeHalf(screen, "Shimo")
+                    DirectCast(find("txtChoseiChokaZei"), JalnorexNumericEditor).DBValue = 30000
+                    DirectCast(find("btnShukeiKkn"), JalnorexButton).PerformClick()
+                    honzei = DirectCast(find("txtHonzei"), JalnorexNumericEditor).DBValue
+                End Sub)
+            Assert.Equal({"支給日を入力してください。"}, watch.Texts)
+        End Using
+        Assert.Equal(0D, CDec(honzei))
     End Sub
 
 End Class

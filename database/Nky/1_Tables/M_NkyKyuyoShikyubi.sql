@@ -9,6 +9,7 @@ CREATE TABLE [dbo].[M_NkyKyuyoShikyubi] (
     [Shikyubi] datetime NULL,
     [InputFlg] bit NULL DEFAULT (0),
     [NengetsuSe] nvarchar(255) NULL,
+    [BANGOU] varchar(2) NULL,
     [RowVersion] timestamp NOT NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL DEFAULT (GETDATE())

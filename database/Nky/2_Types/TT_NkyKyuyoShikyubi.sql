@@ -11,6 +11,7 @@ CREATE TYPE [dbo].[TT_NkyKyuyoShikyubi] AS TABLE (
     [Shikyubi] datetime NULL,
     [InputFlg] bit NULL,
     [NengetsuSe] nvarchar(255) NULL,
+    [BANGOU] varchar(2) NULL,
     [LastUpdateUserID] varchar(80) NULL,
     [LastUpdateTime] datetime NULL
 )
