@@ -97,7 +97,7 @@ Public Class JalnorexResultTextEditor
 
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
-    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
     Private m_settingText As Boolean
 
     Public Property UseOverWrite As Boolean = True
@@ -114,9 +114,15 @@ Public Class JalnorexResultTextEditor
         Set(ByVal value As Boolean)
             If m_isOverWrite <> value Then
                 m_isOverWrite = value
-                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
-                RaiseEvent OverWriteCheckedChanged()
+                ' What the screen writes into the field as it hears of the change is not typed by the user.
+                m_settingText = True
+                Try
+                    RaiseEvent OverWriteCheckedChanged()
+                Finally
+                    m_settingText = False
+                End Try
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -128,14 +134,19 @@ Public Class JalnorexResultTextEditor
         End Get
         Set(ByVal value As UIUtil.TextState)
             m_state = value
+            ' Athena (Init): the user's own value, in the colour of the override (F5); Overwrite (Over):
+            ' the calculated or the client's value, in yellow.
             Select Case value
-                Case UIUtil.TextState.Overwrite
+                Case UIUtil.TextState.Athena
                     IsOverWrite = True
-                Case UIUtil.TextState.Athena, UIUtil.TextState.Init
+                    Me.BackColor = OverWriteBackColor
+                Case UIUtil.TextState.Overwrite
                     IsOverWrite = False
+                    Me.BackColor = UIUtil.YellowBackColor
+                Case Else
+                    Me.BackColor = UIUtil.StateBackColor(value)
             End Select
             m_state = value
-            Me.BackColor = UIUtil.StateBackColor(value)
         End Set
     End Property
 
@@ -255,7 +266,8 @@ Public Class JalnorexResultNumericEditor
 
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
-    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
+    Private m_settingText As Boolean
 
     Public Property UseOverWrite As Boolean = True
     Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
@@ -267,9 +279,15 @@ Public Class JalnorexResultNumericEditor
         Set(ByVal value As Boolean)
             If m_isOverWrite <> value Then
                 m_isOverWrite = value
-                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
-                RaiseEvent OverWriteCheckedChanged()
+                ' What the screen writes into the field as it hears of the change is not typed by the user.
+                m_settingText = True
+                Try
+                    RaiseEvent OverWriteCheckedChanged()
+                Finally
+                    m_settingText = False
+                End Try
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -281,13 +299,16 @@ Public Class JalnorexResultNumericEditor
         End Get
         Set(ByVal value As UIUtil.TextState)
             Select Case value
-                Case UIUtil.TextState.Overwrite
+                Case UIUtil.TextState.Athena
                     IsOverWrite = True
-                Case UIUtil.TextState.Athena, UIUtil.TextState.Init
+                    Me.BackColor = OverWriteBackColor
+                Case UIUtil.TextState.Overwrite
                     IsOverWrite = False
+                    Me.BackColor = UIUtil.YellowBackColor
+                Case Else
+                    Me.BackColor = UIUtil.StateBackColor(value)
             End Select
             m_state = value
-            Me.BackColor = UIUtil.StateBackColor(value)
         End Set
     End Property
 
@@ -299,7 +320,7 @@ Public Class JalnorexResultNumericEditor
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If UseOverWrite AndAlso Me.Focused Then
+        If UseOverWrite AndAlso Me.Focused AndAlso Not m_settingText Then
             IsOverWrite = True
         End If
     End Sub
@@ -455,7 +476,8 @@ Public Class JalnorexResultMaskedEdit
 
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
-    Private m_state As UIUtil.TextState = UIUtil.TextState.Init
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
+    Private m_settingText As Boolean
 
     Public Property UseOverWriteLiteralColor As Color = Color.Black
 
@@ -466,9 +488,15 @@ Public Class JalnorexResultMaskedEdit
         Set(ByVal value As Boolean)
             If m_isOverWrite <> value Then
                 m_isOverWrite = value
-                m_state = If(value, UIUtil.TextState.Overwrite, UIUtil.TextState.Athena)
+                m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, UIUtil.OverwriteBackColor, UIUtil.ActiveBackColor)
-                RaiseEvent OverWriteCheckedChanged()
+                ' What the screen writes into the field as it hears of the change is not typed by the user.
+                m_settingText = True
+                Try
+                    RaiseEvent OverWriteCheckedChanged()
+                Finally
+                    m_settingText = False
+                End Try
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -479,7 +507,8 @@ Public Class JalnorexResultMaskedEdit
             Return m_state
         End Get
         Set(ByVal value As UIUtil.TextState)
-            IsOverWrite = (value = UIUtil.TextState.Overwrite)
+            IsOverWrite = (value = UIUtil.TextState.Athena)
+            Me.BackColor = If(IsOverWrite, UIUtil.OverwriteBackColor, UIUtil.YellowBackColor)
             m_state = value
         End Set
     End Property
@@ -492,7 +521,7 @@ Public Class JalnorexResultMaskedEdit
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If Me.Focused Then
+        If Me.Focused AndAlso Not m_settingText Then
             IsOverWrite = True
         End If
     End Sub

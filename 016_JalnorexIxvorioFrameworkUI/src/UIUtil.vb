@@ -8,32 +8,32 @@ Public Class UIUtil
 
     ''' <summary>
     ''' State of an input control: its colour and, for the result editors, whether the value is
-    ''' the calculated one or one the user wrote over it.
+    ''' the calculated (or the client's) one or one the user wrote over it.
     ''' </summary>
     Public Enum TextState
         ''' <summary>白色: 入力できる</summary>
         Active = 0
         Normal = 0
-        Init = 0
         Input = 0
-        INPUTABLE = 0
-        ''' <summary>黄色: 計算された値(代入値)</summary>
+        ''' <summary>黄色</summary>
         Yellow = 1
-        Athena = 1
         Value = 1
-        代入値 = 1
-        ''' <summary>上書可能用: 利用者が上書きした値</summary>
+        ''' <summary>上書可能用: 計算された値・取込値(代入値), 利用者が上書きできる</summary>
         Overwrite = 2
         Over = 2
         Override = 2
+        代入値 = 2
+        Maker = 2
+        INPUTABLE = 2
         ''' <summary>外国人</summary>
         Gaikokujin = 3
         ''' <summary>入力できない(灰色)</summary>
         Disabled = 4
         No = 4
         BGColorGray = 4
-        ''' <summary>既定値(メーカー設定)</summary>
-        Maker = 5
+        ''' <summary>利用者が上書きした値(手入力された値)</summary>
+        Init = 5
+        Athena = 5
     End Enum
 
     Public Shared ReadOnly ActiveBackColor As Color = Color.White
@@ -268,8 +268,8 @@ Public Class UIUtil
     End Function
 
     ''' <summary>
-    ''' Sets the state of a result editor: Overwrite marks the value as written over by the
-    ''' user, Athena (代入値) as the calculated one, Init as not set.
+    ''' Sets the state of a result editor: Athena (Init) marks the value as written over by the
+    ''' user, Overwrite (Over, 代入値) as the calculated or the client's one.
     ''' </summary>
     Public Shared Sub SetResultTextState(ByVal target As Control, ByVal state As TextState)
         Dim result As IResultEditor = TryCast(target, IResultEditor)

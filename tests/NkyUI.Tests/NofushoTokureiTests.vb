@@ -93,4 +93,25 @@ Public Class NofushoTokureiTests
         Assert.Equal(0D, CDec(honzei))
     End Sub
 
+    ''' <summary>
+    ''' A name of the user's own (NofushoNameKbn on) is loaded as such and saved so: opened and
+    ''' closed with nothing typed, the page keeps the flag and the name.
+    ''' </summary>
+    <Fact>
+    Public Sub TokureiPageKeepsANameOfTheUsersOwn()
+        Dim openAndClose As Action(Of FormBase) =
+            Sub(screen)
+                WholeHalf(screen, "Kami")
+                Page01Tests.PressKey(screen, Keys.F12)
+            End Sub
+        Using watch As New Page01Tests.MessageWatch()
+            ' the first save makes the client's row
+            Page01Tests.OnScreen("frmNkyNofushoInput", openAndClose)
+            NkyUIDatabase.Execute("UPDATE M_NkyBasicInfo SET NofushoNameKbn = 1, NofushoName = @p0 WHERE NaibuID = 1", "Custom Name KK")
+            Page01Tests.OnScreen("frmNkyNofushoInput", openAndClose)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"True/Custom Name KK"}, NkyUIDatabase.Rows("SELECT NofushoNameKbn, COALESCE(NofushoName, '') FROM M_NkyBasicInfo WHERE NaibuID = 1"))
+    End Sub
+
 End Class
