@@ -133,7 +133,6 @@ Public Class JalnorexResultTextEditor
             Return m_state
         End Get
         Set(ByVal value As UIUtil.TextState)
-            m_state = value
             ' Athena (Init): the user's own value, in the colour of the override (F5); Overwrite (Over):
             ' the calculated or the client's value, in yellow.
             Select Case value

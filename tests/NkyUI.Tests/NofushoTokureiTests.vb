@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>
 ''' 納付書入力・出力 (page 05 → 31), 半期特例用: the page loaded in its form saves a half when the form
 ''' closes, and its 集計 totals a half.
@@ -76,9 +74,7 @@ Public Class NofushoTokureiTests
     ''' </summary>
     <Fact>
     Public Sub TokureiTotalOnThePayDatesAsksForThemWithoutPayslips()
-        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
-            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
-        Assert.True(New Jalnorex.Ixvorio.Nky.UI.ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(ctx))
+        Assert.True(Page01Tests.CreateClientData())
         Dim honzei As Object = Nothing
         Using watch As New Page01Tests.MessageWatch()
             Page01Tests.OnScreen("frmNkyNofushoInput",

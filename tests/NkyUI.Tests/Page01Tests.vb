@@ -207,12 +207,13 @@ Public Class Page01Tests
                 Sub(screen)
                     Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
                     SelectPage(entry, "frmNkyBasicCalendarInfo")
-                    Dim first As String() = Ctl(Of JalnorexComboEditor)(entry.CurrentPage, "cboShikyuKbn").Items.Cast(Of GrapeCity.Win.Input.ComboItem)().Select(Function(i) CStr(i.Content)).ToArray()
+                    Dim categories As Func(Of String()) = Function() Ctl(Of JalnorexComboEditor)(entry.CurrentPage, "cboShikyuKbn").Items.Cast(Of GrapeCity.Win.Input.ComboItem)().Select(Function(i) CStr(i.Content)).ToArray()
+                    Dim first As String() = categories()
                     SelectPage(entry, "frmNkyBasicYukyuInfo")
                     SelectPage(entry, "frmNkyBasicCalendarInfo")
 
                     Assert.NotEmpty(first)
-                    Assert.Equal(first, Ctl(Of JalnorexComboEditor)(entry.CurrentPage, "cboShikyuKbn").Items.Cast(Of GrapeCity.Win.Input.ComboItem)().Select(Function(i) CStr(i.Content)).ToArray())
+                    Assert.Equal(first, categories())
                     Assert.Empty(watch.Texts)
                 End Sub, New NkyBasicInfoEntryDataHolder())
         End Using
@@ -470,6 +471,12 @@ Public Class Page01Tests
         Return screen.GetType().GetField("data", Members).GetValue(screen)
     End Function
 
+    ''' <summary>The client's payroll data, as the program's start makes it (CreateKomonsaki); True when made.</summary>
+    Friend Shared Function CreateClientData() As Boolean
+        Return New ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"),
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
+    End Function
+
     ''' <summary>The client of database/Start without employees.</summary>
     Private Shared Sub NoEmployees()
         For Each table As String In {"M_NkyShainInfo", "M_NkyShainHaigusha", "M_NkyShainFuyoNinzu", "M_NkyShainFuyosha", "M_NkyGensen"}
@@ -498,8 +505,7 @@ Public Class Page01Tests
     Public Sub OfficeInsuranceDialogKeepsTheOfficesPeriod()
         Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
         ' the client's payroll data first, as the start makes it (it would replace the insurance rows)
-        Call New ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(NkyStart.CreateUserContext(jimusho,
-            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
+        CreateClientData()
         NkyUIDatabase.Execute("DELETE FROM M_NkyJigyosho WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
         NkyUIDatabase.Execute("INSERT INTO M_NkyJigyosho (JimushoID, NaibuID, JigyoshoID, StartYmd, EndYmd, JigyoshoCode, JigyoshoName) VALUES (@p0, 1, 1, '00000000', '99999999', 1, 'Honsha')", jimusho)
         NkyUIDatabase.Execute("DELETE FROM M_NkyHoken WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
@@ -641,8 +647,7 @@ Public Class Page01Tests
     Public Sub TypedFurikomiBankIsSaved()
         Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
         ' the client's payroll data first, as the start makes it (it would replace the paying accounts)
-        Call New ServiceGateway.NkyCreateKomonsakiLogicGW().CreateKomonsaki(NkyStart.CreateUserContext(jimusho,
-            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID")))
+        CreateClientData()
         NoEmployees()
         NkyUIDatabase.Execute("DELETE FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
         NkyUIDatabase.Execute("INSERT INTO M_NkyFurikomiBank (JimushoID, NaibuID, FurikomiBankID, StartYmd, EndYmd, BankCode, BankName, ShitenCode, ShitenName) " &
