@@ -67,6 +67,35 @@ Public Class JalnorexTextEditor
         ClearError()
     End Sub
 
+    Private m_typing As Boolean
+
+    ''' <summary>True while a key typed into the field (a character, Back, Delete, a paste) changes its text;
+    ''' what the program writes through Text or DBValue is not typed.</summary>
+    Friend ReadOnly Property IsTyping As Boolean
+        Get
+            Return m_typing
+        End Get
+    End Property
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+        m_typing = Not e.Handled
+    End Sub
+
+    Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+        m_typing = True
+        MyBase.OnKeyPress(e)
+    End Sub
+
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Try
+            MyBase.WndProc(m)
+        Finally
+            m_typing = False
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Disabled, the editor shows DisabledBackColor; enabled again, the colour it had before. Mono
     ''' disables each open form while a message box is up, and tells the editor once for each.
@@ -98,7 +127,6 @@ Public Class JalnorexResultTextEditor
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
-    Private m_settingText As Boolean
 
     Public Property UseOverWrite As Boolean = True
     Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
@@ -116,13 +144,7 @@ Public Class JalnorexResultTextEditor
                 m_isOverWrite = value
                 m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
-                ' What the screen writes into the field as it hears of the change is not typed by the user.
-                m_settingText = True
-                Try
-                    RaiseEvent OverWriteCheckedChanged()
-                Finally
-                    m_settingText = False
-                End Try
+                RaiseEvent OverWriteCheckedChanged()
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -158,7 +180,7 @@ Public Class JalnorexResultTextEditor
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
         ' A change typed by the user makes the value the user's own.
-        If UseOverWrite AndAlso Me.Focused AndAlso Not m_settingText Then
+        If UseOverWrite AndAlso IsTyping Then
             IsOverWrite = True
         End If
     End Sub
@@ -266,7 +288,6 @@ Public Class JalnorexResultNumericEditor
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
-    Private m_settingText As Boolean
 
     Public Property UseOverWrite As Boolean = True
     Public Property OverWriteBackColor As Color = UIUtil.OverwriteBackColor
@@ -280,13 +301,7 @@ Public Class JalnorexResultNumericEditor
                 m_isOverWrite = value
                 m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, OverWriteBackColor, UIUtil.ActiveBackColor)
-                ' What the screen writes into the field as it hears of the change is not typed by the user.
-                m_settingText = True
-                Try
-                    RaiseEvent OverWriteCheckedChanged()
-                Finally
-                    m_settingText = False
-                End Try
+                RaiseEvent OverWriteCheckedChanged()
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -319,9 +334,30 @@ Public Class JalnorexResultNumericEditor
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If UseOverWrite AndAlso Me.Focused AndAlso Not m_settingText Then
+        If UseOverWrite AndAlso m_typing Then
             IsOverWrite = True
         End If
+    End Sub
+
+    Private m_typing As Boolean
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+        m_typing = Not e.Handled
+    End Sub
+
+    Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+        m_typing = True
+        MyBase.OnKeyPress(e)
+    End Sub
+
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Try
+            MyBase.WndProc(m)
+        Finally
+            m_typing = False
+        End Try
     End Sub
 
 End Class
@@ -476,7 +512,6 @@ Public Class JalnorexResultMaskedEdit
     Private m_isOverWrite As Boolean
     Private m_readOnly As Boolean
     Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
-    Private m_settingText As Boolean
 
     Public Property UseOverWriteLiteralColor As Color = Color.Black
 
@@ -489,13 +524,7 @@ Public Class JalnorexResultMaskedEdit
                 m_isOverWrite = value
                 m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
                 Me.BackColor = If(value, UIUtil.OverwriteBackColor, UIUtil.ActiveBackColor)
-                ' What the screen writes into the field as it hears of the change is not typed by the user.
-                m_settingText = True
-                Try
-                    RaiseEvent OverWriteCheckedChanged()
-                Finally
-                    m_settingText = False
-                End Try
+                RaiseEvent OverWriteCheckedChanged()
             End If
             Me.ReadOnly = m_readOnly AndAlso Not m_isOverWrite
         End Set
@@ -520,9 +549,30 @@ Public Class JalnorexResultMaskedEdit
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If Me.Focused AndAlso Not m_settingText Then
+        If m_typing Then
             IsOverWrite = True
         End If
+    End Sub
+
+    Private m_typing As Boolean
+
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        MyBase.OnKeyDown(e)
+        m_typing = Not e.Handled
+    End Sub
+
+    Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
+        m_typing = True
+        MyBase.OnKeyPress(e)
+    End Sub
+
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Try
+            MyBase.WndProc(m)
+        Finally
+            m_typing = False
+        End Try
     End Sub
 
 End Class

@@ -1,10 +1,12 @@
 Imports GrapeCity.Win.Input
 
-''' <summary>A telephone number in three parts (txtTel1-txtTel2-txtTel3).</summary>
+''' <summary>A telephone number in three parts (txtTel1-txtTel2-txtTel3); IsOverWrite is True when the
+''' number is the user's own, as in the result editors.</summary>
 <ClassVersion("1.0.0")>
 Public Class JalnorexTelEditor
     Inherits UserControl
     Implements ISupportInitialize
+    Implements IResultEditor
 
     Public Event OverWriteCheckedChanged()
 
@@ -12,6 +14,7 @@ Public Class JalnorexTelEditor
     Public ReadOnly txtTel2 As New JalnorexTextEditor()
     Public ReadOnly txtTel3 As New JalnorexTextEditor()
     Private m_isOverWrite As Boolean
+    Private m_state As UIUtil.TextState = UIUtil.TextState.Overwrite
 
     Public Sub New()
         txtTel1.SetBounds(0, 0, 48, 20)
@@ -99,7 +102,7 @@ Public Class JalnorexTelEditor
         End Set
     End Property
 
-    Public Property UseOverWrite As Boolean
+    Public Property UseOverWrite As Boolean = True
 
     Public Property IsOverWrite As Boolean
         Get
@@ -108,13 +111,43 @@ Public Class JalnorexTelEditor
         Set(ByVal value As Boolean)
             If m_isOverWrite <> value Then
                 m_isOverWrite = value
+                m_state = If(value, UIUtil.TextState.Athena, UIUtil.TextState.Overwrite)
+                SetPartsBackColor(If(value, UIUtil.OverwriteBackColor, UIUtil.ActiveBackColor))
                 RaiseEvent OverWriteCheckedChanged()
             End If
         End Set
     End Property
 
+    ''' <summary>Athena (Init): the user's own number, in the colour of the override (F5); Overwrite (Over):
+    ''' the client's number, in yellow.</summary>
+    Public Property ResultTextState As UIUtil.TextState Implements IResultEditor.ResultTextState
+        Get
+            Return m_state
+        End Get
+        Set(ByVal value As UIUtil.TextState)
+            Select Case value
+                Case UIUtil.TextState.Athena
+                    IsOverWrite = True
+                    SetPartsBackColor(UIUtil.OverwriteBackColor)
+                Case UIUtil.TextState.Overwrite
+                    IsOverWrite = False
+                    SetPartsBackColor(UIUtil.YellowBackColor)
+                Case Else
+                    SetPartsBackColor(UIUtil.StateBackColor(value))
+            End Select
+            m_state = value
+        End Set
+    End Property
+
+    Private Sub SetPartsBackColor(ByVal color As Color)
+        txtTel1.BackColor = color
+        txtTel2.BackColor = color
+        txtTel3.BackColor = color
+    End Sub
+
     Private Sub Part_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If UseOverWrite AndAlso DirectCast(sender, Control).Focused Then
+        ' A number typed by the user is the user's own.
+        If UseOverWrite AndAlso DirectCast(sender, JalnorexTextEditor).IsTyping Then
             IsOverWrite = True
         End If
     End Sub
