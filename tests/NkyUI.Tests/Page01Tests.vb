@@ -690,4 +690,36 @@ Public Class Page01Tests
         Assert.Equal({"100/1"}, NkyUIDatabase.Rows("SELECT ShitenCode, ShitenCodeKbn FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1 AND KyuyoShoyoKbn = '1' AND FurikomiKozaID = '1'", ConfigurationManager.AppSettings("JimushoID")))
     End Sub
 
+    ''' <summary>
+    ''' Issue 44: J16 → 扶養情報: 源泉扶養数 saved as the user's own (F5, a count typed, F12) and
+    ''' switched off with one F5 on the next opening shows the calculated count, which the page
+    ''' writes after the switch, refuses a typed digit, and F12 saves that count with the flag off.
+    ''' </summary>
+    <Fact>
+    Public Sub GensenFuyosuSwitchedOffWithF5IsCalculatedAgain()
+        NoEmployees()
+        Dim text As String = Nothing
+        Dim switchAndType As Action(Of FormBase, Char) =
+            Sub(screen, c)
+                Dim gensen As Control = Ctl(Of Control)(DirectCast(screen, TreeInputBase2).CurrentPage, "txtGensenFuyosu")
+                gensen.Focus()
+                Application.DoEvents()
+                PressKey(screen, Keys.F5)
+                GetType(Control).GetMethod("WndProc", Members).Invoke(gensen, {Message.Create(gensen.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                text = gensen.Text
+                PressKey(screen, Keys.F12)
+            End Sub
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput", Sub(screen) switchAndType(NewEmployee(screen, "000205", "Gensen Taro"), "5"c))
+            Assert.Equal({"5/True"}, NkyUIDatabase.Rows("SELECT GensenFuyosu, GensenFuyosuKbn FROM M_NkyShainFuyoNinzu WHERE NaibuID = 1"))
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    SelectPage(DirectCast(screen, TreeInputBase2), "frmNkyShainFuyoInfo")
+                    switchAndType(screen, "7"c)
+                End Sub)
+        End Using
+        Assert.Equal("0", text)
+        Assert.Equal({"0/False"}, NkyUIDatabase.Rows("SELECT GensenFuyosu, GensenFuyosuKbn FROM M_NkyShainFuyoNinzu WHERE NaibuID = 1"))
+    End Sub
+
 End Class
