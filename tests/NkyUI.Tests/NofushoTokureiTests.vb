@@ -90,11 +90,11 @@ Public Class NofushoTokureiTests
     End Sub
 
     ''' <summary>
-    ''' A name of the user's own (NofushoNameKbn on) is loaded as such and saved so: opened and
-    ''' closed with nothing typed, the page keeps the flag and the name.
+    ''' A name and a telephone number of the user's own (NofushoNameKbn, NofushoTelKbn on) are loaded
+    ''' as such and saved so: opened and closed with nothing typed, the page keeps the flags and values.
     ''' </summary>
     <Fact>
-    Public Sub TokureiPageKeepsANameOfTheUsersOwn()
+    Public Sub TokureiPageKeepsANameAndATelOfTheUsersOwn()
         Dim openAndClose As Action(Of FormBase) =
             Sub(screen)
                 WholeHalf(screen, "Kami")
@@ -103,11 +103,11 @@ Public Class NofushoTokureiTests
         Using watch As New Page01Tests.MessageWatch()
             ' the first save makes the client's row
             Page01Tests.OnScreen("frmNkyNofushoInput", openAndClose)
-            NkyUIDatabase.Execute("UPDATE M_NkyBasicInfo SET NofushoNameKbn = 1, NofushoName = @p0 WHERE NaibuID = 1", "Custom Name KK")
+            NkyUIDatabase.Execute("UPDATE M_NkyBasicInfo SET NofushoNameKbn = 1, NofushoName = @p0, NofushoTelKbn = 1, NofushoTel = @p1 WHERE NaibuID = 1", "Custom Name KK", "03-1234-5678")
             Page01Tests.OnScreen("frmNkyNofushoInput", openAndClose)
             Assert.Empty(watch.Texts)
         End Using
-        Assert.Equal({"True/Custom Name KK"}, NkyUIDatabase.Rows("SELECT NofushoNameKbn, COALESCE(NofushoName, '') FROM M_NkyBasicInfo WHERE NaibuID = 1"))
+        Assert.Equal({"True/Custom Name KK/True/03-1234-5678"}, NkyUIDatabase.Rows("SELECT NofushoNameKbn, COALESCE(NofushoName, ''), NofushoTelKbn, COALESCE(NofushoTel, '') FROM M_NkyBasicInfo WHERE NaibuID = 1"))
     End Sub
 
 End Class
