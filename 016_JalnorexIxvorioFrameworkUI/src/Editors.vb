@@ -68,9 +68,10 @@ Public Class JalnorexTextEditor
     End Sub
 
     Private m_typing As Boolean
+    Friend Const WM_CONTEXTMENU As Integer = &H7B
 
-    ''' <summary>True while a key typed into the field (a character, Back, Delete, a paste) changes its text;
-    ''' what the program writes through Text or DBValue is not typed.</summary>
+    ''' <summary>True while a key typed into the field (a character, Back, Delete, a paste) or an edit chosen on
+    ''' its menu changes its text; what the program writes through Text or DBValue is not typed.</summary>
     Friend ReadOnly Property IsTyping As Boolean
         Get
             Return m_typing
@@ -87,12 +88,15 @@ Public Class JalnorexTextEditor
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress, and an edit chosen
+    ''' on the field's own menu (Paste, Cut, Delete, Undo) in the message that opened the menu.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim typing As Boolean = m_typing
+        If m.Msg = JalnorexTextEditor.WM_CONTEXTMENU Then m_typing = True
         Try
             MyBase.WndProc(m)
         Finally
-            m_typing = False
+            m_typing = typing
         End Try
     End Sub
 
@@ -351,12 +355,15 @@ Public Class JalnorexResultNumericEditor
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress, and an edit chosen
+    ''' on the field's own menu (Paste, Cut, Delete, Undo) in the message that opened the menu.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim typing As Boolean = m_typing
+        If m.Msg = JalnorexTextEditor.WM_CONTEXTMENU Then m_typing = True
         Try
             MyBase.WndProc(m)
         Finally
-            m_typing = False
+            m_typing = typing
         End Try
     End Sub
 
@@ -566,12 +573,15 @@ Public Class JalnorexResultMaskedEdit
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress, and an edit chosen
+    ''' on the field's own menu (Paste, Cut, Delete, Undo) in the message that opened the menu.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim typing As Boolean = m_typing
+        If m.Msg = JalnorexTextEditor.WM_CONTEXTMENU Then m_typing = True
         Try
             MyBase.WndProc(m)
         Finally
-            m_typing = False
+            m_typing = typing
         End Try
     End Sub
 
