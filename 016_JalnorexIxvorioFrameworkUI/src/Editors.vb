@@ -68,12 +68,13 @@ Public Class JalnorexTextEditor
     End Sub
 
     Private m_typing As Boolean
+    Private m_menu As Boolean
 
-    ''' <summary>True while a key typed into the field (a character, Back, Delete, a paste) changes its text;
-    ''' what the program writes through Text or DBValue is not typed.</summary>
+    ''' <summary>True while a key typed into the field (a character, Back, Delete, a paste) or a choice of its
+    ''' right-click menu changes its text; what the program writes through Text or DBValue is not typed.</summary>
     Friend ReadOnly Property IsTyping As Boolean
         Get
-            Return m_typing
+            Return m_typing OrElse m_menu
         End Get
     End Property
 
@@ -87,12 +88,16 @@ Public Class JalnorexTextEditor
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress; a choice of the
+    ''' right-click menu (Paste, Cut, Delete) before the WM_CONTEXTMENU that showed the menu returns.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim menu As Boolean = m_menu
+        m_menu = menu OrElse m.Msg = &H7B
         Try
             MyBase.WndProc(m)
         Finally
             m_typing = False
+            m_menu = menu
         End Try
     End Sub
 
@@ -334,12 +339,13 @@ Public Class JalnorexResultNumericEditor
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If UseOverWrite AndAlso m_typing Then
+        If UseOverWrite AndAlso (m_typing OrElse m_menu) Then
             IsOverWrite = True
         End If
     End Sub
 
     Private m_typing As Boolean
+    Private m_menu As Boolean
 
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
@@ -351,12 +357,16 @@ Public Class JalnorexResultNumericEditor
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress; a choice of the
+    ''' right-click menu (Paste, Cut, Delete) before the WM_CONTEXTMENU that showed the menu returns.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim menu As Boolean = m_menu
+        m_menu = menu OrElse m.Msg = &H7B
         Try
             MyBase.WndProc(m)
         Finally
             m_typing = False
+            m_menu = menu
         End Try
     End Sub
 
@@ -549,12 +559,13 @@ Public Class JalnorexResultMaskedEdit
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
         MyBase.OnTextChanged(e)
-        If m_typing Then
+        If m_typing OrElse m_menu Then
             IsOverWrite = True
         End If
     End Sub
 
     Private m_typing As Boolean
+    Private m_menu As Boolean
 
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         MyBase.OnKeyDown(e)
@@ -566,12 +577,16 @@ Public Class JalnorexResultMaskedEdit
         MyBase.OnKeyPress(e)
     End Sub
 
-    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress.</summary>
+    ''' <summary>A key's edit is made in the message that raised its KeyDown or KeyPress; a choice of the
+    ''' right-click menu (Paste, Cut, Delete) before the WM_CONTEXTMENU that showed the menu returns.</summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
+        Dim menu As Boolean = m_menu
+        m_menu = menu OrElse m.Msg = &H7B
         Try
             MyBase.WndProc(m)
         Finally
             m_typing = False
+            m_menu = menu
         End Try
     End Sub
 

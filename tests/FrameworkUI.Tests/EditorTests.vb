@@ -105,6 +105,25 @@ Public Class EditorTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue 44: a number pasted from the right-click menu of a part of 納付書's 電話番号 is the user's
+    ''' own, as a typed one is; it was saved with its flag off and replaced at the next opening. Mono
+    ''' makes the menu's choice before the part's WM_CONTEXTMENU returns; this menu makes it as it opens.
+    ''' </summary>
+    <Fact>
+    Public Sub NumberPastedFromTheRightClickMenuIsTheUsersOwn()
+        Using f As New Form(), tel As New JalnorexTelEditor(), menu As New ContextMenu()
+            f.Controls.Add(tel)
+            f.Show()
+            AddHandler menu.Popup, Sub() tel.txtTel2.SelectedText = "5678"
+            tel.txtTel2.ContextMenu = menu
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Invoke(tel.txtTel2, {Message.Create(tel.txtTel2.Handle, &H7B, tel.txtTel2.Handle, New IntPtr(&H50005))})
+            Assert.Equal("5678", tel.txtTel2.Text)
+            Assert.True(tel.IsOverWrite)
+        End Using
+    End Sub
+
     ''' <summary>Issue 27: 社員情報 presets the era of an empty date editor with SelectedText each time its page is shown; shown again it reads 令和, not 令和令和 (seen as 和令).</summary>
     <Fact>
     Public Sub DateEditorEraPresetTwiceStaysOneEra()
