@@ -639,6 +639,13 @@ Public Class Page01Tests
         Return txt
     End Function
 
+    ''' <summary>Types the characters into the field as the keyboard does (a WM_CHAR each).</summary>
+    Private Shared Sub TypeKeys(ByVal field As Control, ByVal keys As String)
+        For Each c As Char In keys
+            GetType(Control).GetMethod("WndProc", Members).Invoke(field, {Message.Create(field.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     ''' <summary>
     ''' J16 社員情報登録・訂正 → 振込情報: a 振込元銀行 typed as its bank and branch code takes that
     ''' account's ID, which F12 saves with the employee's accounts.
@@ -679,9 +686,7 @@ Public Class Page01Tests
                 Sub(screen)
                     Dim shiten As Control = FurikomiField(screen, "000204", "Shiten Taro", "txtShitenCode1")
                     PressKey(screen, Keys.F5)
-                    For Each c As Char In "100"
-                        GetType(Control).GetMethod("WndProc", Members).Invoke(shiten, {Message.Create(shiten.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
-                    Next
+                    TypeKeys(shiten, "100")
                     Assert.Equal("100", shiten.Text)
                     PressKey(screen, Keys.F12)
                 End Sub)
@@ -705,7 +710,7 @@ Public Class Page01Tests
                 gensen.Focus()
                 Application.DoEvents()
                 PressKey(screen, Keys.F5)
-                GetType(Control).GetMethod("WndProc", Members).Invoke(gensen, {Message.Create(gensen.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                TypeKeys(gensen, c)
                 text = gensen.Text
                 PressKey(screen, Keys.F12)
             End Sub
