@@ -25,6 +25,7 @@ Public Class ShoriKbnCollection
                 End If
             Next i
             '検索してない場合
+            skbn = New ShoriKbnData
             skbn.DataVersion = 0
             ' #12:00:00 AM# equals DateTime.MinValue.
             skbn.FromJigyoNendo = #12:00:00 AM#
