@@ -15,7 +15,7 @@ Public Class ServiceUtil
         Try
             ' Any failure here, such as an unknown service name or missing rights, is only
             ' logged. The caller gets no result and carries on.
-            Dim sc As New ServiceController("BackupUtil Service")
+            Using sc As New ServiceController("BackupUtil Service")
 
             ' A service that is already running is not started again, and the wait then
             ' returns at once. No timeout is given, so the wait returns only once the service
@@ -28,7 +28,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Running)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("バックアップサービスの開始は失敗しています。")
@@ -43,7 +43,7 @@ Public Class ServiceUtil
     Public Sub BackupServiceProcessStop()
 
         Try
-            Dim sc As New ServiceController("BackupUtil Service")
+            Using sc As New ServiceController("BackupUtil Service")
 
             ' Mirrors the start method: stop only when the service is not already stopped,
             ' then wait with no timeout until it reports Stopped.
@@ -54,7 +54,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Stopped)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("バックアップサービスの停止は失敗しています。")
@@ -71,7 +71,7 @@ Public Class ServiceUtil
         Try
             ' Same pattern as the BackupUtil start, for ePAPYurikagoService. Failures are only
             ' logged.
-            Dim sc As New ServiceController("ePAPYurikagoService")
+            Using sc As New ServiceController("ePAPYurikagoService")
 
             If sc.Status <> ServiceControllerStatus.Running Then
 
@@ -82,7 +82,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Running)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("ゆりかご顧問先自動連携用サービスの開始は失敗しています。")
@@ -98,7 +98,7 @@ Public Class ServiceUtil
 
         Try
             ' Same pattern as the BackupUtil stop, for ePAPYurikagoService.
-            Dim sc As New ServiceController("ePAPYurikagoService")
+            Using sc As New ServiceController("ePAPYurikagoService")
 
             If sc.Status <> ServiceControllerStatus.Stopped Then
                 sc.Stop()
@@ -107,7 +107,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Stopped)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("ゆりかご顧問先自動連携用サービスの停止は失敗しています。")
@@ -123,7 +123,7 @@ Public Class ServiceUtil
         Try
             ' Same pattern as the BackupUtil start, for ePAPUpdateService. Failures are only
             ' logged.
-            Dim sc As New ServiceController("ePAPUpdateService")
+            Using sc As New ServiceController("ePAPUpdateService")
 
             If sc.Status <> ServiceControllerStatus.Running Then
                 'サービスの開始
@@ -133,7 +133,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Running)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("ePAPアップデートサービスの開始は失敗しています。")
@@ -149,7 +149,7 @@ Public Class ServiceUtil
 
         Try
             ' Same pattern as the BackupUtil stop, for ePAPUpdateService.
-            Dim sc As New ServiceController("ePAPUpdateService")
+            Using sc As New ServiceController("ePAPUpdateService")
 
             If sc.Status <> ServiceControllerStatus.Stopped Then
                 sc.Stop()
@@ -158,7 +158,7 @@ Public Class ServiceUtil
             '指定した状態になるまで待機
             sc.WaitForStatus(ServiceControllerStatus.Stopped)
 
-            sc.Dispose()
+            End Using
 
         Catch ex As Exception
             UpdateUtil.LogOut("ePAPアップデートサービスの停止は失敗しています。")
