@@ -188,6 +188,10 @@ Public Class UpdateCheckLogic
             If File.Exists(ePAPpath + "Backup\BackupExec.TXT") _
                     OrElse File.Exists(ePAPpath + "BackupExec.TXT") _
                     Then
+                Try
+                    uDac.ePAPSetupFlgUpdate(False)
+                Catch ex As Exception
+                End Try
                 UpdateUtil.LogOut("自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。")
                 uResult.rCode = -3
                 uResult.msg = "自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。"
@@ -195,6 +199,10 @@ Public Class UpdateCheckLogic
             End If
 
             If executionchk = True Then
+                Try
+                    uDac.ePAPSetupFlgUpdate(False)
+                Catch ex As Exception
+                End Try
                 UpdateUtil.LogOut("自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。")
                 uResult.rCode = -3
                 uResult.msg = "自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。"
@@ -228,7 +236,7 @@ Public Class UpdateCheckLogic
                 Dim pr As New Process
                 pr.StartInfo.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory + "SQL"
                 pr.StartInfo.FileName = AppDomain.CurrentDomain.BaseDirectory + "SQL\SQLUpdate.bat"
-                If Not installMode = UpdateUtil.InstallMode.Normal Or installMode = UpdateUtil.InstallMode.NormalWithNoMutexNoCheck Then
+                If Not (installMode = UpdateUtil.InstallMode.Normal Or installMode = UpdateUtil.InstallMode.NormalWithNoMutexNoCheck) Then
                     pr.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 Else
                     pr.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -238,6 +246,7 @@ Public Class UpdateCheckLogic
                 While Not pr.HasExited
                     System.Threading.Thread.Sleep(100)
                 End While
+                pr.Dispose()
             End If
 
             ' This is written before the history. If the history step throws, the registry
