@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 
 ''' <summary>
 ''' Decimal型にまつわる操作
@@ -77,7 +78,7 @@ Public Class DecimalUtil
             If minValue < 0 Then
                 '負数表現のため処理する
                 Return ( _
-                    -CDec(CutString( _
+                    -NullReplace.NDec(CutString( _
                         val.ToString(), (-minValue).ToString, (-minValue).ToString)))
             Else
                 Return minValue
@@ -119,7 +120,7 @@ Public Class DecimalUtil
                 '負数表現のため処理する。
                 '下側の処理では表現できない場合(-.5等)がある
                 Return ( _
-                    -CDec(CutString( _
+                    -NullReplace.NDec(CutString( _
                         val.ToString(), (-minValue).ToString(), digit)))
             Else
                 Return minValue
@@ -134,14 +135,15 @@ Public Class DecimalUtil
                             ByVal maxStr As String, _
                             ByVal digit As String) As String
         Dim sb As New StringBuilder
-        ' Without a "." in digit, only the integer part is kept, as its rightmost Len(maxStr)
-        ' characters.
-        If Not IsNothing(digit) AndAlso digit.IndexOf(".") <> -1 Then
+        Dim sep As String = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+        ' Without a decimal separator in digit, only the integer part is kept, as its rightmost
+        ' Len(maxStr) characters.
+        If Not IsNothing(digit) AndAlso digit.IndexOf(sep) <> -1 Then
             '下数点以下の有効桁数を指示していれば
             '小数点を中心に分け、左側と右側それぞれのデータを後ろから有効桁数分取ります。
-            Dim parseMax() As String = digit.Split(CChar("."))
-            Dim parse() As String = valStr.Split(CChar("."))
-            ' Padding to three elements makes index 1 exist as Nothing when there is no ".".
+            Dim parseMax() As String = digit.Split(New String() {sep}, StringSplitOptions.None)
+            Dim parse() As String = valStr.Split(New String() {sep}, StringSplitOptions.None)
+            ' Padding to three elements makes index 1 exist as Nothing when there is no separator.
             ReDim Preserve parseMax(2)
             ReDim Preserve parse(2)
             If Not IsNothing(parse(0)) AndAlso Not IsNothing(parseMax(0)) AndAlso _
@@ -151,7 +153,7 @@ Public Class DecimalUtil
             Else
                 sb.Append(parse(0))
             End If
-            sb.Append(".")
+            sb.Append(sep)
             If Not IsNothing(parse(1)) AndAlso Not IsNothing(parseMax(1)) AndAlso _
                                         parse(1).Length >= parseMax(1).Length Then
                 ' Keeps the leading fraction digits. A missing fraction becomes "0".
@@ -162,9 +164,9 @@ Public Class DecimalUtil
                 sb.Append("0")
             End If
         Else
-            valStr = valStr.Split(CChar("."))(0)
+            valStr = valStr.Split(New String() {sep}, StringSplitOptions.None)(0)
             ' For example, 1789 with maxStr "500" gives "789".
-            sb.Append(Mid(valStr, Len(valStr) - Len(maxStr) + 1, Len(maxStr)))
+            sb.Append(Right(valStr, Len(maxStr)))
         End If
 
         ' A result that sorts above maxStr as a string loses its first character once, so
