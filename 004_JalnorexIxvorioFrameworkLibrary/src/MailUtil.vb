@@ -199,7 +199,7 @@ Imports Jalnorex.Ixvorio.Framework.Data
 
             fileObject.name = Path.GetFileName(setFile)
             fileObject.path = setFile
-            fileObject.position = 0
+            fileObject.position = -1
 
             Try
                 ' Determine the amount of unmanaged memory required
