@@ -86,12 +86,11 @@ Public Class Math
         iDig = CDbl(System.Math.Pow(10, iDigits))
 
         ' Halves move away from zero: 1.25 at 1 digit gives 1.3, and -1.25 gives -1.3. Zero takes
-        ' the Else branch and stays 0. The arithmetic runs in Double, then converts back to
-        ' Decimal.
+        ' the Else branch and stays 0. The arithmetic runs in Decimal.
         If dValue > 0 Then
-            Return CDec(System.Math.Floor(CDbl(dValue) * iDig + 0.5) / iDig)
+            Return System.Math.Floor(dValue * CDec(iDig) + 0.5D) / CDec(iDig)
         Else
-            Return CDec(System.Math.Ceiling(CDbl(dValue) * iDig - 0.5) / iDig)
+            Return System.Math.Ceiling(dValue * CDec(iDig) - 0.5D) / CDec(iDig)
         End If
 
     End Function
@@ -202,13 +201,13 @@ Public Class Math
         Dim valueString As String = value.ToString()
         Dim valueArray() As String = Split(valueString, ".")
         '小数部がない場合
-        If valueString.Length <= 1 Then
+        If valueArray.Length <= 1 Then
             Return 0
             '小さい小数の時の処理
         ElseIf valueString.IndexOf("D") <> -1 Then
             Return valueString.Length - 1
         Else
-            Return valueString.Length
+            Return valueArray(1).Length
         End If
 
     End Function
