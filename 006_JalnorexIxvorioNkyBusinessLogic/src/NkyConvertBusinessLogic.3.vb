@@ -317,12 +317,11 @@ Partial Public Class NkyConvertBusinessLogic
             ' 労働保険区分(0:一般(初期値)※１新規 1.建設業 2.それ以外(初期値)※１新規)
             If IsDBNull(rowsHoken(0)("YakushokuKbn")) Then
                 ' NULLの場合は「2:それ以外」に初期化
-                rowsHoken(0)("YakushokuKbn") = "2"
+                DtKyuyo("RodoHokenKbn") = "2"
             Else
                 ' This branch runs only when the insurance record's YakushokuKbn is not null. In
-                ' the null branch above, the code writes "2" into the M_NkyShainHoken row itself
-                ' and leaves this detail's RodoHokenKbn as it was. Later detail rows that match
-                ' the same record then see "2" and copy it.
+                ' the null branch above, the code writes "2" into this detail's RodoHokenKbn and
+                ' leaves the M_NkyShainHoken row as it was.
                 If Framework.Library.NullReplace.NStr(rowsHoken(0)("YakushokuKbn")) = "0" Then
                     ' A value of "0" on the employee record defers to the position's own
                     ' YakushokuKbn. It falls back to "2" when no position is valid on that date or
@@ -371,7 +370,7 @@ Partial Public Class NkyConvertBusinessLogic
             ' 労働保険区分(0:一般(初期値)※１新規 1.建設業 2.それ以外(初期値)※１新規)
             If IsDBNull(rowsHoken(0)("YakushokuKbn")) Then
                 ' NULLの場合は「2:それ以外」に初期化
-                rowsHoken(0)("YakushokuKbn") = "2"
+                DtShoyo("RodoHokenKbn") = "2"
             Else
                 If Framework.Library.NullReplace.NStr(rowsHoken(0)("YakushokuKbn")) = "0" Then
                     If rowsYaku.Length = 0 OrElse IsDBNull(rowsYaku(0)("YakushokuKbn")) Then
