@@ -22,9 +22,9 @@ Partial Public Class NkyConvertBusinessLogic
 
 #Region "一般保険 - 労災 協会けんぽ追加"
     '料率マスタ　（一般、労災、介護、協会けんぽ）
-    Dim wkflt As String = "HokenShubetsu = 2 AND ShahoToukyu = 47"
-    ' These are the source rows for the three copies below. They are taken from grade 47 of every
-    ' JigyoshoID, while the copies all get JigyoshoID 0. If there are no grade 47 rows, nothing is
+    Dim wkflt As String = "HokenShubetsu = 2 AND JigyoshoID = 0 AND ShahoToukyu = 47"
+    ' These are the source rows for the three copies below. They are taken from grade 47 of
+    ' JigyoshoID 0, and the copies also get JigyoshoID 0. If there are no grade 47 rows, nothing is
     ' added.
     Dim addrRows As NkyRyoritsuData.M_NkyRyoritsuRow() = _
         CType(ds.Tables("M_NkyRyoritsu").Select(wkflt), NkyRyoritsuData.M_NkyRyoritsuRow())
