@@ -68,7 +68,7 @@ Partial Public Class NkyConvertBusinessLogic
             dr("KisetsuHiyatoiKbn") = "0"
 
             '2017/6/5 年調対象配偶者を分離
-            If ds.Tables("M_NkyShainHaigusha").AsEnumerable.Where(Function(x) x("HaiKubunKanri").ToString = "1").Any = True Then
+            If ds.Tables("M_NkyShainHaigusha").AsEnumerable.Where(Function(x) x("KanriID").ToString = dr("KanriID").ToString And x("HaiKubunKanri").ToString = "1").Any = True Then
                 dr("NenchoHaiKojoKbn") = "1"
             Else
                 dr("NenchoHaiKojoKbn") = "0"
@@ -207,7 +207,7 @@ Partial Public Class NkyConvertBusinessLogic
         Next
 
         'V2.0.0 AddSta 2017/02/08
-        dr = ds.Tables("M_NkyDataKoumoku").AsEnumerable.Where(Function(f) f("DataKoumokuKbn").ToString = "29" And f("DataKoumokuID").ToString = "09").FirstOrDefault
+        dr = ds.Tables("M_NkyDataKoumoku").AsEnumerable.Where(Function(f) f("DataKoumokuKbn").ToString = "29" And NullReplace.NInt(f("DataKoumokuID")) = 9).FirstOrDefault
         If dr IsNot Nothing Then
             ' Renames only the first matching item. If none is found, nothing changes.
             dr("DataKoumokuName") = "源泉控除配偶者区分コード"
