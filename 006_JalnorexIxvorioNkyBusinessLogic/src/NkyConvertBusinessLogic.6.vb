@@ -242,7 +242,8 @@ Partial Public Class NkyConvertBusinessLogic
                DataSubKoumokuID = CType(retVal(2), Integer)
 
                Dim ExistsRows As Boolean = (From row As System.Data.DataRow In nkyDataKoumokuDataTable _
-                Where row.Field(Of String)("DataKoumokuKbn") = DataKoumokuKbn AndAlso _
+                Where row.RowState <> DataRowState.Deleted AndAlso _
+                    row.Field(Of String)("DataKoumokuKbn") = DataKoumokuKbn AndAlso _
                     row.Field(Of Integer)("DataKoumokuID") = DataKoumokuID AndAlso _
                     row.Field(Of Integer)("DataSubKoumokuID") = DataSubKoumokuID
                 Select row).Any
