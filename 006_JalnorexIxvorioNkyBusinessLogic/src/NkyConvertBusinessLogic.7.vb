@@ -68,7 +68,7 @@ Partial Public Class NkyConvertBusinessLogic
             ' The reference date is SanteiTaishogetsu * 100 + SanteiKijitsu. For example, 202009
             ' and "1" give 20200901, which is compared as an integer with StartYmd and EndYmd.
             ' Non-numeric date strings throw in CInt.
-            For Each tokutokuData As DataRow In ds.Tables("M_NkyShainToukyuRireki").AsEnumerable.Where(Function(x) x.Field(Of Integer)("KounenToukyu") = 31 AndAlso _
+            For Each tokutokuData As DataRow In ds.Tables("M_NkyShainToukyuRireki").AsEnumerable.Where(Function(x) x.Field(Of Integer)("KanriID") = santeiData.KanriID AndAlso x.Field(Of Integer)("KounenToukyu") = 31 AndAlso _
                                                                                                                      CInt(x.Field(Of String)("StartYmd")) <= (santeiData.SanteiTaishogetsu * 100 + CInt(santeiData.SanteiKijitsu)) AndAlso _
                                                                                                                      CInt(x.Field(Of String)("EndYmd")) >= (santeiData.SanteiTaishogetsu * 100 + CInt(santeiData.SanteiKijitsu)))
 
