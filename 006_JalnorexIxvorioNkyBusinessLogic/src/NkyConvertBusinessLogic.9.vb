@@ -272,7 +272,7 @@ Public Partial Class NkyConvertBusinessLogic
         ElseIf "1".Equals(hasu) Then 'TRUNC(切り捨て)
             hokenryo = Decimal.Floor(hokenryo)
         ElseIf "2".Equals(hasu) Then  'CEIL（切り上げ）
-            If 0 <> h3.CompareTo(0) Then hokenryo = hokenryo + 1
+            If 0 <> h3.CompareTo(0) Then hokenryo = Decimal.Floor(hokenryo) + 1
         ElseIf "3".Equals(hasu) Then '丸めあり（梅田と同じ方式）
             If "0".Equals(hasuShori) Then  'ROUND（四捨五入）
                 hokenryo = Decimal.Round(hokenryo, 1)
