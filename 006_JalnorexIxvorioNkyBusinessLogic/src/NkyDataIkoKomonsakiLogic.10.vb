@@ -403,9 +403,9 @@ Partial Public Class NkyDataIkoKomonsakiLogic
 
         For Each row As NkyShainHokenData.M_NkyShainHokenRow In shainhokenDs.M_NkyShainHoken.Select()
 
-            keyInfo.Add("Birthday", ShainInfoRow(0).NBirthday)
-            keyInfo.Add("NyushaYmd", ShainInfoRow(0).NNyushaYmd)
-            keyInfo.Add("TaishokuYmd", ShainInfoRow(0).NTaishokuYmd)
+            keyInfo("Birthday") = ShainInfoRow(0).NBirthday
+            keyInfo("NyushaYmd") = ShainInfoRow(0).NNyushaYmd
+            keyInfo("TaishokuYmd") = ShainInfoRow(0).NTaishokuYmd
 
             shahoInfo = GetShahoTokusouInfo(usercontext, keyInfo)
 
