@@ -385,15 +385,15 @@ Partial Public Class NkyDataIkoKomonsakiLogic
 
             shainFurikomiKozaRow.KanriID = kanriID
             ' The filter concatenates BankCode and ShitenCode and compares the result with
-            ' IRAIBUNKC inserted unquoted. The paying bank matches on IRAIBUNKC, and the
+            ' IRAIBUNKC inserted as a quoted string. The paying bank matches on IRAIBUNKC, and the
             ' destination branch below matches on FURIKOMIBUNKC. The lowest ID wins.
-            qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = {2}", _
-                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, ShainRow(0).IRAIBUNKC)
+            qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = '{2}'", _
+                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Microsoft.VisualBasic.Strings.Replace(ShainRow(0).IRAIBUNKC, "'", "''"))
             SelFurikomiBank = CType(komonsakiDs.NkyFurikomiBankData.M_NkyFurikomiBank.Select(qFurikomiMaster, "FurikomiBankID ASC"), NkyFurikomiBankData.M_NkyFurikomiBankRow())
 
 
-            qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = {2}", _
-                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, ShainRow(0).FURIKOMIBUNKC)
+            qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = '{2}'", _
+                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Microsoft.VisualBasic.Strings.Replace(ShainRow(0).FURIKOMIBUNKC, "'", "''"))
             SelBankShiten = CType(komonsakiDs.NkyBankShitenData.M_NkyBankShiten.Select(qFurikomiMaster, "BankShitenID ASC"), NkyBankShitenData.M_NkyBankShitenRow())
 
             If SelFurikomiBank.Length > 0 Then
