@@ -32,7 +32,11 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         For Each SanteiRowData As NkyDataIkoSANTEI2Data.SANTEI2Row In SanteiRow
 
             'YYYY年MM用
-            tekiyoKaishiYm = daoUtil.ToChristianEra2(usercontext, 4, Integer.Parse(SanteiRowData.TEKIYO_YM.Substring(0, 2)), 12, 31)
+            If Len(SanteiRowData.TEKIYO_YM) >= 2 Then
+                tekiyoKaishiYm = daoUtil.ToChristianEra2(usercontext, 4, Integer.Parse(SanteiRowData.TEKIYO_YM.Substring(0, 2)), 12, 31)
+            Else
+                tekiyoKaishiYm = Nothing
+            End If
 
             ' 「OUTPUTTOUROKUKBN」が対象外のデータは取り込まない
             If Not IsNumeric(SanteiRowData.OUTPUTKBN) OrElse Integer.Parse(SanteiRowData.OUTPUTKBN) Mod 10 <> 0 Then
@@ -63,7 +67,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 ' The year comes from the converted date and not from SystemNendo, and the
                 ' next two characters of TEKIYO_YM give the month. So "2904" gives that year
                 ' followed by "04".
-                If SystemNendo <> "" AndAlso SanteiRowData.TEKIYO_YM <> "" Then
+                If SystemNendo <> "" AndAlso Len(SanteiRowData.TEKIYO_YM) >= 4 Then
                     '適用開始年月
                     tempShahoSanteireader.TekiyoKaishiYm = tekiyoKaishiYm.Year.ToString & SanteiRowData.TEKIYO_YM.Substring(2, 2)
                 End If
