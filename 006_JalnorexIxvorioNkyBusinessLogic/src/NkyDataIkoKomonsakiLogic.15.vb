@@ -390,7 +390,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                     End If
                     KyuyoTeate(kyuyoTeateCounter).KoumokuUseFlg = True
                     kyuyoTeateCounter += 1
-                ElseIf KyuyoKazei(idx) = "3" Then
+                ElseIf KyuyoMidashi(idx).TrimEnd() <> "" AndAlso KyuyoKazei(idx) = "3" Then
                     KyuyoTeateTsukin(kyuyoTsukinCounter).KoumokuName = KyuyoMidashi(idx)
                     KyuyoTeateTsukin(kyuyoTsukinCounter).KyuyoWinKoumokuKbn = "3"
                     KyuyoTeateTsukin(kyuyoTsukinCounter).KyuyoWinKoumokuID = idx + 1
