@@ -41,9 +41,8 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                           )
 
         ' kekkin is declared once for the whole method and reused in two places. It holds the
-        ' non-taxable cap for allowances with KazeiKbn "2" and the cap for commuting pay. Because
-        ' it is never reset, a TUKINKU value outside "1" to "8" leaves it at whatever an earlier
-        ' item or month stored, or at 0 the first time.
+        ' non-taxable cap for allowances with KazeiKbn "2" and the cap for commuting pay. A
+        ' TUKINKU value outside "1" to "8" sets the commuting cap to 0.
         Dim kekkin As Decimal
 
 
@@ -274,11 +273,11 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ' KYUYOKU "1" or "2" turns slot 3 into an absence item with ID 9 and
                             ' the KEKKINHI value. KYUYOKU "3" makes it attendance hours with ID 3.
                             ' Any other value sets only the category and the use flag.
-                            If DT_tMastRows(0).KYUYOKU = "1" OrElse DT_tMastRows(0).KYUYOKU = "2" Then
+                            If DT_tMastRows.Length > 0 AndAlso (DT_tMastRows(0).KYUYOKU = "1" OrElse DT_tMastRows(0).KYUYOKU = "2") Then
                                 KyuyoMeisaiKintai(TsukiIdx, index).KoumokuID = 9
                                 KyuyoMeisaiKintai(TsukiIdx, index).KoumokuName = "欠勤"
                                 KyuyoMeisaiKintai(TsukiIdx, index).KoumokuSetteichi = DT_kyuyoRows(0).KEKKINHI
-                            ElseIf DT_tMastRows(0).KYUYOKU = "3" Then
+                            ElseIf DT_tMastRows.Length > 0 AndAlso DT_tMastRows(0).KYUYOKU = "3" Then
                                 KyuyoMeisaiKintai(TsukiIdx, index).KoumokuID = 3
                                 KyuyoMeisaiKintai(TsukiIdx, index).KoumokuName = "出勤時間"
                                 ' When the company's ZAN is "1", the hours go through
@@ -648,6 +647,8 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                                     kekkin = 0
                                 Case "8"  '6km以上
                                     kekkin = 24500
+                                Case Else
+                                    kekkin = 0
                             End Select
 
                             ' The commuting cap is split the same way as for allowances. For
