@@ -362,6 +362,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             End If
 
         Catch
+            Throw
         End Try
         Return _result
     End Function
