@@ -110,12 +110,12 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         Dim newShiyoubankDs As NkyShiyouBankData
         Dim dr As NkyDataIkoESBMASTData.ESBMASTRow
 
-        ' Every ESBMAST row is read, sorted by GCODE, so branches of one bank sit next to each
+        ' The ESBMAST rows of this office and client are read, sorted by GCODE, so branches of one bank sit next to each
         ' other. Comparing the first four characters with the previous bank code is then
         ' enough to emit each bank once. For example, "00010123" and "00010456" give a single
         ' bank "0001". Codes shorter than four characters are skipped here, although
         ' CreateBankShiten keeps them.
-        For Each dr In CType(ds.NkyDataIkoESBMASTData.ESBMAST.Select("", "GCODE ASC"), NkyDataIkoESBMASTData.ESBMASTRow())
+        For Each dr In CType(ds.NkyDataIkoESBMASTData.ESBMAST.Select(sqlwhere, "GCODE ASC"), NkyDataIkoESBMASTData.ESBMASTRow())
 
             '銀行コードの4桁で作成する
             If dr.GCODE.Length >= 4 Then
@@ -193,7 +193,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 ' or non-numeric value becomes 0.
                 If sr.Length > 0 Then
                     If sr(0).RODODAY <> "" AndAlso IsNumeric(sr(0).RODODAY) Then
-                        cdr.ShoteiRoudouNissu = Integer.Parse(sr(0).RODODAY)
+                        cdr.ShoteiRoudouNissu = CInt(sr(0).RODODAY)
                     Else
                         cdr.ShoteiRoudouNissu = 0
                     End If
