@@ -70,10 +70,10 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             Dim result As String
             Dim NkyKyuyoKintaiRows() As NkyKyuyoKintaiData.M_NkyKyuyoKintaiRow = _
                             CType(komonsakiDs.NkyKyuyoKintaiData.M_NkyKyuyoKintai.Select(strFilter, "KoumokuKbn ASC, KoumokuID ASC"), NkyKyuyoKintaiData.M_NkyKyuyoKintaiRow())
-            ' Row 10 is read without a length check, so the filtered, sorted attendance list must
-            ' hold at least eleven rows. If that row is "45超残業" the twelve pay slots start one row
+            ' Row 10 is read only when the filtered, sorted attendance list holds at least eleven
+            ' rows. If that row is "45超残業" the twelve pay slots start one row
             ' later and that row is skipped. Otherwise they start at row 10.
-            If NkyKyuyoKintaiRows(10).KoumokuName = "45超残業" Then
+            If NkyKyuyoKintaiRows.Length > 10 AndAlso NkyKyuyoKintaiRows(10).KoumokuName = "45超残業" Then
                 index = 11
             Else
                 index = 10
