@@ -156,10 +156,10 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim lenofdat As Integer
         lenofdat = CInt(sd.Length)
 
-        ' The division is floating-point and CInt rounds to the nearest integer, with halves going
-        ' to even. So a file with a partial record at the end can gain or lose one: 260 bytes with
-        ' 100-byte records gives 3, and 250 gives 2.
-        reccnt = CInt((lenofdat / Len(ReadData(0))))
+        ' The division is integer division, which drops any remainder. So a partial record at the
+        ' end of the file is not counted: 260 bytes with
+        ' 100-byte records gives 2, and 250 gives 2.
+        reccnt = lenofdat \ Len(ReadData(0))
 
         If reccnt < 1 Then
             ReadData = New ESVMAST(-1) {}
@@ -174,8 +174,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         FileOpen(fno, DatPath, OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         ' FileGet fills the array from the start of the file, one record per element. The array
         ' must be sized with ReDim first, because only that many records are read.
-        FileGet(fno, ad)
-        FileClose(fno)
+        Try
+            FileGet(fno, ad)
+        Finally
+            FileClose(fno)
+        End Try
 
         ReadData = CType(ad, ESVMAST())
 
@@ -227,7 +230,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         lenofdat = CInt(ss.Length)
         ' Unlike GetMasterData_ESVMAST, this returns Nothing rather than an empty array when the
         ' file is shorter than one record.
-        dlen = CInt((lenofdat / Len(sa(0))))
+        dlen = lenofdat \ Len(sa(0))
         If dlen < 1 Then
             'ＣＳＶマスターにセットすべきデータがない
             Return Nothing
@@ -244,9 +247,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
         FileOpen(fno, DatPath, OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
 
-        FileGet(fno, ad)
-
-        FileClose(fno)
+        Try
+            FileGet(fno, ad)
+        Finally
+            FileClose(fno)
+        End Try
 
         dts = CType(ad, ESSYMAST2())
 
