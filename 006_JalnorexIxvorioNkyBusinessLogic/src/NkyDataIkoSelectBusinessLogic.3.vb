@@ -33,6 +33,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         CreateCSVFolder(CSVPath)
         '書き込みクラス準備
         Dim CSVWriter As New IO.StreamWriter(CSVPath, True, Text.Encoding.GetEncoding("Shift_JIS"))
+        Try
 
         '先月からの異動者を拾う用処理
         Dim DirPath As String = Replace(DatPath, "\ESSYMAST2.DAT", "")
@@ -43,8 +44,8 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim Year As Integer = Right(DirPath, 2)
         ' The previous period's file sits in a folder whose two-digit ending is one less, with
         ' ESSYMAST2.DAT appended again. A folder ending in 25 gives one ending in 24. The
-        ' number is not zero-padded, so an ending of 10 becomes 9.
-        Dim LastDatPath As String = Replace(DirPath, Right(DirPath, 2), CInt(Right(DirPath, 2)) - 1) & "\ESSYMAST2.DAT"
+        ' number keeps two digits, so an ending of 10 becomes 09.
+        Dim LastDatPath As String = Left(DirPath, Len(DirPath) - 2) & (Year - 1).ToString("00") & "\ESSYMAST2.DAT"
         ' Holds previous-period leavers that are written after the current rows. It stays
         ' empty when IsPayThisMonth is True or the previous file does not exist, and then only
         ' current records go to the file.
@@ -468,8 +469,10 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
                 CSVWriter.WriteLine(strline.ToString)
             End With
         Next
-        ' Close flushes any rows still buffered in the writer and releases the file.
-        CSVWriter.Close()
+        Finally
+            ' Close flushes any rows still buffered in the writer and releases the file.
+            CSVWriter.Close()
+        End Try
 
         ' True is returned whenever current records exist, even when no leavers were added.
         ' False comes only from the empty check at the top.
