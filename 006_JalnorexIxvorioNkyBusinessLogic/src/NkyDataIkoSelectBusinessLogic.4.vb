@@ -30,10 +30,9 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' ※ 作成対象エクセルにて作成されたレイアウトに準じて全て作成
         Dim FileInfoSK As FileInfo = New FileInfo(DatPath) ' System.IO
         FileSize = FileInfoSK.Length
-        ' "/" divides as floating point and the result is rounded into the Integer, so the
-        ' count is only exact when the file size is a whole multiple of the record length,
-        ' e.g. 3000 bytes of 300-byte records gives 10.
-        RecCnt = FileSize / Len(Dr(0))
+        ' "\" divides as integers and drops any trailing partial record, so only whole
+        ' records are counted, e.g. 3000 bytes of 300-byte records gives 10.
+        RecCnt = FileSize \ Len(Dr(0))
         ' Empty or too-short files return Nothing, and the caller then writes nothing and
         ' returns False.
         If RecCnt < 1 Then
@@ -47,10 +46,13 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' VB file numbers.
         Dim Fno As Integer = FreeFile()
         FileOpen(Fno, DatPath, OpenMode.Binary)
-        ' FileGet fills the array at its current size without resizing it, so it must be sized
-        ' to RecCnt before this call; records are read in file order, one per element.
-        FileGet(Fno, Frr)
-        FileClose(Fno)
+        Try
+            ' FileGet fills the array at its current size without resizing it, so it must be sized
+            ' to RecCnt before this call; records are read in file order, one per element.
+            FileGet(Fno, Frr)
+        Finally
+            FileClose(Fno)
+        End Try
         GetMasterData_ESKYUYO2 = Frr
     End Function
 
@@ -225,7 +227,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' ※ 作成対象エクセルにて作成されたレイアウトに準じて全て作成
         Dim FileInfoSK As FileInfo = New FileInfo(DatPath) ' System.IO
         FileSize = FileInfoSK.Length
-        RecCnt = FileSize / Len(Dr(0))
+        RecCnt = FileSize \ Len(Dr(0))
         If RecCnt < 1 Then
             Return Nothing
         End If
@@ -233,8 +235,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim Frr As Array = Dr
         Dim Fno As Integer = FreeFile()
         FileOpen(Fno, DatPath, OpenMode.Binary)
-        FileGet(Fno, Frr)
-        FileClose(Fno)
+        Try
+            FileGet(Fno, Frr)
+        Finally
+            FileClose(Fno)
+        End Try
         GetMasterData_ESSYOYO2 = Frr
     End Function
 
@@ -348,7 +353,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' ※ 作成対象エクセルにて作成されたレイアウトに準じて全て作成
         Dim FileInfoSK As FileInfo = New FileInfo(DatPath) ' System.IO
         FileSize = FileInfoSK.Length
-        RecCnt = FileSize / Len(Dr(0))
+        RecCnt = FileSize \ Len(Dr(0))
         If RecCnt < 1 Then
             ' Unlike the other readers, an empty file gives an empty array instead of Nothing;
             ' the caller treats both as "no data".
@@ -359,8 +364,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim Frr As Array = Dr
         Dim Fno As Integer = FreeFile()
         FileOpen(Fno, DatPath, OpenMode.Binary)
-        FileGet(Fno, Frr)
-        FileClose(Fno)
+        Try
+            FileGet(Fno, Frr)
+        Finally
+            FileClose(Fno)
+        End Try
         GetMasterData_ESYAMAST = Frr
     End Function
 
@@ -448,7 +456,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' ※ 作成対象エクセルにて作成されたレイアウトに準じて全て作成
         Dim FileInfoSK As FileInfo = New FileInfo(DatPath) ' System.IO
         FileSize = FileInfoSK.Length
-        RecCnt = FileSize / Len(Dr(0))
+        RecCnt = FileSize \ Len(Dr(0))
         If RecCnt < 1 Then
             Return Nothing
         End If
@@ -456,8 +464,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim Frr As Array = Dr
         Dim Fno As Integer = FreeFile()
         FileOpen(Fno, DatPath, OpenMode.Binary)
-        FileGet(Fno, Frr)
-        FileClose(Fno)
+        Try
+            FileGet(Fno, Frr)
+        Finally
+            FileClose(Fno)
+        End Try
         GetMasterData_ESIMAST = Frr
     End Function
 
@@ -533,7 +544,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' ※ 作成対象エクセルにて作成されたレイアウトに準じて全て作成
         Dim FileInfoSK As FileInfo = New FileInfo(DatPath) ' System.IO
         FileSize = FileInfoSK.Length
-        RecCnt = FileSize / Len(Dr(0))
+        RecCnt = FileSize \ Len(Dr(0))
         If RecCnt < 1 Then
             Return Nothing
         End If
@@ -541,8 +552,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim Frr As Array = Dr
         Dim Fno As Integer = FreeFile()
         FileOpen(Fno, DatPath, OpenMode.Binary)
-        FileGet(Fno, Frr)
-        FileClose(Fno)
+        Try
+            FileGet(Fno, Frr)
+        Finally
+            FileClose(Fno)
+        End Try
         GetMasterData_ESKYMAST2 = Frr
     End Function
 #End Region

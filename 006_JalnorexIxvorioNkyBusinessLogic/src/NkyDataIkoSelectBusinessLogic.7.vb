@@ -32,11 +32,9 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ' CType from Long to Integer throws an OverflowException when the file is larger than
         ' Integer.MaxValue bytes.
         filesize = CType(fi.Length, Integer)
-        ' The / operator divides as floating point and CType rounds to the nearest whole
-        ' number instead of truncating, so the element count equals the record count only when
-        ' the file size is an exact multiple of the record length. For example, 1000 bytes
-        ' with 100-byte records gives 10 elements.
-        arrLength = CType(filesize / Len(arr(0)), Integer)
+        ' The \ operator divides as integers and drops a trailing partial record. For example,
+        ' 1000 bytes with 100-byte records gives 10 elements.
+        arrLength = filesize \ Len(arr(0))
         If arrLength < 1 Then
             ' ReDim to -1 returns an empty array rather than Nothing, so callers must test
             ' Length as well as IsNothing.
@@ -51,8 +49,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim arrtmp As Array = arr
         iFileNo = FreeFile()
         FileOpen(iFileNo, DatPath, OpenMode.Binary)
-        FileGet(iFileNo, arrtmp)
-        FileClose(iFileNo)
+        Try
+            FileGet(iFileNo, arrtmp)
+        Finally
+            FileClose(iFileNo)
+        End Try
 
         Return CType(arrtmp, ESBKOZA())
 
@@ -125,9 +126,8 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
         Dim fi As New IO.FileInfo(DatPath)
         filesize = CType(fi.Length, Integer)
-        ' Uses the same rounding rule as GetMasterData_ESBKOZA. The count is exact only when
-        ' the file size is a multiple of the record length.
-        arrLength = CType(filesize / Len(arr(0)), Integer)
+        ' Counts whole records as GetMasterData_ESBKOZA does.
+        arrLength = filesize \ Len(arr(0))
         If arrLength < 1 Then
             ReDim arr(-1)
             Return arr
@@ -137,8 +137,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim arrtmp As Array = arr
         iFileNo = FreeFile()
         FileOpen(iFileNo, DatPath, OpenMode.Binary)
-        FileGet(iFileNo, arrtmp)
-        FileClose(iFileNo)
+        Try
+            FileGet(iFileNo, arrtmp)
+        Finally
+            FileClose(iFileNo)
+        End Try
 
         Return CType(arrtmp, ESFREE01())
 
@@ -196,9 +199,8 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
         Dim fi As New IO.FileInfo(DatPath)
         filesize = CType(fi.Length, Integer)
-        ' Uses the same rounding rule as GetMasterData_ESBKOZA. The count is exact only when
-        ' the file size is a multiple of the record length.
-        arrLength = CType(filesize / Len(arr(0)), Integer)
+        ' Counts whole records as GetMasterData_ESBKOZA does.
+        arrLength = filesize \ Len(arr(0))
         If arrLength < 1 Then
             ReDim arr(-1)
             Return arr
@@ -208,8 +210,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Dim arrtmp As Array = arr
         iFileNo = FreeFile()
         FileOpen(iFileNo, DatPath, OpenMode.Binary)
-        FileGet(iFileNo, arrtmp)
-        FileClose(iFileNo)
+        Try
+            FileGet(iFileNo, arrtmp)
+        Finally
+            FileClose(iFileNo)
+        End Try
 
         Return CType(arrtmp, SANTEI2())
 
