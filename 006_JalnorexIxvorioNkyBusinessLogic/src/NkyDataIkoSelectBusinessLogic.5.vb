@@ -83,7 +83,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
             ' backslash and subtracting one from the last two characters of the folder name,
             ' e.g. "...\12" becomes "...\11\ESKYMAST2.DAT". CInt throws if those two
             ' characters are not digits.
-            ACDirName = Left(ACDirName, ACDirName.Length - 2) & CStr(CInt(Right(ACDirName, 2)) - 1) & "\ESKYMAST2.DAT"
+            ACDirName = Left(ACDirName, ACDirName.Length - 2) & Format(CInt(Right(ACDirName, 2)) - 1, "00") & "\ESKYMAST2.DAT"
 
             'ESKYMAST2情報の取得
             If File.Exists(ACDirName) = True Then
@@ -97,9 +97,9 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         USEDatPath = Replace(DatPath, "\ESKYMAST2.DAT", "")
         tKinmuFor = CInt(Right(USEDatPath, 2))
         ' Takes the two-digit number that ends the folder path and subtracts one to find the
-        ' base folder, e.g. "...\12" becomes "...\11\ESSYMAST2.DAT". Replace changes every
-        ' occurrence of those two characters in the path, not only the last one.
-        tBasePath = Replace(USEDatPath, Right(USEDatPath, 2), CStr(CInt(Right(USEDatPath, 2)) - 1)) & "\ESSYMAST2.DAT"
+        ' base folder, e.g. "...\12" becomes "...\11\ESSYMAST2.DAT". Only the last two
+        ' characters of the path are changed.
+        tBasePath = Left(USEDatPath, USEDatPath.Length - 2) & Format(CInt(Right(USEDatPath, 2)) - 1, "00") & "\ESSYMAST2.DAT"
 
         ClsDateUtil = New Framework.Library.DateUtil
 
@@ -354,7 +354,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ACFileLength = CInt(Start.Length)
 
         'ファイルの件数
-        ACReadCount = CInt(ACFileLength / Len(ret(0)))
+        ACReadCount = ACFileLength \ Len(ret(0))
 
         ' A file shorter than one record yields a zero-length array, which callers treat as no
         ' data.
@@ -373,8 +373,11 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         FileOpen(p2, DatPath, OpenMode.Binary)
 
-        FileGet(p2, ret)
-        FileClose(p2)
+        Try
+            FileGet(p2, ret)
+        Finally
+            FileClose(p2)
+        End Try
 
         Return ret
 
@@ -462,7 +465,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ACFileLength = CInt(Start.Length)
 
         'ファイルの件数
-        ACReadCount = CInt(ACFileLength / Len(ret(0)))
+        ACReadCount = ACFileLength \ Len(ret(0))
 
         If ACReadCount < 1 Then
             ReDim ret(-1)
@@ -475,8 +478,11 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         FileOpen(p2, DatPath, OpenMode.Binary)
 
-        FileGet(p2, ret)
-        FileClose(p2)
+        Try
+            FileGet(p2, ret)
+        Finally
+            FileClose(p2)
+        End Try
 
         Return ret
 
@@ -570,7 +576,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ACFileLength = CInt(Start.Length)
 
         'ファイルの件数
-        ACReadCount = CInt(ACFileLength / Len(ret(0)))
+        ACReadCount = ACFileLength \ Len(ret(0))
 
         If ACReadCount < 1 Then
             ReDim ret(-1)
@@ -583,8 +589,11 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         FileOpen(p2, DatPath, OpenMode.Binary)
 
-        FileGet(p2, ret)
-        FileClose(p2)
+        Try
+            FileGet(p2, ret)
+        Finally
+            FileClose(p2)
+        End Try
 
         Return ret
 
