@@ -366,9 +366,9 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         ''レコード長
         iRecordLength = CInt(fi.Length)
         ''レコード件数
-        iRecordCount = CInt(iRecordLength / Len(ESSTITBL2Alls(0)))
+        iRecordCount = iRecordLength \ Len(ESSTITBL2Alls(0))
 
-        ' A file of at most half a record gives zero records. An empty array is returned, and
+        ' A file shorter than one record gives zero records. An empty array is returned, and
         ' the caller then returns False.
         If iRecordCount < 1 Then
             ESSTITBL2Alls = New ESSTITBL2() {}
@@ -394,10 +394,12 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         FileOpen(nfilenum, DatPath, OpenMode.Binary)
 
         ' レコードをすべて読み込む
-        FileGet(nfilenum, ESSTITBL2Alls2)
-
-        ' 排他制御用ファイルクローズ
-        FileClose(nfilenum)
+        Try
+            FileGet(nfilenum, ESSTITBL2Alls2)
+        Finally
+            ' 排他制御用ファイルクローズ
+            FileClose(nfilenum)
+        End Try
 
         ''通常の構造体から産出
         ESSTITBL2Alls = CType(ESSTITBL2Alls2, ESSTITBL2())
