@@ -382,7 +382,7 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         Public SANTEISTARTMONTH As Short
         Public OLDAVERAGE As Integer
         Friend Sub Initialize()
-            BUKACODE = New String(" "c, 1)
+            BUKACODE = New String(" "c, 3)
             SYAINCODE = New String(" "c, 6)
             SYAINNAME = New String(" "c, 20)
             BIKO = New String(" "c, 12)
