@@ -125,9 +125,8 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
             '取得後処理用変数を作成
             Dim Tmp As String
             ' Tmp1 keeps its value between folders. A folder without ESCNAME2.DAT leaves it as
-            ' the previous folder set it, or False if it is the first folder, in which case
-            ' the method returns False.
-            Dim Tmp1 As Boolean
+            ' the previous folder set it, or True if it is the first folder.
+            Dim Tmp1 As Boolean = True
 
             '顧問先リストを検索する事業所名文字列を取得する為に
             'ファイル件数分処理実行
@@ -237,13 +236,13 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
                         ' Without IsPayThisMonth, the December file comes from the previous
                         ' year's folder. The last two characters of DatPath are read as a
                         ' number and reduced by one, so a path ending "19" looks in the same
-                        ' path ending "18". The number is not zero-padded, so "10" becomes
-                        ' "9". Non-digits make CInt throw, which the outer Catch turns into
-                        ' False, and the remaining files are skipped. DatPath must not end
-                        ' with a separator.
-                        If File.Exists(DatPath.Substring(0, DatPath.Length - 2) & (CInt(Right(DatPath, 2)) - 1) & "\ESKYUYO212.DAT") Then
+                        ' path ending "18". The number is zero-padded to two digits, so "10"
+                        ' becomes "09" and "00" becomes "99". Non-digits make CInt throw, which
+                        ' the outer Catch turns into False, and the remaining files are
+                        ' skipped. DatPath must not end with a separator.
+                        If File.Exists(DatPath.Substring(0, DatPath.Length - 2) & Right("0" & ((CInt(Right(DatPath, 2)) + 99) Mod 100), 2) & "\ESKYUYO212.DAT") Then
                             ' That previous-year December file is written as month 01.
-                            Master1 = Me.PutCSV_ESKYUYO2(DatPath.Substring(0, DatPath.Length - 2) & (CInt(Right(DatPath, 2)) - 1) & "\ESKYUYO212.DAT", CsvFolder & "\" & String.Format(CsvNameESKYUYO2, KomonsakiID, "01"), "1")
+                            Master1 = Me.PutCSV_ESKYUYO2(DatPath.Substring(0, DatPath.Length - 2) & Right("0" & ((CInt(Right(DatPath, 2)) + 99) Mod 100), 2) & "\ESKYUYO212.DAT", CsvFolder & "\" & String.Format(CsvNameESKYUYO2, KomonsakiID, "01"), "1")
                             If Not Master1 Then
                                 Logger.Instance.WriteLine(LogLevel.Error, "給与データ（1月分）の作成に失敗しました。")
                             End If
@@ -627,11 +626,10 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
         ' CInt throws OverflowException for a file larger than Integer.MaxValue bytes.
         fileSize = CInt(pad.Length)
-        ' "/" divides in floating point and CInt rounds half to even, so a size that is not a
-        ' whole number of records rounds instead of truncating. With a record length of 100
-        ' bytes, 250 gives 2 and 350 gives 4.
-        record = CInt(fileSize / Len(MasterData(0)))
-        ' An empty file, or one shorter than about half a record, gives Nothing, which every
+        ' "\" divides as integers and drops a trailing partial record. With a record length of
+        ' 100 bytes, 250 gives 2 and 350 gives 3.
+        record = fileSize \ Len(MasterData(0))
+        ' An empty file, or one shorter than one record, gives Nothing, which every
         ' caller here treats as failure.
         If record < 1 Then
             Return Nothing
@@ -651,10 +649,12 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         FileOpen(filenumber, DatPath, OpenMode.Binary)
 
         'オブジェクトへ読込み
-        FileGet(filenumber, Array_MasterData)
-
-        'ファイルクローズ
-        FileClose(filenumber)
+        Try
+            FileGet(filenumber, Array_MasterData)
+        Finally
+            'ファイルクローズ
+            FileClose(filenumber)
+        End Try
 
         '作成したオブジェクトを返す
         Return CType(Array_MasterData, NkyDataIkoSelectBusinessLogic.ESCNAME2())
