@@ -466,7 +466,7 @@ Public Class NkyGensenInputBusinessLogic
 			If rowShain("Birthday") IsNot DBNull.Value Then
 				Dim BirthDay As Date = CDate(rowShain("Birthday"))
 				Dim Age As Integer = DateUtil.AgeCalc(BirthDay, userContext.Komonsaki.ToJigyoNendo)
-				If BirthDay.Month = 1 AndAlso BirthDay.Day = 2 Then
+				If BirthDay.Month = 1 AndAlso BirthDay.Day = 1 Then
 					Age = Age + 1
 				End If
 				' Age is measured at the fiscal year end.
