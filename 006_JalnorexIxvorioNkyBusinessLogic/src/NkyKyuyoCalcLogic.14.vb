@@ -46,7 +46,7 @@ Partial Public Class NkyKyuyoCalcLogic
               Join kyuyoKomokuZokuseiRow In kyuyoKomokuZokuseiData.AsEnumerable.Where(Function(zokuseiRow) CStr(zokuseiRow("KyuyoKomokuZokuseiCode")) = "A45") _
               On CStr(kyuyoKintaiRow("KyuyoKomokuCode")) Equals CStr(kyuyoKomokuZokuseiRow("KyuyoKomokuCode")) _
               And CStr(kyuyoKintaiRow("KyuyoKomokuCdBranchNo")) Equals CStr(kyuyoKomokuZokuseiRow("KyuyoKomokuCdBranchNo"))
-              Where kyuyoKomokuCode.Trim.Length > 6).ToList.ForEach(
+              Where kyuyoKomokuCode.Trim.Length >= 6).ToList.ForEach(
                   Sub(row)
                       ' 「1つ前の処理年月」の項目に、「処理月 - 1」を格納する
                       row.kyuyoCalcKintaiRow("BeforShoriYM") = row.beforShoriYM
