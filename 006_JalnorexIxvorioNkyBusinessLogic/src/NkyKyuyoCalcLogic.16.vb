@@ -61,7 +61,7 @@ Partial Public Class NkyKyuyoCalcLogic
     Dim shikyuShainlist = (From row In kyuyoCalcData _
                 Group Join _
                   kakosyori In kakotsukiData On kakosyori.KojinNo Equals row.KojinNo Into ListKakosyori = Group _
-                From kakosyori In ListKakosyori Where kakosyori.KeisanNendo Is Nothing _
+                From kakosyori In ListKakosyori Where kakosyori.KeisanNendo IsNot Nothing _
                 Group Join _
                     shikyu In shikyuShain On _
                       shikyu.KyuyoKeisanShikiCode Equals kakosyori.ShikyuKomokuCode Into ListShikyu = Group _
