@@ -55,7 +55,7 @@ Partial Public Class NkyKyuyoCalcLogic
             Group Join M_NkyKyuyoKeisanUchiwake In kyuyoKeisanUchiwakeData _
             On M_NkyKyuyoKojo.UchiwakeKbn Equals M_NkyKyuyoKeisanUchiwake.UchiwakeKbn And M_NkyKyuyoKojo.KojoId Equals M_NkyKyuyoKeisanUchiwake.KojoId And M_NkyKyuyoKojo.KikatsugaiKinmuKbn Equals M_NkyKyuyoKeisanUchiwake.KikatsugaiKinmuKbn Into TmpM_NkyKyuyoKeisanUchiwake = Group _
             From TmpM_NkyKyuyoKeisanUchiwake_i In TmpM_NkyKyuyoKeisanUchiwake.DefaultIfEmpty _
-            Where CheckHannyuStr(TmpM_NkyKyuyoKeisanShiki_i.Hannyu1KomokuMei, TmpM_NkyKyuyoKeisanShiki_i) = True _
+            Where TmpM_NkyKyuyoKeisanShiki_i IsNot Nothing AndAlso CheckHannyuStr(TmpM_NkyKyuyoKeisanShiki_i.Hannyu1KomokuMei, TmpM_NkyKyuyoKeisanShiki_i) = True _
             Select _
                 M_NkyKyuyoKojo.KikatsugaiKinmuKbn, _
                 M_NkyKyuyoKojo.UchiwakeKbn, _
@@ -96,26 +96,26 @@ Partial Public Class NkyKyuyoCalcLogic
             Join C_NkyKyuyoCalcHantei In kakotsukiData _
             On T_NkyKyuyoMeisai.ShainId Equals C_NkyKyuyoCalcHantei.ShainId _
             Where C_NkyKyuyoCalcHantei.KakotsukiMaxSuryo > 0 _
-            Join JoinTmpM_NkyKyuyoKojo In kojoJoinList _
+            Join JoinTmpM_NkyKyuyoKojo In kojoJoinList.Where(Function(k) k.TmpM_NkyShainKyuyoKojo_i IsNot Nothing) _
             On To4ketaSeisuShainIdStr(C_NkyKyuyoCalcHantei.ShainId) Equals To4ketaSeisuShainIdStr(JoinTmpM_NkyKyuyoKojo.TmpM_NkyShainKyuyoKojo_i.ShainID) _
             Where T_NkyKyuyoMeisai.TekiyoYM = tekiyoDate _
            Select New With { _
-                        .KikatsugaiKinmuKbn = JoinTmpM_NkyKyuyoKojo.KikatsugaiKinmuKbn, _
-                        .UchiwakeKbn = JoinTmpM_NkyKyuyoKojo.UchiwakeKbn, _
-                        .KojoId = JoinTmpM_NkyKyuyoKojo.KojoId, _
+                        Key .KikatsugaiKinmuKbn = JoinTmpM_NkyKyuyoKojo.KikatsugaiKinmuKbn, _
+                        Key .UchiwakeKbn = JoinTmpM_NkyKyuyoKojo.UchiwakeKbn, _
+                        Key .KojoId = JoinTmpM_NkyKyuyoKojo.KojoId, _
                         .KeisanHyoji = True, _
                         .ClearFlg = 0, _
                         .ErrFlg = 0, _
-                        .ShainId = C_NkyKyuyoCalcHantei.ShainId, _
-                        .TekiyoYM = T_NkyKyuyoMeisai.TekiyoYM, _
-                        .JissiYMD = tekiyoDate, _
-                        .KaishaCd = T_NkyKyuyoMeisai.KaishaCd, _
-                        .KojoMei = JoinTmpM_NkyKyuyoKojo.KojoMei, _
-                        .UchiwakeKbnMei = JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i.UchiwakeKbnMei, _
+                        Key .ShainId = C_NkyKyuyoCalcHantei.ShainId, _
+                        Key .TekiyoYM = T_NkyKyuyoMeisai.TekiyoYM, _
+                        Key .JissiYMD = tekiyoDate, _
+                        Key .KaishaCd = T_NkyKyuyoMeisai.KaishaCd, _
+                        Key .KojoMei = JoinTmpM_NkyKyuyoKojo.KojoMei, _
+                        Key .UchiwakeKbnMei = If(JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i Is Nothing, Nothing, JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i.UchiwakeKbnMei), _
                         .Kingaku = Nothing, _
-                        .KamotsuKbn = JoinTmpM_NkyKyuyoKojo.KamotsuKbn, _
-                        .KasankazeiKbn = JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i.KasankazeiKbn, _
-                        .HyojiJun = JoinTmpM_NkyKyuyoKojo.HyojiJun _
+                        Key .KamotsuKbn = JoinTmpM_NkyKyuyoKojo.KamotsuKbn, _
+                        Key .KasankazeiKbn = If(JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i Is Nothing, Nothing, JoinTmpM_NkyKyuyoKojo.TmpM_NkyKyuyoKeisanUchiwake_i.KasankazeiKbn), _
+                        Key .HyojiJun = JoinTmpM_NkyKyuyoKojo.HyojiJun _
                         }).Distinct.ToList
         ' The list is walked in order, and each KojoId's counter starts at its HyojiJun. The
         ' counter is never reset between employees, so numbering runs on across them. For
