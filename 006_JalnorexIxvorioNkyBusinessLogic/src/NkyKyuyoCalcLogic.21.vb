@@ -24,8 +24,8 @@ Partial Public Class NkyKyuyoCalcLogic
 
         ' Only item rows that match a rule on RETSU, CHOHYO_SHUBETSU and HAKKO_KBN go on;
         ' deleted rules are left out. Field(Of Integer) throws if a key column is DBNull.
-        ' Every info, spouse and dependent row with IDO_DATE up to tekiyoDate is kept, not
-        ' only the latest, and IDO_DATE is compared as a string.
+        ' Only the latest info and spouse row with IDO_DATE up to tekiyoDate is used, every
+        ' such dependent row is kept, and IDO_DATE is compared as a string.
         Call (From itemSlip In kyuyoCalcData.AsEnumerable() _
               Join kakotsuki In kakotsukiData.AsEnumerable().Where(Function(r) r.RowState <> DataRowState.Deleted) _
               On itemSlip.Field(Of Integer)("RETSU") Equals kakotsuki.Field(Of Integer)("RETSU") _
@@ -34,11 +34,11 @@ Partial Public Class NkyKyuyoCalcLogic
               Group Join shainInfoItem In shainInfoData.AsEnumerable().Where(Function(r) r.IDO_DATE <= tekiyoDate) _
               On itemSlip.Field(Of Integer)("KOJIN_NO") Equals shainInfoItem.Field(Of Integer)("KOJIN_NO") _
               Into shainInfos = Group _
-              From shainInfo In shainInfos.DefaultIfEmpty() _
+              Let shainInfo = shainInfos.OrderByDescending(Function(r) r.IDO_DATE).FirstOrDefault() _
               Group Join shainHaigushaItem In shainHaigushaData.AsEnumerable().Where(Function(r) r.IDO_DATE <= tekiyoDate) _
               On itemSlip.Field(Of Integer)("KOJIN_NO") Equals shainHaigushaItem.Field(Of Integer)("KOJIN_NO") _
               Into shainHaigushas = Group _
-              From shainHaigusha In shainHaigushas.DefaultIfEmpty() _
+              Let shainHaigusha = shainHaigushas.OrderByDescending(Function(r) r.IDO_DATE).FirstOrDefault() _
               Group Join shainFuyoshaItem In shainFuyoshaData.AsEnumerable().Where(Function(r) r.IDO_DATE <= tekiyoDate) _
               On itemSlip.Field(Of Integer)("KOJIN_NO") Equals shainFuyoshaItem.Field(Of Integer)("KOJIN_NO") _
               Into shainFuyoshas = Group _
@@ -48,8 +48,8 @@ Partial Public Class NkyKyuyoCalcLogic
                        RONRI_KBN2 = kakotsuki.Field(Of Integer)("RONRI_KBN2") _
               Into Group).ToList().ForEach(
                   Sub(calcGroup)
-                      ' An item row appears once for each combination of its matching info,
-                      ' spouse and dependent rows, so it can be set more than once.
+                      ' An item row appears once for each of its matching dependent rows,
+                      ' so it can be set more than once.
                       For Each calcRow In calcGroup.Group
                           ' shainInfo and shainHaigusha are Nothing when no record is valid at
                           ' tekiyoDate. The whole dependent group is passed, not the single
