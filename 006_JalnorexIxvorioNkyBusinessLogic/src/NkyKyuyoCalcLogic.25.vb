@@ -27,7 +27,7 @@ Partial Public Class NkyKyuyoCalcLogic
 
         Dim fukugyouShainCds As String() = (From kintaiRow As Data.NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiRow In calcKintaiData _
                                            Where kintaiRow.SyoriNengetu = targetMonth _
-                                             AndAlso kintaiRow.FukugyousyaKbn = NkyFukugyouKbn.Hon _
+                                             AndAlso kintaiRow.FukugyousyaKbn <> NkyFukugyouKbn.Hon _
                                            Select kintaiRow.ShainCd).Distinct.ToArray
 
         '　処理日～計算期間終了日の間に退職年月日が存在する者
@@ -51,7 +51,7 @@ Partial Public Class NkyKyuyoCalcLogic
                                                                                                     (From shainRow As Data.NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow In taisyokuShainRows
                                                                                                      Join kintaiRow1 As Data.NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiRow In calcKintaiData
                                                                                                      On shainRow.ShainCd Equals kintaiRow1.ShainCd _
-                                                                                                         And shainRow.KssKikanStartDate Equals kintaiRow1.SyoriNengetu _
+                                                                                                         And DateTime.Parse(shainRow.KssKikanStartDate).AddMonths(1).ToString(Formats.YearMonth) Equals kintaiRow1.SyoriNengetu _
                                                                                                          And shainRow.KissyuKasanRenketuCode Equals kintaiRow1.SyoriRenketuCode _
                                                                                                          And shainRow.KisyuKbn Equals kintaiRow1.SyoriKbn _
                                                                                                          And shainRow.FukugyousyaKbn Equals kintaiRow1.FukugyousyaKbn
@@ -119,7 +119,7 @@ Partial Public Class NkyKyuyoCalcLogic
         Dim furikaeZero2ShainCds As String() = (From shainRow1 As Data.NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow In taisyokuShainRows
                                                 Join kintaiRow1 As Data.NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiRow In calcKintaiData
                                                 On shainRow1.ShainCd Equals kintaiRow1.ShainCd _
-                                                And shainRow1.KssKikanStartDate Equals kintaiRow1.SyoriNengetu _
+                                                And DateTime.Parse(shainRow1.KssKikanStartDate).AddMonths(1).ToString(Formats.YearMonth) Equals kintaiRow1.SyoriNengetu _
                                                 And shainRow1.KissyuKasanRenketuCode Equals kintaiRow1.SyoriRenketuCode _
                                                 And shainRow1.KisyuKbn Equals kintaiRow1.SyoriKbn _
                                                 And shainRow1.FukugyousyaKbn Equals kintaiRow1.FukugyousyaKbn
@@ -151,7 +151,7 @@ Partial Public Class NkyKyuyoCalcLogic
         Dim yuukyutouZeroShainCds As IEnumerable(Of String) = From kintaiList1 In (From shainRow1 As Data.NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow In yuukyuTaisyokuShainRows
                                                                                    Join kintaiRow1 As Data.NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiRow In calcKintaiData
                                                                                    On shainRow1.ShainCd Equals kintaiRow1.ShainCd _
-                                                                                        And shainRow1.KssKikanStartDate Equals kintaiRow1.SyoriNengetu _
+                                                                                        And DateTime.Parse(shainRow1.KssKikanStartDate).AddMonths(1).ToString(Formats.YearMonth) Equals kintaiRow1.SyoriNengetu _
                                                                                         And shainRow1.KissyuKasanRenketuCode Equals kintaiRow1.SyoriRenketuCode _
                                                                                         And shainRow1.KisyuKbn Equals kintaiRow1.SyoriKbn _
                                                                                         And shainRow1.FukugyousyaKbn Equals kintaiRow1.FukugyousyaKbn
@@ -202,7 +202,7 @@ Partial Public Class NkyKyuyoCalcLogic
                                                                                 (From shainRow1 As Data.NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow In yuukyuTaisyokuShainRows
                                                                                  Join kintaiRow1 As Data.NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiRow In calcKintaiData
                                                                                  On shainRow1.ShainCd Equals kintaiRow1.ShainCd _
-                                                                                        And shainRow1.KssKikanStartDate Equals kintaiRow1.SyoriNengetu _
+                                                                                        And DateTime.Parse(shainRow1.KssKikanStartDate).AddMonths(1).ToString(Formats.YearMonth) Equals kintaiRow1.SyoriNengetu _
                                                                                         And shainRow1.KissyuKasanRenketuCode Equals kintaiRow1.SyoriRenketuCode _
                                                                                         And shainRow1.KisyuKbn Equals kintaiRow1.SyoriKbn _
                                                                                         And shainRow1.FukugyousyaKbn Equals kintaiRow1.FukugyousyaKbn
