@@ -121,6 +121,8 @@ Partial Public Class NkyKyuyoCalcLogic
                                       '当月付与分明細行
                                       Dim updOtsukiRow As NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow = calcData.Where(Function(c) c.ShainNum.Equals(r.meisaiRow.ShainNum) _
                                                                                                        AndAlso c.TargetDate.Equals(DateAdd(DateInterval.Month, monthNum, CDate(r.meisaiRow.TargetDate)).ToString("yyyy/MM"))).FirstOrDefault
+                                      '該当データがない場合、次の処理へ
+                                      If updOtsukiRow Is Nothing Then Return
                                       '消費月(C)明細行は上で判定済み
                                       Dim updShoubi As NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow = updRow
                                       ' This is overwritten by the grant-month calculation below
