@@ -159,7 +159,7 @@ Partial Public Class NkyKyuyoCalcLogic
         ' Deleted judgment rows are filtered out first, because reading fields of a deleted
         ' DataRow throws. Only unit-price masters whose validity covers tekiyoDate (today when
         ' empty) take part, matched on company and on KyuyoKeisanKoumokuID and TankaKoumokuID
-        ' joined as one string. A detail row with no matching master is dropped, so its
+        ' each compared on its own. A detail row with no matching master is dropped, so its
         ' TankaKingaku is left unchanged.
         Call (From item In calcTankaData _
               Join kako In kakotsukiData.AsEnumerable.Where(Function(hantei) hantei.RowState <> DataRowState.Deleted) _
@@ -170,8 +170,8 @@ Partial Public Class NkyKyuyoCalcLogic
                     CDate(IIf(tekiyoDate.IsNullOrEmpty, Today, tekiyoDate)) >= r.TekiyoStartDate _
                     AndAlso _
                     CDate(IIf(tekiyoDate.IsNullOrEmpty, Today, tekiyoDate)) <= r.TekiyoEndDate) _
-                On item.Item("KyuyoKeisanKoumokuID").ToString + item.Item("TankaKoumokuID").ToString Equals _
-                    tankaRow.KyuyoKeisanKoumokuID.ToString + tankaRow.TankaKoumokuID.ToString _
+                On item.Item("KyuyoKeisanKoumokuID").ToString Equals tankaRow.KyuyoKeisanKoumokuID.ToString _
+                And item.Item("TankaKoumokuID").ToString Equals tankaRow.TankaKoumokuID.ToString _
                 And CInt(item.Item("KaishaID")) Equals tankaRow.KaishaID _
                 Into tankaGroup = Group _
               From tanka In tankaGroup).ToList.ForEach(Sub(joinData)
