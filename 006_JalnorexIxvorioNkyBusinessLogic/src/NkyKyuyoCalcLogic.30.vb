@@ -74,8 +74,8 @@ Partial Public Class NkyKyuyoCalcLogic
                                                          row(NkyKyuyoKeisanTableData.keisanKbnColumn.ColumnName) IsNot DBNull.Value _
                                                          AndAlso CType(row(NkyKyuyoKeisanTableData.keisanKbnColumn.ColumnName), Integer) = C_KEISANKOUMOKUKBN.KINYABI _
                                                          ) _
-                  On CType(keisanshiki.Item(NkyKyuyoKeisanShikiData.tableIdColumn.ColumnName), Integer) Equals CType(table(NkyKyuyoKeisanTableData.tableIdColumn.ColumnName), Integer) _
-                  And CType(keisanshiki.Item(NkyKyuyoKeisanShikiData.yukoKikanKaishiYMDColumn.ColumnName), Integer) Equals CType(CType(table(NkyKyuyoKeisanTableData.yukoKikanKaishiYMDColumn.ColumnName), Integer), Integer) _
+                  On If(keisanshiki Is Nothing, CType(Nothing, Integer?), CType(CType(keisanshiki.Item(NkyKyuyoKeisanShikiData.tableIdColumn.ColumnName), Integer), Integer?)) Equals CType(CType(table(NkyKyuyoKeisanTableData.tableIdColumn.ColumnName), Integer), Integer?) _
+                  And If(keisanshiki Is Nothing, CType(Nothing, Integer?), CType(CType(keisanshiki.Item(NkyKyuyoKeisanShikiData.yukoKikanKaishiYMDColumn.ColumnName), Integer), Integer?)) Equals CType(CType(table(NkyKyuyoKeisanTableData.yukoKikanKaishiYMDColumn.ColumnName), Integer), Integer?) _
                   Into tGroup = Group _
                   From table In tGroup.DefaultIfEmpty _
                   Group Join shiharaicycle In shikyuData.AsEnumerable.Where(Function(row As DataRow) _
@@ -148,7 +148,8 @@ Partial Public Class NkyKyuyoCalcLogic
                   And CType(calc.Item(NkyKyuyoMeisaiShikyuData.shikyuKoumokuIdColumn.ColumnName), Integer) Equals CType(shain(ShainKyuyoShikyuData.shikyuKoumokuIdColumn.ColumnName), Integer) _
                   Into sGroup = Group _
                   From shainShikyu In sGroup.DefaultIfEmpty _
-                  Where shainShikyu.Item(ShainKyuyoShikyuData.keisanKbnColumn.ColumnName) Is DBNull.Value _
+                  Where shainShikyu Is Nothing _
+                    OrElse shainShikyu.Item(ShainKyuyoShikyuData.keisanKbnColumn.ColumnName) Is DBNull.Value _
                     OrElse CType(shainShikyu(ShainKyuyoShikyuData.keisanKbnColumn.ColumnName), Integer) <> 1 _
             ).ToList.ForEach( _
                    Sub(ttb)
