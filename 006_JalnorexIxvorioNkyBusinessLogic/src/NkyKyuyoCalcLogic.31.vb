@@ -71,7 +71,7 @@ Partial Public Class NkyKyuyoCalcLogic
         Dim calcData As New CNkyKyuyoCalcData
 
         ' The pay statement's KeisanShikiID is matched against the calculation table's
-        ' KeisanTableID. The employee allowance key takes ShuShikyuKbn1 from the calculation table
+        ' KeisanShikiID. The employee allowance key takes ShuShikyuKbn1 from the calculation table
         ' row, converted from String to Integer; non-numeric text throws while the query is being
         ' enumerated. The Where clause keeps rows whose koyouKbnID lies within KoyouKeitaiFrom to
         ' KoyouKeitaiTo, both ends inclusive.
@@ -87,7 +87,7 @@ Partial Public Class NkyKyuyoCalcLogic
                              On New With {Key .KeisanShikiID = shiki_row.Field(Of Integer)("KeisanShikiID"), _
                                           Key .KoumokuKbn = shiki_row.Field(Of String)("KoumokuKbn"), _
                                           Key .KoumokuID = shiki_row.Field(Of Integer)("KoumokuID")} _
-                         Equals New With {Key .KeisanShikiID = kei_row.Field(Of Integer)("KeisanTableID"), _
+                         Equals New With {Key .KeisanShikiID = kei_row.Field(Of Integer)("KeisanShikiID"), _
                                           Key .KoumokuKbn = kei_row.Field(Of String)("KoumokuKbn"), _
                                           Key .KoumokuID = kei_row.Field(Of Integer)("KoumokuID")} _
                          Join shain_shik_row In CType(shainShikyuData, DataTable).AsEnumerable.Where(Function(row) row.Field(Of Integer)("ShikyuKoumotuID") = koumokuID _
