@@ -54,8 +54,8 @@ Partial Public Class NkyKyuyoCalcLogic
         ' branch.
         Dim shikyuHasuShoriKbn As Decimal? = basicInfoData(0).ShikyuHasuShori
 
-        ' The join uses NendoKaisu alone, so each calcData row counts once for every master
-        ' row with the same NendoKaisu and an end date equal to MaxDate. With two such master
+        ' The join uses NendoKaisu and KanriID, so each calcData row counts once for every
+        ' master row of that employee with the same NendoKaisu and an end date equal to MaxDate. With two such master
         ' rows, 8,000 sums to 16,000. The shainInfoData join keeps only KanriIDs found there,
         ' and a duplicate KanriID multiplies the sums the same way.
         Dim groupedData = From _
@@ -64,6 +64,7 @@ Partial Public Class NkyKyuyoCalcLogic
                           kyuyoMeisai In calcData _
                           On _
                           tsukinTeiki.NendoKaisu Equals kyuyoMeisai.NendoKaisu _
+                          And tsukinTeiki.KanriID Equals kyuyoMeisai.KanriID _
                           Join _
                           shainInfo In shainInfoData _
                           On _
@@ -108,6 +109,7 @@ Partial Public Class NkyKyuyoCalcLogic
                           kyuyoMeisai In calcData _
                           On _
                           tsukinTeiki.NendoKaisu Equals kyuyoMeisai.NendoKaisu _
+                          And tsukinTeiki.KanriID Equals kyuyoMeisai.KanriID _
                           Join _
                           shainInfo In shainInfoData _
                           On _
@@ -145,14 +147,15 @@ Partial Public Class NkyKyuyoCalcLogic
 
                                          End Sub)
 
-        ' This query has the same sources and keys as the first block, so calcTsukinData can
-        ' hold more than one row per Tsuki/Kai/KanriID.
+        ' This query has the same sources and keys as the first block, and its rows fill
+        ' tsukinCalcData1 and tsukinCalcData2 for the previous-month lookups.
         Dim groupedTsukinTeikiData = From _
                           tsukinTeiki In tsukinTeikiData _
                           Join _
                           kyuyoMeisai In calcData _
                           On _
                           tsukinTeiki.NendoKaisu Equals kyuyoMeisai.NendoKaisu _
+                          And tsukinTeiki.KanriID Equals kyuyoMeisai.KanriID _
                           Join _
                           shainInfo In shainInfoData _
                           On _
@@ -167,7 +170,7 @@ Partial Public Class NkyKyuyoCalcLogic
 
         'データの作成
         groupedTsukinTeikiData.ToList.ForEach(Sub(data)
-                                                  Dim rowBuf As DataRow = calcTsukinData.NewRow
+                                                  Dim rowBuf As DataRow = tsukinCalcData1.NewRow
                                                   rowBuf.Item("Tsuki") = data.Tsuki
                                                   rowBuf.Item("Kai") = data.NendoKaisu
                                                   rowBuf.Item("KanriID") = data.KanriID
@@ -182,7 +185,8 @@ Partial Public Class NkyKyuyoCalcLogic
                                                       rowBuf.Item("TeikiShikyu") = Fix(FormatHasuShori(shikyuHasuShori, data.TeikiShikyuGaku, 0))
                                                       rowBuf.Item("Hikazei") = Fix(FormatHasuShori(shikyuHasuShori, data.Hikazeigaku, 0))
                                                   End If
-                                                  calcTsukinData.Rows.Add(rowBuf)
+                                                  tsukinCalcData1.Rows.Add(rowBuf)
+                                                  tsukinCalcData2.ImportRow(rowBuf)
 
                                               End Sub)
         ' With no row whose ShohizeiKbn is 0, FirstOrDefault gives 0 and the rate term in the
@@ -257,11 +261,11 @@ Partial Public Class NkyKyuyoCalcLogic
                                                          And ss1.Field(Of String)("ShikyuKoumokuCode") = data.a.Field(Of String)("ShikyuKoumokuCode")
                                                          ).FirstOrDefault
 
-                                            ' Matches on month and previous count only, so the
-                                            ' first such row is used whatever its KanriID.
+                                            ' Matches on month, previous count and KanriID.
                                             Dim kyuyoShikyu1gatsuZennen As DataRow = calcTsukinData.AsEnumerable _
                                                    .Where(Function(ss1) ss1.Field(Of Integer)("Tsuki") = 1 _
-                                                         And ss1.Field(Of Integer)("Kai") = data.a.Field(Of Integer)("NendoKaisu") - 1
+                                                         And ss1.Field(Of Integer)("Kai") = data.a.Field(Of Integer)("NendoKaisu") - 1 _
+                                                         And ss1.Field(Of Integer)("KanriID") = data.a.Field(Of Integer)("KanriID")
                                                          ).FirstOrDefault
 
                                             ' A Tsuki of 1 or 2 gives -1 or 0 here. Unless such
@@ -269,7 +273,8 @@ Partial Public Class NkyKyuyoCalcLogic
                                             ' 0.
                                             Dim kyuyoShikyu2genzukiZennen As DataRow = calcTsukinData.AsEnumerable _
                                                    .Where(Function(ss1) ss1.Field(Of Integer)("Tsuki") = data.a.Field(Of Integer)("Tsuki") - 2 _
-                                                         And ss1.Field(Of Integer)("Kai") = data.a.Field(Of Integer)("NendoKaisu") - 1
+                                                         And ss1.Field(Of Integer)("Kai") = data.a.Field(Of Integer)("NendoKaisu") - 1 _
+                                                         And ss1.Field(Of Integer)("KanriID") = data.a.Field(Of Integer)("KanriID")
                                                          ).FirstOrDefault
 
                                             Dim kyuyoShikyu1genzukiMeisai As DataRow = calcShikyuData.AsEnumerable _
