@@ -199,6 +199,7 @@ Partial Public Class NkyKyuyoCalcLogic
             ' text.
             newTankaData.T_NkyKyuyoMeisaiTanka.AddT_NkyKyuyoMeisaiTankaRow(tankaRow)
         End Sub)
+        calcTankaData.Merge(newTankaData.T_NkyKyuyoMeisaiTanka)
 
 
     End Sub
