@@ -52,7 +52,7 @@ Partial Public Class NkyKyuyoCalcLogic
             Sub(r)
                 ' When there is no rate row for this KanriID, Kai and Tsuki, a new one is
                 ' added with TankaKbnID 0.
-                If r.w.Count = 0 Then
+                If r.w.Count = 0 AndAlso Not ExistsData(calcTankaData, r.kr.Tsuki, r.kr.Kai, r.kr.KanriID) Then
                     Dim tnk As DataRow = calcTankaData.NewRow
                     tnk("Tekiyo") = tekiyoDate
                     tnk("KanriID") = r.kr.KanriID
@@ -189,7 +189,7 @@ Partial Public Class NkyKyuyoCalcLogic
                 ' Values are placed by position in the column order of
                 ' M_NkyKyuyoKeisanUchiwake. Value, KakeKbn and Hasu are set afterwards from
                 ' the formula row.
-                calcUchiwake.M_NkyKyuyoKeisanUchiwake.LoadDataRow(New Object() { _
+                Dim loaded As DataRow = calcUchiwake.M_NkyKyuyoKeisanUchiwake.LoadDataRow(New Object() { _
                                                           tekiyoDate, _
                                                           kui.r.KoyouKbnID, _
                                                           kui.kr.KanriID, _
@@ -200,16 +200,12 @@ Partial Public Class NkyKyuyoCalcLogic
                                                           kui.r.TankaKbnID}, _
                                                           True)
 
-                ' This matches on TekiyoStartDate and KeisanShiki only, converting both
-                ' through CInt. A non-numeric value throws, and First throws when no row
-                ' matches.
-                With calcUchiwake.M_NkyKyuyoKeisanUchiwake.First( _
-                         Function(r) CInt(r.TekiyoStartDate) = CInt(kui.kui("TekiyoStartDate")) AndAlso _
-                                     CInt(r.KeisanShiki) = CInt(kui.kui("KeisanShiki")))
+                ' The formula values are written to the row just loaded.
+                With loaded
 
-                    .Value = kui.kui("Value")
-                    .KakeKbn = kui.kui("KakeKbn")
-                    .Hasu = kui.kui("Hasu")
+                    .Item("Value") = kui.kui("Value")
+                    .Item("KakeKbn") = kui.kui("KakeKbn")
+                    .Item("Hasu") = kui.kui("Hasu")
 
                 End With
 
