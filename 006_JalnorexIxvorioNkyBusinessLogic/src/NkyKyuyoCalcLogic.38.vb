@@ -147,7 +147,7 @@ Partial Public Class NkyKyuyoCalcLogic
                                     Dim shikyuKingaku As Int32 = Me.GetKingaku(kyuyoKeisan _
                                                                               , chokufu _
                                                                               , kei _
-                                                                              , calcAnbun _
+                                                                              , chokufuTotal _
                                                                               , calcAnbun _
                                                                               , calcManTorikomi _
                                                                               , calcFixAnbun _
@@ -312,7 +312,7 @@ Partial Public Class NkyKyuyoCalcLogic
               From kojoMaster In kojoGroup _
              ).ToList().ForEach(Sub(item)
                                     ' 計算処理-----------------------------------------
-                                    Call UpdateKojoByShainKyuyoKojo(tekiyoDate, calcKojoData, kakotsukiData, shainKojoData)
+                                    generateKekkaDataWithKakotsukiData(item.kakotsuki, item.shain, item.kojoRow)
                                     '--------------------------------------------------
                                 End Sub)
     End Sub
