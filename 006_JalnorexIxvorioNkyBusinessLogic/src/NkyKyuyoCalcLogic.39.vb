@@ -128,7 +128,7 @@ Partial Public Class NkyKyuyoCalcLogic
                               And calcRecord.Kai Equals sumRecord.Field(Of Integer)("Kai") _
                               And calcRecord.KanriID Equals sumRecord.Field(Of Integer)("KanriID") _
                               And calcRecord.KoumokuKbn Equals sumRecord.Field(Of String)("KoumokuKbn") _
-                              And calcRecord.KoumokuID Equals sumRecord.Field(Of Integer)("KoumokuID") _
+                              And CType(calcRecord.KoumokuID, Integer?) Equals sumRecord.Field(Of Integer?)("KoumokuID") _
                               Into sumGroup = Group _
                               From sumRow In sumGroup.DefaultIfEmpty() _
                               Group Join shainKojoRecord In (From shainKojoRow In shainKojoData _
