@@ -68,7 +68,7 @@ Partial Public Class NkyKyuyoCalcLogic
         Call (From meisai In calcData
               Join kakotsuki In (From h In kakotsukiData
                                  Where h.ShoriKbn = C_ShoriKbn.NenMatu)
-                  On New With {Key .nendo = meisai.SyoriNendo, Key .work = meisai.SyoriNengappi, Key .ukeban = meisai.SyoriKaisu} Equals New With {Key .nendo = kakotsuki.SystemNendo, Key .work = kakotsuki.WorkNengetsu, Key .ukeban = kakotsuki.Kaisu}
+                  On New With {Key .nendo = meisai.SyoriNendo, Key .work = meisai.SyoriNengappi, Key .ukeban = meisai.SyoriKaisu, Key .kanri = meisai.KanriId} Equals New With {Key .nendo = kakotsuki.SystemNendo, Key .work = kakotsuki.WorkNengetsu, Key .ukeban = kakotsuki.Kaisu, Key .kanri = kakotsuki.KanriID}
               Group Join kyuyoTable In subKyuyoTable.AsEnumerable
                   On meisai.KanriId Equals kyuyoTable.Field(Of Int32)("KanriID") Into kyuyoSum = Group
               From k In kyuyoSum.DefaultIfEmpty
@@ -87,7 +87,7 @@ Partial Public Class NkyKyuyoCalcLogic
                           nenTotal += x.s.Field(Of Decimal)("KazeiTaisho")
                       End If
                       ' Every matching year-end row is overwritten, even with 0 when neither
-                      ' total exists. The match needs the same year, work date and count.
+                      ' total exists. The match needs the same year, work date, count and KanriID.
                       ' ShoriKbn must be NenMatu.
                       x.kakotsuki.NenKazeiTaisho = nenTotal
                   End Sub)
