@@ -25,8 +25,8 @@ Partial Public Class NkyKyuyoCalcLogic
         ' same property names and types. If one key is not converted, the join stops matching.
         Dim query = From kkRow In calcKintaiData
                     Join cdRow In filteredKakotsukiData
-                        On New With {.JIKYU_KBN = CInt(kkRow.INPUT_JIKYU_KBN), .TANKA_KBN1 = CInt(kkRow.INPUT_TANKA_KBN1), .TANKA_KBN2 = CInt(kkRow.INPUT_TANKA_KBN2)} Equals
-                           New With {.JIKYU_KBN = cdRow.JIKYU_KBN, .TANKA_KBN1 = cdRow.TANKA_KBN1, .TANKA_KBN2 = cdRow.TANKA_KBN2}
+                        On New With {Key .JIKYU_KBN = CInt(kkRow.INPUT_JIKYU_KBN), Key .TANKA_KBN1 = CInt(kkRow.INPUT_TANKA_KBN1), Key .TANKA_KBN2 = CInt(kkRow.INPUT_TANKA_KBN2)} Equals
+                           New With {Key .JIKYU_KBN = cdRow.JIKYU_KBN, Key .TANKA_KBN1 = cdRow.TANKA_KBN1, Key .TANKA_KBN2 = cdRow.TANKA_KBN2}
                     Join jkRow In jikanKbnData
                         On cdRow.KOUMOKU_CD Equals jkRow.HANTEI_JIKAN_KBN _
                         And kkRow.INPUT_JIKYU_KBN Equals jkRow.JIKYU_KBN _
