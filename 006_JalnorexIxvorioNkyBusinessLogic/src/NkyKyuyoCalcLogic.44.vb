@@ -77,7 +77,7 @@ Partial Public Class NkyKyuyoCalcLogic
         ' kojo row.
         Call (From kojoRow As DataRow In CType(calcKojoData, DataTable) _
               Join kaikei In kakotsukiData _
-                    On CInt(kojoRow("Kyuyo_Ym")) Equals CInt(kaikei.Kyuyo_Ym) And CInt(kojoRow("Kai")) Equals CInt(kaikei.Kai) And CInt(kojoRow("Kanri_Id")) Equals CInt(kaikei.Kanri_Id) _
+                    On If(kojoRow.IsNull("Kyuyo_Ym") OrElse "" = kojoRow("Kyuyo_Ym").ToString, CType(Nothing, Integer?), CType(CInt(kojoRow("Kyuyo_Ym")), Integer?)) Equals CType(CInt(kaikei.Kyuyo_Ym), Integer?) And CInt(kojoRow("Kai")) Equals CInt(kaikei.Kai) And CInt(kojoRow("Kanri_Id")) Equals CInt(kaikei.Kanri_Id) _
               Group Join tempTable In temp _
                     On CInt(kaikei.Kyuyo_Ym) Equals CInt(tempTable("Tsuki")) And CInt(kaikei.Kai) Equals CInt(tempTable("Kai")) And CInt(kaikei.Kanri_Id) Equals CInt(tempTable("KanriID")) Into tempGroup = Group _
               From t In tempGroup.DefaultIfEmpty _
