@@ -61,11 +61,11 @@ Partial Public Class NkyKyuyoCalcLogic
                 Where(Function(row) Not row.calcKojoDataRow.IsNull("KanriID") AndAlso row.kenhosuRow Is Nothing AndAlso (CDec(row.calcKojoDataRow.KanriID).Equals(CType(dataRow.calcDataRow.Item("KanriID1"), Decimal)) OrElse
                                                   (
                                                   HasFurikomiSaki(CType(dataRow.calcDataRow.KanriID1, Integer)) AndAlso _
-                                                  dataRow.shahoCalcRow.IsHasKaigoHokenNull = False AndAlso dataRow.shahoCalcRow.HasKaigoHoken = False AndAlso _
+                                                  dataRow.shahoCalcRow IsNot Nothing AndAlso dataRow.shahoCalcRow.IsHasKaigoHokenNull = False AndAlso dataRow.shahoCalcRow.HasKaigoHoken = False AndAlso _
                                                   CDec(row.calcKojoDataRow.KanriID).Equals(CType(dataRow.calcDataRow.Item("KanriID2"), Decimal))
                                                   ))).Count > 0 AndAlso _
                (CDec(dataRow.calcDataRow.Item("MenjoGokeiKenkoHoken")).Equals(CDec(dataRow.calcDataRow.Item("MenjoKingakuSyotokuzoKenkoHoken"))) = False OrElse _
-               (CDec(calcKojoData.Where(Function(row) CDec(dataRow.calcDataRow.Item("KanriID1")).Equals(CDec(row.Item("KanriID")))).First.Item("Hokenryo")) + _
+               (CDec(calcKojoData.Where(Function(row) CDec(dataRow.calcDataRow.Item("KanriID1")).Equals(CDec(row.Item("KanriID")))).Select(Function(row) CDec(row.Item("Hokenryo"))).DefaultIfEmpty(0).First) + _
                 CDec(dataRow.calcDataRow.Item("KenkoHosei"))) >= (CDec(dataRow.calcDataRow.Item("MenjoGokeiKenkoHoken")) - _
                 CDec(dataRow.calcDataRow.Item("MenjoKingakuSyotokuzoKenkoHoken")))) AndAlso _
                (HasFurikomiSaki(CType(dataRow.calcDataRow.Item("KanriID1"), Integer)) = False AndAlso _
