@@ -45,7 +45,7 @@ Partial Public Class NkyKyuyoCalcLogic
         End With
 
         kojoGoukei.ToList().ForEach( _
-            Sub(kojoRow) dtThisSh.LoadDataRow(New Object() {kojoRow.Tsuki, kojoRow.Kai, KanriID.TokyoSalarymanHokenryo_Kai, kojoRow.KoumokuSetteichi}, False))
+            Sub(kojoRow) dtThisSh.LoadDataRow(New Object() {kojoRow.Tsuki, kojoRow.Kai, kojoRow.KanriID, kojoRow.KoumokuSetteichi}, False))
 
         '計算対象の明細レコードに、明細控除レコードの合計額を法定控除額として設定する
         Dim joinHantei = From row In calcData _
