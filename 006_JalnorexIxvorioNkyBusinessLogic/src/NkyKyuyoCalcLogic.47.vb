@@ -74,8 +74,8 @@ Partial Public Class NkyKyuyoCalcLogic
                                      On dRow.GetInteger("KanriID") Equals oRow.GetInteger("KanriID") And _
                                         dRow.GetInteger("GyoID") Equals oRow.GetInteger("GyoID")
                                  Group Join Row In kakotsukiData
-                                     On dRow.GetInteger("KanriID") Equals Row.GetInteger(kakotsukiData.対象年) And _
-                                        dRow.GetInteger("GyoID") Equals Row.GetInteger(kakotsukiData.対象月) _
+                                     On dRow.GetInteger("KanriID") Equals Row.GetInteger("KanriID") And _
+                                        dRow.GetInteger("GyoID") Equals Row.GetInteger("GyoID") _
                                      Into kakotsukiRows = Group
                                  Select dRow, kakotsukiRows
 
