@@ -63,7 +63,9 @@ Partial Public Class NkyKyuyoCalcLogic
          From formulaRow In formulaRows.DefaultIfEmpty _
          Group Join tokurei In gensenTokurei3Data.AsEnumerable.Where( _
                   Function(dr As DataRow) dr.Field(Of String)(NkyCalculateKeys.Key.ClearKbn) = ClearKbns.Uncleared) _
-             On densanki.KanriID Equals tokurei.Field(Of Integer)(NkyCalculateKeys.Key.KanriID) Into tokurei3Rows = Group _
+             On densanki.KanriID Equals tokurei.Field(Of Integer)(NkyCalculateKeys.Key.KanriID) And _
+                densanki.KyuyoTaishoNen Equals tokurei.Field(Of Integer)(NkyCalculateKeys.Key.TaishoNen) And _
+                densanki.KyuyoTaishoTsuki Equals tokurei.Field(Of Integer)(NkyCalculateKeys.Key.TaishoTsuki) Into tokurei3Rows = Group _
          From tokurei3 In tokurei3Rows).ToList.ForEach( _
                  Sub(data)
                      '' 遡及対象の管理ＩＤは対象外とする。
@@ -84,10 +86,9 @@ Partial Public Class NkyKyuyoCalcLogic
                      '' 特例計算（３）を行う。
                      Dim dicParam As New Dictionary(Of String, Object)
                      ' The tokurei3 join has no DefaultIfEmpty, so aggregated rows with no
-                     ' uncleared row 3 data never reach this point. That join matches on KanriID
-                     ' only, not year and month. If one KanriID has several uncleared rows, each
-                     ' one runs the calculation and overwrites KojoKingaku3, so the last row in
-                     ' gensenTokurei3Data order wins.
+                     ' uncleared row 3 data never reach this point. That join matches on KanriID,
+                     ' year and month, so each aggregated row is calculated only from the
+                     ' uncleared row 3 data of its own target month.
                      dicParam.Add(TokureiKeisanKeys.Key.HI_KANRI_ID, inA_Data.Field(Of Integer)(NkyCalculateKeys.Key. _
                                                                                                    KanriID))
                      dicParam.Add(TokureiKeisanKeys.Key.HI_GYO_ID, 3)
