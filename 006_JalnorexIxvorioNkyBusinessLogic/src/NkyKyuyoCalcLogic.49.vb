@@ -116,6 +116,7 @@ Partial Public Class NkyKyuyoCalcLogic
 
                     ' ZeiGaku4 is added to the stored basic amount, not assigned to it, so it
                     ' builds on whatever was set above.
+                    kjData.KisoKojoGaku = CType(kiso, Decimal?)
                     kjData.KisoKojoGaku += zcdr.ZeiGaku4
                     kjData.GenshuGaku = syuku
                     kjData.TokureiGaku = tokut
