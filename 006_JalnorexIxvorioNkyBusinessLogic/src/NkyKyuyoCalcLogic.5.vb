@@ -70,7 +70,7 @@ Partial Public Class NkyKyuyoCalcLogic
         ' The employee info filter keeps only employees whose NyushaNengappi sorts at or before
         ' tekiyoDate. Both strings must use the same fixed-width date format for this order to
         ' hold.
-        Call (From kintaiRow In CType(kyuyoCalcKintaiData, DataTable).AsEnumerable() _
+        Call (From kintaiRow In CType(kyuyoCalcKintaiData, DataTable).AsEnumerable().Where(Function(kintai) kintai.RowState <> DataRowState.Deleted) _
               Let kaishaCode = CInt(kintaiRow.Item("KaishaCode")) _
               Let syainNo = CInt(kintaiRow.Item("SyainNo")) _
               Let kyuyoBunruiNo = CInt(kintaiRow.Item("KyuyoBunruiNo")) _
@@ -79,7 +79,9 @@ Partial Public Class NkyKyuyoCalcLogic
                   And syainNo Equals CInt(hanteiRow.SyainNo) _
                   And kyuyoBunruiNo Equals CInt(hanteiRow.KyuyoBunruiNo) _
               Join meisaiRow In kyuyoCalcData.AsEnumerable() _
-                  On kyuyoBunruiNo Equals CInt(meisaiRow.KyuyoBunruiNo) _
+                  On kaishaCode Equals CInt(meisaiRow.KaishaCode) _
+                  And syainNo Equals CInt(meisaiRow.SyainNo) _
+                  And kyuyoBunruiNo Equals CInt(meisaiRow.KyuyoBunruiNo) _
               Join shikyubiRow In shainKyuyoShikyubiData.AsEnumerable() _
                   On kaishaCode Equals CInt(shikyubiRow.KaishaCode) _
                   And syainNo Equals CInt(shikyubiRow.SyainNo) _
