@@ -198,7 +198,7 @@ Partial Public Class NkyKyuyoCalcLogic
                             Else
                                 '前画面に空白のレコードが存在するとき
                                 If calcd.Toukyu1JyuminzeiTaishogaku = Decimal.MinValue Then
-                                    gakukanZan = (calcd.GetsubetsuRuikeiZan - calcd.Toukyu1JyuminzeiTaishogaku) + calcd.Toukyu1GetsubetsuShikyugaku
+                                    gakukanZan = calcd.GetsubetsuRuikeiZan + calcd.Toukyu1GetsubetsuShikyugaku
                                 Else
                                     '戻された金額は、0より小さいか、等しいかのいずれか
                                     '0（限度額未到達）の場合には、累計残に根拠となる
