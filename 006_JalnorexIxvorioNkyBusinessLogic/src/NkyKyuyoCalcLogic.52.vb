@@ -94,8 +94,9 @@ Partial Public Class NkyKyuyoCalcLogic
         ' tsukinKbn has no matching row.
         If shikyubi <= DateValue("2026/03/31") Then
             Dim kbnOldId As Nullable(Of Integer) = (From r As NkyTsukinKbnData.M_NkyTsukinKbnRow In tsukinKbnData
-                                                    Where r.TsukinKbnShinID = tsukinKbn).First().TsukinKbnOldID
-            If IsDBNull(kbnOldId) = False Then
+                                                    Where r.TsukinKbnShinID = tsukinKbn
+                                                    Select If(r.IsTsukinKbnOldIDNull, CType(Nothing, Integer?), r.TsukinKbnOldID)).First()
+            If kbnOldId.HasValue Then
                 kbnRow = (From r As NkyTsukinKbnData.M_NkyTsukinKbnRow In tsukinKbnData
                                                     Where r.TsukinKbnID = kbnOldId).First()
             End If
