@@ -174,15 +174,15 @@ Partial Public Class NkyKyuyoCalcLogic
 
             ' 定期の場合は、金額を合算して計算算定データ（C_NkyKyuyoCalcHantei）にも設定する
             Dim value As Decimal = 0
-            For Each s In t.Group
-                ' The detail amount is added once per member, so a detail row of 10000 with
-                ' two pass rows contributes 20000 to the total.
-                value = value + NDec(s.meisai("Kingaku"))
+            For Each m In t.Group.Select(Function(s) s.meisai).Distinct()
+                ' Each detail row is added once, however many pass rows matched it, so a
+                ' detail row of 10000 with two pass rows contributes 10000 to the total.
+                value = value + NDec(m("Kingaku"))
             Next
 
             ' Every calculation row with the same KanriID, month and run gets the same total,
-            ' locked rows included. Rows with no matching group keep their current value.
-            For Each shikyu In dsResult.C_NkyKyuyoCalcHantei
+            ' locked rows excluded. Rows with no matching group keep their current value.
+            For Each shikyu In dsResult.C_NkyKyuyoCalcHantei.Where(Function(r) Not r.LockFlg)
                 If shikyu.KanriID = t.KanriID AndAlso shikyu.Tsuki = t.Tsuki AndAlso shikyu.Kai = t.Kai Then
                     shikyu("KoumokuSetteichiTsukinTeiki") = value
                 End If
