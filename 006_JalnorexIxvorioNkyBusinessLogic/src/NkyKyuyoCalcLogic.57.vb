@@ -407,7 +407,7 @@ Partial Public Class NkyKyuyoCalcLogic
         End Sub
 
         Public Function IsShainTekiyo(r As NkyShainInfoData.M_NkyShainInfoRow) As Boolean
-            Return enclosing.IsTekiyoRange(LastShainID, NullReplace.NStr(r("StartYmd")), NullReplace.NStr(r("EndYmd")))
+            Return enclosing.IsTekiyoRange(targetYM, NullReplace.NStr(r("StartYmd")), NullReplace.NStr(r("EndYmd")))
         End Function
     End Class
 #End Region
