@@ -52,6 +52,8 @@ Partial Public Class NkyKyuyoCalcLogic
                           Where _kakoRow.MonthKijunNissu = Mid(tekiyoDate, 5, 2) And _
                                 Integer.Parse(tekiyoDate) > Integer.Parse(_shainKyuyoShikyubiData.MuKeiyakuEndDate)).ToList()
 
+        Dim resetShainRows As New HashSet(Of DataRow)
+
         ' Return inside this lambda skips only the current row and moves on to the next one.
         targetList.ForEach(Sub(shainRow)
                                Dim tekiyoTearaiLogic As New NkyZennenChoseiKeisanLogic
@@ -77,9 +79,11 @@ Partial Public Class NkyKyuyoCalcLogic
                                End If
 
                                ' The value is reset to the recorded grant days before the
-                               ' attendance days are added. So when an employee appears several
-                               ' times, the last row processed decides the stored value.
-                               shainRow._shainRow.ZenkaiYukyuFuyoNissu = CType(shainRow._kakoRow.FuyoNissu, String)
+                               ' attendance days are added. It is reset only once per employee,
+                               ' so the days of every attendance row are added.
+                               If resetShainRows.Add(shainRow._shainRow) Then
+                                   shainRow._shainRow.ZenkaiYukyuFuyoNissu = CType(shainRow._kakoRow.FuyoNissu, String)
+                               End If
 
                                Dim kyuyoCalcKintaiDataRow As DataRow = shainRow.KyuyoCalcKintaiDataDataRow
 
