@@ -52,12 +52,12 @@ Partial Public Class NkyKyuyoCalcLogic
         ' method, so an adapter Update will not write these values.
         updateTargetList.ForEach(Sub(row)
 
-                                     ' Example: FuyoNissu 10 gives ZenkaiYukyuFuyoNissu 11.
+                                     ' Example: FuyoNissu 10 gives ZenkaiYukyuFuyoNissu 9.
                                      Dim fuyoNissu = row.kyuyoMeisaiRow.FuyoNissu
 
                                      ' 前回支給日までの間の場合は、前回有休付与日数を +1 します
                                      ' ※後で加算するため、ここでは-1
-                                     row.shainInfoRow.ZenkaiYukyuFuyoNissu = fuyoNissu + 1
+                                     row.shainInfoRow.ZenkaiYukyuFuyoNissu = fuyoNissu - 1
                                  End Sub)
         ' ﾃﾞｰﾀの更新状態を完了にする
         shainInfoData.AcceptChanges()
