@@ -17,7 +17,7 @@ Partial Public Class NkyKyuyoCalcLogic
     ''' <summary>
     ''' 対象社員毎にマスタから取得した上限日数を超えていない場合、
     ''' 前月有給休暇残日数を当月有給休暇残日数に繰り越し、当月付与有給休暇日数と有給休暇控除日数を加算
-    ''' そうでない場合は上限日数を当月の有給休暇残日数に設定
+    ''' そうでない場合は上限日数から有給休暇控除日数を差し引いて当月の有給休暇残日数に設定
     ''' </summary>
     ''' <param name="kyuyoCalcKintaiData">給与計算用各月DTO</param>
     ''' <param name="tekiyoDate">計算対象月度の給与計算基準日(yyyyMM)</param>
@@ -68,7 +68,7 @@ Partial Public Class NkyKyuyoCalcLogic
                     ' The limit test adds only the prior-month total balance and this month's
                     ' grant; days used are not subtracted. With a limit of 40, a prior total
                     ' of 35 and 10 granted days, 45 exceeds 40, so the balance becomes 40
-                    ' whatever was used. With a prior total of 30, 30 + 10 = 40 is within the
+                    ' less the days used. With a prior total of 30, 30 + 10 = 40 is within the
                     ' limit, so used days are then deducted.
                     If r.rKyuyoCalcKintai.Field(Of Decimal)("GokeiZengetsuYukyuZanNissu") + r.rKyuyoCalc.KyuyoFuyoNissu <= gendoNissu Then
                         ' 当月有給休暇残日数 ＝ 前月有給休暇残日数 + 当月付与有給休暇日数 - 有給休暇控除日数
@@ -82,12 +82,12 @@ Partial Public Class NkyKyuyoCalcLogic
 
                     Else
                         ' 上限を超えている場合
-                        ' 有給休暇残日数を上限に設定
-                        r.rKyuyoCalcKintai("YukyuKyuyoZanNissu") = gendoNissu
+                        ' 有給休暇残日数を上限から控除日数を差し引いた値に設定
+                        r.rKyuyoCalcKintai("YukyuKyuyoZanNissu") = gendoNissu - r.rKyuyoCalcKintai.Field(Of Decimal)("YukyuKyuyoKojoNissu")
 
-                        ' The monthly total is also overwritten with the limit, and its
-                        ' deducted days are ignored.
-                        r.rKyuyoCalcKintai("GokeiYukyuKyuyoZanNissu") = gendoNissu
+                        ' The monthly total is also based on the limit, less its
+                        ' deducted days.
+                        r.rKyuyoCalcKintai("GokeiYukyuKyuyoZanNissu") = gendoNissu - r.rKyuyoCalcKintai.Field(Of Decimal)("GokeiYukyuKyuyoKojoNissu")
 
                     End If
                 End Sub)
