@@ -183,7 +183,7 @@ Partial Public Class NkyKyuyoCalcLogic
 
         ' The result is yyyyMMdd. For example, payment on the 10th with type "1" and closing
         ' day 25 gives the previous month's year and month followed by "25".
-        Return String.Format("{0}{1:D2}{2:D2}", kyuyoShimebiDate.Year, kyuyoShimebiDate.Month, dateKyuyoShimebi)
+        Return String.Format("{0}{1:D2}{2:D2}", kyuyoShimebiDate.Year, kyuyoShimebiDate.Month, Math.Min(dateKyuyoShimebi, DateTime.DaysInMonth(kyuyoShimebiDate.Year, kyuyoShimebiDate.Month)))
 
     End Function
 #End Region
