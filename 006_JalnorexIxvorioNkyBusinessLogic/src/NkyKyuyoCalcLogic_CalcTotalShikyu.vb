@@ -122,11 +122,12 @@ Partial Public Class NkyKyuyoCalcLogic
                     chushajoJogai = tsukinTeikiTable.AsEnumerable() _
                         .Where(Function(r) r.KanriID = kyuyoCalc.KanriID AndAlso
                                            r.TeikiShikyuKbn = "0" AndAlso
-                                           tsukinKbnTable.AsEnumerable() _
+                                           If(tsukinKbnTable.AsEnumerable() _
                                                .Where(Function(x) x.TsukinKbnID = NullReplace.NInt(r.TeikiTsukinKbn) AndAlso
                                                                   (x.StartYmd <= kyuyoCalc.Shikyubi.ToString("yyyyMMdd") AndAlso
                                                                    kyuyoCalc.Shikyubi.ToString("yyyyMMdd") <= x.EndYmd)) _
-                                               .FirstOrDefault().TsukinKbnName.Contains("駐")) _
+                                               .Select(Function(x) x.TsukinKbnName) _
+                                               .FirstOrDefault(), String.Empty).Contains("駐")) _
                         .Any()
                 End If
 
@@ -179,7 +180,7 @@ Partial Public Class NkyKyuyoCalcLogic
             End If
 
             '旧区分の取得
-            If kyuyo.Shikyubi.ToString("yyyyMMdd") <= "20260331" Then
+            If kyuyo.Shikyubi.ToString("yyyyMMdd") <= "20260331" AndAlso tsukinKbnRow IsNot Nothing Then
                 ' The new class's StartYmd, e.g. 20260401, is formatted as "2026/04/01", parsed,
                 ' and moved back a day to "20260331". The old class is the TsukinKbnOldID row
                 ' ending on that day.
