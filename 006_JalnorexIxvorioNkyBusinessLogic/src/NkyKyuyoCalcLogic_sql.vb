@@ -519,16 +519,17 @@ ByVal isIncludeTanka As Boolean)
                                        CType(dataRecord("Setteichi"), Decimal) * tankaValue("HoshouNaibu") + _
                                        CType(dataRecord("HoshouNaibuTeki"), Decimal)
 
-                                   ' Every result adds onto the columns' current values. A calc
+                                   ' Every result adds onto the columns' current values; the last
+                                   ' five amounts already include them. A calc
                                    ' row matched by several results, or processed again by a later
                                    ' call, accumulates each time.
                                    dataRecord("SetteiTeki") = CType(dataRecord("SetteiTeki"), Decimal) + setteichiKingaku
                                    dataRecord("ShikyuuTeki") = CType(dataRecord("ShikyuuTeki"), Decimal) + shikyuuKingaku
-                                   dataRecord("KazeiTeki") = CType(dataRecord("KazeiTeki"), Decimal) + kazeiKingaku
-                                   dataRecord("HoshouTeki") = CType(dataRecord("HoshouTeki"), Decimal) + hoshouKingaku
-                                   dataRecord("JissuTeki") = CType(dataRecord("JissuTeki"), Decimal) + jissuKingaku
-                                   dataRecord("KazeiNaibuTeki") = CType(dataRecord("KazeiNaibuTeki"), Decimal) + kazeiNaibuKingaku
-                                   dataRecord("HoshouNaibuTeki") = CType(dataRecord("HoshouNaibuTeki"), Decimal) + hoshouNaibuKingaku
+                                   dataRecord("KazeiTeki") = kazeiKingaku
+                                   dataRecord("HoshouTeki") = hoshouKingaku
+                                   dataRecord("JissuTeki") = jissuKingaku
+                                   dataRecord("KazeiNaibuTeki") = kazeiNaibuKingaku
+                                   dataRecord("HoshouNaibuTeki") = hoshouNaibuKingaku
 
                                    ' This adds the attendance Setteichi for this key. Without an
                                    ' attendance row, KazeiTaisho keeps the value written in the
