@@ -341,9 +341,9 @@ Public Class NkyKyuyoInputSheetBusinessLogic
         Dim dac As New NkyKyuyoInputSheetDac
         Dim kyuyoData As DataSet
 
-        ' Payslip detail is loaded and checked under the category the sheet was opened with,
-        ' not params.KoyouKbnID.
-        Dim newShikyuKbn As Integer = params.OldKoyouKbnID
+        ' Payslip detail is loaded and checked under the current category,
+        ' params.KoyouKbnID.
+        Dim newShikyuKbn As Integer = params.KoyouKbnID
         Dim deleteRows As ArrayList
         Dim insertKanriIDs As New Hashtable
         Dim kyuyoCalcLogic As NkyKyuyoCalcLogic
@@ -379,7 +379,9 @@ Public Class NkyKyuyoInputSheetBusinessLogic
         For Each shainInfoRow As NkyShainInfoData.M_NkyShainInfoRow In shainInfoSet.Tables(0).Rows
             kanriIdListStr.Append(shainInfoRow.NKanriID).Append(", ")
         Next
-        kanriIdListStr.Remove(kanriIdListStr.Length - 2, 2)
+        If kanriIdListStr.Length > 0 Then
+            kanriIdListStr.Remove(kanriIdListStr.Length - 2, 2)
+        End If
         '明細情報を取得 2013/02/25　項目設定チェック用に明細情報を取得
         inputSheet.NkyKyuyoMeisaiData = New NkyKyuyoMeisaiDac().SelectInfo3(userContext.JimushoID, userContext.Komonsaki.NaibuID, params.SelectedTsuki, newShikyuKbn, kanriIdListStr.ToString())
         inputSheet.NkyKyuyoMeisaiKintaiData = New NkyKyuyoMeisaiKintaiDac().SelectInfo3(userContext.JimushoID, userContext.Komonsaki.NaibuID, params.SelectedTsuki, newShikyuKbn, kanriIdListStr.ToString())
@@ -401,8 +403,8 @@ Public Class NkyKyuyoInputSheetBusinessLogic
                 If kyuyoData.Tables(0).Rows.Count = 0 Then
                     Return ERR_KANRIIDNOTFOUND
                 End If
-                ' Each saved employee must belong to the employment category the sheet was
-                ' opened with (OldKoyouKbnID).
+                ' Each saved employee must belong to the current employment category
+                ' (KoyouKbnID).
                 If NInt(kyuyoData.Tables(0).Rows(0)("KoyoukbnShain")) <> newShikyuKbn Then
                     Return ERR_KOYOUKBN_NOTFOUND
                 End If
