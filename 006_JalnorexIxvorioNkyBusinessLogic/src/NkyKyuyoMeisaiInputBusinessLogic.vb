@@ -1487,8 +1487,8 @@ Public Class NkyKyuyoMeisaiInputBusinessLogic
                                                             0)
         End If
 
-        shainKanyuRirekiDataRows = kanyuHistoryData.M_NkyShainToukyuRireki.Select(String.Format("KanriID = {0:D}", params.KanriID))
-        kanyuHokenDataRows = kanyuHokenryoData.M_NkyHoken.Select()
+        shainKanyuRirekiDataRows = kanyuHistoryData.M_NkyShainToukyuRireki.Select(String.Format("KanriID = {0:D} AND StartYmd <= '{1}' AND EndYmd >= '{1}'", params.KanriID, NullReplace.NStr(params.Shikyubi)))
+        kanyuHokenDataRows = kanyuHokenryoData.M_NkyHoken.Select(String.Format("StartYmd <= '{0}' AND EndYmd >= '{0}'", NullReplace.NStr(params.Shikyubi)))
         If kanyuRirekiRows.Length > 0 Then
             ' Nonzero months print MeisaiComment for types 1 to 5 and mark each in printMonth.
             ' Month 0 prints ListComment prefixed with the type name in ＜＞ and writes no line
@@ -1701,8 +1701,9 @@ Public Class NkyKyuyoMeisaiInputBusinessLogic
                                                                                  Nothing, _
                                                                                  Nothing, _
                                                                                  0)
-                                    If Not IsDBNull(strTargetDate) Then
-                                        ryoritsu = NullReplace.NDec(r_ds.Tables("M_NkyRyoritsu").Select("HokenShubetsu = " & CONST_HOKENSHUBETSU_8 & " AND startYmd <= '" & strTargetDate & "' AND EndYmd >= '" & strTargetDate & "'")(0)("Ryoritsu"))
+                                    If strTargetDate IsNot Nothing Then
+                                        Dim r_rows As DataRow() = r_ds.Tables("M_NkyRyoritsu").Select("HokenShubetsu = " & CONST_HOKENSHUBETSU_8 & " AND startYmd <= '" & strTargetDate & "' AND EndYmd >= '" & strTargetDate & "'")
+                                        If r_rows.Length > 0 Then ryoritsu = NullReplace.NDec(r_rows(0)("Ryoritsu"))
                                     End If
                                     Dim isHokenryoUmu As Boolean = False
                                     Dim ri_ds As DataSet = ryoritsuInfoDac.SelectInfo(userContext.JimushoID, _
@@ -1711,18 +1712,19 @@ Public Class NkyKyuyoMeisaiInputBusinessLogic
                                                                                       Nothing, _
                                                                                       0)
                                     If Not IsDBNull(ri_ds) Then
-                                        isHokenryoUmu = NullReplace.NBool(ri_ds.Tables("M_NkyShainRyoritsu").Select("KanriID = " & params.KanriID & " AND HokenShubetsu = " & CONST_HOKENSHUBETSU_1 & " AND startYmd <= '" & strTargetDate & "' AND EndYmd >= '" & strTargetDate & "'")(0)("HokenryoKbn"))
+                                        Dim ri_rows As DataRow() = ri_ds.Tables("M_NkyShainRyoritsu").Select("KanriID = " & params.KanriID & " AND HokenShubetsu = " & CONST_HOKENSHUBETSU_1 & " AND startYmd <= '" & strTargetDate & "' AND EndYmd >= '" & strTargetDate & "'")
+                                        If ri_rows.Length > 0 Then isHokenryoUmu = NullReplace.NBool(ri_rows(0)("HokenryoKbn"))
                                     End If
 
                                     ' The support note needs all of the following: a target
                                     ' pay date in the fixed year and after the fixed day in
                                     ' this condition, a nonzero rate, at least one
-                                    ' grade-history row, a nonzero current health deduction,
+                                    ' grade-history row and insurance master row, a nonzero current health deduction,
                                     ' and HokenryoKbn off on the employee's health rate row.
-                                    If Not IsDBNull(strTargetDate) AndAlso Not IsDBNull(ryoritsu) _
+                                    If strTargetDate IsNot Nothing AndAlso Not IsDBNull(ryoritsu) _
                                                         AndAlso strTargetDate.Substring(0, 4) = "2026" _
                                                         AndAlso strTargetDate > "20260331" AndAlso ryoritsu <> 0 _
-                                                        AndAlso shainKanyuRirekiDataRows.Length <> 0 _
+                                                        AndAlso shainKanyuRirekiDataRows.Length <> 0 AndAlso kanyuHokenDataRows.Length <> 0 _
                                                         AndAlso nowMonthKojoVal <> 0 _
                                                      AndAlso Not isHokenryoUmu Then
                                         ' When HokenChoshuKbn is off, the support note is
@@ -1737,10 +1739,8 @@ Public Class NkyKyuyoMeisaiInputBusinessLogic
                                             ' The amount is KenpoHoushu × Ryoritsu / 1000, taken
                                             ' from the first grade-history row and the first
                                             ' insurance master row. Example: 300,000 and 2.5
-                                            ' give 750. Which rows come first depends on the
-                                            ' path taken above. With kyuyoCalcData, only rows
-                                            ' valid on Shikyubi were kept. The database path
-                                            ' returns every period.
+                                            ' give 750. Both lists hold only rows valid on
+                                            ' Shikyubi, whichever path loaded them.
                                             Dim tmphouchuhokenryo As Decimal = (NullReplace.NDec(shainKanyuRirekiDataRows(0)("KenpoHoushu")) * ryoritsu) / 1000
                                             Select Case NullReplace.NInt(kanyuHokenDataRows(0)("KenpoHasuShori"))
                                                 Case 0
