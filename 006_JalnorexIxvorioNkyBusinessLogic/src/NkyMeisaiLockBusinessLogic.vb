@@ -101,7 +101,10 @@ Public Class NkyMeisaiLockBusinessLogic
             ' everything done under this transaction.
             sqlTran.Commit()
         Catch ex As Exception
-            sqlTran.Rollback()
+            If Not sqlTran Is Nothing Then
+                sqlTran.Rollback()
+            End If
+            Throw
         Finally
             If Not sqlCon Is Nothing Then
                 sqlCon.Dispose()
