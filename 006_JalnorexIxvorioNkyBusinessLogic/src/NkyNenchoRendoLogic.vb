@@ -248,7 +248,7 @@ Public Class NkyNenchoRendoLogic
             daBasicInfo.UpdateGyoseikuCheckKbn(nkyUserContext, False, con, trans)
             trans.Commit()
         Catch e As Exception
-            trans.Rollback()
+            If Not trans Is Nothing Then trans.Rollback()
             Throw e
         Finally
             If Not trans Is Nothing Then trans.Dispose()
@@ -310,7 +310,7 @@ Public Class NkyNenchoRendoLogic
             End If
             trans.Commit()
         Catch e As Exception
-            trans.Rollback()
+            If Not trans Is Nothing Then trans.Rollback()
             Throw e
         Finally
             If Not trans Is Nothing Then trans.Dispose()
@@ -849,7 +849,7 @@ Public Class NkyNenchoRendoLogic
 
             trans.Commit()
         Catch ex As Exception
-            trans.Rollback()
+            If Not trans Is Nothing Then trans.Rollback()
             Throw (ex)
         Finally
             If Not trans Is Nothing Then trans.Dispose()
