@@ -57,7 +57,7 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
     Public Function SetData(ByVal userContext As NkyUserContextData, ByVal ds As NkyRodoHokenInputResultData) As NkyRodoHokenInputResultData
         Dim dac As New NkyRodoHokenInputResultDac
         'データ更新処理
-        Dim outDs As NkyRodoHokenInputResultData
+        Dim outDs As NkyRodoHokenInputResultData = ds
         dac.DeleteInsertData(userContext, ds)         '2011/05/25 変更
         Return outDs
     End Function
