@@ -129,6 +129,19 @@ Imports Jalnorex.Ixvorio.Nky.DataAccess
             Dim shichosonId As Integer
             Try
 
+                '同一事務所・顧問先の採番をトランザクション終了まで排他する
+                Using lockCommand As New SqlCommand("sp_getapplock", dbConnection, sqlTran)
+                    lockCommand.CommandType = System.Data.CommandType.StoredProcedure
+                    lockCommand.Parameters.AddWithValue("@Resource", "M_NkyShichoson_" & userContext.JimushoID & "_" & userContext.Komonsaki.NaibuID)
+                    lockCommand.Parameters.AddWithValue("@LockMode", "Exclusive")
+                    Dim lockResult As SqlParameter = lockCommand.Parameters.Add("@ReturnValue", System.Data.SqlDbType.Int)
+                    lockResult.Direction = System.Data.ParameterDirection.ReturnValue
+                    lockCommand.ExecuteNonQuery()
+                    If CInt(lockResult.Value) < 0 Then
+                        Throw New InvalidOperationException("市町村マスタの排他取得に失敗しました。")
+                    End If
+                End Using
+
                 resultData = nkyShichoson.SelectInfo(userContext.JimushoID, userContext.Komonsaki.NaibuID, Nothing, Nothing, userContext.SubSystemVersion)
                 '新たに設定するID値を求める
                 shichosonId = 1

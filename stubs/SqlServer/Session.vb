@@ -815,6 +815,12 @@ Public Class Session
 
     ''' <summary>Runs a stored procedure: its parameters bound by name or position, its body interpreted.</summary>
     Private Function ExecProc(name As String, args As List(Of KeyValuePair(Of String, Object))) As Integer
+        If name.Equals("sp_getapplock", StringComparison.OrdinalIgnoreCase) Then
+            ' SQL Server's application lock, held by the transaction: an advisory lock of the transaction, granted (0) once free
+            Dim resource = args.FirstOrDefault(Function(a) a.Key Is Nothing OrElse a.Key.TrimStart("@"c).Equals("Resource", StringComparison.OrdinalIgnoreCase)).Value
+            Scalar("SELECT pg_advisory_xact_lock(hashtext(" & Literal(Convert.ToString(resource)) & "))")
+            Return 0
+        End If
         Dim def = TryCast(FindModule(name, "P"), ProcedureStatementBody)
         If def Is Nothing Then Throw New SqlError(2812, "Could not find stored procedure '" & name & "'.")
         Dim f As New Frame()
