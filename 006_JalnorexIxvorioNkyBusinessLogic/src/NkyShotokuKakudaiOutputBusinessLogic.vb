@@ -551,8 +551,7 @@ Public Class NkyShotokuKakudaiOutputBusinessLogic
 
             Using sqlConn As SqlClient.SqlConnection = Connection.Create("Pap05DB")
 
-                ' Any exception is rolled back and swallowed. The method then returns Nothing
-                ' instead of throwing.
+                ' Any exception is rolled back and then thrown again to the caller.
                 Try
                     sqlConn.Open()
                     sqlTran = sqlConn.BeginTransaction()
@@ -572,6 +571,7 @@ Public Class NkyShotokuKakudaiOutputBusinessLogic
                     If sqlTran IsNot Nothing Then
                         sqlTran.Rollback()
                     End If
+                    Throw
                 Finally
                     If sqlConn IsNot Nothing Then
                         sqlConn.Close()
