@@ -148,13 +148,12 @@ Partial Public Class NkyShoyoCalcLogic
                   Into Subresult = Group _
                   From s In Subresult.DefaultIfEmpty()
 
-        ' Rows without a total are reset to 0. Rows with one get the total added to the stored
-        ' value, so each call adds it again, and a row matching several judgment rows receives
-        ' it once per match.
+        ' Rows without a total are reset to 0. Rows with one get the total written over the
+        ' stored value.
         q10.ToList.ForEach(
                          Sub(q_) q_.h("ShoyogakuKojoKei") =
-                         If(q_.s Is Nothing, CType(0, Decimal), CType(q_.h("ShoyogakuKojoKei"), Decimal) _
-                              + CType(q_.s("KoumokuSetteichi"), Decimal))
+                         If(q_.s Is Nothing, CType(0, Decimal), _
+                              CType(q_.s("KoumokuSetteichi"), Decimal))
                          )
 
         shoyoCalcData.AcceptChanges()
