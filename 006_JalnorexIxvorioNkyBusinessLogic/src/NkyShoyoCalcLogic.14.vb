@@ -60,9 +60,8 @@ Partial Public Class NkyShoyoCalcLogic
         ' ToList materialises the join before any row is changed.
         combinedData.ToList.ForEach(
             Sub(collection)
-                If collection.denrei IsNot Nothing _
-                AndAlso collection.denrei.RowState <> DataRowState.Deleted _
-                AndAlso collection.denrei.DensankiTokureiTaishoKbn = 1 Then
+                If collection.Densankies.Any(Function(d) d.RowState <> DataRowState.Deleted _
+                                                AndAlso d.DensankiTokureiTaishoKbn = 1) Then
 
                     ' Reset, not added to, because the join yields this bonus row once per
                     ' matching densan row and once per zei row; each pass rebuilds the same
@@ -70,14 +69,15 @@ Partial Public Class NkyShoyoCalcLogic
                     collection.shoyo.ShoyoNenzei = collection.hantei.Sanshutsu.ShotokuZeigaku
 
                     For Each densanki In collection.Densankies _
-                        .Where(Function(d) d.RowState <> DataRowState.Deleted)
+                        .Where(Function(d) d.RowState <> DataRowState.Deleted _
+                                           AndAlso d.DensankiTokureiTaishoKbn = 1)
 
-                        ' Adds every non-deleted densan row of the employee, whatever that
-                        ' row's own target flag.
+                        ' Adds every non-deleted densan row of the employee that is flagged
+                        ' as a target.
                         collection.shoyo.ShoyoNenzei += densanki.SanShotokuZeigaku
                     Next
                 Else
-                    ' Employees with no densan row get Nothing from DefaultIfEmpty and take
+                    ' Employees with no target densan row take
                     ' only the hantei tax; bonus rows without a hantei "10" row or a zei row
                     ' are left untouched.
                     collection.shoyo.ShoyoNenzei = collection.hantei.Sanshutsu.ShotokuZeigaku
@@ -115,6 +115,7 @@ Partial Public Class NkyShoyoCalcLogic
         Dim GetsujiGenzeimaeKojoZanSum As Decimal
         Dim GetsujiGenzeiGakuSum As Decimal
         Dim GetsujiGenzeiZanSum As Decimal
+        Dim handledMeisaiRows As New System.Collections.Generic.HashSet(Of T_NkyShoyoCalcRow)
 
         For Each hRow As C_NkyShoyoCalcHanteiRow In kakotsukiData
 
@@ -133,15 +134,18 @@ Partial Public Class NkyShoyoCalcLogic
                                                                     AndAlso s.ShoyoShikyuYMD = hRow.ShoyoShikyuYMD _
                                                                     AndAlso s.ShoyoKeisanKbn = hRow.ShoyoKeisanKbn).FirstOrDefault
 
+                If Not handledMeisaiRows.Add(sMeisaiRow) Then Continue For
+
                 ' The sums are declared outside the loop, so they must be reset for each row.
                 GetsujiGenzeimaeRuikeiSum = 0
                 GetsujiGenzeimaeKojoZanSum = 0
                 GetsujiGenzeiGakuSum = 0
                 GetsujiGenzeiZanSum = 0
 
-                ' Salary-date rows are matched by ShainKubun only, while bonus-date rows below
+                ' Salary-date rows are matched by ShainKubun and employee, while bonus-date rows below
                 ' are matched by employee and pay date; both feed the same cumulative sum.
-                kyuyoShikyubiData.Where(Function(k) k.ShainKubun = hRow.ShainKubun).ToList.ForEach(
+                kyuyoShikyubiData.Where(Function(k) k.ShainKubun = hRow.ShainKubun _
+                                                AndAlso k.ShainNo = hRow.ShainNo).ToList.ForEach(
                     Sub(k)
                         GetsujiGenzeimaeRuikeiSum += k.GetsujiGenzeimaeRuikei
                     End Sub)
