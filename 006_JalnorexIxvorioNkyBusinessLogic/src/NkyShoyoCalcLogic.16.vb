@@ -60,8 +60,8 @@ Partial Public Class NkyShoyoCalcLogic
         Join shoyoMeisai In shoyoMeisaiTonenData On shoyoCalc.HanteiKanriKeys1 Equals shoyoMeisai.HanteiKanriKeys1 _
         Where shoyoMeisai.HasChanges AndAlso _
                 shoyoMeisai.RowState <> DataRowState.Deleted AndAlso _
-                shoyoMeisai.ShoyoHakkouDate > New Date((shoyoCalc.Nendo - 1), 9, 30) AndAlso _
-                shoyoMeisai.ShoyoHakkouDate < New Date((shoyoCalc.Nendo), 4, 1) _
+                shoyoMeisai.ShoyoHakkouDate > New Date((shoyoCalc.Nendo), 9, 30) AndAlso _
+                shoyoMeisai.ShoyoHakkouDate < New Date((shoyoCalc.Nendo + 1), 4, 1) _
         Group By KeyNendo = shoyoCalc.Nendo Into _
                 Group _
                 Select KeyNendo, _
