@@ -50,7 +50,7 @@ Partial Public Class NkyShoyoCalcLogic
                 If DBNull.Value.Equals(.Item("ZERO_HOSEI_FLG")) AndAlso (makusyuCheck.Equals("1")) Then
                     .Item("ZERO_HOSEI_FLG") = hoseiDr.kakotsukiRow.MAKUSHU_ZERO_HOSEI_FLG
                 Else
-                    If Not DBNull.Value.Equals(.Item("ZERO_HOSEI_FLG")) Then
+                    If DBNull.Value.Equals(.Item("ZERO_HOSEI_FLG")) Then
                         .Item("ZERO_HOSEI_FLG") = hoseiDr.kakotsukiRow.ZERO_HOSEI_FLG
                     End If
                 End If
@@ -86,8 +86,8 @@ Partial Public Class NkyShoyoCalcLogic
         ' tekiyoDate must use the same prefix format, and shorter values make Substring throw.
         Dim joinValue = From lavelRow In shainShoyoShikyubiData _
                    Join kakotsukiRow In kakotsukiData On lavelRow.SHAIN_NO Equals kakotsukiRow.SHAIN_NO _
-                   Where kakotsukiRow.HYOKA_TERM_TO.Substring(0, 7) <= tekiyoDate _
-                      AndAlso kakotsukiRow.HYOKA_TERM_FROM.Substring(0, 7) >= tekiyoDate _
+                   Where kakotsukiRow.HYOKA_TERM_FROM.Substring(0, 7) <= tekiyoDate _
+                      AndAlso kakotsukiRow.HYOKA_TERM_TO.Substring(0, 7) >= tekiyoDate _
                    Join shoyoCalcRow In shoyoCalcData _
                      On New With {Key .key1 = lavelRow.SHAIN_NO, Key .key2 = lavelRow.KIHON_LABEL_CODE _
                                       , Key .key3 = kakotsukiRow.KAKOTSUKI_CALC_KAISU} _
