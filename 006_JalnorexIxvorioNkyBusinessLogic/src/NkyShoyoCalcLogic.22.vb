@@ -196,9 +196,9 @@ Partial Public Class NkyShoyoCalcLogic
     End Function
 
     Private Function IsShikyubiNendoRange(ByVal shikyubi As Date, ByVal calcShikyubi As Date) As Boolean
-        ' The start is April 1 of calcShikyubi's year. For a calcShikyubi from January to
-        ' March, the start falls after the end, so the result is always False.
-        Dim unyoStart As New Date(calcShikyubi.Year, 4, 1)
+        ' The start is April 1 of the fiscal year that holds calcShikyubi. For a calcShikyubi
+        ' from January to March, that is April 1 of the previous calendar year.
+        Dim unyoStart As New Date(If(calcShikyubi.Month < 4, calcShikyubi.Year - 1, calcShikyubi.Year), 4, 1)
         If Not (unyoStart <= shikyubi AndAlso shikyubi <= calcShikyubi.AddDays(-1)) Then Return False
         Return True
     End Function
