@@ -47,10 +47,10 @@ Partial Public Class NkyShoyoCalcLogic
                          On calc.Tsuki Equals kako.Tsuki _
                          And calc.Kai Equals kako.Kai _
                          And calc.KanriID Equals kako.KanriID _
-                         Group Join shikyu In shikyuRows _
-                         On calc.Tsuki Equals NInt(shikyu("Tsuki")) _
-                         And calc.Kai Equals NInt(shikyu("Kai")) _
-                         And calc.KanriID Equals NInt(shikyu("KanriID")) _
+                         Group Join shikyu In kazeiShukei _
+                         On calc.Tsuki Equals shikyu.Tsuki _
+                         And calc.Kai Equals shikyu.Kai _
+                         And calc.KanriID Equals shikyu.KanriID _
                          Into gShikyu = Group _
                          From shikyu In gShikyu.DefaultIfEmpty()
 
@@ -60,15 +60,15 @@ Partial Public Class NkyShoyoCalcLogic
         ' value.
         calcShikyu.ToList().ForEach( _
             Sub(r)
-                ' The group join is a left outer join, so a calc row with no pay item row for
-                ' its month, round and ID is visited once with shikyu as Nothing. A calc row
-                ' with several matching pay item rows is visited once for each of them.
+                ' The group join is a left outer join, so a calc row with no summed pay item row
+                ' for its month, round and ID is visited once with shikyu as Nothing. Each calc
+                ' row meets at most one summed row.
                 If r.shikyu Is Nothing Then
                     ' With no pay item row to read from, the taxable amount is set to zero
                     ' instead of keeping an earlier figure.
                     r.calc.KazeiTaisho = Decimal.Zero
                 Else
-                    r.calc.NKazeiTaisho = RoundDecimalColumnForP8S0(r.shikyu("KazeiTaisho"))
+                    r.calc.NKazeiTaisho = RoundDecimalColumnForP8S0(r.shikyu.KazeiTaisho)
                 End If
             End Sub)
 
@@ -100,10 +100,10 @@ Partial Public Class NkyShoyoCalcLogic
                          On calc.Tsuki Equals kako.Tsuki _
                          And calc.Kai Equals kako.Kai _
                          And calc.KanriID Equals kako.KanriID _
-                         Group Join shikyu In shikyuRows _
-                         On calc.Tsuki Equals NInt(shikyu("Tsuki")) _
-                         And calc.Kai Equals NInt(shikyu("Kai")) _
-                         And calc.KanriID Equals NInt(shikyu("KanriID")) _
+                         Group Join shikyu In hikazeiShukei _
+                         On calc.Tsuki Equals shikyu.Tsuki _
+                         And calc.Kai Equals shikyu.Kai _
+                         And calc.KanriID Equals shikyu.KanriID _
                          Into gShikyu = Group _
                          From shikyu In gShikyu.DefaultIfEmpty()
 
@@ -118,7 +118,7 @@ Partial Public Class NkyShoyoCalcLogic
                     ' keeping an earlier figure.
                     r.calc.HikazeiTaisho = Decimal.Zero
                 Else
-                    r.calc.NHikazeiTaisho = RoundDecimalColumnForP8S0(r.shikyu("HikazeiTaisho"))
+                    r.calc.NHikazeiTaisho = RoundDecimalColumnForP8S0(r.shikyu.HikazeiTaisho)
                 End If
             End Sub)
 
@@ -151,10 +151,10 @@ Partial Public Class NkyShoyoCalcLogic
                          On calc.Tsuki Equals kako.Tsuki _
                          And calc.Kai Equals kako.Kai _
                          And calc.KanriID Equals kako.KanriID _
-                         Group Join shikyu In shikyuRows _
-                         On calc.Tsuki Equals NInt(shikyu("Tsuki")) _
-                         And calc.Kai Equals NInt(shikyu("Kai")) _
-                         And calc.KanriID Equals NInt(shikyu("KanriID")) _
+                         Group Join shikyu In chinginShukei _
+                         On calc.Tsuki Equals shikyu.Tsuki _
+                         And calc.Kai Equals shikyu.Kai _
+                         And calc.KanriID Equals shikyu.KanriID _
                          Into gShikyu = Group _
                          From shikyu In gShikyu.DefaultIfEmpty()
 
@@ -168,9 +168,9 @@ Partial Public Class NkyShoyoCalcLogic
                     ' With no pay item row, the wage-total amount is set to zero.
                     r.calc.ChinginShukeiTaisho = Decimal.Zero
                 Else
-                    ' The wage-total figure is read from the KoumokuSetteichi column, not from
+                    ' The wage-total figure is the sum of the KoumokuSetteichi column, not of
                     ' a column named after the amount.
-                    r.calc.NChinginShukeiTaisho = RoundDecimalColumnForP8S0(r.shikyu("KoumokuSetteichi"))
+                    r.calc.NChinginShukeiTaisho = RoundDecimalColumnForP8S0(r.shikyu.KoumokuSetteichi)
                 End If
             End Sub)
 
