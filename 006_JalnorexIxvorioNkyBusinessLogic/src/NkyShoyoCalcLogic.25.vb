@@ -63,6 +63,7 @@ Partial Public Class NkyShoyoCalcLogic
             From leftMaxGyoID In gMaxGyoID.DefaultIfEmpty() _
             Group Join koran As DataRow In dsNkyShoyoZeiCalc.C_NkyShoyoZeiCalc _
             On If(leftMaxGyoID Is Nothing, 0, leftMaxGyoID.MaxGyoID) Equals NInt(koran.Item("GyoID")) _
+            And zeiCalc.KanriID Equals koran.Item("KanriID") _
             Into gKoran = Group _
             From leftKoran In gKoran.DefaultIfEmpty() _
             Where "1".Equals(zeiCalc.ZeigakuhyoKbn) AndAlso _
@@ -134,7 +135,7 @@ Partial Public Class NkyShoyoCalcLogic
             From calc In dsNkyShoyoZeiCalc.C_NkyShoyoZeiCalc _
             Where 0 < calc.KanriID _
             From otsuran As DataRow In dsNkyShoyoZeiCalc.C_NkyShoyoZeiCalc _
-            Where otsuran.Item("JimushoID") IsNot Nothing _
+            Where Not IsDBNull(otsuran.Item("JimushoID")) _
             Where calc.ZengetsuKazeiTaisho < NDec(otsuran.Item("ShahoKojo")) _
             Group By KanriID = calc.KanriID Into Group _
             Select KanriID, MinGyoID = Group.Min(Function(g) NInt(g.otsuran.Item("GyoID")))
@@ -143,7 +144,7 @@ Partial Public Class NkyShoyoCalcLogic
         '左外部結合してゼロの場合は内部結合データを採用
         Dim qShoyoCalc = _
             From zeiCalc In dsNkyShoyoZeiCalc.C_NkyShoyoZeiCalc _
-            Join kako In dsNkyShoyoCalcHantei.C_NkyShoyoCalcHantei _
+            Join kako In dsNkyShoyoCalcHantei.C_NkyShoyoCalcHantei.Where(Function(hantei) Not hantei.LockFlg) _
             On zeiCalc.Tsuki Equals kako.Tsuki _
             And zeiCalc.Kai Equals kako.Kai _
             And zeiCalc.KanriID Equals kako.KanriID _
