@@ -99,7 +99,7 @@ Partial Public Class NkyShoyoCalcLogic
             ' employee never carry over to the next.
             Dim itemClosure As New ShahoCalcItemClosure()
             itemClosure.item = item
-            Dim filter As New ShahoCalcFilterClosure()
+            Dim filter As New ShahoCalcItemClosure.ShahoCalcFilterClosure()
             filter.parent = Me
             filter.itemClosure = itemClosure
             Dim kojoHasuShori As String
