@@ -187,10 +187,10 @@ Partial Public Class NkyShoyoCalcLogic
         ' Only calc rows with Kai 1 get through, because the judgment rows are filtered to Kai
         ' 1 and joined on Kai. Each Group Join followed by From works as an inner join, so an
         ' employee with no history row dated on or before tekiyoDate, or with no row for that
-        ' month in either max table, gets no record. The max tables are matched only on the
-        ' month in characters 5-6 of TekiyoBi, not on KanriID or employee, so every this-year
-        ' row is paired with every prior-year row for that month, and one employee can get
-        ' several records.
+        ' month in either max table, gets no record. The max tables are matched on the month
+        ' in characters 5-6 of TekiyoBi, and each this-year row is paired only with prior-year
+        ' rows of the same KanriID for that month, so one employee can get one record for each
+        ' such pair.
         Call (From calcData In shoyoCalcData _
               Join calcHantei In (From hantei In kakotsukiData _
                                   Where hantei.Kai = 1) _
@@ -212,6 +212,7 @@ Partial Public Class NkyShoyoCalcLogic
                On CInt(Mid(shainInfoRow.TekiyoBi _
                            , 5 _
                            , 2)) Equals CInt(zennenRow("MaxTsuki")) _
+               And CInt(tonenMaxRow("KanriID")) Equals CInt(zennenRow("ZennenKanriID")) _
               Into zennenGroup = Group _
               From zennenMaxRow In zennenGroup).ToList.ForEach(Sub(shainCodeTable)
                                                                    ' A record is added when last year's amount is not
@@ -225,11 +226,12 @@ Partial Public Class NkyShoyoCalcLogic
                                                                       Or CDec(shainCodeTable.zennenMaxRow("ShotokuZei")) < 0 Then
                                                                        ' The row found here cannot be Nothing, because
                                                                        ' shainInfoRow comes from the same table with the
-                                                                       ' same code. It is the first row in table order for
-                                                                       ' the code and has no date filter, so it can be a
-                                                                       ' different history row from the one that matched.
+                                                                       ' same code and date filter. It is the latest history
+                                                                       ' row for the code dated on or before tekiyoDate.
                                                                        Dim bushoRireki = (From shainInfo In shainInfoData _
-                                                                              Where shainInfo.ShainCode = shainCodeTable.shainInfoRow.ShainCode).FirstOrDefault
+                                                                              Where shainInfo.ShainCode = shainCodeTable.shainInfoRow.ShainCode _
+                                                                              AndAlso shainInfo.TekiyoBi <= tekiyoDate _
+                                                                              Order By shainInfo.TekiyoBi Descending).FirstOrDefault
                                                                        Dim kyuyoData = shoyoZeiCalcData.C_NkyShoyoZeiCalc.NewC_NkyShoyoZeiCalcRow
                                                                        With kyuyoData
                                                                            .Nen = shainCodeTable.calcData.Nen
