@@ -36,7 +36,7 @@ Partial Public Class NkyShoyoCalcLogic
 
                                    ' zRow is Nothing when no master row for this payee and
                                    ' management ID is valid on tekiyoDate.
-                                   If Not q.y Is Nothing AndAlso Not q.zRow Is Nothing Then
+                                   If Not q.y Is Nothing AndAlso Not q.zRow Is Nothing AndAlso q.zRow.RowState <> DataRowState.Deleted Then
                                        Dim sagakuKazeiMsg As String = q.x.Item(COL_NAME_CALCERRMSG).ToString()
                                        Dim calcBango As Integer = CInt(q.x.Item(COL_NAME_CALCBANGO))
                                        Dim errMsg As String = q.zRow.Item(COL_NAME_CALCERRMSG).ToString()
