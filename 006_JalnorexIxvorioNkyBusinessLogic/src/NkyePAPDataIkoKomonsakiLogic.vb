@@ -56,6 +56,7 @@ Public Class NkyePAPDataIkoKomonsakiLogic
 
         Dim naibuID As Integer
         Dim kanriID As Integer
+        Dim maxKanriID As Integer
         Dim dsMotoGetumatu As DataSet
         Dim dsIkoSakiShain As New DataSet
         Dim drIkoSakiShain() As DataRow
@@ -105,35 +106,40 @@ Public Class NkyePAPDataIkoKomonsakiLogic
                     nkyePAPDataIkoResult.DeleteShainData(usercontext, dsCreateShainData, pattern, cn, sqlTran)
 
                 End If
-                ' Numbering restarts for each run, so the first source employee gets KanriID
-                ' 1.
+                ' Numbering restarts for each run, so outside pattern 2 the first source
+                ' employee gets KanriID 1.
                 kanriID = 0
+                maxKanriID = 0
                 If pattern = "2" Then
                     ' Read after DeleteShainData and inside the same transaction, so it
                     ' returns the employee rows as the delete left them. KanriID values found
                     ' here are reused below.
                     dsIkoSakiShain = nkyShainInfoDac.SelectInfo(usercontext.JimushoID, naibuID, cn, sqlTran, 0)
+                    For Each drKanri As DataRow In dsIkoSakiShain.Tables(0).Rows
+                        If CInt(drKanri("KanriID")) > maxKanriID Then maxKanriID = CInt(drKanri("KanriID"))
+                    Next
 
                 End If
 
                 Dim tblShain As DataTable = dsMotoGetumatu.Tables("ZZPER")
                 ' Sorted by pcode so KanriID follows employee code order. In pattern 2 a
-                ' matched employee takes its stored KanriID, and the next unmatched one
-                ' continues from it. For example, a stored 7 makes the following unmatched
-                ' employee 8.
+                ' matched employee takes its stored KanriID, and unmatched ones are numbered
+                ' after the highest KanriID already stored.
                 For Each drShain As DataRow In tblShain.Select("", "pcode ASC")
-                    kanriID = kanriID + 1
+                    maxKanriID = maxKanriID + 1
+                    kanriID = maxKanriID
                     Dim pcode As String = NStr(drShain("pcode"))
                     ' A code longer than six characters aborts the whole run and rolls
                     ' everything back. CreateShainInfo pads shorter codes to six digits.
                     If pcode.Length > 6 Then Throw New ApplicationException("社員コードに６桁より大きいコードが含まれています。")
 
                     If pattern = "2" Then
-                        drIkoSakiShain = dsIkoSakiShain.Tables(0).Select("ShainCode = " & pcode)
+                        drIkoSakiShain = dsIkoSakiShain.Tables(0).Select("ShainCode = '" & pcode.PadLeft(6, "0"c).Replace("'", "''") & "'")
                         If drIkoSakiShain.Length > 0 Then
                             ' Set before DataIkoShain, so every table built for this employee
                             ' carries the stored KanriID.
                             kanriID = CInt(drIkoSakiShain(0).Item("KanriID"))
+                            maxKanriID = maxKanriID - 1
                         End If
                     End If
                     Dim pkcode As String = NStr(drShain("pkcode"))
