@@ -679,6 +679,7 @@ Public Class CNkyDensankiTokureiCalcData
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             ' Any number of lax elements may precede the required diffgram element. Together
             ' they describe the table's serialized form.
+            any1.Namespace = Global.System.Xml.Schema.XmlSchema.Namespace
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
             any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
