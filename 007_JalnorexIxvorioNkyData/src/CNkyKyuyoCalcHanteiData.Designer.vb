@@ -456,7 +456,7 @@ Partial Public Class CNkyKyuyoCalcHanteiData
             Me.columnTsuki.AllowDBNull = false
             Me.columnKai.AllowDBNull = false
             Me.columnKanriID.AllowDBNull = false
-            Me.columnJidoTaishogaiFlg.Caption = "LockFlg"
+            Me.columnJidoTaishogaiFlg.Caption = "JidoTaishogaiFlg"
             Me.columnJidoTaishogaiFlg.DefaultValue = false
             Me.columnLockFlg.DefaultValue = false
             Me.columnKakoFlg.DefaultValue = false
