@@ -607,8 +607,9 @@ Public Class CNkyKyuyoZeiCalcData
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As CNkyKyuyoZeiCalcData = New CNkyKyuyoZeiCalcData()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            ' Zero or more elements of any namespace, with MaxOccurs set to Decimal.MaxValue for
+            ' Zero or more elements of the XML Schema namespace, with MaxOccurs set to Decimal.MaxValue for
             ' an unbounded count. Lax processing validates them only where a schema is known.
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
             any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax

@@ -725,7 +725,8 @@ Public Class NkyMenuControlData
             ' belongs to.
             Dim ds As NkyMenuControlData = New NkyMenuControlData()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            ' The first wildcard accepts zero or more elements of any namespace, processed laxly,
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            ' The first wildcard accepts zero or more elements of the XML Schema namespace, processed laxly,
             ' so inline schema content may be present or absent.
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue

@@ -1113,6 +1113,7 @@ Public Class NkyShainFuyoNinzuData
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As NkyShainFuyoNinzuData = New NkyShainFuyoNinzuData()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             ' MinOccurs 0 with MaxOccurs Decimal.MaxValue lets the leading any element occur zero
             ' or more times without limit.
             any1.MinOccurs = New Decimal(0)
