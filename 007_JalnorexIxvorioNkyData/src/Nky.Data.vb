@@ -686,9 +686,10 @@ Public Class CNkyShoyoDensankiTokureiCalcData
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As CNkyShoyoDensankiTokureiCalcData = New CNkyShoyoDensankiTokureiCalcData()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             any1.MinOccurs = New Decimal(0)
             ' Decimal.MaxValue is how XmlSchemaParticle represents maxOccurs="unbounded", so any
-            ' number of table elements may appear.
+            ' number of schema elements may appear.
             any1.MaxOccurs = Decimal.MaxValue
             ' Lax processing validates elements only when a declaration for them is known. Unknown
             ' elements pass.
