@@ -67,8 +67,8 @@ Public Class NkyChinginOutputResultData
 #End Region
 
     ''' <summary>
-    ''' Releases the employee, bonus, title table and output style data, but leaves the salary
-    ''' statement data set open. Every field must be non-null, or this throws
+    ''' Releases the employee, bonus, title table, salary statement and output style
+    ''' data. Every field must be non-null, or this throws
     ''' NullReferenceException.
     ''' </summary>
     Public Sub Dispose()
@@ -76,6 +76,7 @@ Public Class NkyChinginOutputResultData
         nkyShaininfoPrintData.Dispose()
         nkyShoyoDataForPrint.Dispose()
         nkyTitleTableDataForPrint.Dispose()
+        nkyKyuyoMeisaiDataForPrint.Dispose()
         nkyOutputStyleDataForPrint.Dispose()
 
     End Sub
