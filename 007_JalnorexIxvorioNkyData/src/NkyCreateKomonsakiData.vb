@@ -187,6 +187,8 @@ Imports Jalnorex.Ixvorio.Framework.Library.MyLib
         Me.bukaData.Dispose()
         ' 役職
         Me.yakushokuData.Dispose()
+        ' 市町村
+        Me.shichosonData.Dispose()
         ' 振込銀行
         Me.furikomiBankData.Dispose()
         ' 銀行支店
@@ -195,6 +197,8 @@ Imports Jalnorex.Ixvorio.Framework.Library.MyLib
         Me.shiyouBankData.Dispose()
         ' 暦
         Me.calenderData.Dispose()
+        ' 雇用区分暦
+        Me.koyouKbnCalenderData.Dispose()
         ' 給与支給日
         Me.kyuyoShikyubiData.Dispose()
         ' 賞与支給日
@@ -225,6 +229,10 @@ Imports Jalnorex.Ixvorio.Framework.Library.MyLib
         Me.kyuyoKeisanTableData.Dispose()
         ' 給与レイアウト
         Me.kyuyoLayoutData.Dispose()
+        ' 給与アマノレイアウト
+        Me.kyuyoAmanoLayoutData.Dispose()
+        ' 給与リストレイアウト
+        Me.kyuyoListLayoutData.Dispose()
         ' 賞与支給
         Me.shoyoShikyuData.Dispose()
         ' 賞与控除
@@ -241,6 +249,10 @@ Imports Jalnorex.Ixvorio.Framework.Library.MyLib
         Me.kinshuData.Dispose()
         ' データ項目
         Me.dataKoumokuData.Dispose()
+        'データレイアウトリスト
+        Me.dataListData.Dispose()
+        'データレイアウトリスト明細
+        Me.dataListMeisaiData.Dispose()
     End Sub
 
     ' data set
