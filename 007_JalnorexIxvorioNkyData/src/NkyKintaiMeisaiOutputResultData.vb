@@ -184,6 +184,9 @@ Public Class NkyKintaiMeisaiOutputResultData
         koyoukbnInfo.Dispose()
         titleNames.Dispose()
         shain.Dispose()
+        m_NkyBasicInfoData.Dispose()
+        m_NkyKyuyoKintaiData.Dispose()
+        m_NkyKyuyoYuukyuData.Dispose()
     End Sub
 
 #End Region
