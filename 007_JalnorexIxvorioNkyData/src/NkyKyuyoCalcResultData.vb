@@ -146,6 +146,9 @@ Public Class NkyKyuyoCalcResultData
     If Not ShainHaigushaData Is Nothing Then
       Me.ShainHaigushaData.Dispose()
     End If
+    If Not ShainFuyoshaData Is Nothing Then
+      Me.ShainFuyoshaData.Dispose()
+    End If
     If Not ShainHokenData Is Nothing Then
       Me.ShainHokenData.Dispose()
     End If
