@@ -325,7 +325,7 @@ Public Class NkyKyuyoInfoEntryResultData
         Me.nkyKyuyoShikyu.Dispose()
         Me.nkyKyuyoTanka.Dispose()
         Me.nkyKyuyoKojo.Dispose()
-        Me.nkyKyuyoTanka.Dispose()
+        Me.nkyKyuyoKeisanUchiwake.Dispose()
         Me.nkyKyuyoSonota.Dispose()
         Me.nkyKyuyoYukyu.Dispose()
         Me.nkyShainInfo.Dispose()
