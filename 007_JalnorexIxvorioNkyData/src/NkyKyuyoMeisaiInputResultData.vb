@@ -335,7 +335,7 @@ Public Class NkyKyuyoMeisaiInputResultData
         ' Any of them that a setter has set to Nothing makes this call throw, and the later
         ' fields are then left undisposed.
         nkyKyuyoMeisai.Dispose()
-        nkyKyuyoMeisai.Dispose()
+        nkyBasicInfo.Dispose()
         nkyKyuyoMeisaiKintai.Dispose()
         nkyKyuyoMeisaiTanka.Dispose()
         nkyKyuyoMeisaiShikyu.Dispose()
