@@ -149,6 +149,7 @@ Public Class NkyKyuyoMeisaiOutputResultData
         m_NkyOutputStyleData.Dispose()
         m_KyuyoInfoDataForPrint.Dispose()
         m_NkyKinshuData.Dispose()
+        m_NkyBasicInfoData.Dispose()
         NkyKyuyoMeisaiCnt.Dispose()
     End Sub
 
