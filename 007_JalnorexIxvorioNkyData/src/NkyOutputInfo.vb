@@ -260,6 +260,7 @@ Public Class NkyRodoHokenInputResultData
         Me.nkyRyoritsu.Dispose()
         Me.cmmKomonsakiInfo.Dispose()
         Me.nkyShoyoShikyubi.Dispose()
+        Me.ZenNenShoyoShikyubi.Dispose()
 
         ' The print datasets are released in salary and bonus pairs. Any dataset assigned
         ' through the print properties is disposed here as well.
@@ -277,6 +278,7 @@ Public Class NkyRodoHokenInputResultData
 
         Me.m_BasicInfoData.Dispose()
         Me.m_KyuyoShikyubiData.Dispose()
+        Me.m_NkyRodoHokenSanteiData.Dispose()
     End Sub
 
 #End Region
@@ -722,6 +724,7 @@ Public Class NkyRodoHokenResultData
     'メソッド：Dispose
     Public Sub Dispose()
         Me.m_BasicInfoData.Dispose()
+        Me.m_RyoritsuData.Dispose()
     End Sub
 
 #End Region
