@@ -313,9 +313,11 @@ Public Class NkyShahoRevisionResultData
         Me.m_HyojunHoushuKenpoData.Dispose()
         Me.m_HyojunHoushuKounenData.Dispose()
         Me.m_ShainToukyuData.Dispose()
+        Me.m_ShainKaiteiData.Dispose()
         Me.t_KyuyoMeisaiData.Dispose()
         Me.m_ShainHokenKanyuData.Dispose()
         Me.t_KyuyoMeisaiKintaiData.Dispose()
+        Me.m_ShainKyuyoTankaData.Dispose()
 
         ' Previous-month sets are released after the current-month ones, so a throw above
         ' leaves all of them undisposed.
@@ -324,6 +326,9 @@ Public Class NkyShahoRevisionResultData
         Me.t_PrevKyuyoMeisaiKintaiData.Dispose()
         Me.m_BasicInfoData.Dispose()
         Me.m_KoyouKbnCalenderData.Dispose()
+        Me.m_PrevShainKyuyoTankaData.Dispose()
+        Me.m_PrevBasicInfoData.Dispose()
+        Me.m_PrevKoyouKbnCalenderData.Dispose()
 
     End Sub
 End Class
