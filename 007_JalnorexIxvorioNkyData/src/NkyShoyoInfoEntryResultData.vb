@@ -131,6 +131,7 @@ Public Class NkyShoyoInfoEntryResultData
         nkyShoyoKoumokuZokusei.Dispose()
         nkyShoyoKojo.Dispose()
         nkyShoyoShikyu.Dispose()
+        nkyKoyouKbn.Dispose()
         nkyShainInfo.Dispose()
     End Sub
 
