@@ -365,7 +365,7 @@ Public Class NkyShoyoInputSheetResultData
         nkyShainInfo.Dispose()
 
         'add start 20111226
-        nkyTitle.Dispose()
+        If (Not nkyTitle Is Nothing) Then nkyTitle.Dispose()
         nkyInputSheet.Dispose()
         nkyRyoristu.Dispose()
         'add end 20111226
