@@ -167,6 +167,9 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
            Me.mNkyOutputStyleData.Dispose()
 		Me.mShoyoInfoDataForPrint.Dispose()
            Me.mNkyShoyoMeisai.Dispose()
+           Me.mNkyShoyoShikyu.Dispose()
+           Me.mNkyShoyoKojo.Dispose()
+           Me.mNkyShoyoSonota.Dispose()
 	End Sub
 
 End Class
