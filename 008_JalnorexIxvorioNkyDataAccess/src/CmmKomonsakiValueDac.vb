@@ -63,7 +63,7 @@ Public Class CmmKomonsakiValueDac
                          TableName)
 
         'MERGE文判定用
-        selectString.Replace("M_CmmKomonsakiValue%NENDO%", TableName)
+        selectString = selectString.Replace("M_CmmKomonsakiValue%NENDO%", TableName)
 
         ' Without con, the overload without connection arguments runs and trans is ignored.
         If con Is Nothing Then
