@@ -80,7 +80,9 @@ Public Class NkyNenchoRendoSettingResultDac
                 trans.Commit()
 
             Catch ex As Exception
-                trans.Rollback()
+                If Not trans Is Nothing Then
+                    trans.Rollback()
+                End If
                 Throw New Framework.Library.Pap05DBException("データベースアクセス時にエラーが発生しました。", ex)
             Finally
                 ' Close runs after either commit or rollback. The outer Finally disposes the
@@ -117,7 +119,9 @@ Public Class NkyNenchoRendoSettingResultDac
                 trans.Commit()
 
             Catch ex As Exception
-                trans.Rollback()
+                If Not trans Is Nothing Then
+                    trans.Rollback()
+                End If
                 Throw New Framework.Library.Pap05DBException("データベースアクセス時にエラーが発生しました。", ex)
             Finally
                 con.Close()
