@@ -287,6 +287,9 @@ Public Class NkyFurikomiIraiOutputDac
                     End If
                     param.Add("@SelectList" & NullReplace.NStr(i), nkyCommonSelectCustomInfo.SelectList(i))
                 Next
+                If nkyCommonSelectCustomInfo.SelectList.Length = 0 Then
+                    sb.Append("NULL")
+                End If
 
                 sb.Append(")")
 
