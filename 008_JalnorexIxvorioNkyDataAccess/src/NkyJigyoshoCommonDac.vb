@@ -66,7 +66,7 @@ Public Class NkyJigyoshoCommonDac
 
         ' This is an inner join. A site with no rate row is left out, and a site with several
         ' rate rows appears once per row.
-        sbySQL.Append("        FROM M_NkyJigyosho AS A INNER JOIN M_NkyRyoritsu AS B ON A.JigyoshoID = B.JigyoshoID")
+        sbySQL.Append("        FROM M_NkyJigyosho AS A INNER JOIN M_NkyRyoritsu AS B ON A.JimushoID = B.JimushoID AND A.NaibuID = B.NaibuID AND A.JigyoshoID = B.JigyoshoID")
         ' The date test applies only to the site's period, so every rate period of a matching
         ' site is returned. BETWEEN includes both ends.
         sbySQL.Append("        AND (@GyomuYmd BETWEEN A.StartYmd AND A.EndYmd)")
