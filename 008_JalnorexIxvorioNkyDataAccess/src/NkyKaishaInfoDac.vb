@@ -155,6 +155,7 @@ Public Class NkyKaishaInfoDac
                     ' A part that FindDataset does not find is skipped, so the commit leaves
                     ' that table as it was.
                     trans.Commit()
+                    Return NkyGetResult
 
                 Catch ex As Exception
                     ' Rolling back undoes deletes already run. A failure in a later step
