@@ -311,9 +311,10 @@ Dim sqlCmd As String = ""
 sqlCmd &= "DELETE FROM M_NkyKinshu "
 sqlCmd &= "  WHERE JimushoID = @JimushoID "
 sqlCmd &= "  AND NaibuID = @NaibuID "
-' Unlike SelectInfo, there is no KinshuUseFlg filter. Rows with any flag whose period
-' covers the date are deleted.
+' As in SelectInfo, only rows with KinshuUseFlg = 1 whose period covers the date are
+' deleted.
 sqlCmd &= "  AND @GyomuDate BETWEEN StartYmd AND EndYmd "
+sqlCmd &= "  AND KinshuUseFlg = 1 "
 
 
 paramList.Add("@JimushoID")
