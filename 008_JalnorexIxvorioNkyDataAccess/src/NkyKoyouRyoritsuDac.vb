@@ -245,9 +245,10 @@ Public Class NkyKoyouRyoritsuDac
         'テーブル項目入力
         With ds.Tables("M_NkyKoyouRyoritsu")
 
-            ' Each row is inserted regardless of RowState. An empty table runs nothing and
+            ' Each row is inserted except rows in the Deleted state. An empty table runs nothing and
             ' returns 0; a missing table makes the With block fail.
             For Each drTarget As DataRow In .Rows
+                If drTarget.RowState = DataRowState.Deleted Then Continue For
                 prmCol("@JimushoID").Value = drTarget("JimushoID")
                 prmCol("@JigyoshoKbn").Value = drTarget("JigyoshoKbn")
                 prmCol("@StartYmd").Value = drTarget("StartYmd")
