@@ -124,10 +124,12 @@ Public Class NkyKoyouRyoritsuHistoryDac
         ' call. Setting a column on an Unchanged row turns it Modified.
         Dim dr As DataRow
         For Each dr In ds.Tables("M_NkyKoyouRyoritsu").Rows
-            dr("LastUpdateUserID") = userId
-            ' The stamp uses the local clock of this process, not the server clock used by the
-            ' other insert routines. userId defaults to an empty string.
-            dr("LastUpdateTime") = System.DateTime.Now
+            If dr.RowState <> DataRowState.Deleted Then
+                dr("LastUpdateUserID") = userId
+                ' The stamp uses the local clock of this process, not the server clock used by the
+                ' other insert routines. userId defaults to an empty string.
+                dr("LastUpdateTime") = System.DateTime.Now
+            End If
         Next
 
 
