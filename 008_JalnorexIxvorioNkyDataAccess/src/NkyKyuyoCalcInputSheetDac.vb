@@ -104,6 +104,8 @@ Public Class NkyKyuyoCalcInputSheetDac : Inherits Framework.DataAccess.DacBase
         ''その他項目
         DeleteInsertDataEach(resultData, New NkyKyuyoCalcSonotaDac(), userContext, con, trans)
 
+        Return resultData
+
     End Function
 
     ''' <summary>
