@@ -107,6 +107,7 @@ Public Class NkyKyuyoCalcMeisaiInputDac
         ' 給与計算その他データを一括登録
         DeleteInsertDataEach(resultData, New NkyKyuyoCalcSonotaDac, userContext, con, trans)
 
+        Return resultData
     End Function
 
     ''' <summary>
@@ -134,6 +135,7 @@ Public Class NkyKyuyoCalcMeisaiInputDac
         ' 給与計算その他データを一括削除
         DeleteDataEach(resultData, New NkyKyuyoCalcSonotaDac, userContext, con, trans)
 
+        Return resultData
     End Function
 
     ''' <summary>
@@ -161,6 +163,7 @@ Public Class NkyKyuyoCalcMeisaiInputDac
         ' 給与計算その他データを一括登録
         InsertDataEach(resultData, New NkyKyuyoCalcSonotaDac, userContext, con, trans)
 
+        Return resultData
     End Function
 
 #Region "DeleteInsertData"
