@@ -162,8 +162,8 @@ Public Class NkyKyuyoCalcSonotaDac
         'SQL文の作成
         Dim sql As New Text.StringBuilder
         ' Built once and sent for each dataset row with one reused parameter collection.
-        ' KoumokuKbn and KoumokuID are set, not matched, so all rows sharing the seven key
-        ' values receive the same values.
+        ' KoumokuKbn and KoumokuID are matched as well as set, so each row updates only its
+        ' own item line.
         sql.Append("UPDATE T_NkyKyuyoCalcSonota ")
         sql.Append("     SET    KoumokuKbn = @KoumokuKbn ")
         sql.Append("           ,KoumokuID = @KoumokuID ")
@@ -182,6 +182,8 @@ Public Class NkyKyuyoCalcSonotaDac
         sql.Append("        AND KanriID = @KanriID ")
         sql.Append("        AND KoyouKbnID = @KoyouKbnID ")
         sql.Append("        AND KoumokuLayoutID = @KoumokuLayoutID ")
+        sql.Append("        AND KoumokuKbn = @KoumokuKbn ")
+        sql.Append("        AND KoumokuID = @KoumokuID ")
 
         'キー項目(WHERE句に使用する項目）
         pc.Add("@JimushoID")
