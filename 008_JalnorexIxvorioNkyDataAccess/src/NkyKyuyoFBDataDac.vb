@@ -182,6 +182,7 @@ Public Class NkyKyuyoFBDataDac
 
                 arrDbParams.Add("@SelectList" + NullReplace.NStr(i), nkyCommonSelectCustomInfo.SelectList(i))
             Next
+            If nkyCommonSelectCustomInfo.SelectList.Length = 0 Then strSQL.Append("NULL")
             strSQL.Append(")")
         End If
 
@@ -356,6 +357,7 @@ Public Class NkyKyuyoFBDataDac
 
                 paramInfo.Add("@SelectList" + NullReplace.NStr(i), nkyCommonSelectCustomInfo.SelectList(i))
             Next
+            If nkyCommonSelectCustomInfo.SelectList.Length = 0 Then strSQL.Append("NULL")
             strSQL.Append(")")
         End If
 
