@@ -178,7 +178,9 @@ Public Class NkyKyuyoInfoEntryResultDac
                 UpdateShainKyuyo2(userContext, nkyKyuyoKintaiInfoResult.ShainUpdateDs)
             Catch ex As Exception
                 'ロールバック
-                trans.Rollback()
+                If trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                End If
                 Throw ex
             Finally
                 If con IsNot Nothing Then
