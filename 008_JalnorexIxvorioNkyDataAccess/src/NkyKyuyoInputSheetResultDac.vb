@@ -396,12 +396,12 @@ Public Class NkyKyuyoInputSheetResultDac
 
         Dim ds As DataSet = resultData.FindDataset(dac.TypeDataSetId)
 
-        ' There is no row-count check here, unlike the other detail tables, so an empty table
-        ' makes Rows(0) throw and the whole save rolls back. The delete key takes Tsuki and
+        ' An absent or empty set skips both the delete and the insert, as with the other detail
+        ' tables. The delete key takes Tsuki and
         ' KoyouKbnID from the first row only, so every row in the set must share the same month
         ' and employment type. A DBNull or non-Integer value in those columns makes DirectCast
         ' throw.
-        If Not ds Is Nothing Then
+        If Not ds Is Nothing AndAlso ds.Tables(0).Rows.Count <> 0 Then
 
             '社員管理ID・月・雇用区分・支払い回数が一致する行を一旦削除してから挿入する
             dac.DeleteInfo3( _
