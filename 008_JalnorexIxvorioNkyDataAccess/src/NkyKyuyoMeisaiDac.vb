@@ -55,9 +55,10 @@ Public Class NkyKyuyoMeisaiDac
         sql.Append(Me.GetSelectSQL(New NkyKyuyoMeisaiData, where, "T_NkyKyuyoMeisai"))
 
         ' This appends with AND, so the text from GetSelectSQL must already end in a WHERE
-        ' clause built from the parameters above. KanriID is inlined as literal numbers, not
-        ' passed as a parameter.
-        sql.AppendFormat(" AND KanriID IN ({0})", ToSafeKanriIdList(kanriId))
+        ' clause built from the parameters above. KanriID is inlined as literal numbers, or NULL
+        ' when none are valid, not passed as a parameter.
+        Dim idList = ToSafeKanriIdList(kanriId)
+        sql.AppendFormat(" AND KanriID IN ({0})", If(idList.Length > 0, idList, "NULL"))
 
         Return sql.ToString
     End Function
@@ -230,7 +231,8 @@ Public Class NkyKyuyoMeisaiDac
         where.Add("@KanriID", kanriID)
         ' The IN list carries the filter; the @KanriID parameter added above does not appear
         ' in this SQL text.
-        sql.AppendFormat(" AND KanriID IN ({0})", ToSafeKanriIdList(kanriID))
+        Dim idList = ToSafeKanriIdList(kanriID)
+        sql.AppendFormat(" AND KanriID IN ({0})", If(idList.Length > 0, idList, "NULL"))
 
         'データベースへの接続処理
         If con Is Nothing Then
