@@ -282,8 +282,9 @@ Public Class NkyKyuyoMeisaiKojoDac
            Dim sql As New StringBuilder(GetSelectSQL(New NkyKyuyoMeisaiKojoData, param, "T_NkyKyuyoMeisaiKojo"))
            param.Add("@KanriID", kanriID)
            ' kanriID is a comma-separated list here; each item is bound as its own @KanriIDList
-           ' parameter.
-           sql.AppendFormat(" AND KanriID IN ({0})", BuildKanriIDParams(kanriID, param))
+           ' parameter. An empty list gives IN (NULL), which matches no row.
+           Dim kanriIDParams As String = BuildKanriIDParams(kanriID, param)
+           sql.AppendFormat(" AND KanriID IN ({0})", If(kanriIDParams.Length > 0, kanriIDParams, "NULL"))
            cmdTxt = sql.ToString
 
            If con Is Nothing Then
