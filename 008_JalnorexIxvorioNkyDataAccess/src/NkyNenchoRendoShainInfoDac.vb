@@ -687,6 +687,7 @@ Public Class NkyNenchoRendoShainInfoDac
             ' TOP 0 INTO creates #updateShain with the master's column types and no rows. A
             ' temp table lives only for its session, so the load and the UPDATE must run on
             ' this same connection.
+            sb.Append("IF OBJECT_ID('tempdb..#updateShain') IS NOT NULL DROP TABLE #updateShain; ")
             sb.Append("SELECT TOP 0 JimushoID, NaibuID, KanriID INTO #updateShain FROM M_NkyShainInfo ")
 
             ExecScalar(con, trans, sb.ToString(), New ParameterCollection, dataVersion)
