@@ -156,10 +156,11 @@ Public Class NkyOutputStyleHistoryDac
 
     Dim result As Integer = 0
 
-    ' The same parameter objects are reused for every row. Each row is inserted whatever its
-    ' RowState, and a Deleted row throws when its columns are read. Without a caller
+    ' The same parameter objects are reused for every row. Each row is inserted except rows
+    ' in the Deleted state. Without a caller
     ' transaction, rows inserted before a failing row are not undone here.
     For Each dr As DataRow In ds.Tables("M_NkyOutputStyle").Rows
+      If dr.RowState = DataRowState.Deleted Then Continue For
       ' パラメータにデータセットより取得した値を設定
       prmList.Item("@JimushoID").Value = dr("JimushoID")
       prmList.Item("@NaibuID").Value = dr("NaibuID")
