@@ -240,7 +240,7 @@ Public Class NkyRishokuOutputDac
         ' used as the end of the insured period.
         If String.Empty.Equals(risCmmInfo.KoyouSoshitsuYmd.TrimEnd) Then
 
-            koyoTsuYmd = NStr(tai.AddDays(1))
+            koyoTsuYmd = tai.AddDays(1).ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
 
         Else
             koyoTsuYmd = risCmmInfo.KoyouSoshitsuYmd
