@@ -100,10 +100,10 @@ Public Class NkySanteiGeppenOutputResultDac
         sql.Append("      ,RowVersion ")
         sql.Append("      ,LastUpdateUserID ")
         sql.Append("      ,LastUpdateTime ")
-        ' SQL Server's ISNUMERIC decides whether KenpoCode can be cast. A code such as '012'
+        ' KenpoCode is cast only when ISNUMERIC accepts it and it holds digits alone. A code such as '012'
         ' becomes 12, and any code it rejects becomes 0, so several non-numeric codes can
         ' share the value 0.
-        sql.Append("      ,CASE IsNumeric(KenpoCode) WHEN 1 THEN CAST(KenpoCode as int) ELSE 0 END AS IntKenpoCode")
+        sql.Append("      ,CASE WHEN IsNumeric(KenpoCode) = 1 AND LTRIM(RTRIM(KenpoCode)) NOT LIKE '%[^0-9]%' THEN CAST(KenpoCode as int) ELSE 0 END AS IntKenpoCode")
         sql.Append("  FROM T_NkyShahoSantei ")
         sql.Append("  WHERE JimushoID = @JimushoID ")
         sql.Append("  AND NaibuID = @NaibuID ")

@@ -198,9 +198,9 @@ Public Class NkyShahoRevisionDac
         ' An employee who retired on or after the month start is still listed. With GyomuDate2 =
         ' "20240901", a retirement on 20240901 is kept.
         sql.Append("		and	(TaishokuYmd is null or CONVERT(char(8),TaishokuYmd,112) >= @GyomuDate2) ")
-        ' Non-numeric health-insurance codes sort as 0, ahead of numeric ones. Numeric codes sort
+        ' Health-insurance codes not of digits alone sort as 0, ahead of the others, which sort
         ' by value, so "9" comes before "10".
-        sql.Append("	order by j.JigyoshoCode, case IsNumeric(h.KenpoCode) when 1 then cast(h.KenpoCode as int) else 0 end ASC ")
+        sql.Append("	order by j.JigyoshoCode, case when IsNumeric(h.KenpoCode) = 1 and LTRIM(RTRIM(h.KenpoCode)) not like '%[^0-9]%' then cast(h.KenpoCode as int) else 0 end ASC ")
 
         Dim sqlString As String
         sqlString = sql.ToString()

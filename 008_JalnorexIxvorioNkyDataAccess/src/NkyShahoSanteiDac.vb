@@ -114,12 +114,12 @@ Public Class NkyShahoSanteiDac
         stmt.Append("RowVersion, ")
         stmt.Append("LastUpdateUserID, ")
         stmt.Append("LastUpdateTime, ")
-        ' Non-numeric KenpoCode values map to 0 instead of raising a cast error, so
+        ' KenpoCode values not of digits alone map to 0 instead of raising a cast error, so
         ' IntKenpoCode is an integer view for ordering or comparing, e.g. "012" gives 12 and
-        ' "A1" gives 0. This is the last select item, so it has no trailing comma; a column
+        ' "A1" or "1.5" gives 0. This is the last select item, so it has no trailing comma; a column
         ' added after it needs one. IntKenpoCode is not a table column and InsertInfo never
         ' writes it.
-        stmt.Append("CASE IsNumeric(KenpoCode) WHEN 1 THEN CAST(KenpoCode as int) ELSE 0 END AS IntKenpoCode ")
+        stmt.Append("CASE WHEN IsNumeric(KenpoCode) = 1 AND LTRIM(RTRIM(KenpoCode)) NOT LIKE '%[^0-9]%' THEN CAST(KenpoCode as int) ELSE 0 END AS IntKenpoCode ")
         '2017/03/13 CASTをCAST前はIntKenpoCode ASでエイリアスをするように変更 ここまで
         stmt.Append("FROM T_NkyShahoSantei ")
         ' The select uses the same JimushoID and NaibuID key as the first DeleteInfo, so a

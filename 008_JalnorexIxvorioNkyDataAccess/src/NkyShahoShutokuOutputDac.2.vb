@@ -71,9 +71,9 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' cutoff. The values are text literals, so anything that reads them must compare them
         ' as strings.
         sql.Append("  '11'  ResultKind, ")
-        ' Numeric KenpoCode text becomes an int; for example, '0123' gives 123. NULL, and any
-        ' text IsNumeric rejects, gives 0.
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        ' KenpoCode text of digits alone becomes an int; for example, '0123' gives 123. NULL, and any
+        ' other text, such as '1.5', gives 0.
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("  ,INfoA.KouseiHoKbn, ")
         sql.Append("  INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -335,7 +335,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' This block covers the Kounen-date case on or after the cutoff. Everything up to the
         ' fixed filters is the same as block '11'.
         sql.Append("  '31'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -517,7 +517,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' This block takes Kounen-date rows with no birthday. It has no age test, because with
         ' a NULL BirthdayKA the cutoff cannot be worked out.
         sql.Append("  '51'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -694,7 +694,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' This block covers the Kenpo-date case before the cutoff. Its filters mirror '11',
         ' with the roles of the two dates and the two flags swapped.
         sql.Append("  '22'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -878,7 +878,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' This block covers the Kenpo-date case on or after the cutoff; it pairs with '22' as
         ' '31' does with '11'.
         sql.Append("  '42'  ResultKind , ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -1055,7 +1055,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         sql.Append("  INfoA.JigyoshoCodeKA, ")
         ' This block takes Kenpo-date rows with a NULL birthday, with no age test.
         sql.Append("  '52'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -1232,7 +1232,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         ' This block covers employees whose KenpoShutokuYmdKA and KounenShutokuYmdKA fall on
         ' the same day, before the cutoff, with both flags set to 1.
         sql.Append("  '23'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -1415,7 +1415,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         sql.Append("  INfoA.JigyoshoCodeKA, ")
         ' This block covers the same-day case on or after the cutoff; it pairs with '23'.
         sql.Append("  '43'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")
@@ -1590,7 +1590,7 @@ Partial Public Class NkyShahoShutokuOutputDac
         sql.Append("  INfoA.JigyoshoCodeKA, ")
         ' This block covers the same-day case with a NULL birthday.
         sql.Append("  '53'  ResultKind, ")
-        sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+        sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
         sql.Append("     ,INfoA.KouseiHoKbn, ")
         sql.Append("     INfoA.KenkoHoKbn, ")
         sql.Append("  INfoA.ShainMyNumberID, ")

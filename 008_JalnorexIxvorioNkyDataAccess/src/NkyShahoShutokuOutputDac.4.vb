@@ -95,8 +95,8 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' the joins.
       sql.Append("  '14'  ResultKind , ")
       ' IntKenpoCode is a numeric form of KenpoCodeKA, so codes compare as numbers: '9' comes
-      ' before '10' instead of after it. NULL, and any value IsNumeric rejects, becomes 0.
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      ' before '10' instead of after it. NULL, and any value not of digits alone, becomes 0.
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       ' 2011/09/20 INS 2929 稼働10月対応START
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       ' Both flags are returned in every branch. The branch filters test these same INfoA
@@ -285,7 +285,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '34'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -434,7 +434,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '54'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -583,7 +583,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '25'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -727,7 +727,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '45'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -873,7 +873,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '55'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1018,7 +1018,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '26'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1168,7 +1168,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '46'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1311,7 +1311,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '56'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1452,7 +1452,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '67'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1599,7 +1599,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '77'  ResultKind , ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")
@@ -1745,7 +1745,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/26 UPD 2929 健創法対応手直し START
       sql.Append("  '57'  ResultKind, ")
       ' 2011/09/26 UPD 2929 健創法対応手直し END
-      sql.Append("  case IsNumeric(INfoA.KenpoCodeKA) when 1 then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
+      sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
       sql.Append("FROM ")

@@ -115,9 +115,9 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' digits, or it will sort out of place.
         strSql.Append("      ,'11' AS ResultKind ")
         ' Numeric sort key for KenpoCode. As strings "10" sorts before "9", but as integers 9
-        ' comes before 10. A value IsNumeric rejects becomes 0, so those employees sort first
+        ' comes before 10. A value not of digits alone becomes 0, so those employees sort first
         ' within their ResultKind.
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -279,7 +279,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' Pension loss on or after the day before the 70th birthday, or a SoshitsuAge70
         ' non-applicability date in range.
         strSql.Append("      ,'31' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -397,7 +397,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' 31 can never be true for such rows, so this branch is their only route into the
         ' list.
         strSql.Append("      ,'51' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -515,7 +515,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' Health loss before the day before the 70th birthday, on a date different from the
         ' pension loss date.
         strSql.Append("      ,'22' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -632,7 +632,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'42' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -747,7 +747,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Health loss with a NULL Birthday.
         strSql.Append("      ,'52' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -863,7 +863,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Both lost on the same day, before the day before the 70th birthday.
         strSql.Append("      ,'23' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -985,7 +985,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' Same-day loss on or after the boundary, or a SoshitsuAge70 non-applicability date in
         ' range.
         strSql.Append("      ,'43' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -1101,7 +1101,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Same-day loss with a NULL Birthday.
         strSql.Append("      ,'53' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("      ,A.ShainNameFurigana ")
         strSql.Append("      ,A.ShainMyNumberID ")
         strSql.Append("      ,B.SoshitsuTaishoku ")
@@ -1335,7 +1335,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' Pension loss before the day before the 70th birthday. Same-day losses are not
         ' excluded here.
         strSql.Append("      ,'14' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1410,7 +1410,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Pension loss on or after the day before the 70th birthday.
         strSql.Append("      ,'34' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1477,7 +1477,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'54' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1546,7 +1546,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Health loss before the day before the 70th birthday.
         strSql.Append("      ,'25' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1619,7 +1619,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Health loss on or after the day before the 70th birthday.
         strSql.Append("      ,'45' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1686,7 +1686,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'55' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1755,7 +1755,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Both lost on the same day, before the boundary.
         strSql.Append("      ,'26' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1827,7 +1827,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' Same-day loss on or after the boundary. There is no SoshitsuFugaitoDate route,
         ' unlike Select9's branch 43.
         strSql.Append("      ,'46' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1894,7 +1894,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'56' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -1962,7 +1962,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,A.JigyoshoCode ")
         ' Neither loss date set and still before the boundary as of the server date.
         strSql.Append("      ,'67' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -2036,7 +2036,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'77' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")
@@ -2104,7 +2104,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSql.Append("      ,E.Fuyosu ")
         strSql.Append("      ,A.JigyoshoCode ")
         strSql.Append("      ,'57' AS ResultKind ")
-        strSql.Append("      ,case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end IntKenpoCode ")
+        strSql.Append("      ,case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end IntKenpoCode ")
         strSql.Append("FROM ")
         strSql.Append("M_NkyShainInfo AS A ")
         strSql.Append("INNER JOIN M_NkyShainHoken AS B ")

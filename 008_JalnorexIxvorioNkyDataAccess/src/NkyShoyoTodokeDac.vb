@@ -240,10 +240,10 @@ Public Class NkyShoyoTodokeDac
         If OrderJigyosyo Then
             sbSql.Append(" JigyoshoCode ASC, ")
         End If
-        ' Numeric KenpoCode values sort as numbers, so "9" comes before "10". Non-numeric
+        ' KenpoCode values of digits alone sort as numbers, so "9" comes before "10". Other
         ' codes sort as 0, ahead of every positive code. The sort uses the output column
         ' aliases.
-        sbSql.Append(" case IsNumeric(KenpoCode) when 1 then cast(KenpoCode as int) else 0 end ASC, BukaCode ASC, ShainCode ASC ")
+        sbSql.Append(" case when IsNumeric(KenpoCode) = 1 and LTRIM(RTRIM(KenpoCode)) not like '%[^0-9]%' then cast(KenpoCode as int) else 0 end ASC, BukaCode ASC, ShainCode ASC ")
 
         Dim sql As String = sbSql.ToString()
 

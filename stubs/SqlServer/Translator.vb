@@ -146,6 +146,10 @@ Public Class Translator
             Dim e = DirectCast(n, SelectScalarExpression)
             Return e.ColumnName IsNot Nothing OrElse Not TypeOf e.Expression Is ColumnReferenceExpression
         End If
+        If TypeOf n Is LikePredicate Then
+            Dim p = TryCast(DirectCast(n, LikePredicate).SecondExpression, StringLiteral)
+            Return p IsNot Nothing AndAlso p.Value.Contains("[") AndAlso DirectCast(n, LikePredicate).EscapeExpression Is Nothing
+        End If
         If TypeOf n Is UnqualifiedJoin Then
             Dim t = DirectCast(n, UnqualifiedJoin).UnqualifiedJoinType
             Return t = UnqualifiedJoinType.CrossApply OrElse t = UnqualifiedJoinType.OuterApply
@@ -338,6 +342,12 @@ Public Class Translator
             Dim position As Integer
             If _unionOrder.TryGetValue(o, position) Then Return position & If(o.SortOrder = SortOrder.Descending, " DESC NULLS LAST", " ASC NULLS FIRST")
             Return EmitFragment(o.Expression) & If(o.SortOrder = SortOrder.Descending, " DESC NULLS LAST", " ASC NULLS FIRST")
+        End If
+        If TypeOf f Is LikePredicate Then
+            ' LIKE with a bracket class ([0-9], [^0-9]): SIMILAR TO keeps % _ and classes; its other metacharacters are escaped
+            Dim l = DirectCast(f, LikePredicate)
+            Dim pattern = Text.RegularExpressions.Regex.Replace(DirectCast(l.SecondExpression, StringLiteral).Value, "[|*+?{}()\\]", "\$0")
+            Return EmitFragment(l.FirstExpression) & If(l.NotDefined, " NOT", "") & " SIMILAR TO '" & pattern.Replace("'", "''") & "'"
         End If
         If TypeOf f Is SelectSetVariable Then Return EmitFragment(DirectCast(f, SelectSetVariable).Expression)
         If TypeOf f Is UnqualifiedJoin Then
