@@ -129,11 +129,11 @@ Public Class NkyShahoRevisionResultDac
                                  ByVal GyomuDate1 As String, ByVal GyomuDate2 As String, ByVal santeiKaishiYm As String)
 
         ' When either date is empty, both are dropped: the first goes down as an empty string and
-        ' the second becomes the user context's business date through ToString. The range is used
+        ' the second becomes the user context's business date as a yyyyMMdd string. The range is used
         ' only when both dates are given.
         If GyomuDate1.Equals(String.Empty) OrElse GyomuDate2.Equals(String.Empty) Then
             With userContext
-                resultData.ShahoRevisionData.Merge(dac.SelectSanteiData(.JimushoID, .Komonsaki.NaibuID, String.Empty, .GyomuDate.ToString, santeiKaishiYm, Nothing, Nothing, .SubSystemVersion))
+                resultData.ShahoRevisionData.Merge(dac.SelectSanteiData(.JimushoID, .Komonsaki.NaibuID, String.Empty, Format(.GyomuDate, STR_FORMAT_YMD), santeiKaishiYm, Nothing, Nothing, .SubSystemVersion))
             End With
         Else
             With userContext
