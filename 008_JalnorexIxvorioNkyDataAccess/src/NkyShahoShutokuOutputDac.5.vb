@@ -109,14 +109,22 @@ Partial Public Class NkyShahoShutokuOutputDac
         If Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiFrom).TrimEnd()) Then
             ' CONVERT style 112 gives yyyyMMdd, so the date parameters must be eight
             ' characters in that form to compare correctly as strings. A row matches if either
-            ' its health or its pension joining date meets the bound.
-            sqlWhere.Append("   AND ((CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) >= @dteShikakuBiFrom) OR ")
-            sqlWhere.Append("   (CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) >= @dteShikakuBiFrom)) ")
+            ' its health or its pension joining date meets the bound, or both bounds when To
+            ' is also given.
+            Dim kenpoTo As String = String.Empty
+            Dim kounenTo As String = String.Empty
+            If Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiTo).TrimEnd()) Then
+                kenpoTo = " AND CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) <= @dteShikakuBiTo"
+                kounenTo = " AND CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) <= @dteShikakuBiTo"
+            End If
+            sqlWhere.Append("   AND ((CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) >= @dteShikakuBiFrom" & kenpoTo & ") OR ")
+            sqlWhere.Append("   (CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) >= @dteShikakuBiFrom" & kounenTo & ")) ")
         End If
         '資格取得日(To)
-        If Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiTo).TrimEnd()) Then
-            ' From and To are separate OR groups. With both set, a row can meet From on one
-            ' joining date and To on the other.
+        If Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiTo).TrimEnd()) AndAlso _
+           String.Empty.Equals(NullReplace.NStr(dteShikakuBiFrom).TrimEnd()) Then
+            ' This group is used only when From is blank. With both set, the From group
+            ' checks both bounds on the same joining date.
             sqlWhere.Append("   AND ((CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) <= @dteShikakuBiTo) OR ")
             sqlWhere.Append("   (CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) <= @dteShikakuBiTo)) ")
         End If
