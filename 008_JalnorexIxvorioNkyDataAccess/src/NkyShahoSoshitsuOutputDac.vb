@@ -2329,7 +2329,7 @@ Imports Jalnorex.Ixvorio.Framework.Library
         ' ResultKind, so rows are grouped by office within each kind.
         If sort Then
             Return "   ORDER BY ResultKind ASC" & _
-                   ",A.JigyoshoCode ASC" & _
+                   ",JigyoshoCode ASC" & _
                    ",IntKenpoCode ASC, BukaCode ASC, ShainCode ASC "
         Else
             Return "   ORDER BY ResultKind ASC,IntKenpoCode ASC, BukaCode ASC, ShainCode ASC "
