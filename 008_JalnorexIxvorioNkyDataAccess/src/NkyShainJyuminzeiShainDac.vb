@@ -136,7 +136,10 @@ Public Class NkyShainJyuminzeiShainDac
         strSQL.Append(GetSelectSQL(New NkyShainJyuminzeiData, prms, "M_NkyShainJyuminzei"))
 
         prms.Add("@KanriID", kanriID)
-        strSQL.AppendFormat(" AND KanriID IN ({0})", ToKanriIdList(kanriID))
+        Dim kanriIdList As String = ToKanriIdList(kanriID)
+        ' With no valid ID, IN (NULL) matches no rows.
+        If kanriIdList = "" Then kanriIdList = "NULL"
+        strSQL.AppendFormat(" AND KanriID IN ({0})", kanriIdList)
 
         If con Is Nothing Then
             Return ExecSelect(strSQL.ToString(), prms, AddressOf GetShainJyuminzeiDataSet, dataVersion)
