@@ -105,7 +105,7 @@ Public Class NkyShainKanyuRirekiDac
         strSQL.Append("  WHERE JimushoID = @JimushoID ")
         ' The range excludes its lower bound and includes its upper one. A row starting exactly on
         ' StartYmd is left out, while one starting exactly on EndYmd is kept.
-        strSQL.Append("     AND NaibuID = @NaibuID AND StartYmd > @StartYmd AND StartYmd <= @EndYmd Order By StartYmd, HokenShubetsu")
+        strSQL.Append("     AND NaibuID = @NaibuID AND KanriID = @KanriID AND StartYmd > @StartYmd AND StartYmd <= @EndYmd Order By StartYmd, HokenShubetsu")
 
         'パラメータコレクションへパラメータの追加
         Params.Add("@JimushoID", JimushoID)
