@@ -81,8 +81,8 @@ Public Class NkyShainKanyuRirekiShainDac
 
 
         If con Is Nothing Then
-            ' This factory produces a plain DataSet holding an empty M_NkyShainKanyuRireki table,
-            ' not the typed NkyShainKanyuRirekiData that the string overload returns.
+            ' This factory produces the typed NkyShainKanyuRirekiData, the same as the string
+            ' overload returns.
             Return ExecSelect(strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki, DataVersion)
         End If
         Return ExecSelect(con, trans, strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki, DataVersion)
@@ -122,9 +122,9 @@ Public Class NkyShainKanyuRirekiShainDac
     ''' 加入履歴情報のデータセットを取得する
     ''' </summary>
     Private Function GetNkyShainKanyuRireki() As DataSet
-        ' This DataSet is untyped, and its CaseSensitive stays at the default of False.
-        Dim ds As New DataSet
-        ds.Tables.Add("M_NkyShainKanyuRireki")
+        ' This DataSet is typed and case-sensitive, matching GetNkyShainKanyuRireki2.
+        Dim ds As New NkyShainKanyuRirekiData
+        ds.CaseSensitive = True
         Return ds
     End Function
 
