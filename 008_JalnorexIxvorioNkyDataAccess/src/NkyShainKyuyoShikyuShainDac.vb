@@ -26,7 +26,7 @@ Public Class NkyShainKyuyoShikyuShainDac
 
         Dim sql As New StringBuilder
         sql.Append(GetSelectSQL(New NkyShainKyuyoShikyuData, paramColumns, "M_NkyShainKyuyoShikyu"))
-        sql.AppendFormat(" AND KanriID IN ({0})", kanriId)
+        sql.AppendFormat(" AND KanriID IN ({0})", ToKanriIdList(kanriId))
 
         sql.Append("  ORDER BY Tsuki, Kai, KoumokuKbn, KoumokuID ")
         Return sql.ToString
@@ -198,6 +198,14 @@ Public Class NkyShainKyuyoShikyuShainDac
             param.Add(names(i), values(i).Trim())
         Next
         Return String.Join(",", names)
+    End Function
+
+    Private Function ToKanriIdList(ByVal kanriId As String) As String
+        Dim values As String() = kanriId.Split(","c)
+        For i As Integer = 0 To values.Length - 1
+            values(i) = Integer.Parse(values(i).Trim(), System.Globalization.CultureInfo.InvariantCulture).ToString(System.Globalization.CultureInfo.InvariantCulture)
+        Next
+        Return String.Join(",", values)
     End Function
 
 
