@@ -369,6 +369,16 @@ Public Class NkyShainKyuyoShikyubiDac
                                                                     "Tsuki", _
                                                                     "Kai", _
                                                                     "StartYmd"))
+        For Each delRow As DataRow In ds.Tables("M_NkyShainKyuyoShikyubi").Rows
+            If delRow.RowState = DataRowState.Deleted Then
+                btds.Tables("deleteTable").Rows.Add(delRow("JimushoID", DataRowVersion.Original), _
+                                                    delRow("NaibuID", DataRowVersion.Original), _
+                                                    delRow("KanriID", DataRowVersion.Original), _
+                                                    delRow("Tsuki", DataRowVersion.Original), _
+                                                    delRow("Kai", DataRowVersion.Original), _
+                                                    delRow("StartYmd", DataRowVersion.Original))
+            End If
+        Next
 
         ' 一時テーブル作成
         sb.Append( _
@@ -418,8 +428,10 @@ Public Class NkyShainKyuyoShikyubiDac
 
             ' Stamps the caller's rows in place with the application clock, so ds is changed
             ' and Unchanged rows become Modified.
-            row("LastUpdateUserID") = userID
-            row("LastUpdateTime") = Now
+            If row.RowState <> DataRowState.Deleted Then
+                row("LastUpdateUserID") = userID
+                row("LastUpdateTime") = Now
+            End If
 
         Next
         ' The result is only what ExecInsert reports; deleted rows are not counted. A row
