@@ -245,6 +245,9 @@ Public Class NkyShainShoyoShikyubiDac
         ' The deleted count is discarded; UpdateInfo returns only the result of the final insert.
         ExecDelete(con, trans, deleteSql.ToString, New DacBase.ParameterCollection, dataVersion)
 
+        '一時テーブル削除
+        ExecScalar(con, trans, "DROP TABLE #deleteNkyShainShoyoShikyubi ", New DacBase.ParameterCollection, dataVersion)
+
         '更新日時、更新者を設定
         For Each insRow As DataRow In ds.Tables("M_NkyShainShoyoShikyubi").Rows
             ' Rows marked Deleted would throw on this assignment, so ds must hold none here.
