@@ -59,7 +59,11 @@ Public Class NkyShainShoyoShikyubiShainDac
         End If
         ' The clause starts with AND, so it relies on the text from GetSelectSQL ending inside a
         ' WHERE condition.
-        sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdValues))
+        If kanriIdValues.Count > 0 Then
+            sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdValues))
+        Else
+            sql.Append(" AND 1 = 0")
+        End If
         sql.Append("  ORDER BY Tsuki, Kai ")
 
         SelectSql = sql.ToString
@@ -162,7 +166,11 @@ Public Class NkyShainShoyoShikyubiShainDac
         End If
         ' For example, "1,2" appends " AND KanriID IN (@KanriID0,@KanriID1)". SQL Server accepts
         ' at most 2100 parameters per request, which bounds how many ids fit.
-        sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdParams))
+        If kanriIdParams.Count > 0 Then
+            sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdParams))
+        Else
+            sql.Append(" AND 1 = 0")
+        End If
 
 
         Dim dataSql As String = sql.ToString()
@@ -209,7 +217,11 @@ Public Class NkyShainShoyoShikyubiShainDac
                 End If
             Next
         End If
-        sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdParams))
+        If kanriIdParams.Count > 0 Then
+            sql.AppendFormat(" AND KanriID IN ({0})", String.Join(",", kanriIdParams))
+        Else
+            sql.Append(" AND 1 = 0")
+        End If
 
         Dim dataSql As String = sql.ToString()
         'SQL実行
