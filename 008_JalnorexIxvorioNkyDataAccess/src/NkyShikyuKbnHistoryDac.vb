@@ -187,9 +187,13 @@ Public Class NkyShikyuKbnHistoryDac
             Param("@StartYmd").Value = dr.Item("StartYmd")
             Param("@EndYmd").Value = dr.Item("EndYmd")
             Param("@ShikyuKbnName").Value = dr.Item("ShikyuKbnName")
-            ' LastUpdateUserID is read from each row and the UserID argument is not used.
-            ' Whatever the row holds in that column is what gets stored.
-            Param("@LastUpdateUserID").Value = dr.Item("LastUpdateUserID")
+            ' LastUpdateUserID comes from the UserID argument; when it is empty, the value
+            ' the row holds in that column is what gets stored.
+            If UserID <> "" Then
+                Param("@LastUpdateUserID").Value = UserID
+            Else
+                Param("@LastUpdateUserID").Value = dr.Item("LastUpdateUserID")
+            End If
 
             If IsNothing(con) Then
                 InsertCount += ExecInsert(sqlInsert, Param, DataVersion)
