@@ -142,7 +142,7 @@ Public Class NkyShotokuKakudaiOutputDac
         sql.Append("  AND Shain.YakushokuID = Yakushoku.YakushokuID ")
         ' Next-year rows link back through ZennenKanriID. This is a full outer join, so
         ' employees found in only one of the two years are still returned.
-        sql.Append("FULL OUTER JOIN (SELECT JimushoID, NaibuID, KanriID, ShainCode, ZennenKanriID,YakushokuID, ShainName, ShainNameFurigana, Birthday, NyushaYmd, TaishokuYmd FROM M_NkyShainInfo WHERE NaibuID = @YokunenNaibuID")
+        sql.Append("FULL OUTER JOIN (SELECT JimushoID, NaibuID, KanriID, ShainCode, ZennenKanriID,YakushokuID, ShainName, ShainNameFurigana, Birthday, NyushaYmd, TaishokuYmd FROM M_NkyShainInfo WHERE JimushoID = @JimushoID AND NaibuID = @YokunenNaibuID")
         If taisyokuYmd <> Nothing Then
             sql.Append("     AND (TaishokuYmd IS NULL OR TaishokuYmd > @TaishokuYmd) ")
         End If
@@ -283,14 +283,15 @@ Public Class NkyShotokuKakudaiOutputDac
         Dim sql As New StringBuilder
 
         'SQLにて一時テーブルを作成し、後にデータをバインドする
+        sql.Append("IF OBJECT_ID('tempdb..#ShoyoShikyuTsuki') IS NOT NULL DROP TABLE #ShoyoShikyuTsuki; ")
         sql.Append("CREATE TABLE #ShoyoShikyuTsuki( ")
         sql.Append("FromDate date, ")
         sql.Append("ToDate date, ")
         sql.Append("Tsuki int)")
 
         ' The temporary table belongs to the session of con, so the insert below and the
-        ' select that reads it must run on that same connection. Nothing here drops it, so it
-        ' stays until that session ends.
+        ' select that reads it must run on that same connection. An existing one is dropped
+        ' before it is created, and it stays until that session ends.
         Me.ExecScalar(con, trans, sql.ToString(), New DacBase.ParameterCollection, 0)
 
         'データのバインド
