@@ -198,6 +198,7 @@ Public Class NkyShoyoFBDataDac
         If "2".Equals(nkySelectCustomInfo.Kobetsu) = True AndAlso nkySelectCustomInfo.SelectList IsNot Nothing Then
             '選択指定
             sql.Append("  AND (")
+            If nkySelectCustomInfo.SelectList.Length = 0 Then sql.Append(" 1 = 0")
             ' The OR chain sits inside its own parentheses so it does not bind with the
             ' preceding AND conditions. With three entries it reads as three A.KanriID
             ' comparisons joined by two ORs, each with its own parameter.
@@ -376,6 +377,7 @@ Public Class NkyShoyoFBDataDac
         If "2".Equals(nkySelectCustomInfo.Kobetsu) = True AndAlso nkySelectCustomInfo.SelectList IsNot Nothing Then
             '選択指定
             sql.Append("  AND (")
+            If nkySelectCustomInfo.SelectList.Length = 0 Then sql.Append(" 1 = 0")
             For i As Integer = 0 To nkySelectCustomInfo.SelectList.Length - 1
                 If i = nkySelectCustomInfo.SelectList.Length - 1 Then
                     sql.Append(" A.KanriID = @SelectList" + NullReplace.NStr(i))
