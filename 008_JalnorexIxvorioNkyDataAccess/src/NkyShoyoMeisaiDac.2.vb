@@ -355,9 +355,13 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
             prmc("@KoumokuSetteichiKbn").Value = rowKihon("KoumokuSetteichiKbn")
             prmc("@KoumokuZokuseiCode").Value = rowKihon("KoumokuZokuseiCode")
             prmc("@TitlePrintKbn").Value = rowKihon("TitlePrintKbn")
-            ' LastUpdateUserID is taken from each row as it stands, not from the UserID
-            ' argument.
-            prmc("@LastUpdateUserID").Value = rowKihon("LastUpdateUserID")
+            ' LastUpdateUserID is taken from the UserID argument, or from the row as it stands
+            ' when no UserID is given.
+            If String.IsNullOrEmpty(UserID) Then
+                prmc("@LastUpdateUserID").Value = rowKihon("LastUpdateUserID")
+            Else
+                prmc("@LastUpdateUserID").Value = UserID
+            End If
 
             ' With no con, trans is not passed even if given.
             If con Is Nothing Then
