@@ -108,8 +108,8 @@ Public Class NkyTankaOutputDac
         sbuSetSql.Append(" FROM  ")
         sbuSetSql.Append(" 	M_NkyShainInfo  ")
         ' LEFT JOINs keep an employee who has no matching department or category row; BukaName
-        ' or KoyouKbnName is then null. The category join has no date condition, so every
-        ' matching category row joins.
+        ' or KoyouKbnName is then null. The category join keeps only the category row valid
+        ' on tkiyohi.
         sbuSetSql.Append("  LEFT JOIN M_NkyBuka ON   ")
         sbuSetSql.Append("  	M_NkyShainInfo.JimushoID = M_NkyBuka.JimushoID AND ")
         sbuSetSql.Append("  	M_NkyShainInfo.NaibuID = M_NkyBuka.NaibuID AND ")
@@ -118,7 +118,8 @@ Public Class NkyTankaOutputDac
         sbuSetSql.Append("  LEFT JOIN M_NkyKoyouKbn ON   ")
         sbuSetSql.Append(" 	M_NkyShainInfo.JimushoID = M_NkyKoyouKbn.JimushoID AND ")
         sbuSetSql.Append("  	M_NkyShainInfo.NaibuID = M_NkyKoyouKbn.NaibuID AND ")
-        sbuSetSql.Append("  	M_NkyShainInfo.koyouKbnID = M_NkyKoyouKbn.koyouKbnID  ")
+        sbuSetSql.Append("  	M_NkyShainInfo.koyouKbnID = M_NkyKoyouKbn.koyouKbnID AND ")
+        sbuSetSql.Append("  	@Tkiyohi BETWEEN M_NkyKoyouKbn.StartYmd AND M_NkyKoyouKbn.EndYmd  ")
         sbuSetSql.Append("  WHERE  ")
         sbuSetSql.Append("  	M_NkyShainInfo.JimushoID = @JimushoID AND ")
         sbuSetSql.Append("  	M_NkyShainInfo.NaibuID = @NaibuID AND ")
