@@ -31,10 +31,11 @@ Public Class NkyTextConvertShoriChoiceInputDac : Inherits DacBase
 
 			'ファンクション終了    
 			Return ds
-		Finally
+		Catch
 			If ds IsNot Nothing Then
 				ds.Dispose()
 			End If
+			Throw
 		End Try
 	End Function
 
