@@ -368,6 +368,7 @@ Public Class NkyTextConvertShoriChoiceUpdateDac
 					sb.Append("and M_NkyShainKanyuRireki.NaibuID=M_NkyShainInfo.NaibuID ")
 					sb.Append("and M_NkyShainKanyuRireki.KanriID=M_NkyShainInfo.KanriID ")
 					sb.Append("and M_NkyShainKanyuRireki.HokenShubetsu=@HokenShubetsu ")
+					sb.Append("and M_NkyShainKanyuRireki.EndYmd>=@GyomuYmd ")
 					' DataSubKoumokuID carries the insurance type for this table and for
 					' M_NkyShainRyoritsu.
 					sqlParams.Add("@HokenShubetsu", dr.DataSubKoumokuID)
