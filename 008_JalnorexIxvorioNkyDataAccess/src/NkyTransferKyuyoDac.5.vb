@@ -201,13 +201,15 @@ Partial Public Class NkyTransferKyuyoDac
         sql.Append("      ,JikanYuukyuFuyoKbn ")
         sql.Append("      ,JikanYuukyuFuyoNissu ")
         sql.Append("      ,YuukyuKurikoshiNissu ")
-        ' Adds one year by going through the following day, so a date that is the last day of
+        ' A date on the last day of a month adds one year by going through the following day,
+        ' so a date that is the last day of
         ' February stays on the last day of February. 2023-02-28 becomes 2023-03-01, then
         ' 2024-03-01, then 2024-02-29, where a plain one-year DATEADD would give 2024-02-28.
+        ' Other dates use a plain one-year DATEADD, so 2024-02-28 becomes 2025-02-28.
         ' Ordinary dates such as 2024-03-31 simply become 2025-03-31. A NULL date stays NULL.
-        sql.Append("      ,DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate1))) ")
+        sql.Append("      ,CASE WHEN DAY(DATEADD(day, 1, YuukyuKijunDate1)) = 1 THEN DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate1))) ELSE DATEADD(year, 1, YuukyuKijunDate1) END ")
         sql.Append("      ,YuukyuKijunDate1Kbn ")
-        sql.Append("      ,DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate2))) ")
+        sql.Append("      ,CASE WHEN DAY(DATEADD(day, 1, YuukyuKijunDate2)) = 1 THEN DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate2))) ELSE DATEADD(year, 1, YuukyuKijunDate2) END ")
         sql.Append("      ,CloudKyuyoKbn ")
         sql.Append("      ,TsudoiRiyoshaID ")
         sql.Append("      ,NenchoCalcKbn ")

@@ -199,11 +199,12 @@ Partial Public Class NkyTransferKyuyoDac
     builder.Append("      ,JikanYuukyuFuyoNissu ")
     builder.Append("      ,YuukyuKanzanJikan ")
     builder.Append("      ,YuukyuKanzanJikanKbn ")
-    ' Moves YuukyuKijunDate forward one year by adding a day, adding the year, then taking the
-    ' day back, so a month-end date stays a month-end date. For example, 2023-02-28 becomes
-    ' 2023-03-01, then 2024-03-01, then 2024-02-29, where a plain one-year add would give
-    ' 2024-02-28. A NULL date stays NULL.
-    builder.Append("      ,DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate))) ")
+    ' Moves a month-end YuukyuKijunDate forward one year by adding a day, adding the year, then
+    ' taking the day back, so a month-end date stays a month-end date. For example, 2023-02-28
+    ' becomes 2023-03-01, then 2024-03-01, then 2024-02-29, where a plain one-year add would give
+    ' 2024-02-28. Other dates use a plain one-year add, so 2024-02-28 becomes 2025-02-28. A NULL
+    ' date stays NULL.
+    builder.Append("      ,CASE WHEN DAY(DATEADD(day, 1, YuukyuKijunDate)) = 1 THEN DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, YuukyuKijunDate))) ELSE DATEADD(year, 1, YuukyuKijunDate) END ")
     builder.Append("      ,YuukyuOutputTaishoKbn ")
     builder.Append("      ,YuukyuChutoNyushaDateFrom ")
     builder.Append("      ,YuukyuChutoNyushaDateTo ")
