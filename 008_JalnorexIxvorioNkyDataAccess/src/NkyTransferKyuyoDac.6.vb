@@ -560,7 +560,7 @@ Partial Public Class NkyTransferKyuyoDac
         ' For example, a 28 February in the year before a leap year becomes 29 February, and
         ' 29 February becomes 28 February of the next year. Any date that is not the last day
         ' of its month simply moves forward one year. A NULL ShoyoFirstDate stays NULL.
-        sql.Append("      ,DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, ShoyoFirstDate))) ")
+        sql.Append("      ,CASE WHEN DAY(DATEADD(day, 1, ShoyoFirstDate)) = 1 THEN DATEADD(day, -1, DATEADD(year, 1, DATEADD(day, 1, ShoyoFirstDate))) ELSE DATEADD(year, 1, ShoyoFirstDate) END ")
         sql.Append("      ,@UserID ")
         sql.Append("      ,GETDATE() ")
         sql.Append("  FROM M_NkyShainHoken ")
