@@ -202,6 +202,7 @@ Public Class NkyZeiritsuInfoResultDac
                                             ByVal userContext As NkyUserContextData, _
                                             ByVal dbName As String)
         Dim selectDs As DataSet
+        Dim prevTable As DataTable = Nothing
         Dim FromJigyoNendo As Date = userContext.Komonsaki.FromJigyoNendo
         ' FindDataset must return a set that holds a table named dbName. The walk merges into it
         ' and clears only that table.
@@ -224,11 +225,14 @@ Public Class NkyZeiritsuInfoResultDac
                     userContext.Komonsaki.FromJigyoNendo = CDate(endYmd.Substring(0, 4) & "/" & endYmd.Substring(4, 2) & "/" & endYmd.Substring(6, 2)).AddDays(1)
                     ' Drops the closed period's rows so that only the rows of the last period
                     ' found remain.
+                    prevTable = selectDs.Tables(dbName).Copy()
                     selectDs.Tables(dbName).Clear()
                 End If
             Else
-                ' If a later query finds nothing, the table stays empty, because earlier rows were
-                ' cleared.
+                ' If a later query finds nothing, the rows of the last period found are put back.
+                If prevTable Is Nothing = False Then
+                    selectDs.Tables(dbName).Merge(prevTable)
+                End If
                 userContext.Komonsaki.FromJigyoNendo = FromJigyoNendo
                 Exit Do
             End If
