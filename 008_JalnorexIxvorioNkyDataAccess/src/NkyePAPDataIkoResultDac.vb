@@ -751,6 +751,8 @@ Public Class NkyePAPDataIkoResultDac
         Me.DeleteDataEach(New NkyShoyoMeisaiKojoDac, userContext, con, trans)           '賞与明細（控除）テーブル
         Me.DeleteDataEach(New NkyShoyoMeisaiSonotaDac, userContext, con, trans)           '賞与明細（その他）テーブル
 
+        Return resultData
+
     End Function
 
 #End Region
