@@ -180,7 +180,7 @@ Public Class NkyKoyoMenjoEdit
                         If (startYMD.AddYears(-65) < CDate(stRow("BirthDay"))) Then
                             If (CDate(stRow("BirthDay")) < New Date(startYMD.AddYears(-65 + 1).Year, 4, 2)) Then
                                 Report.Text("MenjoYear-" & (wkShinseiRec + 1).ToString.PadLeft(2, CharZero), Heiseiyynen)
-                                Report.Text("MenjoMonth-" & (wkShinseiRec + 1).ToString.PadLeft(2, CharZero), "年4月から免除")
+                                Report.Text("MenjoMonth-" & (wkShinseiRec + 1).ToString.PadLeft(2, CharZero), "4月から免除")
                                 flag = False
                             Else
                                 ' Every branch that writes no exemption period jumps to fifth,
