@@ -256,7 +256,7 @@ Public Class NkyKoyoShutokuEdit
                 For cnt As Integer = rouhoCode2D.Length To 5
                     rouhoCode2D = String.Concat(rouhoCode2D, SPACE)
                 Next
-                For cnt As Integer = rouhoCode2D.Length To 0
+                For cnt As Integer = rouhoCode3D.Length To 0
                     rouhoCode3D = String.Concat(rouhoCode3D, SPACE)
                 Next
                 Report.Text(ROUHOJIMUSHOCODE01, rouhoCode1D)
