@@ -285,11 +285,10 @@ Public Class NkyKoyoShutokuEdit
                 Report.Text(YUBIN, zipCode)
                 Report.Text(ZIGYOSHOSHOZAITI, jigyosyoAddress1 + jigyosyoAddress2)
                 ' Only output style "1" prints the representative. The office name is printed
-                ' only when HojinKojinKbn is false. This branch reads row 0, so it needs the
-                ' employer table to have a row.
+                ' only when the employer table has a row and HojinKojinKbn is false.
                 If "1".Equals(OutputStyleKbn) Then
 
-                    If (NullReplace.NBool(printCmmKomonsakiInfo.Rows(0).Item("HojinKojinKbn"))) Then
+                    If printCmmKomonsakiInfo.Rows.Count = 0 OrElse (NullReplace.NBool(printCmmKomonsakiInfo.Rows(0).Item("HojinKojinKbn"))) Then
 
                     Else
                         Report.Text(ZIGYOSHONAME, komonsakiName)

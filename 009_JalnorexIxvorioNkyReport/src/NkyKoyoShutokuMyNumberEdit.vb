@@ -293,7 +293,7 @@ Public Class NkyKoyoShutokuMyNumberEdit
 
                     ' The company name is repeated in the office-name field only when
                     ' HojinKojinKbn is false.
-                    If Not NullReplace.NBool(Me.printCmmKomonsakiInfo.Rows(0).Item("HojinKojinKbn")) Then
+                    If Me.printCmmKomonsakiInfo.Rows.Count > 0 AndAlso Not NullReplace.NBool(Me.printCmmKomonsakiInfo.Rows(0).Item("HojinKojinKbn")) Then
                         report.Text(ZIGYOSHONAME, kaishaName)
                     End If
 
