@@ -175,4 +175,43 @@ Public Class DacRoundTripTests
         Assert.Equal("課長", Assert.Single(result.YakushokuData.M_NkyYakushoku.Rows.Cast(Of DataRow)())("YakushokuName"))
     End Sub
 
+    <Fact>
+    Public Sub PayDateRowRemovedBeforeSaveIsDeleted()
+        Dim dac As New NkyShainKyuyoShikyubiDac
+        Dim ds As New NkyShainKyuyoShikyubiData
+        For kanriID As Integer = 1 To 2
+            Dim row As DataRow = ds.M_NkyShainKyuyoShikyubi.NewRow()
+            row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = kanriID
+            row("Tsuki") = 4 : row("Kai") = 1 : row("StartYmd") = "20240401" : row("EndYmd") = "99999999"
+            ds.M_NkyShainKyuyoShikyubi.Rows.Add(row)
+        Next
+        dac.UpdateInfo(ds, con, trans, 0, "clerk")
+
+        Dim read As DataSet = dac.SelectInfo(jimushoID, 1, con, trans)
+        read.Tables("M_NkyShainKyuyoShikyubi").Select("KanriID = 2")(0).Delete()
+        dac.UpdateInfo(read, con, trans, 0, "editor")
+
+        Dim again As DataTable = dac.SelectInfo(jimushoID, 1, con, trans).Tables("M_NkyShainKyuyoShikyubi")
+        Assert.Equal(1, CInt(Assert.Single(again.Rows.Cast(Of DataRow)())("KanriID")))
+    End Sub
+
+    <Fact>
+    Public Sub TransferMovesPaidLeaveBaseDatesOneYear()
+        Using cmd As New SqlCommand("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, ShainCode, YuukyuKijunDate1, YuukyuKijunDate2) VALUES (@p0, 1, 1, '00000000', '99999999', '000001', '2024-02-28', '2023-02-28')", con, trans)
+            cmd.Parameters.AddWithValue("@p0", jimushoID)
+            cmd.ExecuteNonQuery()
+        End Using
+
+        Call New NkyTransferKyuyoDac().CreateShainInfo(jimushoID, 1, 2, "20241231", #12/31/2025#, "clerk", con, trans)
+
+        Using cmd As New SqlCommand("SELECT YuukyuKijunDate1, YuukyuKijunDate2 FROM M_NkyShainInfo WHERE JimushoID = @p0 AND NaibuID = 2", con, trans)
+            cmd.Parameters.AddWithValue("@p0", jimushoID)
+            Using reader As SqlDataReader = cmd.ExecuteReader()
+                Assert.True(reader.Read())
+                Assert.Equal(#2/28/2025#, reader.GetDateTime(0))
+                Assert.Equal(#2/29/2024#, reader.GetDateTime(1))
+            End Using
+        End Using
+    End Sub
+
 End Class
