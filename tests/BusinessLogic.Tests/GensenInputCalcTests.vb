@@ -142,4 +142,18 @@ Public Class GensenInputCalcTests
         Assert.Equal(90000D, CDec(Gensen(ds)("GensenChoshuZei")))
     End Sub
 
+    <Theory>
+    <InlineData(1, False)>
+    <InlineData(2, True)>
+    Public Sub Calc_BornInJanuary2005_IsMinorOnlyWhenNot20ByTheYearEnd(ByVal day As Integer, ByVal minor As Boolean)
+        ' Born 2005-01-01: 20 on 2024-12-31, the day before the birthday, so not a minor.
+        ' Born 2005-01-02: 20 only on 2025-01-01, so still a minor at the year's end.
+        Dim ds As DataSet = CreateData({3000000D}, 0D, 0D)
+        ds.Tables("M_NkyShainInfo").Rows(0)("Birthday") = New Date(2005, 1, day)
+
+        Call New NkyGensenInputBusinessLogic().Calc(CreateContext(), ds)
+
+        Assert.Equal(minor, CBool(Gensen(ds)("MiseinenKbn")))
+    End Sub
+
 End Class
