@@ -69,4 +69,18 @@ Public Class MainTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ARefusalForARunningBackupClearsTheSetupFlag()
+        Using package As New UpdaterPackage("4.15.5", "0")
+            package.Install("4.15.3")
+            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "2", "SystemInfo")
+            File.WriteAllText(Path.Combine(package.Folder, "JalnorexIxvorioInstallerUpdateSe.exe.config"),
+                "<configuration><connectionStrings><add name=""Pap05DB"" connectionString=""" & m_Database.ConnectionString & """ /></connectionStrings></configuration>")
+            File.WriteAllText(Path.Combine(package.Installed, "BackupExec.TXT"), "")
+
+            Assert.Equal(-3, package.Run("/qn", "1"))
+            Assert.False(CBool(m_Database.Query("SELECT ePAPSetupFlg FROM M_FwkSystemInfo WHERE JimushoID = 'Jalnorex00'").Rows(0)(0)))
+        End Using
+    End Sub
+
 End Class
