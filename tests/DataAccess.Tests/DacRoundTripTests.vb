@@ -89,6 +89,33 @@ Public Class DacRoundTripTests
         Assert.Equal("00000000", CStr(CType(dac.SelectInfo(jimushoID, 1, con, trans), NkyJigyoshoData).M_NkyJigyosho.Rows(0)("StartYmd")))
     End Sub
 
+    ''' <summary>
+    ''' Issue 47: a site of one client (事業所情報) comes with its own rate rows only, not also with
+    ''' those of another client of the office whose site has the same ID.
+    ''' </summary>
+    <Fact>
+    Public Sub SiteComesWithTheRatesOfItsOwnClientOnly()
+        Dim offices As New NkyJigyoshoData
+        Dim rates As New NkyRyoritsuData
+        rates.EnforceConstraints = False
+        For Each naibuID As Integer In {1, 2}
+            Dim office As DataRow = offices.M_NkyJigyosho.NewRow()
+            office("JimushoID") = jimushoID : office("NaibuID") = naibuID : office("JigyoshoID") = 1
+            office("StartYmd") = "00000000" : office("EndYmd") = "99999999" : office("JigyoshoCode") = 1
+            offices.M_NkyJigyosho.Rows.Add(office)
+            Dim rate As DataRow = rates.M_NkyRyoritsu.NewRow()
+            rate("JimushoID") = jimushoID : rate("NaibuID") = naibuID : rate("JigyoshoID") = 1 : rate("HokenShubetsu") = 1 : rate("ShahoToukyu") = 0
+            rate("StartYmd") = "00000000" : rate("EndYmd") = "99999999" : rate("Ryoritsu") = naibuID / 100D
+            rates.M_NkyRyoritsu.Rows.Add(rate)
+        Next
+        Call New NkyJigyoshoDac().InsertInfo(offices, con, trans, 0, "clerk")
+        Call New NkyRyoritsuDac().InsertInfo(rates, con, trans, 0, "clerk")
+
+        Dim sites As DataTable = New NkyJigyoshoCommonDac().SelectInfo(jimushoID, 1, "20240401", con, trans).Tables(0)
+
+        Assert.Equal(0.01D, CDec(Assert.Single(sites.Rows.Cast(Of DataRow)())("Ryoritsu")))
+    End Sub
+
     <Fact>
     Public Sub PayDetailDataSetInsertWritesTheRowsOfTheTable()
         Dim dac As New NkyKyuyoMeisaiDac
