@@ -116,6 +116,31 @@ Public Class DacRoundTripTests
         Assert.Equal(0.01D, CDec(Assert.Single(sites.Rows.Cast(Of DataRow)())("Ryoritsu")))
     End Sub
 
+    ''' <summary>
+    ''' Issue 47: output styles saved as 算定 output saves them (delete of the period, then insert
+    ''' of the rows read) keep the rows read and lose the one the caller deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub OutputStylesWrittenBackKeepTheRowsReadAndDropTheDeletedOne()
+        Dim dac As New NkyOutputStyleHistoryDac
+        Dim styles As New NkyOutputStyleData
+        For Each code As String In {"013", "014"}
+            Dim style As DataRow = styles.M_NkyOutputStyle.NewRow()
+            style("JimushoID") = jimushoID : style("NaibuID") = 1 : style("OutputStyleCode") = code
+            style("StartYmd") = "00000000" : style("EndYmd") = "99999999" : style("OutputStyleKbn") = "1"
+            styles.M_NkyOutputStyle.Rows.Add(style)
+        Next
+        dac.InsertInfo(styles, con, trans, 0, "clerk")
+
+        Dim read As DataSet = dac.SelectInfo(jimushoID, 1, "20240401", con, trans)
+        read.Tables("M_NkyOutputStyle").Select("OutputStyleCode = '014'")(0).Delete()
+        dac.DeleteInfo(jimushoID, 1, "20240401", con, trans)
+        dac.InsertInfo(read, con, trans, 0, "clerk")
+
+        Dim again As DataTable = dac.SelectInfo(jimushoID, 1, "20240401", con, trans).Tables("M_NkyOutputStyle")
+        Assert.Equal("013", CStr(Assert.Single(again.Rows.Cast(Of DataRow)())("OutputStyleCode")))
+    End Sub
+
     <Fact>
     Public Sub PayDetailDataSetInsertWritesTheRowsOfTheTable()
         Dim dac As New NkyKyuyoMeisaiDac
