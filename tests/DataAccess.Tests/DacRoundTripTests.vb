@@ -141,6 +141,33 @@ Public Class DacRoundTripTests
         Assert.Equal("013", CStr(Assert.Single(again.Rows.Cast(Of DataRow)())("OutputStyleCode")))
     End Sub
 
+    ''' <summary>
+    ''' Issue 47: 離職証明 of an employee retired on 30 April whose loss of employment insurance is
+    ''' blank: the pay of April (closing day the 25th) comes back, on a Japanese system too.
+    ''' </summary>
+    <Fact>
+    Public Sub RetiredEmployeeWithoutLossDateGetsThePayOfTheMonth()
+        Using cmd As New SqlCommand("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, ZennenKanriID) VALUES (@JimushoID, 2, 7, '00000000', '99999999', 9)", con, trans)
+            cmd.Parameters.AddWithValue("@JimushoID", jimushoID)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim meisai As New NkyKyuyoMeisaiData
+        NewMeisai(meisai, 9)
+        Call New NkyKyuyoMeisaiDac().InsertInfo(meisai, con, trans, 0, "clerk")
+        Dim retired As New NkyRishokuOutputCustomInfo
+        retired.KanriID = 5 : retired.ZennenKanriID = 7 : retired.TaishokuYmd = #4/30/2024#
+        retired.KoyouShutokuYmd = "20200401" : retired.KyuyoShimebi = 25
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+        Try
+            Dim pay As DataTable = New NkyRishokuOutputDac().SelectNkyRishokuOutputInfo2(jimushoID, 2, 1, "20240501", retired, 1, con, trans).Tables(0)
+
+            Assert.Equal(250000D, CDec(Assert.Single(pay.Rows.Cast(Of DataRow)())("TotalShikyuB")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PayDetailDataSetInsertWritesTheRowsOfTheTable()
         Dim dac As New NkyKyuyoMeisaiDac
