@@ -57,4 +57,39 @@ Public Class ConvertTests
         Assert.Equal(1.15D, CDec(db.Query("SELECT Ryoritsu FROM M_NkyCommonRyoritsu WHERE JimushoID = 'CV1' AND HokenShubetsu = 8").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub ConvertControl_From20170403_SetsTheSpouseFlagOnlyForTheEmployeeWhoseSpouseIsManaged()
+        ' The 2017 step sets NenchoHaiKojoKbn "1" for an employee whose own spouse row has
+        ' HaiKubunKanri "1" and "0" for the others.
+        db.Exec("INSERT INTO M_NkyBasicInfo (JimushoID, NaibuID, StartYmd, UpdateVersion) VALUES ('CV2', 1, '20240101', '20170403')")
+        For Each kanriID As Integer In {1, 2}
+            db.Exec("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd) VALUES ('CV2', 1, @p0, '20240101', '99991231')", kanriID)
+        Next
+        db.Exec("INSERT INTO M_NkyShainHaigusha (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, HaiKubunKanri) VALUES ('CV2', 1, 1, '20240101', '99991231', '1')")
+        ' The later steps need the items and rates that they rename or set.
+        db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
+                "VALUES ('CV2', 1, '42', 1, 0, '00000000', '99999999', @p0)", "住民税個人番号")
+        For Each id As Integer In {5, 6}
+            db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
+                    "VALUES ('CV2', 1, '02', @p0, 0, '00000000', '99999999', N'Kafu')", id)
+        Next
+        db.Exec("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd, ZentaiRyoritsu, Ryoritsu) " &
+                "VALUES ('CV2', 1, 9, 0, 0, '00000000', '99999999', 0, 0)")
+        db.Exec("INSERT INTO M_NkyCommonRyoritsu (JimushoID, StartYmd, EndYmd, HokenShubetsu, ZentaiRyoritsu, Ryoritsu) VALUES ('CV2', '00000000', '99999999', 8, 0, 0)")
+        Dim context As New NkyUserContextData()
+        context.JimushoID = "CV2"
+        context.Komonsaki = New KomonsakiSelectData()
+        context.Komonsaki.NaibuID = 1
+        context.Komonsaki.FromJigyoNendo = New Date(2024, 4, 1)
+        context.GyomuDate = New Date(2024, 6, 1)
+        context.User = New UserData()
+        context.User.UserID = "tester"
+
+        Assert.True(New NkyConvertBusinessLogic().ConvertControl(context))
+
+        Dim flags As DataTable = db.Query("SELECT KanriID, NenchoHaiKojoKbn FROM M_NkyShainInfo WHERE JimushoID = 'CV2' ORDER BY KanriID")
+        Assert.Equal("1", CStr(flags.Rows(0)("NenchoHaiKojoKbn")))
+        Assert.Equal("0", CStr(flags.Rows(1)("NenchoHaiKojoKbn")))
+    End Sub
+
 End Class
