@@ -232,6 +232,23 @@ Public Class DacRoundTripTests
         Assert.Equal(305000D, CDec(Assert.Single(read.Rows.Cast(Of DataRow)())("ShiharaiGakuKei1")))
     End Sub
 
+    ''' <summary>
+    ''' Issue 47: 算定月別 output of the month when a stored insurer code is '1.5', which
+    ''' ISNUMERIC accepts: the select gives the code the sort value 0 instead of aborting.
+    ''' </summary>
+    <Fact>
+    Public Sub AssessmentOutputReadsAnInsurerCodeWithADecimalPointAsZero()
+        Dim ds As New NkyShahoSanteiData
+        Dim row As DataRow = ds.T_NkyShahoSantei.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 5
+        row("SanteiKaishiYm") = "202404" : row("KenpoCode") = "1.5"
+        ds.T_NkyShahoSantei.Rows.Add(row)
+        Call New NkyShahoSanteiDac().InsertInfo(ds, con, trans)
+
+        Dim read As DataTable = New NkySanteiGeppenOutputResultDac().SelectData(jimushoID, 1, con, trans, 0, " And SanteiKaishiYm = 202404").Tables(0)
+        Assert.Equal(0, CInt(Assert.Single(read.Rows.Cast(Of DataRow)())("IntKenpoCode")))
+    End Sub
+
     <Fact>
     Public Sub PayCalculationDataIsReadInOneBatchIntoTheTypedDataSets()
         Dim ds As New NkyYakushokuData
