@@ -12,6 +12,31 @@ Public Class ConvertTests
         db = fixture
     End Sub
 
+    ''' <summary>
+    ''' The items and rates that the later steps rename or set, for client 1 of the office, and
+    ''' the context of that client (year from April 2024, working date 1 June 2024).
+    ''' </summary>
+    Private Function ClientWithTheLaterStepsRows(ByVal jimushoID As String) As NkyUserContextData
+        db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
+                "VALUES (@p0, 1, '42', 1, 0, '00000000', '99999999', @p1)", jimushoID, "住民税個人番号")
+        For Each id As Integer In {5, 6}
+            db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
+                    "VALUES (@p0, 1, '02', @p1, 0, '00000000', '99999999', N'Kafu')", jimushoID, id)
+        Next
+        db.Exec("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd, ZentaiRyoritsu, Ryoritsu) " &
+                "VALUES (@p0, 1, 9, 0, 0, '00000000', '99999999', 0, 0)", jimushoID)
+        db.Exec("INSERT INTO M_NkyCommonRyoritsu (JimushoID, StartYmd, EndYmd, HokenShubetsu, ZentaiRyoritsu, Ryoritsu) VALUES (@p0, '00000000', '99999999', 8, 0, 0)", jimushoID)
+        Dim context As New NkyUserContextData()
+        context.JimushoID = jimushoID
+        context.Komonsaki = New KomonsakiSelectData()
+        context.Komonsaki.NaibuID = 1
+        context.Komonsaki.FromJigyoNendo = New Date(2024, 4, 1)
+        context.GyomuDate = New Date(2024, 6, 1)
+        context.User = New UserData()
+        context.User.UserID = "tester"
+        Return context
+    End Function
+
     <Fact>
     Public Sub ConvertControl_From20191218_RunsEveryStepToTheLastVersion()
         ' The 2020 step turns the simplified form off (KaniYoshikiKbn "0") and raises a pension
@@ -23,23 +48,7 @@ Public Class ConvertTests
         db.Exec("INSERT INTO M_NkyBasicInfo (JimushoID, NaibuID, StartYmd, UpdateVersion, KaniYoshikiKbn) VALUES ('CV1', 1, '20240101', '20191218', '1')")
         db.Exec("INSERT INTO M_NkyShainToukyuRireki (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, KenpoHoushu, KounenHoushu, KenpoToukyu, KounenToukyu) " &
                 "VALUES ('CV1', 1, 1, '20200901', '99991231', 650000, 620000, 40, 31)")
-        db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                "VALUES ('CV1', 1, '42', 1, 0, '00000000', '99999999', @p0)", "住民税個人番号")
-        For Each id As Integer In {5, 6}
-            db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                    "VALUES ('CV1', 1, '02', @p0, 0, '00000000', '99999999', N'Kafu')", id)
-        Next
-        db.Exec("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd, ZentaiRyoritsu, Ryoritsu) " &
-                "VALUES ('CV1', 1, 9, 0, 0, '00000000', '99999999', 0, 0)")
-        db.Exec("INSERT INTO M_NkyCommonRyoritsu (JimushoID, StartYmd, EndYmd, HokenShubetsu, ZentaiRyoritsu, Ryoritsu) VALUES ('CV1', '00000000', '99999999', 8, 0, 0)")
-        Dim context As New NkyUserContextData()
-        context.JimushoID = "CV1"
-        context.Komonsaki = New KomonsakiSelectData()
-        context.Komonsaki.NaibuID = 1
-        context.Komonsaki.FromJigyoNendo = New Date(2024, 4, 1)
-        context.GyomuDate = New Date(2024, 6, 1)
-        context.User = New UserData()
-        context.User.UserID = "tester"
+        Dim context As NkyUserContextData = ClientWithTheLaterStepsRows("CV1")
         Dim logic As New NkyConvertBusinessLogic()
 
         Assert.True(logic.ConvertCheck(context))
@@ -66,24 +75,7 @@ Public Class ConvertTests
             db.Exec("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd) VALUES ('CV2', 1, @p0, '20240101', '99991231')", kanriID)
         Next
         db.Exec("INSERT INTO M_NkyShainHaigusha (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, HaiKubunKanri) VALUES ('CV2', 1, 1, '20240101', '99991231', '1')")
-        ' The later steps need the items and rates that they rename or set.
-        db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                "VALUES ('CV2', 1, '42', 1, 0, '00000000', '99999999', @p0)", "住民税個人番号")
-        For Each id As Integer In {5, 6}
-            db.Exec("INSERT INTO M_NkyDataKoumoku (JimushoID, NaibuID, DataKoumokuKbn, DataKoumokuID, DataSubKoumokuID, StartYmd, EndYmd, DataKoumokuName) " &
-                    "VALUES ('CV2', 1, '02', @p0, 0, '00000000', '99999999', N'Kafu')", id)
-        Next
-        db.Exec("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd, ZentaiRyoritsu, Ryoritsu) " &
-                "VALUES ('CV2', 1, 9, 0, 0, '00000000', '99999999', 0, 0)")
-        db.Exec("INSERT INTO M_NkyCommonRyoritsu (JimushoID, StartYmd, EndYmd, HokenShubetsu, ZentaiRyoritsu, Ryoritsu) VALUES ('CV2', '00000000', '99999999', 8, 0, 0)")
-        Dim context As New NkyUserContextData()
-        context.JimushoID = "CV2"
-        context.Komonsaki = New KomonsakiSelectData()
-        context.Komonsaki.NaibuID = 1
-        context.Komonsaki.FromJigyoNendo = New Date(2024, 4, 1)
-        context.GyomuDate = New Date(2024, 6, 1)
-        context.User = New UserData()
-        context.User.UserID = "tester"
+        Dim context As NkyUserContextData = ClientWithTheLaterStepsRows("CV2")
 
         Assert.True(New NkyConvertBusinessLogic().ConvertControl(context))
 

@@ -41,13 +41,18 @@ Public Class MainTests
         End Using
     End Sub
 
+    ''' <summary>Version 4.15.3 installed on a server machine (LocalType 2), the package's updater pointed at the test database.</summary>
+    Private Sub InstalledOnTheServer(ByVal package As UpdaterPackage)
+        package.Install("4.15.3")
+        Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "2", "SystemInfo")
+        File.WriteAllText(Path.Combine(package.Folder, "JalnorexIxvorioInstallerUpdateSe.exe.config"),
+            "<configuration><connectionStrings><add name=""Pap05DB"" connectionString=""" & m_Database.ConnectionString & """ /></connectionStrings></configuration>")
+    End Sub
+
     <Fact>
     Public Sub AnUpdateIsAppliedToTheInstalledFolder()
         Using package As New UpdaterPackage("4.15.5", "1")
-            package.Install("4.15.3")
-            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "2", "SystemInfo")
-            File.WriteAllText(Path.Combine(package.Folder, "JalnorexIxvorioInstallerUpdateSe.exe.config"),
-                "<configuration><connectionStrings><add name=""Pap05DB"" connectionString=""" & m_Database.ConnectionString & """ /></connectionStrings></configuration>")
+            InstalledOnTheServer(package)
             UpdaterPackage.WriteFile(Path.Combine(package.Installed, "Newer.txt"), "installed", #1/1/2020#)
             UpdaterPackage.WriteFile(Path.Combine(package.Folder, "ePAP", "Newer.txt"), "package", #1/1/2024#)
             UpdaterPackage.WriteFile(Path.Combine(package.Installed, "Older.txt"), "installed", #1/1/2024#)
@@ -72,10 +77,7 @@ Public Class MainTests
     <Fact>
     Public Sub ARefusalForARunningBackupClearsTheSetupFlag()
         Using package As New UpdaterPackage("4.15.5", "0")
-            package.Install("4.15.3")
-            Jalnorex.Ixvorio.Framework.Library.RegUtil.SaveSettingString("LocalType", "2", "SystemInfo")
-            File.WriteAllText(Path.Combine(package.Folder, "JalnorexIxvorioInstallerUpdateSe.exe.config"),
-                "<configuration><connectionStrings><add name=""Pap05DB"" connectionString=""" & m_Database.ConnectionString & """ /></connectionStrings></configuration>")
+            InstalledOnTheServer(package)
             File.WriteAllText(Path.Combine(package.Installed, "BackupExec.TXT"), "")
 
             Assert.Equal(-3, package.Run("/qn", "1"))
