@@ -347,7 +347,7 @@ Public Class Translator
             ' LIKE with a bracket class ([0-9], [^0-9]): SIMILAR TO keeps % _ and classes; its other metacharacters are escaped
             Dim l = DirectCast(f, LikePredicate)
             Dim pattern = Text.RegularExpressions.Regex.Replace(DirectCast(l.SecondExpression, StringLiteral).Value, "[|*+?{}()\\]", "\$0")
-            Return EmitFragment(l.FirstExpression) & If(l.NotDefined, " NOT", "") & " SIMILAR TO '" & pattern.Replace("'", "''") & "'"
+            Return EmitFragment(l.FirstExpression) & If(l.NotDefined, " NOT", "") & " SIMILAR TO " & Session.Literal(pattern)
         End If
         If TypeOf f Is SelectSetVariable Then Return EmitFragment(DirectCast(f, SelectSetVariable).Expression)
         If TypeOf f Is UnqualifiedJoin Then
