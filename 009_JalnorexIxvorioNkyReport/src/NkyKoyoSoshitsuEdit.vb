@@ -445,9 +445,6 @@ Public Class NkyKoyoSoshitsuEdit : Inherits EditBase
                 End If
             End Try
 
-            outputStyleTable.Dispose()
-            shinseiTable.Dispose()
-            komonsakiInfoTable.Dispose()
         Next
 
     End Sub

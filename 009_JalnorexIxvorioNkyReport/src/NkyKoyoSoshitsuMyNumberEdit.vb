@@ -304,9 +304,6 @@ Public Class NkyKoyoSoshitsuMyNumberEdit : Inherits EditBase
 
 			End Try
 
-			dtOutputStyle.Dispose()
-			dtShainInfo.Dispose()
-			dtConsultationInfo.Dispose()
 
 		Next
 
