@@ -587,7 +587,7 @@ Public Class NkyKyuyoListEdit
             End If
             ' Order on the page is department, then office, then employment type. Each subtotal
             ' checks for room before it prints.
-            If Not nowkoyoukbn.Equals(beforekoyoukbn) Then      '1 2 3 
+            If Not nowkoyoukbn.Equals(beforekoyoukbn) OrElse (interval = 4 AndAlso Not nowbukacode.Equals(beforebukacode)) Then      '1 2 3 
                 If interval = 3 OrElse interval = 4 Then
                     syukeiOutputFlg = True
 
@@ -1493,7 +1493,7 @@ Public Class NkyKyuyoListEdit
                 sumFlg2 = True
             End If
 
-            If Not nowKoyouKbn.Equals(nowBukaKbn) And (3 = interval Or 4 = interval) Then
+            If (Not nowKoyouKbn.Equals(nowBukaKbn) Or (4 = interval And Not bukaCode.Equals(bukaCodeBefore))) And (3 = interval Or 4 = interval) Then
                 If Not outputColumn < maxColumn Then
                     'ページが一杯なら改行
                     LayoutSpecifiedChangePage(Report, info, LayoutEdit)

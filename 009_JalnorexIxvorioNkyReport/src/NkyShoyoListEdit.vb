@@ -488,7 +488,7 @@ Public Class NkyShoyoListEdit
                 End If
             End If
             '改行してから雇用区分計を印字下場合
-            If Not koyouKbn.Equals(nextKoyouKbn) Then
+            If Not koyouKbn.Equals(nextKoyouKbn) OrElse (4 = syukeiTani AndAlso Not bukaCode.Equals(NextBukaCode)) Then
                 If 3 = syukeiTani OrElse 4 = syukeiTani Then
                     syukeiOutputFlg = True
                     If outputColumn < maxColumn Then
