@@ -780,7 +780,7 @@ Public Class NkySanteiKisoTodokeMyNumberEdit
                         Report.Visible(String.Format("Kokyu-{0:00}", (leiya + intPerPage)), visbleKokyu)
                         If 0 < NkyShainInfoRow.Length Then
                             ' マイナンバー出力処理
-                            If Not Me.IsKumiaiKenpo AndAlso _
+                            If Not Me.IsKumiaiKenpo AndAlso 0 < NkyShainHokenRow.Length AndAlso _
                                 NkyShainHokenRow(0).SanteiAge70 = True Then
 
                                 ' MyNumberKbn 0 always prints KounenCode1 followed by
