@@ -619,10 +619,10 @@ Public Class NkyShahoShutokuEdit
 
 		' 郵便番号
 		If 3 < NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Length Then
-			' A zip longer than 3 characters is split on a separator at index 3, so it must be
-			' at least 8 long. For example, "123-4567" gives "123" and "4567".
+			' A zip longer than 3 characters is split after index 3, skipping a separator at
+			' index 3 when present. For example, "123-4567" gives "123" and "4567".
 			Report.Text("ZipCodeZen-0" & Me.objectIndex, NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(0, 3))
-			Report.Text("ZipCodeKo-0" & Me.objectIndex, NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(4, 4))
+			Report.Text("ZipCodeKo-0" & Me.objectIndex, Mid(NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")), If(Char.IsDigit(NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Chars(3)), 4, 5), 4))
 		Else
 			Report.Text("ZipCodeZen-0" & Me.objectIndex, NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")))
 		End If
