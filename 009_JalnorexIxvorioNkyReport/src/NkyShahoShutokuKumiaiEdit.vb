@@ -599,7 +599,7 @@ Public Class NkyShahoShutokuKumiaiEdit
         ' 郵便番号
         If 3 < NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Length Then
             Report.Text("ZipCodeZen-0" & Me.objectIndex, NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(0, 3))
-            Report.Text("ZipCodeKo-0" & Me.objectIndex, NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(4, 4))
+            Report.Text("ZipCodeKo-0" & Me.objectIndex, NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(3).TrimStart("-"c).TrimEnd)
         Else
             Report.Text("ZipCodeZen-0" & Me.objectIndex, NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")))
         End If
