@@ -506,9 +506,9 @@ Public Class NkyShahoShutokuMyNumberEdit
         Report.Visible("ShutokuSonota-0" & NullReplace.NStr(Me.objectIndex), NullReplace.NBool(printDataSet.Tables(1).Rows(i)("ShutokuSonota")))
         Report.Text("ShutokuSonotaComment-0" & NullReplace.NStr(Me.objectIndex), NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ShutokuSonotaComment")))
         If ShubetuHyoukiFlg Then
-            ' Substring(4, 4) needs at least 8 characters, so any value longer than 3 must be
-            ' in the full 123-4567 form. The character at index 3 is skipped as the separator.
-            If 3 < NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Length Then '2014/08/14
+            ' Substring(4, 4) needs at least 8 characters, so only values of that length are
+            ' split as 123-4567. The character at index 3 is skipped as the separator.
+            If 7 < NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Length Then '2014/08/14
                 Report.Text("ZipCodeZen-0" & NullReplace.NStr(Me.objectIndex), NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(0, 3))
                 Report.Text("ZipCodeKo-0" & NullReplace.NStr(Me.objectIndex), NullReplace.NStr(printDataSet.Tables(1).Rows(i)("ZipCodeKA")).Substring(4, 4))
             Else
