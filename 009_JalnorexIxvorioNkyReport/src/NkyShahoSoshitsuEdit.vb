@@ -953,7 +953,7 @@ Public Class NkyShahoSoshitsuEdit
         Dim QueryResult As DataRow()
 
         If Not JigyoshoCode.Equals(String.Empty) Then
-            QueryResult = printDataSet.Tables(M_NkyJigyosho).Select(" JigyoshoCode = " & JigyoshoCode)
+            QueryResult = printDataSet.Tables(M_NkyJigyosho).Select(" JigyoshoCode = '" & JigyoshoCode.Replace("'", "''") & "'")
 
             If QueryResult.Length > 0 Then
                 JigyoshoID = NullReplace.NStr(QueryResult(0)("JigyoshoID"))
