@@ -259,7 +259,7 @@ Public Class NkyShoyoMeisaiEdit
 
                         '禁酒印刷するしないフラグを取得
                         kinshuPrintFlg = ("する".Equals(custInfo.KinsyuhyouInsatu) _
-                                            AndAlso "2".Equals(Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(printData.Tables(0).Rows(i)("ShiharaiKbn"))))
+                                            AndAlso "2".Equals(Jalnorex.Ixvorio.Framework.Library.NullReplace.NStr(printData.Tables(0).Rows(i)("ShiharaiKbn")).TrimEnd))
 
                         moji = New StringBuilder
 
