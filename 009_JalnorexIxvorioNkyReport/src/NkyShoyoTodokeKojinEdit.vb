@@ -380,14 +380,16 @@ Public Class NkyShoyoTodokeKojinEdit
         ' and an office code is given. The office name below is printed in every case.
         If Not (NullReplace.NStr(printHokenInfo.Rows(0)("KenpoKbn")) = "0") Or (isJigyosyo = False) Or Not (customInfo.komonsakiInfoFlgValue = 0) Or (customInfo.JigyosyoCode = "") Then
             Dim zipValue As String = NullReplace.NStr(printCmmKomonsakiInfo.Rows(0)("ZipCode")).TrimEnd
-            ' A non-empty zip must contain a hyphen, because the second part is read without a
-            ' length check. Likewise a non-empty phone needs two hyphens.
+            ' The zip and phone are split on hyphens, and each later part is printed only when
+            ' it is present.
             sptZip = zipValue.Split("-"c)
             '郵便番号（前半）
             '郵便番号（前半・後半にわけない）
             If Not String.Empty.Equals(sptZip(0)) Then
                 Report.Text(PrintTypeString(PrintType.ZipCodeZenhan, section), sptZip(0))
-                Report.Text(PrintTypeString(PrintType.ZipCodeKohan, section), sptZip(1))
+                If sptZip.Length > 1 Then
+                    Report.Text(PrintTypeString(PrintType.ZipCodeKohan, section), sptZip(1))
+                End If
             End If
             '住所1
             If Not String.Empty.Equals(NullReplace.NStr(printCmmKomonsakiInfo.Rows(0)("Address1")).TrimEnd) Then
@@ -406,8 +408,12 @@ Public Class NkyShoyoTodokeKojinEdit
             sptTel1 = Tel1Value.Split("-"c)
             If Not String.Empty.Equals(sptTel1(0)) Then
                 Report.Text(PrintTypeString(PrintType.DaihyoshaTelShi, section), sptTel1(0))
-                Report.Text(PrintTypeString(PrintType.DaihyoshaTelKyoku, section), sptTel1(1))
-                Report.Text(PrintTypeString(PrintType.DaihyoshaTelBan, section), sptTel1(2))
+                If sptTel1.Length > 1 Then
+                    Report.Text(PrintTypeString(PrintType.DaihyoshaTelKyoku, section), sptTel1(1))
+                End If
+                If sptTel1.Length > 2 Then
+                    Report.Text(PrintTypeString(PrintType.DaihyoshaTelBan, section), sptTel1(2))
+                End If
             End If
         End If
         '提出先機関名
@@ -590,7 +596,7 @@ Public Class NkyShoyoTodokeKojinEdit
         Dim KounenSeiriCode2 As String
         Dim sc As New StructSeiriCode()
         If Not JigyoshoCode.Equals(String.Empty) Then
-            Dim drJigyosyo As DataRow() = printJigyosyoInfo.Select(" JigyoshoCode = " + JigyoshoCode)
+            Dim drJigyosyo As DataRow() = printJigyosyoInfo.Select(" JigyoshoCode = '" + JigyoshoCode.Replace("'", "''") + "'")
             If (drJigyosyo.Length > 0) Then
                 JigyoshoID = NullReplace.NStr(drJigyosyo(0)("JigyoshoID"))
             End If

@@ -258,13 +258,15 @@ Public Class NkyShoyoTodokeSokatsuEdit
                 '郵便番号
                 Dim ZipCode As String = NStr(printCmmKomonsakiInfo.Rows(0).Item("ZipCode")).TrimEnd
                 Dim posiArr() As String
-                ' A non-empty zip code needs a hyphen, otherwise posiArr(1) is out of range.
-                ' An empty code splits into one empty element and prints nothing.
+                ' The part after the hyphen is printed only when there is one. An empty code
+                ' splits into one empty element and prints nothing.
                 posiArr = ZipCode.Split("-"c)
 
                 If Not String.Empty.Equals(posiArr(0)) Then
                     Report.Text("ZipCodeZenhan1", posiArr(0))
-                    Report.Text("ZipCodeKohan1", posiArr(1))
+                    If posiArr.Length > 1 Then
+                        Report.Text("ZipCodeKohan1", posiArr(1))
+                    End If
                 End If
 
                 If (Not String.Empty.Equals(NStr(printCmmKomonsakiInfo.Rows(0).Item("Address1")).TrimEnd)) Then
@@ -285,17 +287,21 @@ Public Class NkyShoyoTodokeSokatsuEdit
 
                 '代表者　電話番号
                 Dim TelNo As String = NStr(printCmmKomonsakiInfo.Rows(0).Item("Tel1")).TrimEnd
-                ' A non-empty phone number needs two hyphens, such as "03-1234-5678", because
-                ' parts 1 and 2 are read.
+                ' A phone number such as "03-1234-5678" is split on its hyphens, and parts 1
+                ' and 2 are printed when they are present.
                 posiArr = TelNo.Split("-"c)
 
                 If Not String.Empty.Equals(posiArr(0)) Then
                     '電話番号市外局番
                     Report.Text("DaihyoshaTelShi", posiArr(0))
                     '電話番号局番
-                    Report.Text("DaihyoshaTelKyoku", posiArr(1))
+                    If posiArr.Length > 1 Then
+                        Report.Text("DaihyoshaTelKyoku", posiArr(1))
+                    End If
                     '電話番号加入者番号
-                    Report.Text("DaihyoshaTelBan", posiArr(2))
+                    If posiArr.Length > 2 Then
+                        Report.Text("DaihyoshaTelBan", posiArr(2))
+                    End If
 
                 End If
 
