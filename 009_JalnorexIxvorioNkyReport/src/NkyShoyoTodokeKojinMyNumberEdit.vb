@@ -421,9 +421,9 @@ Public Class NkyShoyoTodokeKojinMyNumberEdit
 
             If Not String.Empty.Equals(zipCode(0)) Then
                 Report.Text(PrintTypeString(CInt(PrintType.ZipCodeZenhan), iColorIndex), zipCode(0))
-                ' When the first part is present, the second part is read as well, so a stored
-                ' zip code is expected to contain a hyphen.
-                Report.Text(PrintTypeString(CInt(PrintType.ZipCodeKohan), iColorIndex), zipCode(1))
+                ' When the first part is present, the second part is printed as well if the
+                ' stored zip code contains a hyphen.
+                If zipCode.Length > 1 Then Report.Text(PrintTypeString(CInt(PrintType.ZipCodeKohan), iColorIndex), zipCode(1))
             End If
             If Not String.Empty.Equals(NullReplace.NStr(printCmmKomonsakiInfo.Rows(0)("Address1")).TrimEnd) Then
                 Report.Text(PrintTypeString(CInt(PrintType.Address1), iColorIndex), NullReplace.NStr(printCmmKomonsakiInfo.Rows(0)("Address1")).TrimEnd)
@@ -439,14 +439,14 @@ Public Class NkyShoyoTodokeKojinMyNumberEdit
             End If
 
             ' The number is split on hyphens into area, exchange and line parts, e.g.
-            ' "aa-bbbb-cccc". Once the first part is non-empty, parts 1 and 2 are read, so two
-            ' hyphens are expected.
+            ' "aa-bbbb-cccc". Once the first part is non-empty, parts 1 and 2 are printed when
+            ' they are present.
             daihyoshaTelArray = NullReplace.NStr(printCmmKomonsakiInfo.Rows(0)("Tel1")).TrimEnd.Split(CChar("-"))
 
             If Not String.Empty.Equals(daihyoshaTelArray(0)) Then
                 Report.Text(PrintTypeString(CInt(PrintType.DaihyoshaTelShi), iColorIndex), daihyoshaTelArray(0))
-                Report.Text(PrintTypeString(CInt(PrintType.DaihyoshaTelKyoku), iColorIndex), daihyoshaTelArray(1))
-                Report.Text(PrintTypeString(CInt(PrintType.DaihyoshaTelBan), iColorIndex), daihyoshaTelArray(2))
+                If daihyoshaTelArray.Length > 1 Then Report.Text(PrintTypeString(CInt(PrintType.DaihyoshaTelKyoku), iColorIndex), daihyoshaTelArray(1))
+                If daihyoshaTelArray.Length > 2 Then Report.Text(PrintTypeString(CInt(PrintType.DaihyoshaTelBan), iColorIndex), daihyoshaTelArray(2))
             End If
         End If
 
@@ -523,7 +523,7 @@ Public Class NkyShoyoTodokeKojinMyNumberEdit
         '　事業所IDで管轄保険情報からデータを取り込む
 
         If Not JigyoshoCode.Equals(String.Empty) Then
-            JCRows = printJigyosyoInfo.Select(" JigyoshoCode = " & JigyoshoCode)
+            JCRows = printJigyosyoInfo.Select(" JigyoshoCode = '" & JigyoshoCode.Replace("'", "''") & "' ")
 
             If JCRows.Length > 0 Then
                 JigyoshoID = NullReplace.NStr(JCRows(0)("JigyoshoID"))
