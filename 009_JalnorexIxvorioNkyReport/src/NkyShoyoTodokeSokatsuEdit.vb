@@ -172,9 +172,8 @@ Public Class NkyShoyoTodokeSokatsuEdit
                 ' month or CDate throws.
                 Dim KakuteiDate As Date = CDate(String.Format("{0}/{1}/01", Ym.Year, customInfo.ShikyuGetu))
 
-                ' The year and month below still come from Ym. Only the era text at
-                ' Siharaibi-Gengo uses KakuteiDate.
-                Dim wareki2 As JapaneseEra = DateUtil.ToJapaneseEra(Ym)
+                ' The year, month and era text below all come from KakuteiDate.
+                Dim wareki2 As JapaneseEra = DateUtil.ToJapaneseEra(KakuteiDate)
 
                 ' This overwrites the era text written earlier from the payment date.
                 Report.Text("Siharaibi-Gengo", EditShiharaiGengo(KakuteiDate)) '元号
@@ -366,7 +365,7 @@ Public Class NkyShoyoTodokeSokatsuEdit
         If Not JigyoshoCode.Equals(String.Empty) Then
             '事業所マスタ取得
             Dim JigyoshoRows As DataRow() _
-                = Me.printJigyosyoInfo.Select(" JigyoshoCode = " & JigyoshoCode)
+                = Me.printJigyosyoInfo.Select(" JigyoshoCode = '" & JigyoshoCode & "'")
             If JigyoshoRows.Length > 0 Then
                 JigyoshoID = NStr(JigyoshoRows(0)("JigyoshoID"))
             End If
