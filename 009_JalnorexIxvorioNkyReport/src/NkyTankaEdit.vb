@@ -197,6 +197,7 @@ Public Class NkyTankaEdit
                 ' not fit in the 31 - outRow lines left, the page breaks before this employee.
                 ' E.g. outRow 28 and shainRowCnt 6 give 3 >= 3, which breaks.
                 If shainRowCnt / 2 >= 31 - outRow Then
+                    Report.Visible(STR_LINE & AddZero(NullReplace.NStr(outRow + 1)), True)
                     If openFlg = True Then
                         openFlg = False
                         Report.FormClose()
@@ -205,7 +206,6 @@ Public Class NkyTankaEdit
                     tankaLctn = 0
                     blnChangePage = False
                     blnChangeFlag = True
-                    Report.Visible(STR_LINE & AddZero(NullReplace.NStr(outRow + 1)), True)
                     Call ChangePageStart(Report, info, iRow)
                 End If
                 'そのキーの項目がが改行に影響するかチェック
@@ -220,6 +220,7 @@ Public Class NkyTankaEdit
                     ' - outShainRow lines left are fewer than shainRowCnt.
                     If (iRow > 0 AndAlso tankaLctn = 0) Then
                         If (31 - outShainRow < shainRowCnt) Then
+                            Report.Visible(STR_LINE & AddZero(NullReplace.NStr(outRow + 1)), True)
                             If openFlg = True Then
                                 openFlg = False
                                 Report.FormClose()
@@ -228,7 +229,6 @@ Public Class NkyTankaEdit
                             tankaLctn = 0
                             blnChangePage = False
                             blnChangeFlag = True
-                            Report.Visible(STR_LINE & AddZero(NullReplace.NStr(outRow + 1)), True)
                             Call ChangePageStart(Report, info, iRow)
                         Else
                             outRow = outRow + 1
@@ -300,7 +300,7 @@ Public Class NkyTankaEdit
                     If tankaLctn <> 0 AndAlso tankaLctn Mod 24 = 0 Then
                         '最終行
                         '明細削除の制御
-                        If iRow = 0 AndAlso i <> 168 Then
+                        If iRow = 0 AndAlso i <> 167 AndAlso Me.printData.Tables(0).Rows(iRow).Item(i + 2) IsNot DBNull.Value Then
                             outRow = outRow + 1
                             outShainRow = outShainRow + 1
                         End If
