@@ -1060,12 +1060,11 @@ Partial Public Class NkyCommon
         activePos = sht.ActivePosition
 
         'アクティブセルが最終行でない場合、行挿入処理を実行する
-        If activePos.Row <> lastrow - 1 Then
+        If activePos.Row <> lastrow Then
             '最終行に空き行が存在するかをチェック
             If IsBlankRow(sht, lastrow, span) Then
                 ' Insertion happens only when the last block is blank, because the move pushes
-                ' its contents off. When nothing is inserted, the function reaches End
-                ' Function without Return and yields 0.
+                ' its contents off. When nothing is inserted, the function returns -1.
                 sht.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.Enter)
                 sht.Redraw = False
 
@@ -1086,6 +1085,8 @@ Partial Public Class NkyCommon
             End If
 
         End If
+
+        Return -1
 
     End Function
 
@@ -1232,28 +1233,30 @@ Partial Public Class NkyCommon
     ''' <remarks></remarks>
     Private Shared Function IsBlankRow(ByVal sht As JalnorexSheetEx, ByVal row As Integer, ByVal span As Integer) As Boolean
 
-        ' Only the row given is inspected; span is not used. Label cells, cells that cannot be
-        ' activated, and locked cells are ignored.
+        ' Every row of the block, from row through row + span - 1, is inspected. Label cells,
+        ' cells that cannot be activated, and locked cells are ignored.
         Dim index As Integer
-        For index = 0 To sht.MaxColumns - 1
-            If Not TypeOf sht(index, row).Editor Is GrapeCity.Win.ElTabelle.Editors.LabelEditor _
-                AndAlso sht(index, row).CanActivate _
-                AndAlso Not sht(index, row).Lock Then
+        For i As Integer = 0 To span - 1
+            For index = 0 To sht.MaxColumns - 1
+                If Not TypeOf sht(index, row + i).Editor Is GrapeCity.Win.ElTabelle.Editors.LabelEditor _
+                    AndAlso sht(index, row + i).CanActivate _
+                    AndAlso Not sht(index, row + i).Lock Then
 
-                If Not TypeOf sht(index, row).Editor Is GrapeCity.Win.ElTabelle.Editors.NumberEditor Then
-                    If Not sht(index, row).Value Is Nothing Then
-                        Return False
+                    If Not TypeOf sht(index, row + i).Editor Is GrapeCity.Win.ElTabelle.Editors.NumberEditor Then
+                        If Not sht(index, row + i).Value Is Nothing Then
+                            Return False
+                        End If
+
+                    Else
+                        ' A number cell counts as filled whenever it holds a value, negative
+                        ' values included.
+                        If Not sht(index, row + i).Value Is Nothing Then
+                            Return False
+                        End If
                     End If
 
-                Else
-                    ' A number cell counts as filled only when its value is zero or above. A
-                    ' row whose only entries are negative numbers therefore counts as blank.
-                    If Not sht(index, row).Value Is Nothing AndAlso 0 <= CDec(sht(index, row).Value) Then
-                        Return False
-                    End If
                 End If
-
-            End If
+            Next
         Next
 
         Return True
@@ -2458,6 +2461,7 @@ Partial Public Class NkyCommon
                 ' The product is cut to three decimals before yen rounding. HokenryoAcc only
                 ' looks at two-decimal and one-decimal forms of this value.
                 hokenryoCalc = Decimal.Round(hokenryoCalc, 3)
+                hokenryo = 0
 
                 ' Types "1" and "2" both use the NKenpoHasuShori code, "3" uses
                 ' NKounenHasuShori and "4" uses NKikinHasuShori. Each type reads the deduction
