@@ -121,9 +121,9 @@ Partial Public Class NkyInputSheetCommon
                     Dim nkybasic As NkyBasicInfoData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyBasicInfoData
                     Dim isTsuki As Boolean = False
                     Dim sikyubi As Integer = Me.GetShikyubi(1, frm)
-                    If Not IsDBNull(sikyubi) Then
+                    If NullReplace.NStr(sikyubi).Length >= 6 Then
                         ' This takes the fifth and sixth digits of the payment date of period 1. A
-                        ' value with fewer than six digits makes Substring throw. isTsuki needs
+                        ' value with fewer than six digits is skipped. isTsuki needs
                         ' those digits to be 2 and a set KyuyoShiharaibi other than 30 or 31.
                         If NullReplace.NInt(NullReplace.NStr(sikyubi).Substring(4, 2)) = 2 Then
                             If Not nkybasic.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull AndAlso nkybasic.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso nkybasic.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31 Then
@@ -167,10 +167,10 @@ Partial Public Class NkyInputSheetCommon
                     '"6月/3月指定"に変更するようにしてください
                     Dim gw As NkyKyuyoInputSheetBusinessLogicGW
                     gw = New NkyKyuyoInputSheetBusinessLogicGW
-                    ' This runs as soon as the user answers Yes, before CHECK_SHIKYUBI, so the
-                    ' employee update stays even when the payment-date check then restores the
-                    ' previous button.
-                    gw.UpdateShainJyuminzei(frm.UserContext)
+                    ' This runs as soon as the user answers Yes, before CHECK_SHIKYUBI, and only
+                    ' when the chosen period has a payment date, so the payment-date check there
+                    ' does not restore the previous button after the employee update.
+                    If 0 < GetShikyubi(intKaiTsuki, frm) Then gw.UpdateShainJyuminzei(frm.UserContext)
                 Else
 
                     'BL>>
@@ -226,7 +226,7 @@ Partial Public Class NkyInputSheetCommon
                     Dim nkybasic As NkyBasicInfoData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyBasicInfoData
                     Dim isTsuki As Boolean = False
                     Dim sikyubi As Integer = Me.GetShikyubi(1, frm)
-                    If Not IsDBNull(sikyubi) Then
+                    If NullReplace.NStr(sikyubi).Length >= 6 Then
                         If NullReplace.NInt(NullReplace.NStr(sikyubi).Substring(4, 2)) = 2 Then
                             If Not nkybasic.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull AndAlso nkybasic.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso nkybasic.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31 Then
                                 isTsuki = True
@@ -265,7 +265,7 @@ Partial Public Class NkyInputSheetCommon
                     '"6月/3月指定"に変更するようにしてください
                     Dim gw As NkyKyuyoInputSheetBusinessLogicGW
                     gw = New NkyKyuyoInputSheetBusinessLogicGW
-                    gw.UpdateShainJyuminzei(frm.UserContext)
+                    If 0 < GetShikyubi(intKaiTsuki, frm) Then gw.UpdateShainJyuminzei(frm.UserContext)
 
                 Else
 
@@ -283,9 +283,9 @@ Partial Public Class NkyInputSheetCommon
 
 END_PROCEDURE:
                 ' In status C the furthest period is raised here, before the payment-date check at
-                ' CHECK_SHIKYUBI, so if that check restores the previous button, m_InitOpt keeps
-                ' the new value; status B raises it only after that check passes.
-                m_InitOpt = intKaiTsuki
+                ' CHECK_SHIKYUBI, but only when the chosen period has a payment date; status B
+                ' raises it only after that check passes.
+                If 0 < GetShikyubi(intKaiTsuki, frm) Then m_InitOpt = intKaiTsuki
             Else
                 '◆前選択オプションより小さい場合
                 If intKaiTsuki <> 12 Then

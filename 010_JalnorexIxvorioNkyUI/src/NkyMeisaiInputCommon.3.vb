@@ -193,9 +193,8 @@ Partial Public Class NkyMeisaiInputCommon
                                 Exit Sub
                             Else
                                 ' This update runs before the new period's payment date is reread,
-                                ' so it has already happened even if that date turns out to be
-                                ' missing below.
-                                dao.UpdateShainJyuminzei(frm.UserContext)
+                                ' so it is made only when that date is there.
+                                If CType(GetShikyubi(index, frm), NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi IsNot DBNull.Value Then dao.UpdateShainJyuminzei(frm.UserContext)
                             End If
                         Else
                             If UIUtil.ShowMessage(frm.UserContext, "Nky_Con_KyuyoRockBeforeMonth", "", "", "", "", "", "") <> Windows.Forms.DialogResult.Yes Then
@@ -323,7 +322,7 @@ Partial Public Class NkyMeisaiInputCommon
                                 optMonth(m_initOpt - 1).Focus()
                                 Exit Sub
                             Else
-                                dao.UpdateShainJyuminzei(frm.UserContext)
+                                If CType(GetShikyubi(index, frm), NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi IsNot DBNull.Value Then dao.UpdateShainJyuminzei(frm.UserContext)
                             End If
                         Else
                             If UIUtil.ShowMessage(frm.UserContext, "Nky_Con_KyuyoRockBeforeMonth", "", "", "", "", "", "") <> Windows.Forms.DialogResult.Yes Then
