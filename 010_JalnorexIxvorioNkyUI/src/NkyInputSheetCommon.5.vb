@@ -238,7 +238,7 @@ Partial Public Class NkyInputSheetCommon
      ' those failures so that the progress dialog is still closed.
      Try
        'Excelアプリケーション用のオブジェクトを閉じる
-       objBook.GetType().InvokeMember("Close", Reflection.BindingFlags.InvokeMethod, Nothing, objBook, Nothing)
+       If objBook IsNot Nothing Then objBook.GetType().InvokeMember("Close", Reflection.BindingFlags.InvokeMethod, Nothing, objBook, Nothing)
        objApp.GetType().InvokeMember("Quit", Reflection.BindingFlags.InvokeMethod, Nothing, objApp, Nothing)
        ReleaseExcelObject(shtValue)
        ReleaseExcelObject(objCells)
