@@ -531,7 +531,7 @@ Partial Public Class NkyInputSheetCommon
             ' Substring(4, 2) takes the fifth and sixth characters of the number's text, so
             ' 20260225 gives 2, and the value needs at least six digits. The first payment
             ' counts as February only when a pay day is stored and it is neither 30 nor 31.
-            If Not IsDBNull(startYm) _
+            If Not IsDBNull(startYm) AndAlso 0 < startYm _
                     AndAlso NullReplace.NInt(NullReplace.NStr(startYm).Substring(4, 2)) = 2 _
                     AndAlso (Not kyuyoBasicInfoData.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull AndAlso kyuyoBasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso kyuyoBasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31) Then
                 isNengetuHajime = True
