@@ -1834,10 +1834,12 @@ Friend Class NkyJalnorexGuide2
                     ' Every value of the selected row is appended in the row's column order.
                     ' Nothing here clears RetDataArrayList, so reusing one holder across
                     ' several closes accumulates values.
+                    If ClosedNenGuideEventArg.SelectDataRow Is Nothing Then Exit Try
                     For i As Integer = 0 To ClosedNenGuideEventArg.SelectDataRow.ItemArray.Length - 1
                         MyDataHolder.RetDataArrayList.Add(ClosedNenGuideEventArg.SelectDataRow.ItemArray(i))
                     Next
                 Case Shurui.FurikomiBank
+                    If ClosedNenGuideEventArg.SelectDataRow Is Nothing Then Exit Try
                     For i As Integer = 0 To ClosedNenGuideEventArg.SelectDataRow.ItemArray.Length - 1
                         ' This includes the hidden FurikomiBankID column, which is carried in
                         ' the row but never shown in the grid.
@@ -1859,6 +1861,7 @@ Friend Class NkyJalnorexGuide2
                     MyDataHolder.RetSelectName = ClosedNenGuideEventArg.Name
 
                 Case Shurui.HyojunHoushu
+                    If ClosedNenGuideEventArg.SelectDataRow Is Nothing Then Exit Try
                     For i As Integer = 0 To ClosedNenGuideEventArg.SelectDataRow.ItemArray.Length - 1
                         ' The returned amount is the formatted text from column 0, for example
                         ' "980,000", followed by the health and pension grades.
