@@ -61,7 +61,7 @@ Partial Public Class NkyMeisaiInputCommon
             Dim input As NkyKyuyoMeisaiInputResultData = DirectCast(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
             ' The filter is "1" plus the two-digit index, so i = 0 selects KoumokuLayoutID 101
             ' and i = 9 selects 110; an index with no layout row yields no rows and no check.
-            For i As Integer = 0 To txtKintaiCode.Length
+            For i As Integer = 0 To txtKintaiCode.Length - 1
                 drSelect = input.NkyShainKyuyoInfoData.Tables(0).Select(String.Format("KoumokuLayoutID = 1{0:D2}", i + 1))
 
                 For Each dr As DataRow In drSelect
