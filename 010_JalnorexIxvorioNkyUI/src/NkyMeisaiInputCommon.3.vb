@@ -346,8 +346,31 @@ Partial Public Class NkyMeisaiInputCommon
                 End If
             End If
 
+            '支給年月日を再設定
+            Dim shikyuRowC As DataRow = GetShikyubi(index, frm)
+            Dim newShikyubi As Date
+            Dim newShoyoName As String = m_shoyoName
+            If (2).Equals(m_kinoKbn) Then
+                If CType(shikyuRowC, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi Is DBNull.Value Then
+                    UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoShikyubiRequired", "", "", "", "", "", "")
+                    optMonth(m_initOpt - 1).Checked = True
+                    optMonth(m_initOpt - 1).Focus()
+                    Exit Sub
+                End If
+                newShikyubi = CType(shikyuRowC, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).Shikyubi
+            Else
+                If CType(shikyuRowC, NkyShoyoShikyubiData.M_NkyShoyoShikyubiRow).NShikyubi Is DBNull.Value Then
+                    UIUtil.ShowMessage(frm.UserContext, "Nky_Err_ShoyoShikyubiRequired", "", "", "", "", "", "")
+                    optKai(m_initOpt - 1).Checked = True
+                    optKai(m_initOpt - 1).Focus()
+                    Exit Sub
+                End If
+                newShikyubi = CType(shikyuRowC, NkyShoyoShikyubiData.M_NkyShoyoShikyubiRow).Shikyubi
+                newShoyoName = NullReplace.NStr(CType(shikyuRowC, NkyShoyoShikyubiData.M_NkyShoyoShikyubiRow).NShoyoName)
+            End If
+
             '確認済フラグ更新を行う
-            If Not RefreshForm(m_shikyubi.ToShortDateString().Replace("/", ""), m_kanriId, m_KoyouKbnID,
+            If Not RefreshForm(newShikyubi.ToShortDateString().Replace("/", ""), m_kanriId, m_KoyouKbnID,
                                index, 1, frm, False) Then
                 If (2).Equals(m_kinoKbn) Then
                     optMonth(m_initOpt - 1).Checked = True
@@ -359,6 +382,11 @@ Partial Public Class NkyMeisaiInputCommon
                 ' Only this failure path sets target.
                 target = True '対象の変更中フラグを更新
                 Exit Sub
+            End If
+            m_shikyubi = newShikyubi
+            m_shoyoName = newShoyoName
+            If (2).Equals(m_kinoKbn) Then
+                lblShikyubi.Text = ConvertDate2StringWithWeekDay(m_shikyubi)
             End If
             ' The reference ids are adopted only when an employee is already shown. With m_kanriId
             ' at 0 they are left unused.
