@@ -157,10 +157,9 @@ Partial Public Class NkyNofushoMaitsuki
                     ElseIf ("1".Equals(cboNofushoInyoDataKbn2.SelectedItem.Value.ToString)) Then
                         txtShainName.DBValue = komonsakiInfo.NDaihyoshaName
                     ElseIf ("3".Equals(cboNofushoInyoDataKbn2.SelectedItem.Value.ToString)) Then
-                        ' This uses the plain Yago and DaihyoshaName properties, not the
-                        ' N-prefixed ones used in the other branches, so nulls are not
-                        ' replaced here.
-                        txtShainName.DBValue = komonsakiInfo.Yago & vbNewLine & komonsakiInfo.DaihyoshaName
+                        ' This uses the N-prefixed NYago and NDaihyoshaName properties, as the
+                        ' other branches do, so a null part prints as empty.
+                        txtShainName.DBValue = komonsakiInfo.NYago & vbNewLine & komonsakiInfo.NDaihyoshaName
                     Else
                         txtShainName.DBValue = komonsakiInfo.NKomonsakiName
                     End If
@@ -367,7 +366,7 @@ Partial Public Class NkyNofushoMaitsuki
                     ElseIf ("1".Equals(cboNofushoInyoDataKbn2.SelectedItem.Value.ToString)) Then
                         txtShainName.DBValue = komonsakiInfo.NDaihyoshaName
                     ElseIf ("3".Equals(cboNofushoInyoDataKbn2.SelectedItem.Value.ToString)) Then
-                        txtShainName.DBValue = komonsakiInfo.Yago & vbNewLine & komonsakiInfo.DaihyoshaName
+                        txtShainName.DBValue = komonsakiInfo.NYago & vbNewLine & komonsakiInfo.NDaihyoshaName
                     Else
                         txtShainName.DBValue = komonsakiInfo.NKomonsakiName
                     End If
