@@ -334,6 +334,7 @@ Partial Public Class NkyNofushoTokurei
         ' While this flag is set, GetData returns at once, so events raised by filling controls
         ' cannot write half-loaded values back into the data.
         m_IsSettingData = True
+        Try
 
         Dim rowCount As Integer = ParentNofushoResultData.NofushoData.M_NkyNofusho.Count
         Dim chokaZei As Decimal
@@ -382,7 +383,9 @@ Partial Public Class NkyNofushoTokurei
             lblChoseiChokaZeiOutHosoku.Visible = False
         End If
 
-        m_IsSettingData = False
+        Finally
+            m_IsSettingData = False
+        End Try
     End Sub
 
     ''' <summary>
