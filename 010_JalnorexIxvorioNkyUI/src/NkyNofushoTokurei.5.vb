@@ -37,7 +37,11 @@ Partial Public Class NkyNofushoTokurei
                       "1", nofushoKbn)
 
         '提出先情報を取得する
-        komonsakiRow = ParentNofushoResultData.KomonsakiInfoData.M_CmmKomonsakiInfo.Item(0)
+        If ParentNofushoResultData.KomonsakiInfoData.M_CmmKomonsakiInfo.Count <= 0 Then
+            komonsakiRow = ParentNofushoResultData.KomonsakiInfoData.M_CmmKomonsakiInfo.NewM_CmmKomonsakiInfoRow()
+        Else
+            komonsakiRow = ParentNofushoResultData.KomonsakiInfoData.M_CmmKomonsakiInfo.Item(0)
+        End If
 
         '基本情報を取得する
         With ParentNofushoResultData.BasicInfoData
@@ -135,7 +139,7 @@ Partial Public Class NkyNofushoTokurei
                         txtShainName.DBValue = komonsakiRow.NDaihyoshaName
                     ElseIf "3".Equals(cboNofushoInyoDataKbn2.SelectedItem.Value.ToString()) Then
                         '屋号 + 代表者名を取得
-                        txtShainName.DBValue = komonsakiRow.Yago + vbNewLine + komonsakiRow.DaihyoshaName
+                        txtShainName.DBValue = komonsakiRow.NYago + vbNewLine + komonsakiRow.NDaihyoshaName
                     Else
                         '納税者名称を取得
                         txtShainName.DBValue = komonsakiRow.NKomonsakiName
