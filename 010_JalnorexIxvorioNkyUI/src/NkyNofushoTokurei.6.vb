@@ -293,11 +293,13 @@ Partial Public Class NkyNofushoTokurei
 
         Dim dt As Date = DirectCast(obj, Date)
 
-        ' Keeps the month and day but takes the year from FromJigyoNendo. Example: a start of
-        ' 2023-04-01 turns 2024-01-15 into 2023-01-15.
+        ' Keeps the month and day but takes the year from FromJigyoNendo; a day past the month's
+        ' end in that year becomes its last day. Example: a start of 2023-04-01 turns 2024-01-15
+        ' into 2023-01-15.
+        Dim startYear As Integer = CType(Me.ParentNofushoInputForm.UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year
         Dim strDate As String = String.Format("{0}/{1}/{2}", _
-                            CType(Me.ParentNofushoInputForm.UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year, _
-                            dt.Month, dt.Day)
+                            startYear, _
+                            dt.Month, Math.Min(dt.Day, Date.DaysInMonth(startYear, dt.Month)))
 
         Return Date.Parse(strDate)
 
