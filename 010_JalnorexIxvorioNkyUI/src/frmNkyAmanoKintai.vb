@@ -74,6 +74,7 @@ Public Class frmNkyAmanoKintai
         Finally
             'シートの編集終了処理
             NkyCommon.SheetEditEnd(shtAmanoKoumoku, Not IsNothing(newFocus))
+            m_LoadFlg = False
 
         End Try
 
@@ -373,7 +374,7 @@ Public Class frmNkyAmanoKintai
                 _csvLoadResult = _csvUtil.LoadCsv(_amanoDatapath, True, _csvFmt)
                 'データが一行空白の場合
                 If _csvLoadResult.Result = False OrElse
-                   _csvLoadResult.CsvData.Rows.Count < 0 OrElse
+                   _csvLoadResult.CsvData.Rows.Count < 1 OrElse
                     _csvLoadResult.CsvData.Columns.Count < m_AmanoKintaiData.MaxCsvColumn Then
                     ' Files with fewer columns than MaxCsvColumn are rejected before any title is
                     ' read.
