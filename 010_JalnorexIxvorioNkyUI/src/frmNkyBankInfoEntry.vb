@@ -141,9 +141,10 @@ Public Class frmNkyBankInfoEntry
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+            e.Cancel = True
         Finally
             ' A close cancelled by validation keeps the exclusion held while the form stays open.
-            ' FormSave reports its own errors, so a failed save does not set Cancel.
+            ' A failed save also sets Cancel, so the form stays open with the exclusion held.
             If Not e.Cancel Then
                 ExclusionRelease()
             End If
@@ -233,9 +234,6 @@ Public Class frmNkyBankInfoEntry
     ''' <remarks></remarks>
     Private Sub frmNkyBankInfoEntry_F5KeyDown() Handles Me.F5KeyDown
         Try
-            '排他解除
-            ExclusionRelease()
-
             '保存（登録・訂正処理）
             'フォーカスを設定する
             Me.btnAffirmation.Focus()
@@ -248,8 +246,16 @@ Public Class frmNkyBankInfoEntry
             ' データを更新する
             FormSave()
 
-            '銀行名称読込処理を呼ぶ
-            FormController.Instance.ShowDialog(New frmNkyBankInyo, Me, Nothing)
+            '排他解除
+            ExclusionRelease()
+
+            Try
+                '銀行名称読込処理を呼ぶ
+                FormController.Instance.ShowDialog(New frmNkyBankInyo, Me, Nothing)
+            Finally
+                '排他チェックを行なう
+                ExclusionRegist()
+            End Try
 
             ' 銀行情報登録・訂正
             Dim o As New NkyBankInfoEntryBusinessLogicGW
@@ -755,7 +761,7 @@ Public Class frmNkyBankInfoEntry
             SetDataNkyBankBusinessLogic()
 
         Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
 
     End Sub
@@ -892,7 +898,7 @@ Public Class frmNkyBankInfoEntry
             NkyBankInfoEntryBusiness = Nothing
 
         Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
     End Sub
 
