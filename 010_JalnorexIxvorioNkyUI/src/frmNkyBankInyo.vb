@@ -68,7 +68,7 @@ Public Class frmNkyBankInyo
 
 
             '行ヘッター
-            CType(Me.shtKyuBankInfo, Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            CType(Me.shtKyoBankInfo, Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
             CType(Me.shtKyuBankInfo, Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
 
             '埋め込み処理
@@ -730,7 +730,7 @@ Public Class frmNkyBankInyo
 
         NkyCommon.SheetEditStrat(btnAffirmation, shtKyuBankInfo)
 
-        Dim intTmpCode As Integer
+        Dim strTmpCode As String
         Dim rowData As DataRow
         Dim strTmpName As String
         Dim dtBank As DataTable
@@ -762,9 +762,9 @@ Public Class frmNkyBankInyo
 
         For i = 0 To BankInyoResultData.NkyShiyouBank.M_NkyShiyouBank.Count - 1
             rowData = dtBank.NewRow
-            ' Codes are right-trimmed and zero-padded to six characters, so "123" becomes
-            ' "000123".
-            rowData("BankCode") = NStr(BankInyoResultData.NkyShiyouBank.M_NkyShiyouBank(i).NBankCode).TrimEnd.PadLeft(6, "0"c)
+            ' Codes are right-trimmed and zero-padded to four characters, so "123" becomes
+            ' "0123".
+            rowData("BankCode") = NStr(BankInyoResultData.NkyShiyouBank.M_NkyShiyouBank(i).NBankCode).TrimEnd.PadLeft(4, "0"c)
             rowData("BankName") = BankInyoResultData.NkyShiyouBank.M_NkyShiyouBank(i).NBankName
             dtBank.Rows.Add(rowData)
         Next
@@ -772,14 +772,14 @@ Public Class frmNkyBankInyo
         '　銀行コード順に並べ替え
         For j = 0 To dtBank.Rows.Count - 2
             For k = j + 1 To dtBank.Rows.Count - 1
-                ' The sort compares codes as integers, so "000123" ranks as 123 and "000045" as
+                ' The sort compares codes as integers, so "0123" ranks as 123 and "0045" as
                 ' 45. Equal codes are never swapped.
                 If NInt(dtBank.Rows(j)("BankCode")) > NInt(dtBank.Rows(k)("BankCode")) Then
-                    intTmpCode = NInt(dtBank.Rows(j)("BankCode"))
+                    strTmpCode = NStr(dtBank.Rows(j)("BankCode"))
                     strTmpName = NStr(dtBank.Rows(j)("BankName"))
-                    dtBank.Rows(j)("BankCode") = NInt(dtBank.Rows(k)("BankCode"))
+                    dtBank.Rows(j)("BankCode") = NStr(dtBank.Rows(k)("BankCode"))
                     dtBank.Rows(j)("BankName") = NStr(dtBank.Rows(k)("BankName"))
-                    dtBank.Rows(k)("BankCode") = intTmpCode
+                    dtBank.Rows(k)("BankCode") = strTmpCode
                     dtBank.Rows(k)("BankName") = strTmpName
                 End If
             Next
