@@ -104,7 +104,7 @@ Imports GrapeCity.Win.ElTabelle
     ''' </summary>
     ''' <value>計画対象者情報を表示する場合はTrue、表示しない場合はFalse</value>
     <System.ComponentModel.Description("固定ガイドを設定する場合はTrue、設定しない場合はFalse")> _
-    <System.ComponentModel.DefaultValue(True)> _
+    <System.ComponentModel.DefaultValue(False)> _
     Public Property IsHokenInfoDisplay() As Boolean
         Get
             Return Me.m_IsHokenInfoDisplay
@@ -393,10 +393,10 @@ Imports GrapeCity.Win.ElTabelle
             If Me.DesignMode Then
                 Exit Property
             Else
-                ' The cache is keyed on mUserContextData. The setter does not touch that
-                ' field, so the first Get rebuilds mNkyUserContextData from the parent
-                ' screen's context, or from the base context when there is no parent.
-                If mUserContextData Is Nothing Then
+                ' The cache is keyed on mNkyUserContextData. When nothing has been set,
+                ' the first Get builds it from the parent screen's context, or from the
+                ' base context when there is no parent.
+                If mNkyUserContextData Is Nothing Then
                     ' 親画面を取得し、コピー
                     If FormController.Instance.FindParentForm(Me) IsNot Nothing Then
                         mUserContextData = FormController.Instance.Copy2NewUserContext(FormController.Instance.FindParentForm(Me).UserContext)
