@@ -854,7 +854,7 @@ Public Class frmNkyBasicFreeInfo
         '----------------------------------------------------------------------------------------------
         '「月次情報」タブのチェックボックスの状態で、項目の表示・非表示を制御する
         '----------------------------------------------------------------------------------------------
-        If nkyBasicInfoRow.TeigakuGenzeiKbn Then
+        If nkyBasicInfoRow IsNot Nothing AndAlso nkyBasicInfoRow.TeigakuGenzeiKbn Then
             ' Written back only when TeigakuGenzeiKbn is set, the same condition that makes the
             ' field visible in InitData. A hidden field never overwrites the stored name.
             nkyBasicInfoRow.TeigakuGenzeiOutputName = Me.txtTeigakuGenzeiOutputName.Text
