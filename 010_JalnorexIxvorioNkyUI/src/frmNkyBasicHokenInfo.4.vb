@@ -357,8 +357,6 @@ Partial Public Class frmNkyBasicHokenInfo
         For Each drRyoritsu In selectRows2
             drwRyoritsu = CType(drRyoritsu, NkyRyoritsuData.M_NkyRyoritsuRow)
 
-            drwRyoritsu.NShoyoJyogen = txtKounenShoyoJyogen.DBValue
-
             drwRyoritsu.NRyoritsu = txtKounaiSenninRitsu.DBValue
         Next
 
