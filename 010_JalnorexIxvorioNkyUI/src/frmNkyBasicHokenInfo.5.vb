@@ -255,9 +255,15 @@ Partial Public Class frmNkyBasicHokenInfo
 
                 ' Characters 5-6 of StartYmd are the month, and "##" drops the leading zero, so
                 ' "20241001" gives "(10月以降" and "20240401" gives "(4月以降".
-                lblSakiKoyoRyoritsu1.Text = "(" & NInt(sakiRow2s(0).StartYmd.Substring(4, 2)).ToString("##") & "月以降"
+                If sakiRow2s.Length > 0 Then
+                    lblSakiKoyoRyoritsu1.Text = "(" & NInt(sakiRow2s(0).StartYmd.Substring(4, 2)).ToString("##") & "月以降"
 
-                txtSakiKoyoRyoritsu.Value = sakiRow2s(0).NRyoritsu
+                    txtSakiKoyoRyoritsu.Value = sakiRow2s(0).NRyoritsu
+                Else
+                    lblSakiKoyoRyoritsu1.Visible = False
+                    txtSakiKoyoRyoritsu.Visible = False
+                    SakiKoyoRyoritsu2.Visible = False
+                End If
             End If
 
         End If
