@@ -441,6 +441,7 @@ Partial Public Class frmNkyBasicInfo
 
         Catch ex As Exception
             ShowExceptionMessage(ex)
+            PageCheck = True
         End Try
 
     End Function ' PageCheck() As Boolean
