@@ -474,8 +474,12 @@ Partial Public Class frmNkyBasicYukyuInfo
                 rowData.YuukyuKijunDate = CType(DirectCast(UserContext, Framework.Data.UserContextData).Komonsaki.FromBasicJigyoNendo.Year.ToString + "/" + CType(Me.txtYuukyuKijunMonth.DBValue, String) + "/" + CType(Me.txtYuukyuKijunDay.DBValue, String), Date)
             Else
 
-                ' 年は元のデータのまま
-                rowData.YuukyuKijunDate = CType(rowData.YuukyuKijunDate.Year.ToString + "/" + CType(Me.txtYuukyuKijunMonth.DBValue, String) + "/" + CType(Me.txtYuukyuKijunDay.DBValue, String), Date)
+                ' 年は元のデータのまま（元の年に存在しない日付の場合は共通情報年）
+                Dim kijunYear As Integer = rowData.YuukyuKijunDate.Year
+                If Not NkyCommon.IsExistsDate(kijunYear, NullReplace.NInt(Me.txtYuukyuKijunMonth.DBValue), NullReplace.NInt(Me.txtYuukyuKijunDay.DBValue)) Then
+                    kijunYear = DirectCast(UserContext, Framework.Data.UserContextData).Komonsaki.FromBasicJigyoNendo.Year
+                End If
+                rowData.YuukyuKijunDate = CType(kijunYear.ToString + "/" + CType(Me.txtYuukyuKijunMonth.DBValue, String) + "/" + CType(Me.txtYuukyuKijunDay.DBValue, String), Date)
             End If
 
         Catch ex As Exception
