@@ -25,6 +25,7 @@ Public Class frmNkyBukaInfoEntry
     Private m_PreBukaName As String
     Private F8Flag As Boolean = True
     Private m_ShainCount As Integer
+    Private m_IsLoaded As Boolean = False
 
     ''' <summary>
     ''' Snapshot of the department table as loaded. It is compared on save to find codes that were
@@ -82,9 +83,11 @@ Public Class frmNkyBukaInfoEntry
 
             Call SetData()
             Call DisabledFunction()
+            m_IsLoaded = True
 
         Catch oExcept As Exception
             ShowExceptionMessage(oExcept)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 
         End Try
     End Sub
@@ -356,6 +359,9 @@ Public Class frmNkyBukaInfoEntry
         Try
             ' Closing is blocked while a name has no code or a code appears twice. Otherwise the
             ' data is saved first and the close proceeds only if that succeeds.
+            If Not m_IsLoaded Then
+                Exit Sub
+            End If
             If Not ValidatedShtBukaInfoSaki() Then
                 e.Cancel = True
                 Exit Sub
@@ -479,7 +485,7 @@ Public Class frmNkyBukaInfoEntry
             nkyBuKaResult = Nothing
 
         Catch oExcept As Exception
-            Call ShowExceptionMessage(oExcept)
+            Throw
         End Try
     End Sub
 
@@ -683,8 +689,8 @@ Public Class frmNkyBukaInfoEntry
         If Me.shtBukaInfoMoto.MaxRows < rowCount Then
             Me.shtBukaInfoMoto.MaxRows = rowCount
             For i = 18 To Me.shtBukaInfoMoto.MaxRows - 1
-                Me.shtBukaInfoMoto.Copy(New Range(0, 0, 0, Me.shtBukaInfoMoto.MaxRows - 1), New Position(0, i), DataTransferMode.VisualStylesAndNegotiatedStyle)
-                Me.shtBukaInfoMoto.Copy(New Range(0, 0, 1, Me.shtBukaInfoMoto.MaxRows - 1), New Position(0, i), DataTransferMode.VisualStylesAndNegotiatedStyle)
+                Me.shtBukaInfoMoto.Copy(New Range(0, 0, 0, 0), New Position(0, i), DataTransferMode.VisualStylesAndNegotiatedStyle)
+                Me.shtBukaInfoMoto.Copy(New Range(0, 0, 1, 0), New Position(0, i), DataTransferMode.VisualStylesAndNegotiatedStyle)
                 Me.shtBukaInfoMoto.Rows(i).Height = Me.shtBukaInfoMoto.Rows(0).Height
             Next
             Me.shtBukaInfoMoto.Controller.InitSheet()
