@@ -843,6 +843,7 @@ Public Class frmNkyChinginOutput
 
             ' The same DataColumn objects are reused for every page. They are cleared from dt
             ' before being added again, and each page keeps its own dt.Copy.
+            dt.Rows.Clear()
             dt.Columns.Clear()
 
             dt.TableName = NKYSUMLIST & CStr(P)
