@@ -285,6 +285,19 @@ Public Class frmNkyDataIkoKomonsakiSelect
                 ' 2010/06/09 ストレージ排他が解除されないバグを修正 START
                 CreateStopFlg = CBool(BusinessLogic.CreateALLMasterCSV(Me.UserContext, "0" & CStr(row("CODE")), Me.dataFolderPath & "\D" & CStr(row("CODE")) & Me.Year, CsvDataFolderPath, IKKATSU))
                 ' 2010/06/09 ストレージ排他が解除されないバグを修正 END
+                ' CreateALLMasterCSV returns True on success and False on failure.
+                If Not CreateStopFlg Then
+                    ProgressDialog.Dispose()
+                    ProgressDialog.Close()
+                    Framework.UI.UIUtil.ShowErrorMessage("会社コード:" & CStr(row("CODE")) & vbCrLf & "顧問先情報の出力に失敗しました。", MessageBoxButtons.OK, MessageBoxIcon.Hand, False)
+                    flgFileDelete()
+                    If CreateList.Count > 0 Then
+                        CreateList.RemoveRange(0, CreateList.Count)
+                    End If
+                    Me.IsSilentClose = True
+                    Me.CloseMe()
+                    Exit Sub
+                End If
 
             Next
 
