@@ -258,6 +258,7 @@ Partial Public Class frmNkyDataIkoSelect
     Private Sub txtDataFolder_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDataFolder.Leave
 
         ' Any typed path switches the choice to "Other" and rebuilds the year list from scratch.
+        cboNendo.Value = ""
         cboNendo.Items.Clear()
         'テキスト空白？
         If txtDataFolder.Text <> "" Then
@@ -330,10 +331,10 @@ Partial Public Class frmNkyDataIkoSelect
 
                 If isKyuDir Then
                     ' Several folders can share the same two-digit year. The list keeps each year
-                    ' once, as a string.
-                    If Not nendoList.Contains(nendo.ToString) Then
+                    ' once, as a number.
+                    If Not nendoList.Contains(nendo) Then
                         '絞込用に一時追加
-                        nendoList.Add(nendo.ToString)
+                        nendoList.Add(nendo)
                     End If
                     isKyuDir = False
                 End If
@@ -346,8 +347,8 @@ Partial Public Class frmNkyDataIkoSelect
             nendoList.Sort()
 
             '年度絞込用ListからcbNendoへコピー設定
-            For Each nendoIndex As String In nendoList
-                cboNendo.Items.Add(nendoIndex)
+            For Each nendoIndex As Integer In nendoList
+                cboNendo.Items.Add(nendoIndex.ToString)
             Next
 
             ' Preselects the last entry after the sort, so the dialog opens on the highest-sorting
@@ -391,23 +392,30 @@ Partial Public Class frmNkyDataIkoSelect
         Else
             ' A second character of "1" in Install marks 給与案内人 as installed.
             inst = CStr(rKey.GetValue("Install"))
+            rKey.Close()
             'インストールタイプ2バイト目、値は1か？
-            If inst.ToCharArray()(1) = "1" Then
+            If Len(inst) > 1 AndAlso inst.ToCharArray()(1) = "1" Then
 
                 'インストール先のパス取得
                 regPath = "SOFTWARE\JalnorexSoft\Startup"
                 rKey = Registry.LocalMachine.OpenSubKey(regPath)
-                KYAPATH = CStr(rKey.GetValue("Path"))
+                If rKey Is Nothing Then
+                    KYAPATH = ""
+                    KyuGuideInst = False
+                Else
+                    KYAPATH = CStr(rKey.GetValue("Path"))
+                    rKey.Close()
 
-                If Strings.Right(KYAPATH, 1) <> "\" Then
-                    KYAPATH += "\"
+                    If Strings.Right(KYAPATH, 1) <> "\" Then
+                        KYAPATH += "\"
+                    End If
+
+                    ' Example: a Startup Path of "C:\App" gives "C:\App\Jalnorex\KYUYO2\DATA". The
+                    ' missing backslash is added first.
+                    KYAPATH += "Jalnorex\KYUYO2\DATA"
+
+                    KyuGuideInst = True
                 End If
-
-                ' Example: a Startup Path of "C:\App" gives "C:\App\Jalnorex\KYUYO2\DATA". The
-                ' missing backslash is added first.
-                KYAPATH += "Jalnorex\KYUYO2\DATA"
-
-                KyuGuideInst = True
 
             Else
                 KYAPATH = ""
@@ -435,6 +443,7 @@ Partial Public Class frmNkyDataIkoSelect
 
             'iniファイルのパス
             iniKyu = CStr(rKey.GetValue("Path")) + "\" + "Jalnorex.ini"
+            rKey.Close()
 
             'iniファイルは存在する？
             If System.IO.File.Exists(iniKyu) = False Then
@@ -488,6 +497,7 @@ Partial Public Class frmNkyDataIkoSelect
 
                 'インストールタイプ情報を読み込む
                 inst = CStr(rKey.GetValue("Install"))
+                rKey.Close()
                 If inst = "" Then
                     KYUPATH = ""
                     KyuWinInst = False
