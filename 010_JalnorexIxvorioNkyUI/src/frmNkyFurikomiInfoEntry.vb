@@ -139,9 +139,10 @@ Partial Public Class frmNkyFurikomiInfoEntry
 
         Catch ex As Exception
             Call NkyCommon.ShowExceptionMessage(ex)
+            e.Cancel = True
         Finally
-            ' The lock is released only when the close goes ahead, including after an exception is
-            ' reported.
+            ' The lock is released only when the close goes ahead. After an exception is reported
+            ' the close is cancelled.
             If e.Cancel = False Then
                 '排他リストを排除
                 Call ExclusionRelease()
@@ -307,6 +308,10 @@ Partial Public Class frmNkyFurikomiInfoEntry
 
         Catch ex As Exception
             Call NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            '排他リストに追加
+            Call ExclusionRegist()
+            processingMessage.Dispose()
         End Try
 
     End Sub
@@ -883,7 +888,7 @@ Partial Public Class frmNkyFurikomiInfoEntry
             SetDataNkyFurikomiBusinessLogic()
 
         Catch ex As Exception
-            Call NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
 
     End Sub
@@ -1067,14 +1072,14 @@ Partial Public Class frmNkyFurikomiInfoEntry
             'ビジネスロジック呼び出し
             'gateway生成
             Dim nkyFurikomiInfoEntryGW As New NkyFurikomiInfoEntryBusinessLogicGW
-            ' FormSave and this method both catch and report exceptions without rethrowing, so a
-            ' failed save does not stop the form from closing.
+            ' FormSave and this method rethrow exceptions, so the caller reports a failed save
+            ' and does not go on.
             nkyFurikomiInfoEntryGW.SetData(UserContext, m_NkyFurikomiInfoEntryResultData)
             'インスタンス破棄
             nkyFurikomiInfoEntryGW = Nothing
 
         Catch ex As Exception
-            Call NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
 
     End Sub
