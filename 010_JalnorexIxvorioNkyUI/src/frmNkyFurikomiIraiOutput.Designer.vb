@@ -97,7 +97,7 @@ Partial Class frmNkyFurikomiIraiOutput
         Me.gpbHurikomiMoto.HeaderAppearance = Appearance1
         Me.gpbHurikomiMoto.Location = New System.Drawing.Point(5, 320)
         Me.gpbHurikomiMoto.Name = "gpbHurikomiMoto"
-        Me.gpbHurikomiMoto.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.gpbHurikomiMoto.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.gpbHurikomiMoto.Size = New System.Drawing.Size(480, 112)
         Me.gpbHurikomiMoto.TabIndex = 101
         Me.gpbHurikomiMoto.Text = "振込元"
