@@ -64,9 +64,9 @@ Partial Public Class frmNkyFurikomiIraiOutput
     ''' <param name="e"></param>
     ''' <remarks></remarks> 
     Private Sub frmNkyFurikomiIraiOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'プログレスバーを表示する
+        Dim progressFrm As New JalnorexProgressDialog
         Try
-            'プログレスバーを表示する
-            Dim progressFrm As New JalnorexProgressDialog
             progressFrm.UseWaitMessage = True ' サイクル表示をONにする
             progressFrm.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressFrm.Show(Me)
@@ -102,9 +102,16 @@ Partial Public Class frmNkyFurikomiIraiOutput
             'プログレスバーを終了する
             progressFrm.Close()
             progressFrm.Dispose()
+            progressFrm = Nothing
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If Not progressFrm Is Nothing Then
+                progressFrm.Close()
+                progressFrm.Dispose()
+                progressFrm = Nothing
+            End If
         End Try
     End Sub
 #End Region
