@@ -668,6 +668,8 @@ Public Class frmNkyGensenOutput
 
                     If gensenrow IsNot Nothing Then
                         gensen = gensenrow.GensenChoshuZei
+                    Else
+                        gensen = 0
                     End If
 
                     '年込捨データ
