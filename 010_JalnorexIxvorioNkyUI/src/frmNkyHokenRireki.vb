@@ -1003,7 +1003,7 @@ Public Class frmNkyHokenRireki
                             updRyoritsuRows.NRyoritsu = todofukuKaigoTekiyoInfo.NRyoritsu
                         End If
                         updRyoritsuRows.NStartYmd = todofukuKenpoTekiyoInfo.NStartYmd
-                        updRyoritsuRows.NEndYmd = "99999999"
+                        updRyoritsuRows.NEndYmd = updHokenRows.NEndYmd
                         HokenRirekiDataHolder.RyoritsuInfo.M_NkyRyoritsu.AddM_NkyRyoritsuRow(updRyoritsuRows)
                     Next
                 End If
@@ -1026,6 +1026,7 @@ Public Class frmNkyHokenRireki
             ' Reset in Finally so only the first, automatic run skips the confirmations, even if
             ' it fails.
             HokenRirekiDataHolder.IsOpenHistoryRegistr = False
+            Call SheetEditEnd(shtRireki, False)
         End Try
     End Sub
 
