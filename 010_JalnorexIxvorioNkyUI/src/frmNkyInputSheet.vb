@@ -501,6 +501,7 @@ Public Class frmNkyInputSheet
 
                 Me.ClearLastKey()
                 e.Cancel = True
+                isSaveCanceled = True
                 Exit Sub
             End If
 
