@@ -32,6 +32,9 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 
     Private m_JigyoHokenDataHolder As NkyJigyoHokenDataHolder
 
+    '保存失敗フラグ
+    Private m_SaveFailed As Boolean
+
 
 #Region "Property"
 
@@ -89,11 +92,12 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub frmNkyJigyoHoken_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ProgressDialog As JalnorexProgressDialog = Nothing
         Try
             '----------------------------------------
             'プログレスダイアログ
             '----------------------------------------
-            Dim ProgressDialog As New JalnorexProgressDialog
+            ProgressDialog = New JalnorexProgressDialog
 
             ProgressDialog.UseWaitMessage = True
             ProgressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
@@ -139,6 +143,10 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
             ProgressDialog.Dispose()
 
         Catch ex As Exception
+            If ProgressDialog IsNot Nothing Then
+                ProgressDialog.Close()
+                ProgressDialog.Dispose()
+            End If
             Call NkyCommon.ShowExceptionMessage(ex)
         Finally
             ' Editing is ended even when loading fails. SetDataJigyoHokenInfo also ends it on its
@@ -179,8 +187,13 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
     ''' <remarks></remarks>
     Private Sub frmNkyJigyoHoken_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
+            Me.m_SaveFailed = False
             '本画面
             Me.FormSave()
+            If Me.m_SaveFailed Then
+                e.Cancel = True
+                Exit Sub
+            End If
 
             'セッションデータ設定
             Me.m_JigyoHokenDataHolder = CType(Me.DataHolder, NkyJigyoHokenDataHolder)
@@ -393,6 +406,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
             Call Me.SetDataNkyJigyoHokenBusinessLogic()
 
         Catch ex As Exception
+            Me.m_SaveFailed = True
             Call NkyCommon.ShowExceptionMessage(ex)
         Finally
 
@@ -411,6 +425,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
             NkyJigyoHokenBusinessLogic.SetData(UserContext, Me.m_NkyJigyoHokenResultData)
 
         Catch ex As Exception
+            Me.m_SaveFailed = True
             Call NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub
