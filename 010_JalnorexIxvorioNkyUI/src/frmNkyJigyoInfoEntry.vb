@@ -554,7 +554,10 @@ Public Class frmNkyJigyoInfoEntry
                 '「前回の試算結果を排除する場合は、複数事業所ガイドにて再計賞を行って下さい。」
                 '「事業所別保険情報ガイドへ遷移しますか？」
                 If UIUtil.ShowMessage(Me.UserContext, "Nky_Con_RyoritsuUpdate", "", "", "", "", "", "") = Windows.Forms.DialogResult.No Then
-                    Call Me.FormSave(False)
+                    If Me.FormSave(False) = False Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                     IsRecalculation = False
                 Else
                     IsRecalculation = True
@@ -602,8 +605,8 @@ Public Class frmNkyJigyoInfoEntry
 #Region "保存処理"
 
     ''' <summary>
-    ''' Returns False only when GetDataJigyo throws. Errors inside SetDataNkyJigyoInfoBusinessLogic
-    ''' are shown there and do not reach the caller.
+    ''' Returns False when GetDataJigyo, the server save or the recalculation throws. The error is
+    ''' shown here.
     ''' </summary>
     Private Function FormSave(Optional ByVal keisanFlg As Boolean = True) As Boolean
         Try
@@ -812,7 +815,7 @@ Public Class frmNkyJigyoInfoEntry
 
 
         Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
     End Sub
 
@@ -1033,8 +1036,8 @@ Public Class frmNkyJigyoInfoEntry
             shtJigyoInfoMoto.MaxRows = GridLen
             For CopyRow As Integer = 18 To shtJigyoInfoMoto.MaxRows - 1
                 'コピー元貼付先
-                shtJigyoInfoMoto.Copy(New Range(0, 0, 0, shtJigyoInfoMoto.MaxRows - 1), New Position(0, CopyRow), DataTransferMode.Formula)
-                shtJigyoInfoMoto.Copy(New Range(0, 0, 1, shtJigyoInfoMoto.MaxRows - 1), New Position(0, CopyRow), DataTransferMode.Formula)
+                shtJigyoInfoMoto.Copy(New Range(0, 0, 0, 0), New Position(0, CopyRow), DataTransferMode.Formula)
+                shtJigyoInfoMoto.Copy(New Range(0, 0, 1, 0), New Position(0, CopyRow), DataTransferMode.Formula)
                 shtJigyoInfoMoto.Rows(CopyRow).Height = shtJigyoInfoMoto.Rows(0).Height
             Next
             Call shtJigyoInfoMoto.Controller.InitSheet()
@@ -1645,7 +1648,7 @@ Public Class frmNkyJigyoInfoEntry
 
     ''' <summary>
     ''' Compares each office in the first-load snapshot with the current table by code. A missing
-    ''' code, or a changed name or display name, counts as a change.
+    ''' code, a changed name or display name, or an added office counts as a change.
     ''' </summary>
     Private Function DataUpdateCheck() As Boolean
         For Each infoRow As NkyJigyoshoData.M_NkyJigyoshoRow In Me.InitialJigyoshoData.M_NkyJigyosho.Rows
@@ -1665,6 +1668,10 @@ Public Class frmNkyJigyoInfoEntry
                 Return True
             End If
         Next
+
+        If Me.m_NkyJigyoResultData.JigyoshoInfoData.M_NkyJigyosho.Rows.Count <> Me.InitialJigyoshoData.M_NkyJigyosho.Rows.Count Then
+            Return True
+        End If
 
         Return False
 
