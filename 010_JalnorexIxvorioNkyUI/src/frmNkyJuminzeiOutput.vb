@@ -225,7 +225,7 @@ Public Class frmNkyJuminzeiOutput
                 toItem = NullReplace.NStr(cboSityousonTo.Items(cboSityousonTo.SelectedIndex).Description)
                 ' The codes are compared as strings, not numbers. For example, "9" sorts after
                 ' "10".
-                If (Not fromItem Is Nothing AndAlso Not toItem Is Nothing AndAlso fromItem.CompareTo(toItem) > 0) Then
+                If (Not String.IsNullOrEmpty(fromItem) AndAlso Not String.IsNullOrEmpty(toItem) AndAlso fromItem.CompareTo(toItem) > 0) Then
                     cboSityousonTo.SetError()
                     cboSityousonFrom.SetError()
                     UIUtil.ShowMessage(UserContext, "Nky_Err_ShityosonCompare", "", "", "", "", "", "")
@@ -337,7 +337,7 @@ Public Class frmNkyJuminzeiOutput
                 'コンボボックスの項目を設定
                 Dim fromItem As String = NullReplace.NStr(cboSityousonFrom.Items(cboSityousonFrom.SelectedIndex).Description)
                 Dim toItem As String = NullReplace.NStr(cboSityousonTo.Items(cboSityousonTo.SelectedIndex).Description)
-                If Not fromItem Is Nothing AndAlso Not toItem Is Nothing AndAlso fromItem.CompareTo(toItem) > 0 Then
+                If Not String.IsNullOrEmpty(fromItem) AndAlso Not String.IsNullOrEmpty(toItem) AndAlso fromItem.CompareTo(toItem) > 0 Then
                     ' Focus goes back to the combo that was just left, and the error marks stay
                     ' until the range is valid.
                     Dim cob As JalnorexComboEditor = CType(sender, JalnorexComboEditor)
