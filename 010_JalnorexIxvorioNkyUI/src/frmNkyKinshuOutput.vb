@@ -405,7 +405,15 @@ Public Class frmNkyKinshuOutput
         '取得順は金種ID順にする
 
         sortCond = "KinshuID ASC"
-        kinshuMaster.M_NkyKinshu.Select(String.Empty, sortCond)
+        Dim sortedRows As DataRow() = kinshuMaster.M_NkyKinshu.Select(String.Empty, sortCond)
+        Dim sortedTable As DataTable = kinshuMaster.M_NkyKinshu.Clone()
+        For Each sortedRow As DataRow In sortedRows
+            sortedTable.ImportRow(sortedRow)
+        Next
+        kinshuMaster.M_NkyKinshu.Clear()
+        For Each sortedRow As DataRow In sortedTable.Rows
+            kinshuMaster.M_NkyKinshu.ImportRow(sortedRow)
+        Next
 
     End Sub
 
@@ -467,7 +475,7 @@ Public Class frmNkyKinshuOutput
     ''' </remarks>
     Private Sub frmNkyKinshuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim epd As JalnorexProgressDialog
+        Dim epd As JalnorexProgressDialog = Nothing
         Dim businessLogicGW As NkyKinshuOutputBusinessLogicGW
         Try
             epd = New JalnorexProgressDialog
@@ -508,6 +516,10 @@ Public Class frmNkyKinshuOutput
             epd.Close()
             epd.Dispose()
         Catch ex As Exception
+            If epd IsNot Nothing AndAlso Not epd.IsDisposed Then
+                epd.Close()
+                epd.Dispose()
+            End If
             Call NkyCommon.ShowExceptionMessage(ex)
         End Try
 
