@@ -81,8 +81,9 @@ Partial Public Class frmNkyKintaiMeisaiOutput
     '補足事項:
     '*******************************************************************************
     Private Sub frmNkyKintaiMeisaiOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim progress As JalnorexProgressDialog = Nothing
         Try
-            Dim progress As New JalnorexProgressDialog()
+            progress = New JalnorexProgressDialog()
 
             ' プログレスバーを進捗がわかる方式へ変更する
             progress.UseWaitMessage = True
@@ -128,6 +129,10 @@ Partial Public Class frmNkyKintaiMeisaiOutput
             progress.Dispose()
 
         Catch ex As Exception
+            If progress IsNot Nothing Then
+                progress.Close()
+                progress.Dispose()
+            End If
             NkyCommon.ShowExceptionMessage(ex)
         End Try
 
@@ -178,7 +183,7 @@ Partial Public Class frmNkyKintaiMeisaiOutput
             ' Every month change resets the category to ALL.
             Me.cboKoyoukubun.SelectedIndex = 0
 
-            Me.YobidasuMotoFormID = "frmNkyKyuyoMeisaiOutput"
+            Me.YobidasuMotoFormID = "frmNkyKintaiMeisaiOutput"
             Me.YobidasuMotoType = "4"
 
             '排他制御用支給月情報格納
