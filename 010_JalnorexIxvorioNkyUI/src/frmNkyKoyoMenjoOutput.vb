@@ -89,8 +89,8 @@ Public Partial Class frmNkyKoyoMenjoOutput
             ' This condition applies to both target choices.
             filter.Append("HihokenshaKbn = 1 ")
             If optTaishoThisYear.Checked Then
-                filter.Append("AND Age is not null AND Age = " + KoyoMenjoNenrei.ToString())
-                filter.Append("AND ShikakuShutokuKbn = 1")
+                filter.Append("AND Age is not null AND Age = " + KoyoMenjoNenrei.ToString() + " ")
+                filter.Append("AND ShikakuShutokuKbn = 1 ")
                 filter.Append("AND KoyouSoshitsuYmd is not null ")
             End If
 
