@@ -122,7 +122,7 @@ Partial Class frmNkyKoyoSoshitsuOutput
         Me.gpbShikakuYmd.HeaderAppearance = Appearance22
         Me.gpbShikakuYmd.Location = New System.Drawing.Point(5, 288)
         Me.gpbShikakuYmd.Name = "gpbShikakuYmd"
-        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.gpbShikakuYmd.Size = New System.Drawing.Size(480, 80)
         Me.gpbShikakuYmd.TabIndex = 183
         Me.gpbShikakuYmd.Text = "資格喪失日"

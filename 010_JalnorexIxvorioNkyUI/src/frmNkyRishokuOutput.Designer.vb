@@ -85,7 +85,7 @@ Partial Class frmNkyRishokuOutput
         Me.gpbShikakuYmd.HeaderAppearance = appearance23
         Me.gpbShikakuYmd.Location = New System.Drawing.Point(5, 200)
         Me.gpbShikakuYmd.Name = "gpbShikakuYmd"
-        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.gpbShikakuYmd.Size = New System.Drawing.Size(480, 80)
         Me.gpbShikakuYmd.TabIndex = 184
         Me.gpbShikakuYmd.Text = "退職日"

@@ -161,7 +161,7 @@ Partial Class frmNkyShahoShutokuOutput
         Me.gpbShikakuYmd.HeaderAppearance = Appearance2
         Me.gpbShikakuYmd.Location = New System.Drawing.Point(5, 288)
         Me.gpbShikakuYmd.Name = "gpbShikakuYmd"
-        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.gpbShikakuYmd.Size = New System.Drawing.Size(480, 80)
         Me.gpbShikakuYmd.TabIndex = 15
         Me.gpbShikakuYmd.Text = "資格取得日"
