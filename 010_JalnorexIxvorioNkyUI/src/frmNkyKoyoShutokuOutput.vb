@@ -31,9 +31,9 @@ Public Class frmNkyKoyoShutokuOutput
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub frmNkyKoyoShutokuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim progressDialog As JalnorexProgressDialog = New JalnorexProgressDialog()
         Try
 
-            Dim progressDialog As JalnorexProgressDialog = New JalnorexProgressDialog()
             progressDialog.UseWaitMessage = True
             progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressDialog.Show(Me)
@@ -97,8 +97,15 @@ Public Class frmNkyKoyoShutokuOutput
 
             progressDialog.Close()
             progressDialog.Dispose()
+            progressDialog = Nothing
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If (Not progressDialog Is Nothing) Then
+                progressDialog.Close()
+                progressDialog.Dispose()
+                progressDialog = Nothing
+            End If
         End Try
 
     End Sub
