@@ -51,8 +51,8 @@ Public Class frmNkyKoyoSoshitsuOutput
     ''' <param name="e"></param>
     ''' <remarks>排他制御・基本モードで起動</remarks>
     Private Sub frmNkyKoyoSoshitsuOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dlgWait As New JalnorexProgressDialog
         Try
-            Dim dlgWait As New JalnorexProgressDialog
             dlgWait.UseWaitMessage = True
             dlgWait.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlgWait.Show(Me)
@@ -117,11 +117,18 @@ Public Class frmNkyKoyoSoshitsuOutput
 
             dlgWait.Close()
             dlgWait.Dispose()
+            dlgWait = Nothing
             ''v15.04
             SetShainListGrid()
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If Not dlgWait Is Nothing Then
+                dlgWait.Close()
+                dlgWait.Dispose()
+                dlgWait = Nothing
+            End If
         End Try
     End Sub
     ''' <summary>
