@@ -232,8 +232,10 @@ Public Class frmNkyKyuyoChoseiInfo
             Dim i As Integer
             Dim index As Integer
             Dim nKyuyoSonotaRow As NkyKyuyoSonotaData.M_NkyKyuyoSonotaRow
-            For index = 0 To Me.NkyKyuyoSonotaInfo.Length - 1
-                nKyuyoSonotaRow = Me.NkyKyuyoSonotaInfo(index)
+            Dim sonotaInfo As NkyKyuyoSonotaData.M_NkyKyuyoSonotaRow() = Me.NkyKyuyoSonotaInfo
+            Dim sonotaUserInfo As NkyKyuyoSonotaData.M_NkyKyuyoSonotaRow() = Me.NkyKyuyoSonotaUserInfo
+            For index = 0 To sonotaInfo.Length - 1
+                nKyuyoSonotaRow = sonotaInfo(index)
 
                 ' A blank name marks the row unused and clears its name and attribute code. The
                 ' title print flag is saved either way.
@@ -270,9 +272,9 @@ Public Class frmNkyKyuyoChoseiInfo
                 nKyuyoSonotaRow = Nothing
             Next
 
-            i = Me.NkyKyuyoSonotaInfo.Length
-            For index = 0 To Me.NkyKyuyoSonotaUserInfo.Length - 1
-                Dim nKyuyoSonotaRow1 As NkyKyuyoSonotaData.M_NkyKyuyoSonotaRow = Me.NkyKyuyoSonotaUserInfo(index)
+            i = sonotaInfo.Length
+            For index = 0 To sonotaUserInfo.Length - 1
+                Dim nKyuyoSonotaRow1 As NkyKyuyoSonotaData.M_NkyKyuyoSonotaRow = sonotaUserInfo(index)
 
                 If Not (String.Empty.Equals(Me.shtOther(0, i + index).Text.TrimEnd())) Then
                     nKyuyoSonotaRow1.NKoumokuName = Me.shtOther(0, i + index).Text.TrimEnd()
@@ -409,14 +411,14 @@ Public Class frmNkyKyuyoChoseiInfo
     End Function
 
     ''' <summary>
-    ''' Returns False only for row 0 with a blank name after the user answers OK, and the name is
-    ''' then restored from the first attribute-coded row. Other rows may be blanked without any
-    ''' check.
+    ''' Returns False only for row 0 with a blank name after the user answers OK, when row 0 is
+    ''' the first attribute-coded row, and the name is then restored from it. Other rows, and a
+    ''' user row in row 0, may be blanked without any check.
     ''' </summary>
     Private Function YoyakuChkErr() As Boolean
         Dim tabInfo As frmNkyKyuyoInfoEntry = DirectCast(ParentForm, frmNkyKyuyoInfoEntry)
         Dim rowIndex As Integer = Me.shtOther.ActivePosition.Row
-        If (0 = rowIndex) Then
+        If (0 = rowIndex) AndAlso Me.NkyKyuyoSonotaInfo.Length > rowIndex Then
             ' AndAlso keeps the message from showing unless the name is blank.
             If String.Empty.Equals(Me.shtOther(0, rowIndex).Text.Trim) _
                 AndAlso UIUtil.ShowMessage(tabInfo.UserContext, "Nky_Err_YoyakuKoumokuDelete", "", "", "", "", "", "") = DialogResult.OK Then
