@@ -89,11 +89,12 @@ Public Class frmNkyKyuyoFBData
     '起動したときに呼ばれる
     Private Sub frmNkyKyuyoFBData_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        Dim oProgressDialog As JalnorexProgressDialog = Nothing
         Try
             '------------------------------------------
             '１．処理中パネルの生成
             '------------------------------------------
-            Dim oProgressDialog As New JalnorexProgressDialog
+            oProgressDialog = New JalnorexProgressDialog
             oProgressDialog.UseWaitMessage = True
             oProgressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
 
@@ -146,6 +147,10 @@ Public Class frmNkyKyuyoFBData
             oProgressDialog.Dispose()
 
         Catch ex As Exception
+            If oProgressDialog IsNot Nothing Then
+                oProgressDialog.Close()
+                oProgressDialog.Dispose()
+            End If
             NkyCommon.ShowExceptionMessage(ex)
         End Try
 
@@ -721,6 +726,7 @@ Public Class frmNkyKyuyoFBData
                 Else
                     '取込フォーマットがデジタルマネーの時
                     If (optFileiSplitOn.Checked = True) _
+                       AndAlso dtKyuyoFBDataForPrint.Rows(i).Item("BankCodeC") IsNot System.DBNull.Value _
                        AndAlso 1 <= m_ShikinIdoGyosha.Tables(0).Select(String.Format("BankCode = {0}" _
                                                                                      , dtKyuyoFBDataForPrint.Rows(i).Item("BankCodeC"))).Length Then
                         '送金事業者側

@@ -535,7 +535,8 @@ Public Class frmNkyShoyoFBData
                     resultDataForF9.NkyShoyoFBData.Tables(0).Rows(getuCnt).Item(getuColumn) = kozaFurikomi1
                 Else
                     '20130425Add 振込の出力が【分割出力：する】の場合同じ銀行コード区分の当月側は処理しない
-                    If optFileiSplitOn.Checked = True Then
+                    If optFileiSplitOn.Checked = True _
+                        AndAlso DBNull.Value IsNot resultDataForF9.NkyShoyoFBData.Tables(0).Rows(getuCnt).Item("BankCodeC") Then
                         ' With split output on, a second-account amount whose bank code matches a
                         ' provider's BankCode is kept out of this file and its total. The
                         ' digital-money run is the one that writes second-account amounts.
