@@ -156,6 +156,7 @@ Public Class frmNkyKyuyoInfoEntry
             gw.SetData(UserContext, NkyKyuyoInfoEntryData)
         Catch ex As Exception
             'エラーが発生した場合は画面をクローズしない
+            e.Cancel = True
             ShowExceptionMessage(ex)
         Finally
             ' The lock is kept while the form stays open, so it is released only when the close
