@@ -36,8 +36,9 @@ Partial Public Class frmNkyKyuyoInfoOutput
     End Sub
 
     Private Sub frmNkyKyuyoInfoOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim progressDialog As JalnorexProgressDialog = Nothing
         Try
-            Dim progressDialog As New JalnorexProgressDialog
+            progressDialog = New JalnorexProgressDialog
             progressDialog.UseWaitMessage = True
             progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressDialog.Show(Me)
@@ -52,10 +53,14 @@ Partial Public Class frmNkyKyuyoInfoOutput
             'グリッドセット
             SetShainListGrid()
 
-            progressDialog.Close()
-            progressDialog.Dispose()
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If progressDialog IsNot Nothing Then
+                progressDialog.Close()
+                progressDialog.Dispose()
+                progressDialog = Nothing
+            End If
         End Try
     End Sub
 
