@@ -214,8 +214,8 @@ Imports Jalnorex.Ixvorio.Nky.UI.SharedLogic
     End Sub
 
     Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles MyBase.F9KeyDown
+        Dim dlg As New JalnorexProgressDialog
         Try
-            Dim dlg As New JalnorexProgressDialog
             dlg.UseWaitMessage = True
             dlg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlg.Show()
@@ -299,6 +299,7 @@ Imports Jalnorex.Ixvorio.Nky.UI.SharedLogic
             outputInfoList = Nothing
 
         Catch ex As Exception
+            dlg.Dispose()
             NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub
@@ -618,7 +619,6 @@ Imports Jalnorex.Ixvorio.Nky.UI.SharedLogic
                         ' Only a blanked user item is also removed from the layout.
                         .NKoumokuName = Nothing                    '項目名
                         .NKoumokuUseFlg = False                    '項目使用フラグ
-                        .NKoumokuZokuseiCode = Nothing             '項目属性コード
                         .NKintaiInputKbn = "0"                     '勤怠入力区分
                         .NKagenKbn = "1"                           '下限区分
                         ' Heading print is still read from column 3 when the name is blank.

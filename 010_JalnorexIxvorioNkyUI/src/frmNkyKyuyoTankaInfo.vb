@@ -284,8 +284,10 @@ Public Class frmNkyKyuyoTankaInfo
                 Exit Try
             End If
             Dim index As Integer
-            For index = 0 To NkyKyuyoTankaInfo.Length - 1
-                Dim nkyKyuyoTanka As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = NkyKyuyoTankaInfo(index)
+            Dim tankaInfo() As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = NkyKyuyoTankaInfo
+            Dim tankaUserInfo() As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = NkyKyuyoTankaUserInfo
+            For index = 0 To tankaInfo.Length - 1
+                Dim nkyKyuyoTanka As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = tankaInfo(index)
 
                 If Not String.Empty.Equals(shtTanka.Item(0, index).Text.TrimEnd) Then
                     nkyKyuyoTanka.NKoumokuName = shtTanka.Item(0, index).Text.TrimEnd
@@ -342,9 +344,9 @@ Public Class frmNkyKyuyoTankaInfo
                 End If
             Next
             Dim j As Integer
-            Dim i = NkyKyuyoTankaInfo.Length
-            For j = 0 To NkyKyuyoTankaUserInfo.Length - 1
-                Dim nkyKyuyoTankaUser As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = NkyKyuyoTankaUserInfo(j)
+            Dim i = tankaInfo.Length
+            For j = 0 To tankaUserInfo.Length - 1
+                Dim nkyKyuyoTankaUser As Data.NkyKyuyoTankaData.M_NkyKyuyoTankaRow = tankaUserInfo(j)
 
                 If Not String.Empty.Equals(shtTanka.Item(0, i + j).Text.TrimEnd) Then
                     nkyKyuyoTankaUser.NKoumokuName = shtTanka.Item(0, i + j).Text.TrimEnd
