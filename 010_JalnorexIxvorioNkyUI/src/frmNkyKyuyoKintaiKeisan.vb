@@ -513,9 +513,9 @@ Public Class frmNkyKyuyoKintaiKeisan
     Private Function GetNKeisanShikiUseFlgValue(ByVal row As Integer) As Boolean
         Dim NKeisanShikiUseFlg As Boolean = False
         Dim val As String
-        ' The sheet row is taken as KoumokuID minus 1, so this relies on item IDs running from 1
-        ' in sheet row order.
-        val = shtKintaiKeisan(0, row - 1).Text.TrimEnd
+        ' row is the KoumokuID. GetSheetRow turns it into the sheet row, following the sheet
+        ' order of reserved then user items.
+        val = shtKintaiKeisan(0, GetSheetRow(row)).Text.TrimEnd
         '計算項目にデータがあれば計算式使用すると判断
         If (Not String.Empty.Equals(val)) Then
             NKeisanShikiUseFlg = True
@@ -532,6 +532,18 @@ Public Class frmNkyKyuyoKintaiKeisan
             End If
         Next
         Return NKeisanShikiUseFlg
+    End Function
+    '項目IDからシート行を取得
+    Private Function GetSheetRow(ByVal koumokuID As Integer) As Integer
+        Dim kyr = KyuyoKintaiYoyakuData
+        Dim kur = KyuyoKintaiYuzaData
+        For i As Integer = 0 To kyr.Length - 1
+            If kyr(i).KoumokuID = koumokuID Then Return i
+        Next
+        For j As Integer = 0 To kur.Length - 1
+            If kur(j).KoumokuID = koumokuID Then Return j + kyr.Length
+        Next
+        Return -1
     End Function
     '給与計算式 
     Private Sub SetKyuyoKeisanShikiData()
@@ -904,8 +916,8 @@ Public Class frmNkyKyuyoKintaiKeisan
     End Sub
     '画面初期表示
     Private Sub frmNkyKyuyoKintaiKeisan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim progressDialog As New JalnorexProgressDialog()
         Try
-            Dim progressDialog As New JalnorexProgressDialog()
             progressDialog.UseWaitMessage = True
             progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressDialog.Show(Me)
@@ -928,11 +940,11 @@ Public Class frmNkyKyuyoKintaiKeisan
             If -1 < rowPosition Then shtKintaiKeisan.ActivePosition = New Position(0, rowPosition)
 
 
-            progressDialog.Close()
-            progressDialog.Dispose()
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         Finally
+            progressDialog.Close()
+            progressDialog.Dispose()
             Call SheetEditEnd(shtKintaiKeisan, False)
         End Try
 
@@ -1061,9 +1073,12 @@ Public Class frmNkyKyuyoKintaiKeisan
                     progressDialog.UseWaitMessage = True
                     progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
                     progressDialog.Show(Me)
-                    SaveData()
-                    progressDialog.Close()
-                    progressDialog.Dispose()
+                    Try
+                        SaveData()
+                    Finally
+                        progressDialog.Close()
+                        progressDialog.Dispose()
+                    End Try
                 Else
                     ' Failed checks keep the dialog open and nothing is saved.
                     e.Cancel = True
