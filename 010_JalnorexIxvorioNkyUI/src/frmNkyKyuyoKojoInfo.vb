@@ -801,12 +801,13 @@ Public Class frmNkyKyuyoKojoInfo
     ''' <remarks></remarks>
     Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
 
+        Dim tmpProgress As JalnorexProgressDialog = Nothing
         Try
 
 
             ' The wait dialog is closed on the failed-check path and again before the preview
             ' starts.
-            Dim tmpProgress As New JalnorexProgressDialog
+            tmpProgress = New JalnorexProgressDialog
             tmpProgress.UseWaitMessage = True
             tmpProgress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             tmpProgress.Show()
@@ -905,6 +906,7 @@ Public Class frmNkyKyuyoKojoInfo
 
             tmpProgress.Close()
             tmpProgress.Dispose()
+            tmpProgress = Nothing
 
 
             '**************************************************
@@ -922,6 +924,11 @@ Public Class frmNkyKyuyoKojoInfo
             outputColllection = Nothing
 
         Catch ex As Exception
+
+            If tmpProgress IsNot Nothing Then
+                tmpProgress.Close()
+                tmpProgress.Dispose()
+            End If
 
             NkyCommon.ShowExceptionMessage(ex)
 
@@ -1161,8 +1168,11 @@ Public Class frmNkyKyuyoKojoInfo
                 Return
             End If
 
-            For r As Integer = 0 To NkyKyuyoKojoInfo.Length - 1
-                With NkyKyuyoKojoInfo(r)
+            Dim kojoInfo() As NkyKyuyoKojoData.M_NkyKyuyoKojoRow = NkyKyuyoKojoInfo
+            Dim kojoUserInfo() As NkyKyuyoKojoData.M_NkyKyuyoKojoRow = NkyKyuyoKojoUserInfo
+
+            For r As Integer = 0 To kojoInfo.Length - 1
+                With kojoInfo(r)
                     If Not String.Empty.Equals(shtKojo(0, r).Text.TrimEnd) Then
                         '項目名
                         .NKoumokuName = shtKojo(0, r).Text.TrimEnd
@@ -1241,10 +1251,10 @@ Public Class frmNkyKyuyoKojoInfo
             Next
 
             ' User rows start in the grid right after the system rows.
-            Dim cnt As Integer = NkyKyuyoKojoInfo.Length
+            Dim cnt As Integer = kojoInfo.Length
 
-            For r As Integer = 0 To NkyKyuyoKojoUserInfo.Length - 1
-                With NkyKyuyoKojoUserInfo(r)
+            For r As Integer = 0 To kojoUserInfo.Length - 1
+                With kojoUserInfo(r)
                     If Not String.Empty.Equals(shtKojo(0, cnt + r).Text.TrimEnd) Then
                         '項目名
                         .NKoumokuName = shtKojo(0, cnt + r).Text.TrimEnd
