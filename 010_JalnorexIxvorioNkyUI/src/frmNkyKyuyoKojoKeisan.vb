@@ -129,6 +129,9 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
                     Call GetKeisanGoumoku()
                     Call GetKyuyoKeisanShiki()
                 End If
+            Else
+                p_Dialog.Close()
+                p_Dialog.Dispose()
             End If
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
