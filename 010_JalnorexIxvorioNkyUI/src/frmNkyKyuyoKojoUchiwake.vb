@@ -603,6 +603,8 @@ Public Class frmNkyKyuyoKojoUchiwake
                 End If
             Next
             Me.cboKoyouKbn.SelectedIndex = idx
+            ' 表示中の雇用区分IDと一致させる
+            Call SetNkyKoyouKbnID()
         End If
     End Sub
     ''' --------------------------------------------------------------------------------
