@@ -714,6 +714,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
 
             '競合チェック
             If GetResults() Then
+                loadFalg = True
                 Exit Sub
             End If
 
