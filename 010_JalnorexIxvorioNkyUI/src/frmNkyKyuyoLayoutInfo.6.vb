@@ -162,7 +162,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
             Next i
             ' Uses the same slot mapping as the deduction branch of SetComboData. Positions 21 to
             ' 32 map to slots 25 to 36, and 10 to 20 map to 13 to 23.
-            For i = 1 To 36
+            For i = 1 To 32
                 Select Case i
                     Case 21 To 32
                         cboKojo(i + 4).DropDownWidth = 180
