@@ -197,6 +197,8 @@ Partial Public Class frmNkyKyuyoLayoutInfo
 
             Next
 
+            Return True
+
 
         Catch ex As Exception
             ShowExceptionMessage(ex)
