@@ -831,7 +831,7 @@ Public Class frmNkyKyuyoListOutput
                 End If
             Next j
 
-            For j = 1 To 9
+            For j = 1 To 10
                 If NDec(0).CompareTo(ndec(kyuyoInfoDataForPrint.Tables(0).Rows(i).Item(COLUMN_KINTAI & NStr(j).PadLeft(2, "0")))) = 0 AndAlso "2".Equals(NStr(kyuyoInfoDataForPrint.Tables(0).Rows(i).Item("KINTAITITLEPRINT" & NStr(j).PadLeft(2, "0")))) Then
                     kyuyoInfoDataForPrint.Tables(0).Rows(i).Item(COLUMN_KINTAI & NStr(j).PadLeft(2, "0")) = DBNull.Value
                 End If

@@ -131,6 +131,7 @@ BEGIN
            SUM(CASE WHEN V.KoumokuKbn = '1' AND V.KoumokuID = 9 THEN V.KoumokuSetteichi END) AS Kintai09,
            MAX(CASE WHEN V.KoumokuKbn = '1' AND V.KoumokuID = 9 THEN V.TitlePrintKbn END) AS KINTAITITLEPRINT09,
            SUM(CASE WHEN V.KoumokuKbn = '1' AND V.KoumokuID = 10 THEN V.KoumokuSetteichi END) AS Kintai10,
+           MAX(CASE WHEN V.KoumokuKbn = '1' AND V.KoumokuID = 10 THEN V.TitlePrintKbn END) AS KINTAITITLEPRINT10,
            SUM(CASE WHEN V.KoumokuKbn = '6' AND V.KoumokuID = 1 THEN V.KoumokuSetteichi END) AS Yukyu01,
            MAX(CASE WHEN V.KoumokuKbn = '6' AND V.KoumokuID = 1 THEN V.TitlePrintKbn END) AS YUKYUTITLEPRINT01,
            SUM(CASE WHEN V.KoumokuKbn = '6' AND V.KoumokuID = 2 THEN V.KoumokuSetteichi END) AS Yukyu02,
