@@ -317,10 +317,11 @@ Partial Public Class frmNkyKyuyoMeisaiInput
 
             meisaiInputCommon.Preview(Me)
 
-            F9syoriFlg = False
-
         Catch ex As Exception
             ShowExceptionMessage(ex)
+
+        Finally
+            F9syoriFlg = False
 
         End Try
 
@@ -636,6 +637,7 @@ Partial Public Class frmNkyKyuyoMeisaiInput
                 ' The flag is cleared before Affirmation so a cancelled close does not leave it
                 ' set.
                 isAffirmationClick = False
+                e.Cancel = True
                 e.Cancel = Not meisaiInputCommon.Affirmation(Me, menuCreate)
 
                 txtShainCode.SelectAll()

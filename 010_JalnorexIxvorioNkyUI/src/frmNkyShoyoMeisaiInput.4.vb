@@ -627,6 +627,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
                 ' next close attempt.
                 isAffirmationClick = False
                 'フォームクローズ時に走るイベント
+                e.Cancel = True
                 e.Cancel = Not meisaiInputCommon.Affirmation(Me, isAffirm)
 
                 txtShainCode.SelectAll()
