@@ -65,6 +65,7 @@ Public Class frmNkyKyuyoMeisaiOutput
     ''' <history>
     ''' </history>
     Private Sub frmNkyKyuyoMeisaiOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim prgDialog As JalnorexProgressDialog = Nothing
         Try
             ' Stops before any loading when the exclusion registration fails.
             ExclusionRegist()
@@ -72,7 +73,7 @@ Public Class frmNkyKyuyoMeisaiOutput
                 Exit Sub
             End If
 
-            Dim prgDialog As New JalnorexProgressDialog()
+            prgDialog = New JalnorexProgressDialog()
             prgDialog.UseWaitMessage = True
             prgDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             prgDialog.Show(Me)
@@ -118,6 +119,10 @@ Public Class frmNkyKyuyoMeisaiOutput
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If prgDialog IsNot Nothing Then
+                prgDialog.Dispose()
+            End If
         End Try
     End Sub
 
@@ -858,7 +863,7 @@ Public Class frmNkyKyuyoMeisaiOutput
                     Me.m_KyuyoInfoDataForPrint.Tables(0).Rows(row).Item("SonotaKoumokuSetteichi" & CStr(index)) = System.DBNull.Value
                 End If
             Next
-            If Me.m_KyuyoInfoDataForPrint.Tables(0).Rows(row).Item("TrafficChargePerMonth") Is Nothing Then
+            If Me.m_KyuyoInfoDataForPrint.Tables(0).Rows(row).Item("TrafficChargePerMonth") Is System.DBNull.Value Then
 
                 Me.m_KyuyoInfoDataForPrint.Tables(0).Rows(row).Item("TrafficChargePerMonth") = 0
 
