@@ -1389,7 +1389,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
             Dim p_value As NkyKyuyoKojoData.M_NkyKyuyoKojoRow
             Dim p_UseFlg As Boolean
             p_value = KyuyoKojoYuuzaData(p_row)
-            p_UseFlg = GetNKeisanShikiUseFlgValue(p_value.KoumokuID, p_value.HyojiJunjo + KyuyoKojoYoyakuData.Length - 1)
+            p_UseFlg = GetNKeisanShikiUseFlgValue(p_value.KoumokuID, p_row + KyuyoKojoYoyakuData.Length)
             If Not String.Empty.Equals(Me.shtKoujoKeisan.Cell(0, p_row + KyuyoKojoYoyakuData.Length).Text.TrimEnd()) Then
                 '計算項目1～5のどれかに値がある
                 p_value.NKeisanShikiUseFlg = p_UseFlg

@@ -1147,9 +1147,9 @@ Public Class frmNkyKyuyoShikyuKeisan
 
         For i As Integer = 0 To m_NkyKyuyoShikyuRows.Length - 1
             Dim M_NkyKyuyoShikyuRow As NkyKyuyoShikyuData.M_NkyKyuyoShikyuRow = m_NkyKyuyoShikyuRows(i)
-            ' This assumes user items' HyojiJunjo run 1, 2, 3 with no gaps. Then HyojiJunjo 1 with
-            ' 3 reserved rows gives sheet row 3, the same row GetCboText fills as l + rowCount.
-            NKeisanShikiUseFlg = GetNKeisanShikiUseFlgValue(M_NkyKyuyoShikyuRow.KoumokuID, M_NkyKyuyoShikyuRow.HyojiJunjo + KyuyoShikyuYoyakuData.Length - 1)
+            ' A user item sits at its list index plus the reserved count, the same row GetCboText
+            ' fills as l + rowCount.
+            NKeisanShikiUseFlg = GetNKeisanShikiUseFlgValue(M_NkyKyuyoShikyuRow.KoumokuID, i + m_NkyKyuyoShikyuRowsYoyaku.Length)
 
             If NKeisanShikiUseFlg Then
                 M_NkyKyuyoShikyuRow.NKeisanShikiUseFlg = NKeisanShikiUseFlg
