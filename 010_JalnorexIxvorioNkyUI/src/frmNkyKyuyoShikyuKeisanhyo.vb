@@ -399,12 +399,15 @@ Public Class frmNkyKyuyoShikyuKeisanhyo
         pd.UseWaitMessage = True '使用しているWaitMessageコントロールの表示をすることを設定
         pd.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
         pd.Show(Me)
+        Try
         Me.SetKyuyoKeisanKisoData() '登録
         Me.SetNkyKoyouKbnID()
         Me.GetKiso()        ' 画面から取得した雇用区分IDを使用して項目を再描画
         Me.GeKensanKiso()
+        Finally
         pd.Close()          'Waitを閉じる
         pd.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -798,6 +801,7 @@ Public Class frmNkyKyuyoShikyuKeisanhyo
             pd.UseWaitMessage = True '使用しているWaitMessageコントロールの表示をすることを設定
             pd.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             pd.Show(Me)
+            Try
             NkyCommon.SheetEditStrat(Nothing, shtSikyuKeisanhyo)
             shtSikyuKeisanhyo.Controller.InitSheet()
 
@@ -810,9 +814,11 @@ Public Class frmNkyKyuyoShikyuKeisanhyo
 
             ' Set after loading so later selection changes are validated.
             isFlg = True
+            Finally
             'Waitを閉じる
             pd.Close()
             pd.Dispose()
+            End Try
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         Finally
