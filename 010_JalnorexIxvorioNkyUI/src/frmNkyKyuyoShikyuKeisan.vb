@@ -1107,12 +1107,12 @@ Public Class frmNkyKyuyoShikyuKeisan
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SaveData()
+        ' Formulas are written first, so TankaSikiLogic and GetNKeisanShikiUseFlgValue see the
+        ' edited rows. TankaSikiLogic runs before SetKyuyoShikyuData, which reads its result
+        ' through GetTankaLogic.
+        Call SetKyuyoKeisanShikiData()
         '単価ロジック取得保存（）
         tankaSikiData = NkyCommon.TankaSikiLogic(Me.nkyKyuyoKeisanShiki, Me.nkyKyuyoKeisanUchiwake, tankaSikiData)
-        ' TankaSikiLogic runs first because SetKyuyoShikyuData reads its result through
-        ' GetTankaLogic. Formulas are written before the flags, so GetNKeisanShikiUseFlgValue sees
-        ' the stored term-1 rows.
-        Call SetKyuyoKeisanShikiData()
         Call SetKyuyoShikyuData()
     End Sub
 

@@ -261,8 +261,8 @@ Public Class frmNkyKyuyoShikyuUchiwake
 
 #Region "イベント"
     Private Sub frmNkyKyuyoShikyuUchiwake_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dialog As New Framework.UI.JalnorexProgressDialog
         Try
-            Dim dialog As New Framework.UI.JalnorexProgressDialog
             dialog.UseWaitMessage = True
             dialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dialog.Show(Me)
@@ -277,11 +277,11 @@ Public Class frmNkyKyuyoShikyuUchiwake
             If -1 < activeRow Then
                 shtSikyuKeisanUchiwake.ActivePosition = New GrapeCity.Win.ElTabelle.Position(0, activeRow)
             End If
-            dialog.Close()
-            dialog.Dispose()
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         Finally
+            dialog.Close()
+            dialog.Dispose()
             NkyCommon.SheetEditEnd(shtSikyuKeisanUchiwake, False)
         End Try
     End Sub
@@ -476,6 +476,7 @@ Public Class frmNkyKyuyoShikyuUchiwake
                 End If
             Next
             cboKoyouKbn.SelectedIndex = selectRow
+            SetNkyKoyouKbnID()
         End If
     End Sub
 
@@ -699,7 +700,7 @@ Public Class frmNkyKyuyoShikyuUchiwake
         Dim pkoumokuID As Integer
         For i As Integer = 0 To rowKyuyoKeisanUchiwake.Length - 1
             ' Breakdowns without a name have no formula to show and are skipped.
-            If String.Empty.Equals(rowKyuyoKeisanUchiwake(i).UchiwakeName.TrimEnd()) Then
+            If String.Empty.Equals(NullReplace.NStr(rowKyuyoKeisanUchiwake(i).NUchiwakeName).TrimEnd()) Then
                 Continue For
             End If
             pkoumokuID = NullReplace.NInt(rowKyuyoKeisanUchiwake(i).NKoumokuID)
@@ -895,14 +896,17 @@ Public Class frmNkyKyuyoShikyuUchiwake
         Dim dialog As New Framework.UI.JalnorexProgressDialog
         dialog.UseWaitMessage = True
         dialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
-        dialog.Show(Me)
-        SetKyuyoKeisanUchiwakeData()
-        SetNkyKoyouKbnID()
-        GetNothing()
-        GetKyuyoUchiwakeData()
-        GetCboText()
-        dialog.Close()
-        dialog.Dispose()
+        Try
+            dialog.Show(Me)
+            SetKyuyoKeisanUchiwakeData()
+            SetNkyKoyouKbnID()
+            GetNothing()
+            GetKyuyoUchiwakeData()
+            GetCboText()
+        Finally
+            dialog.Close()
+            dialog.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -1065,10 +1069,10 @@ Public Class frmNkyKyuyoShikyuUchiwake
 #End Region
 #Region "データセーブ"
     Private Sub SaveData()
-        ' GetTankaLogic reads tankaSikiData, so it must be filled before SetKyuyoShikyuData runs.
-        tankaSikiData = NkyCommon.TankaSikiLogic(nkyKyuyoKeisanShiki, nkyKyuyoKeisanUchiwake, tankaSikiData)
         '計算式内訳
         SetKyuyoKeisanUchiwakeData()
+        ' GetTankaLogic reads tankaSikiData, so it must be filled before SetKyuyoShikyuData runs.
+        tankaSikiData = NkyCommon.TankaSikiLogic(nkyKyuyoKeisanShiki, nkyKyuyoKeisanUchiwake, tankaSikiData)
         '給与支給単価種類
         SetKyuyoShikyuData()
 
@@ -1248,6 +1252,9 @@ Public Class frmNkyKyuyoShikyuUchiwake
                     shikyuWhere = "KOUMOKUKBN = '3' AND KoumokuID = '" & foreKeisani(i).KoumokuID & "' AND " & _
                     "ZangyouTankaKbn = true"
                     foreShikyu = CType(nkyKyuyoShikyu.M_NkyKyuyoShikyu.Select(shikyuWhere), Data.NkyKyuyoShikyuData.M_NkyKyuyoShikyuRow())
+                    If foreShikyu.Length >= 1 Then
+                        Exit For
+                    End If
                 Next
                 If foreShikyu.Length >= 1 Then
                     If Framework.UI.UIUtil.ShowMessage(UserContext, "Nky_Err_KeisanShikiZangyoSelect", String.Empty, String.Empty, _
@@ -1286,6 +1293,9 @@ Public Class frmNkyKyuyoShikyuUchiwake
                     kittaiWhere = "KOUMOKUKBN = '3' AND KoumokuID = '" & foreKeisani(i).KoumokuID & "' AND " & _
                     "FushurouTankaKbn = true"
                     foreKittai = CType(nkyKyuyoShikyu.M_NkyKyuyoShikyu.Select(kittaiWhere), Data.NkyKyuyoShikyuData.M_NkyKyuyoShikyuRow())
+                    If foreKittai.Length >= 1 Then
+                        Exit For
+                    End If
                 Next
                 If foreKittai.Length >= 1 Then
                     If Framework.UI.UIUtil.ShowMessage(UserContext, "Nky_Err_KeisanShikiKekkinSelect", String.Empty, String.Empty, _
