@@ -50,6 +50,7 @@ Public Class frmNkyKyuyoTankaKeisan
             ' This must run before selectKoyouKbnID changes. It writes the on-screen radio choice
             ' to the previously selected employment type, and only then are the new type's
             ' settings loaded. On the first call selectKoyouKbnID is -1, so nothing is written.
+            If 0 >= GetNkyKyuyoTankaData.Length Then Exit Sub
             GetShoteiRoudouKbn()
             selectKoyouKbnID = NullReplace.NInt(cboKoyouKbn.SelectedItem.Value)
             Dim strSelectShoteiRoudouKbn As String
@@ -109,8 +110,8 @@ Public Class frmNkyKyuyoTankaKeisan
             GetShoteiRoudouKbn()
             ' These two combos save the item Value code, not the index, unlike the rounding combos
             ' below.
-            GetNkyKyuyoTankaData(0).NMaeTankaHasuShoriTanni = cboMaeTankaHasuShoriTanni.SelectedItem.Value
-            GetNkyKyuyoTankaData(0).NMaeTankaHasuShoriKbn = cboMaeTankaHasuShoriKbn.SelectedItem.Value
+            If Not cboMaeTankaHasuShoriTanni.SelectedItem Is Nothing Then GetNkyKyuyoTankaData(0).NMaeTankaHasuShoriTanni = cboMaeTankaHasuShoriTanni.SelectedItem.Value
+            If Not cboMaeTankaHasuShoriKbn.SelectedItem Is Nothing Then GetNkyKyuyoTankaData(0).NMaeTankaHasuShoriKbn = cboMaeTankaHasuShoriKbn.SelectedItem.Value
             If Not txtWarimashiRitsu.Text Is Nothing AndAlso Not String.Empty.Equals(txtWarimashiRitsu.Text) Then
                 Dim warimashiRitsu As Decimal = NullReplace.NDec(txtWarimashiRitsu.Text)
                 ' Negative values are not written, so the stored ratio stays as it was. Values
