@@ -70,7 +70,7 @@ Public Class frmNkyMenuPageJizenToroku
             NkyCommon.ShowExceptionMessage(ex)
         Finally
             btrInfo = Nothing
-            If data.Tables(0).Rows.Count <> 0 Then
+            If data IsNot Nothing AndAlso data.Tables(0).Rows.Count <> 0 Then
                 data.Dispose()
             End If
             logic = Nothing
