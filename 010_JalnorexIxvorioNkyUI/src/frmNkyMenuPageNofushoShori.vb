@@ -30,9 +30,11 @@ Partial Public Class frmNkyMenuPageNofushoShori
         ' Set before Open so the opened screen takes the year-end context.
         window.UserContext = window.NenUserContext
 
-        FormController.Instance.Open(CType(sender, NKyMenuButton).Tag, window, Nothing)
-
-        ' Put the menu context back once Open returns.
-        window.UserContext = window.MenuUserContext
+        Try
+            FormController.Instance.Open(CType(sender, NKyMenuButton).Tag, window, Nothing)
+        Finally
+            ' Put the menu context back once Open returns or throws.
+            window.UserContext = window.MenuUserContext
+        End Try
     End Sub
 End Class
