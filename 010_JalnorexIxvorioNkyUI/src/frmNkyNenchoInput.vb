@@ -176,6 +176,7 @@ Public Class frmNkyNenchoInput
         ' Keep this on until every control is filled so that no change event triggers CallCalc
         ' midway.
         Me.IsSettingData = True
+        Try
 
         With CurrentShainInfo
             '年調計算区分
@@ -220,7 +221,9 @@ Public Class frmNkyNenchoInput
             Me.txtShahoShokiboKyuyoKojo.DBValue = .NShahoShokiboKyuyoKojo
         End With
 
-        Me.IsSettingData = False
+        Finally
+            Me.IsSettingData = False
+        End Try
     End Sub
 
     Private Sub GetData()
