@@ -187,10 +187,10 @@ Public Class frmNkyNenchoRendoSetting
 
             ''[給与計算データを年末調整システムに自動連動する]-[連動する]、[給与計算システムの最終賞与単体改正（月別処理）を行った月]
 
-            If Me.optLastShikyuKbnKyuyo.Checked Then
+            If Me.optNkyNenchoAutoRendoKbnSuru.Checked AndAlso Me.optLastShikyuKbnKyuyo.Checked Then
                 ''[月回数]
                 ErrFlg(0) = CheckErrInput(Me.txtLastShikyuTsukiKaiKyuyo)
-            ElseIf Me.optLastShikyuKbnShoyo.Checked Then
+            ElseIf Me.optNkyNenchoAutoRendoKbnSuru.Checked AndAlso Me.optLastShikyuKbnShoyo.Checked Then
                 ''[月回数]
                 ErrFlg(1) = CheckErrInput(Me.txtLastShikyuTsukiKaiShoyo)
             End If
