@@ -49,6 +49,9 @@ Public Class frmNkyNofushoInput
             End If
 
             Try
+                If NofushoResultData Is Nothing Then
+                    Exit Sub
+                End If
                 ' A failed save cancels the close, so the form stays open with its input.
                 If Not GetCurrentNofushoControl().SaveData() Then
                     e.Cancel = True
@@ -64,6 +67,9 @@ Public Class frmNkyNofushoInput
 
                 Dim api = New NkyNofushoInputBusinessLogicGW
                 api.SetData(UserContext, NofushoResultData)
+            Catch
+                e.Cancel = True
+                Throw
             Finally
                 'キャンセル時は残す
                 If e.Cancel Then
