@@ -80,7 +80,9 @@ Partial Public Class frmNkyPrintStyleEntry
             Dim aGW As New ServiceGateway.NkyPrintStyleEntryBusinessLogicGW
 
             '出力様式データをサービス層に渡す
+            e.Cancel = True
             aGW.SetData(aData, NkyOutputStyleData)
+            e.Cancel = False
 
         Catch ex As Exception
 
