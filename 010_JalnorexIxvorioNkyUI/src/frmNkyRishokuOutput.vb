@@ -46,8 +46,9 @@ Public Class frmNkyRishokuOutput
                                      ByVal e As System.EventArgs) _
                                      Handles MyBase.Load
 
+        Dim dlgProgress As JalnorexProgressDialog = Nothing
         Try
-            Dim dlgProgress As New JalnorexProgressDialog()
+            dlgProgress = New JalnorexProgressDialog()
             dlgProgress.UseWaitMessage = True
             dlgProgress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlgProgress.Show(Me)
@@ -72,6 +73,10 @@ Public Class frmNkyRishokuOutput
             dlgProgress.Dispose()
 
         Catch exp As Exception
+            If dlgProgress IsNot Nothing Then
+                dlgProgress.Close()
+                dlgProgress.Dispose()
+            End If
             Call NkyCommon.ShowExceptionMessage(exp)
         End Try
 
@@ -172,7 +177,7 @@ Public Class frmNkyRishokuOutput
             ' the basic-info pay day is neither 30 nor 31. It then shifts the window a month
             ' later, like Shiharaikbn 1.
             Dim kbn As NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow = Me.dataNkyRishokuOutputResultData.KyuyoShikyubiData.M_NkyKyuyoShikyubi.FindByJimushoIDNaibuIDShikyuKbnIDTsukiKaiStartYmd(UserContext.JimushoID, UserContext.Komonsaki.NaibuID, 0, 1, 1, "00000000")
-            If kbn.IsShikyubiNull = False Then
+            If kbn IsNot Nothing AndAlso kbn.IsShikyubiNull = False Then
                 If kbn.Shikyubi.Month = 2 Then
                     If Me.dataNkyRishokuOutputResultData.BasicInfoData.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull = False Then
                         If Me.dataNkyRishokuOutputResultData.BasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso Me.dataNkyRishokuOutputResultData.BasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31 Then

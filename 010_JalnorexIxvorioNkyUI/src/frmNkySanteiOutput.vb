@@ -236,7 +236,7 @@ Public Partial Class frmNkySanteiOutput
             ' When the row's Shikyubi falls in February and KyuyoShiharaibi is set to something
             ' other than 30 or 31, the target month becomes March. TokureiYokugetsu is then passed
             ' to the report.
-            If KyuyoShikyubiRow.IsShikyubiNull = False Then
+            If KyuyoShikyubiRow IsNot Nothing AndAlso KyuyoShikyubiRow.IsShikyubiNull = False Then
                 If KyuyoShikyubiRow.Shikyubi.Month = 2 Then
                     ' Row 0 is indexed without a count check, so this step needs at least one
                     ' basic-info row.

@@ -77,7 +77,7 @@ Public Class frmShahoInfo
             ' date and the pay day is set and is neither 30 nor 31. It moves the default start
             ' month to March, shifts the displayed months by one, and is passed on to the
             ' entry screen.
-            If kyuyoShikyubiMRow.IsShikyubiNull = False Then
+            If kyuyoShikyubiMRow IsNot Nothing AndAlso kyuyoShikyubiMRow.IsShikyubiNull = False Then
                 If kyuyoShikyubiMRow.Shikyubi.Month = 2 Then
                     If m_NkyBasicInfo.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull = False Then
                         If m_NkyBasicInfo.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso m_NkyBasicInfo.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31 Then
