@@ -215,7 +215,9 @@ Public Class frmNkyRodoHoken : Inherits frmNkyBase
                                    )
         ' Takes the insurance type 9 row with the latest StartYmd. The value is only displayed
         ' here, never saved.
-        txtIppanRitsu.DBValue = ryoritsuData.NZentaiRyoritsu
+        If ryoritsuData IsNot Nothing Then
+            txtIppanRitsu.DBValue = ryoritsuData.NZentaiRyoritsu
+        End If
 
     End Sub
 
