@@ -328,9 +328,9 @@ Partial Public Class frmNkyRodoHokenInput
 
             shtRodoHokenSantei.Redraw = False
             Dim postion As GrapeCity.Win.ElTabelle.Position = shtRodoHokenSantei.ActivePosition
-            ' Reads the override state of the active cell. The state of that row's result cells
+            ' Reads the override state of the row's JoyoRodoshaKingaku cell. The state of that row's result cells
             ' decides whether the toggle goes into or out of override mode.
-            Dim overWritable = shtRodoHokenSantei.Controller.IsCellWriteOnly(New GrapeCity.Win.ElTabelle.Position(postion.Column, postion.Row))
+            Dim overWritable = shtRodoHokenSantei.Controller.IsCellWriteOnly(New GrapeCity.Win.ElTabelle.Position(JoyoRodoshaKingaku, postion.Row))
             ' Column 0 holds the month label that is shown in the confirmation message.
             Dim Tsuki = NullReplace.NStr(shtRodoHokenSantei.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(0, postion.Row)))
 
@@ -350,6 +350,7 @@ Partial Public Class frmNkyRodoHokenInput
         Catch ex As Exception
             '例外が発生した時の処理
             '(ここで発生した例外は全てここで処理する)
+            shtRodoHokenSantei.Redraw = True
             UIUtil.ShowErrorMessage("F5キー押下時の処理でエラーが発生しました。", ex)
         End Try
     End Sub
@@ -1048,15 +1049,17 @@ Partial Public Class frmNkyRodoHokenInput
         '内部IDを前年度に
         UserContext.Komonsaki.NaibuID = UserContext.ZennenNaibuID  '前年度
 
-        Dim GW As New NkyConvertBusinessLogicGW
-        ' ConvertControl runs only when ConvertCheck allows it.
-        If GW.ConvertCheck(UserContext) Then
-            GW.ConvertControl(UserContext)
+        Try
+            Dim GW As New NkyConvertBusinessLogicGW
+            ' ConvertControl runs only when ConvertCheck allows it.
+            If GW.ConvertCheck(UserContext) Then
+                GW.ConvertControl(UserContext)
 
-        End If
-
-        '実年度へもどす
-        UserContext.Komonsaki.NaibuID = Tmp_NaibuID
+            End If
+        Finally
+            '実年度へもどす
+            UserContext.Komonsaki.NaibuID = Tmp_NaibuID
+        End Try
 
     End Sub
 
