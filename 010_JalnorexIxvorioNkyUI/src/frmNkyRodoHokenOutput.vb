@@ -45,8 +45,8 @@ Public Class frmNkyRodoHokenOutput
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub frmNkyRodoHokenOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim dlgWait As New JalnorexProgressDialog
         Try
-            Dim dlgWait As New JalnorexProgressDialog
             dlgWait.UseWaitMessage = True
             dlgWait.Message = "ただ今、処理をおこなっています。" & "　　　" & _
                               "しばらくお待ちください．．．"
@@ -68,6 +68,8 @@ Public Class frmNkyRodoHokenOutput
             dlgWait.Dispose()
 
         Catch ex As Exception
+            dlgWait.Close()
+            dlgWait.Dispose()
             NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub

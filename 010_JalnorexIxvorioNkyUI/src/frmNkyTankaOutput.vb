@@ -101,9 +101,9 @@ Public Class frmNkyTankaOutput
     '   備  考 ：
     '-----------------------------------------------------------------------------------------------------------
     Private Sub frmNkyKyuyoMeisaiOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        'プログレスバー表示の呼び出し
+        Dim pd As JalnorexProgressDialog = New JalnorexProgressDialog()
         Try
-            'プログレスバー表示の呼び出し
-            Dim pd As JalnorexProgressDialog = New JalnorexProgressDialog()
             '「処理中」メッセージあり
             pd.UseWaitMessage = True
             pd.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
@@ -130,6 +130,8 @@ Public Class frmNkyTankaOutput
             pd.Dispose()
 
         Catch ex As Exception
+            pd.Close()
+            pd.Dispose()
             NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub

@@ -34,9 +34,9 @@ Partial Public Class frmNkyTextConvertPickupSetting
     Private Sub frmNkyTextConvertPickupSetting_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
 
+        'プログレスバー起動
+        Dim progressDialog As New JalnorexProgressDialog()
         Try
-            'プログレスバー起動
-            Dim progressDialog As New JalnorexProgressDialog()
             progressDialog.UseWaitMessage = True
             progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressDialog.Show(Me)
@@ -94,6 +94,8 @@ Partial Public Class frmNkyTextConvertPickupSetting
             Return
 
         Catch ex As Exception
+            progressDialog.Close()
+            progressDialog.Dispose()
             NkyCommon.ShowExceptionMessage(ex)
             Return
         End Try

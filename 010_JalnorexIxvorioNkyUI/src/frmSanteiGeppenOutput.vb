@@ -105,9 +105,9 @@ Partial Public Class frmSanteiGeppenOutput
     ''' <remarks></remarks>
     Private Sub frmSanteiGeppenOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        'プログレスを表示
+        Dim progress As New JalnorexProgressDialog
         Try
-            'プログレスを表示
-            Dim progress As New JalnorexProgressDialog
             progress.UseWaitMessage = True
             progress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progress.Show(Me)
@@ -155,6 +155,8 @@ Partial Public Class frmSanteiGeppenOutput
             progress.Dispose()
 
         Catch ex As Exception
+            progress.Close()
+            progress.Dispose()
             '例外処理
             NkyCommon.ShowExceptionMessage(ex)
         End Try
