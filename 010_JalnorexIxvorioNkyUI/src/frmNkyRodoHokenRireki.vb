@@ -356,7 +356,7 @@ Public Class frmNkyRodoHokenRireki
                 End If
                 ' Columns 0 to 6 of row 0 are the format template, copied to every row past the
                 ' first CONST_DEFALUTROW.
-                Dim formRange As New GrapeCity.Win.ElTabelle.Range(0, 0, 0, CONST_MAXCOLUMN - 2)
+                Dim formRange As New GrapeCity.Win.ElTabelle.Range(0, 0, CONST_MAXCOLUMN - 2, 0)
                 For i As Integer = CONST_DEFALUTROW To arrRows.Length - 1
                     Dim copyPos As New GrapeCity.Win.ElTabelle.Position(0, i)
                     ' フォームの1行目から2行目をコピーする
