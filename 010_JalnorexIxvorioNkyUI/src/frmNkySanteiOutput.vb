@@ -238,9 +238,9 @@ Public Partial Class frmNkySanteiOutput
             ' to the report.
             If KyuyoShikyubiRow IsNot Nothing AndAlso KyuyoShikyubiRow.IsShikyubiNull = False Then
                 If KyuyoShikyubiRow.Shikyubi.Month = 2 Then
-                    ' Row 0 is indexed without a count check, so this step needs at least one
-                    ' basic-info row.
-                    If Not nkyBasicInfoData.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull Then
+                    ' Row 0 is read only when at least one basic-info row exists; otherwise this
+                    ' step is skipped.
+                    If 0 < nkyBasicInfoData.M_NkyBasicInfo.Rows.Count AndAlso Not nkyBasicInfoData.M_NkyBasicInfo(0).IsKyuyoShiharaibiNull Then
                         If nkyBasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 30 AndAlso _
                            nkyBasicInfoData.M_NkyBasicInfo(0).KyuyoShiharaibi <> 31 Then
                             Me.isTokureiYokugetsu = True
