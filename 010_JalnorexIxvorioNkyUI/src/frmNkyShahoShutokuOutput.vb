@@ -70,9 +70,9 @@ Imports System.Windows.Forms
 
     Private Sub frmNkyShahoShutokuOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        Dim dialog As New JalnorexProgressDialog()
         Try
             'プログレスダイアログ
-            Dim dialog As New JalnorexProgressDialog()
             dialog.UseWaitMessage = True
             dialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dialog.Show(Me)
@@ -106,9 +106,17 @@ Imports System.Windows.Forms
             'プログレスダイアログを閉じる
             dialog.Close()
             dialog.Dispose()
+            dialog = Nothing
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            '開放漏れ対策
+            If Not dialog Is Nothing Then
+                dialog.Close()
+                dialog.Dispose()
+                dialog = Nothing
+            End If
         End Try
     End Sub
 
