@@ -137,7 +137,7 @@ Partial Class frmNkyShahoSoshitsuOutput
         Me.gpbShikakuYmd.HeaderAppearance = Appearance3
         Me.gpbShikakuYmd.Location = New System.Drawing.Point(5, 288)
         Me.gpbShikakuYmd.Name = "gpbShikakuYmd"
-        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.gpbShikakuYmd.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.gpbShikakuYmd.Size = New System.Drawing.Size(480, 80)
         Me.gpbShikakuYmd.TabIndex = 181
         Me.gpbShikakuYmd.Text = "資格喪失日"
