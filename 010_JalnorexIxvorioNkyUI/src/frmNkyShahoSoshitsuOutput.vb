@@ -82,7 +82,7 @@ Partial Public Class frmNkyShahoSoshitsuOutput
     ''' ----------------------------------------------------------------------
     Private Sub frmNkyShahoSoshitsuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim pd As JalnorexProgressDialog
+        Dim pd As JalnorexProgressDialog = Nothing
         Try
 
             pd = New JalnorexProgressDialog()
@@ -112,11 +112,14 @@ Partial Public Class frmNkyShahoSoshitsuOutput
             YobidasuMotoType = "7"
 
             SetShainListGrid()
-            pd.Close()
-            pd.Dispose()
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If Not pd Is Nothing Then
+                pd.Close()
+                pd.Dispose()
+            End If
         End Try
     End Sub
 
