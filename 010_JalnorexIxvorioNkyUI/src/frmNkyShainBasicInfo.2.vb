@@ -462,7 +462,7 @@ Partial Public Class frmNkyShainBasicInfo
             Dim form As frmNkyShainInfoInput = CType(Me.ParentForm, frmNkyShainInfoInput)
             dt = form.NkyShainInfoInputData.NkyYakushokuData
 
-            dr = dt.Tables(0).Select("YakushokuCode = '" & NStr(Me.txtYakushokuID.DBValue) & "'")
+            dr = dt.Tables(0).Select("YakushokuCode = '" & NStr(Me.txtYakushokuID.DBValue).Replace("'", "''") & "'")
 
             If dr.Length > 0 Then
                 Dim findRecKouzaData As NkyYakushokuData.M_NkyYakushokuRow = dr(0)
