@@ -509,7 +509,7 @@ Partial Public Class frmNkyShainBasicInfo
                 Me.optShainSentaku3.Checked = True
             Else
                 Me.optShainSentaku1.Checked = True
-                Me.lastShainSentaku = 1
+                Me.lastShainSentaku = 0
             End If
 
             ' InitData runs after the radio buttons are set and before the mode-specific setup.
