@@ -80,10 +80,13 @@ Public Class frmNkyShainCodeChange
 
             If isAffirmationClick = True Then
                 ' DataCheck returns False when it fails, including when it catches an exception,
-                ' and then the close is cancelled with nothing sent. The result of DataSave is not
-                ' checked.
+                ' and then the close is cancelled with nothing sent. When DataSave fails, the close
+                ' is cancelled in the same way.
                 If DataCheck() Then
-                    DataSave()
+                    If DataSave() = False Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                 Else
                     e.Cancel = True
                     Exit Sub
@@ -338,7 +341,7 @@ Public Class frmNkyShainCodeChange
                 Me.TxtShainCodeBefor_Leave()
             End If
 
-        ElseIf Me.DialogResult = System.Windows.Forms.DialogResult.Cancel Then
+        ElseIf result = System.Windows.Forms.DialogResult.Cancel Then
 
             Me.myShainInfoList = Nothing
             Me.ClearFrm()
@@ -437,6 +440,7 @@ Public Class frmNkyShainCodeChange
 
                 m_ChangeFlg = True
             End If
+            Return True
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         End Try
