@@ -251,10 +251,10 @@ Partial Public Class frmNkyShainFurikomiInfo
       If optShoyoKoza2.Checked Then
         btnShoyoSet.Enabled = True
 
-        ' With no rows, the branch display is built from bankShitenInfo40 slots 1 and 3. Those
+        ' With no rows, the branch display is built from bankShitenInfo40 slots 1 and 4. Those
         ' are not set by this call, and txtShoyoKoza is not touched here.
         If 0 = NkyShainFurikomiKozaInfo.Length Then
-          txtShoyoShitenName.Text = bankShitenInfo40(1) & bankShitenInfo40(3)
+          txtShoyoShitenName.Text = bankShitenInfo40(1) & bankShitenInfo40(4)
         Else
           ' Only account ID 1 is considered. A "1" row fills the display but the loop continues,
           ' while a "2" row fills it and ends the loop. So a bonus row takes precedence over the
