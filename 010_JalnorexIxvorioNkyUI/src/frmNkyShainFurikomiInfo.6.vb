@@ -32,12 +32,12 @@ Partial Public Class frmNkyShainFurikomiInfo
             shainStatus = "3"
         End If
         If optShainSentaku1.Checked = True Then
-            shainRowArray = shainInfoTable.Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd() & "'")
+            shainRowArray = shainInfoTable.Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd().Replace("'", "''") & "'")
         Else
             ' With option 2 or 3 only employees of status "1" or "3" match; with option 1,
             ' status is not filtered. The typed code is trimmed at the end only and put
             ' between quotes inside the filter expression.
-            shainRowArray = shainInfoTable.Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd() & "' and ShainStatus=" & shainStatus)
+            shainRowArray = shainInfoTable.Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd().Replace("'", "''") & "' and ShainStatus=" & shainStatus)
         End If
 
         ' A nextKanriID of 0 means no matching row was found. The checks below and the reload
