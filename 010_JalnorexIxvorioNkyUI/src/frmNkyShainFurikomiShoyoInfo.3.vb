@@ -275,9 +275,9 @@ Partial Public Class frmNkyShainFurikomiShoyoInfo
                         row.NShitenCodeKbn = Me.txtShitenCode2.IsOverWrite
                         row.NShitenNameKbn = Me.txtShitenName2.IsOverWrite
                         row.NShitenNameFuriganaKbn = Me.txtShitenNameFurigana2.IsOverWrite
+                        '振込額
+                        row.NFurikomi = Me.SetDBNull(NullReplace.NDec(Me.txtFurikomi2.Text.TrimEnd))
                     End If
-                    '振込額
-                    row.NFurikomi = Me.SetDBNull(NullReplace.NDec(Me.txtFurikomi2.Text.TrimEnd))
                 End If
             Next
         Catch ex As Exception
