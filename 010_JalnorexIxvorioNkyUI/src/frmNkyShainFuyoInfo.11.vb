@@ -33,7 +33,7 @@ Partial Public Class frmNkyShainFuyoInfo
             txtFuyosu.IsOverWrite = False
             '扶養数 = 控除対象配偶者数（国内配偶者数 + 国外配偶者数） + 扶養親族の数　＋　生計が同じであるその他の人（扶養親族等）の数
             ' + 障害者の数 + 特別障害者の数（本人が障害者または特別障害者：１ or 本人が同居特別障害者：２)
-            Dim intfuyosu As Integer = intFuyoSouCnt + NInt(ShainFuyoNinzuData(0).NFuyoTotal) + NInt(txtFuyoShogaiTotal.Text) + NInt(txtFuyoShogaiDotokuSu.Text)
+            Dim intfuyosu As Integer = intFuyoSouCnt + NInt(ShainFuyoNinzuData(0).NFuyoTotal) + ShogaiCountFor("FuyoShogaiTotal", ShainFuyoNinzuData(0).NFuyoShogaiTotal) + ShogaiCountFor("FuyoShogaiDotokuSu", ShainFuyoNinzuData(0).NFuyoShogaiDotokuSu)
             ' The box shows at most two digits. For example, 60 + 45 = 105 is shown as "99".
             If intfuyosu >= 100 Then
                 txtFuyosu.Text = "99"
@@ -53,9 +53,9 @@ Partial Public Class frmNkyShainFuyoInfo
             txtGensenFuyosu.IsOverWrite = False
             ' 源泉徴収簿：扶養数 = 控除対象配偶者の数 + 扶養親族の数　＋　老人扶養親族の数　＋　特定扶養親族の数　＋　２３歳未満の扶養親族の数　＋　同居扶養親族の数
             ' 　＋　障害者の数　＋　特別障害者の数（本人が障害者または特別障害者：１ or 本人が同居特別障害者：２)
-            Dim intGensen As Integer = gensenFuyoCnt + NInt(ShainFuyoNinzuData(0).NFuyoTotal) + NInt(txtFuyoShogaiTotal.Text) + NInt(txtFuyoShogaiDotokuSu.Text)
-            ' Same two-digit cap as the withholding-book count. This total also reads the
-            ' disability boxes before they are refreshed below.
+            Dim intGensen As Integer = gensenFuyoCnt + NInt(ShainFuyoNinzuData(0).NFuyoTotal) + ShogaiCountFor("FuyoShogaiTotal", ShainFuyoNinzuData(0).NFuyoShogaiTotal) + ShogaiCountFor("FuyoShogaiDotokuSu", ShainFuyoNinzuData(0).NFuyoShogaiDotokuSu)
+            ' Same two-digit cap as the withholding-book count. This total also uses the
+            ' disability counts that the boxes are given below.
             If 100 <= intGensen Then
                 txtGensenFuyosu.Text = "99"
             Else
@@ -389,6 +389,13 @@ Partial Public Class frmNkyShainFuyoInfo
             UpdateSpecialKojo()
         End If
     End Sub
+
+    Private Function ShogaiCountFor(ByVal itemName As String, ByVal storedValue As Object) As Integer
+        If NBool(shainFuyoNinzuDataNky.Tables(0).Rows(0).Item(itemName & "Kbn")) = True Then
+            Return NInt(storedValue)
+        End If
+        Return NInt(fuyoShaCalcResultDataNky.FuyoninzuCalcResult.Tables(0).Rows(0).Item(itemName))
+    End Function
 
 #End Region  '扶養計算結果表示
 
