@@ -42,7 +42,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 ' year is above 0. When it fails, the rows before i have already been written
                 ' and the rest are left as they were.
                 If ShainInfoInfo(0).BirthdayInputKbn = False AndAlso 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))) AndAlso checkYear(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) + 1, nowYear) = False Then
-                    Me.shtFuyoSha.ActivePosition = New Position(8, i + 1)
+                    Me.shtFuyoSha.ActivePosition = New Position(8, i)
                     Me.elDateErrFlag = True
                     Me.shtFuyoSha.Focus()
                     Return False
@@ -189,7 +189,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 End If
                 ' For code "2" the result comes from the age: 70 gives 1 and 69 gives 0. Any
                 ' other selected code is copied through as the result.
-                If "2".Equals(NullReplace.NStr(GetNValueCombo(cboHaiRojinKbn))) Then
+                If "2".Equals(NullReplace.NStr(.NHaiRojinKbn)) Then
                     If NullReplace.NInt(txtHaiAge.DBValue) >= 70 Then
                         .NHaiRojinResultKbn = 1
                     Else
