@@ -38,12 +38,12 @@ Partial Public Class frmNkyShainFuyoInfo
             '生年月日入力区分がFalseで、年が0以上の場合、年をチェック
             If ShainInfoInfo(0).BirthdayInputKbn = False AndAlso
                 0 <= NInt(shtFuyoSha.GetDBValue(New Position(7, cnt))) AndAlso
-                0 < NInt(shtFuyoSha.ActiveCell.Value) Then
+                0 < NInt(shtFuyoSha.GetDBValue(New Position(8, cnt))) Then
 
-                ' On a failed year check, the cursor moves to column 8 of row cnt + 1 and the
+                ' On a failed year check, the cursor moves to column 8 of row cnt and the
                 ' sheet takes focus before True stops the update.
-                If Not checkYear(NInt(shtFuyoSha.GetDBValue(New Position(7, cnt))) + 1, NInt(shtFuyoSha.ActiveCell.Value)) Then
-                    shtFuyoSha.ActivePosition = New Position(8, cnt + 1)
+                If Not checkYear(NInt(shtFuyoSha.GetDBValue(New Position(7, cnt))) + 1, NInt(shtFuyoSha.GetDBValue(New Position(8, cnt)))) Then
+                    shtFuyoSha.ActivePosition = New Position(8, cnt)
                     shtFuyoSha.Focus()
                     elDateErrFlag = True
                     Return True
@@ -80,17 +80,16 @@ Partial Public Class frmNkyShainFuyoInfo
                                     Return True
                                 End If
                             End If
-                            ' Only a row that passes every date check moves on to the next
+                            ' A row that passes every date check moves on to the next
                             ' row. A row whose year or date columns are not all above zero
-                            ' reaches the Return False below, and rows after it are not
-                            ' examined.
+                            ' skips the date checks and also moves on to the next row.
                             Continue For
                         End If
                     End If
                 End If
             End If
 
-            Return False
+            Continue For
         Next
 
         ' errFlg is never set in this method, so reaching this line returns False. That
