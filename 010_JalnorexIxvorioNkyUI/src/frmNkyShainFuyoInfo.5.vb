@@ -270,9 +270,9 @@ Partial Public Class frmNkyShainFuyoInfo
                                 Call SetFuyoInfo(chkFuyosuHyoji.Checked, False)
                             End If
 
-                            If 0 <= NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, selectRow))) _
+                            If 0 <= NullReplace.NInt(shtFuyoSha.ActiveCell.Value) _
                                 AndAlso 0 < NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, selectRow))) Then
-                                If Not Me.checkYear(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, selectRow))) + 1,
+                                If Not Me.checkYear(NullReplace.NInt(shtFuyoSha.ActiveCell.Value) + 1,
                                     NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, selectRow)))) Then
                                     ' Here the cursor is sent back to the era cell (column 7)
                                     ' instead, because the era was the edited value.
