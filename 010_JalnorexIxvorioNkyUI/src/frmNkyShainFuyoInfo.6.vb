@@ -114,7 +114,10 @@ Partial Public Class frmNkyShainFuyoInfo
                         Dim guideData As New DataSet
                         guideData.Merge(cmmKomokuGuide)
                         ' 選択したコード値
-                        Dim selectedCd As Integer = Integer.Parse(shtFuyoSha(5, row).Text) - 1
+                        ' An empty cell (the code is emptied once its name is shown) keeps the code and name.
+                        If String.Empty.Equals(shtFuyoSha(5, row).Text) Then Exit Try
+                        Dim selectedCd As Integer
+                        If Integer.TryParse(shtFuyoSha(5, row).Text, selectedCd) Then selectedCd -= 1 Else selectedCd = -1
                         ' 選択したコード値が用語集の範囲内であれば採用
                         If selectedCd < guideData.Tables(0).Rows.Count AndAlso selectedCd >= 0 Then
                             shtFuyoSha(6, row).Value = guideData.Tables(0).Rows(selectedCd)("GuideItem")
