@@ -540,7 +540,7 @@ Partial Public Class frmNkyShainInfoInput
         GetKanriID = 0
 
         Dim dr As DataRow()
-        dr = Me.tempData.ShainInfoInputData.Tables(0).Select(" ShainCode = " & shainCode, String.Empty)
+        dr = Me.tempData.ShainInfoInputData.Tables(0).Select(" ShainCode = '" & shainCode & "'", String.Empty)
 
         If dr.Length > 0 Then
             GetKanriID = NullReplace.NInt(dr(0).Item("KanriID"))
