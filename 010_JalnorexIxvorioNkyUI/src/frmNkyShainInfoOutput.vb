@@ -35,8 +35,8 @@ Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
     End Sub
 
     Private Sub frmNkyShainInfoOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim Dialog As New JalnorexProgressDialog
         Try
-            Dim Dialog As New JalnorexProgressDialog
             Dialog.UseWaitMessage = True
             Dialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             Dialog.Show(Me)
@@ -53,8 +53,14 @@ Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
 
             Dialog.Close()
             Dialog.Dispose()
+            Dialog = Nothing
 
         Catch ex As Exception
+            If Dialog IsNot Nothing Then
+                Dialog.Close()
+                Dialog.Dispose()
+                Dialog = Nothing
+            End If
             ShowExceptionMessage(ex)
         End Try
     End Sub
