@@ -90,6 +90,7 @@ Public Class frmNkyShainInputCheck
       prg.Dispose()
       prg = Nothing
     Catch ex As System.Exception
+      IsErr = True
       NkyCommon.ShowExceptionMessage(ex)
     Finally
       If prg IsNot Nothing Then
