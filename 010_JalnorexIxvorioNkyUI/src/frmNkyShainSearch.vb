@@ -589,6 +589,7 @@ Partial Public Class frmNkyShainSearch
     Private Sub frmNkyShainSearch_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             closeFlg = True
+            txtShainCode = Nothing
             ' The caller is told the form is closing before the result is set, whether or not OK
             ' was pressed.
             If Not myInterface Is Nothing Then
