@@ -28,7 +28,9 @@ Partial Public Class frmNkyShainShahoInfo
             If Me.PageCheck() Then
                 Return True
             End If
-            Me.PageSave()
+            If Not Me.PageSave() Then
+                Return True
+            End If
             Me.SetFunctionKey(False)
 
             ' The search form and its holder are released when the page is left, so a fresh
