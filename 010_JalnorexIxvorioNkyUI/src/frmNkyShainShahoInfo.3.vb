@@ -271,15 +271,16 @@ Partial Public Class frmNkyShainShahoInfo
                 FormController.Instance.ShowDialog(formHokenShikaku, Me.ParentForm, nkyShainShahoDataHolder)
             End If
 
+            ' The fund dates are written back to the first insurance row before the screen is
+            ' refreshed.
+            NkyShainHokenInfo(0).NKikinShutokuYmd = NDate(nkyShainShahoDataHolder.ParmKikinShutokuYmd)
+            NkyShainHokenInfo(0).NKikinSoshitsuYmd = NDate(nkyShainShahoDataHolder.ParmKikinSoshitsuYmd)
+            '必要な項目を設定する
+            GetShainHokenInfo()
+
         Catch ex As Exception
             ShowExceptionMessage(ex)
         End Try
-        ' The fund dates are written back to the first insurance row before the screen is
-        ' refreshed.
-        NkyShainHokenInfo(0).NKikinShutokuYmd = NDate(nkyShainShahoDataHolder.ParmKikinShutokuYmd)
-        NkyShainHokenInfo(0).NKikinSoshitsuYmd = NDate(nkyShainShahoDataHolder.ParmKikinSoshitsuYmd)
-        '必要な項目を設定する
-        GetShainHokenInfo()
     End Sub
 
     Private Sub btnKoyou_Click(ByVal sender As System.Object, _
