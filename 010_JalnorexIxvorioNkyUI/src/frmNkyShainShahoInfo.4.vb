@@ -40,7 +40,7 @@ Partial Public Class frmNkyShainShahoInfo
                             ' period are inclusive.
                             whereStr = "HokenShubetsu = " & hokenShubetsu & " AND JigyoshoID = '" & NkyJigyoshoInfo(NkyShainInfo(0).JigyoshoCode)(0).JigyoshoID & "' AND ShahoToukyu = 0" & " AND ('" & tempDate & "' >= StartYmd AND'" & tempDate & "' <= EndYmd)"
                             rows = DirectCast(ryoritsuData.M_NkyRyoritsu.Select(whereStr), NkyRyoritsuData.M_NkyRyoritsuRow())
-                            If rows(0).Ryoritsu <> 0 Then
+                            If rows.Length > 0 AndAlso rows(0).Ryoritsu <> 0 Then
                                 Return rows
                             End If
 
@@ -58,7 +58,7 @@ Partial Public Class frmNkyShainShahoInfo
                 If NkyHokenInfo(0).KenpoKbn = "1" Then
                     whereStr = "HokenShubetsu = " & hokenShubetsu & " AND JigyoshoID = 0 AND ShahoToukyu = '" & kenpoToukyu & "' AND ('" & tempDate & "' >= StartYmd AND'" & tempDate & "' <= EndYmd)"
                     rows = DirectCast(ryoritsuData.M_NkyRyoritsu.Select(whereStr), NkyRyoritsuData.M_NkyRyoritsuRow())
-                    If rows(0).Ryoritsu <> 0 Then
+                    If rows.Length > 0 AndAlso rows(0).Ryoritsu <> 0 Then
                         Return rows
                     End If
 
