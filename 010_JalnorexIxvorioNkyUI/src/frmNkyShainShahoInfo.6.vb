@@ -259,8 +259,8 @@ Partial Public Class frmNkyShainShahoInfo
 
                 '既に登録されている場合、確認ダイアログを表示し、
                 'OKを押されたらフォーカスを発行元に遷移する
-                If parKanriID <> 0 AndAlso _
-                    UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "") <> Windows.Forms.DialogResult.OK Then
+                If parKanriID <> 0 Then
+                    UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "")
                     txtShainCode.Focus()
                     Return
                 End If
@@ -269,10 +269,9 @@ Partial Public Class frmNkyShainShahoInfo
                 If ("1".Equals(syaYinNyuyokuKodoHosiki) Or "2".Equals(syaYinNyuyokuKodoHosiki)) Then
                     Dim ck As Boolean = NkyCommon.IsValidNumericShainCode(NullReplace.NStr(txtShainCode.DBValue).TrimEnd)
                     If Not ck Then
-                        If UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeInput", "", "", "", "", "", "") <> Windows.Forms.DialogResult.OK Then
-                            txtShainCode.Focus()
-                            Return
-                        End If
+                        UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeInput", "", "", "", "", "", "")
+                        txtShainCode.Focus()
+                        Return
                     End If
                 End If
 
