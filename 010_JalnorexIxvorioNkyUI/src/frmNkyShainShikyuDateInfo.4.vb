@@ -349,9 +349,13 @@ Partial Public Class frmNkyShainShikyuDateInfo
                                                                            btnCalendar17.ValueChanged
         Try
 
-            ' The branch uses the active control, not sender. Any change to a calendar's value
-            ' while that calendar has focus is copied into its fields, whatever caused the
-            ' change. This handler reads no flag.
+            ' Changes made while m_isHenkou is True are programmatic and are not copied.
+            If m_isHenkou Then
+                Exit Sub
+            End If
+
+            ' The branch uses the active control, not sender. Any other change to a calendar's
+            ' value while that calendar has focus is copied into its fields.
             Dim aName As String = Me.ActiveControl.Name
             'コントロール名で分岐
             Select Case aName
@@ -944,8 +948,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     End If
 
                     ' m_isHenkou is True only while the calendar value below is being set
-                    ' programmatically. It is reset on the normal path only, so an exception
-                    ' from DaysInMonth or Date.Parse leaves it True.
+                    ' programmatically. It is also reset in the catch below when DaysInMonth
+                    ' or Date.Parse throws.
                     m_isHenkou = True
                     ' A day past the month's end is cut to the last day of that month in
                     ' tmpYear. For example, month 2 with day 31 becomes 28, or 29 in a leap
@@ -968,6 +972,7 @@ Partial Public Class frmNkyShainShikyuDateInfo
 
 
         Catch ex As Exception
+            m_isHenkou = False
             NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub
