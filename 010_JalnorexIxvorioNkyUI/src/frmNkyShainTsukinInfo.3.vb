@@ -120,6 +120,7 @@ Partial Public Class frmNkyShainTsukinInfo
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+            Return True
         Finally
             ' Runs on every exit, including the early returns, so a failed check never leaves
             ' the click flag set for the next page change.
