@@ -212,7 +212,7 @@ Partial Public Class frmNkyShainTsukinInfo
             '支給区分
             Dim tempPosi As GrapeCity.Win.ElTabelle.Position
             tempPosi = New GrapeCity.Win.ElTabelle.Position(5, index)
-            If NStr(Row.NTeikiShikyuKbn) Is DBNull.Value Then
+            If Row.IsTeikiShikyuKbnNull Then
                 Me.shtTsukinTeiki.Controller.SetDBValue(tempPosi, "0")
             ElseIf "0".Equals(NStr(Row.NTeikiShikyuKbn)) Then
                 ' A stored "0" is shown as "2", and "1" stays "1". Any other value leaves the
