@@ -264,6 +264,8 @@ Partial Public Class frmNkyShainTsukinInfo
 
             End Select
         Next
+
+        Return True
     End Function
 
     ''' <summary>
