@@ -141,7 +141,7 @@ Partial Public Class frmNkyShainTsukinInfo
             ' The previous radio selection is restored when the search was not confirmed or
             ' the holder carries no employee ID. Otherwise the current selection becomes the
             ' one to restore next time. Next and previous IDs are recomputed in both cases.
-            If form.okButtonFlg = False Or nkyShainSearchDataHolder.ParmKanriId.Equals(0) Then
+            If form.okButtonFlg = False OrElse nkyShainSearchDataHolder Is Nothing OrElse nkyShainSearchDataHolder.ParmKanriId.Equals(0) Then
                 Select Case lastShainSentaku
                     Case 0
                         optShainSentaku1.Checked = True
