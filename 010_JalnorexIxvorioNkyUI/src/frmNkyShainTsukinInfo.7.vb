@@ -402,10 +402,10 @@ Partial Public Class frmNkyShainTsukinInfo
                 shtTsukinTeiki(SheetColumnIndexTsukinTeiki.Tsukisu, rowIndex).Text = String.Empty
                 shtTsukinTeiki(SheetColumnIndexTsukinTeiki.ShikyuTsuki, rowIndex).Text = String.Empty
                 shtTsukinTeiki(SheetColumnIndexTsukinTeiki.ShikyuGaku, rowIndex).Text = String.Empty
+                shtTsukinTeiki(SheetColumnIndexTsukinTeiki.TsukinKubun, rowIndex).Text = String.Empty
                 ' The category cell gets the list index whose ID is 1, or an empty string when no
                 ' item has that ID.
                 SetSheetDBValueTsukinKubun(rowIndex, "1")
-                shtTsukinTeiki(SheetColumnIndexTsukinTeiki.TsukinKubun, rowIndex).Text = String.Empty
                 shtTsukinTeiki(SheetColumnIndexTsukinTeiki.ShikyuKubun, rowIndex).Text = String.Empty
                 shtTsukinTeiki(SheetColumnIndexTsukinTeiki.Biko, rowIndex).Text = String.Empty
             Next rowIndex
