@@ -32,7 +32,9 @@ Partial Public Class frmNkyShainYukyuInfo
                 Return True
             End If
 
-            PageSave()
+            If Not PageSave() Then
+                Return True
+            End If
             SetFunctionKey(False)
 
             ' Closes any open search popup when leaving the page. Clearing the holder makes the
@@ -164,7 +166,10 @@ Partial Public Class frmNkyShainYukyuInfo
                 ' Overwrite off restores the saved date from the first basic info row. With no
                 ' rows, the editors keep their values.
                 Dim basicInfoRows As NkyBasicInfoData.M_NkyBasicInfoRow() = nkyBasicInfo
-                If 0 = basicInfoRows.Length Then Exit Sub
+                If 0 = basicInfoRows.Length Then
+                    m_changeFlg = False
+                    Exit Sub
+                End If
 
                 ' Only month and day are shown. A saved date of the 1st of April sets month 4 and
                 ' day 1, and the year is dropped.
@@ -182,6 +187,7 @@ Partial Public Class frmNkyShainYukyuInfo
 
             m_changeFlg = False
         Catch ex As Exception
+            m_changeFlg = False
             NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub
