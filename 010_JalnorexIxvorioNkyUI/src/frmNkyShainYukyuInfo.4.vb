@@ -167,12 +167,8 @@ Partial Public Class frmNkyShainYukyuInfo
                     Me.btnYuukyuKijunDate1.Enabled = True
                 Else
                     Dim nkyBasicInfoRows() As NkyBasicInfoData.M_NkyBasicInfoRow = Me.nkyBasicInfo
-                    If 0 = nkyBasicInfoRows.Length Then
-                        ' With no basic info row, this exits before the second reference date is
-                        ' loaded and before the snapshot is taken.
-                        Return
-                    End If
-                    If nkyBasicInfoRows(0).IsYuukyuKijunDateNull() = True Then
+                    ' With no basic info row, the first reference date is shown empty.
+                    If 0 = nkyBasicInfoRows.Length OrElse nkyBasicInfoRows(0).IsYuukyuKijunDateNull() = True Then
                         txtYuukyuKijunMonth1.DBValue = System.DBNull.Value
                         txtYuukyuKijunDay1.DBValue = System.DBNull.Value
                     Else
