@@ -391,7 +391,7 @@ Partial Public Class frmNkyShainYukyuInfo
             ' left unchanged.
             If Me.kanriID = NullReplace.NInt(data.Tables(0).Rows(i)("kanriID")) Then
                 '社員番号
-                Me.lblShainName.Text = NullReplace.NStr(data.Tables(0).Rows(i).Item("ShainCode")).TrimEnd()
+                Me.txtShainCode.Text = NullReplace.NStr(data.Tables(0).Rows(i).Item("ShainCode")).TrimEnd()
 
                 '社員氏名
                 Me.lblShainName.Text = NullReplace.NStr(data.Tables(0).Rows(i).Item("ShainName")).TrimEnd()
