@@ -197,7 +197,7 @@ Partial Public Class frmNkyShainZeiInfo
         ' keep their previous text.
         For index = 0 To data.Tables(0).Rows.Count - 1
             If Me.kanriID = NullReplace.NInt(data.Tables(0).Rows(index).Item("kanriID")) Then
-                Me.lblShainName.Text = NullReplace.NStr(data.Tables(0).Rows(index).Item("ShainCode")).TrimEnd
+                Me.txtShainCode.Text = NullReplace.NStr(data.Tables(0).Rows(index).Item("ShainCode")).TrimEnd
                 Me.lblShainName.Text = NullReplace.NStr(data.Tables(0).Rows(index).Item("ShainName")).TrimEnd
                 Me.lblBukaName.Text = NullReplace.NStr(data.Tables(0).Rows(index).Item("BukaName")).TrimEnd
                 Exit For
