@@ -262,9 +262,13 @@ Partial Public Class frmNkyShainZeiInfo
                 shainInfoRow = CType(selectedShainInfoRows(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                 '地方税課税標準額
-                shainInfoRow.NZeigakuhyoKbn = NStr(CType(cboZeigakuhyoKbn.SelectedIndex, Object)).TrimEnd()
+                shainInfoRow.NZeigakuhyoKbn = NStr(CType(cboZeigakuhyoKbn.SelectedItem.Value, Object)).TrimEnd()
                 '季節日雇い区分
-                shainInfoRow.NKisetsuHiyatoiKbn = cboKisetsuHiyatoiKbn.SelectedItem.Value
+                If cboKisetsuHiyatoiKbn.SelectedItem Is Nothing Then
+                    shainInfoRow.NKisetsuHiyatoiKbn = "0"
+                Else
+                    shainInfoRow.NKisetsuHiyatoiKbn = cboKisetsuHiyatoiKbn.SelectedItem.Value
+                End If
 
                 ' Fallback path when no resident tax row matches the three IDs. The first row of
                 ' the screen's own tables is used instead, since a Select with an empty filter
@@ -468,12 +472,12 @@ Partial Public Class frmNkyShainZeiInfo
             End If
 
             '連動対象区分
-            If CheckChangedData(m_InitialShainInfoData.M_NkyShainInfo, shainInfoData.M_NkyShainInfo, shainInfoRow.NenchoRendoTaishoKbn) = True Then
+            If shainInfoRow IsNot Nothing AndAlso CheckChangedData(m_InitialShainInfoData.M_NkyShainInfo, shainInfoData.M_NkyShainInfo, shainInfoRow.NenchoRendoTaishoKbn) = True Then
                 shainInfoRow.NenchoRendoTaishoKbn = True
             End If
             ' The flag set by the employee check above is passed into this check. A change in
             ' either table therefore marks the employee.
-            If CheckChangedData(m_InitialShainJyuminZeiData.M_NkyShainJyuminzei, shainJyuminzeiData.M_NkyShainJyuminzei, shainInfoRow.NenchoRendoTaishoKbn) = True Then
+            If shainInfoRow IsNot Nothing AndAlso CheckChangedData(m_InitialShainJyuminZeiData.M_NkyShainJyuminzei, shainJyuminzeiData.M_NkyShainJyuminzei, shainInfoRow.NenchoRendoTaishoKbn) = True Then
                 shainInfoRow.NenchoRendoTaishoKbn = True
             End If
 
