@@ -149,7 +149,6 @@ Partial Public Class frmNkyShainZeiInfo
                         shichosonRow = Nothing
                     End If
                 Else
-                    jyuminzeiRow("ShichosonCode") = DBNull.Value
                     shichosonRow = Nothing
                 End If
             Else
