@@ -67,8 +67,8 @@ Public Class frmNkyShichosonInfoEntry
             Dim NkyShichosonInfoEntryBusinessLogicGW As New ServiceGateway.NkyShichosonInfoEntryBusinessLogicGW
             m_NkyShichosonInfoEntryResultData = NkyShichosonInfoEntryBusinessLogicGW.GetData(UserContext)
             m_NkyShichosonData = m_NkyShichosonInfoEntryResultData.NkyShichoson
-            ' This copy is the baseline for CheckUpdateData. It is taken only here; the reload
-            ' after the F5 guide does not replace it.
+            ' This copy is the baseline for CheckUpdateData. It is taken here and again on the
+            ' reload after the F5 guide.
             InitialShichosonData = CType(m_NkyShichosonInfoEntryResultData.NkyShichoson.Copy, NkyShichosonData)
             SetData()
             shtShichosonInfo.Select()
@@ -101,11 +101,14 @@ Public Class frmNkyShichosonInfoEntry
                 e.Cancel = True
                 Exit Sub
             End If
-            ' FormSave reports its own exceptions and does not rethrow them, so the close proceeds
-            ' even when saving fails.
+            ' FormSave passes its exceptions on, so the close is cancelled when saving fails.
             FormSave()
         Catch ex As Exception
             ShowExceptionMessage(ex)
+            ' A screen whose data never loaded has nothing to save and still closes.
+            If m_NkyShichosonInfoEntryResultData IsNot Nothing Then
+                e.Cancel = True
+            End If
         Finally
             ' The exclusive lock is released only when the close goes ahead. If a duplicate code
             ' cancels the close, the form stays open and keeps its lock.
@@ -169,8 +172,7 @@ Public Class frmNkyShichosonInfoEntry
             dlg.UseWaitMessage = True
             dlg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlg.Show(Me)
-            ' The lock is released before validation and the save.
-            ExclusionRelease()
+            ' The lock is released only while the code guide is open and the sheet reloads.
             btnAffirmation.Focus()
             If ValidatedShichosonInfoSaki() = False Then
                 dlg.Close()
@@ -183,9 +185,11 @@ Public Class frmNkyShichosonInfoEntry
             dlg.Close()
             dlg.Dispose()
 
+            ExclusionRelease()
             '市町村コード引用ガイドオープン
             Framework.UI.FormController.Instance.ShowDialog(New frmNkyShichosonInyo, Me, Nothing)
 
+            dlg = New Framework.UI.JalnorexProgressDialog
             dlg.UseWaitMessage = True
             dlg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlg.Show(Me)
@@ -194,7 +198,11 @@ Public Class frmNkyShichosonInfoEntry
             ' sheet.
             m_NkyShichosonInfoEntryResultData = NkyShichosonInfoEntryBusinessLogicGW.GetData(UserContext)
             m_NkyShichosonData = m_NkyShichosonInfoEntryResultData.NkyShichoson
+            InitialShichosonData = CType(m_NkyShichosonInfoEntryResultData.NkyShichoson.Copy, NkyShichosonData)
             SetData()
+            ' The lock is taken back after the reload, so a screen closed for a lock held
+            ' elsewhere saves what the guide stored and not the sheet from before it.
+            ExclusionRegist()
 
         Catch ex As Exception
             ShowExceptionMessage(ex)
@@ -490,7 +498,7 @@ Public Class frmNkyShichosonInfoEntry
             CheckUpdateData()
             SetDataNkyShichosonBusinessLogic()
         Catch ex As Exception
-            ShowExceptionMessage(ex)
+            Throw
         End Try
     End Sub
 
@@ -604,9 +612,9 @@ Public Class frmNkyShichosonInfoEntry
         ' データを更新・挿入するコードリストをできる
         Dim ChangeShichosonCodeList As New System.Collections.Generic.List(Of String)(Me.InitialShichosonData.M_NkyShichoson.Rows.Count)
 
-        ' Only codes in the load-time snapshot are checked. A snapshot row with no exact
-        ' five-field match in the rebuilt table adds its code, so the list holds codes that were
-        ' edited or removed. A code first added in this session is never listed.
+        ' Only codes in the snapshot of the load or of the last reload are checked. A snapshot
+        ' row with no exact five-field match in the rebuilt table adds its code, so the list
+        ' holds codes that were edited or removed. A code first added since then is never listed.
         For Each dr As NkyShichosonData.M_NkyShichosonRow In Me.InitialShichosonData.M_NkyShichoson.Rows
 
             ' Single quotes are doubled to escape them in the DataTable filter syntax; for
@@ -666,8 +674,8 @@ Public Class frmNkyShichosonInfoEntry
             NkyShichosonInfoEntryBusinessLogicGW = Nothing
 
         Catch ex As Exception
-            ' Errors from SetData are reported here and not rethrown to FormSave or its callers.
-            ShowExceptionMessage(ex)
+            ' Errors from SetData are passed on to FormSave and its callers, which report them.
+            Throw
         End Try
 
     End Sub
