@@ -139,6 +139,10 @@ Partial Public Class frmNkyShichosonInyo
 
         Catch Ex As System.Exception
             NkyCommon.ShowExceptionMessage(Ex)
+            ' A guide whose data never loaded has nothing to save and still closes.
+            If m_NkyshichosonInyo IsNot Nothing Then
+                e.Cancel = True
+            End If
         Finally
             ' ダイアログを閉じて破棄
             ProDialog.Close()
