@@ -155,7 +155,10 @@ Public Class frmNkyShotokuKakudaiOutput
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub frmNkyShotokuKakudaiOutput_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' The allowance choice is saved on every close, printed or not.
+        ' The allowance choice is saved on every close after a completed load, printed or not.
+        If Not mLoadFlg Then
+            Return
+        End If
         If optKazeiData2.Checked Then
             dispData.NkyBasicInfoData.M_NkyBasicInfo(0).ShotokuKakudaiTukinKbn = "1"
         Else
