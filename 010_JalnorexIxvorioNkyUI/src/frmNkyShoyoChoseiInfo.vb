@@ -255,12 +255,11 @@ Partial Public Class frmNkyShoyoChoseiInfo
                     Next
 
                 Else
-                    ' A blank name clears the name, the use flag and the attribute code, but the
-                    ' title print code is still saved. For fixed items the layout rows are left as
-                    ' they are.
+                    ' A blank name clears the name and the use flag, but the attribute code is kept
+                    ' and the title print code is still saved. For fixed items the layout rows are
+                    ' left as they are.
                     rowM_NkyShoyoSonota.NKoumokuName = Nothing
                     rowM_NkyShoyoSonota.NKoumokuUseFlg = False
-                    rowM_NkyShoyoSonota.NKoumokuZokuseiCode = Nothing
                     'コード項目名連動処理 タイトル印刷区分
                     If "0".Equals(NullReplace.NStr(shtOther.Controller.GetDBValue(New Position(1, i))).TrimEnd()) Then
                         rowM_NkyShoyoSonota.NTitlePrintKbn = "1"
@@ -440,6 +439,7 @@ EndProcess:
         ' Only grid row 0 is checked. Blank names on other rows pass here and are cleared by
         ' PageSave.
         If 0 = rowID _
+    AndAlso Me.NkyShoyoSonotaInfo.Length > 0 _
     AndAlso String.Empty.Equals(CStr(shtOther.Item(0, rowID).Text).Trim()) Then
             Message = UIUtil.ShowMessage(CType(frmNkyShoyoInfoEntry.UserContext, UserContextData), "Nky_Err_YoyakuKoumokuDelete", "", "", "", "", "", "")
             If Windows.Forms.DialogResult.OK = Message Then
