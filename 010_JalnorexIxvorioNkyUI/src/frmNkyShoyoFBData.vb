@@ -83,10 +83,11 @@ Public Class frmNkyShoyoFBData
 
     Private Sub frmNkyShoyoFBData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        Dim pos As JalnorexProgressDialog = Nothing
         Try
 
             'プログレスバー開始
-            Dim pos As New JalnorexProgressDialog
+            pos = New JalnorexProgressDialog
             pos.UseWaitMessage = True
             pos.Message = "ただ今、処理をおこなっています。" & _
             STR_ZENKAKU_SPACE & STR_ZENKAKU_SPACE & STR_ZENKAKU_SPACE & _
@@ -124,6 +125,10 @@ Public Class frmNkyShoyoFBData
             pos.Dispose()
 
         Catch ex As Exception
+            If pos IsNot Nothing Then
+                pos.Close()
+                pos.Dispose()
+            End If
             Call ShowExceptionMessage(ex)
 
         End Try
