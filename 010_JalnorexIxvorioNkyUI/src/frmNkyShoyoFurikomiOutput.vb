@@ -88,8 +88,8 @@ Public Class frmNkyShoyoFurikomiOutput
 
 #Region " フォームロードイベント "
     Private Sub frmNkyShoyoFurikomiOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim processingDialog As New JalnorexProgressDialog
         Try
-            Dim processingDialog As New JalnorexProgressDialog
             processingDialog.UseWaitMessage = True
             processingDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             processingDialog.Show(Me)
@@ -145,8 +145,15 @@ Public Class frmNkyShoyoFurikomiOutput
 
             processingDialog.Close()
             processingDialog.Dispose()
+            processingDialog = Nothing
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            If Not processingDialog Is Nothing Then
+                processingDialog.Close()
+                processingDialog.Dispose()
+                processingDialog = Nothing
+            End If
         End Try
 
     End Sub
