@@ -34,9 +34,9 @@ Partial Public Class frmNkyShoyoInputSheet
     '************************************************************************************************
     Private Sub frmNkyShoyoInputSheet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        '処理中メッセージを表示
+        Dim prgDlg As New JalnorexProgressDialog
         Try
-            '処理中メッセージを表示
-            Dim prgDlg As New JalnorexProgressDialog
             prgDlg.UseWaitMessage = True  'WAITメッセージを表示
             prgDlg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             prgDlg.Show(Me)
@@ -52,11 +52,12 @@ Partial Public Class frmNkyShoyoInputSheet
             '初期データ表示
             inputSheetCommon.InitData(1, Me)
 
+        Catch ex As Exception
+            NkyCommon.ShowExceptionMessage(ex)
+        Finally
             '処理中メッセージを閉じる
             prgDlg.Close()
             prgDlg.Dispose()
-        Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
         End Try
     End Sub
 
@@ -345,6 +346,7 @@ Partial Public Class frmNkyShoyoInputSheet
                 ' Cleared so the next close request is not intercepted again.
                 ClearLastKey()
                 e.Cancel = True
+                isExReleaseFlag = True
                 Exit Sub
             End If
 
