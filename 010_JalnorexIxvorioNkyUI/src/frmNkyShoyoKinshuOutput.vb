@@ -54,8 +54,8 @@ Public Class frmNkyShoyoKinshuOutput
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub frmNkyKinshuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim progress As New JalnorexProgressDialog
         Try
-            Dim progress As New JalnorexProgressDialog
             progress.UseWaitMessage = True
             progress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progress.Show(Me)
@@ -81,6 +81,8 @@ Public Class frmNkyShoyoKinshuOutput
             progress.Close()
             progress.Dispose()
         Catch exp As Exception
+            progress.Close()
+            progress.Dispose()
             NkyCommon.ShowExceptionMessage(exp)
         End Try
     End Sub
@@ -356,7 +358,13 @@ Public Class frmNkyShoyoKinshuOutput
     End Sub
     Private Sub KinshuDataSort()
         Dim sortCond As String = "KinshuID ASC"
-        Me.nkyKinshuData.M_NkyKinshu.Select(String.Empty, sortCond)
+        Dim sortedRows() As DataRow = Me.nkyKinshuData.M_NkyKinshu.Select(String.Empty, sortCond)
+        Dim tbl As DataTable = Me.nkyKinshuData.M_NkyKinshu.Clone
+        For index As Integer = 0 To sortedRows.Length - 1
+            tbl.ImportRow(sortedRows(index))
+        Next
+        Me.nkyKinshuData.M_NkyKinshu.Clear()
+        Me.nkyKinshuData.M_NkyKinshu.Merge(tbl)
     End Sub
     Private Function GetKai() As String
         Dim tmp As String = Me.cboSikyuKai.DisplayText.ToString
