@@ -138,7 +138,7 @@ Partial Public Class frmNkyShoyoKojoInfo
                 ' SaveShoyoKojoData applies the same swap back.
                 If "0".Equals(.NKojoHasuShori) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i), "3")
-                ElseIf "3".Equals(.KojoHasuShori) Then
+                ElseIf "3".Equals(.NKojoHasuShori) Then
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i), "0")
                 Else
                     Me.shtKojo.Controller.SetDBValue(New Position(1, i), NStr(.NKojoHasuShori))
