@@ -351,7 +351,7 @@ Partial Public Class frmNkyShoyoLayoutInfo
     Private Sub txtShikyu_OverWriteCheckedChanged() Handles txtShikyu01.OverWriteCheckedChanged, txtShikyu02.OverWriteCheckedChanged, txtShikyu03.OverWriteCheckedChanged, txtShikyu04.OverWriteCheckedChanged, txtShikyu05.OverWriteCheckedChanged, _
         txtShikyu13.OverWriteCheckedChanged, txtShikyu14.OverWriteCheckedChanged, txtShikyu15.OverWriteCheckedChanged, _
         txtShikyu16.OverWriteCheckedChanged, txtShikyu17.OverWriteCheckedChanged, txtShikyu18.OverWriteCheckedChanged, _
-    txtKojo01.OverWriteCheckedChanged, txtKojo02.OverWriteCheckedChanged, txtKojo03.OverWriteCheckedChanged, txtKojo04.OverWriteCheckedChanged, txtKojo05.OverWriteCheckedChanged, txtKojo06.OverWriteCheckedChanged, txtKojo08.OverWriteCheckedChanged, _
+    txtKojo01.OverWriteCheckedChanged, txtKojo02.OverWriteCheckedChanged, txtKojo03.OverWriteCheckedChanged, txtKojo04.OverWriteCheckedChanged, txtKojo05.OverWriteCheckedChanged, txtKojo06.OverWriteCheckedChanged, txtKojo07.OverWriteCheckedChanged, txtKojo08.OverWriteCheckedChanged, _
         txtKojo13.OverWriteCheckedChanged, txtKojo14.OverWriteCheckedChanged, txtKojo15.OverWriteCheckedChanged, _
         txtKojo16.OverWriteCheckedChanged, txtKojo17.OverWriteCheckedChanged, txtKojo18.OverWriteCheckedChanged, _
         txtKojo19.OverWriteCheckedChanged, txtKojo20.OverWriteCheckedChanged, txtKojo21.OverWriteCheckedChanged, _
