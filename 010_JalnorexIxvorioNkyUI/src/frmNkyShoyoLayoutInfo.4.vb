@@ -495,7 +495,7 @@ Partial Public Class frmNkyShoyoLayoutInfo
 
                             ' For a fixed slot only the display-name mode and the text are
                             ' written. NKoumokuKbn and NKoumokuID keep their loaded values.
-                            If 218 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) Then
+                            If 211 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) Then
 
                                 '手入力チェックボックスがチェックされていた場合
                                 If GetControlsMode(cboShikyu(indexSub)) Then
@@ -554,9 +554,9 @@ Partial Public Class frmNkyShoyoLayoutInfo
                             ' These fixed deduction slots, like the payment total, write only
                             ' the mode and the text, never the item division or ID.
                             If 307 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) OrElse _
-                               319 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) OrElse _
-                               320 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) OrElse _
-                               321 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) Then
+                               315 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) OrElse _
+                               316 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) OrElse _
+                               317 = NullReplace.NInt(newLayoutRow.NKoumokuLayoutID) Then
 
                                 '手入力チェックボックスがチェックされていた場合
                                 If GetControlsMode(cboKojo(indexSub)) Then
@@ -627,6 +627,8 @@ Partial Public Class frmNkyShoyoLayoutInfo
                         End If
                 End Select
             Next
+
+            Return True
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
