@@ -72,9 +72,9 @@ Public Partial Class frmNkyShoyoListOutput
     ''' <param name="sender">sender</param>
     ''' <param name="e">e</param>
     Private Sub frmNkyShoyoListOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim progress As New JalnorexProgressDialog()
         Try
             'プログレスバー表示
-            Dim progress As New JalnorexProgressDialog()
             progress.UseWaitMessage = True
             progress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             'Showメソッドを呼ぶときは、必ずメッセージループの中で処理する
@@ -109,9 +109,17 @@ Public Partial Class frmNkyShoyoListOutput
             ShikyuKai = NullReplace.NInt(GetTai())
             progress.Close()
             progress.Dispose()
+            progress = Nothing
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            ' プログレスバーの開放
+            If progress IsNot Nothing Then
+                progress.Close()
+                progress.Dispose()
+                progress = Nothing
+            End If
         End Try
 
     End Sub
@@ -541,7 +549,7 @@ Public Partial Class frmNkyShoyoListOutput
     ''' </summary>
     Private Function IsThisKai(ByVal item As String) As Boolean
         ' 初期選択時最大支給回が設定される
-        If 0 < item.IndexOf(initKai + ("回")) Then
+        If 0 <= item.IndexOf(initKai + ("回")) Then
             Return True
         End If
 
