@@ -901,8 +901,9 @@ Partial Public Class frmNkyKyuyoMeisaiInput
     ''' <remarks></remarks>
     Private Sub txtShainCode_KeyExit(ByVal sender As Object, ByVal e As KeyExitEventArgs) Handles txtShainCode.KeyExit
 
-        ' The flag tells keyUpSub to ignore the Enter that follows leaving the employee code.
-        txtShainCodeFlg = True
+        ' The flag tells keyUpSub to ignore the Enter that follows leaving the employee code by
+        ' Enter. Other exit keys clear it.
+        txtShainCodeFlg = GrapeCity.Win.Input.ExitKeys.Enter.Equals(e.Key)
 
         '隠し別画面クロージング
         meisaiInputCommon.SearchFormCloseing()

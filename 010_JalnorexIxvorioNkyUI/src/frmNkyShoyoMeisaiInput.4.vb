@@ -289,11 +289,13 @@ Partial Public Class frmNkyShoyoMeisaiInput
 
             meisaiInputCommon.Preview(Me)
 
-            F9syoriFlg = False
-
         Catch ex As Exception
 
             NkyCommon.ShowExceptionMessage(ex)
+
+        Finally
+
+            F9syoriFlg = False
 
         End Try
     End Sub
@@ -836,8 +838,8 @@ Partial Public Class frmNkyShoyoMeisaiInput
     ''' <param name="e">イベントデータ</param>
     ''' <remarks></remarks>
     Private Sub txtShainCode_KeyExit(sender As Object, e As GrapeCity.Win.Input.KeyExitEventArgs) Handles txtShainCode.KeyExit
-        ' Set for every exit key. KeyUp consumes it only on Enter.
-        txtShainCodeFlg = True
+        ' Set only for Enter, which KeyUp then consumes. Other exit keys clear it.
+        txtShainCodeFlg = GrapeCity.Win.Input.ExitKeys.Enter.Equals(e.Key)
 
         meisaiInputCommon.SearchFormCloseing()
     End Sub
