@@ -201,6 +201,7 @@ Imports GrapeCity.Win.ElTabelle
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub frmNkyShoyoMeisaiOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim pro As Framework.UI.JalnorexProgressDialog = Nothing
 
 
         Try
@@ -213,8 +214,7 @@ Imports GrapeCity.Win.ElTabelle
                 Return
             End If
 
-            Dim pro As Framework.UI.JalnorexProgressDialog = _
-                                    New Framework.UI.JalnorexProgressDialog
+            pro = New Framework.UI.JalnorexProgressDialog
 
             pro.UseWaitMessage = True
             pro.Message = "ただ今、処理をおこなっています。" & STR_SPACE & STR_SPACE & STR_SPACE & "しばらくお待ちください．．．"
@@ -344,6 +344,10 @@ Imports GrapeCity.Win.ElTabelle
             pro.Dispose()
 
         Catch ex As Exception
+            If pro IsNot Nothing Then
+                pro.Close()
+                pro.Dispose()
+            End If
             ShowExceptionMessage(ex)
         End Try
     End Sub
