@@ -142,4 +142,36 @@ Public Class ReportControllerTests
         Assert.False(fields.ContainsKey("1|Kaitei-01"))
         Assert.Equal("令和7年9月", fields("1|Kaitei-02"))
     End Sub
+
+    <Fact>
+    Public Sub RishokuPayPeriodsOfAMonthEndClosingDayWithNoDaySet()
+        ' 給与締日 not set (0, month end) and separation on 2026/03/25: pay periods 3/1-3/25 and 2/1-2/28
+        Dim data As New DataSet()
+        data.Tables.Add("M_CmmKomonsakiInfo").Columns.AddRange({New DataColumn("KomonsakiName"), New DataColumn("Address1"), New DataColumn("Address2"), New DataColumn("Tel1"), New DataColumn("DaihyoshaAddress1"), New DataColumn("DaihyoshaAddress2"), New DataColumn("DaihyoshaName")})
+        data.Tables("M_CmmKomonsakiInfo").Rows.Add("テスト商事", "東京都", "", "03-0000-0000", "", "", "")
+        data.Tables.Add("M_NkyOutputStyle").Columns.AddRange({New DataColumn("OutputStyleCode"), New DataColumn("OutputStyleKbn")})
+        Dim shain As DataTable = data.Tables.Add("NkyRishokuOutputTbl")
+        For Each c As String In {"KoyouHihokenshaCode1B", "KoyouHihokenshaCode2B", "KoyouHihokenshaCode3B", "RouhoJimushoCode1E", "RouhoJimushoCode2E", "RouhoJimushoCode3E", "ShainNameA", "ShainNameFuriganaA", "ZipCodeA", "Address1A", "Address2A", "TelA"}
+            shain.Columns.Add(c)
+        Next
+        shain.Columns.Add("TaishokuYmdA", GetType(Date))
+        shain.Columns.Add("KyuyoShimebiC", GetType(Integer))
+        Dim row As DataRow = shain.NewRow()
+        row("ShainNameA") = "Yamada Taro" : row("TaishokuYmdA") = New Date(2026, 3, 25) : row("KyuyoShimebiC") = 0
+        shain.Rows.Add(row)
+        data.Tables.Add("TotalShikyutab0").Columns.Add("TotalShikyu")
+        data.Tables("TotalShikyutab0").Rows.Add("300000")
+        data.Tables("TotalShikyutab0").Rows.Add("300000")
+        Dim infos As New OutputInfoCollection()
+        infos.add(Context(), "NkyRishokuEdit", 1, ReportSyurui.Report, data, Nothing)
+        Dim controller As New ReportController() With {.OutputFolder = m_Folder}
+
+        controller.ReportStart(Context(), OutputSyurui.CSV, PrintSyurui.Normal, False, infos, False, False)
+
+        Dim fields As Dictionary(Of String, String) = ReadFields(controller.OutputFiles.Single())
+        Assert.Equal(" 3", fields("1|ShihariKikanKaishiM-01"))
+        Assert.Equal("25", fields("1|ShiharaiKikanKisoDays-01"))
+        Assert.Equal("28", fields("1|ShihariKikanSyuryoD-02"))
+        Assert.Equal("28", fields("1|ShiharaiKikanKisoDays-02"))
+    End Sub
 End Class
