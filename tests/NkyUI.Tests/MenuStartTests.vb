@@ -62,6 +62,29 @@ Public Class MenuStartTests
     End Sub
 
     <Fact>
+    Public Sub DataIkoYearsAreListedInYearOrder()
+        Dim ctx As UserContextData = NkyStart.CreateUserContext(ConfigurationManager.AppSettings("JimushoID"), _
+            ConfigurationManager.AppSettings("UserID"), ConfigurationManager.AppSettings("KomonsakiID"))
+        ' a DATA folder of the old program with one company's years 9 and 10
+        Dim data As String = IO.Path.Combine(IO.Path.GetTempPath(), "NkyUI-" & Guid.NewGuid().ToString("N"), "DATA")
+        IO.Directory.CreateDirectory(IO.Path.Combine(data, "D000509"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(data, "D000510"))
+
+        Dim form As FormBase = NkyStart.OpenForm(ctx, "frmNkyDataIkoSelect")
+        Try
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            DirectCast(form.GetType().GetProperty("txtDataFolder", flags).GetValue(form, Nothing), Control).Text = data
+            form.GetType().GetMethod("txtDataFolder_Leave", flags).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+            Dim nendo As JalnorexComboEditor = DirectCast(form.GetType().GetProperty("cboNendo", flags).GetValue(form, Nothing), JalnorexComboEditor)
+            ' the latest year is chosen
+            Assert.Equal("10", nendo.Value)
+        Finally
+            FormController.Instance.Close(form)
+            IO.Directory.Delete(IO.Path.GetDirectoryName(data), True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UserOfGroupOneGetsThatGroupInTheContext()
         Using con As New Data.SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("Pap05DB").ConnectionString), _
               cmd As New Data.SqlClient.SqlCommand("INSERT INTO M_FwkUserInfo (JimushoID, UserID, GroupKbn) VALUES (@JimushoID, @UserID, @GroupKbn)", con)
