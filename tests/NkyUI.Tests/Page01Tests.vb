@@ -529,6 +529,33 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J09 事業所情報登録・訂正: an office added to a client with employees is a change, and closing
+    ''' the screen, which saves it, asks for the recalculation.
+    ''' </summary>
+    <Fact>
+    Public Sub AddedOfficeAsksForTheRecalculation()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        CreateClientData()
+        TwoEmployees()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyJigyosho WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyJigyosho (JimushoID, NaibuID, JigyoshoID, StartYmd, EndYmd, JigyoshoCode, JigyoshoName, JigyoshoHyojiName) VALUES (@p0, 1, 1, '00000000', '99999999', 1, 'Honsha', 'Honsha')", jimusho)
+        ' the screen lists an office with its health insurance rate
+        NkyUIDatabase.Execute("DELETE FROM M_NkyRyoritsu WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyRyoritsu (JimushoID, NaibuID, HokenShubetsu, JigyoshoID, ShahoToukyu, StartYmd, EndYmd) VALUES (@p0, 1, 1, 1, 0, '00000000', '99999999')", jimusho)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyJigyoInfoEntry",
+                Sub(screen)
+                    Dim sheet As Sheet = Ctl(Of Sheet)(screen, "shtJigyoInfoSaki")
+                    TypeInto(sheet, 0, 1, "2")
+                    TypeInto(sheet, 1, 1, "Shiten")
+                    TypeInto(sheet, 2, 1, "Shiten")
+                End Sub)
+            Assert.Contains("再計算しました。", watch.Texts)
+        End Using
+        Assert.Equal({"1", "2"}, NkyUIDatabase.Rows("SELECT JigyoshoCode FROM M_NkyJigyosho WHERE JimushoID = @p0 AND NaibuID = 1 ORDER BY JigyoshoCode", jimusho))
+    End Sub
+
+    ''' <summary>
     ''' J11 給与項目情報登録・訂正 → 単価 → F6 単価計算式: the dialog opens on the item's rounding
     ''' (its combos find the stored codes among their items) and closes with it.
     ''' </summary>
