@@ -231,6 +231,29 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' J11 給与項目情報登録・訂正 → 控除項目情報, with a reserved item that has no name (年金基金):
+    ''' F12 saves each row of the sheet onto its own item, so the reserved items after it keep theirs.
+    ''' </summary>
+    <Fact>
+    Public Sub KojoItemsAreSavedOntoTheirOwnRows()
+        Try
+            Using watch As New MessageWatch()
+                OnScreen("frmNkyKyuyoInfoEntry",
+                    Sub(screen)
+                        Dim data As NkyKyuyoInfoEntryResultData = DirectCast(screen.GetType().GetProperty("NkyKyuyoInfoEntryData", Members).GetValue(screen), NkyKyuyoInfoEntryResultData)
+                        data.NkyKyuyoKojoData.Tables("M_NkyKyuyoKojo").Select("KoumokuKbn = '4' AND KoumokuID = 4")(0)("KoumokuName") = DBNull.Value
+                        SelectPage(DirectCast(screen, TreeInputBase2), "frmNkyKyuyoKojoInfo")
+                        PressKey(screen, Keys.F12)
+                    End Sub)
+            End Using
+            Assert.Equal({"5/社保調整", "6/雇用保険", "7/所得税", "8/住民税"}, NkyUIDatabase.Rows("SELECT KoumokuID, KoumokuName FROM M_NkyKyuyoKojo WHERE NaibuID = 1 AND KoumokuID BETWEEN 5 AND 8 ORDER BY KoumokuID"))
+        Finally
+            ' the item as the client has it, for the other tests of the page
+            NkyUIDatabase.Execute("UPDATE M_NkyKyuyoKojo SET KoumokuName = N'年金基金', KoumokuUseFlg = 1, KoumokuZokuseiCode = '004' WHERE JimushoID = @p0 AND NaibuID = 1 AND KoumokuID = 4", ConfigurationManager.AppSettings("JimushoID"))
+        End Try
+    End Sub
+
     ''' <summary>Opens the screen from the menu (as OnScreen) on its page and hands on the page's sheet.</summary>
     Private Shared Sub OnSheet(ByVal formName As String, ByVal page As String, ByVal sheetName As String, ByVal use As Action(Of FormBase, Sheet), Optional ByVal holder As DataHolder = Nothing)
         OnScreen(formName,
