@@ -746,6 +746,31 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J16 → 振込情報 → 賞与振込口座: closing the bonus account dialog writes the second account's
+    ''' 振込額 into the second account's row alone; the first account keeps no amount of its own.
+    ''' </summary>
+    <Fact>
+    Public Sub ShoyoSecondAccountAmountStaysOnTheSecondAccount()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        TwoEmployees()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        For koza As Integer = 1 To 2
+            NkyUIDatabase.Execute("INSERT INTO M_NkyShainFurikomiKoza (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, KyuyoShoyoKbn, FurikomiKozaID, KozaCode, Furikomi) " &
+                                  "VALUES (@p0, 1, 1, '00000000', '99999999', '2', @p1, @p2, @p3)", jimusho, koza.ToString(), "123456" & koza.ToString(), If(koza = 2, CObj("30000"), DBNull.Value))
+        Next
+        Using watch As New MessageWatch("frmNkyShainFurikomiShoyoInfo")
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = DirectCast(screen, TreeInputBase2)
+                    SelectPage(entry, "frmNkyShainFurikomiInfo")
+                    Ctl(Of IButtonControl)(entry.CurrentPage, "btnShoyoSet").PerformClick()
+                    PressKey(screen, Keys.F12)
+                End Sub)
+        End Using
+        Assert.Equal({"1/", "2/30000"}, NkyUIDatabase.Rows("SELECT FurikomiKozaID, COALESCE(Furikomi, '') FROM M_NkyShainFurikomiKoza WHERE JimushoID = @p0 AND NaibuID = 1 AND KyuyoShoyoKbn = '2' ORDER BY FurikomiKozaID", jimusho))
+    End Sub
+
+    ''' <summary>
     ''' Issue 44: J16 → 扶養情報: 源泉扶養数 saved as the user's own (F5, a count typed, F12) and
     ''' switched off with one F5 on the next opening shows the calculated count, which the page
     ''' writes after the switch, refuses a typed digit, and F12 saves that count with the flag off.
