@@ -423,6 +423,29 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' 銀行情報登録・訂正: F5 saves, opens the bank guide and, once the guide is closed, edits on
+    ''' under its lock again; the guide keeps the four-digit bank code of the payroll bank list.
+    ''' </summary>
+    <Fact>
+    Public Sub BankGuideKeepsTheCodeAndTheScreenItsLock()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        Assert.True(CreateClientData())
+        NkyUIDatabase.Execute("DELETE FROM M_NkyShiyouBank WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyShiyouBank (JimushoID, NaibuID, ShiyouBankID, StartYmd, EndYmd, BankCode, BankName) VALUES (@p0, 1, 1, '00000000', '99999999', '0005', 'Test Bank')", jimusho)
+        Using watch As New MessageWatch("frmNkyBankInyo")
+            OnScreen("frmNkyBankInfoEntry",
+                Sub(screen)
+                    PressKey(screen, Keys.F5)
+
+                    Assert.Equal({"frmNkyBankInyo"}, watch.Closed)
+                    Assert.Equal(1, CInt(NkyUIDatabase.Scalar("SELECT COUNT(*) FROM T_FwkExclusion WHERE DetailesFuncID = 'NkyF'")))
+                End Sub)
+            Assert.Empty(watch.Texts)
+        End Using
+        Assert.Equal({"0005"}, NkyUIDatabase.Rows("SELECT BankCode FROM M_NkyShiyouBank WHERE JimushoID = @p0 AND NaibuID = 1", jimusho))
+    End Sub
+
+    ''' <summary>
     ''' J16 社員情報登録・訂正: saving the basic page compares the employee as loaded with the one
     ''' edited, row by row through the employee key.
     ''' </summary>
