@@ -825,4 +825,58 @@ Public Class Page01Tests
         Assert.Equal({"0/False"}, NkyUIDatabase.Rows("SELECT GensenFuyosu, GensenFuyosuKbn FROM M_NkyShainFuyoNinzu WHERE NaibuID = 1"))
     End Sub
 
+    ''' <summary>
+    ''' J16 社員情報登録・訂正 → 社会保険情報: an employee of an office (事業所) that has no rates of
+    ''' its own opens the page on the company's rates, without a message.
+    ''' </summary>
+    <Fact>
+    Public Sub ShahoPageOpensForAnOfficeWithoutItsOwnRates()
+        Dim jimusho As String = ConfigurationManager.AppSettings("JimushoID")
+        CreateClientData()
+        NoEmployees()
+        NkyUIDatabase.Execute("DELETE FROM M_NkyJigyosho WHERE JimushoID = @p0 AND NaibuID = 1 AND JigyoshoID = 1", jimusho)
+        NkyUIDatabase.Execute("INSERT INTO M_NkyJigyosho (JimushoID, NaibuID, JigyoshoID, StartYmd, EndYmd, JigyoshoCode, JigyoshoName) VALUES (@p0, 1, 1, '00000000', '99999999', 1, 'Shiten')", jimusho)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    NewEmployee(screen, "000206", "Shaho Taro")
+                    PressKey(screen, Keys.F12)
+                End Sub)
+        End Using
+        NkyUIDatabase.Execute("UPDATE M_NkyShainInfo SET JigyoshoCode = 1 WHERE JimushoID = @p0 AND NaibuID = 1", jimusho)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    SelectPage(DirectCast(screen, TreeInputBase2), "frmNkyShainShahoInfo")
+                    Assert.Empty(watch.Texts)
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J16 → 扶養情報: a 続柄 code that is no number clears the relationship's name; leaving the
+    ''' code cell empty keeps the name chosen before.
+    ''' </summary>
+    <Fact>
+    Public Sub ZokugaraNameIsClearedForAnInvalidCode()
+        NoEmployees()
+        Dim names As New List(Of String)
+        Using watch As New MessageWatch()
+            OnScreen("frmNkyShainInfoInput",
+                Sub(screen)
+                    Dim entry As TreeInputBase2 = NewEmployee(screen, "000207", "Zoku Taro")
+                    SelectPage(entry, "frmNkyShainFuyoInfo")
+                    Dim sheet As Sheet = Ctl(Of Sheet)(entry.CurrentPage, "shtFuyoSha")
+                    For Each code As String In {"3", "", "a"}
+                        sheet.ActivePosition = New Position(5, 0)
+                        Invoke(entry.CurrentPage, "shtFuyoSha_EnteredCell", sheet, EventArgs.Empty)
+                        sheet(5, 0).Text = code
+                        Invoke(entry.CurrentPage, "shtFuyoSha_LeaveCell", sheet, New LeaveCellEventArgs(New Position(5, 0), New Position(7, 0)))
+                        names.Add(sheet(6, 0).Text)
+                    Next
+                End Sub)
+        End Using
+        Assert.Equal({"子", "子", ""}, names.ToArray())
+    End Sub
+
 End Class
