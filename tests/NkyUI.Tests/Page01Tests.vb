@@ -310,6 +310,32 @@ Public Class Page01Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' J11 賞与項目情報登録・訂正 → 調整項目: a fixed item whose name is cleared stays a fixed item,
+    ''' and the one after it is saved too.
+    ''' </summary>
+    <Fact>
+    Public Sub ShoyoChoseiBlankFixedItemStaysFixed()
+        Using watch As New MessageWatch(), page As New frmNkyShoyoChoseiInfo()
+            Dim data As New NkyShoyoSonotaData() With {.EnforceConstraints = False}
+            Dim items As DataTable = data.Tables("M_NkyShoyoSonota")
+            For id As Integer = 1 To 2
+                Dim row As DataRow = items.NewRow()
+                row("KoumokuKbn") = "5" : row("KoumokuID") = id : row("KoumokuZokuseiCode") = "0" & id
+                items.Rows.Add(row)
+            Next
+            page.GetType().GetField("nkyShoyoSonotaData", Members).SetValue(page, data)
+            page.GetType().GetField("nkyShoyoLayoutData", Members).SetValue(page, New NkyShoyoLayoutData())
+            Ctl(Of JalnorexSheetEx)(page, "shtOther").Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(0, 1), "賞与調整")
+
+            Invoke(page, "PageSave")
+
+            Assert.Equal(2, items.Select("KoumokuZokuseiCode IS NOT NULL").Length)
+            Assert.Equal("賞与調整", items.Rows(1)("KoumokuName"))
+            Assert.Empty(watch.Texts)
+        End Using
+    End Sub
+
     ''' <summary>A control of a page (the designer's Friend WithEvents members are properties).</summary>
     Private Shared Function Ctl(Of T)(ByVal page As Control, ByVal name As String) As T
         Return DirectCast(page.GetType().GetProperty(name, Members).GetValue(page, Nothing), T)
