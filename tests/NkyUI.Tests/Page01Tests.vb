@@ -472,6 +472,21 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
+    ''' J15 市町村情報登録・訂正: the screen holds its lock again once the code guide is closed.
+    ''' </summary>
+    <Fact>
+    Public Sub ShichosonLockIsTakenBackAfterTheCodeGuide()
+        Using watch As New MessageWatch("frmNkyShichosonInyo")
+            OnScreen("frmNkyShichosonInfoEntry",
+                Sub(screen)
+                    PressKey(screen, Keys.F5)
+
+                    Assert.Equal(1, CInt(NkyUIDatabase.Scalar("SELECT COUNT(*) FROM T_FwkExclusion WHERE DetailesFuncID = 'NkyF'")))
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' J16 社員情報登録・訂正: saving the basic page compares the employee as loaded with the one
     ''' edited, row by row through the employee key.
     ''' </summary>
