@@ -187,18 +187,8 @@ Public Class UpdateCheckLogic
             ' detected here is never interrupted.
             If File.Exists(ePAPpath + "Backup\BackupExec.TXT") _
                     OrElse File.Exists(ePAPpath + "BackupExec.TXT") _
+                    OrElse executionchk = True _
                     Then
-                Try
-                    uDac.ePAPSetupFlgUpdate(False)
-                Catch ex As Exception
-                End Try
-                UpdateUtil.LogOut("自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。")
-                uResult.rCode = -3
-                uResult.msg = "自動バックアップ中です。バックアップが終了してからセットアップをおこなってください。"
-                Return uResult
-            End If
-
-            If executionchk = True Then
                 Try
                     uDac.ePAPSetupFlgUpdate(False)
                 Catch ex As Exception

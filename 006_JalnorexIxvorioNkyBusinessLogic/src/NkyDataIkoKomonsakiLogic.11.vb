@@ -388,12 +388,12 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             ' IRAIBUNKC inserted as a quoted string. The paying bank matches on IRAIBUNKC, and the
             ' destination branch below matches on FURIKOMIBUNKC. The lowest ID wins.
             qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = '{2}'", _
-                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Microsoft.VisualBasic.Strings.Replace(ShainRow(0).IRAIBUNKC, "'", "''"))
+                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Strings.EscapeQ(ShainRow(0).IRAIBUNKC, False))
             SelFurikomiBank = CType(komonsakiDs.NkyFurikomiBankData.M_NkyFurikomiBank.Select(qFurikomiMaster, "FurikomiBankID ASC"), NkyFurikomiBankData.M_NkyFurikomiBankRow())
 
 
             qFurikomiMaster = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND BankCode + ShitenCode = '{2}'", _
-                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Microsoft.VisualBasic.Strings.Replace(ShainRow(0).FURIKOMIBUNKC, "'", "''"))
+                usercontext.JimushoID, usercontext.Komonsaki.NaibuID, Strings.EscapeQ(ShainRow(0).FURIKOMIBUNKC, False))
             SelBankShiten = CType(komonsakiDs.NkyBankShitenData.M_NkyBankShiten.Select(qFurikomiMaster, "BankShitenID ASC"), NkyBankShitenData.M_NkyBankShitenRow())
 
             If SelFurikomiBank.Length > 0 Then

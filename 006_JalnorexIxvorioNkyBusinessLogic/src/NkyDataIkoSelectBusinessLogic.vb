@@ -124,9 +124,6 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
             '取得後処理用変数を作成
             Dim Tmp As String
-            ' Tmp1 keeps its value between folders. A folder without ESCNAME2.DAT leaves it as
-            ' the previous folder set it, or True if it is the first folder.
-            Dim Tmp1 As Boolean = True
 
             '顧問先リストを検索する事業所名文字列を取得する為に
             'ファイル件数分処理実行
@@ -134,12 +131,11 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
                 '顧問先ファイルが存在する場合
                 If File.Exists(Tmp) Then
                     '顧問先リストCSVファイルを出力する
-                    Tmp1 = Me.PutCSV_KomonsakiList(Tmp, UseSystem)
-                End If
-                ' Returning here skips writing the list file, and rows already appended to
-                ' CompanyList stay in the field.
-                If Not Tmp1 Then
-                    Return False
+                    ' Returning here skips writing the list file, and rows already appended to
+                    ' CompanyList stay in the field.
+                    If Not Me.PutCSV_KomonsakiList(Tmp, UseSystem) Then
+                        Return False
+                    End If
                 End If
             Next
 

@@ -43,8 +43,6 @@ Partial Public Class NkyKyuyoCalcLogic
         calcTsukinData.Columns.Add("TeikiShikyu", GetType(Decimal))
         calcTsukinData.Columns.Add("Hikazei", GetType(Decimal))
 
-        Dim tsukinCalcData1 As DataTable = calcTsukinData.Clone
-        Dim tsukinCalcData2 As DataTable = calcTsukinData.Clone
         ' First throws InvalidOperationException when kyuyoShikyuData has no Z01 row. The
         ' item's name, not its code, is the rounding mode handed to FormatHasuShori.
         Dim shikyuHasuShori As String = kyuyoShikyuData.AsEnumerable.Where(Function(a) a.Field(Of String)("ShikyuKoumokuCode") = "Z01").Select(Function(a) a.Field(Of String)("ShikyuKoumokuName")).First
@@ -102,6 +100,10 @@ Partial Public Class NkyKyuyoCalcLogic
                                        End If
                                        calcTsukinData.Rows.Add(rowBuf)
                                    End Sub)
+        ' The rows of this block, before the previous year's are added, serve the
+        ' previous-month lookups.
+        Dim tsukinCalcData1 As DataTable = calcTsukinData.Copy
+        Dim tsukinCalcData2 As DataTable = calcTsukinData.Copy
         'データの作成
         Dim groupedDataZennen = From _
                           tsukinTeiki In tsukinTeikiZennenData _
@@ -147,48 +149,6 @@ Partial Public Class NkyKyuyoCalcLogic
 
                                          End Sub)
 
-        ' This query has the same sources and keys as the first block, and its rows fill
-        ' tsukinCalcData1 and tsukinCalcData2 for the previous-month lookups.
-        Dim groupedTsukinTeikiData = From _
-                          tsukinTeiki In tsukinTeikiData _
-                          Join _
-                          kyuyoMeisai In calcData _
-                          On _
-                          tsukinTeiki.NendoKaisu Equals kyuyoMeisai.NendoKaisu _
-                          And tsukinTeiki.KanriID Equals kyuyoMeisai.KanriID _
-                          Join _
-                          shainInfo In shainInfoData _
-                          On _
-                          kyuyoMeisai.KanriID Equals shainInfo.KanriID _
-                          Where tsukinTeiki.TekiyoEndYMD = MaxDate _
-                          Group By _
-                          tsukinTeiki.NendoKaisu, kyuyoMeisai.Tsuki, kyuyoMeisai.KanriID _
-                          Into Group _
-                          Select NendoKaisu, Tsuki, KanriID, _
-                          TeikiShikyuGaku = Group.Sum(Function(r) r.kyuyoMeisai.TeikiShikyuGaku), _
-                          Hikazeigaku = Group.Sum(Function(r) r.kyuyoMeisai.HikazeiShikyuGaku)
-
-        'データの作成
-        groupedTsukinTeikiData.ToList.ForEach(Sub(data)
-                                                  Dim rowBuf As DataRow = tsukinCalcData1.NewRow
-                                                  rowBuf.Item("Tsuki") = data.Tsuki
-                                                  rowBuf.Item("Kai") = data.NendoKaisu
-                                                  rowBuf.Item("KanriID") = data.KanriID
-                                                  '端数処理区分によって切り替え
-                                                  If shikyuHasuShoriKbn = 0 Then
-                                                      '行わない場合
-
-                                                      rowBuf.Item("TeikiShikyu") = data.TeikiShikyuGaku
-                                                      rowBuf.Item("Hikazei") = data.Hikazeigaku
-
-                                                  Else
-                                                      rowBuf.Item("TeikiShikyu") = Fix(FormatHasuShori(shikyuHasuShori, data.TeikiShikyuGaku, 0))
-                                                      rowBuf.Item("Hikazei") = Fix(FormatHasuShori(shikyuHasuShori, data.Hikazeigaku, 0))
-                                                  End If
-                                                  tsukinCalcData1.Rows.Add(rowBuf)
-                                                  tsukinCalcData2.ImportRow(rowBuf)
-
-                                              End Sub)
         ' With no row whose ShohizeiKbn is 0, FirstOrDefault gives 0 and the rate term in the
         ' final formula drops out.
         Dim tsukinhiKbn As Decimal = (From _

@@ -87,10 +87,7 @@ Partial Public Class NkyKyuyoCalcLogic
               ).ToList.ForEach(
                   Sub(x)
                       Dim n As DataRow = temp.NewRow
-                      ' When Kyuyo_Ym is null or empty, Tsuki stays DBNull.
-                      If x.kojoRow.IsNull("Kyuyo_Ym") = False AndAlso "" <> x.kojoRow("Kyuyo_Ym") Then
-                          n("Tsuki") = x.kojoRow("Kyuyo_Ym").ToString.Substring(4, 2)
-                      End If
+                      n("Tsuki") = x.kojoRow("Kyuyo_Ym").ToString.Substring(4, 2)
                       n("Kai") = x.kojoRow("Kai")
                       n("KanriID") = x.kojoRow("Kanri_Id")
                       ' The premium comes from the deduction row; CalcShaho is not run for these

@@ -54,34 +54,25 @@ Partial Public Class NkyShoyoCalcLogic
             Group Join densan In densankiTokureiCalcData _
             On shoyo.ShainNo Equals densan.ShainNo _
             Into Densankies = Group _
-            From denrei In Densankies.DefaultIfEmpty _
-            Select shoyo, hantei, zei, Densankies, denrei)
+            Select shoyo, hantei, zei, Densankies)
 
         ' ToList materialises the join before any row is changed.
         combinedData.ToList.ForEach(
             Sub(collection)
-                If collection.Densankies.Any(Function(d) d.RowState <> DataRowState.Deleted _
-                                                AndAlso d.DensankiTokureiTaishoKbn = 1) Then
+                ' Reset, not added to, because the join yields this bonus row once per zei row;
+                ' each pass rebuilds the same total rather than accumulating. Employees with no
+                ' target densan row take only the hantei tax; bonus rows without a hantei "10"
+                ' row or a zei row are left untouched.
+                collection.shoyo.ShoyoNenzei = collection.hantei.Sanshutsu.ShotokuZeigaku
 
-                    ' Reset, not added to, because the join yields this bonus row once per
-                    ' matching densan row and once per zei row; each pass rebuilds the same
-                    ' total rather than accumulating.
-                    collection.shoyo.ShoyoNenzei = collection.hantei.Sanshutsu.ShotokuZeigaku
+                For Each densanki In collection.Densankies _
+                    .Where(Function(d) d.RowState <> DataRowState.Deleted _
+                                       AndAlso d.DensankiTokureiTaishoKbn = 1)
 
-                    For Each densanki In collection.Densankies _
-                        .Where(Function(d) d.RowState <> DataRowState.Deleted _
-                                           AndAlso d.DensankiTokureiTaishoKbn = 1)
-
-                        ' Adds every non-deleted densan row of the employee that is flagged
-                        ' as a target.
-                        collection.shoyo.ShoyoNenzei += densanki.SanShotokuZeigaku
-                    Next
-                Else
-                    ' Employees with no target densan row take
-                    ' only the hantei tax; bonus rows without a hantei "10" row or a zei row
-                    ' are left untouched.
-                    collection.shoyo.ShoyoNenzei = collection.hantei.Sanshutsu.ShotokuZeigaku
-                End If
+                    ' Adds every non-deleted densan row of the employee that is flagged
+                    ' as a target.
+                    collection.shoyo.ShoyoNenzei += densanki.SanShotokuZeigaku
+                Next
             End Sub)
 
         ' AcceptChanges clears the Modified state and drops deleted rows, so a later adapter

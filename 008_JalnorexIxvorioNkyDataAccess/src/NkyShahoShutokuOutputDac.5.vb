@@ -119,10 +119,8 @@ Partial Public Class NkyShahoShutokuOutputDac
             End If
             sqlWhere.Append("   AND ((CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) >= @dteShikakuBiFrom" & kenpoTo & ") OR ")
             sqlWhere.Append("   (CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) >= @dteShikakuBiFrom" & kounenTo & ")) ")
-        End If
         '資格取得日(To)
-        If Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiTo).TrimEnd()) AndAlso _
-           String.Empty.Equals(NullReplace.NStr(dteShikakuBiFrom).TrimEnd()) Then
+        ElseIf Not String.Empty.Equals(NullReplace.NStr(dteShikakuBiTo).TrimEnd()) Then
             ' This group is used only when From is blank. With both set, the From group
             ' checks both bounds on the same joining date.
             sqlWhere.Append("   AND ((CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) <= @dteShikakuBiTo) OR ")

@@ -81,11 +81,9 @@ Public Class NkyShainKanyuRirekiShainDac
 
 
         If con Is Nothing Then
-            ' This factory produces the typed NkyShainKanyuRirekiData, the same as the string
-            ' overload returns.
-            Return ExecSelect(strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki, DataVersion)
+            Return ExecSelect(strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki2, DataVersion)
         End If
-        Return ExecSelect(con, trans, strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki, DataVersion)
+        Return ExecSelect(con, trans, strSQL.ToString, prms, AddressOf GetNkyShainKanyuRireki2, DataVersion)
 
     End Function
 
@@ -116,16 +114,6 @@ Public Class NkyShainKanyuRirekiShainDac
             Return ExecSelect(strSQL.ToString(), prms, AddressOf GetNkyShainKanyuRireki2, dataVersion)
         End If
         Return ExecSelect(con, trans, strSQL.ToString(), prms, AddressOf GetNkyShainKanyuRireki2, dataVersion)
-    End Function
-
-    ''' <summary>
-    ''' 加入履歴情報のデータセットを取得する
-    ''' </summary>
-    Private Function GetNkyShainKanyuRireki() As DataSet
-        ' This DataSet is typed and case-sensitive, matching GetNkyShainKanyuRireki2.
-        Dim ds As New NkyShainKanyuRirekiData
-        ds.CaseSensitive = True
-        Return ds
     End Function
 
     ''' <summary>

@@ -212,16 +212,17 @@ Public Class NkyRishokuEdit
         Dim ktnextymd As DateTime
         Dim taishokuymd As DateTime = CDate(printKoyoShutokuOutputTbl.Rows(objectindex)("TaishokuYmdA"))
         Dim simen As Integer = NullReplace.NInt(printKoyoShutokuOutputTbl.Rows(objectindex)("KyuyoShimebiC"))
+        If simen = 0 Then simen = 31 '給与締日が設定されていない場合、月末を締日とする
         ' x decides which closing day the first pay period follows. After the increment in the
         ' loop, row m uses the closing day of the month m-1, m or m+1 months before the day
         ' after separation.
-        If simen <> 0 AndAlso taishokuymd.Day > simen Then
+        If taishokuymd.Day > simen Then
             If taishokuymd.AddDays(1.0).Day <> 1 Then
                 x = -1
             End If
         End If
         If taishokuymd.AddDays(1.0).Day = 1 Then
-            If taishokuymd.Day <= simen OrElse simen = 0 Then
+            If taishokuymd.Day <= simen Then
                 x = 1
             End If
         End If
@@ -356,9 +357,6 @@ Public Class NkyRishokuEdit
         Dim sy As New DateUtil
         Dim vr As DateUtil.ValueRange
         vr = sy.GetDayRange(kyw.Era, kyw.Year, kyw.Month)
-        If simen = 0 Then
-            simen = vr.Max
-        End If
         If vr.Max <= simen Then
             kt = CDate(NullReplace.NStr(kt.Year) & "/" & kt.Month.ToString.PadLeft(2) & "/" & vr.Max.ToString)
         Else

@@ -1242,17 +1242,10 @@ Partial Public Class NkyCommon
                     AndAlso sht(index, row + i).CanActivate _
                     AndAlso Not sht(index, row + i).Lock Then
 
-                    If Not TypeOf sht(index, row + i).Editor Is GrapeCity.Win.ElTabelle.Editors.NumberEditor Then
-                        If Not sht(index, row + i).Value Is Nothing Then
-                            Return False
-                        End If
-
-                    Else
-                        ' A number cell counts as filled whenever it holds a value, negative
-                        ' values included.
-                        If Not sht(index, row + i).Value Is Nothing Then
-                            Return False
-                        End If
+                    ' A cell counts as filled whenever it holds a value, a negative number
+                    ' included.
+                    If Not sht(index, row + i).Value Is Nothing Then
+                        Return False
                     End If
 
                 End If

@@ -32,9 +32,6 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 
     Private m_JigyoHokenDataHolder As NkyJigyoHokenDataHolder
 
-    '保存失敗フラグ
-    Private m_SaveFailed As Boolean
-
 
 #Region "Property"
 
@@ -187,10 +184,8 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
     ''' <remarks></remarks>
     Private Sub frmNkyJigyoHoken_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
-            Me.m_SaveFailed = False
             '本画面
-            Me.FormSave()
-            If Me.m_SaveFailed Then
+            If Not Me.FormSave() Then
                 e.Cancel = True
                 Exit Sub
             End If
@@ -322,7 +317,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 #End Region
 
 #Region "Saveするメソッド"
-    Private Sub FormSave()
+    Private Function FormSave() As Boolean
 
         Try
 
@@ -404,14 +399,15 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 
             'ビジネスロジッククラス呼び出し
             Call Me.SetDataNkyJigyoHokenBusinessLogic()
+            Return True
 
         Catch ex As Exception
-            Me.m_SaveFailed = True
             Call NkyCommon.ShowExceptionMessage(ex)
+            Return False
         Finally
 
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' NkyJigyoHokenResultDataを登録します
@@ -425,8 +421,7 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
             NkyJigyoHokenBusinessLogic.SetData(UserContext, Me.m_NkyJigyoHokenResultData)
 
         Catch ex As Exception
-            Me.m_SaveFailed = True
-            Call NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
     End Sub
 

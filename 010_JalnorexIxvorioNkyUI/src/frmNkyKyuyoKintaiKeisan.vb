@@ -487,7 +487,7 @@ Public Class frmNkyKyuyoKintaiKeisan
             Exit Sub
         End If
         For i As Integer = 0 To KyuyoKintaiYoyakuData.Length - 1
-            Dim NKeisanShikiUseFlg As Boolean = GetNKeisanShikiUseFlgValue(KyuyoKintaiYoyakuData(i).KoumokuID)
+            Dim NKeisanShikiUseFlg As Boolean = GetNKeisanShikiUseFlgValue(KyuyoKintaiYoyakuData(i).KoumokuID, i)
             If (NKeisanShikiUseFlg = True) Then
                 KyuyoKintaiYoyakuData(i).NKeisanShikiUseFlg = NKeisanShikiUseFlg
                 KyuyoKintaiYoyakuData(i).NKeisanLevel = 2
@@ -498,7 +498,7 @@ Public Class frmNkyKyuyoKintaiKeisan
         Next
 
         For j As Integer = 0 To KyuyoKintaiYuzaData.Length - 1
-            Dim NKeisanShikiUseFlg As Boolean = GetNKeisanShikiUseFlgValue(KyuyoKintaiYuzaData(j).KoumokuID)
+            Dim NKeisanShikiUseFlg As Boolean = GetNKeisanShikiUseFlgValue(KyuyoKintaiYuzaData(j).KoumokuID, j + KyuyoKintaiYoyakuData.Length)
             If (NKeisanShikiUseFlg = True) Then
                 KyuyoKintaiYuzaData(j).NKeisanShikiUseFlg = NKeisanShikiUseFlg
                 KyuyoKintaiYuzaData(j).NKeisanLevel = 2
@@ -510,12 +510,11 @@ Public Class frmNkyKyuyoKintaiKeisan
         Next
     End Sub
     '勤怠計算式使用フラグ値取得
-    Private Function GetNKeisanShikiUseFlgValue(ByVal row As Integer) As Boolean
+    Private Function GetNKeisanShikiUseFlgValue(ByVal row As Integer, ByVal index As Integer) As Boolean
         Dim NKeisanShikiUseFlg As Boolean = False
         Dim val As String
-        ' row is the KoumokuID. GetSheetRow turns it into the sheet row, following the sheet
-        ' order of reserved then user items.
-        val = shtKintaiKeisan(0, GetSheetRow(row)).Text.TrimEnd
+        ' row is the KoumokuID; index is its sheet row, reserved items first, then user items.
+        val = shtKintaiKeisan(0, index).Text.TrimEnd
         '計算項目にデータがあれば計算式使用すると判断
         If (Not String.Empty.Equals(val)) Then
             NKeisanShikiUseFlg = True
@@ -532,18 +531,6 @@ Public Class frmNkyKyuyoKintaiKeisan
             End If
         Next
         Return NKeisanShikiUseFlg
-    End Function
-    '項目IDからシート行を取得
-    Private Function GetSheetRow(ByVal koumokuID As Integer) As Integer
-        Dim kyr = KyuyoKintaiYoyakuData
-        Dim kur = KyuyoKintaiYuzaData
-        For i As Integer = 0 To kyr.Length - 1
-            If kyr(i).KoumokuID = koumokuID Then Return i
-        Next
-        For j As Integer = 0 To kur.Length - 1
-            If kur(j).KoumokuID = koumokuID Then Return j + kyr.Length
-        Next
-        Return -1
     End Function
     '給与計算式 
     Private Sub SetKyuyoKeisanShikiData()

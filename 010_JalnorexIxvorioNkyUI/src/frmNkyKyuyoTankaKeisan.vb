@@ -47,10 +47,10 @@ Public Class frmNkyKyuyoTankaKeisan
 
     Private Sub cboKoyouKbn_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboKoyouKbn.SelectedIndexChanged
         Try
+            If 0 >= GetNkyKyuyoTankaData.Length Then Exit Sub
             ' This must run before selectKoyouKbnID changes. It writes the on-screen radio choice
             ' to the previously selected employment type, and only then are the new type's
             ' settings loaded. On the first call selectKoyouKbnID is -1, so nothing is written.
-            If 0 >= GetNkyKyuyoTankaData.Length Then Exit Sub
             GetShoteiRoudouKbn()
             selectKoyouKbnID = NullReplace.NInt(cboKoyouKbn.SelectedItem.Value)
             Dim strSelectShoteiRoudouKbn As String

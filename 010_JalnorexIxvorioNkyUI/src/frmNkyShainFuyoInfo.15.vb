@@ -88,8 +88,6 @@ Partial Public Class frmNkyShainFuyoInfo
                     End If
                 End If
             End If
-
-            Continue For
         Next
 
         ' errFlg is never set in this method, so reaching this line returns False. That

@@ -172,7 +172,6 @@ Public Class frmNkyShichosonInfoEntry
             dlg.UseWaitMessage = True
             dlg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             dlg.Show(Me)
-            ' The lock is released only while the code guide is open and the sheet reloads.
             btnAffirmation.Focus()
             If ValidatedShichosonInfoSaki() = False Then
                 dlg.Close()
@@ -185,6 +184,7 @@ Public Class frmNkyShichosonInfoEntry
             dlg.Close()
             dlg.Dispose()
 
+            ' The lock is released only while the code guide is open and the sheet reloads.
             ExclusionRelease()
             '市町村コード引用ガイドオープン
             Framework.UI.FormController.Instance.ShowDialog(New frmNkyShichosonInyo, Me, Nothing)
