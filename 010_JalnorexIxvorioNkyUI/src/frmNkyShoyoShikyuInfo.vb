@@ -746,6 +746,7 @@ Public Class frmNkyShoyoShikyuInfo
                         Me.row = fixedNum
                         Me.col = 7
                         Me.shtShikyu.Focus()
+                        Return True
                     End If
 
                 End If
