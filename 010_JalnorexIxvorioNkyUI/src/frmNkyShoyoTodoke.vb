@@ -80,9 +80,10 @@ Partial Public Class frmNkyShoyoTodoke
     ''' <summary>frmNkyShoyoTodoke_Load</summary>
     Private Sub frmNkyShoyoTodoke_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        Dim progressDialog As New JalnorexProgressDialog
+
         Try
 
-            Dim progressDialog As New JalnorexProgressDialog
             progressDialog.UseWaitMessage = True
             progressDialog.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             progressDialog.Show(Me)
@@ -110,6 +111,10 @@ Partial Public Class frmNkyShoyoTodoke
             SetOutputStyleInfo()
             '帳票一覧に表示する帳票セットリストを設定
             SetReportList()
+            If Me.optSikyuMu.Checked Then
+                GetReportList(New String() {"NkyShoyoTodokeEditControl"})
+                Me.ChangeReportName("NkyShoyoTodokeEditControl") = "賞与不支給報告書"
+            End If
 
             'セッションデータ
             Me.YobidasuMotoFormID = "frmNkyShoyoTodoke"
@@ -126,6 +131,7 @@ Partial Public Class frmNkyShoyoTodoke
             SetShainListGrid()
             progressDialog.Close()
             progressDialog.Dispose()
+            progressDialog = Nothing
 
         Catch ex As Exception
 
@@ -136,6 +142,11 @@ Partial Public Class frmNkyShoyoTodoke
             ' This is set in Finally, so the my-number handler starts working even after a failed
             ' load. After that, SetReportList no longer shifts the label.
             m_IsLoaded = True
+            If Not progressDialog Is Nothing Then
+                progressDialog.Close()
+                progressDialog.Dispose()
+                progressDialog = Nothing
+            End If
 
         End Try
 
