@@ -231,7 +231,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
         SelectedShtName = " "
         Try
             ' Drawing stays off while the rows are cleared and filled again, and is turned back on
-            ' only after the loop finishes.
+            ' in Finally once the handler ends.
             shtShainMst.Redraw = False
             shtShainMst.Controller.ClearRowsData()
             ' Only rows whose KKbn equals the selected item's Description are shown, in Kjun
@@ -253,9 +253,10 @@ Partial Public Class frmNkyTextConvertPickupSetting
             ' AdditionColor runs after the new rows are written, so it works on the freshly filled
             ' contents.
             AdditionColor()
-            shtShainMst.Redraw = True
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            shtShainMst.Redraw = True
         End Try
     End Sub
 
@@ -275,9 +276,10 @@ Partial Public Class frmNkyTextConvertPickupSetting
                 shtKyuyoMst.Rows(i).Height = 20
             Next
             AdditionColor()
-            shtKyuyoMst.Redraw = True
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            shtKyuyoMst.Redraw = True
         End Try
     End Sub
 
@@ -297,9 +299,10 @@ Partial Public Class frmNkyTextConvertPickupSetting
                 shtKyuyoData.Rows(i).Height = 20
             Next
             AdditionColor()
-            shtKyuyoData.Redraw = True
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            shtKyuyoData.Redraw = True
         End Try
     End Sub
 
@@ -319,9 +322,10 @@ Partial Public Class frmNkyTextConvertPickupSetting
                 shtShoyoData.Rows(i).Height = 20
             Next
             AdditionColor()
-            shtShoyoData.Redraw = True
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            shtShoyoData.Redraw = True
         End Try
     End Sub
 
