@@ -113,7 +113,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
                             cboDataList.Items.Add(Nothing, "", 0)
                             cboDataList.SelectedIndex = 0
                         Else
-                            cboDataList.SelectedIndex = 1
+                            cboDataList.SelectedIndex = Min(1, cboDataList.Items.Count - 1)
                         End If
                     End If
 
@@ -165,7 +165,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
                             cboDataList.Items.Add(Nothing, "", 0)
                             cboDataList.SelectedIndex = 0
                         Else
-                            cboDataList.SelectedIndex = 1
+                            cboDataList.SelectedIndex = Min(1, cboDataList.Items.Count - 1)
                         End If
                     End If
 
@@ -256,7 +256,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
                     '選択範囲内の行を１行ずつ削除します。
                     '削除すると行を下から格納し直します。
                     For selectLine As Integer = sr.TopRow To sr.BottomRow
-                        If Not NullReplace.NStr(shtDataItem.Controller.GetDBValue(New Position(0, selectLine))).Trim() Is Nothing Then
+                        If NullReplace.NStr(shtDataItem.Controller.GetDBValue(New Position(0, selectLine))).Trim() <> String.Empty Then
                             DataKind = NullReplace.NStr(shtDataItem.Controller.GetDBValue(New Position(3, selectLine))).Trim()
                             Kid = NullReplace.NStr(shtDataItem.Controller.GetDBValue(New Position(4, selectLine))).Trim()
                             SubKid = NullReplace.NStr(shtDataItem.Controller.GetDBValue(New Position(5, selectLine))).Trim()
