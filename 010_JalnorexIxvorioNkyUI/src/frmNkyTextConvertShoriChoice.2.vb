@@ -327,9 +327,9 @@ Partial Public Class frmNkyTextConvertShoriChoice
                 ' 出力情報を格納
                 For i As Integer = 0 To 4 Step 1
                     If Not cellValues(1, i + 1) Is Nothing Then
-                        ' DirectCast needs each of A1 to E1 to hold text. A cell that Excel
-                        ' stores as a number will throw here.
-                        outPutInfo(i) = DirectCast(cellValues(1, i + 1), String)
+                        ' Each of A1 to E1 is taken as text, so a cell that Excel stores
+                        ' as a number is compared by its text form.
+                        outPutInfo(i) = cellValues(1, i + 1).ToString()
                     End If
                 Next
                 '---------------------------------------------------------------------
@@ -399,8 +399,10 @@ Partial Public Class frmNkyTextConvertShoriChoice
                 Loop
             Finally
                 ' ブックを閉じる
-                xlBook.GetType().InvokeMember(
-                    "Close", BindingFlags.Default Or BindingFlags.InvokeMethod, Nothing, xlBook, Nothing)
+                If Not xlBook Is Nothing Then
+                    xlBook.GetType().InvokeMember(
+                        "Close", BindingFlags.Default Or BindingFlags.InvokeMethod, Nothing, xlBook, Nothing)
+                End If
                 ' Excelアプリケーション終了
                 xlApp.GetType().InvokeMember(
                     "Quit", BindingFlags.Default Or BindingFlags.InvokeMethod, Nothing, xlApp, Nothing)

@@ -118,7 +118,7 @@ Public Class ExcelApplicationTests
         Dim xlCells As Object = xlSheet.GetType().InvokeMember("Range", BindingFlags.GetProperty, Nothing, xlSheet, New Object() {"A1:E1"})
         Dim cellValues(,) As Object = CType(xlCells.GetType.InvokeMember("Value", BindingFlags.GetProperty, Nothing, xlCells, Nothing), Object(,))
         Assert.Equal("給与", DirectCast(cellValues(1, 2), String))
-        ' A header cell stored as a number is not text, as the comment in Load says.
+        ' A header cell stored as a number is not text: Load takes each header by ToString.
         Assert.Throws(Of InvalidCastException)(Function() DirectCast(cellValues(1, 5), String))
 
         xlCells = xlSheet.GetType.InvokeMember("Range", BindingFlags.GetProperty Or BindingFlags.Default, Nothing, xlSheet, New Object() {"A14:C23"})
