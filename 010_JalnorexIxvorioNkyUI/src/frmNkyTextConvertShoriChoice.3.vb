@@ -499,7 +499,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
                                                     "ShainCode", shainCode, "KoumokuName", drItem.DataKoumokuName, "", ""))
                     End If
                 Case "M_NkyShainHoken.KenpoShutokuYmd", "M_NkyShainHoken.KenpoSoshitsuYmd", "M_NkyShainHoken.KaigoShutokuYmd" _
-                    , "M_NkyShainHoken.KkaigoSoshitsuYmd", "M_NkyShainHoken.KounenShutokuYmd", "M_NkyShainHoken.KounenSoshitsuYmd" _
+                    , "M_NkyShainHoken.KaigoSoshitsuYmd", "M_NkyShainHoken.KounenShutokuYmd", "M_NkyShainHoken.KounenSoshitsuYmd" _
                     , "M_NkyShainHoken.KikinShutokuYmd", "M_NkyShainHoken.KikinSoshitsuYmd", "M_NkyShainHoken.KoyouShutokuYmd" _
                     , "M_NkyShainHoken.KoyouSoshitsuYmd"  '健保取得年月日、健保喪失年月日、介護取得年月日、介護喪失年月日
                     '厚年取得年月日、厚年喪失年月日、基金取得年月日、基金喪失年月日、雇用取得年月日、雇用喪失年月日
