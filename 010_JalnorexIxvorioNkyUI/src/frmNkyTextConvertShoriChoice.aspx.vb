@@ -457,7 +457,9 @@ Partial Public Class frmNkyTextConvertShoriChoice
 
                     ' 更新確認メッセージが表示された後、［はい］が選択された場合はそのままの処理を継続する
                     ' 「いいえ」の場合は計算処理を中止する
-                    If frm.ShowDialog() = Windows.Forms.DialogResult.No Then
+                    Dim dlgResult As System.Windows.Forms.DialogResult = frm.ShowDialog()
+                    frm.Dispose()
+                    If dlgResult = Windows.Forms.DialogResult.No Then
                         Exit Sub
                     End If
 
@@ -634,7 +636,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
             ' A positive ID looks up the saved list, a negative ID picks the last entry, and
             ' anything else falls back to the first entry when one exists.
             If objData IsNot Nothing AndAlso objData.DataListID > 0 Then
-                cboDataList.SelectedIndex = cboDataList.FindString(objData.DataListID.ToString)
+                cboDataList.SelectedIndex = cboDataList.FindStringExact(objData.DataListID.ToString, -1, CType(2, GrapeCity.Win.Input.TargetMember))
             ElseIf objData IsNot Nothing AndAlso objData.DataListID < 0 Then
                 'リスト追加（標準）後は選択項目を追加したデータリストにする
                 cboDataList.SelectedIndex = cboDataList.Items.Count - 1
