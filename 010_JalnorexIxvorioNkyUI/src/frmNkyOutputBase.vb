@@ -94,7 +94,7 @@ Public Class frmNkyOutputBase
             End If
 
             'メモリ上にコピーが作成されていない場合
-            If mUserContextData Is Nothing Then
+            If mUserContextData Is Nothing AndAlso mNkyUserContextData Is Nothing Then
                 '親画面のコンテキストをコピーする
                 If FormController.Instance.FindParentForm(Me) IsNot Nothing Then
                     mUserContextData = FormController.Instance.Copy2NewUserContext(FormController.Instance.FindParentForm(Me).UserContext)

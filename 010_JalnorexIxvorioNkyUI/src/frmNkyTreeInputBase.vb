@@ -140,7 +140,7 @@ Partial Public Class frmNkyTreeInputBase
         Get
             ' The context is built once, on the first read outside design mode. Later reads
             ' return the stored value.
-            If Not Me.DesignMode AndAlso mUserContextData Is Nothing Then
+            If Not Me.DesignMode AndAlso mUserContextData Is Nothing AndAlso mNkyUserContextData Is Nothing Then
                 If FormController.Instance.FindParentForm(Me) IsNot Nothing Then
                     ' A parent form's context takes priority. The form's own base context is
                     ' used only when there is no parent.
@@ -258,14 +258,15 @@ Partial Public Class frmNkyTreeInputBase
 
         Try
             ' Set before MoveNext so that any MyClose reached during the transition is
-            ' ignored. It is cleared only when MoveNext returns normally.
+            ' ignored. It is cleared when MoveNext returns, whether normally or not.
             Me.isMoveNext = True
 
             MyBase.MoveNext()
 
-            Me.isMoveNext = False
         Catch ex As Exception
             ShowExceptionMessage(ex)
+        Finally
+            Me.isMoveNext = False
         End Try
 
     End Sub
