@@ -331,9 +331,10 @@ Partial Public Class frmNkyTreePageBase
                 ' The spouse address is always sent as DBNull.
                 nkyToMnbInyoRow("HaiAddress") = System.DBNull.Value
                 nkyToMnbInyoRow("HaiMnbID") = haigushaInfoRow.NHaiMyNumberID
+            End If
+        End If
 
-                ' Dependants are copied only inside the spouse branch. With no spouse row, every
-                ' Fuyo column stays DBNull.
+                ' Dependants are copied whether or not a spouse row exists.
                 If fuyoshaData IsNot Nothing Then
                     Dim index As Integer = 0
                     For Each fuyoshaInfoRow As NkyShainFuyoshaData.M_NkyShainFuyoshaRow In fuyoshaData.M_NkyShainFuyosha.Rows
@@ -345,8 +346,6 @@ Partial Public Class frmNkyTreePageBase
                     Next
 
                 End If
-            End If
-        End If
         ' AcceptChanges after the add marks the row Unchanged before it is handed to the dialog.
         nkyToMnbInyo.Rows.Add(nkyToMnbInyoRow)
         nkyToMnbInyo.AcceptChanges()
@@ -379,10 +378,10 @@ Partial Public Class frmNkyTreePageBase
                 End If
                 If fuyoshaData IsNot Nothing Then
                     For kensu As Integer = 1 To fuyoshaData.M_NkyShainFuyosha.Count Step 1
-                        ' The nth dependant row by position receives column FuyoMnbID{n}. Only
-                        ' columns 1 to 10 exist, so more than ten rows makes the column lookup
+                        ' Each dependant row receives column FuyoMnbID{FuyoID}, matching the fill.
+                        ' Only columns 1 to 10 exist, so any other FuyoID makes the column lookup
                         ' fail.
-                        fuyoshaData.M_NkyShainFuyosha(kensu - 1).NFuyoMyNumberID = holder.SubsystemInyoDs.Tables(0).Rows(0).Item($"FuyoMnbID{kensu}")
+                        fuyoshaData.M_NkyShainFuyosha(kensu - 1).NFuyoMyNumberID = holder.SubsystemInyoDs.Tables(0).Rows(0).Item($"FuyoMnbID{fuyoshaData.M_NkyShainFuyosha(kensu - 1).FuyoID}")
                     Next
                 End If
 
