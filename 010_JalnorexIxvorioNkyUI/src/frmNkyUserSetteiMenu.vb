@@ -469,6 +469,10 @@ Public Class frmNkyUserSetteiMenu
             shahoShori.Dispose()
             shahoShori = Nothing
         End If
+
+        If Not m_Tooltip Is Nothing Then
+            m_Tooltip.Dispose()
+        End If
     End Sub
 
     Private Sub shtUserSetteiMenu_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles shtUserSetteiMenu.MouseMove
