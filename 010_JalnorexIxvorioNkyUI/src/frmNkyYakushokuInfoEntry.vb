@@ -514,6 +514,11 @@ Partial Public Class frmNkyYakushokuInfoEntry
     Private Function FormSave() As Boolean
         Try
 
+            ' 初期表示でデータが取得できていない場合は保存せずに閉じる
+            If Me.m_NkyYakushokuResultData Is Nothing Then
+                Return True
+            End If
+
             ' The table is rebuilt from the sheet before the change check, because DataUpdateCheck
             ' reads the rebuilt table.
             Me.GetDataYakusyoku()
@@ -800,7 +805,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
                 For i = BEFOREMAXROWS To Me.shtYakushoInfoMoto.MaxRows - 1
 
                     '  指定範囲で下方向にコピー
-                    Me.shtYakushoInfoMoto.Copy(New GrapeCity.Win.ElTabelle.Range(0, 0, 0, Me.shtYakushoInfoMoto.MaxRows - 1), New GrapeCity.Win.ElTabelle.Position(0, i), CType(2, GrapeCity.Win.ElTabelle.DataTransferMode))
+                    Me.shtYakushoInfoMoto.Copy(New GrapeCity.Win.ElTabelle.Range(0, 0, Me.shtYakushoInfoMoto.MaxColumns - 1, 0), New GrapeCity.Win.ElTabelle.Position(0, i), CType(2, GrapeCity.Win.ElTabelle.DataTransferMode))
 
                     '行の高さをコピーする
                     Me.shtYakushoInfoMoto.Rows(i).Height = Me.shtYakushoInfoMoto.Rows(0).Height
@@ -1309,7 +1314,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
             serviceGW = Nothing
 
         Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
+            Throw
         End Try
     End Sub
 
