@@ -25,6 +25,7 @@ Public Class frmNkyYukyuListOutput
     Private nkyYukyuListOutputResultData As NkyYukyuListOutputResultData
     Private nkyOutputStyle As NkyOutputStyleData      '出力様式.
     Private nkyBasicInfoData As NkyBasicInfoData
+    Private isInitialized As Boolean
 
     ''' <summary>フォームロード時の処理</summary>
     ''' <param name="sender"></param>
@@ -56,6 +57,8 @@ Public Class frmNkyYukyuListOutput
 
             '社員選択画面の一覧印刷処理をコール
             SetShainListGrid()
+
+            isInitialized = True
 
         Catch ex As Exception
             '例外を報告
@@ -335,6 +338,9 @@ Public Class frmNkyYukyuListOutput
     ''' <summary>フォームオブジェクトの更新処理</summary>
     Private Function UpdateDisplayData() As Boolean
         Dim result As Boolean = True
+        If Not isInitialized Then
+            Return result
+        End If
 
         Dim yukyuOutputTaishoKbn As Char
         Dim yukyuChutoNyushaDateFrom As Date
