@@ -605,11 +605,11 @@ Public Class frmNkyZeiritsuGetsugakuInfo
                             If intToukyuNo = 1 Then
                                 drHyojunHoushuKenpo.NHoushuKagen = "0"
                             Else
-                                ' The lower limit is the upper limit of the sheet row directly
-                                ' above, whether or not that row was saved. With no gaps, upper
+                                ' The lower limit is the upper limit of the previous saved
+                                ' grade. With no gaps, upper
                                 ' limits of 63000 and 73000 give grade 2 the range 63000 to 73000.
                                 ' Grade 1 always starts at "0".
-                                drHyojunHoushuKenpo.NHoushuKagen = shtGetsugakuInfo.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, intIndex - 1))
+                                drHyojunHoushuKenpo.NHoushuKagen = nkyHyojunHoushuKenpoData.M_NkyHyojunHoushuKenpo(intToukyuNo - 2).NHoushuJyogen
                             End If
 
                             drHyojunHoushuKenpo.NHoushuJyogen = shtGetsugakuInfo.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, intIndex))
@@ -694,7 +694,7 @@ Public Class frmNkyZeiritsuGetsugakuInfo
                             If intToukyuNo = 1 Then
                                 drHyojunHoushuKounen.NHoushuKagen = "0"
                             Else
-                                drHyojunHoushuKounen.NHoushuKagen = shtGetsugakuInfo.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, intIndex - 1))
+                                drHyojunHoushuKounen.NHoushuKagen = nkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounen(intToukyuNo - 2).NHoushuJyogen
                             End If
 
                             drHyojunHoushuKounen.NHoushuJyogen = shtGetsugakuInfo.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, intIndex))
