@@ -740,6 +740,8 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+        Finally
+            NkyCommon.SheetEditEnd(shtKisoKojo, False)
         End Try
     End Function
 
