@@ -781,7 +781,6 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
                 For j As Integer = 0 To OtsuranKojoCnt - 1
                     nkyKyuyoGensenOtsuranKojoRow = OtsuranKojoInfo(j)
                     nkyKyuyoGensenOtsuranKojoRow.NJimushoID = jimushoId
-                    nkyKyuyoGensenOtsuranKojoRow.NStartYmd = "20130101"
                     nkyKyuyoGensenOtsuranKojoRow.NEndYmd = "99999999"
                     nkyKyuyoGensenOtsuranKojoRow.NKojo = Me.txtFuyoKojo.CalculateValue
                     nkyKyuyoGensenOtsuranKojoRow = Nothing
@@ -790,8 +789,10 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
 
 
             ' The sub-table follows the same order: the date is taken from row 0 before its
-            ' rows are cleared and rebuilt.
-            startYmdTxt = CStr(mkyKyuyoGensenOtsuranBetsuData.M_NkyKyuyoGensenOtsuranBetsu.Rows(0)("StartYmd"))
+            ' rows are cleared and rebuilt. With no rows, the threshold table's date is kept.
+            If (mkyKyuyoGensenOtsuranBetsuData.M_NkyKyuyoGensenOtsuranBetsu.Rows.Count > 0) Then
+                startYmdTxt = CStr(mkyKyuyoGensenOtsuranBetsuData.M_NkyKyuyoGensenOtsuranBetsu.Rows(0)("StartYmd"))
+            End If
             mkyKyuyoGensenOtsuranBetsuData.M_NkyKyuyoGensenOtsuranBetsu.Clear()
 
             'シートのソート
