@@ -143,8 +143,8 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
             Me.btnAffirmation.Focus()
             ''賞与乙欄源泉税率表'重複チェック
             If CheckHoushuGetugaku() Then
-                ' True is returned only for duplicates. A save, or an exception, falls through to
-                ' the default False.
+                ' True is returned for duplicates or an exception. A successful save falls through
+                ' to the default False.
                 Return True
             End If
 
@@ -153,6 +153,7 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
             SetFunctionKey(False)
         Catch ex As Exception
             ShowExceptionMessage(ex)
+            Return True
         End Try
     End Function
 
@@ -311,6 +312,7 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
     '''***********************************************************************************************
     ''' </history>
     Private Sub SaveHoushuKenpoData()
+        Dim backup As System.Data.DataTable = Nothing
         Try
             Dim parent As frmNkyZeiritsuInfo = CType(ParentForm, frmNkyZeiritsuInfo)
 
@@ -327,6 +329,7 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
 
             ' The table is rebuilt wholly from the sheet, so any row that fails the checks below
             ' is dropped rather than kept.
+            backup = shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Copy()
             shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Clear()
 
             maxrow = shtOtsuShoyoInfo.Rows.Count
@@ -361,7 +364,13 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
                 End If
             Next
         Catch ex As Exception
-            ShowExceptionMessage(ex)
+            If backup Is Nothing Then
+                ShowExceptionMessage(ex)
+                Return
+            End If
+            shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Clear()
+            shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Merge(backup)
+            Throw
         Finally
             SheetEditEnd(shtOtsuShoyoInfo, False)
         End Try
