@@ -260,8 +260,7 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
                             'nop
                         Else
                             ' A threshold that is not an Integer throws here. The catch shows the
-                            ' message and the function ends without setting a result, so it
-                            ' returns False.
+                            ' message and returns True.
                             Dim item1 As Integer = Integer.Parse(shtKyuyoSyutokuKojo.Controller.GetDBValue(New Position(CInt(KyuyoGensenTokurei1Column.ShahoKojo), i)).ToString.TrimEnd)
                             Dim item2 As Integer = Integer.Parse(shtKyuyoSyutokuKojo.Controller.GetDBValue(New Position(CInt(KyuyoGensenTokurei1Column.ShahoKojo), j)).ToString.TrimEnd)
                             ' Every later row equal to row i is marked, together with row i. The
@@ -294,6 +293,7 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
         Catch ex As Exception
             'エラーが発生した場合、メッセージ表示  
             NkyCommon.ShowExceptionMessage(ex)
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -303,6 +303,7 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
         Dim parentForm As frmNkyZeiritsuInfo = Me.ParentForm
         Dim nkyKyuyoGensenTokurei1Data As NkyKyuyoGensenTokurei1Data = parentForm.NkyZeiritsuInfoData.NkyKyuyoGensenTokurei1Data
         Call NkyCommon.SheetEditStrat(Nothing, shtKyuyoSyutokuKojo)
+        Try
         Dim nkyKyuyoGensenTokurei1Row As NkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1Row
         ' StartYmd has to be read before Clear discards the rows. With an empty table, Rows(0)
         ' throws, and PageSave has no catch of its own.
@@ -339,6 +340,10 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
                 End If
             End If
         Next
+        Finally
+            '終了処理
+            NkyCommon.SheetEditEnd(shtKyuyoSyutokuKojo, False)
+        End Try
     End Function
 
     '''<summary>
