@@ -181,11 +181,11 @@ Partial Public Class frmShahoRevision
     ''' <remarks></remarks>
     Private Sub SetData()
 
-        ' setGuiInfo() with no argument sizes the grid from t_NkyShahoSantei, so it must run after
+        ' setGuiInfo sizes the grid from the displayed rows of t_NkyShahoSantei, so it must run after
         ' setSanteiData.
         setInitGuiInfo()
         setSanteiData()
-        setGuiInfo()
+        setGuiInfo(Me.t_NkyShahoSantei.T_NkyShahoSantei.Select(hyojiShain, sort).Length.ToString)
 
     End Sub
 
