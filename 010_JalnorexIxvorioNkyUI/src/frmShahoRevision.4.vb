@@ -203,9 +203,9 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                ' This sums column 9 of the first two rows of each month's Tanka result. Each of
-                ' the three results therefore has to contain at least two rows.
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                ' This sums column 9 (Tanka) of the first two rows of each month's Tanka result,
+                ' of as many of the two as the month has.
+                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -227,7 +227,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
                 End If
             End If
 
@@ -347,7 +347,7 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -366,7 +366,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
                 End If
 
             End If
@@ -468,7 +468,7 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -487,7 +487,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9))
+                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
                 End If
             End If
             dr_Calender3 = m_PrevNkyCalender.M_NkyCalender.Select("Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
