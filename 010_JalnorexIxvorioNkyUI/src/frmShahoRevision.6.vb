@@ -208,8 +208,8 @@ Partial Public Class frmShahoRevision
             If dtRow.NShokoukyuYm IsNot DBNull.Value AndAlso Not NullReplace.NStr(dtRow.NShokoukyuYm).Equals(String.Empty) Then
                 ' ShokoukyuYm uses the same yyyyMM-to-first-day conversion. A null or blank
                 ' month leaves the cell as DBNull.
-                Dim tekiyoKaishiYm2 As Date = Date.Parse(Format(CInt(dtRow.NShokoukyuYm), "0000/00/'01'"))
                 If IsNumeric(dtRow.ShokoukyuYm) Then
+                    Dim tekiyoKaishiYm2 As Date = Date.Parse(Format(CInt(dtRow.NShokoukyuYm), "0000/00/'01'"))
                     .Item(16, i * 3 + 2).Value = tekiyoKaishiYm2
                 Else
                     .Item(16, i * 3 + 2).Value = DBNull.Value
