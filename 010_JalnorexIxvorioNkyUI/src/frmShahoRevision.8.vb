@@ -221,9 +221,9 @@ Partial Public Class frmShahoRevision
     Private Function Bool2Bit(ByVal Bool As String) As String
 
         If "True".Equals(Bool) Then
-            Return "0"
-        ElseIf "False".Equals(Bool) Then
             Return "1"
+        ElseIf "False".Equals(Bool) Then
+            Return "0"
         End If
 
         Return Nothing
