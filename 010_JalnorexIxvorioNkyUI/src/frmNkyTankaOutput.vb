@@ -427,7 +427,7 @@ Public Class frmNkyTankaOutput
         dtTanka = Nothing
     End Sub
     Private Sub GetSikyu()
-        Dim bGetShikyu As Boolean = True
+        Dim bGetShikyu As Boolean = False
         If tankaNo <> 0 Then
             bGetShikyu = True
         End If
@@ -537,7 +537,7 @@ Public Class frmNkyTankaOutput
         pageRow(6) = NStr(cboShainCodeTo.DBValue).TrimEnd()
         ' Column 7 is non-empty only when the individual selection list has items.
         If 0 < lstSentaku.Items.Count() Then
-            pageRow(7) = "STR_HAS"
+            pageRow(7) = STR_HAS
         Else
             pageRow(7) = String.Empty
         End If
