@@ -328,7 +328,7 @@ Partial Public Class frmSanteiGeppenOutput
             NkyCommon.ShowExceptionMessage(ex)
         Finally
             ' A cancelled close keeps the lock. This pairs with ExclusionRegist in Load.
-            If e.Cancel = False Then
+            If e.Cancel = False AndAlso Not Me.IsExclusionError Then
                 If m_SanteiOutputDataHolder Is Nothing Then
                     ExclusionRelease()
                 End If
