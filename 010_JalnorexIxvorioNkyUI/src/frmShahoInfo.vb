@@ -280,6 +280,8 @@ Public Class frmShahoInfo
                 "Tsuki = " & Me.txtKisoNisu1Getu.Text)
             If 0 < temp_row.Length Then
                 Me.txtKisoNisu1Hi.Text = CStr(temp_row(0)(5))
+            Else
+                Me.txtKisoNisu1Hi.Text = String.Empty
             End If
         Else
             temp_row = DirectCast(Me.m_PrevNkyCalender.M_NkyCalender, DataTable).Select("Tsuki = " & Me.txtKisoNisu1Getu.Text)
@@ -295,6 +297,8 @@ Public Class frmShahoInfo
                 "Tsuki = " & Me.txtKisoNisu2Getu.Text)
             If 0 < temp_row.Length Then
                 Me.txtKisoNisu2Hi.Text = CStr(temp_row(0)(5))
+            Else
+                Me.txtKisoNisu2Hi.Text = String.Empty
             End If
         Else
             temp_row = DirectCast(Me.m_PrevNkyCalender.M_NkyCalender, DataTable).Select("Tsuki = " & Me.txtKisoNisu2Getu.Text)
@@ -311,6 +315,8 @@ Public Class frmShahoInfo
                 "Tsuki = " & Me.txtKisoNisu3Getu.Text)
             If 0 < temp_row.Length Then
                 Me.txtKisoNisu3Hi.Text = CStr(temp_row(0)(5))
+            Else
+                Me.txtKisoNisu3Hi.Text = String.Empty
             End If
         Else
             temp_row = DirectCast(Me.m_PrevNkyCalender.M_NkyCalender, DataTable).Select("Tsuki = " & Me.txtKisoNisu3Getu.Text)
