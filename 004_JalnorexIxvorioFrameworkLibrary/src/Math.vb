@@ -81,16 +81,16 @@ Public Class Math
         (ByVal dValue As Decimal _
        , ByVal iDigits As Integer _
         ) As Decimal
-        Dim iDig As Double
+        Dim iDig As Decimal
 
-        iDig = CDbl(System.Math.Pow(10, iDigits))
+        iDig = CDec(System.Math.Pow(10, iDigits))
 
         ' Halves move away from zero: 1.25 at 1 digit gives 1.3, and -1.25 gives -1.3. Zero takes
         ' the Else branch and stays 0. The arithmetic runs in Decimal.
         If dValue > 0 Then
-            Return System.Math.Floor(dValue * CDec(iDig) + 0.5D) / CDec(iDig)
+            Return System.Math.Floor(dValue * iDig + 0.5D) / iDig
         Else
-            Return System.Math.Ceiling(dValue * CDec(iDig) - 0.5D) / CDec(iDig)
+            Return System.Math.Ceiling(dValue * iDig - 0.5D) / iDig
         End If
 
     End Function

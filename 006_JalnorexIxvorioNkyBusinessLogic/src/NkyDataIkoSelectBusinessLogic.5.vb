@@ -99,7 +99,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ' Takes the two-digit number that ends the folder path and subtracts one to find the
         ' base folder, e.g. "...\12" becomes "...\11\ESSYMAST2.DAT". Only the last two
         ' characters of the path are changed.
-        tBasePath = Left(USEDatPath, USEDatPath.Length - 2) & Format(CInt(Right(USEDatPath, 2)) - 1, "00") & "\ESSYMAST2.DAT"
+        tBasePath = Left(USEDatPath, USEDatPath.Length - 2) & Format(tKinmuFor - 1, "00") & "\ESSYMAST2.DAT"
 
         ClsDateUtil = New Framework.Library.DateUtil
 

@@ -108,7 +108,6 @@ Public Class NkyePAPDataIkoKomonsakiLogic
                 End If
                 ' Numbering restarts for each run, so outside pattern 2 the first source
                 ' employee gets KanriID 1.
-                kanriID = 0
                 maxKanriID = 0
                 If pattern = "2" Then
                     ' Read after DeleteShainData and inside the same transaction, so it

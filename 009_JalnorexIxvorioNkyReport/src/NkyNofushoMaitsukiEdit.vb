@@ -700,7 +700,7 @@ Public Class NkyNofushoMaitsukiEdit
             ' The unsettled carry-over amount is put in front only for payment-purpose month
             ' 12 with a nonzero amount. Example: 1234567 is formatted as "1,234,567",
             ' right-aligned in 13 characters.
-            If meisai.NofuMokutekiFrom = 12 AndAlso Not basicInfo.IsNofushoMiseisanGakuNull AndAlso basicInfo.NofushoMiseisanGaku <> 0 Then
+            If meisai.NofuMokutekiFrom = 12 AndAlso basicInfo.NofushoMiseisanGaku <> 0 Then
                 If isEtax Then
                     If Not basicInfo.IsNofushoMiseisanGakuNull Then
                         ' The electronic text has no full-width space and no line break. The

@@ -1043,8 +1043,7 @@ Public Class NkyNofushoTokureiEdit
            (isEtax = True AndAlso meisai.Tekiyo.Length <= 20) Then
             If meisai.MonthIndex = 2 Then
                 '未精算繰越額が入っていた場合
-                If basicInfo.IsNofushoMiseisanGakuNull = False AndAlso _
-                   basicInfo.NofushoMiseisanGaku <> 0 Then
+                If basicInfo.NofushoMiseisanGaku <> 0 Then
 
                     If isEtax = False Then
                         '通常納付書の場合

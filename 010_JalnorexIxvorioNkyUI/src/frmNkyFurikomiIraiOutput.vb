@@ -99,19 +99,12 @@ Partial Public Class frmNkyFurikomiIraiOutput
             '社員リストのグリッドを設定する
             SetShainListGrid()
 
-            'プログレスバーを終了する
-            progressFrm.Close()
-            progressFrm.Dispose()
-            progressFrm = Nothing
-
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         Finally
-            If Not progressFrm Is Nothing Then
-                progressFrm.Close()
-                progressFrm.Dispose()
-                progressFrm = Nothing
-            End If
+            'プログレスバーを終了する
+            progressFrm.Close()
+            progressFrm.Dispose()
         End Try
     End Sub
 #End Region

@@ -95,17 +95,11 @@ Public Class frmNkyKoyoShutokuOutput
                 Me.optNotOutput.Checked = True
             End If
 
-            progressDialog.Close()
-            progressDialog.Dispose()
-            progressDialog = Nothing
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
         Finally
-            If (Not progressDialog Is Nothing) Then
-                progressDialog.Close()
-                progressDialog.Dispose()
-                progressDialog = Nothing
-            End If
+            progressDialog.Close()
+            progressDialog.Dispose()
         End Try
 
     End Sub

@@ -82,12 +82,7 @@ Public Class frmNkyShainCodeChange
                 ' DataCheck returns False when it fails, including when it catches an exception,
                 ' and then the close is cancelled with nothing sent. When DataSave fails, the close
                 ' is cancelled in the same way.
-                If DataCheck() Then
-                    If DataSave() = False Then
-                        e.Cancel = True
-                        Exit Sub
-                    End If
-                Else
+                If Not DataCheck() OrElse Not DataSave() Then
                     e.Cancel = True
                     Exit Sub
                 End If

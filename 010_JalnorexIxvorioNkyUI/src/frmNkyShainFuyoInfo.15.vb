@@ -83,7 +83,6 @@ Partial Public Class frmNkyShainFuyoInfo
                             ' A row that passes every date check moves on to the next
                             ' row. A row whose year or date columns are not all above zero
                             ' skips the date checks and also moves on to the next row.
-                            Continue For
                         End If
                     End If
                 End If

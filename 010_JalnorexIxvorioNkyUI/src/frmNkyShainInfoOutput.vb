@@ -53,14 +53,10 @@ Imports Jalnorex.Ixvorio.Nky.UI.ServiceGateway
 
             Dialog.Close()
             Dialog.Dispose()
-            Dialog = Nothing
 
         Catch ex As Exception
-            If Dialog IsNot Nothing Then
-                Dialog.Close()
-                Dialog.Dispose()
-                Dialog = Nothing
-            End If
+            Dialog.Close()
+            Dialog.Dispose()
             ShowExceptionMessage(ex)
         End Try
     End Sub

@@ -129,9 +129,6 @@ Partial Public Class frmNkyShoyoTodoke
             End If
             '社員一覧を設定
             SetShainListGrid()
-            progressDialog.Close()
-            progressDialog.Dispose()
-            progressDialog = Nothing
 
         Catch ex As Exception
 
@@ -139,14 +136,11 @@ Partial Public Class frmNkyShoyoTodoke
 
         Finally
 
+            progressDialog.Close()
+            progressDialog.Dispose()
             ' This is set in Finally, so the my-number handler starts working even after a failed
             ' load. After that, SetReportList no longer shifts the label.
             m_IsLoaded = True
-            If Not progressDialog Is Nothing Then
-                progressDialog.Close()
-                progressDialog.Dispose()
-                progressDialog = Nothing
-            End If
 
         End Try
 

@@ -203,9 +203,8 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                ' This sums column 9 (Tanka) of the first two rows of each month's Tanka result,
-                ' of as many of the two as the month has.
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                ' This sums column 9 (Tanka) of the first two rows of each month's Tanka result.
+                i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -227,7 +226,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                    i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
                 End If
             End If
 
@@ -347,7 +346,7 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -366,7 +365,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                    i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
                 End If
 
             End If
@@ -468,7 +467,7 @@ Partial Public Class frmShahoRevision
             dr_ShainKyuyoTanka3 = Me.m_NkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & kanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
             If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
             End If
 
         Else   ' 年度範囲内に無い月の場合
@@ -487,7 +486,7 @@ Partial Public Class frmShahoRevision
                 dr_ShainKyuyoTanka3 = Me.m_PrevNkyShainKyuyoTanka.M_NkyShainKyuyoTanka.Select("KanriID = " & zennenKanriID & " AND Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
 
                 If dr_ShainKyuyoTanka1.Length > 0 And dr_ShainKyuyoTanka2.Length > 0 And dr_ShainKyuyoTanka3.Length > 0 Then
-                    i_ShushaNissu = NullReplace.NInt(dr_ShainKyuyoTanka1(0)(9)) + If(dr_ShainKyuyoTanka1.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka1(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka2(0)(9)) + If(dr_ShainKyuyoTanka2.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka2(1)(9)), 0) + NullReplace.NInt(dr_ShainKyuyoTanka3(0)(9)) + If(dr_ShainKyuyoTanka3.Length > 1, NullReplace.NInt(dr_ShainKyuyoTanka3(1)(9)), 0)
+                    i_ShushaNissu = FirstTwoTanka(dr_ShainKyuyoTanka1) + FirstTwoTanka(dr_ShainKyuyoTanka2) + FirstTwoTanka(dr_ShainKyuyoTanka3)
                 End If
             End If
             dr_Calender3 = m_PrevNkyCalender.M_NkyCalender.Select("Tsuki = " & drSaiyo.ShiharaiKisoTsuki3)
@@ -797,5 +796,10 @@ NyushaHanteiEnd:
         t_NkyShahoSantei.T_NkyShahoSantei.Rows.Add(drSaiyo)
 
     End Sub
+
+    ''' <summary>Column 9 (Tanka) of a month's first row plus that of its second row, if it has one.</summary>
+    Private Shared Function FirstTwoTanka(ByVal rows As DataRow()) As Integer
+        Return NullReplace.NInt(rows(0)(9)) + If(rows.Length > 1, NullReplace.NInt(rows(1)(9)), 0)
+    End Function
 
 End Class
