@@ -28,91 +28,91 @@ Partial Public Class NkyKyuyoCalcLogic
 
     End Class
 
-    Friend Class dh
-        Public ejg As String
-        Public ejh As NkyKyuyoCalcLogic
+    Friend Class Zangyo45Closure
+        Public TekiyoDate As String
+        Public Owner As NkyKyuyoCalcLogic
 
-        Public Function eji(ByVal r As DataRow) As Boolean
-            Return Me.ejh.IsTekiyoRange(ejg, r)
+        Public Function IsTekiyo(ByVal r As DataRow) As Boolean
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
         ''' The name must equal "45超残業" exactly. The name is checked first, so the range check only
         ''' runs for those rows.
         ''' </summary>
-        Public Function ejj(ByVal r As DataRow) As Boolean
+        Public Function Is45ChoZangyo(ByVal r As DataRow) As Boolean
             Return ("45超残業".Equals(NStr(r("KoumokuZokuseiName"))) _
-                        AndAlso ejh.IsTekiyoRange(ejg, r))
+                        AndAlso Owner.IsTekiyoRange(TekiyoDate, r))
         End Function
 
     End Class
 
-    Friend Class dp
-        Public ekk As List(Of KeyValuePair(Of String, Integer))
+    Friend Class MeisaiTankaClosure
+        Public JogaiKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
-        Public ekl As Dictionary(Of Integer, Integer)
-        Public ekm As NkyKyuyoMeisaiTankaData.T_NkyKyuyoMeisaiTankaDataTable
+        Public NewKomokuLayoutIDs As Dictionary(Of Integer, Integer)
+        Public MeisaiTankaTable As NkyKyuyoMeisaiTankaData.T_NkyKyuyoMeisaiTankaDataTable
 
-        Public ekn As List(Of KeyValuePair(Of String, Integer))
+        Public TaishoKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
 
-        Public eko As String
-        Public ekp As NkyKyuyoCalcLogic
+        Public TekiyoDate As String
+        Public Owner As NkyKyuyoCalcLogic
 
 
 #Region " 給与明細単価 "
         Public Function ekq(ByVal r As DataRow) As Boolean
-            Return Me.ekp.IsTekiyoRange(eko, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         Public Function ekr(ByVal r As DataRow) As Boolean
-            Return Me.ekp.IsTekiyoRange(eko, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
         ''' Drops an item that is in the period but has neither a shiki nor an uchiwake row.
         ''' </summary>
-        Public Function eks(ByVal g As dj(Of NkyKyuyoTankaData.M_NkyKyuyoTankaRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
-            Return ((Me.ekp.IsTekiyoRange(eko, g.kyuyoTanka)) _
+        Public Function IsTekiyoWithShikiOrUchiwake(ByVal g As dj(Of NkyKyuyoTankaData.M_NkyKyuyoTankaRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
+            Return ((Me.Owner.IsTekiyoRange(TekiyoDate, g.kyuyoTanka)) _
                         AndAlso (g.shiki IsNot Nothing _
                                 OrElse g.uchiwake IsNot Nothing))
         End Function
 
         ''' <summary>
-        ''' The "2" test runs first, so ekn is only scanned for KoumokuKbn "2" rows. If ekn is
-        ''' empty, no row passes.
+        ''' The "2" test runs first, so TaishoKoumokuList is only scanned for KoumokuKbn "2" rows.
+        ''' If TaishoKoumokuList is empty, no row passes.
         ''' </summary>
-        Public Function ekt(ByVal r As NkyKyuyoTankaData.M_NkyKyuyoTankaRow) As Boolean
+        Public Function IsTaishoTanka(ByVal r As NkyKyuyoTankaData.M_NkyKyuyoTankaRow) As Boolean
             Return (("2" = NStr(r("KoumokuKbn"))) _
-                       AndAlso (Me.ekp.IsTekiyoRange(eko, r)) _
-                       AndAlso (ekn.Any(Function(kv1) Me.ekp.IsMatchKomokuKubunKomokuID(kv1, r))))
+                       AndAlso (Me.Owner.IsTekiyoRange(TekiyoDate, r)) _
+                       AndAlso (TaishoKoumokuList.Any(Function(kv1) Me.Owner.IsMatchKomokuKubunKomokuID(kv1, r))))
         End Function
 
         Public Function eku(ByVal r As DataRow) As Boolean
-            Return Me.ekp.IsTekiyoRange(eko, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
-        ''' Keeps a row only when its item matches no pair in ekk. If ekk is empty, every row
-        ''' passes.
+        ''' Keeps a row only when its item matches no pair in JogaiKoumokuList. If JogaiKoumokuList
+        ''' is empty, every row passes.
         ''' </summary>
-        Public Function ekv(ByVal g As dn(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, NkyKyuyoTankaData.M_NkyKyuyoTankaRow, DataRow)) As Boolean
-            Return Not (ekk.Any(Function(kv2) Me.ekp.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoTanka)))
+        Public Function IsNotJogaiKoumoku(ByVal g As dn(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, NkyKyuyoTankaData.M_NkyKyuyoTankaRow, DataRow)) As Boolean
+            Return Not (JogaiKoumokuList.Any(Function(kv2) Me.Owner.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoTanka)))
         End Function
 
         ''' <summary>
         ''' Rows.Add fills columns by position, so these 22 values must stay in the column order of
         ''' the T_NkyKyuyoMeisaiTanka table. Adding or moving a column means editing this array to
-        ''' match. The layout ID is looked up in ekl by the row's KoyouKbnID.
+        ''' match. The layout ID is looked up in NewKomokuLayoutIDs by the row's KoyouKbnID.
         ''' </summary>
-        Public Function ekw(ByVal g As dn(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, NkyKyuyoTankaData.M_NkyKyuyoTankaRow, DataRow)) As Object()
+        Public Function CreateMeisaiTankaValues(ByVal g As dn(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, NkyKyuyoTankaData.M_NkyKyuyoTankaRow, DataRow)) As Object()
             Return {g.colJimushoID, _
                         g.colNaibuID, _
                         g.colTsuki, _
                         g.colKai, _
                         g.colKanriID, _
                         g.kyuyoCalc("KoyouKbnID"), _
-                        Me.ekp.GetNewKomokuLayoutID(ekl, NInt(g.kyuyoCalc("KoyouKbnID"))), _
+                        Me.Owner.GetNewKomokuLayoutID(NewKomokuLayoutIDs, NInt(g.kyuyoCalc("KoyouKbnID"))), _
                         g.kyuyoTanka("KoumokuKbn"), _
                         g.kyuyoTanka("KoumokuID"), _
                         g.kyuyoTanka("KoumokuName"), _
@@ -132,81 +132,81 @@ Partial Public Class NkyKyuyoCalcLogic
         End Function
 
         ''' <summary>
-        ''' The row is added straight to ekm. Rows.Add throws if the array has more values than the
-        ''' table has columns, or if a value breaks a column's type or constraint.
+        ''' The row is added straight to MeisaiTankaTable. Rows.Add throws if the array has more
+        ''' values than the table has columns, or if a value breaks a column's type or constraint.
         ''' </summary>
-        Public Sub ekx(ByVal o As Object())
-            ekm.Rows.Add(o)
+        Public Sub AddMeisaiTankaRow(ByVal o As Object())
+            MeisaiTankaTable.Rows.Add(o)
         End Sub
 #End Region
 
     End Class
 
-    Friend Class eb
-        Public eme As List(Of KeyValuePair(Of String, Integer))
+    Friend Class MeisaiShikyuClosure
+        Public JogaiKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
-        Public emf As Dictionary(Of Integer, Integer)
-        Public emg As NkyKyuyoMeisaiShikyuData.T_NkyKyuyoMeisaiShikyuDataTable
+        Public NewKomokuLayoutIDs As Dictionary(Of Integer, Integer)
+        Public MeisaiShikyuTable As NkyKyuyoMeisaiShikyuData.T_NkyKyuyoMeisaiShikyuDataTable
 
-        Public emh As List(Of KeyValuePair(Of String, Integer))
+        Public TaishoKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
 
-        Public emi As String
-        Public emj As NkyKyuyoCalcLogic
+        Public TekiyoDate As String
+        Public Owner As NkyKyuyoCalcLogic
 
 
 #Region " 給与明細支給 "
         Public Function emk(ByVal r As DataRow) As Boolean
-            Return Me.emj.IsTekiyoRange(emi, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         Public Function eml(ByVal r As DataRow) As Boolean
-            Return Me.emj.IsTekiyoRange(emi, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
         ''' Drops a payment item that is in the period but has neither a shiki nor an uchiwake row.
         ''' </summary>
-        Public Function emm(ByVal g As dw(Of DataRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
-            Return ((Me.emj.IsTekiyoRange(emi, g.kyuyoShikyu)) _
+        Public Function IsTekiyoWithShikiOrUchiwake(ByVal g As dw(Of DataRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
+            Return ((Me.Owner.IsTekiyoRange(TekiyoDate, g.kyuyoShikyu)) _
                         AndAlso (g.shiki IsNot Nothing _
                                 OrElse g.uchiwake IsNot Nothing))
         End Function
 
         ''' <summary>
-        ''' The "3" test runs first, so emh is only scanned for KoumokuKbn "3" rows. If emh is
-        ''' empty, no row passes.
+        ''' The "3" test runs first, so TaishoKoumokuList is only scanned for KoumokuKbn "3" rows.
+        ''' If TaishoKoumokuList is empty, no row passes.
         ''' </summary>
-        Public Function emn(ByVal r As DataRow) As Boolean
+        Public Function IsTaishoShikyu(ByVal r As DataRow) As Boolean
             Return (("3" = NStr(r("KoumokuKbn"))) _
-                        AndAlso (Me.emj.IsTekiyoRange(emi, r)) _
-                        AndAlso (emh.Any(Function(kv1) Me.emj.IsMatchKomokuKubunKomokuID(kv1, r))))
+                        AndAlso (Me.Owner.IsTekiyoRange(TekiyoDate, r)) _
+                        AndAlso (TaishoKoumokuList.Any(Function(kv1) Me.Owner.IsMatchKomokuKubunKomokuID(kv1, r))))
         End Function
 
         Public Function emo(ByVal r As DataRow) As Boolean
-            Return Me.emj.IsTekiyoRange(emi, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
-        ''' Keeps a row only when its item matches no pair in eme. If eme is empty, every row
-        ''' passes.
+        ''' Keeps a row only when its item matches no pair in JogaiKoumokuList. If JogaiKoumokuList
+        ''' is empty, every row passes.
         ''' </summary>
-        Public Function emp(ByVal g As ea(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Boolean
-            Return Not (eme.Any(Function(kv2) Me.emj.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoShikyu)))
+        Public Function IsNotJogaiKoumoku(ByVal g As ea(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Boolean
+            Return Not (JogaiKoumokuList.Any(Function(kv2) Me.Owner.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoShikyu)))
         End Function
 
         ''' <summary>
         ''' Same positional rule as the unit-price array, but this table takes 24 values: the
         ''' rounding and print fields, two zeros, and then the two aggregation codes.
         ''' </summary>
-        Public Function emq(ByVal g As ea(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Object()
+        Public Function CreateMeisaiShikyuValues(ByVal g As ea(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Object()
             Return {g.colJimushoID, _
                         g.colNaibuID, _
                         g.colTsuki, _
                         g.colKai, _
                         g.colKanriID, _
                         g.kyuyoCalc("KoyouKbnID"), _
-                        Me.emj.GetNewKomokuLayoutID(emf, NInt(g.kyuyoCalc("KoyouKbnID"))), _
+                        Me.Owner.GetNewKomokuLayoutID(NewKomokuLayoutIDs, NInt(g.kyuyoCalc("KoyouKbnID"))), _
                         g.kyuyoShikyu("KoumokuKbn"), _
                         g.kyuyoShikyu("KoumokuID"), _
                         g.kyuyoShikyu("KoumokuName"), _
@@ -227,80 +227,81 @@ Partial Public Class NkyKyuyoCalcLogic
         End Function
 
         ''' <summary>
-        ''' The row is added straight to emg, with the same Rows.Add rules on value count, type and
-        ''' constraints.
+        ''' The row is added straight to MeisaiShikyuTable, with the same Rows.Add rules on value
+        ''' count, type and constraints.
         ''' </summary>
-        Public Sub emr(ByVal o As Object())
-            emg.Rows.Add(o)
+        Public Sub AddMeisaiShikyuRow(ByVal o As Object())
+            MeisaiShikyuTable.Rows.Add(o)
         End Sub
 #End Region
 
     End Class
 
-    Friend Class ek
-        Public eny As List(Of KeyValuePair(Of String, Integer))
+    Friend Class MeisaiKojoClosure
+        Public JogaiKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
-        Public enz As Dictionary(Of Integer, Integer)
-        Public eoa As NkyKyuyoMeisaiKojoData.T_NkyKyuyoMeisaiKojoDataTable
+        Public NewKomokuLayoutIDs As Dictionary(Of Integer, Integer)
+        Public MeisaiKojoTable As NkyKyuyoMeisaiKojoData.T_NkyKyuyoMeisaiKojoDataTable
 
-        Public eob As List(Of KeyValuePair(Of String, Integer))
+        Public TaishoKoumokuList As List(Of KeyValuePair(Of String, Integer))
 
 
-        Public eoc As String
-        Public eod As NkyKyuyoCalcLogic
+        Public TekiyoDate As String
+        Public Owner As NkyKyuyoCalcLogic
 
 #Region " 給与明細控除 "
         Public Function eoe(ByVal r As DataRow) As Boolean
-            Return Me.eod.IsTekiyoRange(eoc, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         Public Function eof(ByVal r As DataRow) As Boolean
-            Return Me.eod.IsTekiyoRange(eoc, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
         ''' Drops a deduction item that is in the period but has neither a shiki nor an uchiwake
         ''' row.
         ''' </summary>
-        Public Function eog(ByVal g As ef(Of DataRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
-            Return ((Me.eod.IsTekiyoRange(eoc, g.kyuyoKojo)) _
+        Public Function IsTekiyoWithShikiOrUchiwake(ByVal g As ef(Of DataRow, String, Integer, IEnumerable(Of DataRow), DataRow, IEnumerable(Of DataRow), DataRow)) As Boolean
+            Return ((Me.Owner.IsTekiyoRange(TekiyoDate, g.kyuyoKojo)) _
                     AndAlso (g.shiki IsNot Nothing _
                             OrElse g.uchiwake IsNot Nothing))
         End Function
 
         ''' <summary>
         ''' Unlike the unit-price and payment filters, this one has no KoumokuKbn test. A row needs
-        ''' to be in the period and match a pair in eob, so an empty eob lets nothing through.
+        ''' to be in the period and match a pair in TaishoKoumokuList, so an empty TaishoKoumokuList
+        ''' lets nothing through.
         ''' </summary>
-        Public Function eoh(ByVal r As DataRow) As Boolean
-            Return ((Me.eod.IsTekiyoRange(eoc, r)) _
-                    AndAlso (eob.Any(Function(kv1) Me.eod.IsMatchKomokuKubunKomokuID(kv1, r))))
+        Public Function IsTaishoKojo(ByVal r As DataRow) As Boolean
+            Return ((Me.Owner.IsTekiyoRange(TekiyoDate, r)) _
+                    AndAlso (TaishoKoumokuList.Any(Function(kv1) Me.Owner.IsMatchKomokuKubunKomokuID(kv1, r))))
         End Function
 
         Public Function eoi(ByVal r As DataRow) As Boolean
-            Return Me.eod.IsTekiyoRange(eoc, r)
+            Return Me.Owner.IsTekiyoRange(TekiyoDate, r)
         End Function
 
         ''' <summary>
-        ''' Keeps a row only when its item matches no pair in eny. If eny is empty, every row
-        ''' passes.
+        ''' Keeps a row only when its item matches no pair in JogaiKoumokuList. If JogaiKoumokuList
+        ''' is empty, every row passes.
         ''' </summary>
-        Public Function eoj(ByVal g As ej(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Boolean
-            Return Not (eny.Any(Function(kv2) Me.eod.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoKojo)))
+        Public Function IsNotJogaiKoumoku(ByVal g As ej(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Boolean
+            Return Not (JogaiKoumokuList.Any(Function(kv2) Me.Owner.IsMatchKomokuKubunKomokuID(kv2, g.kyuyoKojo)))
         End Function
 
         ''' <summary>
         ''' Same positional rule, with 20 values; this table has nothing between TitlePrintKbn and
         ''' the trailing DBNull.
         ''' </summary>
-        Public Function eok(ByVal g As ej(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Object()
+        Public Function CreateMeisaiKojoValues(ByVal g As ej(Of NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow, Integer, Integer, Integer, String, Integer, CNkyKyuyoCalcHanteiData.C_NkyKyuyoCalcHanteiRow, DataRow, DataRow)) As Object()
             Return {g.colJimushoID, _
                         g.colNaibuID, _
                         g.colTsuki, _
                         g.colKai, _
                         g.colKanriID, _
                         g.kyuyoCalc("KoyouKbnID"), _
-                        Me.eod.GetNewKomokuLayoutID(enz, NInt(g.kyuyoCalc("KoyouKbnID"))), _
+                        Me.Owner.GetNewKomokuLayoutID(NewKomokuLayoutIDs, NInt(g.kyuyoCalc("KoyouKbnID"))), _
                         g.kyuyoKojo("KoumokuKbn"), _
                         g.kyuyoKojo("KoumokuID"), _
                         g.kyuyoKojo("KoumokuName"), _
@@ -317,31 +318,31 @@ Partial Public Class NkyKyuyoCalcLogic
         End Function
 
         ''' <summary>
-        ''' The row is added straight to eoa, with the same Rows.Add rules on value count, type and
-        ''' constraints.
+        ''' The row is added straight to MeisaiKojoTable, with the same Rows.Add rules on value
+        ''' count, type and constraints.
         ''' </summary>
-        Public Sub eol(ByVal o As Object())
-            eoa.Rows.Add(o)
+        Public Sub AddMeisaiKojoRow(ByVal o As Object())
+            MeisaiKojoTable.Rows.Add(o)
         End Sub
 #End Region
     End Class
 
-    Partial Friend Class es
+    Partial Friend Class ShainTsukinTeikiClosure
 
         Public epe As String
         Public epf As String
 
-        Public epg As NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiDataTable
-        Public eph As NkyKyuyoMeisaiShikyuData.T_NkyKyuyoMeisaiShikyuDataTable
-        Public epi As NkyShainInfoData.M_NkyShainInfoDataTable
-        Public epj As NkyShainTsukinTeikiData.M_NkyShainTsukinTeikiDataTable
+        Public MeisaiKintaiTable As NkyKyuyoMeisaiKintaiData.T_NkyKyuyoMeisaiKintaiDataTable
+        Public MeisaiShikyuTable As NkyKyuyoMeisaiShikyuData.T_NkyKyuyoMeisaiShikyuDataTable
+        Public ShainInfoTable As NkyShainInfoData.M_NkyShainInfoDataTable
+        Public ShainTsukinTeikiTable As NkyShainTsukinTeikiData.M_NkyShainTsukinTeikiDataTable
 
-        Public epk As String
-        Public epl As DataTable
-        Public epm As NkyTsukinKbnData.M_NkyTsukinKbnDataTable
+        Public TekiyoDate As String
+        Public WorkTable As DataTable
+        Public TsukinKbnTable As NkyTsukinKbnData.M_NkyTsukinKbnDataTable
 
 
-        Public epn As NkyKyuyoCalcLogic
+        Public Owner As NkyKyuyoCalcLogic
 
 #Region " 社員通勤定期 支給区分 "
 
@@ -349,19 +350,20 @@ Partial Public Class NkyKyuyoCalcLogic
         ''' Field(Of String) returns Nothing for a DBNull value, and "1" = Nothing is False in VB.
         ''' So passes with no TeikiShikyuKbn are left out, the same as any code other than "1".
         ''' </summary>
-        Public Function epo(ByVal g As eo(Of NkyShainTsukinTeikiData.M_NkyShainTsukinTeikiRow, Integer, Integer, Decimal)) As Boolean
+        Public Function IsTekiyoTeikiShikyu(ByVal g As eo(Of NkyShainTsukinTeikiData.M_NkyShainTsukinTeikiRow, Integer, Integer, Decimal)) As Boolean
             With g.r
                 Return ("1" = .Field(Of String)("TeikiShikyuKbn")) _
-                    AndAlso (Me.epn.IsTekiyoRange(epk, g.r))
+                    AndAlso (Me.Owner.IsTekiyoRange(TekiyoDate, g.r))
             End With
         End Function
 
 
         ''' <summary>
-        ''' The array must follow epl's column order, because Rows.Add assigns values by position.
+        ''' The array must follow WorkTable's column order, because Rows.Add assigns values by
+        ''' position.
         ''' </summary>
-        Public Sub epp(ByVal o As Object())
-            epl.Rows.Add(o)
+        Public Sub AddRowToWorkTable(ByVal o As Object())
+            WorkTable.Rows.Add(o)
         End Sub
 
 #End Region
