@@ -8,11 +8,11 @@ Partial Public Class NkyShoyoCalcLogic
   Inherits BusinessLogicBase
 
 
-  Partial Friend Class tx
-    Public hin As CNkyShoyoDensankiTokureiCalcData
+  Partial Friend Class DensankiTokureiRowWriter
+    Public ShoyoDensankiTokureiCalc As CNkyShoyoDensankiTokureiCalcData
 
     Public Sub AddRow(ByVal o As Object())
-      hin.C_NkyShoyoDensankiTokureiCalc.Rows.Add(o)
+      ShoyoDensankiTokureiCalc.C_NkyShoyoDensankiTokureiCalc.Rows.Add(o)
     End Sub
   End Class
 
@@ -66,7 +66,7 @@ Partial Public Class NkyShoyoCalcLogic
   Friend Class KazeiTaishoRowWriter
     Public Table As DataTable
 
-    Public Sub AddRow(ByVal r As ud(Of Integer, Integer, Integer, Decimal))
+    Public Sub AddRow(ByVal r As TsukiKazeiTaisho(Of Integer, Integer, Integer, Decimal))
       Dim workRow As DataRow = Table.NewRow()
       workRow.BeginEdit()
       workRow("Tsuki") = r.Tsuki
@@ -82,7 +82,7 @@ Partial Public Class NkyShoyoCalcLogic
   Friend Class HikazeiTaishoRowWriter
     Public Table As DataTable
 
-    Public Sub AddRow(ByVal r As uh(Of Integer, Integer, Integer, Decimal))
+    Public Sub AddRow(ByVal r As TsukiHikazeiTaisho(Of Integer, Integer, Integer, Decimal))
       Dim workRow As DataRow = Table.NewRow()
       workRow.BeginEdit()
       workRow("Tsuki") = r.Tsuki
@@ -98,7 +98,7 @@ Partial Public Class NkyShoyoCalcLogic
   Friend Class KoumokuSetteichiRowWriter1
     Public Table As DataTable
 
-    Public Sub AddRow(ByVal r As nw(Of Integer, Integer, Integer, Decimal))
+    Public Sub AddRow(ByVal r As TsukiKoumokuSetteichi(Of Integer, Integer, Integer, Decimal))
       Dim workRow As DataRow = Table.NewRow()
       workRow.BeginEdit()
       workRow("Tsuki") = r.Tsuki
@@ -114,7 +114,7 @@ Partial Public Class NkyShoyoCalcLogic
   Friend Class KoumokuSetteichiRowWriter2
     Public Table As DataTable
 
-    Public Sub AddRow(ByVal r As nw(Of Integer, Integer, Integer, Decimal))
+    Public Sub AddRow(ByVal r As TsukiKoumokuSetteichi(Of Integer, Integer, Integer, Decimal))
       Dim workRow As DataRow = Table.NewRow()
       workRow.BeginEdit()
       workRow("Tsuki") = r.Tsuki
@@ -130,7 +130,7 @@ Partial Public Class NkyShoyoCalcLogic
   Friend Class KoumokuSetteichiRowWriter3
     Public Table As DataTable
 
-    Public Sub AddRow(ByVal r As nw(Of Integer, Integer, Integer, Decimal))
+    Public Sub AddRow(ByVal r As TsukiKoumokuSetteichi(Of Integer, Integer, Integer, Decimal))
       Dim workRow As DataRow = Table.NewRow()
       workRow.BeginEdit()
       workRow("Tsuki") = r.Tsuki
@@ -147,7 +147,7 @@ Partial Public Class NkyShoyoCalcLogic
     Public Table1 As DataTable
     Public Table2 As DataTable
 
-    Public Sub AddRow1(ByVal o As ok(Of Integer, Decimal))
+    Public Sub AddRow1(ByVal o As KanriIDKazeiTaisho(Of Integer, Decimal))
       Dim workRow As DataRow = Table1.NewRow()
       workRow.BeginEdit()
       workRow("KanriID") = o.KanriID
@@ -156,7 +156,7 @@ Partial Public Class NkyShoyoCalcLogic
       Table1.Rows.Add(workRow)
     End Sub
 
-    Public Sub AddRow2(ByVal o As ok(Of Integer, Decimal))
+    Public Sub AddRow2(ByVal o As KanriIDKazeiTaisho(Of Integer, Decimal))
       Dim workRow As DataRow = Table2.NewRow()
       workRow.BeginEdit()
       workRow("KanriID") = o.KanriID
@@ -265,7 +265,7 @@ Partial Public Class NkyShoyoCalcLogic
     ''' <summary>
     ''' 賞与の保険料計算を行います。
     ''' </summary>
-    Public Sub CalcHokenryo(ByVal r As oy(Of NkyShoyoCalcData.T_NkyShoyoCalcRow, CNkyShoyoShahoCalcData.C_NkyShoyoShahoCalcRow))
+    Public Sub CalcHokenryo(ByVal r As CalcShahoCalc(Of NkyShoyoCalcData.T_NkyShoyoCalcRow, CNkyShoyoShahoCalcData.C_NkyShoyoShahoCalcRow))
       Dim hokenryo As Decimal = 0
 
       '支給月の月末日
