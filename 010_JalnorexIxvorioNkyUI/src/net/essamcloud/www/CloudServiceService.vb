@@ -111,11 +111,11 @@ Namespace net.essamcloud.www
         
         Public Event getEmployeeTypeCompleted As getEmployeeTypeCompletedEventHandler
         
-        Public Event getCompanyNorriViopleted As getCompanyNorriViopletedEventHandler
+        Public Event getCompanyInfoCompleted As getCompanyInfoCompletedEventHandler
         
         Public Event setBonusCompleted As setBonusCompletedEventHandler
         
-        Public Event getAppliUseNorriViopleted As getAppliUseNorriViopletedEventHandler
+        Public Event getAppliUseInfoCompleted As getAppliUseInfoCompletedEventHandler
         
         Public Event getCompanyListCompleted As getCompanyListCompletedEventHandler
         
@@ -226,9 +226,9 @@ Namespace net.essamcloud.www
         End Sub
         
         Private Sub OngetCompanyInfoOperationCompleted(ByVal arg As Object)
-            If (Not (Me.getCompanyNorriViopletedEvent) Is Nothing) Then
+            If (Not (Me.getCompanyInfoCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent getCompanyNorriViopleted(Me, New getCompanyNorriViopletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                RaiseEvent getCompanyInfoCompleted(Me, New getCompanyInfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
         End Sub
         
@@ -278,9 +278,9 @@ Namespace net.essamcloud.www
         End Sub
         
         Private Sub OngetAppliUseInfoOperationCompleted(ByVal arg As Object)
-            If (Not (Me.getAppliUseNorriViopletedEvent) Is Nothing) Then
+            If (Not (Me.getAppliUseInfoCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent getAppliUseNorriViopleted(Me, New getAppliUseNorriViopletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                RaiseEvent getAppliUseInfoCompleted(Me, New getAppliUseInfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
         End Sub
         

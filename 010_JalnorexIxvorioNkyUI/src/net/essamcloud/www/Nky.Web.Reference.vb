@@ -639,12 +639,12 @@ Namespace net.essamcloud.www
     End Class
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1099.0")>  _
-    Public Delegate Sub getCompanyNorriViopletedEventHandler(sender As Object, e As getCompanyNorriViopletedEventArgs)
+    Public Delegate Sub getCompanyInfoCompletedEventHandler(sender As Object, e As getCompanyInfoCompletedEventArgs)
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1099.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
-    Public Class getCompanyNorriViopletedEventArgs
+    Public Class getCompanyInfoCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
 
         Private results() As Object
@@ -691,12 +691,12 @@ Namespace net.essamcloud.www
     End Class
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1099.0")>  _
-    Public Delegate Sub getAppliUseNorriViopletedEventHandler(sender As Object, e As getAppliUseNorriViopletedEventArgs)
+    Public Delegate Sub getAppliUseInfoCompletedEventHandler(sender As Object, e As getAppliUseInfoCompletedEventArgs)
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1099.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
-    Public Class getAppliUseNorriViopletedEventArgs
+    Public Class getAppliUseInfoCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
 
         Private results() As Object
