@@ -971,37 +971,37 @@ Public Class NkyNenchoRendoLogic
         tmpArry = Nothing
         ' Sorting by FuyoID pairs template row n with the n-th saved dependant.
         tmpArry = ds.Tables("C_NenModoshiShainFuyosha").Select(strWhere, "FuyoID")
-        Dim num As Integer = 0
-        ' The body runs before the test, so exactly ten dependant rows are always created, for num
+        Dim fuyoshaIndex As Integer = 0
+        ' The body runs before the test, so exactly ten dependant rows are always created, for fuyoshaIndex
         ' 0 to 9. ShainInfo's dependant table and the saved rows for this ShainCode both need at
-        ' least ten rows; otherwise Rows(num) or tmpArry(num) throws.
+        ' least ten rows; otherwise Rows(fuyoshaIndex) or tmpArry(fuyoshaIndex) throws.
         Do
             row = resultData.NkyShainFuyoshaData.M_NkyShainFuyosha.NewM_NkyShainFuyoshaRow
-            row.ItemArray = ShainInfo.NkyShainFuyoshaData.M_NkyShainFuyosha.Rows(num).ItemArray
+            row.ItemArray = ShainInfo.NkyShainFuyoshaData.M_NkyShainFuyosha.Rows(fuyoshaIndex).ItemArray
             row("KanriID") = KanriID
-            row("FuyoID") = tmpArry(num)("FuyoID")
-            row("FuyoName") = tmpArry(num)("FuyoName")
+            row("FuyoID") = tmpArry(fuyoshaIndex)("FuyoID")
+            row("FuyoName") = tmpArry(fuyoshaIndex)("FuyoName")
             If ds.Tables("C_NenModoshiShainFuyosha").Columns.Contains("FuyoNameFurigana") Then
-                row("FuyoNameFurigana") = tmpArry(num)("FuyoNameFurigana")
+                row("FuyoNameFurigana") = tmpArry(fuyoshaIndex)("FuyoNameFurigana")
             End If
-            row("FuyoZokugara") = tmpArry(num)("FuyoZokugara")
-            row("FuyoBirthday") = tmpArry(num)("FuyoBirthday")
-            row("FuyoKbn") = tmpArry(num)("FuyoKbn")
-            row("FuyoDokyoKbn") = tmpArry(num)("FuyoDokyoKbn")
-            row("FuyoShogaiKbn") = tmpArry(num)("FuyoShogaiKbn")
+            row("FuyoZokugara") = tmpArry(fuyoshaIndex)("FuyoZokugara")
+            row("FuyoBirthday") = tmpArry(fuyoshaIndex)("FuyoBirthday")
+            row("FuyoKbn") = tmpArry(fuyoshaIndex)("FuyoKbn")
+            row("FuyoDokyoKbn") = tmpArry(fuyoshaIndex)("FuyoDokyoKbn")
+            row("FuyoShogaiKbn") = tmpArry(fuyoshaIndex)("FuyoShogaiKbn")
             If ds.Tables("C_NenModoshiShainFuyosha").Columns.Contains("FuyoMyNumberID") Then
-                row("FuyoMyNumberID") = tmpArry(num)("FuyoMyNumberID")
+                row("FuyoMyNumberID") = tmpArry(fuyoshaIndex)("FuyoMyNumberID")
             End If
             If ds.Tables("C_NenModoshiShainFuyosha").Columns.Contains("FuyoKokugaiFuyoKbn") Then
-                row("FuyoKokugaiFuyoKbn") = tmpArry(num)("FuyoKokugaiFuyoKbn")
+                row("FuyoKokugaiFuyoKbn") = tmpArry(fuyoshaIndex)("FuyoKokugaiFuyoKbn")
             End If
             If ds.Tables("C_NenModoshiShainFuyosha").Columns.Contains("TokushinGensenKbn") Then
-                row("FuyoTokuteiSpecialKojoKbn") = tmpArry(num)("TokushinGensenKbn")   'TokushinGensenKbn<-->FuyoTokuteiSpecialKojoKbn
+                row("FuyoTokuteiSpecialKojoKbn") = tmpArry(fuyoshaIndex)("TokushinGensenKbn")   'TokushinGensenKbn<-->FuyoTokuteiSpecialKojoKbn
             End If
             resultData.NkyShainFuyoshaData.M_NkyShainFuyosha.Rows.Add(row)
             row = Nothing
-            num += 1
-        Loop While num <= 9
+            fuyoshaIndex += 1
+        Loop While fuyoshaIndex <= 9
         ''扶養人数復元
         '社員情報の同じ社員codeを抽出
         tmpArry = Nothing
@@ -1030,159 +1030,159 @@ Public Class NkyNenchoRendoLogic
 
         ''自由項目データを複製
         tmpArry = Nothing
-        Dim num2 As Integer = 0
+        Dim freeKoumokuIndex As Integer = 0
         ' Unlike the fixed tables above, these loops copy however many template rows there are,
         ' including zero. Only KanriID is changed.
-        Do While (num2 <= ShainInfo.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.Rows.Count - 1)
+        Do While (freeKoumokuIndex <= ShainInfo.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.Rows.Count - 1)
             row = resultData.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.NewM_NkyShainFreeKoumokuRow
-            row.ItemArray = ShainInfo.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.Rows(num2).ItemArray
+            row.ItemArray = ShainInfo.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.Rows(freeKoumokuIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainFreeKoumokuData.M_NkyShainFreeKoumoku.Rows.Add(row)
             row = Nothing
-            num2 += 1
+            freeKoumokuIndex += 1
         Loop
 
         ''給与支給日属性
-        Dim num3 As Integer = 0
-        Do While (num3 <= ShainInfo.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows.Count - 1)
+        Dim kyuyoShikyubiIndex As Integer = 0
+        Do While (kyuyoShikyubiIndex <= ShainInfo.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows.Count - 1)
             row = resultData.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.NewM_NkyShainKyuyoShikyubiRow
-            row.ItemArray = ShainInfo.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows(num3).ItemArray
+            row.ItemArray = ShainInfo.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows(kyuyoShikyubiIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubi.Rows.Add(row)
             row = Nothing
-            num3 += 1
+            kyuyoShikyubiIndex += 1
         Loop
 
         ''賞与支給日属性
-        Dim num4 As Integer = 0
-        Do While (num4 <= ShainInfo.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.Rows.Count - 1)
+        Dim shoyoShikyubiIndex As Integer = 0
+        Do While (shoyoShikyubiIndex <= ShainInfo.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.Rows.Count - 1)
             row = resultData.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.NewM_NkyShainShoyoShikyubiRow
-            row.ItemArray = ShainInfo.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.Rows(num4).ItemArray
+            row.ItemArray = ShainInfo.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.Rows(shoyoShikyubiIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubi.Rows.Add(row)
             row = Nothing
-            num4 += 1
+            shoyoShikyubiIndex += 1
         Loop
 
         ''年調用_社員情報_給与変動項目単価
-        Dim num5 As Integer = 0
-        Do While (num5 <= ShainInfo.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Rows.Count - 1)
+        Dim kyuyoTankaIndex As Integer = 0
+        Do While (kyuyoTankaIndex <= ShainInfo.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Rows.Count - 1)
             row = resultData.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.NewM_NkyShainKyuyoTankaRow
-            row.ItemArray = ShainInfo.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Rows(num5).ItemArray
+            row.ItemArray = ShainInfo.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Rows(kyuyoTankaIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Rows.Add(row)
             row = Nothing
-            num5 += 1
+            kyuyoTankaIndex += 1
         Loop
 
         ''年調用_社員情報_給与変動項目支給額
-        Dim num6 As Integer = 0
-        Do While (num6 <= ShainInfo.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows.Count - 1)
+        Dim kyuyoShikyuIndex As Integer = 0
+        Do While (kyuyoShikyuIndex <= ShainInfo.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows.Count - 1)
             row = resultData.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.NewM_NkyShainKyuyoShikyuRow
-            row.ItemArray = ShainInfo.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows(num6).ItemArray
+            row.ItemArray = ShainInfo.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows(kyuyoShikyuIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Rows.Add(row)
             row = Nothing
-            num6 += 1
+            kyuyoShikyuIndex += 1
         Loop
 
         ''給与控除項目
-        Dim num7 As Integer = 0
-        Do While (num7 <= ShainInfo.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.Rows.Count - 1)
+        Dim kyuyoKojoIndex As Integer = 0
+        Do While (kyuyoKojoIndex <= ShainInfo.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.Rows.Count - 1)
             row = resultData.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.NewM_NkyShainKyuyoKojoRow
-            row.ItemArray = ShainInfo.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.Rows(num7).ItemArray
+            row.ItemArray = ShainInfo.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.Rows(kyuyoKojoIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainKyuyoKojoData.M_NkyShainKyuyoKojo.Rows.Add(row)
             row = Nothing
-            num7 += 1
+            kyuyoKojoIndex += 1
         Loop
 
         ''賞与変動項目支給額
-        Dim num8 As Integer = 0
-        Do While (num8 <= ShainInfo.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.Rows.Count - 1)
+        Dim shoyoShikyuIndex As Integer = 0
+        Do While (shoyoShikyuIndex <= ShainInfo.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.Rows.Count - 1)
             row = resultData.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.NewM_NkyShainShoyoShikyuRow
-            row.ItemArray = ShainInfo.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.Rows(num8).ItemArray
+            row.ItemArray = ShainInfo.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.Rows(shoyoShikyuIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainShoyoShikyuData.M_NkyShainShoyoShikyu.Rows.Add(row)
             row = Nothing
-            num8 += 1
+            shoyoShikyuIndex += 1
         Loop
 
         ''賞与控除項目
-        Dim num9 As Integer = 0
-        Do While (num9 <= ShainInfo.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows.Count - 1)
+        Dim shoyoKojoIndex As Integer = 0
+        Do While (shoyoKojoIndex <= ShainInfo.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows.Count - 1)
             row = resultData.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.NewM_NkyShainShoyoKojoRow
-            row.ItemArray = ShainInfo.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows(num9).ItemArray
+            row.ItemArray = ShainInfo.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows(shoyoKojoIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainShoyoKojoData.M_NkyShainShoyoKojo.Rows.Add(row)
             row = Nothing
-            num9 += 1
+            shoyoKojoIndex += 1
         Loop
 
         ''社員保険情報
-        Dim num10 As Integer = 0
-        Do While (num10 <= ShainInfo.NkyShainHokenData.M_NkyShainHoken.Rows.Count - 1)
+        Dim hokenIndex As Integer = 0
+        Do While (hokenIndex <= ShainInfo.NkyShainHokenData.M_NkyShainHoken.Rows.Count - 1)
             row = resultData.NkyShainHokenData.M_NkyShainHoken.NewM_NkyShainHokenRow
-            row.ItemArray = ShainInfo.NkyShainHokenData.M_NkyShainHoken.Rows(num10).ItemArray
+            row.ItemArray = ShainInfo.NkyShainHokenData.M_NkyShainHoken.Rows(hokenIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainHokenData.M_NkyShainHoken.Rows.Add(row)
             row = Nothing
-            num10 += 1
+            hokenIndex += 1
         Loop
 
         ''社員等級履歴
-        Dim num11 As Integer = 0
-        Do While (num11 <= ShainInfo.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.Rows.Count - 1)
+        Dim toukyuRirekiIndex As Integer = 0
+        Do While (toukyuRirekiIndex <= ShainInfo.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.Rows.Count - 1)
             row = resultData.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.NewM_NkyShainToukyuRirekiRow
-            row.ItemArray = ShainInfo.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.Rows(num11).ItemArray
+            row.ItemArray = ShainInfo.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.Rows(toukyuRirekiIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainToukyuRirekiData.M_NkyShainToukyuRireki.Rows.Add(row)
             row = Nothing
-            num11 += 1
+            toukyuRirekiIndex += 1
         Loop
 
         ''社員加入履歴
-        Dim num12 As Integer = 0
-        Do While (num12 <= ShainInfo.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Count - 1)
+        Dim kanyuRirekiIndex As Integer = 0
+        Do While (kanyuRirekiIndex <= ShainInfo.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Count - 1)
             row = resultData.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.NewM_NkyShainKanyuRirekiRow
-            row.ItemArray = ShainInfo.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows(num12).ItemArray
+            row.ItemArray = ShainInfo.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows(kanyuRirekiIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainKanyuRirekiData.M_NkyShainKanyuRireki.Rows.Add(row)
             row = Nothing
-            num12 += 1
+            kanyuRirekiIndex += 1
         Loop
 
         ''料率
-        Dim num13 As Integer = 0
-        Do While (num13 <= ShainInfo.NkyShainRyoritsuData.M_NkyShainRyoritsu.Rows.Count - 1)
+        Dim ryoritsuIndex As Integer = 0
+        Do While (ryoritsuIndex <= ShainInfo.NkyShainRyoritsuData.M_NkyShainRyoritsu.Rows.Count - 1)
             row = resultData.NkyShainRyoritsuData.M_NkyShainRyoritsu.NewM_NkyShainRyoritsuRow
-            row.ItemArray = ShainInfo.NkyShainRyoritsuData.M_NkyShainRyoritsu.Rows(num13).ItemArray
+            row.ItemArray = ShainInfo.NkyShainRyoritsuData.M_NkyShainRyoritsu.Rows(ryoritsuIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainRyoritsuData.M_NkyShainRyoritsu.Rows.Add(row)
             row = Nothing
-            num13 += 1
+            ryoritsuIndex += 1
         Loop
 
         ''通勤定期代
-        Dim num14 As Integer = 0
-        Do While (num14 <= ShainInfo.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.Rows.Count - 1)
+        Dim tsukinTeikiIndex As Integer = 0
+        Do While (tsukinTeikiIndex <= ShainInfo.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.Rows.Count - 1)
             row = resultData.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.NewM_NkyShainTsukinTeikiRow
-            row.ItemArray = ShainInfo.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.Rows(num14).ItemArray
+            row.ItemArray = ShainInfo.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.Rows(tsukinTeikiIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainTsukinTeikiData.M_NkyShainTsukinTeiki.Rows.Add(row)
             row = Nothing
-            num14 += 1
+            tsukinTeikiIndex += 1
         Loop
 
         ''振込口座
-        Dim num15 As Integer = 0
-        Do While (num15 <= ShainInfo.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.Rows.Count - 1)
+        Dim furikomiKozaIndex As Integer = 0
+        Do While (furikomiKozaIndex <= ShainInfo.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.Rows.Count - 1)
             row = resultData.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.NewM_NkyShainFurikomiKozaRow
-            row.ItemArray = ShainInfo.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.Rows(num15).ItemArray
+            row.ItemArray = ShainInfo.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.Rows(furikomiKozaIndex).ItemArray
             row("KanriID") = KanriID
             resultData.NkyShainFurikomiKozaData.M_NkyShainFurikomiKoza.Rows.Add(row)
             row = Nothing
-            num15 += 1
+            furikomiKozaIndex += 1
         Loop
 
         ''源泉徴収データを作成する

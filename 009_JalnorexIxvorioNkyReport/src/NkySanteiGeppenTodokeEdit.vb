@@ -485,10 +485,10 @@ Public Class NkySanteiGeppenTodokeEdit
 
             '複数の事業所データをセット
             For idxA As Integer = 0 To rCount - 2
-                Dim str As String = NullReplace.NStr(info.Data.Tables(T_NkyShahoSantei).Rows(idxA)("JigyoshoCode"))
-                Dim str2 As String = NullReplace.NStr(info.Data.Tables(T_NkyShahoSantei).Rows(idxA + 1)("JigyoshoCode"))
+                Dim rowJigyoshoCode As String = NullReplace.NStr(info.Data.Tables(T_NkyShahoSantei).Rows(idxA)("JigyoshoCode"))
+                Dim nextJigyoshoCode As String = NullReplace.NStr(info.Data.Tables(T_NkyShahoSantei).Rows(idxA + 1)("JigyoshoCode"))
 
-                If str.Equals(str2) Then
+                If rowJigyoshoCode.Equals(nextJigyoshoCode) Then
                     Continue For
                 End If
 

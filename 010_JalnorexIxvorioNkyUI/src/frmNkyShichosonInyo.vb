@@ -813,7 +813,7 @@ Partial Public Class frmNkyShichosonInyo
         dsAllShichoson.Tables.Add()
         dsAllShichoson.Tables(0).Columns.Add("ShikuchosonCode")
         dsAllShichoson.Tables(0).Columns.Add("ShikuchosonName")
-        Dim str0 As String
+        Dim kyoShichosonCode As String
         Dim r As Range
         Dim selected() As Range
         Dim i As Integer
@@ -828,10 +828,10 @@ Partial Public Class frmNkyShichosonInyo
 
 
                 If Not String.Empty.Equals(NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).TrimEnd) Then
-                    str0 = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
+                    kyoShichosonCode = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
                     ' The guide row is colored as soon as its code is accepted, before anything is
                     ' written to the payroll sheet.
-                    If IsAddCode(dsAllShichoson, str0) Then
+                    If IsAddCode(dsAllShichoson, kyoShichosonCode) Then
                         AddColor(i)
                         dr = dsAllShichoson.Tables(0).NewRow
                         dr("ShikuchosonCode") = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim
@@ -1009,15 +1009,15 @@ Partial Public Class frmNkyShichosonInyo
             Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(1, i), Color.Empty)
 
         Next
-        Dim str0 As String
+        Dim kyuShichosonCode As String
         ' Guide rows are first reset, then colored for each code present in the payroll sheet. The
         ' cost is payroll rows times guide rows.
         For r As Integer = 0 To Me.shtKyuShichosonInfo.MaxRows - 1
-            str0 = NullReplace.NStr(Me.shtKyuShichosonInfo.Controller.GetDBValue(New Position(0, r))).Trim()
-            If Not String.Empty.Equals(str0) Then
+            kyuShichosonCode = NullReplace.NStr(Me.shtKyuShichosonInfo.Controller.GetDBValue(New Position(0, r))).Trim()
+            If Not String.Empty.Equals(kyuShichosonCode) Then
                 For i = 0 To Me.shtKyoShichosonInfo.MaxRows - 1
-                    Dim str1 As String = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
-                    If Not String.Empty.Equals(str1) AndAlso str0.Equals(str1) Then
+                    Dim kyoShichosonCode As String = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
+                    If Not String.Empty.Equals(kyoShichosonCode) AndAlso kyuShichosonCode.Equals(kyoShichosonCode) Then
                         Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(0, i), Me.assignColor())
                         Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(1, i), Me.assignColor())
                         ' Only the first guide row with the matching code is colored for each
@@ -1038,14 +1038,14 @@ Partial Public Class frmNkyShichosonInyo
             Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(1, i), Color.Empty)
 
         Next
-        Dim str0 As String
+        Dim kyoShichosonCode As String
 
         For r As Integer = 0 To Me.shtKyoShichosonInfo.MaxRows - 1
-            str0 = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, r))).Trim()
-            If Not String.Empty.Equals(str0) Then
+            kyoShichosonCode = NullReplace.NStr(Me.shtKyoShichosonInfo.Controller.GetDBValue(New Position(0, r))).Trim()
+            If Not String.Empty.Equals(kyoShichosonCode) Then
                 For i = 0 To Me.shtKyuShichosonInfo.MaxRows - 1
-                    Dim str1 As String = NullReplace.NStr(Me.shtKyuShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
-                    If Not String.Empty.Equals(str1) AndAlso str1.Equals(str0) Then
+                    Dim kyuShichosonCode As String = NullReplace.NStr(Me.shtKyuShichosonInfo.Controller.GetDBValue(New Position(0, i))).Trim()
+                    If Not String.Empty.Equals(kyuShichosonCode) AndAlso kyuShichosonCode.Equals(kyoShichosonCode) Then
                         Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(0, r), Me.assignColor())
                         Me.shtKyoShichosonInfo.Controller.SetCellBackColor(New Position(1, r), Me.assignColor())
                         Exit For

@@ -313,59 +313,59 @@ Public Class frmNkyShoyoShikyuInfo
                 NkyShoyoShikyuRow = Nothing
             Next
             '　ユーザ追加項目をシートへ設定する
-            Dim num As Integer = NkyShoyoShikyuInfo.Length
+            Dim fixedRowCount As Integer = NkyShoyoShikyuInfo.Length
             For i = 0 To NkyShoyoShikyuUserInfo.Length - 1
                 Dim NkyShoyoShikyuUserRow As M_NkyShoyoShikyuRow = NkyShoyoShikyuUserInfo(i)
                 '　行ヘッダ名称
-                Me.shtShikyu.RowHeaders(num + i).Caption = "支給" & NkyShoyoShikyuUserRow.HyojiJunjo.ToString().PadLeft(2, "0"c)
+                Me.shtShikyu.RowHeaders(fixedRowCount + i).Caption = "支給" & NkyShoyoShikyuUserRow.HyojiJunjo.ToString().PadLeft(2, "0"c)
                 '　項目名称
-                Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(0, num + i), NkyShoyoShikyuUserRow.NKoumokuName)
+                Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(0, fixedRowCount + i), NkyShoyoShikyuUserRow.NKoumokuName)
 
-                Me.shtShikyu(0, num + i).Enabled = True
+                Me.shtShikyu(0, fixedRowCount + i).Enabled = True
                 '　減少（要素 > 1 の場合非表示）
                 If "1".Equals(NkyShoyoShikyuUserInfo(i).NKagenKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(1, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(1, fixedRowCount + i), 0)
                 ElseIf "0".Equals(NkyShoyoShikyuUserInfo(i).NKagenKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(1, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(1, fixedRowCount + i), 1)
                 End If
                 '　課税区分（要素 > 1 の場合非表示）
                 If NkyShoyoShikyuUserInfo(i).KazeiKbn Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(2, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(2, fixedRowCount + i), 0)
                 ElseIf Not NkyShoyoShikyuUserInfo(i).KazeiKbn Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(2, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(2, fixedRowCount + i), 1)
                 End If
                 '　賃金集計設定（要素 > 1 の場合非表示）
                 If "1".Equals(NkyShoyoShikyuUserInfo(i).NChinginShukeiKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(3, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(3, fixedRowCount + i), 0)
                 ElseIf "0".Equals(NkyShoyoShikyuUserInfo(i).NChinginShukeiKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(3, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(3, fixedRowCount + i), 1)
                 End If
                 '　報酬集計設定
                 If "1".Equals(NkyShoyoShikyuUserInfo(i).NHoushuShukeiKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, fixedRowCount + i), 0)
                 ElseIf "0".Equals(NkyShoyoShikyuUserInfo(i).NHoushuShukeiKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, num + i), 2)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, fixedRowCount + i), 2)
                 ElseIf "2".Equals(NkyShoyoShikyuUserInfo(i).NHoushuShukeiKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(4, fixedRowCount + i), 1)
                 End If
                 '　支給端数処理
                 If "1".Equals(NkyShoyoShikyuUserInfo(i).NShikyuHasuShori) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, fixedRowCount + i), 1)
                 ElseIf "0".Equals(NkyShoyoShikyuUserInfo(i).NShikyuHasuShori) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, num + i), 3)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, fixedRowCount + i), 3)
                 ElseIf "2".Equals(NkyShoyoShikyuUserInfo(i).NShikyuHasuShori) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, num + i), 2)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, fixedRowCount + i), 2)
                 ElseIf "3".Equals(NkyShoyoShikyuUserInfo(i).NShikyuHasuShori) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(5, fixedRowCount + i), 0)
                 End If
                 '　タイトル表示区分
                 If "1".Equals(NkyShoyoShikyuUserInfo(i).NTitlePrintKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(6, num + i), 0)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(6, fixedRowCount + i), 0)
                 ElseIf "2".Equals(NkyShoyoShikyuUserInfo(i).NTitlePrintKbn) Then
-                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(6, num + i), 1)
+                    Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(6, fixedRowCount + i), 1)
                 End If
                 '　表示順序
-                Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(7, num + i), NkyShoyoShikyuUserRow.NHyojiJunjo)
+                Me.shtShikyu.Controller.SetDBValue(New GrapeCity.Win.ElTabelle.Position(7, fixedRowCount + i), NkyShoyoShikyuUserRow.NHyojiJunjo)
                 NkyShoyoShikyuUserRow = Nothing
             Next
 
@@ -482,13 +482,13 @@ Public Class frmNkyShoyoShikyuInfo
                 End If
                 NkyShoyoShikyuRow = Nothing
             Next
-            Dim num As Integer = Me.NkyShoyoShikyuInfo.Length
+            Dim fixedRowCount As Integer = Me.NkyShoyoShikyuInfo.Length
             '  支給情報
             For i = 0 To NkyShoyoShikyuUserInfo.Length - 1
                 Dim NkyShoyoShikyuUserRow As M_NkyShoyoShikyuRow = NkyShoyoShikyuUserInfo(i)
                 ' Same reset as for fixed items. In addition, layout rows pointing at this item
                 ' are unlinked.
-                If String.Empty.Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(0, num + i))).TrimEnd()) Then
+                If String.Empty.Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(0, fixedRowCount + i))).TrimEnd()) Then
                     NkyShoyoShikyuUserRow.NKoumokuName = Nothing
                     NkyShoyoShikyuUserRow.NKoumokuUseFlg = False
                     NkyShoyoShikyuUserRow.NKoumokuZokuseiCode = Nothing
@@ -496,7 +496,7 @@ Public Class frmNkyShoyoShikyuInfo
                     NkyShoyoShikyuUserRow.NKazeiKbn = True
                     NkyShoyoShikyuUserRow.NChinginShukeiKbn = "1"
                     NkyShoyoShikyuUserRow.NHoushuShukeiKbn = "1"
-                    Dim titlePrintKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, num + i)))
+                    Dim titlePrintKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, fixedRowCount + i)))
                     If 0 = titlePrintKbn Then
                         NkyShoyoShikyuUserRow.NTitlePrintKbn = "1"
                     ElseIf 1 = titlePrintKbn Then
@@ -525,31 +525,31 @@ Public Class frmNkyShoyoShikyuInfo
                     Next
 
                 Else
-                    NkyShoyoShikyuUserRow.NKoumokuName = NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(0, num + i))).TrimEnd()
+                    NkyShoyoShikyuUserRow.NKoumokuName = NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(0, fixedRowCount + i))).TrimEnd()
                     NkyShoyoShikyuUserRow.NKoumokuUseFlg = True
 
                     '　減少（要素 > 1 の場合非表示）
-                    Dim KagenKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, num + i)))
+                    Dim KagenKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(1, fixedRowCount + i)))
                     If KagenKbn = 0 Then
                         NkyShoyoShikyuUserRow.NKagenKbn = "1"
                     ElseIf KagenKbn = 1 Then
                         NkyShoyoShikyuUserRow.NKagenKbn = "0"
                     End If
                     '　課税区分（代表のみ表示）
-                    If "1".Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(2, num + i))).TrimEnd()) Then
+                    If "1".Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(2, fixedRowCount + i))).TrimEnd()) Then
                         NkyShoyoShikyuUserRow.NKazeiKbn = False
-                    ElseIf "0".Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(2, num + i))).TrimEnd()) Then
+                    ElseIf "0".Equals(NStr(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(2, fixedRowCount + i))).TrimEnd()) Then
                         NkyShoyoShikyuUserRow.NKazeiKbn = True
                     End If
                     '　賃金集計設定（要素 > 1 の場合非表示）
-                    Dim ChinginShukei As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(3, num + i)))
+                    Dim ChinginShukei As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(3, fixedRowCount + i)))
                     If ChinginShukei = 0 Then
                         NkyShoyoShikyuUserRow.NChinginShukeiKbn = "1"
                     ElseIf ChinginShukei = 1 Then
                         NkyShoyoShikyuUserRow.NChinginShukeiKbn = "0"
                     End If
                     '　報酬集計設定（要素 > 1 の場合非表示）
-                    Dim HoushuShukei As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(4, num + i)))
+                    Dim HoushuShukei As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(4, fixedRowCount + i)))
                     ' Index 0 saves "1", 1 saves "2" and 2 saves "0", the inverse of the load
                     ' mapping.
                     If HoushuShukei = 0 Then
@@ -560,7 +560,7 @@ Public Class frmNkyShoyoShikyuInfo
                         NkyShoyoShikyuUserRow.NHoushuShukeiKbn = "0"
                     End If
                     '　タイトル表示区分		
-                    Dim titlePrintKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, num + i)))
+                    Dim titlePrintKbn As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(6, fixedRowCount + i)))
                     If 0 = titlePrintKbn Then
                         NkyShoyoShikyuUserRow.NTitlePrintKbn = "1"
                     ElseIf 1 = titlePrintKbn Then
@@ -568,7 +568,7 @@ Public Class frmNkyShoyoShikyuInfo
                     End If
                     NkyShoyoShikyuUserRow.NKeisanLevel = 4
 
-                    Dim HasuShori As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(5, num + i)))
+                    Dim HasuShori As Integer = NInt(Me.shtShikyu.Controller.GetDBValue(New GrapeCity.Win.ElTabelle.Position(5, fixedRowCount + i)))
                     ' Index 0 saves "3" and 3 saves "0". Indexes 1 and 2 save as themselves.
                     If HasuShori = 0 Then
                         NkyShoyoShikyuUserRow.NShikyuHasuShori = "3"
