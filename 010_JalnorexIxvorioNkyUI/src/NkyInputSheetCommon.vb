@@ -342,8 +342,8 @@ Partial Public Class NkyInputSheetCommon
         '事業所コンボリストのクリア
         cboJigyoshoCodeFrom.Items.Clear()
         cboJigyoshoCodeTo.Items.Clear()
-        cboJigyoshoCodeFrom.ListBoxStyle = CType(4, GrapeCity.Win.Input.ListBoxStyle)
-        cboJigyoshoCodeTo.ListBoxStyle = CType(4, GrapeCity.Win.Input.ListBoxStyle)
+        cboJigyoshoCodeFrom.ListBoxStyle = GrapeCity.Win.Input.ListBoxStyle.Table
+        cboJigyoshoCodeTo.ListBoxStyle = GrapeCity.Win.Input.ListBoxStyle.Table
         cboJigyoshoCodeFrom.SortBy = GrapeCity.Win.Input.TargetMember.Content
         cboJigyoshoCodeTo.SortBy = GrapeCity.Win.Input.TargetMember.Content
         cboJigyoshoCodeFrom.DropDownWidth = 380
@@ -384,8 +384,8 @@ Partial Public Class NkyInputSheetCommon
         '所属コンボボックス
         cboBukaCodeFrom.Items.Clear()
         cboBukaCodeTo.Items.Clear()
-        cboBukaCodeFrom.ListBoxStyle = CType(4, GrapeCity.Win.Input.ListBoxStyle)
-        cboBukaCodeTo.ListBoxStyle = CType(4, GrapeCity.Win.Input.ListBoxStyle)
+        cboBukaCodeFrom.ListBoxStyle = GrapeCity.Win.Input.ListBoxStyle.Table
+        cboBukaCodeTo.ListBoxStyle = GrapeCity.Win.Input.ListBoxStyle.Table
         cboBukaCodeFrom.SortBy = GrapeCity.Win.Input.TargetMember.Content
         cboBukaCodeTo.SortBy = GrapeCity.Win.Input.TargetMember.Content
         cboBukaCodeFrom.DropDownWidth = 220

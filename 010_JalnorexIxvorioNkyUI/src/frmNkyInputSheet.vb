@@ -219,7 +219,7 @@ Public Class frmNkyInputSheet
                 NkyCommon.SheetEditStrat(Nothing, Me.shtInfo)
 
                 Select Case e.Name
-                    Case CType(11, CellNotifyEvents) 'セル通知イベントを契機に処理を行う
+                    Case CellNotifyEvents.AfterLeave 'セル通知イベントを契機に処理を行う
 
                         '5列目以降の保存データコードをキーに、"編集可能"を設定します。
                         '保存データコードのある給与に対し再算定しないようにする為の仕様

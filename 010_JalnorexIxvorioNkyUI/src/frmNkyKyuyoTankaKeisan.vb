@@ -222,8 +222,8 @@ Public Class frmNkyKyuyoTankaKeisan
                 ' 単価項目が，必須項目でない場合， 表示順　項目名 を表示
                 txtTankaKomoku.Text = "単価" & NullReplace.NStr(GetNkyKyuyoTankaData(0).NHyojiJunjo).PadLeft(2, "0"c) & " " & NullReplace.NStr(GetNkyKyuyoTankaData(0).NKoumokuName)
             End If
-            cboMaeTankaHasuShoriTanni.SelectedIndex = cboMaeTankaHasuShoriTanni.FindStringExact(GetNkyKyuyoTankaData(0).MaeTankaHasuShoriTanni, -1, CType(2, GrapeCity.Win.Input.TargetMember))
-            cboMaeTankaHasuShoriKbn.SelectedIndex = cboMaeTankaHasuShoriKbn.FindStringExact(GetNkyKyuyoTankaData(0).MaeTankaHasuShoriKbn, -1, CType(2, GrapeCity.Win.Input.TargetMember))
+            cboMaeTankaHasuShoriTanni.SelectedIndex = cboMaeTankaHasuShoriTanni.FindStringExact(GetNkyKyuyoTankaData(0).MaeTankaHasuShoriTanni, -1, GrapeCity.Win.Input.TargetMember.Value)
+            cboMaeTankaHasuShoriKbn.SelectedIndex = cboMaeTankaHasuShoriKbn.FindStringExact(GetNkyKyuyoTankaData(0).MaeTankaHasuShoriKbn, -1, GrapeCity.Win.Input.TargetMember.Value)
             txtWarimashiRitsu.Text = NullReplace.NDec(GetNkyKyuyoTankaData(0).NWarimashiRitsu).ToString("0.000")
             If Not String.Empty.Equals(NullReplace.NStr(GetNkyKyuyoTankaData(0).NTankaHasuShoriTanni).Trim) Then
                 Dim tankaHasuShoriTanni As Integer = NullReplace.NInt(GetNkyKyuyoTankaData(0).NTankaHasuShoriTanni)

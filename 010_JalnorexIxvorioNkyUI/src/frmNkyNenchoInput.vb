@@ -180,13 +180,13 @@ Public Class frmNkyNenchoInput
 
         With CurrentShainInfo
             '年調計算区分
-            Me.cboNenchoCalcKbn.SelectedIndex = Me.cboNenchoCalcKbn.FindStringExact(.NenchoCalcKbn, -1, CType(2, GrapeCity.Win.Input.TargetMember))
+            Me.cboNenchoCalcKbn.SelectedIndex = Me.cboNenchoCalcKbn.FindStringExact(.NenchoCalcKbn, -1, GrapeCity.Win.Input.TargetMember.Value)
 
             '年調計算区分(結果)
             Me.txtNenchoCalcResultKbn.Text = If(.NenchoCalcResultKbn = False, "年調不要", "年調必要")
 
             '配偶者控除
-            Me.cboNenchoHaiKojoKbn.SelectedIndex = Me.cboNenchoHaiKojoKbn.FindStringExact(.NenchoHaiKojoKbn, -1, CType(2, GrapeCity.Win.Input.TargetMember))
+            Me.cboNenchoHaiKojoKbn.SelectedIndex = Me.cboNenchoHaiKojoKbn.FindStringExact(.NenchoHaiKojoKbn, -1, GrapeCity.Win.Input.TargetMember.Value)
 
             '配偶者控除(結果)
             Select Case .NenchoHaiKojoKbnResult

@@ -122,7 +122,7 @@ Partial Public Class frmNkyShichosonInyo
             '全て判断
             If CheckAllShichosonCode() Then
                 '重複あり
-                Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
                 UIUtil.ShowMessage(Me.UserContext, "Nky_Err_ShityosonDuplicate", "", "", "", "", "", "")
                 e.Cancel = True
                 Exit Sub
@@ -281,7 +281,7 @@ Partial Public Class frmNkyShichosonInyo
                 '行削除
                 minRow = 0
                 rows = New ArrayList
-                selected = Me.shtKyuShichosonInfo.GetBlocks(CType(0, BlocksType))
+                selected = Me.shtKyuShichosonInfo.GetBlocks(BlocksType.Normal)
                 ' Declining the confirmation leaves every row in place. The Finally block still
                 ' restores drawing.
                 If DialogResult.Yes <> UIUtil.ShowMessage(Me.UserContext, "Nky_Con_SelectedRowDelete", "", "", "", "", "", "") Then
@@ -335,7 +335,7 @@ Partial Public Class frmNkyShichosonInyo
                     Me.shtKyuShichosonInfo.ActivePosition = New Position(0, selectRow)
                     Me.shtKyuShichosonInfo.Focus()
                 End If
-                Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
             Catch pEx As System.Exception
                 NkyCommon.ShowExceptionMessage(pEx)
             End Try
@@ -716,7 +716,7 @@ Partial Public Class frmNkyShichosonInyo
     ''' </summary>
     Private Sub GetDataNkyShichosonInyo()
         ''即時にフォーカス　クリア
-        Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+        Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
         ''データ削除
         Me.ShichosonInyoResultData.NkyShichoson.M_NkyShichoson.Clear()
 
@@ -822,7 +822,7 @@ Partial Public Class frmNkyShichosonInyo
         Dim ShikuchosonName As String
         Dim xx As Integer
 
-        selected = Me.shtKyoShichosonInfo.GetBlocks(CType(0, BlocksType))
+        selected = Me.shtKyoShichosonInfo.GetBlocks(BlocksType.Normal)
         For Each r In selected
             For i = r.TopRow To r.BottomRow
 
@@ -860,7 +860,7 @@ Partial Public Class frmNkyShichosonInyo
             If InitRow < Me.shtKyuShichosonInfo.MaxRows Then
                 Me.shtKyuShichosonInfo.Controller.InitCell()
             End If
-            Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
         End If
 
     End Sub
@@ -956,7 +956,7 @@ Partial Public Class frmNkyShichosonInyo
                 Me.shtKyuShichosonInfo.ActivePosition = New Position(0, row)
                 Me.shtKyuShichosonInfo.Controller.SetCellError(New Position(0, row))
                 Me.shtKyuShichosonInfo.Controller.SetCellError(New Position(0, r))
-                Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
             End If
         Next r
         If duplicateFlg = True Then
@@ -984,7 +984,7 @@ Partial Public Class frmNkyShichosonInyo
                         Me.shtKyuShichosonInfo.ActivePosition = New Position(0, j)
                         Me.shtKyuShichosonInfo.Controller.SetCellError(New Position(0, j))
                         Me.shtKyuShichosonInfo.Controller.SetCellError(New Position(0, k))
-                        Me.shtKyuShichosonInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                        Me.shtKyuShichosonInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
                         Return duplicateFlg
                     End If
                 Next

@@ -978,7 +978,7 @@ Public Partial Class frmNkyShoyoListOutput
             End If
             SetShainListGrid() '参照情報の影リーダ設定（リロード）
 
-            shtShain.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            shtShain.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)

@@ -64,7 +64,7 @@ Public Class frmNkyTokyuHoken
         Try
 
             i = 0
-            Call shtTokyuHoke.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            Call shtTokyuHoke.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
             '実行判断
             With shtTokyuHoke.Controller

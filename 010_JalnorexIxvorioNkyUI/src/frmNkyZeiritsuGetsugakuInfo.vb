@@ -238,7 +238,7 @@ Public Class frmNkyZeiritsuGetsugakuInfo
 
             shtGetsugakuInfo.ActivePosition = New GrapeCity.Win.ElTabelle.Position(0, DelPos)
 
-            shtGetsugakuInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            shtGetsugakuInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
@@ -302,7 +302,7 @@ Public Class frmNkyZeiritsuGetsugakuInfo
             ReportFileInfoCol.add(formNkyZeiritsuInfo.UserContext, "NkyHyojunHoshuEdit", 1, ReportSyurui.CrystalReport, dsReport, Nothing)
 
             'レポート開始
-            rc.ReportStart(formNkyZeiritsuInfo.UserContext, OutputSyurui.プレビュー, CType(1, PrintSyurui), False, ReportFileInfoCol, False, False)
+            rc.ReportStart(formNkyZeiritsuInfo.UserContext, OutputSyurui.プレビュー, PrintSyurui.Preview, False, ReportFileInfoCol, False, False)
 
             dsReport.Dispose()
             dsReport = Nothing
@@ -473,7 +473,7 @@ Public Class frmNkyZeiritsuGetsugakuInfo
             Return
         End If
 
-        shtGetsugakuInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+        shtGetsugakuInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
         ' For more than 18 grades the sheet grows to fit. With 50 grades, rows 18 to 49 are filled
         ' by the copies below and given row 0's height, then the cells and sheet are set up again.
@@ -521,7 +521,7 @@ Public Class frmNkyZeiritsuGetsugakuInfo
         If lngRowNo <= 0 Then
             Return
         End If
-        shtGetsugakuInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+        shtGetsugakuInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
         If shtGetsugakuInfo.MaxRows < lngRowNo Then
             shtGetsugakuInfo.MaxRows = lngRowNo
@@ -778,9 +778,9 @@ Public Class frmNkyZeiritsuGetsugakuInfo
                                 ' function to the caller's Catch.
                                 If CDec(shtGetsugakuInfo.Item(1, intHIndex).Value) < CDec(shtGetsugakuInfo.Item(1, intIndex).Value) Then
                                     shtGetsugakuInfo.Controller.SetCellError(New GrapeCity.Win.ElTabelle.Position(1, intIndex))
-                                    shtGetsugakuInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                                    shtGetsugakuInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
                                     shtGetsugakuInfo.Controller.SetCellError(New GrapeCity.Win.ElTabelle.Position(1, intHIndex))
-                                    shtGetsugakuInfo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+                                    shtGetsugakuInfo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
                                     ' The cursor goes to the upper row of the failing pair, and
                                     ' True tells the caller to stop.
                                     shtGetsugakuInfo.ActivePosition = New GrapeCity.Win.ElTabelle.Position(1, intIndex)

@@ -115,7 +115,7 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
 
             '行削除後のフォーカス設定・選択
             shtKisoKojo.ActivePosition = New GrapeCity.Win.ElTabelle.Position(0, rowIndex)
-            shtKisoKojo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            shtKisoKojo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
 
             Dim pos = shtKisoKojo.ActivePosition
             ' Marks are cleared only when the cursor lands in column 0, the one column DataCheck

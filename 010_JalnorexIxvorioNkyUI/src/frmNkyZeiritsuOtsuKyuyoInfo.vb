@@ -796,7 +796,7 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
             mkyKyuyoGensenOtsuranBetsuData.M_NkyKyuyoGensenOtsuranBetsu.Clear()
 
             'シートのソート
-            Dim sort1 As New GrapeCity.Win.ElTabelle.SortItem(0, False, CType(1, GrapeCity.Win.ElTabelle.SortOrder))
+            Dim sort1 As New GrapeCity.Win.ElTabelle.SortItem(0, False, GrapeCity.Win.ElTabelle.SortOrder.Ascending)
             Dim sorts() As GrapeCity.Win.ElTabelle.SortItem = {sort1}
             ' The sheet is sorted on the lower-bound column before it is read, so GyoID
             ' follows that order rather than the order of entry.

@@ -136,7 +136,7 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
                 Exit Sub
             End If
             shtKyuyoSyutokuKojo.ActivePosition = New Position(column:=CInt(KyuyoGensenTokurei1Column.ShahoKojo), row:=deleteRow)
-            shtKyuyoSyutokuKojo.KeyAction(CType(16, GrapeCity.Win.ElTabelle.KeyAction))
+            shtKyuyoSyutokuKojo.KeyAction(GrapeCity.Win.ElTabelle.KeyAction.EnterCell)
             Dim cellPosition As Position = shtKyuyoSyutokuKojo.ActivePosition
             ' After a delete, the error marks are cleared when the cursor stays in column 0, 2 or
             ' 3.
