@@ -18,9 +18,7 @@ Public  Class NkyFBDataBusinessLogic
         Dim accessor As NkyOutputStyleDac = New NkyOutputStyleDac()
         ' The office ID and the client's internal ID come from the user context, not from the
         ' caller. The two Nothing arguments and the 0 are fixed on every call.
-        Dim ds As NkyOutputStyleData = accessor.SelectOutputStyleInfo(userContext.JimushoID, userContext.Komonsaki.NaibuID, outputStyleType, outputStyleCode, Nothing, Nothing, 0)
-
-        Return ds
+        Return accessor.SelectOutputStyleInfo(userContext.JimushoID, userContext.Komonsaki.NaibuID, outputStyleType, outputStyleCode, Nothing, Nothing, 0)
     End Function
 
     ''' <summary>
@@ -31,9 +29,7 @@ Public  Class NkyFBDataBusinessLogic
         ' Uses the same key arguments as SelectOutputStyleInfo, including the fixed Nothing,
         ' Nothing and 0, plus the user ID from the context. The accessor's count is returned
         ' unchanged.
-        Dim count As Integer = accessor.UpdateOutputStyleValue(userContext.JimushoID, userContext.Komonsaki.NaibuID, outputStyleType, outputStyleCode, ds, Nothing, Nothing, 0, userContext.User.UserID)
-
-        Return count
+        Return accessor.UpdateOutputStyleValue(userContext.JimushoID, userContext.Komonsaki.NaibuID, outputStyleType, outputStyleCode, ds, Nothing, Nothing, 0, userContext.User.UserID)
 
     End Function
 End Class

@@ -19,8 +19,7 @@ Public Class NkyFurikomiInfoEntryBusinessLogic
         Dim accessor As NkyFurikomiInfoEntryResultDac = New NkyFurikomiInfoEntryResultDac()
         ' The whole user context is handed to the accessor, which chooses its own keys from it.
         ' The result is returned as received.
-        Dim data As NkyFurikomiInfoEntryResultData = accessor.SelectData(userContext)
-        Return data
+        Return accessor.SelectData(userContext)
     End Function
 
     ''' <summary>

@@ -19,8 +19,7 @@ Public Class NkyFurikomiInyoBusinessLogic
         Dim accessor As NkyFurikomiInyoResultDac = New NkyFurikomiInyoResultDac()
         ' The whole user context goes to the accessor, which chooses its own keys. The result is
         ' returned as received.
-        Dim data As NkyFurikomiInyoResultData = accessor.SelectData(userContext)
-        Return data
+        Return accessor.SelectData(userContext)
     End Function
 
     ''' <summary>

@@ -24,8 +24,7 @@ Public Class NkyFurikomiIraiOutputBusinessLogic
         ' Month, payment-date range and bank-code range go to the accessor as strings, unchanged.
         ' Nothing here checks that they are present or that From is not after To. Empty or
         ' reversed ranges reach the accessor as given.
-        Dim data As NkyFurikomiIraiOutputResultData = accessor.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Tsuki, SikyuubiFrom, SikyuubiTo, BankCodeFrom, BankCodeTo)
-        Return data
+        Return accessor.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Tsuki, SikyuubiFrom, SikyuubiTo, BankCodeFrom, BankCodeTo)
     End Function
 
 End Class

@@ -20,9 +20,7 @@ Public Class NkyGensenOutputBusinessLogic : Inherits BusinessLogicBase
         ' No checks happen here. The result is whatever SelectData returns for this user
         ' context.
         Dim dac As New NkyGensenOutputResultDac()
-        Dim menuData As NkyGensenOutputResultData = dac.SelectData(userContext)
-
-        Return menuData
+        Return dac.SelectData(userContext)
 
     End Function
 

@@ -11,9 +11,7 @@ Imports Jalnorex.Ixvorio.Nky.DataAccess
     Public Function GetData(ByVal userContext As NkyUserContextData) As NkyJigyoHokenResultData
 
         Dim dac As New NkyJigyoHokenResultDac()
-        Dim menuData As NkyJigyoHokenResultData = dac.SelectData(userContext)
-
-        Return menuData
+        Return dac.SelectData(userContext)
 
     End Function
 

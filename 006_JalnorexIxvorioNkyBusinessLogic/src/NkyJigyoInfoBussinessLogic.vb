@@ -18,9 +18,7 @@ Public Class NkyJigyoInfoBussinessLogic : Inherits BusinessLogicBase
         ' A new DAC is made per call, and no checks happen before selecting for the user
         ' context.
         Dim dac As New NkyJigyoResultDac()
-        Dim menuData As NkyJigyoResultData = dac.SelectData(userContext)
-
-        Return menuData
+        Return dac.SelectData(userContext)
 
     End Function
     ''' <summary>

@@ -15,9 +15,7 @@ Public Class NkyJuminzeiFBDataBusinessLogic : Inherits BusinessLogicBase
         Dim dac As New NkyJuminzeiFBDataResultDac()
         ' Argument order differs from NkyJuminzeiOutputBusinessLogic, where actionKbn comes
         ' first.
-        Dim results As NkyJuminzeiFBDataResultData = dac.SelectData(userContext, tsuki, hurikomibi, tekiyobi, shichosonCodeFrom, shichosonCodeTo, actionKbn)
-
-        Return results
+        Return dac.SelectData(userContext, tsuki, hurikomibi, tekiyobi, shichosonCodeFrom, shichosonCodeTo, actionKbn)
     End Function
 
 End Class

@@ -12,9 +12,7 @@ Public Class NkyJuminzeiOutputBusinessLogic : Inherits BusinessLogicBase
         ' actionKbn comes before Tsuki and the code range here, unlike the FB data logic where
         ' it comes last. Check the order when calling.
         Dim dac As New NkyJuminzeiOutputResultDac()
-        Dim menuData As NkyJuminzeiOutputResultData = dac.SelectData(userContext, actionKbn, Tsuki, ShichosonCodeFrom, ShichosonCodeTo)
-
-        Return menuData
+        Return dac.SelectData(userContext, actionKbn, Tsuki, ShichosonCodeFrom, ShichosonCodeTo)
 
     End Function
 

@@ -12,9 +12,7 @@ Public Class NkyKaishaInfoBussinessLogic : Inherits BusinessLogicBase
 
         ' Company info is read for the user context, with no checks in this layer.
         Dim dac As New NkyKaishaInfoDac()
-        Dim menuData As NkyKaishaInfoData = dac.SelectData(userContext)
-
-        Return menuData
+        Return dac.SelectData(userContext)
 
     End Function
 

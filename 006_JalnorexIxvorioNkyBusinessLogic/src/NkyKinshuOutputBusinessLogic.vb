@@ -20,9 +20,7 @@ Public Class NkyKinshuOutputBusinessLogic : Inherits BusinessLogicBase
         Dim dac As New NkyKinshuOutputResultDac()
         ' The query depends on actionKbn, which selects all denominations or only those with
         ' or without output data.
-        Dim menuData As NkyKinshuOutputResultData = dac.SelectData(userContext, actionKbn)
-
-        Return menuData
+        Return dac.SelectData(userContext, actionKbn)
 
     End Function
 

@@ -17,9 +17,7 @@ Public Class NkyKintaiMeisaiOutputBusinessLogic : Inherits BusinessLogicBase
         ' The optional KoyouKbnID, tsuki and kanriID arguments default to Nothing and are
         ' passed to the DAC as Nothing when left out. actionKbn is not checked here.
         Dim dac As New NkyKintaiMeisaiOutputResultDac()
-        Dim menuData As NkyKintaiMeisaiOutputResultData = dac.SelectData(userContext, initMonth, actionKbn, KoyouKbnID, tsuki, kanriID)
-
-        Return menuData
+        Return dac.SelectData(userContext, initMonth, actionKbn, KoyouKbnID, tsuki, kanriID)
 
     End Function
 

@@ -12,9 +12,7 @@ Public Class NkyKintaiShikyuKojoKeisanOutputBusinessLogic : Inherits BusinessLog
         ' paramList is passed as given, so its keys must be the ones the DAC reads. TekiyoYMD
         ' is a string and is not parsed here.
         Dim dac As New NkyKintaiShikyuKojoKeisanOutputResultDac()
-        Dim SelectResult As NkyKintaiShikyuKojoKeisanOutputResultData = dac.SelectData(userContext, TekiyoYMD, commonSelectCustomInfo, paramList)
-
-        Return SelectResult
+        Return dac.SelectData(userContext, TekiyoYMD, commonSelectCustomInfo, paramList)
 
     End Function
 

@@ -10,9 +10,7 @@ Public Class NkyKoyoMenjoOutputBusinessLogic : Inherits BusinessLogicBase
 
         ' Only the user context narrows this query. No other filter is applied in this layer.
         Dim dac As New NkyKoyoMenjoOutputResultDac()
-        Dim result As NkyKoyoMenjoOutputResultData = dac.SelectData(userContext)
-
-        Return result
+        Return dac.SelectData(userContext)
 
     End Function
 

@@ -11,8 +11,7 @@ Public Class NkyKoyoShutokuOutputBusinessLogic : Inherits BusinessLogicBase
         ' The qualification range comes in as Date values here, but as strings in
         ' NkyKoyoSoshitsuOutputBusinessLogic.
         Dim dac As New NkyKoyoShutokuOutputResultDac()
-        Dim menuData As NkyKoyoShutokuOutputResultData = dac.SelectData(userContext, ShikakuFrom, ShikakuTo, CmmInfo)
-        Return menuData
+        Return dac.SelectData(userContext, ShikakuFrom, ShikakuTo, CmmInfo)
     End Function
 
 End Class

@@ -13,9 +13,7 @@ Public Class NkyKoyoSoshitsuOutputBusinessLogic : Inherits BusinessLogicBase
         ' The selection info comes before the date range here. The date range is strings, and
         ' they are passed on unparsed.
         Dim dac As New NkyKoyoSoshitsuOutputResultDac()
-        Dim menuData As NkyKoyoSoshitsuOutputResultData = dac.SelectData(userContext, nkyCommonSelectCustomInfo, shikakuBiFrom, shikakuBiTo)
-
-        Return menuData
+        Return dac.SelectData(userContext, nkyCommonSelectCustomInfo, shikakuBiFrom, shikakuBiTo)
 
     End Function
 

@@ -144,8 +144,7 @@ Partial Public Class NkyKyuyoCalcLogic
         Dim dac As New NkyKyuyoCalcMeisaiInputDac
         ' The connection and transaction are passed through so a caller can read inside its
         ' own transaction.
-        Dim dsKeisan As NkyKyuyoCalcResultData = dac.SelectCalcData(userContext, kanriID, tsuki, con, trans)
-        Return dsKeisan
+        Return dac.SelectCalcData(userContext, kanriID, tsuki, con, trans)
 
     End Function
 #End Region

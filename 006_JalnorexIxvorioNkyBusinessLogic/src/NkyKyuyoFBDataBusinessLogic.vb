@@ -51,9 +51,7 @@ Public Class NkyKyuyoFBDataBusinessLogic
         ' Tsuki, Sikyuubi and FurikomiBankID are all strings, so swapping them still compiles;
         ' keep the order matching SelectData. Nothing is checked here, so empty or Nothing
         ' values reach the data layer as given.
-        Dim result As NkyKyuyoFBDataResultData = dac.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Tsuki, Sikyuubi, FurikomiBankID)
-
-        Return result
+        Return dac.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Tsuki, Sikyuubi, FurikomiBankID)
 
     End Function
 

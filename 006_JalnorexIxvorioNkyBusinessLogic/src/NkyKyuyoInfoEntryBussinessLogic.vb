@@ -44,9 +44,7 @@ Public Class NkyKyuyoInfoEntryBussinessLogic
         Dim dac As New NkyKyuyoInfoEntryResultDac
 
         ' The user context is the only input, so the result can vary only with that context.
-        Dim result As NkyKyuyoInfoEntryResultData = dac.SelectData(userContext)
-
-        Return result
+        Return dac.SelectData(userContext)
 
     End Function
 

@@ -83,9 +83,7 @@ Public Class NkyKyuyoMeisaiAllReCalcBusinessLogic
         Dim Dac As New NkyKyuyoMeisaiAllReCalcDac
         ' The business date is sent as its short date string with the slashes removed. The result
         ' therefore follows the current culture's short date pattern.
-        Dim ret As DataSet = Dac.SelectInfoKyuyoLastTsuki(userContextData.JimushoID, userContextData.Komonsaki.NaibuID, userContextData.GyomuDate.ToShortDateString.Replace("/", ""), Nothing, Nothing, 0)
-
-        Return ret
+        Return Dac.SelectInfoKyuyoLastTsuki(userContextData.JimushoID, userContextData.Komonsaki.NaibuID, userContextData.GyomuDate.ToShortDateString.Replace("/", ""), Nothing, Nothing, 0)
     End Function
 
     ''' <summary>
@@ -96,9 +94,7 @@ Public Class NkyKyuyoMeisaiAllReCalcBusinessLogic
 
         ' 一括再計算用対象者を抽出.
         Dim Dac As New NkyKyuyoMeisaiAllReCalcDac
-        Dim ret As DataSet = Dac.SelectInfoKyuyoShainList(userContextData.JimushoID, userContextData.Komonsaki.NaibuID, userContextData.GyomuDate.ToShortDateString.Replace("/", ""), tsuki, Nothing, Nothing, 0)
-
-        Return ret
+        Return Dac.SelectInfoKyuyoShainList(userContextData.JimushoID, userContextData.Komonsaki.NaibuID, userContextData.GyomuDate.ToShortDateString.Replace("/", ""), tsuki, Nothing, Nothing, 0)
     End Function
 
     ''' <summary>

@@ -33,9 +33,7 @@ Public Class NkyNofushoInputBusinessLogic
     ''' <returns>作成した納付書印刷項目設定画面用データセットを返す。</returns>
     Public Function GetData(ByVal userContext As NkyUserContextData) As NkyNofushoResultData
         Dim dac As New NkyNofushoResultDac
-        Dim resultData As NkyNofushoResultData = dac.SelectData(userContext)
-
-        Return resultData
+        Return dac.SelectData(userContext)
     End Function
 
     ''' <summary>

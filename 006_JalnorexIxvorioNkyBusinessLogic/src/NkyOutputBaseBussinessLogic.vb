@@ -21,9 +21,7 @@ Public Class NkyOutputBaseBussinessLogic
 
         ' This is a single read through the DAC. No connection or transaction is opened in this
         ' method.
-        Dim rdData As NkyOutputBaseResultData = dac.SelectData(userContext)
-
-        Return rdData
+        Return dac.SelectData(userContext)
     End Function
 
 #End Region

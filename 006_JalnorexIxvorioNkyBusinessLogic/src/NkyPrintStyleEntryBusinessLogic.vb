@@ -21,9 +21,7 @@ Public Class NkyPrintStyleEntryBusinessLogic
 
         ' This is a read only. A new DAC is created for each call, so no state is kept between
         ' calls.
-        Dim rdData As NkyPrintStyleEntryResultData = dac.SelectData(userContext)
-
-        Return rdData
+        Return dac.SelectData(userContext)
     End Function
 
 

@@ -36,8 +36,7 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
         Dim dac As New NkyRodoHokenInputResultDac
 
         '対象データを取得する
-        Dim rtnDs As NkyRodoHokenInputResultData = dac.SelectData(userContext, actionkbn)
-        Return rtnDs
+        Return dac.SelectData(userContext, actionkbn)
     End Function
 #End Region
 

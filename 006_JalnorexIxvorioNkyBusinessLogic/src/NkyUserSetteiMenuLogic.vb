@@ -24,9 +24,7 @@ Public Class NkyUserSetteiMenuLogic
         Dim Dac As New NkyUserSetteiMenuDac
         ' The fiscal-year start is passed as an eight-digit yyyyMMdd string, for example 20240401.
         ' The remaining arguments are left as Nothing, Nothing and 0.
-        Dim Ds As NkyUserSetteiMenuData = Dac.SelectInfo(UserContext.JimushoID, UserContext.Komonsaki.NaibuID, UserContext.Komonsaki.FromJigyoNendo.ToString("yyyyMMdd"), Nothing, Nothing, 0)
-
-        Return Ds
+        Return Dac.SelectInfo(UserContext.JimushoID, UserContext.Komonsaki.NaibuID, UserContext.Komonsaki.FromJigyoNendo.ToString("yyyyMMdd"), Nothing, Nothing, 0)
     End Function
 
     ''' <summary>

@@ -17,9 +17,7 @@ Public Class NkyYakushokuInfoEntryBusinessLogic
     Public Function GetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData) As Jalnorex.Ixvorio.Nky.Data.NkyYakushokuResultData
         Dim dac As New Jalnorex.Ixvorio.Nky.DataAccess.NkyYakushokuResultDac
 
-        Dim dt As Jalnorex.Ixvorio.Nky.Data.NkyYakushokuResultData = dac.SelectData(userContext)
-
-        Return dt
+        Return dac.SelectData(userContext)
     End Function
 
     Public Sub SetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData, resultData As Jalnorex.Ixvorio.Nky.Data.NkyYakushokuResultData)

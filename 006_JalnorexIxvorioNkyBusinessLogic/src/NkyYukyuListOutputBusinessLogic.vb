@@ -26,9 +26,7 @@ Public Class NkyYukyuListOutputBusinessLogic
 
         Dim dac As New Jalnorex.Ixvorio.Nky.DataAccess.NkyYukyuListOutputResultDac
 
-        Dim dt As Jalnorex.Ixvorio.Nky.Data.NkyYukyuListOutputResultData = dac.SelectData(userContext, actionKbn)
-
-        Return dt
+        Return dac.SelectData(userContext, actionKbn)
     End Function
     ''' <summary>
     ''' 帳票用データ作成
@@ -47,8 +45,7 @@ Public Class NkyYukyuListOutputBusinessLogic
 
         ' The style read above decides how SelectYukyuData shapes the data. The other filters pass
         ' through unchanged.
-        Dim data As Jalnorex.Ixvorio.Nky.Data.NkyYukyuListOutputData = (New Jalnorex.Ixvorio.Nky.DataAccess.NkyYukyuListOutputResultDac).SelectYukyuData(userContext, OutputStyleKbn, shugyoSts, fromChutoDate, toChutoDate, CommonSelectCustomInfo)
-        Return data
+        Return (New Jalnorex.Ixvorio.Nky.DataAccess.NkyYukyuListOutputResultDac).SelectYukyuData(userContext, OutputStyleKbn, shugyoSts, fromChutoDate, toChutoDate, CommonSelectCustomInfo)
     End Function
 
 

@@ -17,9 +17,7 @@ Public Class NkyZeiritsuInfoBussinessLogic
     Public Function GetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData) As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData
         Dim dac As New Jalnorex.Ixvorio.Nky.DataAccess.NkyZeiritsuInfoResultDac
 
-        Dim dt As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData = dac.SelectData(userContext)
-
-        Return dt
+        Return dac.SelectData(userContext)
     End Function
 
     Public Sub SetData(userContext As Jalnorex.Ixvorio.Nky.Data.NkyUserContextData, resultData As Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData)

@@ -1083,8 +1083,7 @@ Public Class NkyePAPDataIkoKomonsakiLogic
     End Sub
 
     Private Function CreateKyuyoYuukyu(uc As UserContextData, logic As NkyCreateKomonsakiLogic, ifs As DataSet, naibuId As Integer) As NkyKyuyoYuukyuData
-        Dim returnData As NkyKyuyoYuukyuData = Nothing
-        Return returnData
+        Return Nothing
     End Function
 
     Private Function CreateKyuyoKoumokuZokusei(kbn As String, kom As DataRow, terget As NkyKyuyoKoumokuZokuseiData, naibuId As Integer, itemNum As Integer) As String

@@ -50,9 +50,7 @@ Public Class NkyShainKyuyoKojoShainDac
         sb.AppendFormat(" AND KanriID IN ({0})", FormatKanriIdList(kanriId))
         sb.Append("  ORDER BY Tsuki, Kai, KoumokuKbn, KoumokuID ")
 
-        Dim sql As String = sb.ToString()
-
-        Return sql
+        Return sb.ToString()
 
     End Function
 

@@ -289,8 +289,7 @@ Public Class NkyJuminzeiEdit
 
         ' AddMonths(-1) above turns January into December of the previous year before the era
         ' conversion.
-        Dim resultWareki As JapaneseEra = New DateUtil().ToJapaneseEra(titleDate)
-        Return resultWareki
+        Return New DateUtil().ToJapaneseEra(titleDate)
     End Function
 
     ''' <summary>

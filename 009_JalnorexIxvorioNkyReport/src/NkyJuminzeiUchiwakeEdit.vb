@@ -595,9 +595,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
 		End If
 
 		Dim util As DateUtil = New DateUtil
-		Dim wareki As JapaneseEra = util.ToJapaneseEra(shiharaiDate)
-
-		Return wareki
+		Return util.ToJapaneseEra(shiharaiDate)
 	End Function
 
 #End Region

@@ -534,8 +534,7 @@ Public Class NkyKintaiMeisaiEdit
         If "1".Equals(kyuyoShiharaiKubun) Then
             targetDate = targetDate.AddMonths(-1)
         End If
-        Dim japaneseDate As JapaneseEra = New DateUtil().ToJapaneseEra(targetDate)
-        Return japaneseDate
+        Return New DateUtil().ToJapaneseEra(targetDate)
     End Function
 
 End Class

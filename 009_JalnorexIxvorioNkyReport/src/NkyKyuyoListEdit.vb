@@ -1139,8 +1139,7 @@ Public Class NkyKyuyoListEdit
             Return String.Empty
         End If
         Dim _dUtil As New DateUtil
-        Dim _NendoYear As Object = _dUtil.ToJapaneseEra(CDate(FromJigyoNendo)).Year
-        Return _NendoYear
+        Return _dUtil.ToJapaneseEra(CDate(FromJigyoNendo)).Year
     End Function
 
     Private Function EditYmd(ByVal jpEra As JapaneseEra) As String

@@ -331,9 +331,7 @@ Public Class NkyRishokuEdit
 
         Report.Text("ShihariKikanKaishiM-" & cot.ToString.PadLeft(2, "0"c), kyw.Month.ToString.PadLeft(2))
         Report.Text("ShihariKikanKaishiD-" & cot.ToString.PadLeft(2, "0"c), kyw.Day.ToString.PadLeft(2))
-        Dim tmpstr As String = kt.Year.ToString & "/" & kt.Month.ToString.PadLeft(2) & "/" & kt.Day.ToString.PadLeft(2)
-
-        Return tmpstr
+        Return kt.Year.ToString & "/" & kt.Month.ToString.PadLeft(2) & "/" & kt.Day.ToString.PadLeft(2)
     End Function
     ''' <summary>
     ''' 給与支払期間終了日印字
@@ -366,9 +364,7 @@ Public Class NkyRishokuEdit
         kyw = du.ToJapaneseEra(kt)
         Report.Text("ShihariKikanSyuryoM-" & cot.ToString.PadLeft(2, "0"c), kyw.Month.ToString.PadLeft(2))
         Report.Text("ShihariKikanSyuryoD-" & cot.ToString.PadLeft(2, "0"c), kt.Day.ToString.PadLeft(2))
-        Dim tmpstr As String = kt.Year.ToString & "/" & kt.Month.ToString.PadLeft(2) & "/" & kt.Day.ToString.PadLeft(2)
-
-        Return tmpstr
+        Return kt.Year.ToString & "/" & kt.Month.ToString.PadLeft(2) & "/" & kt.Day.ToString.PadLeft(2)
     End Function
     Private Function editMoney(ByVal money As String) As String
         If money Is Nothing Then

@@ -799,8 +799,7 @@ Public Class NkySanteiGeppenTodokeMyNumberEdit
     Private Function DateFormat(ByVal param As String) As String
         ' Turns yyyyMM into "yyyy/MM/1" so that CDate can read it. For example, "202409"
         ' becomes "2024/09/1". Input shorter than six characters throws.
-        Dim ret As String = param.Substring(0, 4) + SLASH + param.Substring(4, 2) + SLASH + STR_ONE
-        Return ret
+        Return param.Substring(0, 4) + SLASH + param.Substring(4, 2) + SLASH + STR_ONE
     End Function
 
 

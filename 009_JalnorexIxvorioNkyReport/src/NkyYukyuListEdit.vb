@@ -137,8 +137,7 @@ Public Class NkyYukyuListEdit
         ' zero-padded.
         Dim ci As New System.Globalization.CultureInfo("ja-JP", True)
         ci.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar()
-        Dim japanFullYear As String = seireki.ToString("ggy年M月d日", ci)
-        Return japanFullYear
+        Return seireki.ToString("ggy年M月d日", ci)
     End Function
 
 End Class

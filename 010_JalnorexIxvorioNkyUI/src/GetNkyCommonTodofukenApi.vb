@@ -65,9 +65,7 @@ Public Class GetNkyCommonTodofukenApi
 
         ' The setting is used as a prefix with no separator added, so it must end with "/"; a
         ' setting of "X/" gives "X/NkyData/GetData".
-        Dim api As String = RegUtil.GetSettingString("CommonApiUrl", "SystemInfo") & "NkyData/"
-
-        Return api
+        Return RegUtil.GetSettingString("CommonApiUrl", "SystemInfo") & "NkyData/"
 
     End Function
 

@@ -308,8 +308,7 @@ Public Module TdsTypes
             Case &H28
                 Return DateFromTds(r.Bytes(3))
             Case &H29
-                Dim t = TimeFromTds(r.Bytes(len - 0), ti.Scale)
-                Return t
+                Return TimeFromTds(r.Bytes(len - 0), ti.Scale)
             Case &H2A
                 Dim tb = r.Bytes(len - 3)
                 Dim d = DateFromTds(r.Bytes(3))
