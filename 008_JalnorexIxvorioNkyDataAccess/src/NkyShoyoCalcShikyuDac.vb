@@ -78,7 +78,7 @@ Public Class NkyShoyoCalcShikyuDac
         sbSql.Append("  WHERE JimushoID = @JimushoID ")
         sbSql.Append("  AND NaibuID = @NaibuID ")
 
-        Dim sql As String = CStr(sbSql.ToString)
+        Dim sql As String = sbSql.ToString
 
         cmnds.Add("@JimushoID", JimushoID)
         cmnds.Add("@NaibuID", NaibuID)
@@ -252,7 +252,7 @@ Public Class NkyShoyoCalcShikyuDac
         sbSql.Append("        AND KoyouKbnID = @KoyouKbnID ")
         sbSql.Append("        AND KoumokuLayoutID = @KoumokuLayoutID ")
 
-        Dim sql As String = CStr(sbSql.ToString)
+        Dim sql As String = sbSql.ToString
 
         ' Parameter names must match the placeholders in sql exactly. A column added to the
         ' SET list needs a parameter here and a value in the loop.

@@ -69,7 +69,7 @@ Public Class NkyShoyoCalcSonotaDac
         sbSql.Append("  WHERE JimushoID = @JimushoID ")
         sbSql.Append("  AND NaibuID = @NaibuID ")
 
-        Dim sql As String = CStr(sbSql.ToString)
+        Dim sql As String = sbSql.ToString
 
         cmnds.Add("@JimushoID", JimushoID)
         cmnds.Add("@NaibuID", NaibuID)
@@ -229,7 +229,7 @@ Public Class NkyShoyoCalcSonotaDac
         sbSql.Append("        AND KoyouKbnID = @KoyouKbnID ")
         sbSql.Append("        AND KoumokuLayoutID = @KoumokuLayoutID ")
 
-        Dim sql As String = CStr(sbSql.ToString)
+        Dim sql As String = sbSql.ToString
 
         ' Every placeholder in sql needs a parameter here with the same name, and a value set
         ' in the loop.

@@ -251,8 +251,8 @@ Public Class NkySanteiKisoTodokeEdit
                         ' starts on a fresh one. pageCount is reset so slots restart at 1;
                         ' mapPosition itself is zeroed in Finally.
                         If 0 < linePosition Then
-                            jigyoshoCode = CStr(NStr(printData.Tables(1).Rows(UserFieldCount).Item("JigyoshoCode")))
-                            Dim jigyoshoCodeStr As String = CStr(NStr(printData.Tables(1).Rows(UserFieldCount - 1).Item("JigyoshoCode")))
+                            jigyoshoCode = NStr(printData.Tables(1).Rows(UserFieldCount).Item("JigyoshoCode"))
+                            Dim jigyoshoCodeStr As String = NStr(printData.Tables(1).Rows(UserFieldCount - 1).Item("JigyoshoCode"))
                             If Not jigyoshoCode.Equals(jigyoshoCodeStr) Then
                                 pageCount = 0
                                 Exit For
@@ -266,7 +266,7 @@ Public Class NkySanteiKisoTodokeEdit
 
                     ' Must be set before NkyHokenRow and CmmKomonsakiInfoRow are read, because
                     ' both filter on these fields.
-                    jimushoID = CStr(NStr(printData.Tables(1).Rows(UserFieldCount).Item("JimushoID")))
+                    jimushoID = NStr(printData.Tables(1).Rows(UserFieldCount).Item("JimushoID"))
                     naibuID = NInt(printData.Tables(1).Rows(UserFieldCount).Item("NaibuID"))
 
                     ' 共通テーブル検索
@@ -293,10 +293,10 @@ Public Class NkySanteiKisoTodokeEdit
 
                         ' Colour slot fields are numbered from mapPosition: slot 0 writes
                         ' "-01" and slot 4 writes "-05".
-                        Report.Text("KenpoCode-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("KenpoCode")))
+                        Report.Text("KenpoCode-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("KenpoCode")))
                         ' The colour layout cuts the name with MidB2 from position 1, length
                         ' 18. The monochrome layout prints it whole.
-                        Report.Text("ShainName-0" + CStr(NStr(mapPosition + 1)), Global.Jalnorex.Ixvorio.Framework.Library.Strings.MidB2(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShainName")), 1, 18).Value)
+                        Report.Text("ShainName-0" + NStr(mapPosition + 1), Global.Jalnorex.Ixvorio.Framework.Library.Strings.MidB2(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShainName")), 1, 18).Value)
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount)("Birthday") Then
                             dtWareki = du.ToJapaneseEra(CDate(printData.Tables(1).Rows(UserFieldCount)("Birthday")))
@@ -323,18 +323,18 @@ Public Class NkySanteiKisoTodokeEdit
                             Report.Text("Birthday-0" + NStr(mapPosition + 1), Wareki + HALF + NStr(dtWareki.Year).PadLeft(2, "0"c) + tmpMonth + tmpDay)
                         End If
 
-                        Report.Text("ShahoShubetsu-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShahoShubetsu")))
+                        Report.Text("ShahoShubetsu-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShahoShubetsu")))
                         ' Previous amounts print in thousands by integer division, so 265,600
                         ' prints as "265". A stored "0" prints blank.
                         If NStr(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) = STR_ZERO Then
-                            Report.Text("JyuzenKenpoHoushu-0" + CStr(NStr(mapPosition + 1)), "")
+                            Report.Text("JyuzenKenpoHoushu-0" + NStr(mapPosition + 1), "")
                         Else
-                            Report.Text("JyuzenKenpoHoushu-0" + CStr(NStr(mapPosition + 1)), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) \ 1000, "#,##0"))
+                            Report.Text("JyuzenKenpoHoushu-0" + NStr(mapPosition + 1), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) \ 1000, "#,##0"))
                         End If
                         If NStr(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) = STR_ZERO Then
-                            Report.Text("JyuzenKounenHoushu-0" + CStr(NStr(mapPosition + 1)), "")
+                            Report.Text("JyuzenKounenHoushu-0" + NStr(mapPosition + 1), "")
                         Else
-                            Report.Text("JyuzenKounenHoushu-0" + CStr(NStr(mapPosition + 1)), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) \ 1000, "#,##0"))
+                            Report.Text("JyuzenKounenHoushu-0" + NStr(mapPosition + 1), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) \ 1000, "#,##0"))
                         End If
                         ' "000000" means no revision month. A null value passes this test and
                         ' is stopped by the inner check.
@@ -352,23 +352,23 @@ Public Class NkySanteiKisoTodokeEdit
 
                         End If
 
-                        Report.Text("Riyu-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("biko")))
-                        Report.Text("ShiharaiKisoTsuki1-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki1")))
-                        Report.Text("ShiharaiKisoNissu1-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu1")))
-                        Report.Text("ShiharaiKisoTsuki2-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki2")))
-                        Report.Text("ShiharaiKisoNissu2-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu2")))
-                        Report.Text("ShiharaiKisoTsuki3-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki3")))
-                        Report.Text("ShiharaiKisoNissu3-0" + CStr(NStr(mapPosition + 1)), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu3")))
-                        Report.Text("KinsenShiharai1-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai1"))))
-                        Report.Text("KinsenShiharai2-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai2"))))
-                        Report.Text("KinsenShiharai3-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai3"))))
-                        Report.Text("GenbutsuShiharai1-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai1"))))
-                        Report.Text("GenbutsuShiharai2-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai2"))))
-                        Report.Text("GenbutsuShiharai3-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai3"))))
-                        Report.Text("ShiharaiGokei1-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei1"))))
-                        Report.Text("ShiharaiGokei2-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei2"))))
-                        Report.Text("ShiharaiGokei3-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei3"))))
-                        Report.Text("HosyuGetsugakuGoukei-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuGoukei"))))
+                        Report.Text("Riyu-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("biko")))
+                        Report.Text("ShiharaiKisoTsuki1-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki1")))
+                        Report.Text("ShiharaiKisoNissu1-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu1")))
+                        Report.Text("ShiharaiKisoTsuki2-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki2")))
+                        Report.Text("ShiharaiKisoNissu2-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu2")))
+                        Report.Text("ShiharaiKisoTsuki3-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki3")))
+                        Report.Text("ShiharaiKisoNissu3-0" + NStr(mapPosition + 1), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu3")))
+                        Report.Text("KinsenShiharai1-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai1"))))
+                        Report.Text("KinsenShiharai2-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai2"))))
+                        Report.Text("KinsenShiharai3-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai3"))))
+                        Report.Text("GenbutsuShiharai1-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai1"))))
+                        Report.Text("GenbutsuShiharai2-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai2"))))
+                        Report.Text("GenbutsuShiharai3-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai3"))))
+                        Report.Text("ShiharaiGokei1-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei1"))))
+                        Report.Text("ShiharaiGokei2-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei2"))))
+                        Report.Text("ShiharaiGokei3-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei3"))))
+                        Report.Text("HosyuGetsugakuGoukei-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuGoukei"))))
 
                         ' TekiyoKaishiYm is stored as yyyyMM, and DateFormat turns it into the
                         ' first of that month. Year and month are padded with spaces to two
@@ -376,36 +376,36 @@ Public Class NkySanteiKisoTodokeEdit
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm")))))
 
-                            Report.Text("TekiyoKaishiYmYear-0" + CStr(NStr(mapPosition + 1)), dtWareki.Year.ToString.PadLeft(2, " "c))
+                            Report.Text("TekiyoKaishiYmYear-0" + NStr(mapPosition + 1), dtWareki.Year.ToString.PadLeft(2, " "c))
                         End If
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm")))))
 
-                            Report.Text("TekiyoKaishiYmMonth-0" + CStr(NStr(mapPosition + 1)), dtWareki.Month.ToString.PadLeft(2, " "c))
+                            Report.Text("TekiyoKaishiYmMonth-0" + NStr(mapPosition + 1), dtWareki.Month.ToString.PadLeft(2, " "c))
                         End If
-                        Report.Text("ShikyuHeikin-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuHeikin"))))
+                        Report.Text("ShikyuHeikin-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuHeikin"))))
 
                         ' The corrected average, back pay and pay-change difference print only
                         ' when nonzero; otherwise their boxes stay empty.
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin")) <> 0 Then
-                            Report.Text("ShuseiHeikin-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin"))))
+                            Report.Text("ShuseiHeikin-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin"))))
                         End If
 
                         ' Decided amounts print only when the customisation asks for them.
                         ' They use decimal division and Format rounds, so 265,600 prints as
                         ' "266", unlike the truncated previous amounts.
                         If custInfo.HyojyunHosyuFlg = True Then
-                            Report.Text("KetteigoKenpoHoushu-0" + CStr(NStr(mapPosition + 1)), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKenpoHoushu")) / 1000, "#,##0"))
-                            Report.Text("KetteigoKounenHoushu-0" + CStr(NStr(mapPosition + 1)), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKounenHoushu")) / 1000, "#,##0"))
+                            Report.Text("KetteigoKenpoHoushu-0" + NStr(mapPosition + 1), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKenpoHoushu")) / 1000, "#,##0"))
+                            Report.Text("KetteigoKounenHoushu-0" + NStr(mapPosition + 1), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKounenHoushu")) / 1000, "#,##0"))
                         End If
 
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai")) <> 0 Then
-                            Report.Text("SokyuShiharai-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai"))))
+                            Report.Text("SokyuShiharai-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai"))))
                         End If
 
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa")) <> 0 Then
-                            Report.Text("ShokoukyuSa-0" + CStr(NStr(mapPosition + 1)), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa"))))
+                            Report.Text("ShokoukyuSa-0" + NStr(mapPosition + 1), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa"))))
                         End If
 
                         ' ShokoukyuYm year and month are printed without padding, unlike
@@ -413,13 +413,13 @@ Public Class NkySanteiKisoTodokeEdit
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm")))))
 
-                            Report.Text("ShokoukyuYmYear-0" + CStr(NStr(mapPosition + 1)), dtWareki.Year)
+                            Report.Text("ShokoukyuYmYear-0" + NStr(mapPosition + 1), dtWareki.Year)
                         End If
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm")))))
 
-                            Report.Text("ShokoukyuYmMonth-0" + CStr(NStr(mapPosition + 1)), dtWareki.Month.ToString)
+                            Report.Text("ShokoukyuYmMonth-0" + NStr(mapPosition + 1), dtWareki.Month.ToString)
                         End If
 
                         Report.Text("TesyutsuYear", custInfo.TeishutsuBiYear)
@@ -479,8 +479,8 @@ Public Class NkySanteiKisoTodokeEdit
 
                         ' Monochrome slot fields are offset by 5: slot 0 writes "-06" and slot
                         ' 4 writes "-10", padded to two digits.
-                        Report.Text("KenpoCode-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("KenpoCode")))
-                        Report.Text("ShainName-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShainName")))
+                        Report.Text("KenpoCode-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("KenpoCode")))
+                        Report.Text("ShainName-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShainName")))
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount)("Birthday") Then
                             dtWareki = du.ToJapaneseEra(CDate(printData.Tables(1).Rows(UserFieldCount)("Birthday")))
@@ -501,16 +501,16 @@ Public Class NkySanteiKisoTodokeEdit
                             Report.Text("Birthday-" + NStr(mapPosition + 6).PadLeft(2, "0"c), Wareki + HALF + NStr(dtWareki.Year).PadLeft(2, "0"c) + tmpMonth + tmpDay)
                         End If
 
-                        Report.Text("ShahoShubetsu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShahoShubetsu")))
+                        Report.Text("ShahoShubetsu-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShahoShubetsu")))
                         If NStr(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) = STR_ZERO Then
-                            Report.Text("JyuzenKenpoHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), "")
+                            Report.Text("JyuzenKenpoHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), "")
                         Else
-                            Report.Text("JyuzenKenpoHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) \ 1000, "#,##0"))
+                            Report.Text("JyuzenKenpoHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKenpoHoushu")) \ 1000, "#,##0"))
                         End If
                         If NStr(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) = STR_ZERO Then
-                            Report.Text("JyuzenKounenHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), "")
+                            Report.Text("JyuzenKounenHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), "")
                         Else
-                            Report.Text("JyuzenKounenHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) \ 1000, "#,##0"))
+                            Report.Text("JyuzenKounenHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), Format(NInt(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKounenHoushu")) \ 1000, "#,##0"))
                         End If
                         If NStr(printData.Tables(1).Rows(UserFieldCount).Item("JyuzenKaiteiTsuki")) <> "000000" Then
 
@@ -518,72 +518,72 @@ Public Class NkySanteiKisoTodokeEdit
 
                                 Dim tmp As String = NStr(printData.Tables(1).Rows(UserFieldCount)("JyuzenKaiteiTsuki")).Insert(4, SLASH) + SLASH + "01"
                                 Dim tmpDate As Date = CDate(tmp)
-                                Report.Text("JyuzenKaiteiNen-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), du.ToJapaneseEra(tmpDate).Year)
-                                Report.Text("JyuzenKaiteiTsuki-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), du.ToJapaneseEra(tmpDate).Month)
+                                Report.Text("JyuzenKaiteiNen-" + NStr(mapPosition + 6).PadLeft(2, "0"), du.ToJapaneseEra(tmpDate).Year)
+                                Report.Text("JyuzenKaiteiTsuki-" + NStr(mapPosition + 6).PadLeft(2, "0"), du.ToJapaneseEra(tmpDate).Month)
                             End If
                         End If
 
 
-                        Report.Text("Riyu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("biko")))
-                        Report.Text("ShiharaiKisoTsuki1-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki1")))
-                        Report.Text("ShiharaiKisoNissu1-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu1")))
-                        Report.Text("ShiharaiKisoTsuki2-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki2")))
-                        Report.Text("ShiharaiKisoNissu2-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu2")))
-                        Report.Text("ShiharaiKisoTsuki3-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki3")))
-                        Report.Text("ShiharaiKisoNissu3-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu3")))
-                        Report.Text("KinsenShiharai1-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai1"))))
-                        Report.Text("KinsenShiharai2-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai2"))))
-                        Report.Text("KinsenShiharai3-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai3"))))
-                        Report.Text("GenbutsuShiharai1-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai1"))))
-                        Report.Text("GenbutsuShiharai2-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai2"))))
-                        Report.Text("GenbutsuShiharai3-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai3"))))
+                        Report.Text("Riyu-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("biko")))
+                        Report.Text("ShiharaiKisoTsuki1-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki1")))
+                        Report.Text("ShiharaiKisoNissu1-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu1")))
+                        Report.Text("ShiharaiKisoTsuki2-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki2")))
+                        Report.Text("ShiharaiKisoNissu2-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu2")))
+                        Report.Text("ShiharaiKisoTsuki3-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoTsuki3")))
+                        Report.Text("ShiharaiKisoNissu3-" + NStr(mapPosition + 6).PadLeft(2, "0"), NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiKisoNissu3")))
+                        Report.Text("KinsenShiharai1-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai1"))))
+                        Report.Text("KinsenShiharai2-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai2"))))
+                        Report.Text("KinsenShiharai3-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("KinsenShiharai3"))))
+                        Report.Text("GenbutsuShiharai1-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai1"))))
+                        Report.Text("GenbutsuShiharai2-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai2"))))
+                        Report.Text("GenbutsuShiharai3-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("GenbutsuShiharai3"))))
 
-                        Report.Text("ShiharaiGokei1-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei1"))))
-                        Report.Text("ShiharaiGokei2-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei2"))))
-                        Report.Text("ShiharaiGokei3-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei3"))))
-                        Report.Text("HosyuGetsugakuGoukei-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuGoukei"))))
+                        Report.Text("ShiharaiGokei1-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei1"))))
+                        Report.Text("ShiharaiGokei2-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei2"))))
+                        Report.Text("ShiharaiGokei3-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_2, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShiharaiGakuKei3"))))
+                        Report.Text("HosyuGetsugakuGoukei-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuGoukei"))))
 
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm")))))
 
-                            Report.Text("TekiyoKaishiYmYear-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), dtWareki.Year.ToString.PadLeft(2, " "c))
+                            Report.Text("TekiyoKaishiYmYear-" + NStr(mapPosition + 6).PadLeft(2, "0"), dtWareki.Year.ToString.PadLeft(2, " "c))
                         End If
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("TekiyoKaishiYm")))))
 
-                            Report.Text("TekiyoKaishiYmMonth-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), dtWareki.Month.ToString.PadLeft(2, " "c))
+                            Report.Text("TekiyoKaishiYmMonth-" + NStr(mapPosition + 6).PadLeft(2, "0"), dtWareki.Month.ToString.PadLeft(2, " "c))
                         End If
 
-                        Report.Text("ShikyuHeikin-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuHeikin"))))
+                        Report.Text("ShikyuHeikin-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShikyuHeikin"))))
 
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin")) <> 0 Then
-                            Report.Text("ShuseiHeikin-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin"))))
+                            Report.Text("ShuseiHeikin-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShuseiHeikin"))))
                         End If
 
                         If custInfo.HyojyunHosyuFlg = True Then
-                            Report.Text("KetteigoKenpoHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKenpoHoushu")) / 1000, "#,##0"))
-                            Report.Text("KetteigoKounenHoushu-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKounenHoushu")) / 1000, "#,##0"))
+                            Report.Text("KetteigoKenpoHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKenpoHoushu")) / 1000, "#,##0"))
+                            Report.Text("KetteigoKounenHoushu-" + NStr(mapPosition + 6).PadLeft(2, "0"), Format(NDec(printData.Tables(1).Rows(UserFieldCount).Item("KetteiKounenHoushu")) / 1000, "#,##0"))
                         End If
 
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai")) <> 0 Then
-                            Report.Text("SokyuShiharai-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai"))))
+                            Report.Text("SokyuShiharai-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("SokyuShiharai"))))
                         End If
 
                         If NInt(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa")) <> 0 Then
-                            Report.Text("ShokoukyuSa-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa"))))
+                            Report.Text("ShokoukyuSa-" + NStr(mapPosition + 6).PadLeft(2, "0"), SetDataFormat(FORMAT_1, NDec(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuSa"))))
                         End If
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm")))))
 
-                            Report.Text("ShokoukyuYmYear-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), dtWareki.Year)
+                            Report.Text("ShokoukyuYmYear-" + NStr(mapPosition + 6).PadLeft(2, "0"), dtWareki.Year)
                         End If
 
                         If DBNull.Value IsNot printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm") Then
                             dtWareki = du.ToJapaneseEra(CDate(DateFormat(NStr(printData.Tables(1).Rows(UserFieldCount).Item("ShokoukyuYm")))))
-                            Report.Text("ShokoukyuYmMonth-" + CStr(NStr(mapPosition + 6)).ToString.PadLeft(2, "0"), dtWareki.Month.ToString)
+                            Report.Text("ShokoukyuYmMonth-" + NStr(mapPosition + 6).PadLeft(2, "0"), dtWareki.Month.ToString)
                         End If
 
                         Report.Text("TesyutsuYear1", custInfo.TeishutsuBiYear)

@@ -341,12 +341,12 @@ Public Class NkyShahoSoshitsuEdit
             ' Outside per-office mode the empty code makes GetSeiriCode fall back to the
             ' JigyoshoID 0 row.
             If JigyoFlg Then
-                With GetSeiriCode(CType(NullReplace.NStr(printDataSet.Tables(1).Rows(i)("JigyoshoCode")).TrimEnd(), String))
+                With GetSeiriCode(NullReplace.NStr(printDataSet.Tables(1).Rows(i)("JigyoshoCode")).TrimEnd())
                     SeiriCode1 = .SeiriCode1
                     SeiriCode2 = .SeiriCode2
                 End With
             Else
-                With GetSeiriCode(CType(String.Empty, String))
+                With GetSeiriCode(String.Empty)
                     SeiriCode1 = .SeiriCode1
                     SeiriCode2 = .SeiriCode2
                 End With
@@ -408,12 +408,12 @@ Public Class NkyShahoSoshitsuEdit
             End If
 
             If JigyoFlg Then
-                With GetSeiriCode(CType(NullReplace.NStr(printDataSet.Tables(1).Rows(i)("JigyoshoCode")).TrimEnd(), String))
+                With GetSeiriCode(NullReplace.NStr(printDataSet.Tables(1).Rows(i)("JigyoshoCode")).TrimEnd())
                     SeiriCode1 = .SeiriCode1
                     SeiriCode2 = .SeiriCode2
                 End With
             Else
-                With GetSeiriCode(CType(String.Empty, String))
+                With GetSeiriCode(String.Empty)
                     SeiriCode1 = .SeiriCode1
                     SeiriCode2 = .SeiriCode2
                 End With

@@ -690,7 +690,7 @@ Public Class frmNkyKyuyoMeisaiOutput
         Else
             If field = 2 Then
                 monthPart = dateItems(1)
-                If monthPart.Length = 2 AndAlso monthPart.StartsWith(CStr("0")) Then
+                If monthPart.Length = 2 AndAlso monthPart.StartsWith("0") Then
                     toReturn = monthPart.Substring(1)
                 Else
                     toReturn = monthPart
@@ -699,7 +699,7 @@ Public Class frmNkyKyuyoMeisaiOutput
             Else
                 If field = 3 Then
                     dayPart = dateItems(2)
-                    If dayPart.Length = 2 AndAlso dayPart.StartsWith(CStr("0")) Then
+                    If dayPart.Length = 2 AndAlso dayPart.StartsWith("0") Then
                         toReturn = dayPart.Substring(1)
                     Else
                         toReturn = dayPart

@@ -137,7 +137,7 @@ Public Class frmNkyUserMenuPreview : Inherits MenuBase : Implements INkyMenuForm
 
         SetButton.SupportThemes = False
         SetButton.ButtonStyle = CType(5, Infragistics.Win.UIElementButtonStyle)
-        SetButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(153, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(255, Byte), Integer))
+        SetButton.BackColor = System.Drawing.Color.FromArgb(153, 204, 255)
         SetButton.Font = New System.Drawing.Font("MS UI Gothic", 10.0!, System.Drawing.FontStyle.Bold)
 
     End Sub

@@ -724,7 +724,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
     Private ReadOnly Property AssignColor() As System.Drawing.Color
         Get
             ' Light cyan, RGB 204, 255, 255.
-            Return System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(204, 255, 255)
         End Get
     End Property
 

@@ -496,12 +496,12 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
                     Exit For
                 End If
                 '円を表示。
-                yen(i) = NullReplace.NInt(CObj(ostr))
+                yen(i) = NullReplace.NInt(ostr)
                 If (i = 0) Then
-                    nid = NullReplace.NInt(CObj(yen(i)))
+                    nid = NullReplace.NInt(yen(i))
                 Else
                     If (yen(i) < nid) Then
-                        nid = NullReplace.NInt(CObj(yen(i)))
+                        nid = NullReplace.NInt(yen(i))
                         nstr = i
                     End If
                 End If
@@ -520,12 +520,12 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
                     Exit For
                 End If
                 '円を表示。
-                Man(i) = NullReplace.NInt(CObj(mstr))
+                Man(i) = NullReplace.NInt(mstr)
                 If (i = 0) Then
-                    mid = NullReplace.NInt(CObj(Man(i)))
+                    mid = NullReplace.NInt(Man(i))
                 Else
                     If (mid < Man(i)) Then
-                        mid = NullReplace.NInt(CObj(Man(i)))
+                        mid = NullReplace.NInt(Man(i))
                         mstr1 = i
                     End If
                 End If

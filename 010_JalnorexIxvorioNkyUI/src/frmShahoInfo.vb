@@ -141,7 +141,7 @@ Public Class frmShahoInfo
 
         '基本情報より取得する
         Dim tempShahoSaishinKaishiYm As String = NullReplace.NStr( _
-            CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishinKaishiYm).Trim
+            CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishinKaishiYm).Trim
         ' "0" keeps CInt below from failing on an empty value and is always under the
         ' threshold, so the default start month is used.
         If tempShahoSaishinKaishiYm.Length = 0 Then
@@ -150,16 +150,16 @@ Public Class frmShahoInfo
 
         ' The last-run date is shown as era, year, month and day, each number right-aligned to
         ' two characters.
-        If CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd IsNot DBNull.Value Then
+        If CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd IsNot DBNull.Value Then
             ' 前回更新年月
             Me.txtZenkaiKousinBi.Text = NullReplace.NStr(dateUtil.ToJapaneseEra( _
-                CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Era) & _
+                CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Era) & _
                 Strings.RSetFormat(dateUtil.ToJapaneseEra( _
-                    CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Year, "##", 2) & "年" & _
+                    CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Year, "##", 2) & "年" & _
                 Strings.RSetFormat(dateUtil.ToJapaneseEra( _
-                    CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Month, "##", 2) & "月" & _
+                    CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Month, "##", 2) & "月" & _
                 Strings.RSetFormat(dateUtil.ToJapaneseEra( _
-                    CType(CType(Me.m_NkyBasicInfo.M_NkyBasicInfo, DataTable).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Day, "##", 2) & "日"
+                    CType(Me.m_NkyBasicInfo.M_NkyBasicInfo.Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow).NShahoSaishuJikkouYmd).Day, "##", 2) & "日"
         Else
             Me.txtZenkaiKousinBi.Text = String.Empty
         End If
