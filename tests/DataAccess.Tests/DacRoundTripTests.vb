@@ -61,7 +61,7 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: an office read with its rate (HokenShubetsu 1) and written back as 会社情報登録・訂正
+    ''' An office read with its rate (HokenShubetsu 1) and written back as 会社情報登録・訂正
     ''' saves it (delete, then insert of the rows read) keeps its period: StartYmd 00000000, not the
     ''' rate (the office DAC read ZentaiRyoritsu as StartYmd, saved as '0.000000').
     ''' </summary>
@@ -90,7 +90,7 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
-    ''' Issue 47: a site of one client (事業所情報) comes with its own rate rows only, not also with
+    ''' A site of one client (事業所情報) comes with its own rate rows only, not also with
     ''' those of another client of the office whose site has the same ID.
     ''' </summary>
     <Fact>
@@ -117,7 +117,7 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
-    ''' Issue 47: output styles saved as 算定 output saves them (delete of the period, then insert
+    ''' Output styles saved as 算定 output saves them (delete of the period, then insert
     ''' of the rows read) keep the rows read and lose the one the caller deleted.
     ''' </summary>
     <Fact>
@@ -142,7 +142,7 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
-    ''' Issue 47: 離職証明 of an employee retired on 30 April whose loss of employment insurance is
+    ''' 離職証明 of an employee retired on 30 April whose loss of employment insurance is
     ''' blank: the pay of April (closing day the 25th) comes back, on a Japanese system too.
     ''' </summary>
     <Fact>
@@ -233,7 +233,7 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
-    ''' Issue 47: 算定月別 output of the month when a stored insurer code is '1.5', which
+    ''' 算定月別 output of the month when a stored insurer code is '1.5', which
     ''' ISNUMERIC accepts: the select gives the code the sort value 0 instead of aborting.
     ''' </summary>
     <Fact>

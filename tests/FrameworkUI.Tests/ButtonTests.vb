@@ -7,7 +7,7 @@ Public Class ButtonTests
     End Sub
 
     ''' <summary>
-    ''' Issue 37: 61's 確認 pressed while the code field held an unknown code: the field's Leave
+    ''' 61's 確認 pressed while the code field held an unknown code: the field's Leave
     ''' showed 「社員コードが存在しません。」 and its OK took the release; the button kept the mouse, so
     ''' the next click on 社員名 came to 確認, and the letters typed then and a space too. Pressed on
     ''' フリガナ instead, the editor kept it: the next click on 備考 was lost, its letters went to フリガナ.

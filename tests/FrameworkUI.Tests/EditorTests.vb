@@ -5,7 +5,7 @@ Imports GrapeCity.Win.ElTabelle.Editors
 Public Class EditorTests
 
     ''' <summary>
-    ''' Issue 20: the output instruction combo of the output screens (its designer's items: the
+    ''' The output instruction combo of the output screens (its designer's items: the
     ''' words with the keys "0", "1", "2") gives as its DBValue the words the screens and the DACs
     ''' compare it with (範囲指定, 個別指定).
     ''' </summary>
@@ -42,7 +42,7 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: a combo cell that the page filled with FindStringExact of an item that is not
+    ''' A combo cell that the page filled with FindStringExact of an item that is not
     ''' there (-1, as 一覧レイアウト情報 does for a row with no item) gives DBNull, as an empty cell does.
     ''' </summary>
     <Fact>
@@ -61,7 +61,7 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: the date editor (入社年月日 of 61) cleared for a new employee shows no era, where
+    ''' The date editor (入社年月日 of 61) cleared for a new employee shows no era, where
     ''' 令和 was left with none chosen and the date saved NULL; inside a group box set RightToLeft (the
     ''' 資格取得日 of 04 → 62) its lists stay left to right, where the era read 和令.
     ''' </summary>
@@ -78,7 +78,7 @@ Public Class EditorTests
         End Using
     End Sub
 
-    ''' <summary>Issue 27: the 選択一覧 of the output screens shows an item's text, not 「ListItem: …」.</summary>
+    ''' <summary>The 選択一覧 of the output screens shows an item's text, not 「ListItem: …」.</summary>
     <Fact>
     Public Sub ListShowsTheTextOfItsItems()
         Using lst As New JalnorexList()
@@ -88,7 +88,7 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: a label spread over its width keeps the width the designer gave it, where on this
+    ''' A label spread over its width keeps the width the designer gave it, where on this
     ''' machine's fonts 41's デジタルマネー支払分の分割出力 grew over its own する option.
     ''' </summary>
     <Fact>
@@ -106,7 +106,7 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Issue 44: a number pasted from the right-click menu of a part of 納付書's 電話番号 is the user's
+    ''' A number pasted from the right-click menu of a part of 納付書's 電話番号 is the user's
     ''' own, as a typed one is; it was saved with its flag off and replaced at the next opening. Mono
     ''' makes the menu's choice before the part's WM_CONTEXTMENU returns; this menu makes it as it opens.
     ''' </summary>
@@ -124,7 +124,7 @@ Public Class EditorTests
         End Using
     End Sub
 
-    ''' <summary>Issue 27: 社員情報 presets the era of an empty date editor with SelectedText each time its page is shown; shown again it reads 令和, not 令和令和 (seen as 和令).</summary>
+    ''' <summary>社員情報 presets the era of an empty date editor with SelectedText each time its page is shown; shown again it reads 令和, not 令和令和 (seen as 和令).</summary>
     <Fact>
     Public Sub DateEditorEraPresetTwiceStaysOneEra()
         Using d As New JalnorexDateTimeEditor2()

@@ -19,7 +19,7 @@ End Class
 Public Class FormBaseTests
 
     ''' <summary>
-    ''' Issue 27: a dialog closed but never disposed is finalized without harm, although its fonts may
+    ''' A dialog closed but never disposed is finalized without harm, although its fonts may
     ''' be finalized before it (Mono's Form left its owned progress window and laid itself out on the
     ''' finalizer thread: GDI+ InvalidParameter ended the program).
     ''' </summary>

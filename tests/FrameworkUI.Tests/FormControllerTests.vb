@@ -63,7 +63,7 @@ Public Class FormControllerTests
         End Try
     End Sub
 
-    ''' <summary>Issue 20: a screen keeps its designed size on this machine's fonts, and its function bar stays inside it.</summary>
+    ''' <summary>A screen keeps its designed size on this machine's fonts, and its function bar stays inside it.</summary>
     <Fact>
     Public Sub ScreenKeepsItsDesignedSizeAndItsFunctionBarStaysInside()
         Using menu As New frmUiTestMenu()
@@ -75,7 +75,7 @@ Public Class FormControllerTests
         End Using
     End Sub
 
-    ''' <summary>Issue 20: a screen closed in its Load raises no Shown.</summary>
+    ''' <summary>A screen closed in its Load raises no Shown.</summary>
     <Fact>
     Public Sub AScreenClosedInItsLoadIsNotShown()
         Dim menu As New frmUiTestRefusedMenu()

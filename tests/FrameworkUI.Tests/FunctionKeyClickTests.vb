@@ -2,7 +2,7 @@
 Public Class FunctionKeyClickTests
 
     ''' <summary>
-    ''' Issue 37: a clicked key raises its event and leaves the focus where it was. The pages enable
+    ''' A clicked key raises its event and leaves the focus where it was. The pages enable
     ''' a key only while a sheet has the focus (61 扶養情報's F11 扶養削除); the key took the focus,
     ''' the sheet's Leave disabled the key, and the click did nothing.
     ''' </summary>

@@ -29,7 +29,7 @@ Public Class GuideTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: a row chosen in the guide's list (here by a double click) reaches the screen with the
+    ''' A row chosen in the guide's list (here by a double click) reaches the screen with the
     ''' focus back in the field the guide was shown for, where the screens take a choice; the guide closes.
     ''' </summary>
     <Fact>
@@ -65,7 +65,7 @@ Public Class GuideTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: a guide left open closes when its field's page is hidden for another page (the
+    ''' A guide left open closes when its field's page is hidden for another page (the
     ''' field gets no Leave then).
     ''' </summary>
     <Fact>
@@ -90,7 +90,7 @@ Public Class GuideTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: a guide whose list has the focus (Mono's Form.Show gives it to the list when the field
+    ''' A guide whose list has the focus (Mono's Form.Show gives it to the list when the field
     ''' is reached with Tab) closes when the user goes to another field of its screen.
     ''' </summary>
     <Fact>

@@ -81,7 +81,7 @@ Public Class TreeInputBaseTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: a page shown by its node takes no focus (Mono's Form gave the first field of a page
+    ''' A page shown by its node takes no focus (Mono's Form gave the first field of a page
     ''' that is made visible the focus, whose Enter ran before PageAfterSelect loaded the page; 社保情報
     ''' showed Object reference not set): the page's fields are entered only after it is shown, and
     ''' the tree keeps the focus.

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 10: screens whose designer settings raise their handlers (a combo's selection, a date's
+''' Screens whose designer settings raise their handlers (a combo's selection, a date's
 ''' value, a checked radio button that asks for the report list) are created by name as the
 ''' menu creates them, before they have a user context.
 ''' </summary>
@@ -46,7 +46,7 @@ Public Class FormCreateTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: the print dialog's own controls (the 出力帳票 report list, its buttons and the
+    ''' The print dialog's own controls (the 出力帳票 report list, its buttons and the
     ''' option panels) stand clear of the fields the output screens' designers place.
     ''' </summary>
     <Theory>

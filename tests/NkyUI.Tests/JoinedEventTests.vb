@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 12: events of the screens that nothing handled reach their handlers on the real forms.
+''' Events of the screens that nothing handled reach their handlers on the real forms.
 ''' </summary>
 Public Class JoinedEventTests
 

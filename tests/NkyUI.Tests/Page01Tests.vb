@@ -788,7 +788,7 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 40: J16 → 振込情報: 支店コード, read-only by its designer, takes a branch code typed
+    ''' J16 → 振込情報: 支店コード, read-only by its designer, takes a branch code typed
     ''' after F5 上書切替 turned its override on, and F12 saves it with its flag.
     ''' </summary>
     <Fact>
@@ -835,7 +835,7 @@ Public Class Page01Tests
     End Sub
 
     ''' <summary>
-    ''' Issue 44: J16 → 扶養情報: 源泉扶養数 saved as the user's own (F5, a count typed, F12) and
+    ''' J16 → 扶養情報: 源泉扶養数 saved as the user's own (F5, a count typed, F12) and
     ''' switched off with one F5 on the next opening shows the calculated count, which the page
     ''' writes after the switch, refuses a typed digit, and F12 saves that count with the flag off.
     ''' </summary>

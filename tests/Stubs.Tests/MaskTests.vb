@@ -4,7 +4,7 @@ Imports GrapeCity.Win.Input
 Public Class MaskTests
 
     ''' <summary>
-    ''' Issue 27: a zip code typed into the mask "\D{3}-\D{4}" takes its hyphen, as the screens
+    ''' A zip code typed into the mask "\D{3}-\D{4}" takes its hyphen, as the screens
     ''' store its Text and 04 → 62 prints it (Substring(4, 4)); Value is the input without it.
     ''' </summary>
     <Fact>

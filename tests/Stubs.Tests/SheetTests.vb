@@ -82,7 +82,7 @@ Public Class SheetTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: typing into a cell that the page painted with a colour of alpha 0 (カレンダー情報)
+    ''' Typing into a cell that the page painted with a colour of alpha 0 (カレンダー情報)
     ''' edits it, as the sheet draws that colour without its alpha.
     ''' </summary>
     <Fact>
@@ -102,7 +102,7 @@ Public Class SheetTests
     End Sub
 
     ''' <summary>
-    ''' Issue 20: 給与単価情報 asks for the cell left of the one changed, also when that is the first
+    ''' 給与単価情報 asks for the cell left of the one changed, also when that is the first
     ''' column: the sheet gives a cell there, outside its columns, and keeps the columns as they were.
     ''' </summary>
     <Fact>
@@ -120,7 +120,7 @@ Public Class SheetTests
     End Sub
 
     ''' <summary>
-    ''' Issue 27: 71 テキストファイルコンバート → 項目選択's 削除 (like the 振込 sheets' delete) takes
+    ''' 71 テキストファイルコンバート → 項目選択's 削除 (like the 振込 sheets' delete) takes
     ''' the rows of GetBlocks(BlocksType.All): the selected blocks, not the whole sheet.
     ''' </summary>
     <Fact>
