@@ -68,7 +68,7 @@ Partial Public Class frmNkyShainZeiInfo
                 Me.cboZeigakuhyoKbn.SelectedIndex = 1
             End If
             '季節日雇区分
-            Me.cboKisetsuHiyatoiKbn.SelectedIndex = Me.cboKisetsuHiyatoiKbn.FindStringExact(Me.syainRow.KisetsuHiyatoiKbn, -1, CType(2, GrapeCity.Win.Input.TargetMember))
+            Me.cboKisetsuHiyatoiKbn.SelectedIndex = Me.cboKisetsuHiyatoiKbn.FindStringExact(Me.syainRow.KisetsuHiyatoiKbn, -1, GrapeCity.Win.Input.TargetMember.Value)
         End If
 
         '住民税契情報

@@ -636,7 +636,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
             ' A positive ID looks up the saved list, a negative ID picks the last entry, and
             ' anything else falls back to the first entry when one exists.
             If objData IsNot Nothing AndAlso objData.DataListID > 0 Then
-                cboDataList.SelectedIndex = cboDataList.FindStringExact(objData.DataListID.ToString, -1, CType(2, GrapeCity.Win.Input.TargetMember))
+                cboDataList.SelectedIndex = cboDataList.FindStringExact(objData.DataListID.ToString, -1, GrapeCity.Win.Input.TargetMember.Value)
             ElseIf objData IsNot Nothing AndAlso objData.DataListID < 0 Then
                 'リスト追加（標準）後は選択項目を追加したデータリストにする
                 cboDataList.SelectedIndex = cboDataList.Items.Count - 1
