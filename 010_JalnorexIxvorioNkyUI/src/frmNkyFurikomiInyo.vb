@@ -43,7 +43,7 @@ Public Class frmNkyFurikomiInyo
     ''' <history>
     '''   新規作成     2007.08.27        第一次標準
     ''' </history>
-    Private Sub frmNkyBankInyo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyFurikomiInyo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim progress As JalnorexProgressDialog = New JalnorexProgressDialog()
 
         progress.UseWaitMessage = True
@@ -91,7 +91,7 @@ Public Class frmNkyFurikomiInyo
     ''' <history>
     '''   新規作成     2007.08.27        第一次標準
     ''' </history>
-    Private Sub frmNkyBankInyo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyFurikomiInyo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim progress As JalnorexProgressDialog = New JalnorexProgressDialog()
 
         progress.UseWaitMessage = True
@@ -151,7 +151,7 @@ Public Class frmNkyFurikomiInyo
     ''' F5ｷｰ：追加
     ''' </summary>
     '''***********************************************************************************************
-    Private Sub frmNkyBankInyo_F5KeyDown() Handles MyBase.F5KeyDown
+    Private Sub frmNkyFurikomiInyo_F5KeyDown() Handles MyBase.F5KeyDown
         Try
             ' The key handler returns at once when its function button is disabled, so each F key
             ' works only in the area that enabled it.
@@ -176,7 +176,7 @@ Public Class frmNkyFurikomiInyo
     ''' F6ｷｰ：行追加処理
     ''' </summary>
     '''***********************************************************************************************
-    Private Sub frmNkyBankInyo_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyFurikomiInyo_F6KeyDown() Handles MyBase.F6KeyDown
 
         Try
             If False = uclBaseFunction.F6Enabled Then Exit Sub
@@ -204,7 +204,7 @@ Public Class frmNkyFurikomiInyo
     ''' F7ｷｰ：行挿入処理
     ''' </summary>
     '''***********************************************************************************************
-    Private Sub frmNkyBankInyo_F7KeyDown() Handles MyBase.F7KeyDown
+    Private Sub frmNkyFurikomiInyo_F7KeyDown() Handles MyBase.F7KeyDown
 
         Try
             If False = uclBaseFunction.F7Enabled Then Exit Sub
@@ -229,7 +229,7 @@ Public Class frmNkyFurikomiInyo
     ''' F8ｷｰ：行削除処理
     ''' </summary>
     '''***********************************************************************************************
-    Private Sub frmNkyBankInyo_F8KeyDown() Handles MyBase.F8KeyDown
+    Private Sub frmNkyFurikomiInyo_F8KeyDown() Handles MyBase.F8KeyDown
 
         Try
             ' Redraw is turned off before the enabled and Validate checks. An Exit Sub inside Try

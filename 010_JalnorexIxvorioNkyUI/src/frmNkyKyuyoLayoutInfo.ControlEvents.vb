@@ -86,7 +86,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' F5キーを触ると、初期化処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyBankInyo_F5KeyDown() Handles Me.F5KeyDown
+    Private Sub frmNkyKyuyoLayoutInfo_F5KeyDown() Handles Me.F5KeyDown
 
         ' This acts on controlsFoucs, the text box last entered or left, not on the event
         ' sender. Its name is mapped to the paired combo through txtControlsTable.
@@ -145,7 +145,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' F6キーを触ると、１番目が選択される
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyBankInyo_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyKyuyoLayoutInfo_F6KeyDown() Handles Me.F6KeyDown
 
         ' F6, F7 and F8 all go through InitCombo, differing only in the position passed: 1, 2
         ' and 3.
@@ -157,7 +157,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' F7キーを触ると、２番目が選択される
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyBankInyo_F7KeyDown() Handles Me.F7KeyDown
+    Private Sub frmNkyKyuyoLayoutInfo_F7KeyDown() Handles Me.F7KeyDown
 
         InitCombo(True, 2)
 
@@ -167,7 +167,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' F8キーを触ると、３番目が選択される
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyBankInyo_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmNkyKyuyoLayoutInfo_F8KeyDown() Handles Me.F8KeyDown
         InitCombo(True, 3)
     End Sub
 
@@ -935,7 +935,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
         ' setRendoOnlyFlg is True.
         If loadFalg And Not setRendoOnlyFlg Then
 
-            frmNkyBankInyo_F5KeyDown()
+            frmNkyKyuyoLayoutInfo_F5KeyDown()
 
         End If
 

@@ -359,10 +359,10 @@ Partial Public Class frmNkyShoyoLayoutInfo
         ' Switching overwrite runs the same toggle as F5. It is skipped before loading has
         ' finished and while setRendoOnlyFlg is set.
         If loadFalg And Not setRendoOnlyFlg Then
-            frmNkyBankInyo_F5KeyDown()
+            frmNkyShoyoLayoutInfo_F5KeyDown()
         End If
     End Sub
-    Private Sub frmNkyBankInyo_F5KeyDown() Handles Me.F5KeyDown
+    Private Sub frmNkyShoyoLayoutInfo_F5KeyDown() Handles Me.F5KeyDown
         ' controlsFoucs is the last text box entered or left, and its paired combo decides
         ' which row is toggled.
         Dim cboControls = CType(txtControlsTable.Item(controlsFoucs.Name), JalnorexComboEditor)
@@ -404,14 +404,14 @@ Partial Public Class frmNkyShoyoLayoutInfo
     End Sub
 
     ''' <summary>F7キーダウンのイベントハンドラー</summary>
-    Private Sub frmNkyBankInyo_F7KeyDown() Handles Me.F7KeyDown
+    Private Sub frmNkyShoyoLayoutInfo_F7KeyDown() Handles Me.F7KeyDown
         ' F7 resets the pay layout and F8 the deduction layout, each after a confirmation
         ' message.
         InitCombo(True, 1)
     End Sub
 
     ''' <summary>F8キーダウンのイベントハンドラー</summary>
-    Private Sub frmNkyBankInyo_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmNkyShoyoLayoutInfo_F8KeyDown() Handles Me.F8KeyDown
         InitCombo(True, 2)
     End Sub
 
