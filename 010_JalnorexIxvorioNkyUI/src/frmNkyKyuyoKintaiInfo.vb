@@ -129,7 +129,7 @@ Imports Jalnorex.Ixvorio.Nky.UI.SharedLogic
         End Try
     End Sub
 
-    Private Sub frmNkyKyuyoInfoKintai_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyKyuyoKintaiInfo_F6KeyDown() Handles MyBase.F6KeyDown
         Try
             Me.btnAffirmation.Focus()
 
@@ -213,7 +213,7 @@ Imports Jalnorex.Ixvorio.Nky.UI.SharedLogic
         End Try
     End Sub
 
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkyKyuyoKintaiInfo_F9KeyDown() Handles MyBase.F9KeyDown
         Dim dlg As New JalnorexProgressDialog
         Try
             dlg.UseWaitMessage = True

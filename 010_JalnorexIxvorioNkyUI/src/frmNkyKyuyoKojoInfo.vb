@@ -244,7 +244,7 @@ Public Class frmNkyKyuyoKojoInfo
     ''' F6キー処理(計算式)
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyoInfoKojo_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyKyuyoKojoInfo_F6KeyDown() Handles Me.F6KeyDown
 
         Try
 
@@ -303,7 +303,7 @@ Public Class frmNkyKyuyoKojoInfo
     ''' F6キー処理(計算式)
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyokojoInfo_SF6KeyDown() Handles Me.SF6KeyDown
+    Private Sub frmNkyKyuyoKojoInfo_SF6KeyDown() Handles Me.SF6KeyDown
 
         Try
 
@@ -799,7 +799,7 @@ Public Class frmNkyKyuyoKojoInfo
     ''' F9キー処理(プレビュー)
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyKyuyoKojoInfo_F9KeyDown() Handles Me.F9KeyDown
 
         Dim tmpProgress As JalnorexProgressDialog = Nothing
         Try

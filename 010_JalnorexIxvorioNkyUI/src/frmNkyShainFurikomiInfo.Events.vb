@@ -196,7 +196,7 @@ Partial Public Class frmNkyShainFurikomiInfo
     ''' 【F8】キーを押した時、次の職員へ
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyBankInfoEntry_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmNkyShainFurikomiInfo_F8KeyDown() Handles Me.F8KeyDown
 
         Dim frmNkyShainInfoInput As frmNkyShainInfoInput = CType(Me.ParentForm, frmNkyShainInfoInput)
         Try
@@ -242,7 +242,7 @@ Partial Public Class frmNkyShainFurikomiInfo
     ''' 【F9】キーを押した時、帳票を印刷する
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyShainFurikomiInfo_F9KeyDown() Handles Me.F9KeyDown
 
         Try
             Dim ds As DataSet

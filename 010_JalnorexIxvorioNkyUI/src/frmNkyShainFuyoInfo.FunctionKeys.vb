@@ -371,7 +371,7 @@ Partial Public Class frmNkyShainFuyoInfo
     ''' <remarks></remarks>
     ''' <history>
     ''' </history>
-    Private Sub frmNkyShainBasicInfo_F7KeyDown() Handles Me.F7KeyDown
+    Private Sub frmNkyShainFuyoInfo_F7KeyDown() Handles Me.F7KeyDown
 
         Try
 
@@ -434,7 +434,7 @@ Partial Public Class frmNkyShainFuyoInfo
     ''' <remarks></remarks>
     ''' <history>
     ''' </history>
-    Private Sub frmNkyShainBasicInfo_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmNkyShainFuyoInfo_F8KeyDown() Handles Me.F8KeyDown
 
         Try
 
@@ -497,7 +497,7 @@ Partial Public Class frmNkyShainFuyoInfo
     ''' <history>
     ''' 2012/02/14 v07-29(No.192)
     ''' </history>
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyShainFuyoInfo_F9KeyDown() Handles Me.F9KeyDown
 
         Try
             Dim output As OutputInfoCollection

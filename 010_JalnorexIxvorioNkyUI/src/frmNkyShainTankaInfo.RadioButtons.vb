@@ -521,7 +521,7 @@ Partial Public Class frmNkyShainTankaInfo
     ''' <summary>
     ''' F9ボタン押下イベント
     ''' </summary>
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyShainTankaInfo_F9KeyDown() Handles Me.F9KeyDown
         Try
             Dim parentForm As frmNkyShainInfoInput = Nothing
 

@@ -255,7 +255,7 @@ Partial Public Class frmNkyShainTsukinInfo
     '' <summary>帳票印刷処理</summary>
     '' <remarks></remarks>
     '*************************************************************************
-    Private Sub frmNkyShainBasicInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyShainTsukinInfo_F9KeyDown() Handles Me.F9KeyDown
         Dim ds As DataSet
         Dim infoCollection As OutputInfoCollection
         Dim inputForm As frmNkyShainInfoInput

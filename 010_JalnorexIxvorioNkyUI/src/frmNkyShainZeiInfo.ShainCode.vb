@@ -343,7 +343,7 @@ Partial Public Class frmNkyShainZeiInfo
     '''' (F10)
     '''' </summary>
     '''' <remarks></remarks>
-    Private Sub frmNkyShainBasicInfo_F10KeyDown() Handles Me.F10KeyDown
+    Private Sub frmNkyShainZeiInfo_F10KeyDown() Handles Me.F10KeyDown
         '項目クリアボタン
         btnAffirmation.Focus()                          '前の項目にフォーカス
     End Sub
