@@ -268,7 +268,7 @@ Public Class frmNkyChinginOutput
 #Region "F6キーイベント"
 
     'F6キー押下イベント呼び出し
-    Private Sub frmNkyKyuyoListOutput_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyChinginOutput_F6KeyDown() Handles MyBase.F6KeyDown
         Try
             Dim popup As New frmNkyPrintStyleEntry
             FormController.Instance.ShowDialog(popup, Me, Nothing)

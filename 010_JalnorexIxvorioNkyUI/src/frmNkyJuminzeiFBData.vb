@@ -49,7 +49,7 @@ Public Class frmNkyJuminzeiFBData
     ''' 画面初期化イベント処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyInnsatuSiziBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyJuminzeiFBData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             '排他登録処理を行う
             ExclusionRegist()

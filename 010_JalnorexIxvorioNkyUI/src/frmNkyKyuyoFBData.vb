@@ -157,7 +157,7 @@ Public Class frmNkyKyuyoFBData
     End Sub
 
     '帳票出力様式
-    Private Sub frmNkyKyuyoMeisaiOutput_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyKyuyoFBData_F6KeyDown() Handles MyBase.F6KeyDown
         Try
             Dim frm As frmNkyPrintStyleEntry = New frmNkyPrintStyleEntry()
             ' Only a Cancel result reloads output styles; SetOutputStyleInfo then overwrites the

@@ -64,7 +64,7 @@ Partial Public Class frmNkyKyuyoInfoOutput
         End Try
     End Sub
 
-    Private Sub frmNkyFurikomiIraiOutput_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkyKyuyoInfoOutput_F9KeyDown() Handles MyBase.F9KeyDown
         Dim _dialog As New JalnorexProgressDialog()
 
         Try
@@ -153,7 +153,7 @@ Partial Public Class frmNkyKyuyoInfoOutput
     ''' <summary>
     ''' 画面クロージングのイベントの処理
     ''' </summary>
-    Private Sub frmNkyKyuyoMeisaiOutput_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyKyuyoInfoOutput_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
     End Sub
 
     ''' <summary>

@@ -84,7 +84,7 @@ Public Class frmNkyRishokuOutput
 
     ''' <summary>PF6キー</summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKoyoShutokuOutput_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyRishokuOutput_F6KeyDown() Handles Me.F6KeyDown
         Try
             FormController.Instance.ShowDialog(New frmNkyPrintStyleEntry(), Me, Nothing)
         Catch exp As Exception

@@ -80,7 +80,7 @@ Public Class frmNkyRodoHokenOutput
     ''' F9キー処理を行うメソッドです。
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKoyoSoshitsuOutput_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyRodoHokenOutput_F9KeyDown() Handles Me.F9KeyDown
 
         Dim dlgWait As New JalnorexProgressDialog
         Try

@@ -196,7 +196,7 @@ Public Partial Class frmNkySanteiOutput
 
 #Region "Private Sub / Function"
 
-    Private Sub frmNkyJuminzeiOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkySanteiOutput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The dialog is shown before the exclusion check and data load. Finally closes it even on
         ' failure.
@@ -331,7 +331,7 @@ Public Partial Class frmNkySanteiOutput
 
     End Sub
 
-    Private Sub frmNkyJuminzeiOutput_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkySanteiOutput_F6KeyDown() Handles MyBase.F6KeyDown
         Try
 
             Dim frmNkyPrintStyleEntry As New frmNkyPrintStyleEntry()
@@ -386,7 +386,7 @@ Public Partial Class frmNkySanteiOutput
     ''' <summary>
     ''' F9キー押されたの時の処理（印刷）の処理。
     ''' </summary>
-    Private Sub frmNkyJuminzeiOutput_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkySanteiOutput_F9KeyDown() Handles MyBase.F9KeyDown
 
         Dim procDialog As New JalnorexProgressDialog
 

@@ -125,7 +125,7 @@ Imports System.Windows.Forms
 
 #Region "ファンクションキー制御"
 
-    Private Sub frmNkyKoyoShutokuOutput_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyShahoShutokuOutput_F6KeyDown() Handles Me.F6KeyDown
         Try
             '出力様式選択へ
             Dim oPrintStyleEntry As New frmNkyPrintStyleEntry
@@ -136,7 +136,7 @@ Imports System.Windows.Forms
         End Try
     End Sub
 
-    Private Sub frmNkyKoyoShutokuOutput_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmNkyShahoShutokuOutput_F9KeyDown() Handles Me.F9KeyDown
 
         Dim dialog As New JalnorexProgressDialog()
         Try

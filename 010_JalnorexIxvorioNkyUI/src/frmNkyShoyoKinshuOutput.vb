@@ -53,7 +53,7 @@ Public Class frmNkyShoyoKinshuOutput
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub frmNkyKinshuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmNkyShoyoKinshuOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim progress As New JalnorexProgressDialog
         Try
             progress.UseWaitMessage = True
@@ -110,7 +110,7 @@ Public Class frmNkyShoyoKinshuOutput
     ''' F9ボタン押下処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKinshuOutput_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkyShoyoKinshuOutput_F9KeyDown() Handles MyBase.F9KeyDown
         Dim progress As New JalnorexProgressDialog
         Try
             progress.UseWaitMessage = True

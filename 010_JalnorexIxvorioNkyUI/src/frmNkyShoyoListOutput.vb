@@ -127,7 +127,7 @@ Public Partial Class frmNkyShoyoListOutput
     ''' <summary>
     ''' F6ボタンイベントハンドラ
     ''' </summary>
-    Private Sub frmNkyKyuyoListOutput_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyShoyoListOutput_F6KeyDown() Handles MyBase.F6KeyDown
         Try
             '帳票種類選択画面
             Dim frm As New frmNkyPrintStyleEntry

@@ -146,7 +146,7 @@ Partial Public Class frmNkyShoyoTodoke
 
     End Sub
 
-    Private Sub frmNkyKinshuOutput_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkyShoyoTodoke_F9KeyDown() Handles MyBase.F9KeyDown
 
         Dim progressDialog As New JalnorexProgressDialog
 
@@ -358,7 +358,7 @@ Partial Public Class frmNkyShoyoTodoke
 
     End Sub
 
-    Private Sub frmNkyKyuyoMeisaiOutput_F6KeyDown() Handles MyBase.F6KeyDown
+    Private Sub frmNkyShoyoTodoke_F6KeyDown() Handles MyBase.F6KeyDown
         Try
             '出力様式
 
@@ -376,7 +376,7 @@ Partial Public Class frmNkyShoyoTodoke
         End Try
     End Sub
 
-    Private Sub frmNkyKyuyoMeisaiOutput_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyShoyoTodoke_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
     End Sub
 

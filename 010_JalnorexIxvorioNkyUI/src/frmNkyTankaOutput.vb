@@ -96,11 +96,11 @@ Public Class frmNkyTankaOutput
     Dim koyouKbnDataRowVal As DataRow
     '-----------------------------------------------------------------------------------------------------------
     '   処理名 ：フォームロード処理
-    '   関数名 ：frmNkyKyuyoMeisaiOutput_Load
+    '   関数名 ：frmNkyTankaOutput_Load
     '   引  数 ：なし
     '   備  考 ：
     '-----------------------------------------------------------------------------------------------------------
-    Private Sub frmNkyKyuyoMeisaiOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmNkyTankaOutput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'プログレスバー表示の呼び出し
         Dim pd As JalnorexProgressDialog = New JalnorexProgressDialog()
         Try
@@ -138,11 +138,11 @@ Public Class frmNkyTankaOutput
 
     '-----------------------------------------------------------------------------------------------------------
     '	処理名 ：F9キー押下処理
-    '	関数名 ：frmNkyKyuyoMeisaiOutput_F9KeyDown
+    '	関数名 ：frmNkyTankaOutput_F9KeyDown
     '	引  数 ：なし
     '	備  考 ：
     '-----------------------------------------------------------------------------------------------------------
-    Private Sub frmNkyKyuyoMeisaiOutput_F9KeyDown() Handles MyBase.F9KeyDown
+    Private Sub frmNkyTankaOutput_F9KeyDown() Handles MyBase.F9KeyDown
         Dim pd As New JalnorexProgressDialog
 
         Try
