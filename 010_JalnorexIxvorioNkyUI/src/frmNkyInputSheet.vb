@@ -242,7 +242,7 @@ Public Class frmNkyInputSheet
     ''' 支給日を変更する
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyoMeisaiInput_F3KeyDown() Handles Me.F3KeyDown
+    Private Sub frmNkyInputSheet_F3KeyDown() Handles Me.F3KeyDown
         Try
 
             If Me.UclBaseFunctionControl.F3Enabled = False Then

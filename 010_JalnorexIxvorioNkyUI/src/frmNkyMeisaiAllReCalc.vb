@@ -87,7 +87,7 @@ Partial Public Class frmNkyMeisaiAllReCalc
 
 #Region " Load Activated Closing F10KeyDown"
 
-    Private Sub frmNkyShoyoMeisaiInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyMeisaiAllReCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             '排他
             Me.ExclusionRegist()

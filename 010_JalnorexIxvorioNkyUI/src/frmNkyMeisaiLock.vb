@@ -77,7 +77,7 @@ Public Class frmNkyMeisaiLock
     ''' </summary>
     ''' <remarks></remarks>
     ''' ****************************************************************************
-    Private Sub frmNkyMeisaiLockInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyMeisaiLock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             '排他チェック

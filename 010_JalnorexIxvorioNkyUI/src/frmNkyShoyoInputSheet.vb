@@ -221,7 +221,7 @@ Partial Public Class frmNkyShoyoInputSheet
     '''[F3]キー押下処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyoMeisaiInput_F3KeyDown() Handles Me.F3KeyDown
+    Private Sub frmNkyShoyoInputSheet_F3KeyDown() Handles Me.F3KeyDown
         Try
             ' The key event arrives even when the function key is shown disabled, so the handler
             ' checks the flag itself.
@@ -412,7 +412,7 @@ Partial Public Class frmNkyShoyoInputSheet
         End Try
     End Sub
 
-    Private Sub frmNkyInputSheet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmNkyShoyoInputSheet_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
             ' Activated fires each time the form regains focus, not only once after loading.
             inputSheetCommon.Activated(Me)

@@ -172,7 +172,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
     ''' F3キー押下時の処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyoMeisaiInput_F3KeyDown() Handles Me.F3KeyDown
+    Private Sub frmNkyShoyoMeisaiInput_F3KeyDown() Handles Me.F3KeyDown
         Try
 
             ' Ignore the key while the F3 button is disabled.
@@ -336,7 +336,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
     ''' SF6キー押下時の処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNkyKyuyoMeisaiInput_SF6KeyDown() Handles Me.SF6KeyDown
+    Private Sub frmNkyShoyoMeisaiInput_SF6KeyDown() Handles Me.SF6KeyDown
         Try
 
             '社保計算未実行の場合、メッセージを表示する
