@@ -131,7 +131,7 @@ Public Class frmNkyDataIkoKomonsakiSelect
     ''' Markers are deleted and the exclusion is released on every close, including the error path
     ''' and the normal finish.
     ''' </summary>
-    Private Sub frmKyuDataIkoKomonsakiSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyDataIkoKomonsakiSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         Dim FormList As ArrayList = FormController.Instance.GetFormNodeArray(Me)
         '顧問先選択画面を開く

@@ -43,7 +43,7 @@ Partial Public Class frmNkyDataIkoSelect
 
 #End Region
 
-    Private Sub frmKyuDataIkoSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyDataIkoSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '排他制御登録
         ExclusionRegist()
@@ -276,7 +276,7 @@ Partial Public Class frmNkyDataIkoSelect
     ''' <summary>
     ''' Releases the lock unless the form is closing to open the next step.
     ''' </summary>
-    Private Sub frmKyuDataIkoSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyDataIkoSelect_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         '移動するときはリリースしない
         If transitionFlg = False Then

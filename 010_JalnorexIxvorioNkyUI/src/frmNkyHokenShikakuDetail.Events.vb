@@ -166,7 +166,7 @@ Partial Public Class frmNkyHokenShikakuDetail
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub frmNkyHyojunHoshuDetail_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyHokenShikakuDetail_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         Try
             ' Validate first so that the focused editor's Validated handler runs, such as copying
             ' the retirement date into the disqualification date, before any value is read back.

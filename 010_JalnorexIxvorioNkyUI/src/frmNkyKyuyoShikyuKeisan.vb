@@ -296,7 +296,7 @@ Public Class frmNkyKyuyoShikyuKeisan
         End Try
     End Sub
 
-    Private Sub frmNkyKyuyoKintaiKeisan_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyKyuyoShikyuKeisan_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             'エラーが発生している項目をすべて通常色に戻す
             btnAffirmation.Focus()

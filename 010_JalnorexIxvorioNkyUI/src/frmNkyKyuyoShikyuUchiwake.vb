@@ -388,7 +388,7 @@ Public Class frmNkyKyuyoShikyuUchiwake
         End Try
     End Sub
 
-    Private Sub frmNkyKyuyoKintaiKeisan_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyKyuyoShikyuUchiwake_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             ' Focus moves off the sheet before its text is read, and the old error marks are
             ' cleared before validation marks new ones.

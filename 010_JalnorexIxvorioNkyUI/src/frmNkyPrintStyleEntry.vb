@@ -57,7 +57,7 @@ Partial Public Class frmNkyPrintStyleEntry
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub frmNenShainDataInput_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyPrintStyleEntry_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         '閉じる前に確定してない行があったら警告メッセージを出す
         e.Cancel = False

@@ -71,7 +71,7 @@ Public Class frmNkyShainCodeChange
 
     End Sub
 
-    Private Sub frmNenShainCodeChange_Closing(sender As System.Object,
+    Private Sub frmNkyShainCodeChange_Closing(sender As System.Object,
                                                  e As CancelEventArgs) Handles MyBase.Closing
         Try
             If IsExclusionError = True Then  '既に起動されているかチェック

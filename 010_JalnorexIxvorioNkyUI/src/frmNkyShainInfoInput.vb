@@ -168,7 +168,7 @@ Partial Public Class frmNkyShainInfoInput
 
     End Sub
 
-    Private Sub frmNenShainDataInput_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyShainInfoInput_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         ' Cleared first, so only PageClose can keep the form open.
         e.Cancel = False
         Try

@@ -62,7 +62,7 @@ Public Class frmNkyShoyoInfoEntry
     ''' <param name="sender">メッセージ</param>
     ''' <param name="e">キャンセルイベント</param>
     ''' <remarks>クローズイベントをキャンセルさせ、アプリケーション全体の動作を確定する際に利用</remarks>
-    Private Sub frmNenShainDataInput_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmNkyShoyoInfoEntry_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         ' This starts as False, so the Finally block releases the lock on every path unless a page
         ' cancels the close.

@@ -201,7 +201,7 @@ Partial Public Class frmNkyTextConvertPickupSetting
 
 #Region " フォームイベント "
 
-    Private Sub frmNkyTextConvertPickupSettting_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyTextConvertPickupSetting_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'メッセージ表示中はカーソルを砂時計にする
         Dim progressDialog As JalnorexProgressDialog = New JalnorexProgressDialog()
         ' Errors are shown and not rethrown, and e.Cancel is set only on the No answer below,

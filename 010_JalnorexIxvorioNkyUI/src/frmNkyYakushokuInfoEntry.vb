@@ -205,7 +205,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
     ''' <history>
     ''' HISTORY1.00 2012/03/06 新規作成
     ''' </history>
-    Private Sub frmNkyBukaInfoEntry_F5KeyDown() Handles Me.F5KeyDown
+    Private Sub frmNkyYakushokuInfoEntry_F5KeyDown() Handles Me.F5KeyDown
         Dim iRow As Integer
         Try
             ' シート編集開始
@@ -238,7 +238,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
     ''' <history>
     ''' HISTORY1.00 2012/11/25 新規作成
     ''' </history>
-    Private Sub frmNkyBukaInfoEntry_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyYakushokuInfoEntry_F6KeyDown() Handles Me.F6KeyDown
         ' F6 to F8 check their own Enabled flag because the key event is raised whatever the key
         ' state. Those flags are on only while the destination sheet has focus.
         Dim iNewPosition As Integer
@@ -276,7 +276,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
     ''' <history>
     ''' HISTORY1.00 2012/11/25 新規作成
     ''' </history>
-    Private Sub frmNkyBukaInfoEntry_F7KeyDown() Handles Me.F7KeyDown
+    Private Sub frmNkyYakushokuInfoEntry_F7KeyDown() Handles Me.F7KeyDown
         Dim iNewPosition As Integer
         Dim i As Integer
         Try
@@ -468,7 +468,7 @@ Partial Public Class frmNkyYakushokuInfoEntry
     ''' <history>
     ''' HISTORY1.00 2012/11/26 新規作成
     ''' </history>
-    Private Sub frmNkyBukaInfoEntry_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyYakushokuInfoEntry_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' The close is cancelled on a validation error or when FormSave returns False. The
         ' exclusion taken in Load is released only when the close goes ahead.
         Try

@@ -104,7 +104,7 @@ Public Class frmNkyZeiritsuInfo
     ''' Close時（メッセージ出力後）イベント
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frmNenShainDataInput_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyZeiritsuInfo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ' Starts False so Finally releases the lock unless a page cancels the close below.
         e.Cancel = False

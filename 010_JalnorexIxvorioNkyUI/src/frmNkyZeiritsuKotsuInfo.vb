@@ -199,7 +199,7 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
         End Try
     End Sub
 
-    Private Sub frmNkyZeiritsuShotokuKojoInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyZeiritsuKotsuInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             shtKotsu.Controller.InitSheet()
             shtKisoKojo.Controller.InitSheet()

@@ -397,7 +397,7 @@ Public Class frmShahoInfo
     ''' Opens the entry screen to correct the saved calculation for the selected start month.
     ''' When nothing is saved it shows an error and stays on this screen.
     ''' </summary>
-    Private Sub frmNkyShahoInfo_F9KeyDown() Handles Me.F9KeyDown
+    Private Sub frmShahoInfo_F9KeyDown() Handles Me.F9KeyDown
 
         Dim shahoInfo As NkyShahoInfoBusinessLogicGW
         Dim newForm As String
@@ -458,7 +458,7 @@ Public Class frmShahoInfo
     ''' prompt. Unlike F9 it neither releases the lock nor sets isRevised, so returning from the
     ''' entry screen does not reload this screen.
     ''' </summary>
-    Private Sub frmNkyShahoInfo_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmShahoInfo_F8KeyDown() Handles Me.F8KeyDown
 
         Dim shahoInfo As NkyShahoInfoBusinessLogicGW
         Dim newForm As String
