@@ -495,7 +495,7 @@ Public Class frmNkyMenu
         End Try
     End Sub
 
-    Private Sub frmHtsMenu_F2KeyDown() Handles MyBase.F2KeyDown
+    Private Sub frmNkyMenu_F2KeyDown() Handles MyBase.F2KeyDown
         Try
             Dim yurikagoUtil As New Framework.UI.YurikagoUtil
             yurikagoUtil.onLineManual(UserContext)
@@ -518,7 +518,7 @@ Public Class frmNkyMenu
         End Try
     End Sub
 
-    Private Sub frmHtsMenu_SF5KeyDown() Handles MyBase.SF5KeyDown
+    Private Sub frmNkyMenu_SF5KeyDown() Handles MyBase.SF5KeyDown
         Try
             FormController.Instance.ShowDialog(New frmNkyMyNumberSettei, Me, Nothing)
         Catch ex As Exception

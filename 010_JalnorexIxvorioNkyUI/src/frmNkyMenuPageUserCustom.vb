@@ -43,7 +43,7 @@ Public Class frmNkyMenuPageUserCustom
 
 
             ' The four pages are created only to collect their button names. They are disposed in
-            ' frmNkyMenu_Disposed.
+            ' frmNkyMenuPageUserCustom_Disposed.
             Call MakeButtonNameListData("01", jizenToroku)
             Call MakeButtonNameListData("02", kyuyoShori)
             Call MakeButtonNameListData("03", shoyoShori)
@@ -172,7 +172,7 @@ Public Class frmNkyMenuPageUserCustom
 
     End Sub
 
-    Private Sub frmNkyMenu_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+    Private Sub frmNkyMenuPageUserCustom_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
         If jizenToroku IsNot Nothing Then
             jizenToroku.Dispose()
             jizenToroku = Nothing

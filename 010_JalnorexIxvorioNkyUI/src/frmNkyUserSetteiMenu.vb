@@ -73,7 +73,7 @@ Public Class frmNkyUserSetteiMenu
 #End Region
 
 #Region "ロードイベント"
-    Private Sub frmNkyUserMenuSettei_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmNkyUserSetteiMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         '排他制御
         ExclusionRegist()     '実行キーを入れて処理
@@ -409,7 +409,7 @@ Public Class frmNkyUserSetteiMenu
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub frmNkyUserMenuSettei_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNkyUserSetteiMenu_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ' LeaveCell validation is off so that ending the edit here cannot cancel a cell move
         ' during close.
@@ -447,7 +447,7 @@ Public Class frmNkyUserSetteiMenu
     End Sub
 
 #End Region
-    Private Sub frmNkyMenu_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frmNkyUserSetteiMenu_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' Only one page sits in pnlPage at a time, so the others are not disposed with the form's
         ' controls and must be freed here.
         If Not jizenToroku Is Nothing Then
@@ -785,7 +785,7 @@ Public Class frmNkyUserSetteiMenu
     ''' <remarks></remarks>
     Private Sub SetPanel(ByVal value As System.Windows.Forms.Control)
         ' The page shown before is removed but not disposed. The four pages are kept for reuse and
-        ' freed in frmNkyMenu_Disposed.
+        ' freed in frmNkyUserSetteiMenu_Disposed.
         If 0 < pnlPage.Controls.Count Then
             pnlPage.Controls.RemoveAt(0)
         End If
