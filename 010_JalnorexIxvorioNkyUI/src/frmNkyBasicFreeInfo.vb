@@ -130,7 +130,7 @@ Public Class frmNkyBasicFreeInfo
     '--------------------------------------------------------------------------
     '   F6キー押下時行追加
     '--------------------------------------------------------------------------
-    Private Sub uclBaseFunction_F6KeyDown() Handles Me.F6KeyDown
+    Private Sub frmNkyBasicFreeInfo_F6KeyDown() Handles Me.F6KeyDown
         Dim FlexiblePosition As Integer
         Try
             With CType(Me.ParentForm, frmNkyBasicInfoEntry)
@@ -152,7 +152,7 @@ Public Class frmNkyBasicFreeInfo
     '--------------------------------------------------------------------------
     '   F7キー押下時行挿入
     '--------------------------------------------------------------------------
-    Private Sub uclBaseFunction_F7KeyDown() Handles Me.F7KeyDown
+    Private Sub frmNkyBasicFreeInfo_F7KeyDown() Handles Me.F7KeyDown
         Dim FlexiblePosition As Integer
 
         Try
@@ -192,7 +192,7 @@ Public Class frmNkyBasicFreeInfo
     '--------------------------------------------------------------------------
     '   F8キー押下時行削除
     '--------------------------------------------------------------------------
-    Private Sub uclBaseFunction_F8KeyDown() Handles Me.F8KeyDown
+    Private Sub frmNkyBasicFreeInfo_F8KeyDown() Handles Me.F8KeyDown
         Dim intReturn As Integer
 
         Try

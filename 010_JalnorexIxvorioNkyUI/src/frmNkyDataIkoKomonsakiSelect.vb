@@ -57,7 +57,7 @@ Public Class frmNkyDataIkoKomonsakiSelect
 
 #Region "フォームスタート"
 
-    Private Sub KyuKomonsakiSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNkyDataIkoKomonsakiSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'CSV出力
         Dim CsvUtil As New CsvUtility
