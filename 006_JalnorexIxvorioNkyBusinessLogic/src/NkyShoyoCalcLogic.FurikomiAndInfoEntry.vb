@@ -42,9 +42,7 @@ Public Class NkyShoyoFBDataBusinessLogic
     ' A new data-access object is made on each call and the class holds no fields, so calls
     ' share no state.
     Dim dac As DataAccess.NkyShoyoFBDataResultDac = New DataAccess.NkyShoyoFBDataResultDac
-    Dim result As NkyShoyoFBDataResultData = dac.SelectData(userContext, nkyCommonSelectCustomInfo, kai, sikyuubi, furikomiBankID, actionKbn)
-
-    Return result
+    Return dac.SelectData(userContext, nkyCommonSelectCustomInfo, kai, sikyuubi, furikomiBankID, actionKbn)
 
   End Function
 
@@ -91,10 +89,7 @@ Public Class NkyShoyoFurikomiOutputBusinessLogic
     ' Argument order differs from the FB data GetData, with actionKbn second. Every range bound
     ' is a String, so swapping From and To, or the kai and bank values, still compiles; keep
     ' positions matched to SelectData.
-    Dim result As NkyShoyoFurikomiOutputResultData =
-      DAC.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Kai, SikyuubiFrom, SikyuubiTo, BankCodeFrom, BankCodeTo)
-
-    Return result
+    Return DAC.SelectData(userContext, actionKbn, nkyCommonSelectCustomInfo, Kai, SikyuubiFrom, SikyuubiTo, BankCodeFrom, BankCodeTo)
 
   End Function
 
@@ -132,10 +127,7 @@ Public Class NkyShoyoInfoEntryBussinessLogic
     Dim DAC As New DataAccess.NkyShoyoInfoEntryResultDac
 
     '対象データを取得
-    Dim result As NkyShoyoInfoEntryResultData =
-        DAC.SelectData(userContext)
-
-    Return result
+    Return DAC.SelectData(userContext)
 
   End Function
 
