@@ -17,8 +17,7 @@ Partial Public Class NkyShahoShutokuOutputDac
     ''' </summary>
     Private Function GetNkyShahoShutokuOutput12() As DataSet
         Dim resultSet As New DataSet
-        Dim table As DataTable
-        table = resultSet.Tables.Add("NkyShahoShutokuOutputTbl12")
+        resultSet.Tables.Add("NkyShahoShutokuOutputTbl12")
         Return resultSet
     End Function
     ''' <summary>
