@@ -331,8 +331,8 @@ Partial Public Class NkyConvertBusinessLogic
         ' Only the first row with DataKoumokuKbn "42" is considered.
         row01.Add((From mdr In ds.Tables("M_NkyDataKoumoku") Where mdr.Field(Of String)("DataKoumokuKbn") = "42").FirstOrDefault)
         ' Renamed only while it still has the old name, so a name the user has changed is kept.
-        If CType(row01, System.Collections.Generic.List(Of System.Data.DataRow))(0)("DataKoumokuName").Equals("住民税個人番号") Then
-            CType(row01, System.Collections.Generic.List(Of System.Data.DataRow))(0)("DataKoumokuName") = "住民税宛名番号"
+        If row01(0)("DataKoumokuName").Equals("住民税個人番号") Then
+            row01(0)("DataKoumokuName") = "住民税宛名番号"
         End If
         convertedTableList.Add("M_NkyDataKoumoku")
 

@@ -752,7 +752,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuKbn = "4"
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuID = 2
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuName = "介護保険"
-                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = CStr(DT_kyuyoRows(0).KAIGO)
+                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = DT_kyuyoRows(0).KAIGO
                             KyuyoMeisaiKojo(TsukiIdx, index).KeisanShikiUseFlg = True
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuUseFlg = True
                         Case 3 + 300
@@ -760,7 +760,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuKbn = "4"
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuID = 3
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuName = "厚生年金"
-                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = CStr(DT_kyuyoRows(0).KOUSEI)
+                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = DT_kyuyoRows(0).KOUSEI
                             KyuyoMeisaiKojo(TsukiIdx, index).KeisanShikiUseFlg = True
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuUseFlg = True
                         Case 4 + 300
@@ -768,7 +768,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuKbn = "4"
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuID = 4
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuName = "年金基金"
-                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = CStr(DT_kyuyoRows(0).KOUNEN)
+                            KyuyoMeisaiKojo(TsukiIdx, index).KoumokuSetteichi = DT_kyuyoRows(0).KOUNEN
                             KyuyoMeisaiKojo(TsukiIdx, index).KeisanShikiUseFlg = True
                             KyuyoMeisaiKojo(TsukiIdx, index).KoumokuUseFlg = True
                         Case 5 + 300
@@ -902,13 +902,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ShoyoMeisaiShikyu(ShoyoIdx, index).KoumokuName = ShoyoTeate(index - 2).KoumokuName
                             ' The bonus allowance text is copied without parsing, and all of it is
                             ' taxable. KeisanShikiUseFlg is not set for these slots.
-                            ShoyoMeisaiShikyu(ShoyoIdx, index).KoumokuSetteichi = CStr(TeateKojo(ShoyoTeate(index - 2).KyuyoWinKoumokuID - 1))
+                            ShoyoMeisaiShikyu(ShoyoIdx, index).KoumokuSetteichi = TeateKojo(ShoyoTeate(index - 2).KyuyoWinKoumokuID - 1)
 
                             ShoyoMeisaiShikyu(ShoyoIdx, index).ChinginShukeiKbn = ShoyoTeate(index - 2).KoyouKbn
                             ShoyoMeisaiShikyu(ShoyoIdx, index).HoushuShukeiKbn = ShoyoTeate(index - 2).HoushuShukeiKbn
                             ShoyoMeisaiShikyu(ShoyoIdx, index).KoumokuUseFlg = ShoyoTeate(index - 2).KoumokuUseFlg
 
-                            ShoyoMeisaiShikyu(ShoyoIdx, index).KazeiTaisho = CStr(TeateKojo(ShoyoTeate(index - 2).KyuyoWinKoumokuID - 1))
+                            ShoyoMeisaiShikyu(ShoyoIdx, index).KazeiTaisho = TeateKojo(ShoyoTeate(index - 2).KyuyoWinKoumokuID - 1)
                             ShoyoMeisaiShikyu(ShoyoIdx, index).HikazeiTaisho = "0"
                         End If
                     End If
@@ -941,7 +941,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuName = ShoyoKojo(index - 9).KoumokuName
                             ' Deduction column ID + 3 is read, so ID 1 reads index 4, which is
                             ' KOZYO1.
-                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = CStr(TeateKojo(ShoyoKojo(index - 9).KyuyoWinKoumokuID + 3))
+                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = TeateKojo(ShoyoKojo(index - 9).KyuyoWinKoumokuID + 3)
 
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuUseFlg = ShoyoKojo(index - 9).KoumokuUseFlg
                         End If
@@ -974,7 +974,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuKbn = "4"
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuID = 2
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuName = "介護保険"
-                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = CStr(DT_shoyoRows(0).KAIGO)
+                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = DT_shoyoRows(0).KAIGO
                             ShoyoMeisaiKojo(ShoyoIdx, index).KeisanShikiUseFlg = True
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuUseFlg = True
                         Case 3 + 300
@@ -982,7 +982,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuKbn = "4"
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuID = 3
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuName = "厚生年金"
-                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = CStr(DT_shoyoRows(0).KOUSEI)
+                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = DT_shoyoRows(0).KOUSEI
                             ShoyoMeisaiKojo(ShoyoIdx, index).KeisanShikiUseFlg = True
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuUseFlg = True
                         Case 4 + 300
@@ -990,7 +990,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuKbn = "4"
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuID = 4
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuName = "年金基金"
-                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = CStr(DT_shoyoRows(0).KOUNEN)
+                            ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuSetteichi = DT_shoyoRows(0).KOUNEN
                             ShoyoMeisaiKojo(ShoyoIdx, index).KeisanShikiUseFlg = True
                             ShoyoMeisaiKojo(ShoyoIdx, index).KoumokuUseFlg = True
                         Case 5 + 300

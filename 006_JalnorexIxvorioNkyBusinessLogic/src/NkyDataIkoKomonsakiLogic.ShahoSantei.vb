@@ -53,7 +53,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
 
             ' Every row returned by logic.CreateShahoSantei is filled from this same record.
             ' If it returns no rows, this record adds nothing.
-            For Each tempShahoSanteireader As NkyShahoSanteiData.T_NkyShahoSanteiRow In DirectCast(tempShahoSantei.T_NkyShahoSantei, NkyShahoSanteiData.T_NkyShahoSanteiDataTable).Select
+            For Each tempShahoSanteireader As NkyShahoSanteiData.T_NkyShahoSanteiRow In tempShahoSantei.T_NkyShahoSantei.Select
                 '管理ID
                 tempShahoSanteireader.KanriID = ShainInfoRow(0).KanriID
 

@@ -282,7 +282,7 @@ Public Class NkyKyuyoInfoEdit
         Dim koumokuCount As Integer = 1
 
         '会社情報
-        Report.Text("Title-KaishaMei", DirectCast(Me.custInfo.UserContextTemp, UserContextData).Komonsaki.Name)
+        Report.Text("Title-KaishaMei", Me.custInfo.UserContextTemp.Komonsaki.Name)
 
         ' Advanced only in the A half, so the number counts sheets, not employees. It is a
         ' member, so it keeps rising across calls on the same instance.
