@@ -33,7 +33,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
 
             'YYYY年MM用
             If Len(SanteiRowData.TEKIYO_YM) >= 2 Then
-                tekiyoKaishiYm = daoUtil.ToChristianEra2(usercontext, 4, Integer.Parse(SanteiRowData.TEKIYO_YM.Substring(0, 2)), 12, 31)
+                tekiyoKaishiYm = daoUtil.ToChristianEra2(usercontext, Format.GengoUmu, Integer.Parse(SanteiRowData.TEKIYO_YM.Substring(0, 2)), 12, 31)
             Else
                 tekiyoKaishiYm = Nothing
             End If

@@ -55,13 +55,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 ' HaiBirthday unset.
                 Select Case ShainRow(0).HAIGU_NENCHO_BURTH
                     Case "M"
-                        wareki = 1
+                        wareki = DateUtil.EraNumber.Meiji
                     Case "T"
-                        wareki = 2
+                        wareki = DateUtil.EraNumber.Taisho
                     Case "S"
-                        wareki = 3
+                        wareki = DateUtil.EraNumber.Showa
                     Case "H"
-                        wareki = 4
+                        wareki = DateUtil.EraNumber.Heisei
                     Case Else
                         wareki = 0
                 End Select
@@ -285,13 +285,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 '扶養者生年月日
                 Select Case Y_Birth
                     Case "M"
-                        wareki = 1
+                        wareki = DateUtil.EraNumber.Meiji
                     Case "T"
-                        wareki = 2
+                        wareki = DateUtil.EraNumber.Taisho
                     Case "S"
-                        wareki = 3
+                        wareki = DateUtil.EraNumber.Showa
                     Case "H"
-                        wareki = 4
+                        wareki = DateUtil.EraNumber.Heisei
                     Case Else
                         wareki = 0
                 End Select

@@ -75,13 +75,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '生年月日作成
         Select Case ShainRow(0).BURTH
             Case "M"
-                date_baf = 1
+                date_baf = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = 2
+                date_baf = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = 3
+                date_baf = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = 4
+                date_baf = DateUtil.EraNumber.Heisei
             Case Else
                 date_baf = 0
         End Select
@@ -141,13 +141,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '入社日
         Select Case ShainRow(0).NYUSYA
             Case "M"
-                date_baf = 1
+                date_baf = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = 2
+                date_baf = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = 3
+                date_baf = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = 4
+                date_baf = DateUtil.EraNumber.Heisei
             Case Else
                 date_baf = 0
         End Select
@@ -165,13 +165,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '退社日
         Select Case ShainRow(0).TAISYA
             Case "M"
-                date_baf = 1
+                date_baf = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = 2
+                date_baf = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = 3
+                date_baf = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = 4
+                date_baf = DateUtil.EraNumber.Heisei
             Case Else
                 date_baf = 0
         End Select

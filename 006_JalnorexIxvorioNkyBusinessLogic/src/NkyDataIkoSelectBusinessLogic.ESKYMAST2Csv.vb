@@ -104,8 +104,8 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ClsDateUtil = New Framework.Library.DateUtil
 
         'かんむ年からだと計算がややこしいため西暦に変換する
-        d1 = ClsDateUtil.ToChristianEra(4, tKinmuFor, 1, 1)
-        d2 = ClsDateUtil.ToChristianEra(4, tKinmuFor, 1, 31)
+        d1 = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 1)
+        d2 = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 31)
 
         Dim TargetSNO As String
 
@@ -125,7 +125,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
                         'タイプ が H
                         If .TAISYA.Trim = "H" Then
                             ' CInt throws if the stored year, month or day is not numeric.
-                            tEssymathDate = ClsDateUtil.ToChristianEra(4, CInt(.TAISYAYEAR), CInt(.TAISYAMONTH), CInt(.TAISYADAY))
+                            tEssymathDate = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, CInt(.TAISYAYEAR), CInt(.TAISYAMONTH), CInt(.TAISYADAY))
                             If tEssymathDate >= d1 AndAlso tEssymathDate <= d2 Then
                                 If TargetAdjustness IsNot Nothing Then
                                     For i = 0 To TargetAdjustness.Length - 1

@@ -341,12 +341,12 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
             Dim m As DateUtil.ValueRange = util.GetMonthRange("平成", target)
             range = util.GetDayRange("平成", target, m.Min)
             ' Heisei 1 gives "1989".
-            day = util.ToChristianEra(4, target, m.Min, range.Min).ToString("yyyy")
+            day = util.ToChristianEra(DateUtil.EraNumber.Heisei, target, m.Min, range.Min).ToString("yyyy")
         Else
             ' 昭和
             Dim m As DateUtil.ValueRange = util.GetMonthRange("昭和", target)
             range = util.GetDayRange("昭和", target, m.Min)
-            day = util.ToChristianEra(3, target, m.Min, range.Min).ToString("yyyy")
+            day = util.ToChristianEra(DateUtil.EraNumber.Showa, target, m.Min, range.Min).ToString("yyyy")
         End If
         Return day
     End Function
