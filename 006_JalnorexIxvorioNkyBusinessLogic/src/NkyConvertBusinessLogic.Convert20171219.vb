@@ -109,7 +109,7 @@ Partial Public Class NkyConvertBusinessLogic
         HassoTaishoGensen = ds.Tables("M_NkyShainInfo").AsEnumerable.Where(Function(s) If(IsDBNull(s("TaishokuYmd")), "", CDate(s("TaishokuYmd")).ToString("yyyyMM")) <> userContext.SysDate.Substring(0, 6)).Select(Function(x) CType(x("KanriID"), Integer)).ToList
 
         '控除組数分だけ、源泉データのレコードを発生させる
-        For Each rec As Integer In HassoTaishoGensen
+        For Each kanriID As Integer In HassoTaishoGensen
             ' One withholding row is added for each KanriID in HassoTaishoGensen. Employees whose
             ' TaishokuYmd falls in the same year-month as SysDate are left out; those without a
             ' TaishokuYmd are kept.
@@ -117,7 +117,7 @@ Partial Public Class NkyConvertBusinessLogic
             dr("JimushoID") = userContext.JimushoID
             dr("NaibuID") = userContext.Komonsaki.NaibuID
 
-            dr("KanriID") = rec
+            dr("KanriID") = kanriID
 
             ' The labels keep their full-width spaces exactly as written.
             dr("ShubetsuOver") = "　給　料"
@@ -226,19 +226,19 @@ Partial Public Class NkyConvertBusinessLogic
         NewRecordGensen.Add(New String() {"1", "027", "部課名の出力", "1"})
         NewRecordGensen.Add(New String() {"1", "028", "敬称の出力", "1"})
 
-        For Each dt As String() In NewRecordGensen
+        For Each outputStyleRecord As String() In NewRecordGensen
             ' Same insert-if-absent rule as the data items, keyed on OutputStyleType and
             ' OutputStyleCode.
-            If ds.Tables("M_NkyOutputStyle").Select(String.Format(PrimaryKey3, dt(0), dt(1))).Length = 0 Then
+            If ds.Tables("M_NkyOutputStyle").Select(String.Format(PrimaryKey3, outputStyleRecord(0), outputStyleRecord(1))).Length = 0 Then
                 dr = ds.Tables("M_NkyOutputStyle").NewRow
                 dr("JimushoID") = userContext.JimushoID
                 dr("NaibuID") = userContext.Komonsaki.NaibuID
-                dr("OutputStyleType") = dt(0)
-                dr("OutputStyleCode") = dt(1)
+                dr("OutputStyleType") = outputStyleRecord(0)
+                dr("OutputStyleCode") = outputStyleRecord(1)
                 dr("StartYmd") = "00000000"
                 dr("EndYmd") = "99999999"
-                dr("OutputStyleName") = dt(2)
-                dr("OutputStyleKbn") = dt(3)
+                dr("OutputStyleName") = outputStyleRecord(2)
+                dr("OutputStyleKbn") = outputStyleRecord(3)
                 ds.Tables("M_NkyOutputStyle").Rows.Add(dr)
             End If
         Next

@@ -185,7 +185,7 @@ Partial Public Class NkyConvertBusinessLogic
            nkyDataKoumokuDataTable = ds.Tables("M_NkyDataKoumoku")
 
 
-           Dim refrow As Jalnorex.Ixvorio.Nky.Data.NkyDataKoumokuData.M_NkyDataKoumokuRow = Nothing
+           Dim koumokuRow As Jalnorex.Ixvorio.Nky.Data.NkyDataKoumokuData.M_NkyDataKoumokuRow = Nothing
 
            ' 項目名更新対象リスト
            Dim updateKoumokus As New Dictionary(Of Integer, String)
@@ -199,14 +199,14 @@ Partial Public Class NkyConvertBusinessLogic
            ' 更新項目のデータ項目名を変更する
            For i As Integer = updateKoumokus.Keys.Min To updateKoumokus.Keys.Max
                ' Deleted rows are skipped, so a row removed earlier is not renamed.
-               refrow = (From row As System.Data.DataRow In nkyDataKoumokuDataTable _
+               koumokuRow = (From row As System.Data.DataRow In nkyDataKoumokuDataTable _
                        Where row.RowState <> DataRowState.Deleted AndAlso _
                            row.Field(Of String)("DataKoumokuKbn") = "05" AndAlso _
                            row.Field(Of Integer)("DataKoumokuID") = 16 AndAlso _
                            row.Field(Of Integer)("DataSubKoumokuID") = i _
                        Select row).FirstOrDefault()
 
-               If refrow IsNot Nothing Then refrow.DataKoumokuName = updateKoumokus(i)
+               If koumokuRow IsNot Nothing Then koumokuRow.DataKoumokuName = updateKoumokus(i)
 
            Next
 
@@ -229,17 +229,17 @@ Partial Public Class NkyConvertBusinessLogic
            Dim datas As List(Of Object()) = additems
 
 
-           Dim refrow2 As Jalnorex.Ixvorio.Nky.Data.NkyDataKoumokuData.M_NkyDataKoumokuRow = Nothing
+           Dim newRow As Jalnorex.Ixvorio.Nky.Data.NkyDataKoumokuData.M_NkyDataKoumokuRow = Nothing
            Dim DataKoumokuKbn As String = String.Empty
            Dim DataKoumokuID As Integer = 0
            Dim DataSubKoumokuID As Integer = 0
 
            'データ項目マスタの処置
-           For Each retVal As Object() In datas
+           For Each values As Object() In datas
 
-               DataKoumokuKbn = CType(retVal(0), String)
-               DataKoumokuID = CType(retVal(1), Integer)
-               DataSubKoumokuID = CType(retVal(2), Integer)
+               DataKoumokuKbn = CType(values(0), String)
+               DataKoumokuID = CType(values(1), Integer)
+               DataSubKoumokuID = CType(values(2), Integer)
 
                Dim ExistsRows As Boolean = (From row As System.Data.DataRow In nkyDataKoumokuDataTable _
                 Where row.RowState <> DataRowState.Deleted AndAlso _
@@ -252,14 +252,14 @@ Partial Public Class NkyConvertBusinessLogic
                ' duplicates.
                If Not ExistsRows Then
 
-                   refrow2 = nkyDataKoumokuDataTable.NewM_NkyDataKoumokuRow
-                   refrow2.JimushoID = "Jalnorex00"
-                   refrow2.NaibuID = userContext.Komonsaki.NaibuID
+                   newRow = nkyDataKoumokuDataTable.NewM_NkyDataKoumokuRow
+                   newRow.JimushoID = "Jalnorex00"
+                   newRow.NaibuID = userContext.Komonsaki.NaibuID
                    For ColumnCount As Integer = 0 To columnNames.Count() - 1
 
-                       refrow2(columnNames(ColumnCount)) = retVal(ColumnCount)
+                       newRow(columnNames(ColumnCount)) = values(ColumnCount)
                    Next
-                   nkyDataKoumokuDataTable.AddM_NkyDataKoumokuRow(refrow2)
+                   nkyDataKoumokuDataTable.AddM_NkyDataKoumokuRow(newRow)
 
                End If
 

@@ -207,8 +207,8 @@ Partial Public Class NkyConvertBusinessLogic
         ' *****************************
         ' 資格喪失後の再取得時メッセージ区分を0に更新
         ' *****************************
-        For Each row2 As NkyShainHokenData.M_NkyShainHokenRow In DirectCast(ds.Tables("M_NkyShainHoken"), NkyShainHokenData.M_NkyShainHokenDataTable)
-            row2.SoshitsuKaishuMesshitsu = 0
+        For Each shainHokenRow As NkyShainHokenData.M_NkyShainHokenRow In DirectCast(ds.Tables("M_NkyShainHoken"), NkyShainHokenData.M_NkyShainHokenDataTable)
+            shainHokenRow.SoshitsuKaishuMesshitsu = 0
         Next
         convertedTableList.Add("M_NkyShainHoken")
 
@@ -257,45 +257,45 @@ Partial Public Class NkyConvertBusinessLogic
         ' *****************************
         ' M_NkyShainInfo : 社員マイナンバー顧問先IDの初期化
         ' *****************************
-        For Each row2 As DataRow In ds.Tables("M_NkyShainInfo").Rows
-            row2("ShainMyNumberKomonsakiID") = DBNull.Value
+        For Each shainInfoRow As DataRow In ds.Tables("M_NkyShainInfo").Rows
+            shainInfoRow("ShainMyNumberKomonsakiID") = DBNull.Value
             ' 予備フィールド
-            row2("ShainInfoYobiFieldBit") = False
-            row2("ShainInfoYobiFieldInt") = DBNull.Value
-            row2("ShainInfoYobiFieldDecimal") = DBNull.Value
-            row2("ShainInfoYobiFieldChar") = "0"
-            row2("ShainInfoYobiFieldVachar") = DBNull.Value
-            row2("ShainInfoYobiFieldDatetime") = DBNull.Value
+            shainInfoRow("ShainInfoYobiFieldBit") = False
+            shainInfoRow("ShainInfoYobiFieldInt") = DBNull.Value
+            shainInfoRow("ShainInfoYobiFieldDecimal") = DBNull.Value
+            shainInfoRow("ShainInfoYobiFieldChar") = "0"
+            shainInfoRow("ShainInfoYobiFieldVachar") = DBNull.Value
+            shainInfoRow("ShainInfoYobiFieldDatetime") = DBNull.Value
         Next
         convertedTableList.Add("M_NkyShainInfo")
 
-        For Each row3 As DataRow In ds.Tables("M_NkyShainFuyosha").Rows
+        For Each fuyoshaRow As DataRow In ds.Tables("M_NkyShainFuyosha").Rows
             ' 予備フィールド
-            row3("FuyoInfoYobiFieldBit") = False
-            row3("FuyoInfoYobiFieldInt") = DBNull.Value
-            row3("FuyoInfoYobiFieldDecimal") = DBNull.Value
-            row3("FuyoInfoYobiFieldChar") = "0"
-            row3("FuyoInfoYobiFieldVachar") = DBNull.Value
-            row3("FuyoInfoYobiFieldDatetime") = DBNull.Value
+            fuyoshaRow("FuyoInfoYobiFieldBit") = False
+            fuyoshaRow("FuyoInfoYobiFieldInt") = DBNull.Value
+            fuyoshaRow("FuyoInfoYobiFieldDecimal") = DBNull.Value
+            fuyoshaRow("FuyoInfoYobiFieldChar") = "0"
+            fuyoshaRow("FuyoInfoYobiFieldVachar") = DBNull.Value
+            fuyoshaRow("FuyoInfoYobiFieldDatetime") = DBNull.Value
         Next
         convertedTableList.Add("M_NkyShainFuyosha")
 
-        For Each row4 As NkyShainHokenData.M_NkyShainHokenRow In DirectCast(ds.Tables("M_NkyShainHoken"), NkyShainHokenData.M_NkyShainHokenDataTable)
+        For Each shainHokenRow As NkyShainHokenData.M_NkyShainHokenRow In DirectCast(ds.Tables("M_NkyShainHoken"), NkyShainHokenData.M_NkyShainHokenDataTable)
             ' Copies the existing value into the new column, and the old column keeps its value.
-            row4.SoshitsuShakaiHosho = row4.SoshitsuKaishuMesshitsu
+            shainHokenRow.SoshitsuShakaiHosho = shainHokenRow.SoshitsuKaishuMesshitsu
         Next
         convertedTableList.Add("M_NkyShainHoken")
 
         ' M_NkyShainJyuminzei : 社員住民税情報 -> 住民票記載自動設定及び住民税③項目追加
-        For Each row5 As DataRow In ds.Tables("M_NkyShainJyuminzei").Rows
+        For Each jyuminzeiRow As DataRow In ds.Tables("M_NkyShainJyuminzei").Rows
             ' Every resident-tax row starts with no pending municipality change, and its change
             ' fields are empty.
-            row5("ShichosonCodeChangeKbn") = False
-            row5("ShichosonCodeAfter6") = DBNull.Value
-            row5("JyuminzeiKojinCodeAfter6") = DBNull.Value
-            row5("JyuminzeiChoshuKbnAfter6") = "1"
-            row5("Jyuminzei13") = DBNull.Value
-            row5("Jyuminzei13Kbn") = False
+            jyuminzeiRow("ShichosonCodeChangeKbn") = False
+            jyuminzeiRow("ShichosonCodeAfter6") = DBNull.Value
+            jyuminzeiRow("JyuminzeiKojinCodeAfter6") = DBNull.Value
+            jyuminzeiRow("JyuminzeiChoshuKbnAfter6") = "1"
+            jyuminzeiRow("Jyuminzei13") = DBNull.Value
+            jyuminzeiRow("Jyuminzei13Kbn") = False
         Next
         convertedTableList.Add("M_NkyShainJyuminzei")
 
@@ -303,36 +303,36 @@ Partial Public Class NkyConvertBusinessLogic
         ' 予備フィールドの初期化
         ' *****************************
         ' 給与明細
-        For Each row6 As DataRow In ds.Tables("T_NkyKyuyoMeisai").Rows
-            row6("KyuyoMeisaiYobiFieldBit") = False
-            row6("KyuyoMeisaiYobiFieldInt") = DBNull.Value
-            row6("KyuyoMeisaiYobiFieldDecimal") = DBNull.Value
-            row6("KyuyoMeisaiYobiFieldChar") = "0"
-            row6("KyuyoMeisaiYobiFieldVachar") = DBNull.Value
-            row6("KyuyoMeisaiYobiFieldDatetime") = DBNull.Value
+        For Each kyuyoMeisaiRow As DataRow In ds.Tables("T_NkyKyuyoMeisai").Rows
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldBit") = False
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldInt") = DBNull.Value
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldDecimal") = DBNull.Value
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldChar") = "0"
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldVachar") = DBNull.Value
+            kyuyoMeisaiRow("KyuyoMeisaiYobiFieldDatetime") = DBNull.Value
         Next
         convertedTableList.Add("T_NkyKyuyoMeisai")
 
         ' 賞与明細
-        For Each row7 As DataRow In ds.Tables("T_NkyShoyoMeisai").Rows
-            row7("ShoyoMeisaiYobiFieldBit") = False
-            row7("ShoyoMeisaiYobiFieldInt") = DBNull.Value
-            row7("ShoyoMeisaiYobiFieldDecimal") = DBNull.Value
-            row7("ShoyoMeisaiYobiFieldChar") = "0"
-            row7("ShoyoMeisaiYobiFieldVachar") = DBNull.Value
-            row7("ShoyoMeisaiYobiFieldDatetime") = DBNull.Value
+        For Each shoyoMeisaiRow As DataRow In ds.Tables("T_NkyShoyoMeisai").Rows
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldBit") = False
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldInt") = DBNull.Value
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldDecimal") = DBNull.Value
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldChar") = "0"
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldVachar") = DBNull.Value
+            shoyoMeisaiRow("ShoyoMeisaiYobiFieldDatetime") = DBNull.Value
         Next
         convertedTableList.Add("T_NkyShoyoMeisai")
 
         ' *****************************
         ' 住民税宛名マスタデータ項目マスタ : 住民税個人番号から住民税宛名番号へ名称変更。DB上同一名称が存在してはいけない為。
         ' *****************************
-        Dim row01 As New List(Of System.Data.DataRow)
+        Dim dataKoumokuRows As New List(Of System.Data.DataRow)
         ' Only the first row with DataKoumokuKbn "42" is considered.
-        row01.Add((From mdr In ds.Tables("M_NkyDataKoumoku") Where mdr.Field(Of String)("DataKoumokuKbn") = "42").FirstOrDefault)
+        dataKoumokuRows.Add((From mdr In ds.Tables("M_NkyDataKoumoku") Where mdr.Field(Of String)("DataKoumokuKbn") = "42").FirstOrDefault)
         ' Renamed only while it still has the old name, so a name the user has changed is kept.
-        If row01(0)("DataKoumokuName").Equals("住民税個人番号") Then
-            row01(0)("DataKoumokuName") = "住民税宛名番号"
+        If dataKoumokuRows(0)("DataKoumokuName").Equals("住民税個人番号") Then
+            dataKoumokuRows(0)("DataKoumokuName") = "住民税宛名番号"
         End If
         convertedTableList.Add("M_NkyDataKoumoku")
 

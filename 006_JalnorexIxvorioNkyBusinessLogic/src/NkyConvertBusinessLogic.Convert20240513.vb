@@ -364,18 +364,18 @@ Partial Public Class NkyConvertBusinessLogic
         updatelist.Add(New Object() {"02", 40, 9, "00000000", "99999999", "扶養者９特定扶養控除対象区分", "M_NkyShainFuyosha", "FuyoTokuteiSpecialKojoKbn", "True", "147"})
         updatelist.Add(New Object() {"02", 40, 10, "00000000", "99999999", "扶養者１０特定扶養控除対象区分", "M_NkyShainFuyosha", "FuyoTokuteiSpecialKojoKbn", "True", "148"})
 
-        Dim TargetFilter As String = String.Empty
-        Dim tnum As Integer = 0
-        Dim num As Integer = 0
+        Dim koumokuKbn As String = String.Empty
+        Dim koumokuID As Integer = 0
+        Dim subKoumokuID As Integer = 0
 
         For Each upddate As Object() In updatelist
-            TargetFilter = CStr(upddate(0))
-            tnum = CInt(upddate(1))
-            num = CInt(upddate(2))
+            koumokuKbn = CStr(upddate(0))
+            koumokuID = CInt(upddate(1))
+            subKoumokuID = CInt(upddate(2))
 
             ' A row is added only when its Kbn/ID/SubID key is absent, so running this again
             ' adds no duplicates.
-            If Not datakoumoki_dt.AsEnumerable().Any(Function(r) r.DataKoumokuKbn = TargetFilter And r.DataKoumokuID = tnum And r.DataSubKoumokuID = num) Then
+            If Not datakoumoki_dt.AsEnumerable().Any(Function(r) r.DataKoumokuKbn = koumokuKbn And r.DataKoumokuID = koumokuID And r.DataSubKoumokuID = subKoumokuID) Then
                 _datakoumoku_dr = datakoumoki_dt.NewM_NkyDataKoumokuRow()
                 ' JimushoID and NaibuID are not in columnlist and come from the user context.
                 _datakoumoku_dr.JimushoID = userContext.JimushoID

@@ -245,12 +245,12 @@ Public Partial Class NkyConvertBusinessLogic
     ''' <remarks></remarks>
     Private Function HokenryoAcc(ByVal hokenryo As Decimal, ByVal nkyKyuyoKojoRow As Nky.Data.NkyKyuyoKojoData.M_NkyKyuyoKojoRow(), ByVal hasuShori As String) As Decimal
         '本来は金額は別のメソッドINCDECで処理すべき。それは次期にする。
-        Dim h5 As Decimal = 0.5D, h6 As Decimal = 0.51D
-        Dim h1 As Decimal = Decimal.Floor(hokenryo)
-        Dim h2 As Decimal = Decimal.Round(hokenryo, 2)
-        ' h3 is the fraction rounded to two places. For 1234.567: h1 = 1234, h2 = 1234.57, h3
-        ' = 0.57.
-        Dim h3 As Decimal = h2 - h1
+        Dim fiftySen As Decimal = 0.5D, fiftyOneSen As Decimal = 0.51D
+        Dim floorAmount As Decimal = Decimal.Floor(hokenryo)
+        Dim roundedAmount As Decimal = Decimal.Round(hokenryo, 2)
+        ' fraction is the part below one yen, rounded to two places. For 1234.567: floorAmount =
+        ' 1234, roundedAmount = 1234.57, fraction = 0.57.
+        Dim fraction As Decimal = roundedAmount - floorAmount
         Dim hasu As String = String.Empty
 
         '梅田と共通の参照条件を利用する為、最初のレコードのHasuShoriのみ参照する
@@ -272,7 +272,7 @@ Public Partial Class NkyConvertBusinessLogic
         ElseIf "1".Equals(hasu) Then 'TRUNC(切り捨て)
             hokenryo = Decimal.Floor(hokenryo)
         ElseIf "2".Equals(hasu) Then  'CEIL（切り上げ）
-            If 0 <> h3.CompareTo(0) Then hokenryo = Decimal.Floor(hokenryo) + 1
+            If 0 <> fraction.CompareTo(0) Then hokenryo = Decimal.Floor(hokenryo) + 1
         ElseIf "3".Equals(hasu) Then '丸めあり（梅田と同じ方式）
             If "0".Equals(hasuShori) Then  'ROUND（四捨五入）
                 hokenryo = Decimal.Round(hokenryo, 1)
@@ -280,15 +280,15 @@ Public Partial Class NkyConvertBusinessLogic
             ElseIf "1".Equals(hasuShori) Then 'TRUNC(切り捨て)
                 hokenryo = Decimal.Floor(hokenryo)
             ElseIf "2".Equals(hasuShori) Then 'CEIL（切り上げ）
-                If 0 <> h3.CompareTo(0) Then hokenryo = Math.RoundUp(hokenryo, 0)
+                If 0 <> fraction.CompareTo(0) Then hokenryo = Math.RoundUp(hokenryo, 0)
             ElseIf "3".Equals(hasuShori) Then '丸めあり（梅田）
                 ' A fraction up to 0.50 is floored and from 0.51 is rounded. For example,
                 ' 100.50 gives 100 and 100.51 gives 101.
-                If h5.CompareTo(h3) >= 0 Then
+                If fiftySen.CompareTo(fraction) >= 0 Then
                     hokenryo = Decimal.Floor(hokenryo)
                 End If
-                If h6.CompareTo(h3) <= 0 Then
-                    If 0 <> h3.CompareTo(0) Then
+                If fiftyOneSen.CompareTo(fraction) <= 0 Then
+                    If 0 <> fraction.CompareTo(0) Then
                         hokenryo = Decimal.Round(hokenryo, 1)
                         hokenryo = Math.ToHalfAjust(hokenryo, 0)
                     End If
