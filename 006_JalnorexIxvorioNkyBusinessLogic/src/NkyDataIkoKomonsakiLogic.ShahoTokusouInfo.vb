@@ -185,14 +185,14 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 '以降の場合、生年月日に65年を加算した年の3月31日
                 If CDate(paramDate("Birthday")).ToString("MMdd").CompareTo("0401") <= 0 Then
                     _result.Remove("KoyouSoshitsuYmd")
-                    Dim byear As Date = CDate(paramDate("Birthday")).AddYears(64)
-                    Dim ayear As Date = New DateTime(byear.Year, 3, 31)
-                    _result.Add("KoyouSoshitsuYmd", ayear)
+                    Dim koyouAgeDate As Date = CDate(paramDate("Birthday")).AddYears(64)
+                    Dim koyouSoshitsuYmd As Date = New DateTime(koyouAgeDate.Year, 3, 31)
+                    _result.Add("KoyouSoshitsuYmd", koyouSoshitsuYmd)
                 Else
                     _result.Remove("KoyouSoshitsuYmd")
-                    Dim byear As Date = CDate(paramDate("Birthday")).AddYears(65)
-                    Dim ayear As Date = New DateTime(byear.Year, 3, 31)
-                    _result.Add("KoyouSoshitsuYmd", ayear)
+                    Dim koyouAgeDate As Date = CDate(paramDate("Birthday")).AddYears(65)
+                    Dim koyouSoshitsuYmd As Date = New DateTime(koyouAgeDate.Year, 3, 31)
+                    _result.Add("KoyouSoshitsuYmd", koyouSoshitsuYmd)
                 End If
 
             End If
@@ -281,7 +281,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             End If
 
             If paramDate("TaishokuYmd") IsNot DBNull.Value Then         '社員情報  退職年月日
-                Dim taishokuYmd_1 As Date = CDate(paramDate("TaishokuYmd"))
+                Dim taishokuYmd As Date = CDate(paramDate("TaishokuYmd"))
 
                 '資格喪失年月日【健康保険料】
                 '生年月日が設定されていて、退職年月日が資格喪失年月日【健康保険料】よりも前である場合、
@@ -290,7 +290,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                     ' A loss date is moved earlier to the day after retirement only when
                     ' retirement comes strictly before the age-based loss date. A later retirement
                     ' keeps the age-based date.
-                    If taishokuYmd_1.CompareTo(CDate(_result.Item("KenpoSoshitsuYmd"))) < 0 Then
+                    If taishokuYmd.CompareTo(CDate(_result.Item("KenpoSoshitsuYmd"))) < 0 Then
                         _result.Remove("KenpoSoshitsuYmd")
                         _result.Add("KenpoSoshitsuYmd", CDate(paramDate("TaishokuYmd")).AddDays(1))
                     End If
@@ -310,7 +310,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                     ' The date one day before age 40 is worked out again here because
                     ' KaigoShutokuYmd may already have been replaced by the hire date. Retiring
                     ' before that date leaves the age-based loss date unchanged.
-                    If taishokuYmd_1.CompareTo(_Age40BeforeDate) >= 0 AndAlso taishokuYmd_1.CompareTo(CDate(_result.Item("KaigoSoshitsuYmd"))) < 0 Then
+                    If taishokuYmd.CompareTo(_Age40BeforeDate) >= 0 AndAlso taishokuYmd.CompareTo(CDate(_result.Item("KaigoSoshitsuYmd"))) < 0 Then
                         _result.Remove("KaigoSoshitsuYmd")
                         _result.Add("KaigoSoshitsuYmd", CDate(paramDate("TaishokuYmd")).AddDays(1))
                     End If
@@ -324,7 +324,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 '資格喪失年月日【厚生年金保険料】
                 '退職年月日が資格喪失年月日【厚生年金保険料】よりも前である場合、退職年月日の翌日を資格喪失年月日【厚生年金保険料】に設定
                 If paramDate("Birthday") IsNot DBNull.Value Then
-                    If taishokuYmd_1.CompareTo(CDate(_result.Item("KounenSoshitsuYmd"))) < 0 Then
+                    If taishokuYmd.CompareTo(CDate(_result.Item("KounenSoshitsuYmd"))) < 0 Then
                         _result.Remove("KounenSoshitsuYmd")
                         _result.Add("KounenSoshitsuYmd", CDate(paramDate("TaishokuYmd")).AddDays(1))
                     End If
@@ -337,7 +337,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 '資格喪失年月日【雇用保険料】
                 '生年月日が設定されていて、退職年月日が資格喪失年月日【雇用保険料】よりも前である場合、退職年月日の翌日を資格喪失年月日【雇用保険料】に設定。						
                 If paramDate("Birthday") IsNot DBNull.Value Then
-                    If taishokuYmd_1.CompareTo(CDate(_result.Item("KoyouSoshitsuYmd"))) < 0 Then
+                    If taishokuYmd.CompareTo(CDate(_result.Item("KoyouSoshitsuYmd"))) < 0 Then
                         _result.Remove("KoyouSoshitsuYmd")
                         _result.Add("KoyouSoshitsuYmd", CDate(paramDate("TaishokuYmd")).AddDays(1))
                     End If
@@ -350,7 +350,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 '資格喪失年月日【厚生年金基金】
                 '生年月日が設定されていて、退職年月日が資格喪失年月日【厚生年金基金】よりも前である場合、退職年月日の翌日を資格喪失年月日【厚生年金基金】に設定
                 If paramDate("Birthday") IsNot DBNull.Value Then
-                    If taishokuYmd_1.CompareTo(CDate(_result.Item("KikinSoshitsuYmd"))) < 0 Then
+                    If taishokuYmd.CompareTo(CDate(_result.Item("KikinSoshitsuYmd"))) < 0 Then
                         _result.Remove("KikinSoshitsuYmd")
                         _result.Add("KikinSoshitsuYmd", CDate(paramDate("TaishokuYmd")).AddDays(1))
                     End If
@@ -375,14 +375,14 @@ Partial Public Class NkyDataIkoKomonsakiLogic
     ''' <returns>指定した年齢に達する日付</returns>
     ''' <remarks></remarks>
     Private Function GetAgeDate(ByVal birthDate As Date, ByVal age As Integer) As Date
-        Dim ad As Date = birthDate.AddYears(age)
+        Dim ageDate As Date = birthDate.AddYears(age)
         ' AddYears clamps 29 February to 28 February in a non-leap target year, so the day no
         ' longer matches and one day is added. Example: 2000-02-29 plus 75 years gives 2075-02-28,
         ' moved to 2075-03-01. Any other birth date keeps its day and is returned unchanged.
-        If birthDate.Day <> ad.Day Then
-            ad = birthDate.AddYears(age).AddDays(1)
+        If birthDate.Day <> ageDate.Day Then
+            ageDate = birthDate.AddYears(age).AddDays(1)
         End If
-        Return ad
+        Return ageDate
     End Function
 #End Region
 

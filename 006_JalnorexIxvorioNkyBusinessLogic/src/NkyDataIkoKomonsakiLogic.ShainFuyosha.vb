@@ -18,7 +18,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
     Private Function CreateShainHaigusha(ByVal usercontext As NkyUserContextData, ByVal logic As NkyCreateShainLogic, ByVal ds As NkyDataIkoSelectData, ByVal kanriID As Integer, ByVal komonsakiDs As NkyCreateKomonsakiData, ByVal shainDs As NkyCreateShainData) As NkyShainHaigushaData
         Dim haiDs As New NkyShainHaigushaData            'データセット
         Dim haiRow As NkyShainHaigushaData.M_NkyShainHaigushaRow 'データロウ
-        Dim date2 As New DateUtil
+        Dim dUtil As New DateUtil
         Dim outDs As NkyShainHaigushaData
         Dim TekiyoNen As Date
         Dim i, wareki As Integer
@@ -69,7 +69,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                     If IsNumeric(ShainRow(0).HAIGU_NENCHO_BURTHYEAR) Then
                         If IsNumeric(ShainRow(0).HAIGU_NENCHO_BURTHMONTH) Then
                             If IsNumeric(ShainRow(0).HAIGU_NENCHO_BURTHDAY) Then
-                                TekiyoNen = date2.ToChristianEra2(usercontext, wareki, Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHYEAR), Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHMONTH), Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHDAY))
+                                TekiyoNen = dUtil.ToChristianEra2(usercontext, wareki, Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHYEAR), Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHMONTH), Integer.Parse(ShainRow(0).HAIGU_NENCHO_BURTHDAY))
                                 ' A converted date of 1900/1/1 is not stored, so the birthday
                                 ' stays unset.
                                 If TekiyoNen.CompareTo(CDate("1900/1/1")) <> 0 Then
@@ -164,7 +164,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         Dim Y_Shogai As String                           '障害
 
         Dim Y_FuyoResult As String                       '扶養判定用
-        Dim date2 As New DateUtil
+        Dim dUtil As New DateUtil
         Dim TekiyoNen As Date
         Dim index, wareki As Integer
 
@@ -299,7 +299,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 ' All three parts must be numeric before conversion. Otherwise FuyoBirthday keeps
                 ' its fetched value.
                 If wareki <> 0 AndAlso IsNumeric(Y_BirthYear) AndAlso IsNumeric(Y_BirthMonth) AndAlso IsNumeric(Y_BirthDay) Then
-                    TekiyoNen = date2.ToChristianEra2(usercontext, wareki, Integer.Parse(Y_BirthYear), Integer.Parse(Y_BirthMonth), Integer.Parse(Y_BirthDay))
+                    TekiyoNen = dUtil.ToChristianEra2(usercontext, wareki, Integer.Parse(Y_BirthYear), Integer.Parse(Y_BirthMonth), Integer.Parse(Y_BirthDay))
                     If TekiyoNen.CompareTo(CDate("1900/1/1")) <> 0 Then
                         fuyoRow.FuyoBirthday = TekiyoNen
                     End If

@@ -33,8 +33,8 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         Dim ShainCode As String
         Dim ZipCode As String
         Dim Tel As String
-        Dim date_baf As Integer
-        Dim ds2 As NkyShainInfoData = New NkyShainInfoData
+        Dim eraNumber As Integer
+        Dim newDs As NkyShainInfoData = New NkyShainInfoData
         ' 共用Utilクラス　
         Dim dUtil As New DateUtil
 
@@ -75,22 +75,22 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '生年月日作成
         Select Case ShainRow(0).BURTH
             Case "M"
-                date_baf = DateUtil.EraNumber.Meiji
+                eraNumber = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = DateUtil.EraNumber.Taisho
+                eraNumber = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = DateUtil.EraNumber.Showa
+                eraNumber = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = DateUtil.EraNumber.Heisei
+                eraNumber = DateUtil.EraNumber.Heisei
             Case Else
-                date_baf = 0
+                eraNumber = 0
         End Select
-        ' An unknown letter leaves date_baf at 0, so the date is skipped and Birthday keeps
+        ' An unknown letter leaves eraNumber at 0, so the date is skipped and Birthday keeps
         ' its template value. A result equal to 1900/1/1 is also not stored.
-        If date_baf <> 0 AndAlso _
+        If eraNumber <> 0 AndAlso _
         IsNumeric(ShainRow(0).BURTHYEAR) AndAlso IsNumeric(ShainRow(0).BURTHMONTH) AndAlso _
         IsNumeric(ShainRow(0).BURTHDAY) Then
-            dateBirthday = dUtil.ToChristianEra2(usercontext, date_baf, Integer.Parse(ShainRow(0).BURTHYEAR), Integer.Parse(ShainRow(0).BURTHMONTH), Integer.Parse(ShainRow(0).BURTHDAY))
+            dateBirthday = dUtil.ToChristianEra2(usercontext, eraNumber, Integer.Parse(ShainRow(0).BURTHYEAR), Integer.Parse(ShainRow(0).BURTHMONTH), Integer.Parse(ShainRow(0).BURTHDAY))
             If dateBirthday.CompareTo(CDate("1900/1/1")) <> 0 Then
                 shainInfoData.M_NkyShainInfo(0).Birthday = dateBirthday
             End If
@@ -141,22 +141,22 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '入社日
         Select Case ShainRow(0).NYUSYA
             Case "M"
-                date_baf = DateUtil.EraNumber.Meiji
+                eraNumber = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = DateUtil.EraNumber.Taisho
+                eraNumber = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = DateUtil.EraNumber.Showa
+                eraNumber = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = DateUtil.EraNumber.Heisei
+                eraNumber = DateUtil.EraNumber.Heisei
             Case Else
-                date_baf = 0
+                eraNumber = 0
         End Select
-        ' This uses the same letter-to-index rule as the birthday. date_baf is reused here, so
+        ' This uses the same letter-to-index rule as the birthday. eraNumber is reused here, so
         ' the Select above must run before this test.
-        If date_baf <> 0 AndAlso _
+        If eraNumber <> 0 AndAlso _
         IsNumeric(ShainRow(0).NYUSYAYEAR) AndAlso IsNumeric(ShainRow(0).NYUSYAMONTH) AndAlso _
         IsNumeric(ShainRow(0).NYUSYADAY) Then
-            dateBirthday = dUtil.ToChristianEra2(usercontext, date_baf, Integer.Parse(ShainRow(0).NYUSYAYEAR), Integer.Parse(ShainRow(0).NYUSYAMONTH), Integer.Parse(ShainRow(0).NYUSYADAY))
+            dateBirthday = dUtil.ToChristianEra2(usercontext, eraNumber, Integer.Parse(ShainRow(0).NYUSYAYEAR), Integer.Parse(ShainRow(0).NYUSYAMONTH), Integer.Parse(ShainRow(0).NYUSYADAY))
             If dateBirthday.CompareTo(CDate("1900/1/1")) <> 0 Then
                 shainInfoData.M_NkyShainInfo(0).NyushaYmd = dateBirthday
             End If
@@ -165,22 +165,22 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         '退社日
         Select Case ShainRow(0).TAISYA
             Case "M"
-                date_baf = DateUtil.EraNumber.Meiji
+                eraNumber = DateUtil.EraNumber.Meiji
             Case "T"
-                date_baf = DateUtil.EraNumber.Taisho
+                eraNumber = DateUtil.EraNumber.Taisho
             Case "S"
-                date_baf = DateUtil.EraNumber.Showa
+                eraNumber = DateUtil.EraNumber.Showa
             Case "H"
-                date_baf = DateUtil.EraNumber.Heisei
+                eraNumber = DateUtil.EraNumber.Heisei
             Case Else
-                date_baf = 0
+                eraNumber = 0
         End Select
         ' This uses the same letter-to-index rule. A date that is not stored leaves
         ' TaishokuYmd null, and that decides ShainStatus below.
-        If date_baf <> 0 AndAlso _
+        If eraNumber <> 0 AndAlso _
         IsNumeric(ShainRow(0).TAISYAYEAR) AndAlso IsNumeric(ShainRow(0).TAISYAMONTH) AndAlso _
         IsNumeric(ShainRow(0).TAISYADAY) Then
-            dateBirthday = dUtil.ToChristianEra2(usercontext, date_baf, Integer.Parse(ShainRow(0).TAISYAYEAR), Integer.Parse(ShainRow(0).TAISYAMONTH), Integer.Parse(ShainRow(0).TAISYADAY))
+            dateBirthday = dUtil.ToChristianEra2(usercontext, eraNumber, Integer.Parse(ShainRow(0).TAISYAYEAR), Integer.Parse(ShainRow(0).TAISYAMONTH), Integer.Parse(ShainRow(0).TAISYADAY))
             If dateBirthday.CompareTo(CDate("1900/1/1")) <> 0 Then
                 shainInfoData.M_NkyShainInfo(0).TaishokuYmd = dateBirthday
             End If
@@ -331,13 +331,13 @@ Partial Public Class NkyDataIkoKomonsakiLogic
         shainInfoData.M_NkyShainInfo(0).SetJikanYuukyuFuyoNissuNull()
 
         ' データの取込
-        ds2.M_NkyShainInfo.ImportRow(shainInfoData.M_NkyShainInfo(0))
+        newDs.M_NkyShainInfo.ImportRow(shainInfoData.M_NkyShainInfo(0))
 
         ' The class-level ShainInfoRow is replaced with the rows of the returned set, and it
         ' holds one row here.
-        ShainInfoRow = CType(ds2.M_NkyShainInfo.Select, NkyShainInfoData.M_NkyShainInfoRow())
+        ShainInfoRow = CType(newDs.M_NkyShainInfo.Select, NkyShainInfoData.M_NkyShainInfoRow())
 
-        Return ds2
+        Return newDs
     End Function
 
     ''' <summary>
@@ -359,7 +359,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             ) As NkyShainFreeKoumokuData
 
         Dim shainFreeKoumokuData As NkyShainFreeKoumokuData
-        Dim ds2 As NkyShainFreeKoumokuData = New NkyShainFreeKoumokuData
+        Dim newDs As NkyShainFreeKoumokuData = New NkyShainFreeKoumokuData
 
         shainFreeKoumokuData = logic.CreateShainFreeKoumoku(usercontext, New NkyShainFreeKoumokuData)
 
@@ -408,10 +408,10 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                     End If
             End Select
 
-            ds2.M_NkyShainFreeKoumoku.ImportRow(dataRow)
+            newDs.M_NkyShainFreeKoumoku.ImportRow(dataRow)
         Next
 
-        Return ds2
+        Return newDs
     End Function
 
 
@@ -434,7 +434,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             ) As NkyShainKyuyoShikyubiData
 
         Dim shainKyuyoShikyubiData As NkyShainKyuyoShikyubiData
-        Dim ds2 As NkyShainKyuyoShikyubiData = New NkyShainKyuyoShikyubiData
+        Dim newDs As NkyShainKyuyoShikyubiData = New NkyShainKyuyoShikyubiData
         Dim kyuShikyuHi() As String
         Dim shikyubi As Date
 
@@ -492,10 +492,10 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 End If
             End If
 
-            ds2.M_NkyShainKyuyoShikyubi.ImportRow(dataRow)
+            newDs.M_NkyShainKyuyoShikyubi.ImportRow(dataRow)
         Next
 
-        Return ds2
+        Return newDs
     End Function
 
     ''' <summary>
@@ -517,7 +517,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
             ) As NkyShainShoyoShikyubiData
 
         Dim shainShoyoShikyubiData As NkyShainShoyoShikyubiData
-        Dim ds2 As NkyShainShoyoShikyubiData = New NkyShainShoyoShikyubiData
+        Dim newDs As NkyShainShoyoShikyubiData = New NkyShainShoyoShikyubiData
         Dim shoyoShikyuShi() As String
         Dim shikyubi As Date
 
@@ -561,10 +561,10 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 End If
             End If
 
-            ds2.M_NkyShainShoyoShikyubi.ImportRow(dataRow)
+            newDs.M_NkyShainShoyoShikyubi.ImportRow(dataRow)
         Next
 
-        Return ds2
+        Return newDs
     End Function
 
 End Class

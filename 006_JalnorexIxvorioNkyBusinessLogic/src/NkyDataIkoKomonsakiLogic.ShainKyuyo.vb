@@ -571,7 +571,7 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                                                                  usercontext, _
                                                                  New NkyShainKanyuRirekiData(), _
                                                                  komonsakiDs.NkyHokenData)
-        Dim hokenStr As Boolean
+        Dim hihokenshaKbn As Boolean
         For Each row As NkyShainKanyuRirekiData.M_NkyShainKanyuRirekiRow In shainhokenKanyuRirekiDs.M_NkyShainKanyuRireki.Select()
             row.KanriID = kanriID
             ' Types 1 and 2 use the same health-insurance rule. Type 4 depends only on the pension
@@ -580,47 +580,47 @@ Partial Public Class NkyDataIkoKomonsakiLogic
                 Case 1 '健康保険
                     If ShainRow(0).SYAHO_KENKOKU = "1" And KyuyoRow(0).KENHO <> "0" Then
                         '社会保険加入区分(健康)が［1］で、給与：健康保険に●ありの場合
-                        hokenStr = True
+                        hihokenshaKbn = True
                     Else
-                        hokenStr = False
+                        hihokenshaKbn = False
                     End If
                 Case 2
                     ' This is the same condition as type 1, so the two types are always enrolled
                     ' together.
                     If ShainRow(0).SYAHO_KENKOKU = "1" And KyuyoRow(0).KENHO <> "0" Then
                         '社会保険加入区分(健康)が［1］で、給与：健康保険に●ありの場合
-                        hokenStr = True
+                        hihokenshaKbn = True
                     Else
-                        hokenStr = False
+                        hihokenshaKbn = False
                     End If
                 Case 3 '厚生年金
                     If ShainRow(0).SYAHO_KOUSEIKU = "1" And KyuyoRow(0).KOSEI <> "0" Then
                         '社会保険加入区分(厚生)が［1］で、給与：厚生年金に●ありの場合
-                        hokenStr = True
+                        hihokenshaKbn = True
                     Else
-                        hokenStr = False
+                        hihokenshaKbn = False
                     End If
                 Case 4 '年金基金  20111222 追加
                     If KyuyoRow(0).NENKIN <> "0" Then
                         '給与：年金基金に●ありの場合
-                        hokenStr = True
+                        hihokenshaKbn = True
                     Else
-                        hokenStr = False
+                        hihokenshaKbn = False
                     End If
                 Case 5 '雇用保険
                     ' Only employment-insurance classes "2" and "3" count as enrolled. Any other
                     ' class, including blank, means not enrolled.
                     If KyuyoRow(0).KOYOKU = "2" Or KyuyoRow(0).KOYOKU = "3" Then
                         '給与：雇用区に●ありの場合
-                        hokenStr = True
+                        hihokenshaKbn = True
                     Else
-                        hokenStr = False
+                        hihokenshaKbn = False
                     End If
                 ' An unknown insurance type is always recorded as not enrolled.
                 Case Else
-                    hokenStr = False
+                    hihokenshaKbn = False
             End Select
-            row.HihokenshaKbn = hokenStr
+            row.HihokenshaKbn = hihokenshaKbn
             ' Every history row is written with acquisition type "1" and update type "0", whatever
             ' the enrolment result.
             row.ShikakuShutokuKbn = "1"
