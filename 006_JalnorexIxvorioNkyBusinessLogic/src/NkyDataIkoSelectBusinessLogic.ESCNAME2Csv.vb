@@ -152,9 +152,9 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
     Private Function GetMasterData_ESVMAST(ByVal DatPath As String) As ESVMAST()
         Dim reccnt As Integer
         Dim ReadData As ESVMAST() = New ESVMAST(0) {}
-        Dim sd As FileInfo = New FileInfo(DatPath)
+        Dim datFileInfo As FileInfo = New FileInfo(DatPath)
         Dim lenofdat As Integer
-        lenofdat = CInt(sd.Length)
+        lenofdat = CInt(datFileInfo.Length)
 
         ' The division is integer division, which drops any remainder. So a partial record at the
         ' end of the file is not counted: 260 bytes with
@@ -168,19 +168,19 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
         ReDim ReadData(reccnt - 1)
 
-        Dim ad As Array = ReadData
+        Dim readArray As Array = ReadData
 
         Dim fno As Integer = FreeFile()
         FileOpen(fno, DatPath, OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         ' FileGet fills the array from the start of the file, one record per element. The array
         ' must be sized with ReDim first, because only that many records are read.
         Try
-            FileGet(fno, ad)
+            FileGet(fno, readArray)
         Finally
             FileClose(fno)
         End Try
 
-        ReadData = CType(ad, ESVMAST())
+        ReadData = CType(readArray, ESVMAST())
 
         Return ReadData
     End Function
@@ -219,28 +219,28 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
 
 #Region "らーく人事互換用"
     Private Function GetMasterData_ESSYMAST2(ByVal DatPath As String) As ESSYMAST2()
-        Dim sa As ESSYMAST2()
-        Dim dts As ESSYMAST2()
+        Dim readData As ESSYMAST2()
+        Dim masterDatas As ESSYMAST2()
         Dim lenofdat As Integer
-        Dim dlen As Integer
+        Dim reccnt As Integer
         Dim fno As Integer
         Dim i As Integer
-        sa = New ESSYMAST2(0) {}
-        Dim ss As FileInfo = New FileInfo(DatPath)
-        lenofdat = CInt(ss.Length)
+        readData = New ESSYMAST2(0) {}
+        Dim datFileInfo As FileInfo = New FileInfo(DatPath)
+        lenofdat = CInt(datFileInfo.Length)
         ' Unlike GetMasterData_ESVMAST, this returns Nothing rather than an empty array when the
         ' file is shorter than one record.
-        dlen = lenofdat \ Len(sa(0))
-        If dlen < 1 Then
+        reccnt = lenofdat \ Len(readData(0))
+        If reccnt < 1 Then
             'ＣＳＶマスターにセットすべきデータがない
             Return Nothing
         End If
 
-        ReDim sa(dlen - 1)
+        ReDim readData(reccnt - 1)
 
         'データを取り込む
-        Dim ad As Array
-        ad = sa
+        Dim readArray As Array
+        readArray = readData
 
         'ファイルＮｏ．を設定する
         fno = FreeFile()
@@ -248,20 +248,20 @@ Partial Public Class NkyDataIkoSelectBusinessLogic
         FileOpen(fno, DatPath, OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
 
         Try
-            FileGet(fno, ad)
+            FileGet(fno, readArray)
         Finally
             FileClose(fno)
         End Try
 
-        dts = CType(ad, ESSYMAST2())
+        masterDatas = CType(readArray, ESSYMAST2())
 
-        For i = 0 To dts.Length - 1
+        For i = 0 To masterDatas.Length - 1
             ' corresponding to carriage return linefeed in text field of DB.
-            dts(i).ADRESS1 = dts(i).ADRESS1.Replace(vbCrLf, "")
-            dts(i).ADRESS2 = dts(i).ADRESS2.Replace(vbCrLf, "")
+            masterDatas(i).ADRESS1 = masterDatas(i).ADRESS1.Replace(vbCrLf, "")
+            masterDatas(i).ADRESS2 = masterDatas(i).ADRESS2.Replace(vbCrLf, "")
         Next
 
-        Return dts
+        Return masterDatas
     End Function
 #End Region
 

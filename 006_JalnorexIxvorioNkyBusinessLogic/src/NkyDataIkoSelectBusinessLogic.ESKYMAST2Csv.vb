@@ -41,11 +41,11 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         'マスターデータを取得する(ESKYMAST2 給与所得控除後等の金額の計算書マスター)
         Dim mDatas() As NkyDataIkoSelectBusinessLogic.ESKYMAST2 = GetMasterData_ESKYMAST2(DatPath)
         Dim output As StringBuilder
-        Dim w1 As StreamWriter
+        Dim csvWriter As StreamWriter
         Dim TargetAdjustness() As NkyDataIkoSelectBusinessLogic.ESKYMAST2 = Nothing
         Dim tKinmuFor As Integer
-        Dim d1 As DateTime
-        Dim d2 As DateTime
+        Dim startMonthStartDate As DateTime
+        Dim startMonthEndDate As DateTime
         Dim ACFileInfo As IO.FileInfo
         Dim ACDirName As String
         Dim USEDatPath As String
@@ -63,7 +63,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         ' Append mode keeps any existing content at CSVPath. A second run adds the same rows
         ' again.
-        w1 = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        csvWriter = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Dim msCount As Integer
         Dim i As Integer
@@ -104,8 +104,8 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         ClsDateUtil = New Framework.Library.DateUtil
 
         'かんむ年からだと計算がややこしいため西暦に変換する
-        d1 = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 1)
-        d2 = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 31)
+        startMonthStartDate = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 1)
+        startMonthEndDate = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, tKinmuFor, 1, 31)
 
         Dim TargetSNO As String
 
@@ -117,16 +117,16 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
                 tBaseESSYMAST2 = GetMasterData_ESSYMAST2(tBasePath)
 
                 ' Adds staff who left during the period. Each base record with TAISYA "H" and
-                ' a leaving date inside d1..d2 adds the first previous-month ESKYMAST2 record
-                ' with the same SNO. Nothing is added when the previous-month file was
-                ' missing.
+                ' a leaving date inside startMonthStartDate..startMonthEndDate adds the first
+                ' previous-month ESKYMAST2 record with the same SNO. Nothing is added when the
+                ' previous-month file was missing.
                 For msCount = 0 To tBaseESSYMAST2.Length - 1
                     With tBaseESSYMAST2(msCount)
                         'タイプ が H
                         If .TAISYA.Trim = "H" Then
                             ' CInt throws if the stored year, month or day is not numeric.
                             tEssymathDate = ClsDateUtil.ToChristianEra(Framework.Library.DateUtil.EraNumber.Heisei, CInt(.TAISYAYEAR), CInt(.TAISYAMONTH), CInt(.TAISYADAY))
-                            If tEssymathDate >= d1 AndAlso tEssymathDate <= d2 Then
+                            If tEssymathDate >= startMonthStartDate AndAlso tEssymathDate <= startMonthEndDate Then
                                 If TargetAdjustness IsNot Nothing Then
                                     For i = 0 To TargetAdjustness.Length - 1
                                         If TargetAdjustness(i).SNO = .SNO Then
@@ -320,14 +320,14 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
 
                 'd. 取得データを行頭から行末まで、後ろにスペースを付加する処理をせずCSV書込
-                w1.WriteLine(output.ToString)
+                csvWriter.WriteLine(output.ToString)
 
             End With
 
         Next
 
         'ファイルを閉じる
-        w1.Close()
+        csvWriter.Close()
 
         Return True
     End Function
@@ -344,14 +344,14 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
     Private Function GetMasterData_ESBMAST(ByVal DatPath As String) As NkyDataIkoSelectBusinessLogic.ESBMAST()
         Dim ACReadCount As Integer
         Dim ACFileLength As Integer
-        Dim Start As FileInfo
-        Dim p2 As Integer
+        Dim datFileInfo As FileInfo
+        Dim fileNo As Integer
         Dim ret() As NkyDataIkoSelectBusinessLogic.ESBMAST
 
         ReDim ret(0)
-        Start = New FileInfo(DatPath)
+        datFileInfo = New FileInfo(DatPath)
         ' CInt throws for files larger than Integer.MaxValue bytes.
-        ACFileLength = CInt(Start.Length)
+        ACFileLength = CInt(datFileInfo.Length)
 
         'ファイルの件数
         ACReadCount = ACFileLength \ Len(ret(0))
@@ -369,14 +369,14 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         ' FreeFile returns a file number not in use, so the FileOpen below does not collide
         ' with another open file.
-        p2 = FreeFile()
+        fileNo = FreeFile()
 
-        FileOpen(p2, DatPath, OpenMode.Binary)
+        FileOpen(fileNo, DatPath, OpenMode.Binary)
 
         Try
-            FileGet(p2, ret)
+            FileGet(fileNo, ret)
         Finally
-            FileClose(p2)
+            FileClose(fileNo)
         End Try
 
         Return ret
@@ -401,7 +401,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         Dim mDatas() As NkyDataIkoSelectBusinessLogic.ESBMAST
         Dim output As StringBuilder
-        Dim w1 As StreamWriter
+        Dim csvWriter As StreamWriter
 
         mDatas = GetMasterData_ESBMAST(DatPath)
 
@@ -413,7 +413,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         'フォルダがない場合、作成する
         CreateCSVFolder(CSVPath)
 
-        w1 = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        csvWriter = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Dim i As Integer
 
@@ -434,12 +434,12 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
             output.Append(mDatas(i).GNAMEKANA2)
 
             '書き込み
-            w1.WriteLine(output.ToString)
+            csvWriter.WriteLine(output.ToString)
 
         Next
 
         'ファイルを閉じる
-        w1.Close()
+        csvWriter.Close()
 
         Return True
     End Function
@@ -456,13 +456,13 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
     Private Function GetMasterData_ESHTBL2(ByVal DatPath As String) As NkyDataIkoSelectBusinessLogic.ESHTBL2()
         Dim ACReadCount As Integer
         Dim ACFileLength As Integer
-        Dim Start As FileInfo
-        Dim p2 As Integer
+        Dim datFileInfo As FileInfo
+        Dim fileNo As Integer
         Dim ret() As NkyDataIkoSelectBusinessLogic.ESHTBL2
 
         ReDim ret(0)
-        Start = New FileInfo(DatPath)
-        ACFileLength = CInt(Start.Length)
+        datFileInfo = New FileInfo(DatPath)
+        ACFileLength = CInt(datFileInfo.Length)
 
         'ファイルの件数
         ACReadCount = ACFileLength \ Len(ret(0))
@@ -474,14 +474,14 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         ReDim ret(0 To ACReadCount - 1)
 
-        p2 = FreeFile()
+        fileNo = FreeFile()
 
-        FileOpen(p2, DatPath, OpenMode.Binary)
+        FileOpen(fileNo, DatPath, OpenMode.Binary)
 
         Try
-            FileGet(p2, ret)
+            FileGet(fileNo, ret)
         Finally
-            FileClose(p2)
+            FileClose(fileNo)
         End Try
 
         Return ret
@@ -506,7 +506,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         Dim mDatas() As NkyDataIkoSelectBusinessLogic.ESHTBL2
         Dim output As StringBuilder
-        Dim w1 As StreamWriter
+        Dim csvWriter As StreamWriter
 
         mDatas = GetMasterData_ESHTBL2(DatPath)
 
@@ -518,7 +518,7 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
         'フォルダがない場合、作成する
         CreateCSVFolder(CSVPath)
 
-        w1 = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
+        csvWriter = New StreamWriter(CSVPath, True, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Dim i As Integer
 
@@ -545,12 +545,12 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
             output.Append(mDatas(i).DAY)
 
             '書き込み
-            w1.WriteLine(output.ToString)
+            csvWriter.WriteLine(output.ToString)
 
         Next
 
         'ファイルを閉じる
-        w1.Close()
+        csvWriter.Close()
 
         Return True
     End Function
@@ -567,13 +567,13 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
     Private Function GetMasterData_ESKTITBL2(ByVal DatPath As String) As NkyDataIkoSelectBusinessLogic.ESKTITBL2()
         Dim ACReadCount As Integer
         Dim ACFileLength As Integer
-        Dim Start As FileInfo
-        Dim p2 As Integer
+        Dim datFileInfo As FileInfo
+        Dim fileNo As Integer
         Dim ret() As NkyDataIkoSelectBusinessLogic.ESKTITBL2
 
         ReDim ret(0)
-        Start = New FileInfo(DatPath)
-        ACFileLength = CInt(Start.Length)
+        datFileInfo = New FileInfo(DatPath)
+        ACFileLength = CInt(datFileInfo.Length)
 
         'ファイルの件数
         ACReadCount = ACFileLength \ Len(ret(0))
@@ -585,14 +585,14 @@ Private Function PutCSV_ESKYMAST2(ByVal DatPath As String, _
 
         ReDim ret(0 To ACReadCount - 1)
 
-        p2 = FreeFile()
+        fileNo = FreeFile()
 
-        FileOpen(p2, DatPath, OpenMode.Binary)
+        FileOpen(fileNo, DatPath, OpenMode.Binary)
 
         Try
-            FileGet(p2, ret)
+            FileGet(fileNo, ret)
         Finally
-            FileClose(p2)
+            FileClose(fileNo)
         End Try
 
         Return ret
