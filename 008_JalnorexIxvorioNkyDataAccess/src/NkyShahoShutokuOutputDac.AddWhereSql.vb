@@ -89,13 +89,13 @@ Partial Public Class NkyShahoShutokuOutputDac
                 ' There is no leading space here; the NaibuID condition before it already ends
                 ' with one.
                 sqlWhere.Append("AND (")
-                For scnt As Integer = 0 To commonInfo.SelectList.Length - 1
+                For idx As Integer = 0 To commonInfo.SelectList.Length - 1
                     ' Only the last item has no trailing OR. For three items this gives
                     ' (…@KanriIDList0) OR (…@KanriIDList1) OR (…@KanriIDList2).
-                    If scnt = commonInfo.SelectList.Length - 1 Then
-                        sqlWhere.Append("   (INfoA.KanriIDKA = @KanriIDList" & NullReplace.NStr(scnt) & ")")
+                    If idx = commonInfo.SelectList.Length - 1 Then
+                        sqlWhere.Append("   (INfoA.KanriIDKA = @KanriIDList" & NullReplace.NStr(idx) & ")")
                     Else
-                        sqlWhere.Append("   (INfoA.KanriIDKA = @KanriIDList" & NullReplace.NStr(scnt) & ") OR")
+                        sqlWhere.Append("   (INfoA.KanriIDKA = @KanriIDList" & NullReplace.NStr(idx) & ") OR")
                     End If
                 Next
                 sqlWhere.Append(")")

@@ -70,14 +70,14 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         sql.Append("  FROM T_NkyShoyoMeisaiSonota ")
         sql.Append("  WHERE JimushoID = @JimushoID ")
         sql.Append("  AND NaibuID = @NaibuID ")
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
         prmc.Add("@JimushoID", JimushoID)
         prmc.Add("@NaibuID", NaibuID)
         If con Is Nothing Then
             ' With no con, trans is not passed even if given.
-            Return Me.ExecSelect(sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         Else
-            Return Me.ExecSelect(con, trans, sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(con, trans, sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         End If
     End Function
 #End Region
@@ -132,15 +132,15 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         sql.Append("  AND NaibuID = @NaibuID ")
         sql.Append("  AND kai = @kai ")
         sql.Append("  AND KanriID = @KanriID ")
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
         prmc.Add("@JimushoID", JimushoID)
         prmc.Add("@NaibuID", NaibuID)
         prmc.Add("@kai", kai)
         prmc.Add("@KanriID", KanriID)
         If con Is Nothing Then
-            Return Me.ExecSelect(sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         Else
-            Return Me.ExecSelect(con, trans, sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(con, trans, sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         End If
     End Function
 #End Region
@@ -218,15 +218,15 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         End If
         ' Parameter names, not the order they are added, tie values to the SQL, so adding the
         ' fixed ones after the list is harmless.
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
         prmc.Add("@JimushoID", JimushoID)
         prmc.Add("@NaibuID", NaibuID)
         prmc.Add("@kai", kai)
         prmc.Add("@KoyouKbnID", KoyouKbnID)
         If con Is Nothing Then
-            Return Me.ExecSelect(sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         Else
-            Return Me.ExecSelect(con, trans, sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(con, trans, sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         End If
     End Function
 #End Region
@@ -315,7 +315,7 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         ' LastUpdateTime is always set by the server here, so any LastUpdateTime on the row is
         ' ignored. Compare InsertInfo2, which uses the client clock.
         sql.Append("           ,GETDATE()) ")
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
 
         prmc.Add("@JimushoID")
         prmc.Add("@NaibuID")
@@ -365,9 +365,9 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
 
             ' With no con, trans is not passed even if given.
             If con Is Nothing Then
-                cnt += Me.ExecInsert(sql1, prmc, DataVersion)
+                cnt += Me.ExecInsert(sqlText, prmc, DataVersion)
             Else
-                cnt += Me.ExecInsert(con, trans, sql1, prmc, DataVersion)
+                cnt += Me.ExecInsert(con, trans, sqlText, prmc, DataVersion)
             End If
         Next
         Return cnt
@@ -424,11 +424,11 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         ' Deletes every line item of the employee, across all Kai and KanriID. The return is
         ' the number of rows removed, 0 when none matched.
         Dim prmc As New ParameterCollection
-        Dim sql1 As String = ""
+        Dim sqlText As String = ""
 
-        sql1 += "DELETE FROM T_NkyShoyoMeisaiSonota "
-        sql1 += "  WHERE JimushoID = @JimushoID "
-        sql1 += "  AND NaibuID = @NaibuID "
+        sqlText += "DELETE FROM T_NkyShoyoMeisaiSonota "
+        sqlText += "  WHERE JimushoID = @JimushoID "
+        sqlText += "  AND NaibuID = @NaibuID "
 
         prmc.Add("@JimushoID")
         prmc.Add("@NaibuID")
@@ -438,9 +438,9 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         prmc("@JimushoID").Value = JimushoID
         prmc("@NaibuID").Value = NaibuID
         If con Is Nothing Then
-            cnt += Me.ExecDelete(sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(sqlText, prmc, DataVersion)
         Else
-            cnt += Me.ExecDelete(con, trans, sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(con, trans, sqlText, prmc, DataVersion)
         End If
 
         Return cnt
@@ -467,11 +467,11 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         ' Same as the two-key delete, but only for the given KanriID, across all Kai and
         ' Tsuki.
         Dim prmc As New ParameterCollection
-        Dim sql1 As String = ""
+        Dim sqlText As String = ""
 
-        sql1 += "DELETE FROM T_NkyShoyoMeisaiSonota "
-        sql1 += "  WHERE JimushoID = @JimushoID "
-        sql1 += "  AND NaibuID = @NaibuID AND KanriID =@KanriID"
+        sqlText += "DELETE FROM T_NkyShoyoMeisaiSonota "
+        sqlText += "  WHERE JimushoID = @JimushoID "
+        sqlText += "  AND NaibuID = @NaibuID AND KanriID =@KanriID"
 
         prmc.Add("@JimushoID")
         prmc.Add("@NaibuID")
@@ -483,9 +483,9 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         prmc("@NaibuID").Value = NaibuID
         prmc("@KanriID").Value = KanriID
         If con Is Nothing Then
-            cnt += Me.ExecDelete(sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(sqlText, prmc, DataVersion)
         Else
-            cnt += Me.ExecDelete(con, trans, sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(con, trans, sqlText, prmc, DataVersion)
         End If
 
         Return cnt
@@ -519,26 +519,26 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         ' Deletes by Kai and KoyouKbnID, narrowed to the listed KanriID values only when the
         ' list is non-empty.
         Dim prmc As New ParameterCollection
-        Dim sql1 As String = ""
+        Dim sqlText As String = ""
 
-        sql1 += "DELETE FROM T_NkyShoyoMeisaiSonota "
-        sql1 += "  WHERE JimushoID = @JimushoID "
-        sql1 += "  AND NaibuID = @NaibuID AND Kai =@Kai AND KoyouKbnID = @KoyouKbnID"
+        sqlText += "DELETE FROM T_NkyShoyoMeisaiSonota "
+        sqlText += "  WHERE JimushoID = @JimushoID "
+        sqlText += "  AND NaibuID = @NaibuID AND Kai =@Kai AND KoyouKbnID = @KoyouKbnID"
 
         ' An empty KanriID adds no KanriID filter, so every line item for this Kai and
         ' KoyouKbnID is deleted. KanriID must not be Nothing, because Length would throw.
         If KanriID.Length > 0 Then
             Dim ids As String() = KanriID.Split(","c)
-            sql1 &= "  AND KanriID in ( "
+            sqlText &= "  AND KanriID in ( "
             For n As Integer = 0 To ids.Length - 1
-                If n > 0 Then sql1 &= ","
-                sql1 &= "@KanriID" & n
+                If n > 0 Then sqlText &= ","
+                sqlText &= "@KanriID" & n
                 ' Each id is trimmed and sent as its own string parameter. For example, "3, 5"
                 ' becomes "AND KanriID in ( @KanriID0,@KanriID1 )" with "3" and "5". A blank
                 ' element, as in "3,,5", is sent as an empty string.
                 prmc.Add("@KanriID" & n, ids(n).Trim())
             Next
-            sql1 &= " )"
+            sqlText &= " )"
         End If
 
         prmc.Add("@JimushoID")
@@ -555,9 +555,9 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         prmc("@Kai").Value = Kai
         prmc("@KoyouKbnID").Value = KoyouKbnID
         If con Is Nothing Then
-            cnt += Me.ExecDelete(sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(sqlText, prmc, DataVersion)
         Else
-            cnt += Me.ExecDelete(con, trans, sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(con, trans, sqlText, prmc, DataVersion)
         End If
 
         Return cnt
@@ -614,7 +614,7 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
         sql.Append("        AND KanriID = @KanriID ")
         sql.Append("        AND KoyouKbnID = @KoyouKbnID ")
         sql.Append("        AND KoumokuLayoutID = @KoumokuLayoutID ")
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
 
         prmc.Add("@JimushoID")
         prmc.Add("@NaibuID")
@@ -666,9 +666,9 @@ Public Class NkyShoyoMeisaiSonotaDac : Inherits Framework.DataAccess.DacBase : I
             ' With no con, trans is not passed even if given, so the update runs outside that
             ' transaction.
             If con Is Nothing Then
-                cnt += Me.ExecUpdate(sql1, prmc, DataVersion)
+                cnt += Me.ExecUpdate(sqlText, prmc, DataVersion)
             Else
-                cnt += Me.ExecUpdate(con, trans, sql1, prmc, DataVersion)
+                cnt += Me.ExecUpdate(con, trans, sqlText, prmc, DataVersion)
             End If
         Next
         Return cnt
@@ -739,13 +739,13 @@ Public Class NkyShoyoShikyubiDac : Inherits Framework.DataAccess.DacBase : Imple
         sql.Append("      ,LastUpdateTime ")
         sql.Append("  FROM M_NkyShoyoShikyubi ")
         sql.Append("  WHERE (JimushoID = @JimushoID) AND (NaibuID = @NaibuID) ")
-        Dim sql1 As String = sql.ToString
+        Dim sqlText As String = sql.ToString
         prmc.Add("@JimushoID", JimushoID)
         prmc.Add("@NaibuID", NaibuID)
         If con Is Nothing Then
-            Return Me.ExecSelect(sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         Else
-            Return Me.ExecSelect(con, trans, sql1, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
+            Return Me.ExecSelect(con, trans, sqlText, prmc, AddressOf Me.GeDBTableInfo, DataVersion)
         End If
     End Function
 
@@ -774,10 +774,10 @@ Public Class NkyShoyoShikyubiDac : Inherits Framework.DataAccess.DacBase : Imple
         ' Removes all payment-date records of the employee, with no narrowing by ShikyuKbnID,
         ' Tsuki or Kai. The return is the number of rows removed.
         Dim prmc As New ParameterCollection
-        Dim sql1 As String = ""
+        Dim sqlText As String = ""
 
-        sql1 += "DELETE FROM M_NkyShoyoShikyubi "
-        sql1 += "      WHERE (JimushoID = @JimushoID) AND (NaibuID = @NaibuID) "
+        sqlText += "DELETE FROM M_NkyShoyoShikyubi "
+        sqlText += "      WHERE (JimushoID = @JimushoID) AND (NaibuID = @NaibuID) "
 
         prmc.Add("@JimushoID")
         prmc.Add("@NaibuID")
@@ -789,9 +789,9 @@ Public Class NkyShoyoShikyubiDac : Inherits Framework.DataAccess.DacBase : Imple
 
         ' With no con, trans is not passed even if given.
         If con Is Nothing Then
-            cnt += Me.ExecDelete(sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(sqlText, prmc, DataVersion)
         Else
-            cnt += Me.ExecDelete(con, trans, sql1, prmc, DataVersion)
+            cnt += Me.ExecDelete(con, trans, sqlText, prmc, DataVersion)
         End If
 
         Return cnt
