@@ -250,7 +250,7 @@ Partial Public Class frmNkyShainBasicInfo
             ' 2014/04 社員検索の定時・再雇用単位取得対応 ADD END
 
             Dim parentBase As FormBase
-            Dim form2 As FormBase
+            Dim searchForm As FormBase
 
             ' This is the status code sent to the search: 0 enrolled, 1 employed, 2 retired. Any
             ' state other than the first two buttons counts as retired.
@@ -350,7 +350,7 @@ Partial Public Class frmNkyShainBasicInfo
             parentBase = DirectCast(Me.ParentForm, FormBase)
 
             'フォームナビゲーター生成 
-            form2 = Me.form
+            searchForm = Me.form
 
             '初回だけフォーム生成
             If (form Is Nothing) Then
@@ -360,20 +360,20 @@ Partial Public Class frmNkyShainBasicInfo
             End If
 
             form.StartPosition = FormStartPosition.CenterScreen
-            form2 = Me.form
+            searchForm = Me.form
 
-            form2.FormID = form2.Name
-            form2.HelpID = form2.Name
-            form2.DataHolder = nkyShainSearchDataHolder
-            form2.IsModalDialog = True
-            form2.SetFormOpenMode(FwkConst.FormOpenMode.Add)
+            searchForm.FormID = searchForm.Name
+            searchForm.HelpID = searchForm.Name
+            searchForm.DataHolder = nkyShainSearchDataHolder
+            searchForm.IsModalDialog = True
+            searchForm.SetFormOpenMode(FwkConst.FormOpenMode.Add)
 
             If Not (form Is Nothing) Then
                 ' The search window receives its own copy of the parent's user context rather than
                 ' sharing it.
-                form2.UserContext = FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
+                searchForm.UserContext = FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
             Else
-                form2.UserContext = Me.UserContext
+                searchForm.UserContext = Me.UserContext
             End If
 
             ' Show does not wait. The input form is raised straight after, and ShainInfoSelect

@@ -62,11 +62,11 @@ Partial Public Class frmNkyShainBasicInfo
             'データセットの取得
             '1)社員情報
             '2)以外部データのチェック用。変更点のチェック用
-            Dim tmpData As NkyShainInfoData = shainInfoInputForm.NkyShainInfoInputData.NkyShainInfoData
-            If tmpData.Tables(0).Rows.Count > 0 Then
+            Dim shainInfoData As NkyShainInfoData = shainInfoInputForm.NkyShainInfoInputData.NkyShainInfoData
+            If shainInfoData.Tables(0).Rows.Count > 0 Then
                 Dim nkyShainInfoDatarow As NkyShainInfoData.M_NkyShainInfoRow
                 Dim rowdata As DataRow()
-                rowdata = tmpData.Tables(0).Select()
+                rowdata = shainInfoData.Tables(0).Select()
                 ' Select() with no filter skips rows marked Deleted, so a table that still counts
                 ' rows can return none here. That case is taken as deleted from another terminal,
                 ' and True is returned with nothing written and no pay-date, free-item or
@@ -299,7 +299,7 @@ Partial Public Class frmNkyShainBasicInfo
                 End If
             End If
 
-            Dim tmp As NkyShainFreeKoumokuData = shainInfoInputForm.NkyShainInfoInputData.NkyShainFreeKoumokuData
+            Dim shainFreeKoumokuData1 As NkyShainFreeKoumokuData = shainInfoInputForm.NkyShainInfoInputData.NkyShainFreeKoumokuData
             Dim rows() As DataRow
 
             '社員情報データの管理ID
@@ -340,7 +340,7 @@ Partial Public Class frmNkyShainBasicInfo
             Next
 
             'フリー項目１
-            rows = tmp.Tables(0).Select("KanriID = '" & shainKanriID & "' AND FreeMidashiID = '1'")
+            rows = shainFreeKoumokuData1.Tables(0).Select("KanriID = '" & shainKanriID & "' AND FreeMidashiID = '1'")
             If rows.Length > 0 Then
                 '社員フリー項目データを取得
                 frmBasicInfoData = CType(rows(0), NkyShainFreeKoumokuData.M_NkyShainFreeKoumokuRow)
@@ -372,7 +372,7 @@ Partial Public Class frmNkyShainBasicInfo
             End If
             ' AcceptChanges marks the free-item rows Unchanged, so any later step that relies on
             ' RowState no longer sees these edits as pending.
-            tmp.AcceptChanges()
+            shainFreeKoumokuData1.AcceptChanges()
 
 
             'フリー項目２
@@ -506,7 +506,7 @@ Partial Public Class frmNkyShainBasicInfo
             ' After AcceptChanges the employee row reads as Unchanged, so the year-end link flag
             ' below is decided by comparing against m_InitialShainInfoData rather than by
             ' RowState.
-            tmpData.AcceptChanges()
+            shainInfoData.AcceptChanges()
 
             '税法に関わる変数変更有りの場合
             If variableChangeFlag Then
@@ -615,12 +615,12 @@ Partial Public Class frmNkyShainBasicInfo
             End If
 
             '更新対象が社員情報テーブルにある時
-            If 0 < tmpData.M_NkyShainInfo.Count Then
+            If 0 < shainInfoData.M_NkyShainInfo.Count Then
                 '連動改定の情報を更新する場合とそうでない場合
-                If NkyCommon.CheckChangedData(m_InitialShainInfoData.M_NkyShainInfo, tmpData.M_NkyShainInfo, tmpData.M_NkyShainInfo(0).NenchoRendoTaishoKbn) Then
+                If NkyCommon.CheckChangedData(m_InitialShainInfoData.M_NkyShainInfo, shainInfoData.M_NkyShainInfo, shainInfoData.M_NkyShainInfo(0).NenchoRendoTaishoKbn) Then
                     ' This only raises the flag. An unchanged comparison never resets a True that
                     ' is already stored.
-                    tmpData.M_NkyShainInfo(0).NenchoRendoTaishoKbn = True
+                    shainInfoData.M_NkyShainInfo(0).NenchoRendoTaishoKbn = True
                 End If
             End If
 

@@ -95,12 +95,12 @@ Partial Public Class frmNkyShainBasicInfo
             If "1".Equals(syaYinNyuyokuKodoHosiki) Then
                 'システム設定の社員入力個同採番方式が1:使用する2:使用しないのときのみ
                 '社員コードの採番
-                Dim counNo As String = parent.GetShainCode()
+                Dim numberedShainCode As String = parent.GetShainCode()
                 ' GetShainCode returning "0" means numbering failed. The screen falls back to
                 ' correction mode, and because isLoopAddMode was cleared above, the nested call
                 ' takes the correction branch at ErrEnd and does not recurse again. Return then
                 ' skips the rest of the add setup.
-                If "0".Equals(counNo) Then
+                If "0".Equals(numberedShainCode) Then
                     UIUtil.ShowMessage(parent.UserContext, "Nky_Err_ShainCodeNumbering", "", "", "", "", "", "")
 
                     popUpFlg = False
@@ -114,11 +114,11 @@ Partial Public Class frmNkyShainBasicInfo
 
                     Return
                 End If
-                txtShainCode.DBValue = ZeroPaddingShainCode(NullReplace.NStr(counNo))
+                txtShainCode.DBValue = ZeroPaddingShainCode(NullReplace.NStr(numberedShainCode))
 
                 ' The padded code is also kept in Code, because a leading "0" can be lost when it
                 ' is typed into the cell.
-                Code = NullReplace.NStr(ZeroPaddingShainCode(NullReplace.NStr(counNo)))
+                Code = NullReplace.NStr(ZeroPaddingShainCode(NullReplace.NStr(numberedShainCode)))
             Else
                 ' Without automatic numbering there is no preset code, so Code is left empty.
                 Code = String.Empty

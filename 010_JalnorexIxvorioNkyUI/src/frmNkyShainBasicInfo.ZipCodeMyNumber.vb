@@ -104,29 +104,29 @@ Partial Public Class frmNkyShainBasicInfo
     ''' <remarks></remarks>
     Private Sub SetZipcodeAddress()
         'D0592 郵便番号検索時の遺住所から別の住所に再検索した際に追記される現象に対応
-        Dim oData = New frmFwkZipcodeSearch
-        oData.StartPosition = FormStartPosition.CenterParent
+        Dim zipcodeSearch = New frmFwkZipcodeSearch
+        zipcodeSearch.StartPosition = FormStartPosition.CenterParent
         ' The search dialog starts from whatever is already in address1.
-        oData.SearchName = txtAddress1.Text
-        oData.TargetControl = btnAddressSearch
+        zipcodeSearch.SearchName = txtAddress1.Text
+        zipcodeSearch.TargetControl = btnAddressSearch
         'S0315対応 "5"の0選択時にすべてを選択できなかったため
-        oData.CustomTodofukenName = "すべて"
-        oData.UseCustomTodofukenName = True
+        zipcodeSearch.CustomTodofukenName = "すべて"
+        zipcodeSearch.UseCustomTodofukenName = True
 
-        FormController.Instance.ShowDialog(oData, m_TreeBase, Nothing)
+        FormController.Instance.ShowDialog(zipcodeSearch, m_TreeBase, Nothing)
         '戻ってきたデータをデータテーブルに設定
-        Select Case oData.SelectKbn
+        Select Case zipcodeSearch.SelectKbn
             ' JiyuuSelected sets both zip code and address1. ZipcodeSelected sets only the zip
             ' code. Any other result leaves both fields untouched.
             Case frmFwkZipcodeSearch.SelectedType.JiyuuSelected
                 'データテーブルに値設定
-                txtZipCode.Text = oData.Zipcode
-                txtAddress1.Text = oData.Address 'データテーブルに値設定
+                txtZipCode.Text = zipcodeSearch.Zipcode
+                txtAddress1.Text = zipcodeSearch.Address 'データテーブルに値設定
             Case frmFwkZipcodeSearch.SelectedType.ZipcodeSelected
-                txtZipCode.Text = oData.Zipcode
+                txtZipCode.Text = zipcodeSearch.Zipcode
         End Select
         ' Dispose must stay after the results are read from the dialog.
-        oData.Dispose()
+        zipcodeSearch.Dispose()
     End Sub
 
     ''' <summary>

@@ -309,14 +309,14 @@ Partial Public Class frmNkyShainFurikomiInfo
                 '画面テキストボックス再設定
                 Dim bankCode As String = txtFurikomiBankID.Text.Substring(0, 4)
                 Dim shitenCode As String = txtFurikomiBankID.Text.Substring(4, 3)
-                Dim guiDr1() As M_NkyFurikomiBankRow =
+                Dim bankRows() As M_NkyFurikomiBankRow =
                     CType(furikomiBankData.M_NkyFurikomiBank.Select("BankCode = '" + bankCode + "' AND ShitenCode = '" + shitenCode + "'"),
                         M_NkyFurikomiBankRow())
                 ' Only the first matching row is used. Bank and branch names are joined as
                 ' stored, without TrimEnd or a separator.
-                If 0 < guiDr1.Length Then
-                    txtShitenName.Text = Framework.Library.NullReplace.NStr(guiDr1(0)("BankName")) + Framework.Library.NullReplace.NStr(guiDr1(0)("ShitenName"))
-                    furikomiBankID = Framework.Library.NullReplace.NInt(guiDr1(0)("FurikomiBankID"))
+                If 0 < bankRows.Length Then
+                    txtShitenName.Text = Framework.Library.NullReplace.NStr(bankRows(0)("BankName")) + Framework.Library.NullReplace.NStr(bankRows(0)("ShitenName"))
+                    furikomiBankID = Framework.Library.NullReplace.NInt(bankRows(0)("FurikomiBankID"))
                 Else
                     ' An ID with no matching row is cleared the same way as one of the wrong
                     ' length, including the account code entered for it.

@@ -74,8 +74,8 @@ Partial Public Class frmNkyShainFuyoInfo
                     Else
 
                         Dim eamPage As frmNkyShainInfoInput = CType(ParentForm, frmNkyShainInfoInput)
-                        Dim i_ds As NkyShainInfoData = eamPage.NkyShainInfoInputData.NkyShainInfoData
-                        Dim shainInfoRow As NkyShainInfoData.M_NkyShainInfoRow = DirectCast(i_ds.Tables(0).Rows(0), NkyShainInfoData.M_NkyShainInfoRow)
+                        Dim shainInfoData As NkyShainInfoData = eamPage.NkyShainInfoInputData.NkyShainInfoData
+                        Dim shainInfoRow As NkyShainInfoData.M_NkyShainInfoRow = DirectCast(shainInfoData.Tables(0).Rows(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                         '変更前の社員コードと今回の社員コードが違っていれば処理する。
                         If Not NStr(shainInfoRow.NShainCode).Equals(RTrim(NStr(txtShainCode.DBValue))) Then

@@ -434,17 +434,17 @@ Partial Public Class frmNkyShainShahoInfo
     End Sub
 
     Private Sub SetRyoritsu()
-        Dim tmpHokenShubetsu1 As Integer
+        Dim hokenShubetsu As Integer
 
 
         Dim nkyRyoritsuRow As NkyRyoritsuData.M_NkyRyoritsuRow()
         Dim shainRytitsuRow As NkyShainRyoritsuData.M_NkyShainRyoritsuRow()
         ' Types 1 to 5 are processed. Each type needs at least one master row and one employee
         ' row, because row 0 is indexed on both sides.
-        For tmpHokenShubetsu1 = 1 To 5
+        For hokenShubetsu = 1 To 5
 
-            nkyRyoritsuRow = NkyRyoritsuInfo(tmpHokenShubetsu1.ToString, NullReplace.NStr(txtKenpoToukyu.DBValue))
-            shainRytitsuRow = NkyShainRyoritsuInfo1(tmpHokenShubetsu1.ToString)
+            nkyRyoritsuRow = NkyRyoritsuInfo(hokenShubetsu.ToString, NullReplace.NStr(txtKenpoToukyu.DBValue))
+            shainRytitsuRow = NkyShainRyoritsuInfo1(hokenShubetsu.ToString)
 
             With shainRytitsuRow(0)
 

@@ -185,7 +185,7 @@ Partial Public Class frmNkyShainShahoInfo
     ''' </summary>
     Private Sub frmNkyShainShahoInfo_F9KeyDown() Handles Me.F9KeyDown
         Try
-            Dim frmOwner2 As frmNkyShainInfoInput = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
+            Dim frmOwner As frmNkyShainInfoInput = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
             Me.btnAffirmation.Focus()
 
             'ページの保存
@@ -195,23 +195,23 @@ Partial Public Class frmNkyShainShahoInfo
 
             ' The report uses one empty row filled from the current kanriID after the save, so
             ' the preview shows the saved values.
-            Dim ds2 As DataSet = New DataSet()
-            frmOwner2.MakeReportEmptyDataSet(ds2)                                         'レポート用空データセットを作成
-            frmOwner2.SetRowDataToReportData(ds2.Tables(0).Rows(0), kanriID, frmOwner2.NkyShainInfoInputData)
-            Dim reportController2 As ReportController = New ReportController(Me.ParentForm)
+            Dim reportDataSet As DataSet = New DataSet()
+            frmOwner.MakeReportEmptyDataSet(reportDataSet)                                         'レポート用空データセットを作成
+            frmOwner.SetRowDataToReportData(reportDataSet.Tables(0).Rows(0), kanriID, frmOwner.NkyShainInfoInputData)
+            Dim reportController As ReportController = New ReportController(Me.ParentForm)
             '印刷用DataSetの作成
-            Dim indInfoCol2 As New OutputInfoCollection()
+            Dim outputInfos As New OutputInfoCollection()
             ' The issue date is passed to the report as an eight-digit yyyyMMdd string.
-            Dim hakkoYMD2 As String = GetApplyDate(DBNull.Value).ToString("yyyyMMdd")
-            indInfoCol2.add(UserContext, PRINT_CLASSNAME, 1, ReportSyurui.HOUKAIOU, ds2, hakkoYMD2)
+            Dim hakkoYMD As String = GetApplyDate(DBNull.Value).ToString("yyyyMMdd")
+            outputInfos.add(UserContext, PRINT_CLASSNAME, 1, ReportSyurui.HOUKAIOU, reportDataSet, hakkoYMD)
 
-            reportController2.ReportStart(UserContext, OutputSyurui.PREVIEW, PrintSyurui.PREVIEW, False, indInfoCol2, False, False)
-            ds2.Dispose()
-            ds2 = Nothing
+            reportController.ReportStart(UserContext, OutputSyurui.PREVIEW, PrintSyurui.PREVIEW, False, outputInfos, False, False)
+            reportDataSet.Dispose()
+            reportDataSet = Nothing
 
-            reportController2 = Nothing
+            reportController = Nothing
 
-            indInfoCol2 = Nothing
+            outputInfos = Nothing
         Catch ex As Exception
             ShowExceptionMessage(ex)
         End Try

@@ -216,17 +216,17 @@ Partial Public Class frmNkyShainShahoInfo
     ''' employee found. Every failed check returns focus to the code box and saves nothing.
     ''' </summary>
     Private Sub txtShainCode_GotFocus4_8()
-        Dim parentForm4 As frmNkyShainInfoInput = Me.ParentForm
+        Dim inputForm As frmNkyShainInfoInput = Me.ParentForm
 
-        Dim ds4 As NkyShainInfoInputResultData
+        Dim shainInfoInputResult As NkyShainInfoInputResultData
 
         Dim shainDa As New NkyShainInfoInputBusinessLogicGW
-        ds4 = shainDa.GetData(parentForm4.UserContext, 5, kanriID)
-        With ds4.ShainInfoInputData
+        shainInfoInputResult = shainDa.GetData(inputForm.UserContext, 5, kanriID)
+        With shainInfoInputResult.ShainInfoInputData
             Dim findRows As DataRow()
             ' 社員コードチェック
             Dim parKanriID As Integer = 0
-            Dim dr1 As DataRow
+            Dim shainRow As DataRow
             Dim shainSta As String = String.Empty
             ' ShainStatus 1 is for the second option and 3 for the third; the first option
             ' searches by code alone.
@@ -243,8 +243,8 @@ Partial Public Class frmNkyShainShahoInfo
                 findRows = .Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd.Replace("'", "''") & "' and ShainStatus=" & shainSta)
             End If
             If (0 < findRows.Length) Then
-                dr1 = findRows(0)
-                parKanriID = NullReplace.NInt(dr1("KanriID"))
+                shainRow = findRows(0)
+                parKanriID = NullReplace.NInt(shainRow("KanriID"))
             End If
 
             '新規モードの場合
@@ -260,7 +260,7 @@ Partial Public Class frmNkyShainShahoInfo
                 '既に登録されている場合、確認ダイアログを表示し、
                 'OKを押されたらフォーカスを発行元に遷移する
                 If parKanriID <> 0 Then
-                    UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "")
+                    UIUtil.ShowMessage(inputForm.UserContext, "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "")
                     txtShainCode.Focus()
                     Return
                 End If
@@ -269,7 +269,7 @@ Partial Public Class frmNkyShainShahoInfo
                 If ("1".Equals(syaYinNyuyokuKodoHosiki) Or "2".Equals(syaYinNyuyokuKodoHosiki)) Then
                     Dim ck As Boolean = NkyCommon.IsValidNumericShainCode(NullReplace.NStr(txtShainCode.DBValue).TrimEnd)
                     If Not ck Then
-                        UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeInput", "", "", "", "", "", "")
+                        UIUtil.ShowMessage(inputForm.UserContext, "Nky_Err_ShainCodeInput", "", "", "", "", "", "")
                         txtShainCode.Focus()
                         Return
                     End If
@@ -286,7 +286,7 @@ Partial Public Class frmNkyShainShahoInfo
                 '存在しない場合はエラーメッセージを表示して、フォーカスを発行元項目に遷移する
                 If parKanriID = 0 Then
                     Me.txtShainCode.SetError()
-                    UIUtil.ShowMessage(parentForm4.UserContext, "Nky_Err_ShainCodeNotExist", "", "", "", "", "", "")
+                    UIUtil.ShowMessage(inputForm.UserContext, "Nky_Err_ShainCodeNotExist", "", "", "", "", "", "")
                     ' The box goes back to Code so an unknown entry does not stay on screen.
                     Me.txtShainCode.Text = Me.Code
                     txtShainCode.Focus()
@@ -297,10 +297,10 @@ Partial Public Class frmNkyShainShahoInfo
             '修正内容を格納する
             PageSave()
             Dim shainsaveDa As New NkyShainInfoInputBusinessLogicGW
-            ' This saves the employee that was loaded before, because parentForm4.parKanriID
+            ' This saves the employee that was loaded before, because inputForm.parKanriID
             ' is not switched to the new employee until further down. PageSave has to run
             ' first so the screen's edits are in NkyShainInfoInputData when it is written.
-            shainsaveDa.SetData(UserContext, parentForm4.NkyShainInfoInputData, parentForm4.parKanriID, False)
+            shainsaveDa.SetData(UserContext, inputForm.NkyShainInfoInputData, inputForm.parKanriID, False)
 
             If optShainSentaku1.Checked = True Then
                 lastShainSentaku = NkyCommon.ShainCheck.ZEN_SHAIN
@@ -309,14 +309,14 @@ Partial Public Class frmNkyShainShahoInfo
             Else
                 lastShainSentaku = NkyCommon.ShainCheck.MAE_SHAIN
             End If
-            parentForm4.shainStatus = lastShainSentaku
+            inputForm.shainStatus = lastShainSentaku
 
-            parentForm4.GetShainListData(0)
+            inputForm.GetShainListData(0)
             ' In new mode with an unused code, parKanriID is still 0, and that is the ID
             ' loaded here.
             kanriID = parKanriID
-            parentForm4.parKanriID = kanriID
-            parentForm4.GetShainData(kanriID, True)
+            inputForm.parKanriID = kanriID
+            inputForm.GetShainData(kanriID, True)
             InitData()
             txtKenpoToukyu.Focus()
         End With
@@ -356,17 +356,17 @@ Partial Public Class frmNkyShainShahoInfo
                     If ActiveControl Is txtShainCode Then
                         txtKenpoToukyu.Focus()
                     Else
-                        Dim parentForm5 As frmNkyShainInfoInput = Me.ParentForm
-                        Dim InputData As NkyShainInfoData = parentForm5.NkyShainInfoInputData.NkyShainInfoData
-                        Dim shainInfoinputDr1 As NkyShainInfoData.M_NkyShainInfoRow = InputData.Tables(0).Rows(0)
-                        If Not NullReplace.NStr(shainInfoinputDr1.NShainCode).Equals(NullReplace.NStr(txtShainCode.DBValue).TrimEnd) Then
+                        Dim inputForm As frmNkyShainInfoInput = Me.ParentForm
+                        Dim InputData As NkyShainInfoData = inputForm.NkyShainInfoInputData.NkyShainInfoData
+                        Dim shainInfoRow As NkyShainInfoData.M_NkyShainInfoRow = InputData.Tables(0).Rows(0)
+                        If Not NullReplace.NStr(shainInfoRow.NShainCode).Equals(NullReplace.NStr(txtShainCode.DBValue).TrimEnd) Then
                             Me.txtShainCode_GotFocus4_8()
                         Else
                             '新しい一覧を取得する
-                            parentForm5.GetShainListData(0)
+                            inputForm.GetShainListData(0)
                         End If
-                        Me.cugiKanriID = parentForm5.ProcessCigiShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
-                        Me.maeKanriID = parentForm5.ProcessMaeShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
+                        Me.cugiKanriID = inputForm.ProcessCigiShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
+                        Me.maeKanriID = inputForm.ProcessMaeShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
                     End If
                     '最後の社員処理ステータスを更新する 
                     If optShainSentaku1.Checked = True Then
@@ -386,8 +386,8 @@ Partial Public Class frmNkyShainShahoInfo
                         Case NkyCommon.ShainCheck.MAE_SHAIN
                             optShainSentaku3.Checked = True
                     End Select
-                    Dim parentForm6 As frmNkyShainInfoInput = Me.ParentForm
-                    parentForm6.shainStatus = lastShainSentaku
+                    Dim inputForm As frmNkyShainInfoInput = Me.ParentForm
+                    inputForm.shainStatus = lastShainSentaku
 
                     txtShainCode_GotFocus4_8()
                 End If
@@ -399,7 +399,7 @@ Partial Public Class frmNkyShainShahoInfo
 
     Public Sub SearchFormCloseing() Implements NkyShainInfoInterface.SearchFormCloseing
         Try
-            Dim parentForm4 As frmNkyShainInfoInput = Me.ParentForm
+            Dim inputForm As frmNkyShainInfoInput = Me.ParentForm
             ' Or does not short-circuit, so nkyShainSearchDataHolder is read even when
             ' okButtonFlg is False. Both form and the holder must be set when this runs, or
             ' the exception is caught below and shown. A cancel, or a holder whose ParmKanriId
@@ -408,28 +408,28 @@ Partial Public Class frmNkyShainShahoInfo
                 Select Case lastShainSentaku
                     Case CInt(NkyCommon.ShainCheck.ZEN_SHAIN)
                         optShainSentaku1.Checked = True
-                        parentForm4.shainStatus = NkyCommon.ShainCheck.ZEN_SHAIN
+                        inputForm.shainStatus = NkyCommon.ShainCheck.ZEN_SHAIN
                     Case CInt(NkyCommon.ShainCheck.JIZEN_SHAIN)
                         optShainSentaku2.Checked = True
-                        parentForm4.shainStatus = NkyCommon.ShainCheck.JIZEN_SHAIN
+                        inputForm.shainStatus = NkyCommon.ShainCheck.JIZEN_SHAIN
                     Case CInt(NkyCommon.ShainCheck.MAE_SHAIN)
-                        parentForm4.shainStatus = NkyCommon.ShainCheck.MAE_SHAIN
+                        inputForm.shainStatus = NkyCommon.ShainCheck.MAE_SHAIN
                         optShainSentaku3.Checked = True
                 End Select
             Else
                 If optShainSentaku1.Checked = True Then
                     lastShainSentaku = NkyCommon.ShainCheck.ZEN_SHAIN
-                    parentForm4.shainStatus = NkyCommon.ShainCheck.ZEN_SHAIN
+                    inputForm.shainStatus = NkyCommon.ShainCheck.ZEN_SHAIN
                 ElseIf optShainSentaku2.Checked = True Then
                     lastShainSentaku = NkyCommon.ShainCheck.JIZEN_SHAIN
-                    parentForm4.shainStatus = NkyCommon.ShainCheck.JIZEN_SHAIN
+                    inputForm.shainStatus = NkyCommon.ShainCheck.JIZEN_SHAIN
                 Else
                     lastShainSentaku = NkyCommon.ShainCheck.MAE_SHAIN
-                    parentForm4.shainStatus = NkyCommon.ShainCheck.MAE_SHAIN
+                    inputForm.shainStatus = NkyCommon.ShainCheck.MAE_SHAIN
                 End If
             End If
-            Me.cugiKanriID = parentForm4.ProcessCigiShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
-            Me.maeKanriID = parentForm4.ProcessMaeShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
+            Me.cugiKanriID = inputForm.ProcessCigiShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
+            Me.maeKanriID = inputForm.ProcessMaeShain(Me.kanriID, optShainSentaku1, optShainSentaku2, optShainSentaku3)
 
 
             popUpFlg = True
@@ -466,13 +466,13 @@ Partial Public Class frmNkyShainShahoInfo
                 Me.txtKounenToukyu.DBValue = holder.RetDataArrayList(2)
             Else
                 If NkyHyojunHoushuKounen1.Length > 0 Then
-                    Dim dr1 As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
+                    Dim kounenRow As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
                     ' Each pass overwrites the pension grade, so the last row of
                     ' NkyHyojunHoushuKounen1 decides the result. When the array is empty, the
                     ' pension grade keeps its earlier value.
                     For wIdx As Integer = 0 To NkyHyojunHoushuKounen1.Length - 1
-                        dr1 = Me.NkyHyojunHoushuKounen1(wIdx)
-                        intHouhu_Kounen = NullReplace.NInt(dr1.NKounenToukyu)
+                        kounenRow = Me.NkyHyojunHoushuKounen1(wIdx)
+                        intHouhu_Kounen = NullReplace.NInt(kounenRow.NKounenToukyu)
                         txtKounenToukyu.DBValue = getHokentoukyu(NullReplace.NDec(txtKenpoHoushu.DBValue), NullReplace.NInt(intHouhu_Kounen))
                     Next
                 End If
@@ -526,14 +526,14 @@ Partial Public Class frmNkyShainShahoInfo
         Dim intHyojunHoushuMax As Decimal
         Dim intHyojunHoushuMin As Decimal
         Dim intReturnHoushu As Decimal
-        Dim dr1 As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
+        Dim kounenRow As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
         For wIdx As Integer = 0 To NkyHyojunHoushuKounenMax.Length - 1
-            dr1 = Me.NkyHyojunHoushuKounenMax(wIdx)
-            intHyojunHoushuMax = NullReplace.NInt(dr1.HyojunHoushu)
+            kounenRow = Me.NkyHyojunHoushuKounenMax(wIdx)
+            intHyojunHoushuMax = NullReplace.NInt(kounenRow.HyojunHoushu)
         Next
         For wIdx As Integer = 0 To NkyHyojunHoushuKounenMIn.Length - 1
-            dr1 = Me.NkyHyojunHoushuKounenMIn(wIdx)
-            intHyojunHoushuMin = NullReplace.NInt(dr1.HyojunHoushu)
+            kounenRow = Me.NkyHyojunHoushuKounenMIn(wIdx)
+            intHyojunHoushuMin = NullReplace.NInt(kounenRow.HyojunHoushu)
         Next
         intReturnHoushu = intHyojunHoushu
         If intHyojunHoushu > intHyojunHoushuMax Then
@@ -556,16 +556,16 @@ Partial Public Class frmNkyShainShahoInfo
         Dim intToukyuMin As Integer
         Dim intReturnToukyu As Integer
 
-        Dim dr1 As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
+        Dim kounenRow As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow
         For wIdx As Integer = 0 To NkyHyojunHoushuKounenMax.Length - 1
-            dr1 = Me.NkyHyojunHoushuKounenMax(wIdx)
-            intHyojunHoushuMax = NullReplace.NInt(dr1.HyojunHoushu)
-            intToukyuMax = NullReplace.NInt(dr1.NKounenToukyu)
+            kounenRow = Me.NkyHyojunHoushuKounenMax(wIdx)
+            intHyojunHoushuMax = NullReplace.NInt(kounenRow.HyojunHoushu)
+            intToukyuMax = NullReplace.NInt(kounenRow.NKounenToukyu)
         Next
         For wIdx As Integer = 0 To NkyHyojunHoushuKounenMIn.Length - 1
-            dr1 = Me.NkyHyojunHoushuKounenMIn(wIdx)
-            intHyojunHoushuMin = NullReplace.NInt(dr1.HyojunHoushu)
-            intToukyuMin = NullReplace.NInt(dr1.NKounenToukyu)
+            kounenRow = Me.NkyHyojunHoushuKounenMIn(wIdx)
+            intHyojunHoushuMin = NullReplace.NInt(kounenRow.HyojunHoushu)
+            intToukyuMin = NullReplace.NInt(kounenRow.NKounenToukyu)
         Next
         intReturnToukyu = intMotoToukyu
         If intHyojunHoushu > intHyojunHoushuMax Then

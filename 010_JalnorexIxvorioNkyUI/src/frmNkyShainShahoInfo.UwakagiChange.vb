@@ -29,10 +29,10 @@ Partial Public Class frmNkyShainShahoInfo
             ' This flag is True only while this method runs. Finally resets it, including on
             ' the early Exit Sub.
             m_changeFlg = True
-            Dim f As frmNkyShainInfoInput
-            f = CType(Me.ParentForm, frmNkyShainInfoInput)
+            Dim inputForm As frmNkyShainInfoInput
+            inputForm = CType(Me.ParentForm, frmNkyShainInfoInput)
             '訂正モード以外では処理しない
-            If Not f.UclBaseFunctionControl.F5Enabled Then
+            If Not inputForm.UclBaseFunctionControl.F5Enabled Then
                 Exit Sub
             End If
             's Validatingイベントと二重に補助機能処理を行っていたため修正

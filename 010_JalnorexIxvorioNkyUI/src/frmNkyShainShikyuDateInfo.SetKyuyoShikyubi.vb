@@ -154,17 +154,17 @@ Partial Public Class frmNkyShainShikyuDateInfo
         If m_TeigakuGenzeiKbn Then
 
             Dim txt As JalnorexNumericEditor
-            Dim rows1() As DataRow
-            Dim rows2() As DataRow
+            Dim kyuyoMeisaiRows() As DataRow
+            Dim shoyoMeisaiRows() As DataRow
             Dim kyuyo As NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow
             Dim shoyo As NkyShoyoMeisaiData.T_NkyShoyoMeisaiRow
 
             ' 給与明細
-            rows1 = m_KyuyoMeisaiData.T_NkyKyuyoMeisai.Select("", "Tsuki")
+            kyuyoMeisaiRows = m_KyuyoMeisaiData.T_NkyKyuyoMeisai.Select("", "Tsuki")
 
             ' Select with an empty filter returns every row sorted by Tsuki. Each element is
             ' converted to the typed row in the For Each.
-            For Each kyuyo In rows1
+            For Each kyuyo In kyuyoMeisaiRows
                 ' The control name is built straight from Tsuki, so Tsuki 4 finds
                 ' "txtKyuyoGenzeiGaku4". The label text above each slot comes from
                 ' SetLblMonth.
@@ -187,11 +187,11 @@ Partial Public Class frmNkyShainShikyuDateInfo
             Next
 
             ' 賞与明細
-            rows2 = m_ShoyoMeisaiData.T_NkyShoyoMeisai.Select("", "Kai")
+            shoyoMeisaiRows = m_ShoyoMeisaiData.T_NkyShoyoMeisai.Select("", "Kai")
 
             ' Bonus detail rows are sorted by Kai, and each one finds its controls by that
             ' number, for example "txtShoyoGenzeiGaku2".
-            For Each shoyo In rows2
+            For Each shoyo In shoyoMeisaiRows
                 txt = DirectCast(UIUtil.FindControl( _
                     Me, "txtShoyoGenzeiGaku" & shoyo.Kai), JalnorexNumericEditor)
                 ' A bonus row with no matching control is skipped, and only rows that are
@@ -384,13 +384,13 @@ Partial Public Class frmNkyShainShikyuDateInfo
             ' Only 10-character values reach this point. A value laid out as yyyy/MM/dd
             ' becomes yyyyMMdd once the slashes are removed, so Substring(4, 2) is the month
             ' and Substring(6, 2) is the day.
-            Dim shikyubi2 As String = shikyubi.Replace("/", String.Empty)
+            Dim shikyubiYmd As String = shikyubi.Replace("/", String.Empty)
 
             ' A month outside 1 to 12 matches no Case, so nothing is set for it.
             Select Case tsuki
                 Case 1
-                    txtShikyubiMonth1.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay1.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth1.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay1.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar1.Enabled = modo
@@ -405,8 +405,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(0) = txtShikyubiMonth1
                     m_txtShikyubiDay(0) = txtShikyubiDay1
                 Case 2
-                    txtShikyubiMonth2.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay2.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth2.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay2.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar2.Enabled = modo
@@ -416,8 +416,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(1) = txtShikyubiMonth2
                     m_txtShikyubiDay(1) = txtShikyubiDay2
                 Case 3
-                    txtShikyubiMonth3.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay3.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth3.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay3.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar3.Enabled = modo
@@ -427,8 +427,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(2) = txtShikyubiMonth3
                     m_txtShikyubiDay(2) = txtShikyubiDay3
                 Case 4
-                    txtShikyubiMonth4.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay4.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth4.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay4.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar4.Enabled = modo
@@ -438,8 +438,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(3) = txtShikyubiMonth4
                     m_txtShikyubiDay(3) = txtShikyubiDay4
                 Case 5
-                    txtShikyubiMonth5.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay5.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth5.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay5.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar5.Enabled = modo
@@ -449,8 +449,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(4) = txtShikyubiMonth5
                     m_txtShikyubiDay(4) = txtShikyubiDay5
                 Case 6
-                    txtShikyubiMonth6.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay6.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth6.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay6.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar6.Enabled = modo
@@ -460,8 +460,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(5) = txtShikyubiMonth6
                     m_txtShikyubiDay(5) = txtShikyubiDay6
                 Case 7
-                    txtShikyubiMonth7.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay7.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth7.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay7.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar7.Enabled = modo
@@ -471,8 +471,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(6) = txtShikyubiMonth7
                     m_txtShikyubiDay(6) = txtShikyubiDay7
                 Case 8
-                    txtShikyubiMonth8.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay8.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth8.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay8.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar8.Enabled = modo
@@ -482,8 +482,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(7) = txtShikyubiMonth8
                     m_txtShikyubiDay(7) = txtShikyubiDay8
                 Case 9
-                    txtShikyubiMonth9.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay9.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth9.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay9.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar9.Enabled = modo
@@ -493,8 +493,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(8) = txtShikyubiMonth9
                     m_txtShikyubiDay(8) = txtShikyubiDay9
                 Case 10
-                    txtShikyubiMonth10.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay10.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth10.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay10.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar10.Enabled = modo
@@ -504,8 +504,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(9) = txtShikyubiMonth10
                     m_txtShikyubiDay(9) = txtShikyubiDay10
                 Case 11
-                    txtShikyubiMonth11.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay11.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth11.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay11.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar11.Enabled = modo
@@ -515,8 +515,8 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShikyubiMonth(10) = txtShikyubiMonth11
                     m_txtShikyubiDay(10) = txtShikyubiDay11
                 Case 12
-                    txtShikyubiMonth12.DBValue = shikyubi2.Substring(4, 2)
-                    txtShikyubiDay12.DBValue = shikyubi2.Substring(6, 2)
+                    txtShikyubiMonth12.DBValue = shikyubiYmd.Substring(4, 2)
+                    txtShikyubiDay12.DBValue = shikyubiYmd.Substring(6, 2)
 
                     '日付選択
                     btnCalendar12.Enabled = modo

@@ -57,7 +57,7 @@ Partial Public Class frmNkyShainShikyuDateInfo
         ' as they were.
         If 10 = shikyubi.Length Then
             ' yyyy "/" MM "/" dd
-            Dim Value As String = shikyubi.Replace("/", String.Empty)
+            Dim shikyubiYmd As String = shikyubi.Replace("/", String.Empty)
 
             Select Case kai
                 ' When a date is present, modo sets Enabled on the calendar button but only
@@ -66,9 +66,9 @@ Partial Public Class frmNkyShainShikyuDateInfo
                 ' locking branch above looks for them.
                 Case 1
                     ' MM
-                    Me.txtShoyobiMonth1.DBValue = Value.Substring(4, 2)
+                    Me.txtShoyobiMonth1.DBValue = shikyubiYmd.Substring(4, 2)
                     ' dd
-                    Me.txtShoyobiDay1.DBValue = Value.Substring(6, 2)
+                    Me.txtShoyobiDay1.DBValue = shikyubiYmd.Substring(6, 2)
                     ' 所用日① カレンダーボタン
                     Me.btnCalendar13.Enabled = modo
                     ' 所用日① 月
@@ -81,9 +81,9 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShoyobiDay(0) = txtShoyobiDay1
                 Case 2
                     ' MM
-                    Me.txtShoyobiMonth2.DBValue = Value.Substring(4, 2)
+                    Me.txtShoyobiMonth2.DBValue = shikyubiYmd.Substring(4, 2)
                     ' dd
-                    Me.txtShoyobiDay2.DBValue = Value.Substring(6, 2)
+                    Me.txtShoyobiDay2.DBValue = shikyubiYmd.Substring(6, 2)
                     ' 所用日② カレンダーボタン
                     Me.btnCalendar14.Enabled = modo
                     ' 所用日② 月
@@ -96,9 +96,9 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShoyobiDay(1) = txtShoyobiDay2
                 Case 3
                     ' MM
-                    Me.txtShoyobiMonth3.DBValue = Value.Substring(4, 2)
+                    Me.txtShoyobiMonth3.DBValue = shikyubiYmd.Substring(4, 2)
                     ' dd
-                    Me.txtShoyobiDay3.DBValue = Value.Substring(6, 2)
+                    Me.txtShoyobiDay3.DBValue = shikyubiYmd.Substring(6, 2)
                     ' 所用日③ カレンダーボタン
                     Me.btnCalendar15.Enabled = modo
                     ' 所用日③ 月
@@ -111,9 +111,9 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShoyobiDay(2) = txtShoyobiDay3
                 Case 4
                     ' MM
-                    Me.txtShoyobiMonth4.DBValue = Value.Substring(4, 2)
+                    Me.txtShoyobiMonth4.DBValue = shikyubiYmd.Substring(4, 2)
                     ' dd
-                    Me.txtShoyobiDay4.DBValue = Value.Substring(6, 2)
+                    Me.txtShoyobiDay4.DBValue = shikyubiYmd.Substring(6, 2)
                     ' 所用日④ カレンダーボタン
                     Me.btnCalendar16.Enabled = modo
                     ' 所用日④ 月
@@ -126,9 +126,9 @@ Partial Public Class frmNkyShainShikyuDateInfo
                     m_txtShoyobiDay(3) = txtShoyobiDay4
                 Case 5
                     ' MM
-                    Me.txtShoyobiMonth5.DBValue = Value.Substring(4, 2)
+                    Me.txtShoyobiMonth5.DBValue = shikyubiYmd.Substring(4, 2)
                     ' dd
-                    Me.txtShoyobiDay5.DBValue = Value.Substring(6, 2)
+                    Me.txtShoyobiDay5.DBValue = shikyubiYmd.Substring(6, 2)
                     ' 所用日⑤ カレンダーボタン
                     Me.btnCalendar17.Enabled = modo
                     ' 所用日⑤ 月

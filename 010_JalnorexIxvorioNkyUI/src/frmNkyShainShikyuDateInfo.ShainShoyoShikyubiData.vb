@@ -185,9 +185,9 @@ Private Sub SetTxtShikyubi(ByVal txtShikyubi As JalnorexResultNumericEditor, ByV
     ' tsuki is used as an index into the rows as passed in, not as a month number. The value
     ' is restored only when it was non-blank before, is blank now, and the row's nInputFlg is
     ' set.
-    Dim Data As NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubiRow() = nkyShainKyuyoShikyubi
+    Dim kyuyoShikyubiRows As NkyShainKyuyoShikyubiData.M_NkyShainKyuyoShikyubiRow() = nkyShainKyuyoShikyubi
     '支給が空でないかつ、前削除エリアに値があってーつ、入力不可項目の場合、かつ画面クリア時の入力不可かどうか(取得された時の入力不可かどうか)
-    If Not String.Empty.Equals(NStr(delKyuyoShikyubiData(txtShikyubi.Name)).TrimEnd()) AndAlso String.Empty.Equals(NStr(txtShikyubi.DBValue)) AndAlso NBool(Data(tsuki).nInputFlg) Then
+    If Not String.Empty.Equals(NStr(delKyuyoShikyubiData(txtShikyubi.Name)).TrimEnd()) AndAlso String.Empty.Equals(NStr(txtShikyubi.DBValue)) AndAlso NBool(kyuyoShikyubiRows(tsuki).nInputFlg) Then
         'エラーメッセージ表示
         UIUtil.ShowMessage(Me.UserContext, "Nky_Err_ShikyuDateDelete", "", "", "", "", "", "")
         '前の値をセットし、エラー情報を消す
@@ -201,9 +201,9 @@ End Sub
 Private Sub SetTxtShoyobi(ByVal txtShoyobi As JalnorexResultNumericEditor, ByVal tsuki As Integer)
     ' Unlike the salary version, the saved value is not trimmed here, so a saved value of only
     ' spaces counts as present.
-    Dim Data As NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubiRow() = nkyShainShoyoShikyubi
+    Dim shoyoShikyubiRows As NkyShainShoyoShikyubiData.M_NkyShainShoyoShikyubiRow() = nkyShainShoyoShikyubi
     '支給が空でないかつ、前削除エリアに値があってーつ、入力不可項目の場合、かつ画面クリア時の入力不可かどうか(取得された時の入力不可かどうか)
-    If Not String.Empty.Equals(NStr(delShoyoShikyubiData(txtShoyobi.Name))) AndAlso String.Empty.Equals(NStr(txtShoyobi.DBValue)) AndAlso NBool(Data(tsuki).nInputFlg) Then
+    If Not String.Empty.Equals(NStr(delShoyoShikyubiData(txtShoyobi.Name))) AndAlso String.Empty.Equals(NStr(txtShoyobi.DBValue)) AndAlso NBool(shoyoShikyubiRows(tsuki).nInputFlg) Then
         'エラーメッセージ表示
         UIUtil.ShowMessage(Me.UserContext, "Nky_Err_ShikyuDateDelete", "", "", "", "", "", "")
         '前の値をセットし、エラー情報を消す

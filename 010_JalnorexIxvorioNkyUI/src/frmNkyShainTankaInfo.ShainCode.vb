@@ -226,7 +226,7 @@ Partial Public Class frmNkyShainTankaInfo
 				nkyShainSearchDataHolder.ParmInterface = Me
 				nkyShainSearchDataHolder.ParmTxtShainCode = txtShainCode										' 社員コード
 				nkyShainSearchDataHolder.ParmFrmParent = CType(ParentForm, FormBase)
-				Dim fb1 As FormBase = CType(ParentForm, FormBase)
+				Dim parentBase As FormBase = CType(ParentForm, FormBase)
 
 				'フォームが既に生成されているか判断する			--2013/02/04 追加 Start--
 				Dim fb As FormBase = form
@@ -243,7 +243,7 @@ Partial Public Class frmNkyShainTankaInfo
 				fb.SetFormOpenMode(FwkConst.FormOpenMode.NonModalNewContext)
 				If Not (form Is Nothing) Then
 					'生成されていない場合、新しいUserContextを生成する
-					fb.UserContext = FormController.Instance.Copy2NewUserContext(fb1.UserContext)
+					fb.UserContext = FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
 				Else
 					'生成済みの場合
 					fb.UserContext = UserContext
