@@ -45,7 +45,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             '銀行名は作成時の為複数キー無効
             txtBankCode2.Shortcuts = New GrapeCity.Win.Input.ShortcutCollection(
             {"Ctrl+Add", "Ctrl+Subtract", "Ctrl+Multiply", "Ctrl+Divide", "Enter", "Shift+Enter"},
-            {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1, GrapeCity.Win.Input.KeyActions), CType(2, GrapeCity.Win.Input.KeyActions)})
+            {CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), CType(1024, GrapeCity.Win.Input.KeyActions), GrapeCity.Win.Input.KeyActions.NextControl, GrapeCity.Win.Input.KeyActions.PreviousControl})
         Catch ex As Exception
             ' Errors are shown and not rethrown, as in every handler on this page, so focus
             ' handling continues after a failure.

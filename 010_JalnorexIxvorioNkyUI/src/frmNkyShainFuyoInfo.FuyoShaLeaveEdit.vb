@@ -27,7 +27,7 @@ Partial Public Class frmNkyShainFuyoInfo
             Select Case pstAct.Column
                 Case 0, 8, 10, 12
                     ' Columns 0, 8, 10 and 12 call the notify handler directly with event value 0.
-                    Dim ee As New GrapeCity.Win.ElTabelle.CellNotifyEventArgs(Nothing, CType(0, GrapeCity.Win.ElTabelle.CellNotifyEvents), Nothing)
+                    Dim ee As New GrapeCity.Win.ElTabelle.CellNotifyEventArgs(Nothing, GrapeCity.Win.ElTabelle.CellNotifyEvents.DependentsNotify, Nothing)
                     Call Me.shtFuyoSha_CellNotify(sender, ee)
 
                 Case 1, 2, 3, 4, 5, 6, 9, 11, 13, 14, 16
@@ -35,7 +35,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
                 Case 7, 15, 17, 18
                     ' Columns 7, 15, 17 and 18 use event value 9.
-                    Dim ee As New GrapeCity.Win.ElTabelle.CellNotifyEventArgs(Nothing, CType(9, GrapeCity.Win.ElTabelle.CellNotifyEvents), Nothing)
+                    Dim ee As New GrapeCity.Win.ElTabelle.CellNotifyEventArgs(Nothing, GrapeCity.Win.ElTabelle.CellNotifyEvents.BeforeValueCommit, Nothing)
                     Call Me.shtFuyoSha_CellNotify(sender, ee)
 
                 Case Else
