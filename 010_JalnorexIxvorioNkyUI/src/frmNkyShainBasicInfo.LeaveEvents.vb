@@ -665,7 +665,7 @@ Partial Public Class frmNkyShainBasicInfo
             dtFree = form.NkyShainInfoInputData.NkyFreeKoumokuData
             dtShain = form.NkyShainInfoInputData.NkyShainFreeKoumokuData
             ' Same lookup as free item 1, but restricted to heading '2'.
-            dr = CType(form.NkyShainInfoInputData.NkyFreeKoumokuData, NkyFreeKoumokuData).Tables(0).Select("FreeMidashiID = '2' AND FreeKoumokuCode = '" & NInt(Me.txtFreeKomokuGuide2.Text) & "'")
+            dr = form.NkyShainInfoInputData.NkyFreeKoumokuData.Tables(0).Select("FreeMidashiID = '2' AND FreeKoumokuCode = '" & NInt(Me.txtFreeKomokuGuide2.Text) & "'")
 
             If dr.Length > 0 Then
                 Dim findRecKouzaData As NkyFreeKoumokuData.M_NkyFreeKoumokuRow = dr(0)

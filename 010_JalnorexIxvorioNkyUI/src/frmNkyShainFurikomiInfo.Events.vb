@@ -447,7 +447,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             If form IsNot Nothing Then
                 ' The search form gets its own context built from the parent form's context, not
                 ' this page's context.
-                DirectCast(form, FormBase).UserContext = FormController.Instance.Copy2NewUserContext(DirectCast(parentFormBase, FormBase).UserContext)
+                DirectCast(form, FormBase).UserContext = FormController.Instance.Copy2NewUserContext(parentFormBase.UserContext)
             Else
                 DirectCast(form, FormBase).UserContext = Me.UserContext
             End If

@@ -190,7 +190,7 @@ Partial Public Class frmNkyShainFuyoInfo
         ' ShainHaigushaData nor re-runs UpdateSpecialKojo.
         If Me.isSetPageData = False AndAlso Not m_IsSettingData Then
             If Me.cboHaiKokugaiFuyoKbn.SelectedItem IsNot Nothing Then
-                Me.ShainHaigushaData(0).NHaiKokugaiFuyoKbn = NBool(DirectCast(Me.cboHaiKokugaiFuyoKbn.SelectedItem.Value, Object))
+                Me.ShainHaigushaData(0).NHaiKokugaiFuyoKbn = NBool(Me.cboHaiKokugaiFuyoKbn.SelectedItem.Value)
             Else
                 ' No selection is stored as False.
                 Me.ShainHaigushaData(0).NHaiKokugaiFuyoKbn = False

@@ -113,7 +113,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
         ' The label is the category plus the disability suffix. For example, "一般" & "障害" gives
         ' "一般障害", and class 5 shows "申告対象外" alone.
-        Me.shtFuyoSha.SetDBValue(New Position(1, rowIndex), CType(strcalcResult & strCalcShogaiResult, Object), False, False, "オーバーフローが発生しました。")
+        Me.shtFuyoSha.SetDBValue(New Position(1, rowIndex), strcalcResult & strCalcShogaiResult, False, False, "オーバーフローが発生しました。")
         ' The colour is reset on every other result, so a row that stops being an exception
         ' loses its red.
         If strcalcResult.Equals("申告対象外") OrElse strcalcResult.Equals("特定源泉外") Then

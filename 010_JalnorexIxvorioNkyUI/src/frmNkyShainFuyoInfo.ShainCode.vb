@@ -260,7 +260,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 form.SetFormOpenMode(FwkConst.FormOpenMode.MODELESS_DIALOG)
                 If Not Me.form Is Nothing Then
                     'フォームオープン時の権限引継ぎ対応
-                    form.UserContext = Framework.UI.FormController.Instance.Copy2NewUserContext(DirectCast(parentBase, FormBase).UserContext)
+                    form.UserContext = Framework.UI.FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
                 Else
                     form.UserContext = DirectCast(Me.UserContext, UserContextData)
                 End If

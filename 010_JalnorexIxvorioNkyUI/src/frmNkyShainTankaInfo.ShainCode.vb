@@ -373,7 +373,7 @@ Partial Public Class frmNkyShainTankaInfo
 			lblTeiseiMode.Text = ADDITION_MODE
 			lblTeiseiMode.BackColor = Color.SpringGreen
 			txtShainCode.ReadOnly = True
-			txtShainCode.BackColor = Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(255, Byte), Integer))
+			txtShainCode.BackColor = Color.FromArgb(220, 210, 255)
 			inputForm.UclBaseFunctionControl.F7Enabled = False       'F7キー
 			inputForm.UclBaseFunctionControl.F8Enabled = False       'F8キー
 
@@ -387,7 +387,7 @@ Partial Public Class frmNkyShainTankaInfo
 			popUpFlg = False
 			lblTeiseiMode.Text = CORRECTION_MODE
 			lblTeiseiMode.BackColor = Color.Yellow
-			txtShainCode.BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+			txtShainCode.BackColor = Color.FromArgb(255, 255, 192)
 			txtShainCode.ReadOnly = False
 			inputForm.UclBaseFunctionControl.F7Enabled = True		'F7キー
 			inputForm.UclBaseFunctionControl.F8Enabled = True       'F8キー
@@ -492,12 +492,12 @@ Partial Public Class frmNkyShainTankaInfo
 		list.Add(optMonth12)
 		' 支給月の情報をもっていない場合
 		For i As Integer = 0 To initMonth - 2
-			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(238, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(239, Byte), Integer))
+			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(238, 220, 239)
 		Next
-		CType(list(initMonth - 1), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(196, Byte), Integer), CType(CType(136, Byte), Integer))
+		CType(list(initMonth - 1), JalnorexRadioButton).BackColor = Color.FromArgb(255, 196, 136)
 		CType(list(initMonth - 1), JalnorexRadioButton).Checked = True
 		For i As Integer = initMonth To list.Count - 1
-			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(180, Byte), Integer))
+			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(254, 241, 180)
 		Next
 		list = Nothing
 	End Sub
@@ -522,12 +522,12 @@ Partial Public Class frmNkyShainTankaInfo
 		list.Add(optKai5)
 		' 賞与の情報をもっていない場合
 		For i As Integer = 0 To initKai - 2
-			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(238, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(239, Byte), Integer))
+			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(238, 220, 239)
 		Next
-		CType(list(initKai - 1), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(196, Byte), Integer), CType(CType(136, Byte), Integer))
+		CType(list(initKai - 1), JalnorexRadioButton).BackColor = Color.FromArgb(255, 196, 136)
 		CType(list(initKai - 1), JalnorexRadioButton).Checked = True
 		For i As Integer = initKai To list.Count - 1
-			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(180, Byte), Integer))
+			CType(list(i), JalnorexRadioButton).BackColor = Color.FromArgb(254, 241, 180)
 		Next
 		list = Nothing
 	End Sub
