@@ -47,7 +47,7 @@ Partial Public Class frmNkyShainBasicInfo
                 ' returns False.
                 If maxKanriID = 0 Then
                     '最大管理の採番に失敗した場合、エラー終了
-                    UIUtil.ShowMessage(CType(shainInfoInputForm.UserContext, UserContextData), _
+                    UIUtil.ShowMessage(shainInfoInputForm.UserContext, _
                                        "Nky_Err_KanriIDNumbering", "", "", "", "", "", "")
                     Return False
                 End If
@@ -273,7 +273,7 @@ Partial Public Class frmNkyShainBasicInfo
                             '退職後の明細が存在する場合
                             If logic.IsExistsTaishokuAfterMeisai(UserContext, kanriID, CDate(txtTaishokuYmd.DBValue)) Then
                                 '退職年月日以降で明細が登録されるデータがあります。退職年月日未設定の場合
-                                UIUtil.ShowMessage(CType(UserContext, UserContextData), "Nky_Inf_TaishokuShainDataDelete", "", "", "", "", "", "")
+                                UIUtil.ShowMessage(UserContext, "Nky_Inf_TaishokuShainDataDelete", "", "", "", "", "", "")
                             End If
                         End If
                     End If

@@ -55,13 +55,13 @@ Partial Public Class frmNkyShainFuyoInfo
             Next
 
             '2011年から
-            If 2010 < DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year Then
+            If 2010 < UserContext.Komonsaki.FromJigyoNendo.Year Then
                 lblFuyoTotal.Text = "(源泉)控除対象扶養数"
 
             End If
 
             '2010年（平成22年）までは非表示
-            If DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year < 2011 Then
+            If UserContext.Komonsaki.FromJigyoNendo.Year < 2011 Then
                 lblNensyoNinzu1.Visible = False
                 lblNensyoNinzu2.Visible = False
                 lblNensyoNinzu3.Visible = False
@@ -76,7 +76,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 If YSType.Equals(FUYOSHA_SUMMARY_NENSYO) Then
                     If Not YSType.Equals(FUYOSHA_SUMMARY_NENSYO) Then
                         Continue For
-                    ElseIf 2010 >= DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year Then
+                    ElseIf 2010 >= UserContext.Komonsaki.FromJigyoNendo.Year Then
                         Continue For
                     End If
                 End If
@@ -108,7 +108,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
             ' From fiscal year 2023 only codes 0, 1 and 4 are offered; 2020 to 2022 offer 0 to
             ' 4. Before 2020 the combo keeps its existing items.
-            If 2023 <= DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year Then
+            If 2023 <= UserContext.Komonsaki.FromJigyoNendo.Year Then
                 Me.cboHonKafuKbn.Items.Clear()
                 Me.cboHonKafuKbn.Items.Add(New GrapeCity.Win.Input.ComboItem(0, Nothing, "該当しない", Nothing, "0", Color.Transparent, True, Color.Empty, Nothing, True))
                 Me.cboHonKafuKbn.Items.Add(New GrapeCity.Win.Input.ComboItem(0, Nothing, "寡婦", Nothing, "1", Color.Transparent, True, Color.Empty, Nothing, True))
@@ -117,7 +117,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 Me.lblHonKafuKbn2020.Visible = True
                 Me.lblHonHItorioya.Visible = True
             Else
-                If 2020 <= DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year Then
+                If 2020 <= UserContext.Komonsaki.FromJigyoNendo.Year Then
                     Me.cboHonKafuKbn.Items.Clear()
                     Me.cboHonKafuKbn.Items.Add(New GrapeCity.Win.Input.ComboItem(0, Nothing, "該当しない", Nothing, "0", Color.Transparent, True, Color.Empty, Nothing, True))
                     Me.cboHonKafuKbn.Items.Add(New GrapeCity.Win.Input.ComboItem(0, Nothing, "寡婦", Nothing, "1", Color.Transparent, True, Color.Empty, Nothing, True))
@@ -151,7 +151,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
             ' 非居住者対応
             ' 2026年から表示
-            If 2025 < DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year Then
+            If 2025 < UserContext.Komonsaki.FromJigyoNendo.Year Then
                 ' 国外扶養家族人数を表示
                 shtFuyoSha.Columns(16).Hidden = False
             Else

@@ -108,7 +108,7 @@ Partial Public Class frmNkyShainFuyoInfo
         Dim procPage As frmNkyShainInfoInput = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
         Dim businessLogic As New ServiceGateway.NkyShainInfoInputBusinessLogicGW
         ' The current KanriID comes from row 0 of the parent's employee table.
-        businessLogic.SetData(CType(UserContext, Framework.Data.UserContextData),
+        businessLogic.SetData(UserContext,
                             procPage.NkyShainInfoInputData, NInt(procPage.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0)("KanriID")), False)
 
         ' If none of the three options is checked, sentakuKbn stays 0, the same as option 1.
@@ -422,7 +422,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     gensenFuyoCnt = gensenFuyoCnt + 1
                 End If
                 '寡婦区分ー"4"（2021年度以降）
-                If (2021 <= CType(UserContext, Framework.Data.UserContextData).Komonsaki.FromJigyoNendo.Year) Then
+                If (2021 <= UserContext.Komonsaki.FromJigyoNendo.Year) Then
                     If ("4".Equals(NullReplace.NStr(Me.cboHonKafuKbn.SelectedItem.Value))) Then
                         intFuyoSouCnt = intFuyoSouCnt + 1
                         gensenFuyoCnt = gensenFuyoCnt + 1

@@ -277,8 +277,8 @@ Partial Public Class frmNkyShainFuyoInfo
                             ' AndAlso binds tighter than OrElse, so column 16 is reset to 0
                             ' for every year after 2025, but for earlier years only when the
                             ' name cell is empty.
-                            If 2025 < DirectCast(UserContext, Jalnorex.Ixvorio.Framework.Data.UserContextData).Komonsaki.FromJigyoNendo.Year OrElse _
-                               2026 > DirectCast(UserContext, Jalnorex.Ixvorio.Framework.Data.UserContextData).Komonsaki.FromJigyoNendo.Year AndAlso _
+                            If 2025 < UserContext.Komonsaki.FromJigyoNendo.Year OrElse _
+                               2026 > UserContext.Komonsaki.FromJigyoNendo.Year AndAlso _
                                NullReplace.NStr(shtFuyoSha(0, row).Value) = "" Then
                                 shtFuyoSha.SetDBValue(New Position(16, row), 0, False, False, "オーバーフローが発生しました。")
                             End If

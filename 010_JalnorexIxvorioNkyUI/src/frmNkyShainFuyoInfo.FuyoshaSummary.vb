@@ -13,7 +13,7 @@ Partial Public Class frmNkyShainFuyoInfo
     Public Function AgeCalc(ByVal birthday As Integer) As Integer
         ' Returns 0 when the basic fiscal year is empty, before the birthday is even looked
         ' at.
-        If String.Empty.Equals(NStr(CType(Me.UserContext, UserContextData).Komonsaki.FromBasicJigyoNendo)) = True Then Return 0
+        If String.Empty.Equals(NStr(Me.UserContext.Komonsaki.FromBasicJigyoNendo)) = True Then Return 0
         Dim param As Integer
         Dim ny As Integer
         Dim dtBaseDate As DateTime
@@ -25,7 +25,7 @@ Partial Public Class frmNkyShainFuyoInfo
             Return intRtn
         End If
         '計算基準日（処理年度末日）の探索
-        param = NInt(String.Concat(Format(CType(Me.UserContext, UserContextData).Komonsaki.FromJigyoNendo, STR_FORMATYYYY), NStr(1231)))
+        param = NInt(String.Concat(Format(Me.UserContext.Komonsaki.FromJigyoNendo, STR_FORMATYYYY), NStr(1231)))
         dtBaseDate = New DateTime(NInt(NStr(param).Substring(0, 4)), NInt(NStr(param).Substring(4, 2)), NInt(NStr(param).Substring(6, 2)))
         '生年月日の格納
         dtBirthDay = New DateTime(NInt(NStr(birthday).Substring(0, 4)), NInt(NStr(birthday).Substring(4, 2)), NInt(NStr(birthday).Substring(6, 2)))
@@ -81,7 +81,7 @@ Partial Public Class frmNkyShainFuyoInfo
             End Select
 
             '特定源泉外判定
-            If CType(Me.UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year > 2025 AndAlso
+            If Me.UserContext.Komonsaki.FromJigyoNendo.Year > 2025 AndAlso
                 NInt(Me.fuyoShaCalcResultDataNky.FuyoshaCalcResult.Tables(0).Rows(rowIndex).Item("FuyoTokuteiSpecialKojoKbn")) = 2 Then
                 If NInt(Me.fuyoShaCalcResultDataNky.FuyoshaCalcResult.Tables(0).Rows(rowIndex).Item("FuyoResultKbn")) = 2 AndAlso strcalcResult.Equals("申告対象外") = False Then
                     strcalcResult = "特定源泉外"
@@ -91,7 +91,7 @@ Partial Public Class frmNkyShainFuyoInfo
             ' Not-covered rows and the post-2025 special-deduction case get no disability
             ' suffix.
             If NInt(Me.fuyoShaCalcResultDataNky.FuyoshaCalcResult.Tables(0).Rows(rowIndex).Item("FuyoResultKbn")) = 5 OrElse
-            (CType(Me.UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year > 2025 AndAlso
+            (Me.UserContext.Komonsaki.FromJigyoNendo.Year > 2025 AndAlso
             NInt(Me.fuyoShaCalcResultDataNky.FuyoshaCalcResult.Tables(0).Rows(rowIndex).Item("FuyoTokuteiSpecialKojoKbn")) = 2) Then
                 strCalcShogaiResult = String.Empty
             Else

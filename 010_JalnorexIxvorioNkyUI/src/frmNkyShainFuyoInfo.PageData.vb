@@ -128,7 +128,7 @@ Partial Public Class frmNkyShainFuyoInfo
         ' From fiscal year 2023 on, a stored widow code of 2 or 3 is rewritten to 4 in the data
         ' row itself, and reCalcFlg is raised. This must run before the combo is filled at the
         ' next SetNValueCombo so the combo shows 4.
-        If 2023 <= CType(UserContext, Framework.Data.UserContextData).Komonsaki.FromJigyoNendo.Year Then
+        If 2023 <= UserContext.Komonsaki.FromJigyoNendo.Year Then
             If Me.ShainInfoInfo(0).HonKafuKbn = "2" OrElse
                     Me.ShainInfoInfo(0).HonKafuKbn = "3" Then
                 Me.ShainInfoInfo(0).HonKafuKbn = "4"

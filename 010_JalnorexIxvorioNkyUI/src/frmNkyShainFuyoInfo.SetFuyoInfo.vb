@@ -344,7 +344,7 @@ Partial Public Class frmNkyShainFuyoInfo
         End If
 
         '2010年以前の事業年度は年少扶養親族の人数を表示しない
-        If CType(UserContext, UserContextData).Komonsaki.FromJigyoNendo.Year > 2010 Then
+        If UserContext.Komonsaki.FromJigyoNendo.Year > 2010 Then
             ' For 2010 and earlier, lblNensyoNinzu2 keeps its previous text.
             lblNensyoNinzu2.Text = NStr(NInt(fuyoShaCalcResultDataNky.FuyoninzuCalcResult.Tables(0).Rows(0).Item("NensyoNinzu")))
         End If

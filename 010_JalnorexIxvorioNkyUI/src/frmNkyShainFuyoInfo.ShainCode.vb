@@ -177,7 +177,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 End If
 
                 Dim wgw As New NkyShainInfoInputBusinessLogicGW
-                wgw.SetData(DirectCast(Me.UserContext, UserContextData), parentFrm.NkyShainInfoInputData, kanriID, False)
+                wgw.SetData(Me.UserContext, parentFrm.NkyShainInfoInputData, kanriID, False)
 
                 ' Maps the radio buttons to 0 (past), 1 (employed) and 2 (retired). These are the
                 ' same values held in lastShainSentaku and shainStatus.
@@ -201,7 +201,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 nkyShainSearchDataHolder.ParmYobiMotoTyp = "1"
 
                 Dim nkyShainSearchBusinessLogicGW_ As New NkyShainSearchBusinessLogicGW
-                Dim anNkyShainSearchResultData As NkyShainSearchResultData = nkyShainSearchBusinessLogicGW_.GetData(DirectCast(Me.UserContext, UserContextData), 0, nkyShainSearchDataHolder.ParmYobiMotoTyp, taishokuKbn.ToString(), _
+                Dim anNkyShainSearchResultData As NkyShainSearchResultData = nkyShainSearchBusinessLogicGW_.GetData(Me.UserContext, 0, nkyShainSearchDataHolder.ParmYobiMotoTyp, taishokuKbn.ToString(), _
                         nkyShainSearchDataHolder.ParmBukaCodeFrom, nkyShainSearchDataHolder.ParmBukaCodeTo, _
                         nkyShainSearchDataHolder.ParmTsuki, nkyShainSearchDataHolder.ParmKai, _
                         nkyShainSearchDataHolder.ParmSanteiKaishiYm)
@@ -212,11 +212,11 @@ Partial Public Class frmNkyShainFuyoInfo
                     Select Case taishokuKbn
                         Case 1  'FWK_在籍者区分_在職者
 
-                            UIUtil.ShowMessage(DirectCast(Me.UserContext, UserContextData), "Nky_Err_ZaishokuShainNotExist")
+                            UIUtil.ShowMessage(Me.UserContext, "Nky_Err_ZaishokuShainNotExist")
 
                         Case 2  'FWK_在籍者区分_退職者
 
-                            UIUtil.ShowMessage(DirectCast(Me.UserContext, UserContextData), "Nky_Err_TaishokuShainNotExist")
+                            UIUtil.ShowMessage(Me.UserContext, "Nky_Err_TaishokuShainNotExist")
 
                     End Select
                     Select Case lastShainSentaku
@@ -262,7 +262,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     'フォームオープン時の権限引継ぎ対応
                     form.UserContext = Framework.UI.FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
                 Else
-                    form.UserContext = DirectCast(Me.UserContext, UserContextData)
+                    form.UserContext = Me.UserContext
                 End If
                 ' The search is shown modeless and the parent is then raised. ShainInfoSelect runs
                 ' only after both steps.
@@ -292,7 +292,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 'コード空の時
                 If String.Empty.Equals(Trim(NullReplace.NStr(txtShainCode.DBValue))) Then
                     txtShainCode.SetError()
-                    If UIUtil.ShowMessage(DirectCast(parentFrm.UserContext, UserContextData), "Nky_Err_ShainCodeNotExist", "", "", "", "", "", "") = Windows.Forms.DialogResult.OK Then
+                    If UIUtil.ShowMessage(parentFrm.UserContext, "Nky_Err_ShainCodeNotExist", "", "", "", "", "", "") = Windows.Forms.DialogResult.OK Then
                         txtShainCode.Text = Code
                         Me.txtShainCode.Focus()
                     End If

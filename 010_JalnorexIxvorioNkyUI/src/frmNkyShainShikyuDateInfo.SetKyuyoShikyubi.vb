@@ -50,7 +50,7 @@ Partial Public Class frmNkyShainShikyuDateInfo
         shikyuKbnID = NullReplace.NInt(nkyShainInfo(0).NShikyuKbnID)
         '処理年度
         year = NullReplace.NInt( _
-        NullReplace.NStr(DirectCast(UserContext, UserContextData).Komonsaki.FromJigyoNendo) _
+        NullReplace.NStr(UserContext.Komonsaki.FromJigyoNendo) _
             .Replace("/", String.Empty).Substring(0, 4))
 
         ' 支給日データ初期表示処理
