@@ -179,16 +179,16 @@ Partial Public Class frmNkyShainFuyoInfo
 
                     ' The enable blocks run in order and the last one that applies wins.
                     ' Blocks for types 0 and 3 below can re-enable this cell.
-                    CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = False
+                    shtFuyoSha(17, row).Enabled = False
                 Else
                     ' Types 1, 2 and 4 always get column 17 zeroed and locked here. Other
                     ' types get it enabled.
                     If NInt(fuyoCls.NFuyoKbn) <> 1 AndAlso NInt(fuyoCls.NFuyoKbn) <> 2 AndAlso NInt(fuyoCls.NFuyoKbn) <> 4 Then
-                        CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = True
+                        shtFuyoSha(17, row).Enabled = True
                     Else
                         Me.shtFuyoSha.SetDBValue(New Position(17, row), 0, False, False, "オーバーフローが発生しました。")
 
-                        CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = False
+                        shtFuyoSha(17, row).Enabled = False
                     End If
                 End If
 
@@ -204,13 +204,13 @@ Partial Public Class frmNkyShainFuyoInfo
                         ' The boundary is inclusive at 70. Age 69 is disabled and age 70 is
                         ' enabled.
                         If Age < 70 Then
-                            CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = False
+                            shtFuyoSha(17, row).Enabled = False
                         Else
-                            CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = True
+                            shtFuyoSha(17, row).Enabled = True
                         End If
                     Else
                         '生年月日がnull場合
-                        CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = False
+                        shtFuyoSha(17, row).Enabled = False
                     End If
                 End If
 
@@ -220,9 +220,9 @@ Partial Public Class frmNkyShainFuyoInfo
                     '生年月日が入力または氏名が入力されている場合は操作可能とする
                     If fuyoCls.NFuyoBirthday Is DBNull.Value AndAlso String.Empty.Equals(NStr(fuyoCls.NFuyoName)) Then
                         '生年月日がない場合と、氏名も入力されていない場合
-                        CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = False
+                        shtFuyoSha(17, row).Enabled = False
                     Else
-                        CType(shtFuyoSha(17, row), GrapeCity.Win.ElTabelle.Cell).Enabled = True
+                        shtFuyoSha(17, row).Enabled = True
                     End If
                 End If
 

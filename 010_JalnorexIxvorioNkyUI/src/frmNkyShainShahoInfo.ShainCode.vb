@@ -306,8 +306,8 @@ Partial Public Class frmNkyShainShahoInfo
                 '画面の位置を中央に
                 Me.form.StartPosition = FormStartPosition.CenterScreen
                 '画面のID設定
-                form.FormID = CType(form, System.Windows.Forms.Control).Name
-                form.HelpID = CType(form, System.Windows.Forms.Control).Name
+                form.FormID = form.Name
+                form.HelpID = form.Name
 
 
                 form.DataHolder = nkyShainSearchDataHolder

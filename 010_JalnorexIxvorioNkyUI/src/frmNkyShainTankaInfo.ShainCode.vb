@@ -236,8 +236,8 @@ Partial Public Class frmNkyShainTankaInfo
 					form = New frmNkyShainSearch
 				End If
 				fb = form
-				fb.FormID = CType(fb, Control).Name
-				fb.HelpID = CType(fb, Control).Name
+				fb.FormID = fb.Name
+				fb.HelpID = fb.Name
 				fb.DataHolder = nkyShainSearchDataHolder
 				fb.IsModalDialog = True
 				fb.SetFormOpenMode(FwkConst.FormOpenMode.NonModalNewContext)
