@@ -21,8 +21,7 @@ Partial Public Class frmNkyShainFuyoInfo
         Dim du As DateUtil
         'パラメータのチェック
         If NStr(birthday).Length <> 8 Then
-            Dim intRtn As Integer = 0
-            Return intRtn
+            Return 0
         End If
         '計算基準日（処理年度末日）の探索
         param = NInt(String.Concat(Format(Me.UserContext.Komonsaki.FromJigyoNendo, STR_FORMATYYYY), NStr(1231)))

@@ -104,9 +104,7 @@ Partial Public Class frmNkyShainShahoInfo
             ' koumokuZokuseiCode is concatenated without quotes, so it must be numeric text.
             Dim whereStr As String = "KoumokuKbn = '4'" & " AND KoumokuZokuseiCode = " & koumokuZokuseiCode & " AND ('" & tempDate & "' >= StartYmd AND'" & tempDate & "' <= EndYmd)"
 
-            Dim rows As NkyKyuyoKojoData.M_NkyKyuyoKojoRow() = DirectCast(kyuyoKojoData.M_NkyKyuyoKojo.Select(whereStr), NkyKyuyoKojoData.M_NkyKyuyoKojoRow())
-
-            Return rows
+            Return DirectCast(kyuyoKojoData.M_NkyKyuyoKojo.Select(whereStr), NkyKyuyoKojoData.M_NkyKyuyoKojoRow())
         End Get
     End Property
 
@@ -114,8 +112,7 @@ Partial Public Class frmNkyShainShahoInfo
     Private ReadOnly Property NkyHyojunHoushuKenpo() As NkyHyojunHoushuKenpoData.M_NkyHyojunHoushuKenpoRow()
         Get
             ' No filter is applied, so every health grade row is returned.
-            Dim rows As NkyHyojunHoushuKenpoData.M_NkyHyojunHoushuKenpoRow() = DirectCast(hyojunHoushuKenpoData.M_NkyHyojunHoushuKenpo.Select, NkyHyojunHoushuKenpoData.M_NkyHyojunHoushuKenpoRow())
-            Return rows
+            Return DirectCast(hyojunHoushuKenpoData.M_NkyHyojunHoushuKenpo.Select, NkyHyojunHoushuKenpoData.M_NkyHyojunHoushuKenpoRow())
         End Get
     End Property
     ' 標準報酬月額健保関連
@@ -136,8 +133,7 @@ Partial Public Class frmNkyShainShahoInfo
     ' 標準報酬月額厚年関連
     Private ReadOnly Property NkyHyojunHoushuKounen() As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow()
         Get
-            Dim rows As NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow() = DirectCast(hyojunHoushuKounenData.M_NkyHyojunHoushuKounen.Select, NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow())
-            Return rows
+            Return DirectCast(hyojunHoushuKounenData.M_NkyHyojunHoushuKounen.Select, NkyHyojunHoushuKounenData.M_NkyHyojunHoushuKounenRow())
         End Get
     End Property
     ' 標準報酬月額厚年関連
@@ -191,9 +187,7 @@ Partial Public Class frmNkyShainShahoInfo
             ' Length before indexing.
             Dim whereStr As String = "JigyoshoCode = " & jigyoshoCode.ToString & " AND ('" & tempDate & "' >= StartYmd AND'" & tempDate & "' <= EndYmd)"
 
-            Dim rows As NkyJigyoshoData.M_NkyJigyoshoRow() = DirectCast(jigyoshoData.M_NkyJigyosho.Select(whereStr), NkyJigyoshoData.M_NkyJigyoshoRow())
-
-            Return rows
+            Return DirectCast(jigyoshoData.M_NkyJigyosho.Select(whereStr), NkyJigyoshoData.M_NkyJigyoshoRow())
         End Get
     End Property
 
@@ -201,9 +195,7 @@ Partial Public Class frmNkyShainShahoInfo
     Private ReadOnly Property NkyBasicInfoData() As NkyBasicInfoData.M_NkyBasicInfoRow()
         Get
             ' An empty filter returns every row.
-            Dim rows As NkyBasicInfoData.M_NkyBasicInfoRow() = DirectCast(nkyBasicInfo.M_NkyBasicInfo.Select(String.Empty), NkyBasicInfoData.M_NkyBasicInfoRow())
-
-            Return rows
+            Return DirectCast(nkyBasicInfo.M_NkyBasicInfo.Select(String.Empty), NkyBasicInfoData.M_NkyBasicInfoRow())
         End Get
     End Property
 
