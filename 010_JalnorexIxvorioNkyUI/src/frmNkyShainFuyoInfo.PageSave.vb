@@ -15,7 +15,7 @@ Partial Public Class frmNkyShainFuyoInfo
     ''' </summary>
     ''' <returns> True /  False </returns>
     Private Function SaveFuyoshaInfo(Optional ByVal year As Integer = 0, Optional ByVal row As Integer = -1) As Boolean
-        Dim d = New DateUtil
+        Dim dUtil = New DateUtil
 
         For i As Integer = 0 To 9
             ' nowYear is reset on every pass. Only the row named by row, with a nonzero year,
@@ -65,7 +65,7 @@ Partial Public Class frmNkyShainFuyoInfo
                         ' The era code, year, month and day are turned into a Christian-era
                         ' date here. With an era year of 5 this gives the fifth year of that
                         ' era.
-                        .NFuyoBirthday = d.ToChristianEra(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) + 1, NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(10, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(12, i))))
+                        .NFuyoBirthday = dUtil.ToChristianEra(NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(7, i))) + 1, NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(8, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(10, i))), NullReplace.NInt(Me.shtFuyoSha.GetDBValue(New Position(12, i))))
                     Else
                         ' The parts are joined as year/month/day, e.g. 1990/4/1. They have
                         ' already passed ChristianEraCheckDate above.

@@ -233,19 +233,19 @@ Partial Public Class frmNkyShainShahoInfo
                 If Me.PageSave() = False Then '保存処理
                     Exit Sub
                 End If
-                ' nDay holds the chosen option as 0, 1 or 2, the same values shainStatus and
+                ' taishoSyainKbn holds the chosen option as 0, 1 or 2, the same values shainStatus and
                 ' lastShainSentaku use.
-                Dim nDay As Integer
+                Dim taishoSyainKbn As Integer
                 If optShainSentaku1.Checked = True Then
-                    nDay = 0
+                    taishoSyainKbn = 0
                 ElseIf optShainSentaku2.Checked = True Then
-                    nDay = 1
+                    taishoSyainKbn = 1
                 Else
-                    nDay = 2
+                    taishoSyainKbn = 2
                 End If
 
                 Dim frmOwner As frmNkyShainInfoInput = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
-                Me.cugiKanriID = frmOwner.GetNextKanriID(Me.kanriID, nDay)      ' 次の管理番号データ取得
+                Me.cugiKanriID = frmOwner.GetNextKanriID(Me.kanriID, taishoSyainKbn)      ' 次の管理番号データ取得
                 If nkyShainSearchDataHolder Is Nothing Then
                     nkyShainSearchDataHolder = New NkyShainSearchDataHolder()
                 End If
@@ -257,12 +257,12 @@ Partial Public Class frmNkyShainShahoInfo
                 nkyShainSearchDataHolder.ParmyobiMotoGamenId = "frmNkyShainInfoInput"
                 nkyShainSearchDataHolder.ParmYobiMotoTyp = "1"
 
-                Dim m_NkyShainSearchBusinessLogicGW = New NkyShainSearchBusinessLogicGW
-                Dim ret As NkyShainSearchResultData = m_NkyShainSearchBusinessLogicGW.GetData(UserContext, 0, nkyShainSearchDataHolder.ParmYobiMotoTyp, CStr(nDay), nkyShainSearchDataHolder.ParmBukaCodeFrom, nkyShainSearchDataHolder.ParmBukaCodeTo, nkyShainSearchDataHolder.ParmTsuki, nkyShainSearchDataHolder.ParmKai, nkyShainSearchDataHolder.ParmSanteiKaishiYm)
+                Dim searchGW = New NkyShainSearchBusinessLogicGW
+                Dim searchResult As NkyShainSearchResultData = searchGW.GetData(UserContext, 0, nkyShainSearchDataHolder.ParmYobiMotoTyp, CStr(taishoSyainKbn), nkyShainSearchDataHolder.ParmBukaCodeFrom, nkyShainSearchDataHolder.ParmBukaCodeTo, nkyShainSearchDataHolder.ParmTsuki, nkyShainSearchDataHolder.ParmKai, nkyShainSearchDataHolder.ParmSanteiKaishiYm)
 
                 '1件もデータがない場合、メッセージを表示させて終了
-                If ret.NkyShainInfoDataSet.Tables(0).Rows.Count = 0 Then
-                    Select Case nDay
+                If searchResult.NkyShainInfoDataSet.Tables(0).Rows.Count = 0 Then
+                    Select Case taishoSyainKbn
                         Case 1
                             UIUtil.ShowMessage(UserContext, "Nky_Err_ZaishokuShainNotExist", "", "", "", "", "", "")
                         Case 2
@@ -287,7 +287,7 @@ Partial Public Class frmNkyShainShahoInfo
 
                 nkyShainSearchDataHolder.ParmShainInfoList = frmOwner.NkyShainInfoInputData.ShainInfoInputData
                 nkyShainSearchDataHolder.ParmFuriGana = frmOwner.parShainNameFurigana
-                nkyShainSearchDataHolder.ParmTaisyoSyainKbn = NullReplace.NStr(nDay)
+                nkyShainSearchDataHolder.ParmTaisyoSyainKbn = NullReplace.NStr(taishoSyainKbn)
                 nkyShainSearchDataHolder.ParmInterface = Me
                 nkyShainSearchDataHolder.ParmTxtShainCode = Me.txtShainCode
 
