@@ -106,7 +106,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     CheckFuyoshaNameChange()
                 Case 5
                     ' 続柄
-                    flag = True
+                    skipNextGuideCallBack = True
                     'フォームが閉じる
                     guiJalnorex.CloseMyGuide(cmmKomokuGuide, True)
                     shtFuyoSha(5, row).BackColor = Color.FromArgb(255, 255, 192)

@@ -310,10 +310,10 @@ Partial Public Class frmNkyShainFuyoInfo
                 Exit Sub
             End If
 
-            ' flag is one-shot. When it is set, this call only clears it and returns focus to
-            ' the sheet, and nothing is written.
-            If flag = True Then
-                flag = False
+            ' skipNextGuideCallBack is one-shot. When it is set, this call only clears it and
+            ' returns focus to the sheet, and nothing is written.
+            If skipNextGuideCallBack = True Then
+                skipNextGuideCallBack = False
                 Me.AffermButton.Focus()
                 Me.shtFuyoSha.Focus()
                 Exit Sub

@@ -114,7 +114,7 @@ Partial Public Class frmNkyShainFuyoInfo
     Private guiJalnorex As NkyJalnorexGuide2
     Private guideRowIndex As Integer = 0
 
-    Private flag As Boolean = False
+    Private skipNextGuideCallBack As Boolean = False
 
     Private elDateErrFlag As Boolean = False
 
