@@ -2545,10 +2545,10 @@ Partial Public Class NkyCommon
 
         Dim integerNum As Decimal = Decimal.Floor(hokenryo)
         Dim decimalNum As Decimal = Decimal.Round(hokenryo, 2)
-        ' obtuse is the fraction after rounding to two decimals. Decimal.Round's default
+        ' fraction is the part after the point, rounded to two decimals. Decimal.Round's default
         ' midpoint rule is to-even, so 1234.505 gives 0.50 and 1234.515 gives 0.52. The "2"
         ' and "3" rules test this value, not the raw fraction.
-        Dim obtuse As Decimal = decimalNum - integerNum
+        Dim fraction As Decimal = decimalNum - integerNum
 
         If "0".Equals(kojoHasuShori) Then
             ' The one-decimal step runs before the integer step. So 100.46 reaches ToHalfAjust
@@ -2560,7 +2560,7 @@ Partial Public Class NkyCommon
         ElseIf "2".Equals(kojoHasuShori) Then
             ' The value is raised only when the two-decimal fraction is nonzero, so 1234.01
             ' becomes 1235.
-            If obtuse.CompareTo(0) <> 0 Then
+            If fraction.CompareTo(0) <> 0 Then
                 hokenryo = Decimal.Add(Decimal.Floor(hokenryo), 1)
             End If
         ElseIf "3".Equals(kojoHasuShori) Then
@@ -2570,20 +2570,20 @@ Partial Public Class NkyCommon
             ElseIf "1".Equals(kenpoHasuShori) Then
                 hokenryo = Decimal.Floor(hokenryo)
             ElseIf "2".Equals(kenpoHasuShori) Then
-                If obtuse.CompareTo(0) <> 0 Then
+                If fraction.CompareTo(0) <> 0 Then
                     hokenryo = Framework.Library.Math.RoundUp(hokenryo, 0)
                 End If
             ElseIf "3".Equals(kenpoHasuShori) Then
                 ' This is the fifty-sen rule: a fraction of 0.50 or less is dropped, so
-                ' 1234.50 becomes 1234. Because obtuse has two decimals, nothing lies between
+                ' 1234.50 becomes 1234. Because fraction has two decimals, nothing lies between
                 ' 0.50 and 0.51, and each value takes exactly one of the two branches.
-                If useHalfD.CompareTo(obtuse) >= 0 Then
+                If useHalfD.CompareTo(fraction) >= 0 Then
                     hokenryo = Decimal.Floor(hokenryo)
                 End If
                 ' A fraction of 0.51 or more takes the same one-decimal then ToHalfAjust path
                 ' as rule "0". The zero check keeps whole amounts untouched.
-                If useHalfI.CompareTo(obtuse) <= 0 Then
-                    If obtuse.CompareTo(0) <> 0 Then
+                If useHalfI.CompareTo(fraction) <= 0 Then
+                    If fraction.CompareTo(0) <> 0 Then
                         hokenryo = Decimal.Round(hokenryo, 1)
                         hokenryo = Framework.Library.Math.ToHalfAjust(hokenryo, 0)
                     End If
