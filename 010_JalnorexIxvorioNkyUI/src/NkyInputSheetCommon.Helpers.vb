@@ -210,7 +210,7 @@ Partial Public Class NkyInputSheetCommon
     ''' <remarks></remarks>
     Public Sub FormatNumber()
 
-        Dim num As Decimal = Decimal.One
+        Dim sign As Decimal = Decimal.One
         Dim dTmpVAL As Decimal
 
         Dim index As Integer
@@ -247,7 +247,7 @@ Partial Public Class NkyInputSheetCommon
         ' applied only in the whole-number branch, and the three-decimal branch keeps the
         ' entered sign.
         If zokuseiKbn.Equals("3") AndAlso minusFlg.Equals("0") AndAlso dTmpVAL > 0 Then
-            num = -num
+            sign = -sign
         End If
 
         ' Kinds below 200 keep three decimals, so 1234.5 shows as 1,234.500. Values outside
@@ -274,7 +274,7 @@ Partial Public Class NkyInputSheetCommon
                     dTmpVAL = 0
                 End If
 
-                shtInfo.Controller.SetDBValue(shtInfo.ActivePosition, Format(dTmpVAL * num, "##,###,##0"))
+                shtInfo.Controller.SetDBValue(shtInfo.ActivePosition, Format(dTmpVAL * sign, "##,###,##0"))
 
             End If
         End If

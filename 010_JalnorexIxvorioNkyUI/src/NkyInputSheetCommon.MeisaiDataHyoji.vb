@@ -19,7 +19,7 @@ Partial Public Class NkyInputSheetCommon
         Dim aryRow() As Data.NkyNyushaMaeShainInfoData.C_NkyNyushaMaeShainInfoRow
         Dim strMsgID As String = String.Empty
         Const TITLE_COL_CNT = 18    'タイトル行数
-        Dim cnt2 As Integer = 0
+        Dim meisaiRowCount As Integer = 0
         Dim maxColCnt As Integer = 0
         Dim cntColTitle As Integer = 0
         TaisyokuMsg = String.Empty
@@ -41,11 +41,11 @@ Partial Public Class NkyInputSheetCommon
         ' Columns 0 to 17 are fixed employee columns, so the first title column is 18. Title i
         ' maps to sheet column 18 + i and to detail field 18 + i.
         cntColTitle = TITLE_COL_CNT
-        cnt2 = 0
+        meisaiRowCount = 0
         maxColCnt = 0
 
         '社員数を取得
-        cnt2 = oMeisaiDs.Tables(0).Rows.Count
+        meisaiRowCount = oMeisaiDs.Tables(0).Rows.Count
         ' Both empty cases set status B and show the same not-found message. The title check runs
         ' first.
         If oTitleDs.Tables(0).Rows.Count = 0 Then    'タイトルデータが無い場合、処理終了
@@ -57,14 +57,14 @@ Partial Public Class NkyInputSheetCommon
         'タイトル行数と手当項目数を足して全パターンの列数を求める
         maxColCnt = oTitleDs.Tables(0).Rows.Count + cntColTitle
 
-        If cnt2 = 0 Then    '明細データが無い場合、処理終了
+        If meisaiRowCount = 0 Then    '明細データが無い場合、処理終了
             SetStatus("B", frm)
             UIUtil.ShowMessage(DirectCast(frm.UserContext, Framework.Data.UserContextData), strMsgID, "", "", "", "", "", "")
             Exit Sub
         End If
 
         'シートクリアする
-        Call ClearAll(cnt2, maxColCnt)
+        Call ClearAll(meisaiRowCount, maxColCnt)
 
         '列名称の取得
         For Each rowTitle In oTitleDs.Tables(0).Rows

@@ -41,18 +41,18 @@ Partial Public Class NkyMeisaiInputCommon
     Private Function DataCheck(ByVal frm As frmNkyBase) As Boolean
 
 
-        Dim flg1 As Boolean = False             '分単位
-        Dim flg2 As Boolean = False     '時間
-        Dim flg3 As Boolean = False     '時間消化
-        Dim flg4 As Boolean = False     '転給
-        Dim flg5 As Boolean = False     '転終
-        Dim flg6 As Boolean = False
+        Dim errKyuyoMinuteFormat As Boolean = False             '分単位
+        Dim errKyuyoDateFormat As Boolean = False     '時間
+        Dim errKyuyoJikanShoka As Boolean = False     '時間消化
+        Dim errKyuyoFurikaeShoka As Boolean = False     '転給
+        Dim errKyuyoZenyukyuzanjiCompare As Boolean = False     '転終
+        Dim errKyuyoFurikaeCompare As Boolean = False
         Dim drSelect() As DataRow
 
-        Dim dm1 As Decimal = Nothing '合計
+        Dim kekkinJikanBase As Decimal = Nothing '合計
         Dim dm2 As Decimal = Nothing '振替
         Dim dm3 As Decimal = Nothing '欠勤
-        Dim ha1 As Boolean = False '合計フラグ
+        Dim hasKekkinJikanBase As Boolean = False '合計フラグ
         Dim dm4 As Decimal = Nothing '休暇
 
 
@@ -75,7 +75,7 @@ Partial Public Class NkyMeisaiInputCommon
                         If (System.Math.Abs(NullReplace.NDec(DirectCast(txtKintaiCode(i), JalnorexTextEditor).DBValue)) - System.Math.Floor(System.Math.Abs(NullReplace.NDec(DirectCast(txtKintaiCode(i), JalnorexTextEditor).DBValue))) >= 0.6) Then
 
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg1 = True
+                            errKyuyoMinuteFormat = True
                             ' Only the first flagged field is kept, so focus later returns to
                             ' the earliest error. The member keeps its value across calls
                             ' until SetUwagaki clears it.
@@ -96,7 +96,7 @@ Partial Public Class NkyMeisaiInputCommon
                         If (System.Math.Abs(NullReplace.NDec(FormatValue(txtKintaiCode(i)))) - System.Math.Floor(System.Math.Abs(NullReplace.NDec(FormatValue(txtKintaiCode(i))))) >= 0.6) Then
 
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg1 = True
+                            errKyuyoMinuteFormat = True
                             If m_ErrorObject Is Nothing Then
                                 m_ErrorObject = txtKintaiCode(i)
                             End If
@@ -117,7 +117,7 @@ Partial Public Class NkyMeisaiInputCommon
                             NullReplace.NDec(DirectCast(txtKintaiCode(i), JalnorexTextEditor).DBValue) - Math.Floor(NullReplace.NDec(DirectCast(txtKintaiCode(i), JalnorexTextEditor).DBValue)) <> 0 _
                             ) Then
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg2 = True
+                            errKyuyoDateFormat = True
                             If m_ErrorObject Is Nothing Then
                                 m_ErrorObject = txtKintaiCode(i)
                             End If
@@ -133,7 +133,7 @@ Partial Public Class NkyMeisaiInputCommon
                     NullReplace.NDec(FormatValue(txtKintaiCode(i))) - Math.Floor(NullReplace.NDec(FormatValue(txtKintaiCode(i)))) <> 0 _
                         ) Then
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg2 = True
+                            errKyuyoDateFormat = True
                             If m_ErrorObject Is Nothing Then
                                 m_ErrorObject = txtKintaiCode(i)
                             End If
@@ -145,20 +145,20 @@ Partial Public Class NkyMeisaiInputCommon
                         AndAlso "002".Equals(NullReplace.NStr(dr.Item(12))) _
                     ) Then
                         ' The first category 6 row with code 002 or 004 sets the baseline in
-                        ' dm1; later rows are compared with it, so the order of layout IDs
-                        ' decides which value is the baseline. The rule kept is that the 002
-                        ' total is never below the 004 value.
-                        If ha1 = True Then
-                            If NullReplace.NDec(FormatValue(txtKintaiCode(i))) - dm1 < 0 Then
+                        ' kekkinJikanBase; later rows are compared with it, so the order of
+                        ' layout IDs decides which value is the baseline. The rule kept is that
+                        ' the 002 total is never below the 004 value.
+                        If hasKekkinJikanBase = True Then
+                            If NullReplace.NDec(FormatValue(txtKintaiCode(i))) - kekkinJikanBase < 0 Then
                                 DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                                flg5 = True
+                                errKyuyoZenyukyuzanjiCompare = True
                                 If m_ErrorObject Is Nothing Then
                                     m_ErrorObject = txtKintaiCode(i)
                                 End If
                             End If
                         Else
-                            dm1 = NullReplace.NDec(FormatValue(txtKintaiCode(i)))
-                            ha1 = True
+                            kekkinJikanBase = NullReplace.NDec(FormatValue(txtKintaiCode(i)))
+                            hasKekkinJikanBase = True
                         End If
                     End If
 
@@ -170,22 +170,22 @@ Partial Public Class NkyMeisaiInputCommon
                         ' in the baseline comparison below.
                         If NullReplace.NDec(FormatValue(txtKintaiCode(i))) - Math.Floor(NullReplace.NDec(FormatValue(txtKintaiCode(i)))) <> 0 Then
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg3 = True
+                            errKyuyoJikanShoka = True
                             If m_ErrorObject Is Nothing Then
                                 m_ErrorObject = txtKintaiCode(i)
                             End If
                         End If
-                        If ha1 = True Then
-                            If dm1 - NullReplace.NDec(FormatValue(txtKintaiCode(i))) < 0 Then
+                        If hasKekkinJikanBase = True Then
+                            If kekkinJikanBase - NullReplace.NDec(FormatValue(txtKintaiCode(i))) < 0 Then
                                 DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                                flg5 = True
+                                errKyuyoZenyukyuzanjiCompare = True
                                 If m_ErrorObject Is Nothing Then
                                     m_ErrorObject = txtKintaiCode(i)
                                 End If
                             End If
                         Else
-                            dm1 = NullReplace.NDec(FormatValue(txtKintaiCode(i)))
-                            ha1 = True
+                            kekkinJikanBase = NullReplace.NDec(FormatValue(txtKintaiCode(i)))
+                            hasKekkinJikanBase = True
                         End If
                     End If
 
@@ -195,7 +195,7 @@ Partial Public Class NkyMeisaiInputCommon
                         ) Then
                         If NullReplace.NDec(FormatValue(txtKintaiCode(i))) - Math.Floor(NullReplace.NDec(FormatValue(txtKintaiCode(i)))) <> 0 Then
                             DirectCast(txtKintaiCode(i), JalnorexTextEditor).SetError()
-                            flg4 = True
+                            errKyuyoFurikaeShoka = True
                             If m_ErrorObject Is Nothing Then
                                 m_ErrorObject = txtKintaiCode(i)
                             End If
@@ -206,31 +206,31 @@ Partial Public Class NkyMeisaiInputCommon
 
             ' Every raised flag shows its own message, in this fixed order, before focus
             ' moves, so one check can show several messages.
-            If flg1 Then
+            If errKyuyoMinuteFormat Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoMinuteFormat")
             End If
-            If flg2 Then
+            If errKyuyoDateFormat Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoDateFormat")
             End If
-            If flg3 Then
+            If errKyuyoJikanShoka Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoJikanShoka")
             End If
-            If flg5 Then
+            If errKyuyoZenyukyuzanjiCompare Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoZenyukyuzanjiCompare")
             End If
-            If flg4 Then
+            If errKyuyoFurikaeShoka Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoFurikaeShoka")
             End If
-            If flg6 Then
+            If errKyuyoFurikaeCompare Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoFurikaeCompare")
             End If
 
-            If flg1 = True OrElse _
-                flg2 = True OrElse _
-                flg3 = True OrElse _
-                flg4 = True OrElse _
-                flg5 = True OrElse _
-                flg6 = True Then
+            If errKyuyoMinuteFormat = True OrElse _
+                errKyuyoDateFormat = True OrElse _
+                errKyuyoJikanShoka = True OrElse _
+                errKyuyoFurikaeShoka = True OrElse _
+                errKyuyoZenyukyuzanjiCompare = True OrElse _
+                errKyuyoFurikaeCompare = True Then
                 ' Any raised flag has set m_ErrorObject earlier in this method or in a
                 ' previous call, so a field is always there to focus.
                 m_ErrorObject.Focus()
@@ -251,7 +251,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' </summary>
     Private Function DataCheck(ByVal frm As frmNkyBase, ByVal MessageID As String) As Boolean
 
-        Dim flg6 As Boolean = False     '転振
+        Dim errKyuyoFurikaeCompare As Boolean = False     '転振
 
 
         Dim drSelect() As DataRow
@@ -271,20 +271,20 @@ Partial Public Class NkyMeisaiInputCommon
                         ' m_YuukyuFurikaeKbn is False and the 009 setting is not zero. No
                         ' field is marked or focused here.
                         If GetKoumokuSetteichi(input.NkyShainKyuyoInfoData.Tables(0), "6", "010") < 0 Then
-                            flg6 = True
+                            errKyuyoFurikaeCompare = True
                         ElseIf m_YuukyuFurikaeKbn = False AndAlso GetKoumokuSetteichi(input.NkyShainKyuyoInfoData.Tables(0), "6", "009") <> 0 Then
-                            flg6 = True
+                            errKyuyoFurikaeCompare = True
                         End If
                     End If
                 Next
             Next
 
             '勤怠年休転振チェック
-            If flg6 Then
+            If errKyuyoFurikaeCompare Then
                 UIUtil.ShowMessage(frm.UserContext, MessageID)
             End If
         End If
-        Return Not flg6
+        Return Not errKyuyoFurikaeCompare
     End Function
 #End Region
 

@@ -48,9 +48,9 @@ Partial Public Class NkyMeisaiInputCommon
         End If
 
         '社保メッセージを表示する
-        Dim o = New frmFwkMessageInfo("社保情報", m_shahoMessage, MessageBoxButtons.OK, _
+        Dim shahoMessageForm = New frmFwkMessageInfo("社保情報", m_shahoMessage, MessageBoxButtons.OK, _
                                         MessageBoxIcon.Asterisk, False, Nothing)
-        o.ShowDialog()
+        shahoMessageForm.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -539,21 +539,21 @@ Partial Public Class NkyMeisaiInputCommon
 
         If m_kinoKbn = 2 Then
             '勤怠項目
-            For num As Integer = 0 To txtKintaiCode.Length - 1
-                If txtKintaiCode(num).Focused = True Then
+            For codeIndex As Integer = 0 To txtKintaiCode.Length - 1
+                If txtKintaiCode(codeIndex).Focused = True Then
                     ' The background of the focused field is saved before focus moves, so it can
                     ' be restored below if leaving the field changed it.
-                    btnColor = txtKintaiCode(num).BackColor
-                    i = num
+                    btnColor = txtKintaiCode(codeIndex).BackColor
+                    i = codeIndex
                     Exit For
                 End If
             Next
         Else
             '所得項目
-            For num As Integer = 0 To txtShikyuCode.Length - 1
-                If txtShikyuCode(num).Focused = True Then
-                    btnColor = txtShikyuCode(num).BackColor
-                    i = num
+            For codeIndex As Integer = 0 To txtShikyuCode.Length - 1
+                If txtShikyuCode(codeIndex).Focused = True Then
+                    btnColor = txtShikyuCode(codeIndex).BackColor
+                    i = codeIndex
                     Exit For
                 End If
             Next
@@ -562,12 +562,12 @@ Partial Public Class NkyMeisaiInputCommon
 
         '勤怠項目（ReadOnly属性のfalseのTextEditorboxが存在する場合）
         If m_kinoKbn = 2 Then
-            For num As Integer = 0 To txtKintaiCode.Length - 1
+            For codeIndex As Integer = 0 To txtKintaiCode.Length - 1
                 ' Fields with background 237,242,242 are skipped, as are read-only or disabled
                 ' ones. And does not short-circuit, so all three conditions are evaluated.
-                If Not txtKintaiCode(num).ReadOnly And txtKintaiCode(num).Enabled And _
-                    Not txtKintaiCode(num).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
-                    txtKintaiCode(num).Focus()
+                If Not txtKintaiCode(codeIndex).ReadOnly And txtKintaiCode(codeIndex).Enabled And _
+                    Not txtKintaiCode(codeIndex).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
+                    txtKintaiCode(codeIndex).Focus()
                     forcusFlg = False
                     Exit For
                 End If
@@ -575,9 +575,9 @@ Partial Public Class NkyMeisaiInputCommon
             ' （すべてのTextEditorboxがREADONLY属性がTRUEの場合）
             If forcusFlg Then
                 'TabStop=trueの最初の項目
-                For num As Integer = 0 To txtKintaiCode.Length - 1
-                    If txtKintaiCode(num).TabStop Then
-                        txtKintaiCode(num).Focus()
+                For codeIndex As Integer = 0 To txtKintaiCode.Length - 1
+                    If txtKintaiCode(codeIndex).TabStop Then
+                        txtKintaiCode(codeIndex).Focus()
                         forcusFlg = False
                         Exit For
                     End If
@@ -585,10 +585,10 @@ Partial Public Class NkyMeisaiInputCommon
             End If
         Else
             '所得項目（ReadOnly属性のfalseのTextEditorboxが存在する場合）
-            For num As Integer = 0 To txtShikyuCode.Length - 1
-                If Not txtShikyuCode(num).ReadOnly And txtShikyuCode(num).Enabled And _
-                    Not txtShikyuCode(num).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
-                    txtShikyuCode(num).Focus()
+            For codeIndex As Integer = 0 To txtShikyuCode.Length - 1
+                If Not txtShikyuCode(codeIndex).ReadOnly And txtShikyuCode(codeIndex).Enabled And _
+                    Not txtShikyuCode(codeIndex).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
+                    txtShikyuCode(codeIndex).Focus()
                     forcusFlg = False
                     Exit For
                 End If
@@ -596,9 +596,9 @@ Partial Public Class NkyMeisaiInputCommon
             ' （すべてのTextEditorboxがREADONLY属性がTRUEの場合）
             If forcusFlg Then
                 'TabStop=trueの最初の項目
-                For num As Integer = 0 To txtShikyuCode.Length - 1
-                    If txtShikyuCode(num).TabStop Then
-                        txtShikyuCode(num).Focus()
+                For codeIndex As Integer = 0 To txtShikyuCode.Length - 1
+                    If txtShikyuCode(codeIndex).TabStop Then
+                        txtShikyuCode(codeIndex).Focus()
                         forcusFlg = False
                         Exit For
                     End If

@@ -473,7 +473,7 @@ Partial Public Class NkyMeisaiInputCommon
                 Return
 
             Else
-                Dim abc As Integer
+                Dim koyouKbnId As Integer
 
                 'データテーブル内に（kanriId = {0:D}）に一致する行が存在するか？
                 If 0 = m_shainList.M_NkyShainInfo.Select(String.Format("kanriID = {0:D}", m_shainSearchDtaHolder.ParmKanriId)).Length Then
@@ -485,13 +485,13 @@ Partial Public Class NkyMeisaiInputCommon
                 End If
 
                 '指定された社員の雇用区分のIDをセット
-                abc = NullReplace.NInt(CType(m_shainList.M_NkyShainInfo.Select(String.Format("kanriID = {0:D}", m_shainSearchDtaHolder.ParmKanriId))(0), NkyShainInfoData.M_NkyShainInfoRow).NKoyouKbnID)
+                koyouKbnId = NullReplace.NInt(CType(m_shainList.M_NkyShainInfo.Select(String.Format("kanriID = {0:D}", m_shainSearchDtaHolder.ParmKanriId))(0), NkyShainInfoData.M_NkyShainInfoRow).NKoyouKbnID)
                 Me.EventGenerationSource = EnumEventGenerationSource.ShainSearch
                 ' The flag is set only while RefreshForm runs, and Finally clears it even when
                 ' RefreshForm throws or returns False.
                 m_IsShainCodeCallBack = True
                 Try
-                    If Not RefreshForm(m_shikyubi.ToShortDateString.Replace("/", ""), m_shainSearchDtaHolder.ParmKanriId, abc, m_selOpt, 0, m_form, False) Then
+                    If Not RefreshForm(m_shikyubi.ToShortDateString.Replace("/", ""), m_shainSearchDtaHolder.ParmKanriId, koyouKbnId, m_selOpt, 0, m_form, False) Then
                         ' When RefreshForm fails, the method returns without touching
                         ' m_kanriId, m_KoyouKbnID, the code box or focus.
                         Return

@@ -45,11 +45,11 @@ Partial Public Class NkyNofushoMaitsuki
         End If
         'サマリデータにデータがあるか調べる（年調訂正？）
         Dim xNewData As Boolean = True
-        Dim c = ParentNofushoResultData.NofushoData.M_NkyNofusho.Count
+        Dim nofushoCount = ParentNofushoResultData.NofushoData.M_NkyNofusho.Count
         Dim outputSummaryrow As Nky.Data.NkyNofushoData.M_NkyNofushoRow
         ' Only salary/bonus rows (KyuyoShoyoKbn "0") are searched. The first row for the month is
         ' reused.
-        For i As Integer = 0 To c - 1
+        For i As Integer = 0 To nofushoCount - 1
             outputSummaryrow = ParentNofushoResultData.NofushoData.M_NkyNofusho.Item(i)
             If outputSummaryrow.KyuyoShoyoKbn = "0" AndAlso outputSummaryrow.MonthIndex = outputMonth Then
                 xNewData = False

@@ -137,36 +137,36 @@ Partial Public Class frmNkyBasicHokenInfo
             ' left out of the copy-back.
             targetRows = dataHolder.HokenInfo.M_NkyHoken.Select("JigyoshoID <> " + CONST_JIGYOSHOID_0)
             For i = 0 To targetRows.Length - 1
-                Dim r1 As DataRow
-                r1 = targetRows(i)
-                Dim r As NkyHokenData.M_NkyHokenRow
-                r = r1
+                Dim targetRow As DataRow
+                targetRow = targetRows(i)
+                Dim hokenRow As NkyHokenData.M_NkyHokenRow
+                hokenRow = targetRow
                 Dim rows As DataRow()
-                rows = parentForm.NkyBasicInfoResultData.NkyHokenData.M_NkyHoken.Select("JigyoshoID = " + CStr(r.JigyoshoID))
+                rows = parentForm.NkyBasicInfoResultData.NkyHokenData.M_NkyHoken.Select("JigyoshoID = " + CStr(hokenRow.JigyoshoID))
                 If rows.Length > 0 Then
                     ' Columns are written by ordinal (7, 8, 9) into the first parent row with
                     ' the same JigyoshoID. Reordering the typed dataset's columns silently
                     ' changes which fields receive the office and reference codes. When no
                     ' parent row matches, the office is skipped.
-                    rows(0)(7) = r.NKenpoJimushoCode
-                    rows(0)(8) = r.NKenpoSeiriCode1
-                    rows(0)(9) = r.NKenpoSeiriCode2
+                    rows(0)(7) = hokenRow.NKenpoJimushoCode
+                    rows(0)(8) = hokenRow.NKenpoSeiriCode1
+                    rows(0)(9) = hokenRow.NKenpoSeiriCode2
                 End If
             Next
 
             Dim targetRRows As DataRow()
             targetRRows = dataHolder.RyoritsuInfo.M_NkyRyoritsu.Select(" HokenShubetsu = 1 " + " And " + " JigyoshoID <> " + CONST_JIGYOSHOID_0)
             For i = 0 To targetRRows.Length - 1
-                Dim r1 As DataRow
-                r1 = targetRRows(i)
-                Dim r As NkyRyoritsuData.M_NkyRyoritsuRow
-                r = r1
+                Dim targetRow As DataRow
+                targetRow = targetRRows(i)
+                Dim ryoritsuRow As NkyRyoritsuData.M_NkyRyoritsuRow
+                ryoritsuRow = targetRow
                 Dim rows As DataRow()
                 ' The parent lookup matches JigyoshoID only, not HokenShubetsu. The first row
                 ' of that office receives the rate in column 8, whatever its insurance type.
-                rows = parentForm.NkyBasicInfoResultData.NkyRyoritsuData.M_NkyRyoritsu.Select("JigyoshoID = " + CStr(r.JigyoshoID))
+                rows = parentForm.NkyBasicInfoResultData.NkyRyoritsuData.M_NkyRyoritsu.Select("JigyoshoID = " + CStr(ryoritsuRow.JigyoshoID))
                 If rows.Length > 0 Then
-                    rows(0)(8) = r.NRyoritsu
+                    rows(0)(8) = ryoritsuRow.NRyoritsu
                 End If
             Next
         Catch ex As Exception

@@ -92,17 +92,17 @@ Partial Public Class frmNkyKyuyoLayoutInfo
         ' sender. Its name is mapped to the paired combo through txtControlsTable.
         Dim cbo As JalnorexComboEditor = txtControlsTable.Item(controlsFoucs.Name)
 
-        Dim flg As Boolean = GetControlsMode(cbo)
+        Dim controlsMode As Boolean = GetControlsMode(cbo)
 
         ' When GetControlsMode returns True, the item ends with its itemtable flag False;
         ' otherwise it ends True. The Leave handlers pass this same flag to CompareValue and
         ' SetRendoOnly, so all three must stay in step.
-        If flg = True Then
+        If controlsMode = True Then
             ' The flag is read before it is overwritten below, because the captions are
             ' restored only when it was True before this toggle.
-            Dim temp As Boolean = NullReplace.NBool(itemtable.Item(cbo.Name))
+            Dim hyojiNameKbn As Boolean = NullReplace.NBool(itemtable.Item(cbo.Name))
             CompareValue(cbo, False)
-            If temp Then
+            If hyojiNameKbn Then
                 ' A combo and its paired text box differ only in their three-letter name
                 ' prefix, so both names are cut at index 3 before comparing. The five cases
                 ' are the fixed-caption rows, whose constant caption is put back here.
@@ -401,15 +401,15 @@ Partial Public Class frmNkyKyuyoLayoutInfo
             End If
             ' The stored flag is passed to CompareValue as it is and to SetRendoOnly inverted.
             ' A False flag therefore means not overwritten and SetRendoOnly True.
-            Dim temp As Boolean = NullReplace.NBool(itemtable.Item(cbo.Name))
+            Dim hyojiNameKbn As Boolean = NullReplace.NBool(itemtable.Item(cbo.Name))
 
-            CompareValue(cbo, temp)
+            CompareValue(cbo, hyojiNameKbn)
 
-            SetRendoOnly(txt, Not temp)
+            SetRendoOnly(txt, Not hyojiNameKbn)
 
             ' With overwrite off, the fixed-caption rows get their constant caption back, the
             ' same as the F5 path.
-            If temp = False Then
+            If hyojiNameKbn = False Then
                 Select Case txt.Name
                     Case CType(txtShikyu(24), JalnorexTextEditor).Name
                         '控除差引総支給額
