@@ -31,8 +31,8 @@ Partial Public Class NkyInputSheetCommon
         Dim rowCount As Integer = 0
         Dim colCount As Integer
 
-        Dim errFlgEmployeeNo As Boolean = False
-        Dim errFlgkyuyoFromToDate As Boolean = False
+        Dim errKyuyoMinuteFormat As Boolean = False
+        Dim errKyuyoDateFormat As Boolean = False
         Dim errFlgKyuyoJikanShoka As Boolean = False
         Dim errKyuyoZenyukyuzanjiCompare As Boolean = False
         Dim errKyuyoFurikaeShoka As Boolean = False
@@ -97,7 +97,7 @@ Partial Public Class NkyInputSheetCommon
                             ' gives a fraction of 0.7 and is marked as well.
                             shtInfo.Controller.SetCellError(New Position(colCount + 18, rowCount))
 
-                            errFlgEmployeeNo = True
+                            errKyuyoMinuteFormat = True
 
                         End If
 
@@ -113,7 +113,7 @@ Partial Public Class NkyInputSheetCommon
 
                                 shtInfo.Controller.SetCellError(New Position(colCount + 18, rowCount))
 
-                                errFlgkyuyoFromToDate = True
+                                errKyuyoDateFormat = True
 
                             End If
 
@@ -128,7 +128,7 @@ Partial Public Class NkyInputSheetCommon
                             ' above 0.6 is marked.
                             shtInfo.Controller.SetCellError(New Position(colCount + 18, rowCount))
 
-                            errFlgEmployeeNo = True
+                            errKyuyoMinuteFormat = True
 
                         End If
 
@@ -143,7 +143,7 @@ Partial Public Class NkyInputSheetCommon
 
                                 shtInfo.Controller.SetCellError(New Position(colCount + 18, rowCount))
 
-                                errFlgkyuyoFromToDate = True
+                                errKyuyoDateFormat = True
 
                             End If
 
@@ -208,11 +208,11 @@ Partial Public Class NkyInputSheetCommon
             UIUtil.ShowMessage(DirectCast(frm.UserContext, Framework.Data.UserContextData), "Nky_Err_NumberCellFormatError", "", "", "", "", "", "")
         End If
 
-        If errFlgEmployeeNo Then
+        If errKyuyoMinuteFormat Then
             UIUtil.ShowMessage(DirectCast(frm.UserContext, Framework.Data.UserContextData), "Nky_Err_KyuyoMinuteFormat", "", "", "", "", "", "")
         End If
 
-        If errFlgkyuyoFromToDate Then
+        If errKyuyoDateFormat Then
             UIUtil.ShowMessage(DirectCast(frm.UserContext, Framework.Data.UserContextData), "Nky_Err_KyuyoDateFormat", "", "", "", "", "", "")
         End If
 
@@ -235,11 +235,11 @@ Partial Public Class NkyInputSheetCommon
 
         ' True means at least one cell was marked; False means the sheet passed every check.
         If SetFlag = False Then
-            If errFlgEmployeeNo Then
+            If errKyuyoMinuteFormat Then
                 Return True
             End If
 
-            If errFlgkyuyoFromToDate Then
+            If errKyuyoDateFormat Then
                 Return True
             End If
 

@@ -421,16 +421,16 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' Returns the first index whose Description equals the key of the stored item, or -1 if none.
     ''' </summary>
     Private Function GetComboIndex(ByVal combox As JalnorexComboEditor) As Integer
-        Dim isSame As Integer = -1
+        Dim comboIndex As Integer = -1
         For j As Integer = 0 To combox.Items.Count - 1
             ' This is the same SetComboValue key that SetComboData passes when adding items.
             If Me.SetComboValue(Me.koumokuIDLayout, Me.koumokuLayoutKbn).Equals(combox.Items(j).Description) Then
-                isSame = j
+                comboIndex = j
                 Exit For
             End If
         Next j
 
-        Return isSame
+        Return comboIndex
     End Function
 
 End Class
