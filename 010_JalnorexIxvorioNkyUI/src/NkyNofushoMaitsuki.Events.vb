@@ -404,7 +404,7 @@ Partial Public Class NkyNofushoMaitsuki
 
                 frmProgress.Title = "再計算中.....　"
                 frmProgress.Message = "ただいま処理中です。" & vbCrLf & "しばらくお待ちください。"
-                frmProgress.Style = CType(1, Infragistics.Win.UltraWinProgressBar.ProgressBarStyle)
+                frmProgress.Style = Infragistics.Win.UltraWinProgressBar.ProgressBarStyle.Continuous
                 frmProgress.UseWaitMessage = True
             End If
 
