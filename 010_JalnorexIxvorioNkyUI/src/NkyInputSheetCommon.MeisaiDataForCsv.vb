@@ -49,8 +49,8 @@ Partial Public Class NkyInputSheetCommon
         '---------------------------------------------------------------------------------------------------------
         resultData = CType(m_inputSheetResultData, Data.NkyKyuyoInputSheetResultData)
         ' The result data is read as the salary result type, whichever input sheet is open.
-        dbTitleInfo = CType(resultData.NkyTitleData, DataSet)
-        dbInputSheetInfo = CType(resultData.NkyInputSheetData, DataSet)
+        dbTitleInfo = resultData.NkyTitleData
+        dbInputSheetInfo = resultData.NkyInputSheetData
         ' This is the first item column in a sheet row. The j-th title item is written to
         ' column 18 + j.
         layoutTo = 18

@@ -160,7 +160,7 @@ Partial Public Class NkyInputSheetCommon
      '1行目4列
      iGetCellRow = NInt(headerName(1, 4))
      m_SelKoyoKBN = iGetCellRow
-     NkyCommon.SetComboxSelectItem(cboKoyouKbn, CType(iGetCellRow, Object))
+     NkyCommon.SetComboxSelectItem(cboKoyouKbn, iGetCellRow)
      '----------------------------
      '値を取得する処理
      '----------------------------
@@ -211,7 +211,7 @@ Partial Public Class NkyInputSheetCommon
          ' Only title rows whose Item(3) is set take a sheet column, read left to right from
          ' column J, while the dataset column still follows m. For example, if row 1 has no
          ' Item(3), row 0 reads J, row 1 stays DBNull and row 2 reads K.
-         For m = 0 To CType(KinmuData.Tables(0).Rows.Count - 1, Integer)
+         For m = 0 To KinmuData.Tables(0).Rows.Count - 1
            If KinmuData.Tables(0).Rows(m).Item(3) IsNot DBNull.Value Then
              dtRow(iHeaderCol + m) = ConvertToDBNull(shtValue(i, 10 + intTuukin))
              intTuukin = intTuukin + 1
@@ -306,7 +306,7 @@ Partial Public Class NkyInputSheetCommon
    inputSheetData.Tables(0).Clear()
    modifiedKanriIDList = New List(Of Integer)
 
-   For i = 0 To CType(shtInfo.MaxRows - 1, Integer)
+   For i = 0 To shtInfo.MaxRows - 1
 
      dtRow = inputSheetData.Tables(0).NewRow      'レコード作成
 
@@ -333,7 +333,7 @@ Partial Public Class NkyInputSheetCommon
      dtRow(17) = ConvertToDBNull(shtInfo.Controller.GetDBValue(New Position(17, i)))
 
      '*****************************************************
-     For j = 0 To CType(KinmuData.Tables(0).Rows.Count - 1, Integer)
+     For j = 0 To KinmuData.Tables(0).Rows.Count - 1
        dtRow(intHeaderCol + j) = _
            ConvertToDBNull(shtInfo.Controller.GetDBValue(New Position(j + 18, i)))
        ' Names and Item(4) are copied from the title data into every row.

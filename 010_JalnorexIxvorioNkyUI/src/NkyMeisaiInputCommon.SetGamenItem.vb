@@ -24,11 +24,11 @@ Partial Public Class NkyMeisaiInputCommon
         ClearForm(isSaikeisan)
 
         'タイトル    
-        If Not ((DirectCast(m_shainList.M_NkyShainInfo, DataTable).Rows.Count.ToString().Length > 4) OrElse (m_torokuMeisaiCount.ToString().Length > 4)) Then
+        If Not ((m_shainList.M_NkyShainInfo.Rows.Count.ToString().Length > 4) OrElse (m_torokuMeisaiCount.ToString().Length > 4)) Then
             ' Both counts are padded to a width of 4. The title appears only while each has at
             ' most 4 digits; for example, 12 of 345 shows "登録済み明細(  12/ 345)件". From 10000 upward
             ' the label is left blank.
-            lblTorokuMeisai.Text = String.Format("登録済み明細({0,4}/{1,4})件", m_torokuMeisaiCount, DirectCast(m_shainList.M_NkyShainInfo, DataTable).Rows.Count)
+            lblTorokuMeisai.Text = String.Format("登録済み明細({0,4}/{1,4})件", m_torokuMeisaiCount, m_shainList.M_NkyShainInfo.Rows.Count)
         Else
             lblTorokuMeisai.Text = String.Empty
         End If

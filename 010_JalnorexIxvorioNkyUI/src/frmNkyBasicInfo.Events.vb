@@ -249,7 +249,7 @@ Partial Public Class frmNkyBasicInfo
 
             '支給区分設定行目の名称が空の場合
             If shtSikyu.Controller.GetDBValue(shtSikyu.ActivePosition) Is DBNull.Value _
-                OrElse String.Empty.Equals(NullReplace.NStr(shtSikyu.Controller.GetDBValue(DirectCast(shtSikyu.ActivePosition, Position))).Trim) Then
+                OrElse String.Empty.Equals(NullReplace.NStr(shtSikyu.Controller.GetDBValue(shtSikyu.ActivePosition)).Trim) Then
                 ' Same row-to-ID mapping as employment categories: row 0 searches "ShikyuKbnID =
                 ' 1". If no employee uses the ID, the blank is accepted without a prompt and no
                 ' delete flag is set. There is no all-blank check for this grid.
@@ -262,7 +262,7 @@ Partial Public Class frmNkyBasicInfo
                     '削除してよいか聞く
                     If UIUtil.ShowMessage(CType(DirectCast(Me.ParentForm, frmNkyBasicInfoEntry).UserContext, UserContextData), "Nky_Con_ShikyuKbnDelete", "", "", "", "", "", "") = Windows.Forms.DialogResult.No Then
                         '消さない場合は戻す
-                        shtSikyu.Controller.SetDBValue(DirectCast(shtSikyu.ActivePosition, Position), m_deleteMaeShikyuKbnName(shtSikyu.ActivePosition.Row))
+                        shtSikyu.Controller.SetDBValue(shtSikyu.ActivePosition, m_deleteMaeShikyuKbnName(shtSikyu.ActivePosition.Row))
                         m_hasErr = True
                     Else
                         frm.ShikyuKbnDeleteFlg(shtSikyu.ActivePosition.Row) = 1
@@ -273,7 +273,7 @@ Partial Public Class frmNkyBasicInfo
                 End If
             Else
                 '名称を記憶
-                m_deleteMaeShikyuKbnName(shtSikyu.ActivePosition.Row) = NullReplace.NStr(shtSikyu.Controller.GetDBValue(DirectCast(shtSikyu.ActivePosition, Position)))
+                m_deleteMaeShikyuKbnName(shtSikyu.ActivePosition.Row) = NullReplace.NStr(shtSikyu.Controller.GetDBValue(shtSikyu.ActivePosition))
             End If
 
             If AffermButton.ContainsFocus Then

@@ -258,12 +258,12 @@ Partial Public Class frmNkyKyuyoLayoutInfo
             ' "f8" is 248, giving RGB(216, 228, 248) for a box that is not overwritten, or is
             ' overwritten but empty. The "bb" branch (187) gives RGB(216, 228, 187) for an
             ' overwritten box that holds text.
-            txt.BackColor = System.Drawing.Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(228, Byte), Integer), System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
+            txt.BackColor = System.Drawing.Color.FromArgb(216, 228, System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
         Else
             If String.Empty.Equals(txt.Text) = False Then
-                txt.BackColor = System.Drawing.Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(228, Byte), Integer), System.Int32.Parse("bb", System.Globalization.NumberStyles.HexNumber))
+                txt.BackColor = System.Drawing.Color.FromArgb(216, 228, System.Int32.Parse("bb", System.Globalization.NumberStyles.HexNumber))
             Else
-                txt.BackColor = System.Drawing.Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(228, Byte), Integer), System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
+                txt.BackColor = System.Drawing.Color.FromArgb(216, 228, System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
             End If
         End If
 
@@ -288,7 +288,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
         txt.ReadOnly = True
 
 
-        txt.BackColor = System.Drawing.Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(228, Byte), Integer), System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
+        txt.BackColor = System.Drawing.Color.FromArgb(216, 228, System.Int32.Parse("f8", System.Globalization.NumberStyles.HexNumber))
     End Sub
 
     ''' <summary>
