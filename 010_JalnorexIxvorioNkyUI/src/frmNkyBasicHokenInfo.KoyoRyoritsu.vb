@@ -29,9 +29,7 @@ Partial Public Class frmNkyBasicHokenInfo
                                    " AND '" & StartYmd & "' >= StartYmd " & _
                                    " AND '" & StartYmd & "' <= EndYmd "
 
-        Dim retDataRows As DataRow() = data.M_NkyRyoritsu.Select(FindString)
-
-        Return retDataRows
+        Return data.M_NkyRyoritsu.Select(FindString)
 
 
     End Function
