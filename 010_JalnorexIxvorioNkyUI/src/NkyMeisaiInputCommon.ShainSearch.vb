@@ -140,12 +140,12 @@ Partial Public Class NkyMeisaiInputCommon
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedTsuki = index
-            bizGw.UpdLockFlg(frm.UserContext, param, 1, CInt("1"))
+            bizGw.UpdLockFlg(frm.UserContext, param, 1, 1)
         Else
             Dim bizGw As New ServiceGateway.NkyShoyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedKai = index
-            bizGw.UpdLockFlg(frm.UserContext, param, 1, CInt("1"))
+            bizGw.UpdLockFlg(frm.UserContext, param, 1, 1)
         End If
     End Sub
 

@@ -35,14 +35,14 @@ Partial Public Class NkyMeisaiInputCommon
                 With DirectCast(resultData.NkyKyuyoMeisaiData.T_NkyKyuyoMeisai.Rows(0), NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow)
                     .NComment = txtComment.DBValue
                     If (chkJidoTaishogaiFlg.Checked = True) Then
-                        .NJidoTaishogaiFlg = CInt("1")
+                        .NJidoTaishogaiFlg = 1
                     Else
-                        .NJidoTaishogaiFlg = CInt("0")
+                        .NJidoTaishogaiFlg = 0
                     End If
                     If (chkLockFlg.Checked = True) Then
-                        .NLockFlg = CInt("1")
+                        .NLockFlg = 1
                     Else
-                        .NLockFlg = CInt("0")
+                        .NLockFlg = 0
                     End If
                     ' The adjustment amount comes from deduction field 32, which none of the
                     ' deduction loops below reads.
@@ -315,14 +315,14 @@ Partial Public Class NkyMeisaiInputCommon
                 With DirectCast(resultData.NkyShoyoMeisaiData.T_NkyShoyoMeisai.Rows(0), NkyShoyoMeisaiData.T_NkyShoyoMeisaiRow)
                     .NComment = txtComment.DBValue
                     If (chkJidoTaishogaiFlg.Checked = True) Then
-                        .NJidoTaishogaiFlg = CInt("1")
+                        .NJidoTaishogaiFlg = 1
                     Else
-                        .NJidoTaishogaiFlg = CInt("0")
+                        .NJidoTaishogaiFlg = 0
                     End If
                     If (chkLockFlg.Checked = True) Then
-                        .NLockFlg = CInt("1")
+                        .NLockFlg = 1
                     Else
-                        .NLockFlg = CInt("0")
+                        .NLockFlg = 0
                     End If
                     ' In the bonus branch the adjustment comes from deduction field 17,
                     ' outside both deduction loops below.
