@@ -839,7 +839,7 @@ Partial Public Class frmNkyKyuyoMeisaiInput
             For index As Integer = (nextseq) To UBound(aryInputControls) Step 1
                 ' A field is skipped when it is ReadOnly or its BackColor equals exactly this RGB
                 ' value. A field with any other color counts as enterable.
-                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(CType(CType(237, Byte), System.Int32), CType(CType(242, Byte), System.Int32), CType(CType(242, Byte), System.Int32))) Then
+                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
                     '入力可能の場合、その項目にカーソルを持っていく
                     aryInputControls(index).Select()
                     setF5Contorl(aryInputControls(index))
@@ -863,7 +863,7 @@ Partial Public Class frmNkyKyuyoMeisaiInput
 
             ' This walks backwards with the same enterable test as the forward pass.
             For index As Integer = nextseq To LBound(aryInputControls) Step -1
-                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(CType(CType(237, Byte), System.Int32), CType(CType(242, Byte), System.Int32), CType(CType(242, Byte), System.Int32))) Then
+                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
                     aryInputControls(index).Select()
                     setF5Contorl(aryInputControls(index))
                     '一度入力可能の項目にカーソルを持って行ったらシーケンスの処理は行わない
@@ -883,7 +883,7 @@ Partial Public Class frmNkyKyuyoMeisaiInput
             For index As Integer = LBound(aryInputControls) To UBound(aryInputControls)
                 ' Enter in the comment jumps to the first enterable field in array order. If no
                 ' field qualifies, focus does not move.
-                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(CType(CType(237, Byte), System.Int32), CType(CType(242, Byte), System.Int32), CType(CType(242, Byte), System.Int32))) Then
+                If Not aryInputControls(index).ReadOnly And Not aryInputControls(index).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
                     aryInputControls(index).Focus()
                     Exit For
                 End If
