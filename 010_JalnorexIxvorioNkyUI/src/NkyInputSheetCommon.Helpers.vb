@@ -102,7 +102,7 @@ Partial Public Class NkyInputSheetCommon
         ' m_kinoKbn 2 uses the salary tables, keyed by Tsuki with Kai fixed at 1. Any other
         ' value uses the bonus tables, keyed by Kai with Tsuki fixed at 0. The DirectCast
         ' throws if the held result data is of the other kind.
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim kyuyoMeisaiData As NkyKyuyoMeisaiData = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyKyuyoMeisaiData
             ' JimushoID is quoted as text, while NaibuID and the period are compared as
             ' numbers.
@@ -141,7 +141,7 @@ Partial Public Class NkyInputSheetCommon
     Private Function CheckMiraiTsukiMeisai(ByVal index As Integer, ByVal frm As frmNkyBase) As Boolean
         Dim keySekisanK As Integer = 0
 
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim kyuyoMeisaiData As NkyKyuyoMeisaiData = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyKyuyoMeisaiData
             Dim selectExprAfter As String = String.Format("JimushoID = '{0}' AND NaibuID = {1} AND Kai = 1 AND Tsuki = {2}", frm.UserContext.JimushoID, NullReplace.NStr(frm.UserContext.Komonsaki.NaibuID), NullReplace.NStr(index + 1))
             keySekisanK = kyuyoMeisaiData.T_NkyKyuyoMeisai.Select(selectExprAfter).Length
@@ -228,7 +228,7 @@ Partial Public Class NkyInputSheetCommon
         '項目の情報を取得する
         Dim ds As DataSet
         Dim koumokuKbn As Integer
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             ds = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyTitleData
             ' Title rows line up with sheet columns from 18, so column 20 reads title row 2.
             ' Salary titles hold the item kind in field 2 and the minus flag in field 9, and
@@ -412,7 +412,7 @@ Partial Public Class NkyInputSheetCommon
     ''' <remarks></remarks>
     Private Function GetSelectedMonth(ByVal shikyubi As Integer, ByVal year As Integer) As Integer
         Dim tmpSelMonth As Integer
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             For i As Integer = 0 To 11
                 If optMonth(i).Checked Then
                     ' The Nth month button gives yyyymm, so year 2026 and the fourth button
@@ -442,7 +442,7 @@ Partial Public Class NkyInputSheetCommon
         dataHolder.ParentForm = frm
         ' Salary passes the selected option as Tsuki with Kai 1, and bonus passes it as Kai
         ' with Tsuki 0, matching how the detail tables are keyed.
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             dataHolder.KyuyoShoyoKbn = "0"
             dataHolder.Tsuki = m_SelOpt
             dataHolder.Kai = 1
@@ -459,7 +459,7 @@ Partial Public Class NkyInputSheetCommon
 
         ' Payment dates are reloaded from the service each time the dialog closes, whether or
         ' not a date was changed.
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim logic As New ServiceGateway.NkyKyuyoInputSheetBusinessLogicGW
             Dim resultData As NkyKyuyoInputSheetResultData = logic.GetData(frm.UserContext)
             With DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData)
@@ -507,7 +507,7 @@ Partial Public Class NkyInputSheetCommon
         Dim i As Integer
         Dim j As Integer
 
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             For i = 0 To 11
                 If optMonth(i).Checked Then
                     selMonth = i + 1
@@ -523,7 +523,7 @@ Partial Public Class NkyInputSheetCommon
             Next j
         End If
 
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             '1回目の支給日が2月（支払日が30日・31日以外）かどうかを判定する
             Dim kyuyoBasicInfoData As NkyBasicInfoData = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyBasicInfoData
             Dim isNengetuHajime As Boolean = False

@@ -382,7 +382,7 @@ Partial Public Class NkyInputSheetCommon
         Dim kyuyoShiharaiKbn As String
         Dim addItem As GrapeCity.Win.Input.ComboItem
         '2:給与か賞与かを区別する為
-        If (2.Equals(m_kinoKbn)) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn)) Then
             ' m_kinoKbn 2 reads the result data as the salary type. Any other value reads it
             ' as bonus data.
             nkyShainInfoData = CType(m_inputSheetResultData, Data.NkyKyuyoInputSheetResultData).NkyShainInfoData
@@ -440,9 +440,9 @@ Partial Public Class NkyInputSheetCommon
                 ' through retirement month + 3.
                 If Not (shainInfo.NTaishokuYmd Is DBNull.Value) Then
                     If Not (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(1), "yyyyMMdd")) / 100) Then
-                        If (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(2), "yyyyMMdd")) / 100) AndAlso kyuyoShiharaiKbn = "1" AndAlso m_kinoKbn = 2 Then
-                        ElseIf (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(2), "yyyyMMdd")) / 100) AndAlso shikyuShimebi < shainInfo.TaishokuYmd.Day AndAlso kyuyoShiharaiKbn = "0" AndAlso m_kinoKbn = 2 Then
-                        ElseIf (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(3), "yyyyMMdd")) / 100) AndAlso shikyuShimebi < shainInfo.TaishokuYmd.Day AndAlso kyuyoShiharaiKbn = "1" AndAlso m_kinoKbn = 2 Then
+                        If (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(2), "yyyyMMdd")) / 100) AndAlso kyuyoShiharaiKbn = "1" AndAlso m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
+                        ElseIf (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(2), "yyyyMMdd")) / 100) AndAlso shikyuShimebi < shainInfo.TaishokuYmd.Day AndAlso kyuyoShiharaiKbn = "0" AndAlso m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
+                        ElseIf (jiDate <= NInt(Format(shainInfo.TaishokuYmd.AddMonths(3), "yyyyMMdd")) / 100) AndAlso shikyuShimebi < shainInfo.TaishokuYmd.Day AndAlso kyuyoShiharaiKbn = "1" AndAlso m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
                         Else
                             Continue For
                         End If
@@ -484,7 +484,7 @@ Partial Public Class NkyInputSheetCommon
         Dim selText2 As String
         Dim NkyShoyoSuddenRows() As DataRow
         '2:給与か賞与かを区別する為
-        If (2.Equals(m_kinoKbn)) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn)) Then
             kyuyoSuddenData = CType(m_inputSheetResultData, Data.NkyKyuyoInputSheetResultData).NkyKyuyoShikyubiData
             selText = "JimushoID = '" & frm.UserContext.JimushoID & "' AND NaibuID = " & NStr(frm.UserContext.Komonsaki.NaibuID) & " AND Kai = 1 AND ShikyuKbnID = 0 AND tsuki = " & NStr(index) & " AND '" & Format(frm.UserContext.GyomuDate, "yyyyMMdd") & "' >= StartYmd  AND '" & Format(frm.UserContext.GyomuDate, "yyyyMMdd") & "' <= EndYmd "
             nkyKyuyoSuddenRows = kyuyoSuddenData.M_NkyKyuyoShikyubi.Select(selText)

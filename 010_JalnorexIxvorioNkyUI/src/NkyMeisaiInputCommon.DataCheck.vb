@@ -56,7 +56,7 @@ Partial Public Class NkyMeisaiInputCommon
         Dim dm4 As Decimal = Nothing '休暇
 
 
-        If (2.Equals(m_kinoKbn)) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn)) Then
 
             Dim input As NkyKyuyoMeisaiInputResultData = DirectCast(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
             ' The filter is "1" plus the two-digit index, so i = 0 selects KoumokuLayoutID 101
@@ -256,7 +256,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         Dim drSelect() As DataRow
 
-        If (2.Equals(m_kinoKbn)) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn)) Then
 
             Dim input As NkyKyuyoMeisaiInputResultData = DirectCast(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
             For i As Integer = 0 To txtKintaiCode.Length
@@ -292,7 +292,7 @@ Partial Public Class NkyMeisaiInputCommon
 
     Private Sub DataUpdate(ByVal frm As frmNkyBase, ByVal data As ResultData)
 
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             '給与勤怠入力情報データのアクセス
             Dim gw = New NkyKyuyoMeisaiInputBusinessLogicGW()
             ' The data must be the type that matches m_kinoKbn, or DirectCast throws
@@ -352,7 +352,7 @@ Partial Public Class NkyMeisaiInputCommon
                 frm.UclBaseFunctionControl.F5KeyText = String.Empty
                 frm.UclBaseFunctionControl.F5Enabled = False
             End If
-            If 2.Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 If m_objZengetsuYukyuZan IsNot Nothing AndAlso targetControl.Name.Equals(m_objZengetsuYukyuZan.Name) _
                     OrElse (m_objTogetsuShoka IsNot Nothing AndAlso targetControl.Name.Equals(m_objTogetsuShoka.Name)) _
                 OrElse (m_objTogetsuYukyuZan IsNot Nothing AndAlso targetControl.Name.Equals(m_objTogetsuYukyuZan.Name)) Then
@@ -401,7 +401,7 @@ Partial Public Class NkyMeisaiInputCommon
             shosuData = NullReplace.NStr(FormatKingakuValue(DirectCast(targetControl, JalnorexTextEditor).DBValue, shosuFlg))
             DirectCast(targetControl, Edit).Format = String.Empty
             If 0 < NullReplace.NStr(shosuData).Length Then
-                If 2.Equals(m_kinoKbn) Then
+                If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                     If m_objZengetsuYukyuZan IsNot Nothing AndAlso targetControl.Name.Equals(m_objZengetsuYukyuZan.Name) _
                         OrElse (m_objTogetsuShoka IsNot Nothing AndAlso targetControl.Name.Equals(m_objTogetsuShoka.Name)) _
                     OrElse (m_objTogetsuYukyuZan IsNot Nothing AndAlso targetControl.Name.Equals(m_objTogetsuYukyuZan.Name)) Then

@@ -33,7 +33,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         ' The Kyuyo branch works on months and SelectedTsuki. The Shoyo branch below mirrors it
         ' with rounds and SelectedKai, so a change to one should be made in both.
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             Dim res As DialogResult = UIUtil.ShowMessage(frm.UserContext, "Nky_Con_KyuyoMeisaiDelete", "", "", "", "", "", "")
 
             If res <> Windows.Forms.DialogResult.Yes Then
@@ -210,7 +210,7 @@ Partial Public Class NkyMeisaiInputCommon
             If m_lockInfoFlg Then
                 ' ロックフラグチェック対象月確認
                 If m_selOpt <> m_initOpt Then
-                    If m_kinoKbn = 2 Then
+                    If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
                         res = UIUtil.ShowMessage(frm.UserContext, "Nky_Con_KyuyoFutureDataCreate", "", "", "", "", "", "")
                     Else
                         res = UIUtil.ShowMessage(frm.UserContext, "Nky_Con_ShoyoFutureDataCreate", "", "", "", "", "", "")
@@ -274,7 +274,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function Keisan(ByVal frm As frmNkyBase, data As ResultData) As ResultData
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             ' 表示データ作成
             ' 給与計算のビジネスロジック呼出(NkyKyuyoCalcLogicGW)
             Dim gw As New NkyKyuyoCalcLogicGW
@@ -537,7 +537,7 @@ Partial Public Class NkyMeisaiInputCommon
         Dim btnColor As Color
         Dim i As Integer = -1
 
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             '勤怠項目
             For codeIndex As Integer = 0 To txtKintaiCode.Length - 1
                 If txtKintaiCode(codeIndex).Focused = True Then
@@ -561,7 +561,7 @@ Partial Public Class NkyMeisaiInputCommon
 
 
         '勤怠項目（ReadOnly属性のfalseのTextEditorboxが存在する場合）
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             For codeIndex As Integer = 0 To txtKintaiCode.Length - 1
                 ' Fields with background 237,242,242 are skipped, as are read-only or disabled
                 ' ones. And does not short-circuit, so all three conditions are evaluated.
@@ -611,7 +611,7 @@ Partial Public Class NkyMeisaiInputCommon
             ' （すべてのTextEditorboxがTABSTOP属性がFALSEの場合は、確認ボタンFocus遷移）
             btnAffirmation.Focus()
         End If
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             'focus場所の背景色を設定
             If i <> -1 Then
                 If Not txtKintaiCode(i).BackColor.Equals(btnColor) Then
@@ -637,7 +637,7 @@ Partial Public Class NkyMeisaiInputCommon
 #Region "現在表示中の月または回に表示するデータが入っているか"
     Private Function IsExistMeisaiData(ByVal index As Integer, ByVal frm As frmNkyBase) As Boolean
         Dim result As Boolean = False
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             Dim bizGw As New NkyKyuyoMeisaiInputBusinessLogicGW
             '○確定月数取得 インデックス 0以外のテーブルで使用可能
             Dim dsKakuteiGetsu As DataSet = bizGw.GetKakuGetsuCount(frm.UserContext)
@@ -693,7 +693,7 @@ Partial Public Class NkyMeisaiInputCommon
                                                  ByVal index As Integer, _
                                                  ByVal kanriId As Integer) As Date
         ' Uses the kanriId argument, not m_kanriId.
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
             Dim bizGw As New NkyKyuyoMeisaiInputBusinessLogicGW
             Dim paramData As New NkyMeisaiInputParametersData
 

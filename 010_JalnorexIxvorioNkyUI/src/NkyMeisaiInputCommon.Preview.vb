@@ -178,7 +178,7 @@ Partial Public Class NkyMeisaiInputCommon
         End If
 
         ' 2 selects the salary gateway and report; any other value takes the bonus branch.
-        If m_kinoKbn = 2 Then
+        If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
 
             Dim mBusinessLogicGateWay As New NkyKyuyoMeisaiInputBusinessLogicGW
             Dim mResultData As NkyKyuyoMeisaiInputResultData

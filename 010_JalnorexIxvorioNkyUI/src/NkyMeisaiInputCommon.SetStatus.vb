@@ -37,7 +37,7 @@ Partial Public Class NkyMeisaiInputCommon
                 Dim shoyoResultData As Data.NkyShoyoMeisaiInputResultData
 
                 '給与入力時
-                If m_kinoKbn = 2 Then
+                If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
                     ' DirectCast throws InvalidCastException if the loaded result is not the
                     ' salary type, so m_kinoKbn = 2 must always come with salary data. Every
                     ' other m_kinoKbn value is treated as bonus below.
@@ -341,7 +341,7 @@ Partial Public Class NkyMeisaiInputCommon
 
                 If Not MeisaiTorokuHoshiki Then
                     '給与入力時
-                    If m_kinoKbn = 2 Then
+                    If m_kinoKbn = NkyKyoutuConst.NKY_FUNC_KYUYO Then
                         kyuyoResultData = DirectCast(m_meisaiInputResultData, Data.NkyKyuyoMeisaiInputResultData)
 
                         'レコードの件数が０より大きい場合

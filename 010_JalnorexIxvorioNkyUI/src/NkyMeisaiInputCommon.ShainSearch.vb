@@ -21,7 +21,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' m_kinoKbn 2 covers the attendance, commuting and taxable/non-taxable fields. Every
         ' other value takes the bonus branch with the withholding rate and monthly withholding
         ' fields.
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Me.chkJidoTaishogaiFlg.Enabled = enable
             Me.txtComment.Enabled = enable
 
@@ -105,7 +105,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <param name="index"></param>
     ''' <remarks>指定分月の支給日を取得する</remarks>
     Private Function GetShikyubi(ByVal index As Integer, ByVal frm As frmNkyBase) As DataRow
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedTsuki = index
@@ -136,7 +136,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <param name="index"></param>
     ''' <remarks></remarks>
     Private Sub UpdLockFlg(ByVal index As Integer, ByVal frm As frmNkyBase)
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedTsuki = index
@@ -157,7 +157,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <param name="frm"></param>
     ''' <returns></returns>
     Private Function GetShainList(ByVal shikyubi As String, ByVal index As Integer, ByVal frm As frmNkyBase) As NkyShainInfoData
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.Shikyubi = shikyubi
@@ -180,7 +180,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetTorokuMeisaiCount(ByVal index As Integer, ByVal frm As frmNkyBase) As Integer
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedTsuki = index
@@ -200,7 +200,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetBasicList(ByVal frm As frmNkyBase) As NkyBasicInfoData
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Return bizGw.GetBasicList(frm.UserContext).NkyBasicInfoData
         Else
@@ -229,7 +229,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetKomonsakiInfo(ByVal frm As frmNkyBase) As CmmKomonsakiInfoData
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Return bizGw.GetKomonsakiInfo(frm.UserContext)
         Else
@@ -250,7 +250,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' loadFlg is set before the fetch and is not reset here, so it stays True after this
         ' call in both branches.
         loadFlg = True
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.KanriID = kanriId
@@ -275,7 +275,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetMeisaiData(ByVal kanriId As Integer, ByVal index As Integer, ByVal frm As frmNkyBase) As DataSet
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.KanriID = kanriId
@@ -303,7 +303,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetShainMeisaiData(ByVal shikyubi As String, ByVal kanriId As Integer, ByVal koyouKbnID As Integer, ByVal index As Integer, ByVal result As ResultData, ByVal frm As frmNkyBase, Optional ByVal create As Boolean = False, Optional ByVal torokuHoshiki As Boolean = True) As Integer
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.KanriID = kanriId
@@ -347,7 +347,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' m_selOpt, so the dialog lists the same employees as this screen.
         m_shainSearchDtaHolder.ParmShainInfoList = m_shainList
         m_shainSearchDtaHolder.ParmSentakuKahi = sentakuKahi
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             m_shainSearchDtaHolder.ParmYobiMotoTyp = "3"
             m_shainSearchDtaHolder.ParmyobiMotoGamenId = "frmNkyKyuyoMeisaiInput"
             m_shainSearchDtaHolder.ParmTsuki = m_selOpt
@@ -416,7 +416,7 @@ Partial Public Class NkyMeisaiInputCommon
 
                 Dim j As Integer = 0
                 Dim k As Integer = 0
-                If 2.Equals(m_kinoKbn) Then
+                If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                     For j = 0 To Me.txtKintaiCode.Length - 1
                         ' The first pass takes the first code box that is editable, enabled
                         ' and not painted with that background color. The second pass takes
@@ -569,7 +569,7 @@ Partial Public Class NkyMeisaiInputCommon
 
             Dim k = 0
             Dim l = 0
-            If 2.Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 For i = 0 To Me.txtKintaiCode.Length - 1
                     If Not Me.txtKintaiCode(i).ReadOnly And Me.txtKintaiCode(i).Enabled And _
                             Not Me.txtKintaiCode(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) Then
@@ -659,7 +659,7 @@ Partial Public Class NkyMeisaiInputCommon
         End If
         Dim counts As Integer() 'count値(0:確定済分、1:一時保存)基本明細、賞与明細
 
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim bizGw As New ServiceGateway.NkyKyuyoMeisaiInputBusinessLogicGW
             Dim param As New Data.NkyMeisaiInputParametersData
             param.SelectedTsuki = index

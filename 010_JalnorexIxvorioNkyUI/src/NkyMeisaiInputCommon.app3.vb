@@ -21,7 +21,7 @@ Partial Public Class NkyMeisaiInputCommon
     Public Sub ShikyubiChange(ByVal frm As frmNkyBase)
         Dim dataHolder As New NkyShikyubiInputDataHolder
         dataHolder.ParentForm = frm
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             dataHolder.KyuyoShoyoKbn = "0"
             dataHolder.Tsuki = m_selOpt
             dataHolder.Kai = 1
@@ -149,7 +149,7 @@ Partial Public Class NkyMeisaiInputCommon
         Dim meisaiTable As DataTable
         Dim dataHolder As New NkyRodoHokenChangeDataHolder
         dataHolder.ParentForm = frm
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             meisaiTable = CType(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData).NkyKyuyoMeisaiData.T_NkyKyuyoMeisai
             dataHolder.KyuyoShoyoKbn = "0"
             dataHolder.Tsuki = m_selOpt
@@ -235,7 +235,7 @@ Partial Public Class NkyMeisaiInputCommon
         End If
 
         Dim ask As Boolean
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim basic As NkyBasicInfoData.M_NkyBasicInfoRow = m_basicList.M_NkyBasicInfo(0)
             Dim startYmd As Integer = ShikyubiYmd(1, frm)
             Dim isNengetuHajime As Boolean = startYmd <> -1 _
@@ -278,7 +278,7 @@ Partial Public Class NkyMeisaiInputCommon
     ''' (未登録) are deleted again.
     ''' </summary>
     Public Sub DeleteMitorokuMeisaiData(ByVal frm As frmNkyBase)
-        If 2.Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             Dim gw As New NkyKyuyoMeisaiInputBusinessLogicGW
             gw.DeleteMitorokuMeisai(frm.UserContext)
         Else
