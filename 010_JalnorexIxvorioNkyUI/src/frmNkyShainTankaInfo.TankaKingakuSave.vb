@@ -49,7 +49,7 @@ Partial Public Class frmNkyShainTankaInfo
                     "' AND KoumokuID = '" & NStr(komokuRows(nowPos).NKoumokuID) & "'"
 
                     Dim drs As NkyShainKyuyoTankaData.M_NkyShainKyuyoTankaRow() = _
-                    CType(.NkyShainInfoInputData.NkyShainKyuyoTankaData, NkyShainKyuyoTankaData).M_NkyShainKyuyoTanka.Select(Me.whereCondition)
+                    .NkyShainInfoInputData.NkyShainKyuyoTankaData.M_NkyShainKyuyoTanka.Select(Me.whereCondition)
                     ' Only the first matching row is updated. A month with no row for this
                     ' item is skipped without adding a row.
                     If drs.Length > 0 Then
@@ -118,7 +118,7 @@ Partial Public Class frmNkyShainTankaInfo
                     "' AND KoumokuID = '" & NStr(komokuRows(nowPos).NKoumokuID) & "'"
 
                     Dim drs As NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyuRow() = _
-                    CType(.NkyShainInfoInputData.NkyShainKyuyoShikyuData, NkyShainKyuyoShikyuData).M_NkyShainKyuyoShikyu.Select(Me.whereCondition)
+                    .NkyShainInfoInputData.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Select(Me.whereCondition)
                     If drs.Length > 0 Then
                         If String.Empty.Equals(activeShikyu) Then
                             drs(0).NShikyu = DBNull.Value
@@ -182,7 +182,7 @@ Partial Public Class frmNkyShainTankaInfo
                     "' AND KoumokuID = '" & NStr(komokuRows(nowPos).NKoumokuID) & "'"
 
                     Dim drs As NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyuRow() = _
-                    CType(.NkyShainInfoInputData.NkyShainKyuyoShikyuData, NkyShainKyuyoShikyuData).M_NkyShainKyuyoShikyu.Select(Me.whereCondition)
+                    .NkyShainInfoInputData.NkyShainKyuyoShikyuData.M_NkyShainKyuyoShikyu.Select(Me.whereCondition)
                     If drs.Length > 0 Then
                         ' The amount comes from column 1 of the payment sheet at nowPos, so
                         ' sheet rows must stay in the same order as the KyuyoShikyu or

@@ -87,8 +87,8 @@ Partial Public Class frmNkyShainTsukinInfo
         Dim strEndYmdOneDaysAgo As String
         Dim wRows As DataRow()
 
-        CType(Me.cboTsukinKbnID, Combo).Items.Clear()
-        CType(Me.cboHendoTsukinKbnID, Combo).Items.Clear()
+        Me.cboTsukinKbnID.Items.Clear()
+        Me.cboHendoTsukinKbnID.Items.Clear()
 
         For Each row In TsukinKbnData
             Dim wTsukinKbnName As String = TsukinKbnNameEdit(NStr(row.NTsukinKbnName).TrimEnd)
@@ -122,9 +122,9 @@ Partial Public Class frmNkyShainTsukinInfo
                 Me.lblKotsuTsukinKbnID.Text = NStr(row.NTsukinKbnName).TrimEnd _
                     & " [" & Strings.Right(Space(7) & NDec(row.Hikazei).ToString("#,##0"), 7) & "円]"
             Else
-                CType(Me.cboTsukinKbnID, Combo).Items.Add(Nothing, strTsukinKbnID, row.NTsukinKbnID)
+                Me.cboTsukinKbnID.Items.Add(Nothing, strTsukinKbnID, row.NTsukinKbnID)
             End If
-            CType(Me.cboHendoTsukinKbnID, Combo).Items.Add(Nothing, strTsukinKbnID, row.NTsukinKbnID)
+            Me.cboHendoTsukinKbnID.Items.Add(Nothing, strTsukinKbnID, row.NTsukinKbnID)
         Next row
 
         Dim cmbEdit As New GrapeCity.Win.ElTabelle.Editors.ComboBoxEditor
@@ -132,9 +132,9 @@ Partial Public Class frmNkyShainTsukinInfo
 
         ' The drop-down is as tall as the number of categories, so the grid list shows all of them
         ' without scrolling.
-        cmbEdit.MaxDropDownItems = CType(cboHendoTsukinKbnID, Combo).Items.Count
+        cmbEdit.MaxDropDownItems = cboHendoTsukinKbnID.Items.Count
 
-        For Each item As ComboItem In CType(Me.cboHendoTsukinKbnID, Combo).Items
+        For Each item As ComboItem In Me.cboHendoTsukinKbnID.Items
             cmbEdit.Items.Add(item.Content)
         Next
 
@@ -151,17 +151,17 @@ Partial Public Class frmNkyShainTsukinInfo
         Dim strKintaiName As String
 
         '給与項目をセット
-        CType(Me.cboTsukinhiKoumoku, Combo).Items.Clear()
-        CType(Me.cboKotsuTsukinhiKoumoku, Combo).Items.Clear()
+        Me.cboTsukinhiKoumoku.Items.Clear()
+        Me.cboKotsuTsukinhiKoumoku.Items.Clear()
         ' The leading empty item allows no calculation item to be chosen. The copy below gives
         ' cboKotsuTsukinhiKoumoku the same empty first entry.
-        CType(Me.cboTsukinhiKoumoku, Combo).Items.Add(String.Empty)
+        Me.cboTsukinhiKoumoku.Items.Add(String.Empty)
         For Each row In KyuyoKintaiYoyakuData
             ' The index number is the item division and item ID joined as text, so division 3 and
             ' ID 12 give 312.
             wKentaiIndexNo = NInt(NStr(row.NKoumokuKbn) & NStr(row.NKoumokuID))
             strKintaiName = "勤怠" & " " & NStr(row.NKoumokuName)
-            CType(Me.cboTsukinhiKoumoku, Combo).Items.Add(Nothing, strKintaiName, wKentaiIndexNo)
+            Me.cboTsukinhiKoumoku.Items.Add(Nothing, strKintaiName, wKentaiIndexNo)
         Next row
 
         'ユーザ分
@@ -172,14 +172,14 @@ Partial Public Class frmNkyShainTsukinInfo
             Dim ComboNo As Integer = NInt(KyuyoKintaiYuzaData(index).NHyojiJunjo)
             wKentaiIndexNo = NInt(NStr(row.NKoumokuKbn) & NStr(row.NKoumokuID))
             strKintaiName = "勤怠" & (NStr(ComboNo).PadLeft(2, "0"c)) & " " & NStr(row.NKoumokuName)
-            CType(Me.cboTsukinhiKoumoku, Combo).Items.Add(Nothing, strKintaiName, wKentaiIndexNo)
+            Me.cboTsukinhiKoumoku.Items.Add(Nothing, strKintaiName, wKentaiIndexNo)
             index += 1
         Next row
 
-        For Each item As ComboItem In CType(Me.cboTsukinhiKoumoku, Combo).Items
+        For Each item As ComboItem In Me.cboTsukinhiKoumoku.Items
             ' Clone gives the second combo its own items instead of sharing the first combo's
             ' instances.
-            CType(Me.cboKotsuTsukinhiKoumoku, Combo).Items.Add(item.Clone)
+            Me.cboKotsuTsukinhiKoumoku.Items.Add(item.Clone)
         Next
     End Sub
 

@@ -42,24 +42,24 @@ Partial Public Class frmNkyShainZeiInfo
                     ' The overwritten month's previous text is kept in its Val field before the
                     ' copy. Months 2 to 5 are only filled while their flag is "0", and the chain
                     ' stops at the first month whose flag is not "0".
-                    jyuminzei2Val = NullReplace.NStr(CType(txtJyuminzei2, JalnorexNumericEditor).DBValue).TrimEnd
+                    jyuminzei2Val = NullReplace.NStr(txtJyuminzei2.DBValue).TrimEnd
                     ' Month 1 fills forward only as far as month 5. It does not refresh the
                     ' function key or the total, which counts months 6 onward.
-                    CType(txtJyuminzei2, JalnorexNumericEditor).DBValue = txtJyuminzei1.DBValue
+                    txtJyuminzei2.DBValue = txtJyuminzei1.DBValue
 
                     'id = 4のレコードに文字を表示する
                     If "0".Equals(jyuminzei3Kbn) Then
-                        jyuminzei3Val = NullReplace.NStr(CType(txtJyuminzei3, JalnorexNumericEditor).DBValue).TrimEnd
-                        CType(txtJyuminzei3, JalnorexNumericEditor).DBValue = CType(txtJyuminzei2, JalnorexNumericEditor).DBValue
+                        jyuminzei3Val = NullReplace.NStr(txtJyuminzei3.DBValue).TrimEnd
+                        txtJyuminzei3.DBValue = txtJyuminzei2.DBValue
 
                         'id = 5のレコードに文字を表示する
                         If "0".Equals(jyuminzei4Kbn) Then
-                            jyuminzei4Val = NullReplace.NStr(CType(txtJyuminzei4, JalnorexNumericEditor).DBValue).TrimEnd
-                            CType(txtJyuminzei4, JalnorexNumericEditor).DBValue = CType(txtJyuminzei3, JalnorexNumericEditor).DBValue
+                            jyuminzei4Val = NullReplace.NStr(txtJyuminzei4.DBValue).TrimEnd
+                            txtJyuminzei4.DBValue = txtJyuminzei3.DBValue
                             'id = 6のレコードに文字を表示する
                             If "0".Equals(jyuminzei5Kbn) Then
-                                jyuminzei5Val = NullReplace.NStr(CType(txtJyuminzei5, JalnorexNumericEditor).DBValue).TrimEnd
-                                CType(txtJyuminzei5, JalnorexNumericEditor).DBValue = CType(txtJyuminzei4, JalnorexNumericEditor).DBValue
+                                jyuminzei5Val = NullReplace.NStr(txtJyuminzei5.DBValue).TrimEnd
+                                txtJyuminzei5.DBValue = txtJyuminzei4.DBValue
                             End If
                         End If
                     End If
@@ -75,16 +75,16 @@ Partial Public Class frmNkyShainZeiInfo
 
                 'id = 3のレコードに文字を表示する
                 If "0".Equals(jyuminzei3Kbn) Then
-                    jyuminzei3Val = NullReplace.NStr(CType(txtJyuminzei3, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei3, JalnorexNumericEditor).DBValue = CType(txtJyuminzei2, JalnorexNumericEditor).DBValue
+                    jyuminzei3Val = NullReplace.NStr(txtJyuminzei3.DBValue).TrimEnd
+                    txtJyuminzei3.DBValue = txtJyuminzei2.DBValue
                     'id = 4のレコードに文字を表示する
                     If "0".Equals(jyuminzei4Kbn) Then
-                        jyuminzei4Val = NullReplace.NStr(CType(txtJyuminzei4, JalnorexNumericEditor).DBValue).TrimEnd
-                        CType(txtJyuminzei4, JalnorexNumericEditor).DBValue = CType(txtJyuminzei3, JalnorexNumericEditor).DBValue
+                        jyuminzei4Val = NullReplace.NStr(txtJyuminzei4.DBValue).TrimEnd
+                        txtJyuminzei4.DBValue = txtJyuminzei3.DBValue
                         'id = 5のレコードに文字を表示する
                         If "0".Equals(jyuminzei5Kbn) Then
-                            jyuminzei5Val = NullReplace.NStr(CType(txtJyuminzei5, JalnorexNumericEditor).DBValue).TrimEnd
-                            CType(txtJyuminzei5, JalnorexNumericEditor).DBValue = CType(txtJyuminzei4, JalnorexNumericEditor).DBValue
+                            jyuminzei5Val = NullReplace.NStr(txtJyuminzei5.DBValue).TrimEnd
+                            txtJyuminzei5.DBValue = txtJyuminzei4.DBValue
                         End If
                     End If
                 End If
@@ -99,12 +99,12 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei4Kbn) Then
 
 
-                    jyuminzei4Val = NullReplace.NStr(CType(txtJyuminzei4, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei4, JalnorexNumericEditor).DBValue = CType(txtJyuminzei3, JalnorexNumericEditor).DBValue
+                    jyuminzei4Val = NullReplace.NStr(txtJyuminzei4.DBValue).TrimEnd
+                    txtJyuminzei4.DBValue = txtJyuminzei3.DBValue
                     'id = 5のレコードに文字を表示する
                     If "0".Equals(jyuminzei5Kbn) Then
-                        jyuminzei5Val = NullReplace.NStr(CType(txtJyuminzei5, JalnorexNumericEditor).DBValue).TrimEnd
-                        CType(txtJyuminzei5, JalnorexNumericEditor).DBValue = CType(txtJyuminzei4, JalnorexNumericEditor).DBValue
+                        jyuminzei5Val = NullReplace.NStr(txtJyuminzei5.DBValue).TrimEnd
+                        txtJyuminzei5.DBValue = txtJyuminzei4.DBValue
                     End If
                 End If
             Case "txtJyuminzei4"
@@ -116,8 +116,8 @@ Partial Public Class frmNkyShainZeiInfo
                 'id = 5のレコードに文字を表示する
                 If "0".Equals(jyuminzei5Kbn) Then
 
-                    jyuminzei5Val = NullReplace.NStr(CType(txtJyuminzei5, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei5, JalnorexNumericEditor).DBValue = CType(txtJyuminzei4, JalnorexNumericEditor).DBValue
+                    jyuminzei5Val = NullReplace.NStr(txtJyuminzei5.DBValue).TrimEnd
+                    txtJyuminzei5.DBValue = txtJyuminzei4.DBValue
                 End If
             Case "txtJyuminzei5"
                 SetFunctionKey(False)
@@ -133,7 +133,7 @@ Partial Public Class frmNkyShainZeiInfo
                 ItemModified = True
                 ' Modified is checked so that simply tabbing through month 7 without an edit never
                 ' raises the month-12 question.
-                If CType(txtJyuminzei7, JalnorexNumericEditor).Modified = True Then
+                If txtJyuminzei7.Modified = True Then
                     ' The prompt applies only when the collection start setting is "1" and month
                     ' 12 holds a hand-set value.
                     If nkyBasicInfo.M_NkyBasicInfo(0).JyuminzeiChoshuStartKbn = "1" Then
@@ -156,16 +156,16 @@ Partial Public Class frmNkyShainZeiInfo
 
                 ' Modified is cleared before the copying below, so the next Leave on month 7 does
                 ' not ask again unless the user edits it.
-                CType(txtJyuminzei7, JalnorexNumericEditor).Modified = False
+                txtJyuminzei7.Modified = False
 
                 'id = 8のレコードに文字を表示する
 
                 If "0".Equals(jyuminzei8Kbn) Then
 
-                    jyuminzei8Val = NullReplace.NStr(CType(txtJyuminzei8, JalnorexNumericEditor).DBValue).TrimEnd
+                    jyuminzei8Val = NullReplace.NStr(txtJyuminzei8.DBValue).TrimEnd
                     ' Month 8 takes month 7's value directly, and each later month copies the one
                     ' just before it, so one edit spreads down the chain.
-                    CType(txtJyuminzei8, JalnorexNumericEditor).DBValue = txtJyuminzei7.DBValue
+                    txtJyuminzei8.DBValue = txtJyuminzei7.DBValue
 
                 ElseIf ItemModified = True Then
                     ' With no confirmation, the first hand-set month ends the copy and keeps its
@@ -177,8 +177,8 @@ Partial Public Class frmNkyShainZeiInfo
                 ' automatic month 9 then takes month 8's value, hand-set or not.
                 If "0".Equals(jyuminzei9Kbn) Then
 
-                    jyuminzei9Val = NullReplace.NStr(CType(txtJyuminzei9, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei9, JalnorexNumericEditor).DBValue = CType(txtJyuminzei8, JalnorexNumericEditor).DBValue
+                    jyuminzei9Val = NullReplace.NStr(txtJyuminzei9.DBValue).TrimEnd
+                    txtJyuminzei9.DBValue = txtJyuminzei8.DBValue
 
                 ElseIf ItemModified = True Then
                     sumZei()
@@ -187,8 +187,8 @@ Partial Public Class frmNkyShainZeiInfo
 
                 If "0".Equals(jyuminzei10Kbn) Then
 
-                    jyuminzei10Val = NullReplace.NStr(CType(txtJyuminzei10, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei10, JalnorexNumericEditor).DBValue = CType(txtJyuminzei9, JalnorexNumericEditor).DBValue
+                    jyuminzei10Val = NullReplace.NStr(txtJyuminzei10.DBValue).TrimEnd
+                    txtJyuminzei10.DBValue = txtJyuminzei9.DBValue
 
                 ElseIf ItemModified = True Then
                     sumZei()
@@ -197,8 +197,8 @@ Partial Public Class frmNkyShainZeiInfo
 
                 If "0".Equals(jyuminzei11Kbn) Then
 
-                    jyuminzei11Val = NullReplace.NStr(CType(txtJyuminzei11, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei11, JalnorexNumericEditor).DBValue = CType(txtJyuminzei10, JalnorexNumericEditor).DBValue
+                    jyuminzei11Val = NullReplace.NStr(txtJyuminzei11.DBValue).TrimEnd
+                    txtJyuminzei11.DBValue = txtJyuminzei10.DBValue
 
 
 
@@ -210,16 +210,16 @@ Partial Public Class frmNkyShainZeiInfo
                 ' release it above.
                 If "0".Equals(jyuminzei12Kbn) Then
 
-                    jyuminzei12Val = NullReplace.NStr(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei12, JalnorexNumericEditor).DBValue = CType(txtJyuminzei11, JalnorexNumericEditor).DBValue
+                    jyuminzei12Val = NullReplace.NStr(txtJyuminzei12.DBValue).TrimEnd
+                    txtJyuminzei12.DBValue = txtJyuminzei11.DBValue
 
                     ' The following year's months 1 to 5 always take the final month's value
                     ' whenever month 12 is refilled.
-                    txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                    txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
 
 
                 Else
@@ -244,8 +244,8 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei9Kbn) Then
 
 
-                    jyuminzei9Val = NullReplace.NStr(CType(txtJyuminzei9, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei9, JalnorexNumericEditor).DBValue = CType(txtJyuminzei8, JalnorexNumericEditor).DBValue
+                    jyuminzei9Val = NullReplace.NStr(txtJyuminzei9.DBValue).TrimEnd
+                    txtJyuminzei9.DBValue = txtJyuminzei8.DBValue
                 Else
                     sumZei()
                     Return
@@ -253,8 +253,8 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei10Kbn) Then
 
 
-                    jyuminzei10Val = NullReplace.NStr(CType(txtJyuminzei10, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei10, JalnorexNumericEditor).DBValue = CType(txtJyuminzei9, JalnorexNumericEditor).DBValue
+                    jyuminzei10Val = NullReplace.NStr(txtJyuminzei10.DBValue).TrimEnd
+                    txtJyuminzei10.DBValue = txtJyuminzei9.DBValue
                 Else
                     sumZei()
                     Return
@@ -262,8 +262,8 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei11Kbn) Then
 
 
-                    jyuminzei11Val = NullReplace.NStr(CType(txtJyuminzei11, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei11, JalnorexNumericEditor).DBValue = CType(txtJyuminzei10, JalnorexNumericEditor).DBValue
+                    jyuminzei11Val = NullReplace.NStr(txtJyuminzei11.DBValue).TrimEnd
+                    txtJyuminzei11.DBValue = txtJyuminzei10.DBValue
                 Else
                     sumZei()
                     Return
@@ -271,14 +271,14 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei12Kbn) Then
 
 
-                    jyuminzei12Val = NullReplace.NStr(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei12, JalnorexNumericEditor).DBValue = CType(txtJyuminzei11, JalnorexNumericEditor).DBValue
+                    jyuminzei12Val = NullReplace.NStr(txtJyuminzei12.DBValue).TrimEnd
+                    txtJyuminzei12.DBValue = txtJyuminzei11.DBValue
 
-                    txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                    txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
                 Else
                     sumZei()
                     Return
@@ -294,8 +294,8 @@ Partial Public Class frmNkyShainZeiInfo
 
                 If "0".Equals(jyuminzei10Kbn) Then
 
-                    jyuminzei10Val = NullReplace.NStr(CType(txtJyuminzei10, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei10, JalnorexNumericEditor).DBValue = CType(txtJyuminzei9, JalnorexNumericEditor).DBValue
+                    jyuminzei10Val = NullReplace.NStr(txtJyuminzei10.DBValue).TrimEnd
+                    txtJyuminzei10.DBValue = txtJyuminzei9.DBValue
                 Else
                     sumZei()
                     Return
@@ -303,8 +303,8 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei11Kbn) Then
 
 
-                    jyuminzei11Val = NullReplace.NStr(CType(txtJyuminzei11, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei11, JalnorexNumericEditor).DBValue = CType(txtJyuminzei10, JalnorexNumericEditor).DBValue
+                    jyuminzei11Val = NullReplace.NStr(txtJyuminzei11.DBValue).TrimEnd
+                    txtJyuminzei11.DBValue = txtJyuminzei10.DBValue
                 Else
                     sumZei()
                     Return
@@ -312,14 +312,14 @@ Partial Public Class frmNkyShainZeiInfo
                 If "0".Equals(jyuminzei12Kbn) Then
 
 
-                    jyuminzei12Val = NullReplace.NStr(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei12, JalnorexNumericEditor).DBValue = CType(txtJyuminzei11, JalnorexNumericEditor).DBValue
+                    jyuminzei12Val = NullReplace.NStr(txtJyuminzei12.DBValue).TrimEnd
+                    txtJyuminzei12.DBValue = txtJyuminzei11.DBValue
 
-                    txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                    txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
                 Else
                     sumZei()
                     Return
@@ -332,21 +332,21 @@ Partial Public Class frmNkyShainZeiInfo
                     Return
                 End If
                 If "0".Equals(jyuminzei11Kbn) Then
-                    jyuminzei11Val = NullReplace.NStr(CType(txtJyuminzei11, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei11, JalnorexNumericEditor).DBValue = CType(txtJyuminzei10, JalnorexNumericEditor).DBValue
+                    jyuminzei11Val = NullReplace.NStr(txtJyuminzei11.DBValue).TrimEnd
+                    txtJyuminzei11.DBValue = txtJyuminzei10.DBValue
                 Else
                     sumZei()
                     Return
                 End If
                 If "0".Equals(jyuminzei12Kbn) Then
-                    jyuminzei12Val = NullReplace.NStr(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei12, JalnorexNumericEditor).DBValue = CType(txtJyuminzei11, JalnorexNumericEditor).DBValue
+                    jyuminzei12Val = NullReplace.NStr(txtJyuminzei12.DBValue).TrimEnd
+                    txtJyuminzei12.DBValue = txtJyuminzei11.DBValue
 
-                    txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                    txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
                 Else
                     sumZei()
                     Return
@@ -358,14 +358,14 @@ Partial Public Class frmNkyShainZeiInfo
                     Return
                 End If
                 If "0".Equals(jyuminzei12Kbn) Then
-                    jyuminzei12Val = NullReplace.NStr(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue).TrimEnd
-                    CType(txtJyuminzei12, JalnorexNumericEditor).DBValue = CType(txtJyuminzei11, JalnorexNumericEditor).DBValue
+                    jyuminzei12Val = NullReplace.NStr(txtJyuminzei12.DBValue).TrimEnd
+                    txtJyuminzei12.DBValue = txtJyuminzei11.DBValue
 
-                    txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                    txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                    txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                    txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
                 Else
                     sumZei()
                     Return
@@ -376,11 +376,11 @@ Partial Public Class frmNkyShainZeiInfo
 
                 ' Editing month 12 itself always refreshes the following year's months 1 to 5,
                 ' whatever their previous values were.
-                txtJyuminzeiYoku1.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                txtJyuminzeiYoku2.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                txtJyuminzeiYoku3.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                txtJyuminzeiYoku4.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
-                txtJyuminzeiYoku5.DBValue = CType(txtJyuminzei12, JalnorexNumericEditor).DBValue
+                txtJyuminzeiYoku1.DBValue = txtJyuminzei12.DBValue
+                txtJyuminzeiYoku2.DBValue = txtJyuminzei12.DBValue
+                txtJyuminzeiYoku3.DBValue = txtJyuminzei12.DBValue
+                txtJyuminzeiYoku4.DBValue = txtJyuminzei12.DBValue
+                txtJyuminzeiYoku5.DBValue = txtJyuminzei12.DBValue
 
                 sumZei()
 
@@ -399,12 +399,12 @@ Partial Public Class frmNkyShainZeiInfo
         ' the twelve changes, and it must be recomputed after any copy into them.
         RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei6.DBValue)
         RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei7.DBValue)
-        RzeiSum = RzeiSum + NullReplace.NDec(CType(txtJyuminzei8, JalnorexNumericEditor).DBValue)
-        RzeiSum = RzeiSum + NullReplace.NDec(CType(txtJyuminzei9, JalnorexNumericEditor).DBValue)
+        RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei8.DBValue)
+        RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei9.DBValue)
 
-        RzeiSum = RzeiSum + NullReplace.NDec(CType(txtJyuminzei10, JalnorexNumericEditor).DBValue)
-        RzeiSum = RzeiSum + NullReplace.NDec(CType(txtJyuminzei11, JalnorexNumericEditor).DBValue)
-        RzeiSum = RzeiSum + NullReplace.NDec(CType(txtJyuminzei12, JalnorexNumericEditor).DBValue)
+        RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei10.DBValue)
+        RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei11.DBValue)
+        RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzei12.DBValue)
 
         RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzeiYoku1.DBValue)
         RzeiSum = RzeiSum + NullReplace.NDec(txtJyuminzeiYoku2.DBValue)

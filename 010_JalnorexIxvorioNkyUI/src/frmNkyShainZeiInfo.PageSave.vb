@@ -47,7 +47,7 @@ Partial Public Class frmNkyShainZeiInfo
                 '社員情報更新
                 shainInfoRow = CType(selectedShainInfoRows(0), NkyShainInfoData.M_NkyShainInfoRow)
                 '地方税課税標準額
-                shainInfoRow.NZeigakuhyoKbn = NStr(CType(cboZeigakuhyoKbn.SelectedItem.Value, Object)).TrimEnd()
+                shainInfoRow.NZeigakuhyoKbn = NStr(cboZeigakuhyoKbn.SelectedItem.Value).TrimEnd()
                 '季節日雇い区分
                 If cboKisetsuHiyatoiKbn.SelectedItem Is Nothing Then
                     ' With nothing selected, "0" is stored so the column is never left empty.
@@ -262,7 +262,7 @@ Partial Public Class frmNkyShainZeiInfo
                 shainInfoRow = CType(selectedShainInfoRows(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                 '地方税課税標準額
-                shainInfoRow.NZeigakuhyoKbn = NStr(CType(cboZeigakuhyoKbn.SelectedItem.Value, Object)).TrimEnd()
+                shainInfoRow.NZeigakuhyoKbn = NStr(cboZeigakuhyoKbn.SelectedItem.Value).TrimEnd()
                 '季節日雇い区分
                 If cboKisetsuHiyatoiKbn.SelectedItem Is Nothing Then
                     shainInfoRow.NKisetsuHiyatoiKbn = "0"

@@ -54,7 +54,7 @@ Partial Public Class frmNkyShoyoLayoutInfo
             hyojiJunjo = 0
             ' Here flag is False, so no list items are added. Division "5" routes the call to
             ' the adjustment slots, which only resets the selection and the text.
-            SetComboData(CInt(0), String.Empty, String.Empty, "5", False)
+            SetComboData(0, String.Empty, String.Empty, "5", False)
         End If
     End Sub
 

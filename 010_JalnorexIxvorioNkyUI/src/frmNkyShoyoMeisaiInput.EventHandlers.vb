@@ -772,7 +772,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
 
             For i As Integer = tmp To UBound(aryInputControls)
                 ' Read-only fields and fields with this background colour are skipped.
-                If DirectCast(aryInputControls(i), GrapeCity.Win.Input.Edit).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
+                If aryInputControls(i).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
                     aryInputControls(i).Focus()
                     'F5ガイドの設定
                     setF5Contorl(aryInputControls(i))
@@ -794,7 +794,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
             End If
 
             For i As Integer = tmp To LBound(aryInputControls) Step -1
-                If DirectCast(aryInputControls(i), GrapeCity.Win.Input.Edit).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
+                If aryInputControls(i).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
                     aryInputControls(i).Focus()
                     'F5ガイドの設定
                     setF5Contorl(aryInputControls(i))
@@ -823,7 +823,7 @@ Partial Public Class frmNkyShoyoMeisaiInput
             For i As Integer = LBound(aryInputControls) To UBound(aryInputControls)
                 ' Same skip rule as keyUpSub, so Enter from the comment box lands on the first
                 ' field that forward navigation would accept.
-                If DirectCast(aryInputControls(i), GrapeCity.Win.Input.Edit).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
+                If aryInputControls(i).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
                     aryInputControls(i).Focus()
                     Exit For
                 End If

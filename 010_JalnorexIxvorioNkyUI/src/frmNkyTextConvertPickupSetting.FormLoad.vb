@@ -76,11 +76,11 @@ Partial Public Class frmNkyTextConvertPickupSetting
             Dim ItemDt As DataTable = ShainIt.Copy
             Item.Tables.Add(ItemDt)
 
-            CType(Me.shtShainMst, GrapeCity.Win.ElTabelle.Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
-            CType(Me.shtKyuyoMst, GrapeCity.Win.ElTabelle.Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
-            CType(Me.shtKyuyoData, GrapeCity.Win.ElTabelle.Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
-            CType(Me.shtShoyoData, GrapeCity.Win.ElTabelle.Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
-            CType(Me.shtDataItem, GrapeCity.Win.ElTabelle.Sheet).RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            Me.shtShainMst.RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            Me.shtKyuyoMst.RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            Me.shtKyuyoData.RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            Me.shtShoyoData.RowHeaders.GetColumn(0).CaptionFormat = "%1%"
+            Me.shtDataItem.RowHeaders.GetColumn(0).CaptionFormat = "%1%"
 
             ' The loaders run only after every table has been added, and SetData runs after all of
             ' them are filled.

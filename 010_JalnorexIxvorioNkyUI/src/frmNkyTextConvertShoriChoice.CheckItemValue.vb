@@ -652,7 +652,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
                         If 0 <= drArr(0).Item("TsukinKbnName").ToString.IndexOf("駐") Then
 
                             ''インポート対象項目に通勤定期区分が存在する場合、その項目のデータをチェック
-                            drDatas = CType(mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem, DataTable).Select _
+                            drDatas = mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem.Select _
                                 ("DataKoumokuTable = 'M_NkyShainTsukinTeiki' AND DataKoumokuColumn = 'TeikiTsukinKbn'")
 
                             For Each dr In drDatas
@@ -761,7 +761,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
                             If 0 <= drArr(0).Item("TsukinKbnName").ToString.IndexOf("駐") Then
                                 '通勤区分:駐車場を含む場合、まずインポート項目に駐車場の項目が入っているか否か
                                 '正しい順序で入っているかをチェック
-                                drDatas = CType(mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem, DataTable).Select _
+                                drDatas = mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem.Select _
                                     ("(DataKoumokuTable = 'M_NkyShainInfo' AND DataKoumokuColumn = 'TsukinKbnID') OR (DataKoumokuName <> '" & drItem.DataKoumokuName.Replace("'", "''") & "' AND DataKoumokuTable = 'M_NkyShainTsukinTeiki' AND DataKoumokuColumn = 'TeikiTsukinKbn')")
 
                                 ' A parking value in any of those items of the same data row

@@ -27,7 +27,7 @@ Partial Public Class frmNkyTextConvertShoriChoice
             If Not cboDataList.SelectedItem Is Nothing Then
                 ' With no item selected, DataListID keeps its earlier value. The check for -1
                 ' further down relies on that.
-                mParams.DataListID = DirectCast(CType(Me.cboDataList.SelectedItem, ListItemBase).Value, Integer)
+                mParams.DataListID = DirectCast(Me.cboDataList.SelectedItem.Value, Integer)
                 mParams.DataListName = Me.cboDataList.DisplayText
             End If
             ' 一旦、クラスへ格納します。
@@ -49,34 +49,34 @@ Partial Public Class frmNkyTextConvertShoriChoice
                 mParams.ShainHyojiJunKbn = m_ShainHyojiJunKbn
                 ' Value "1" takes From/To code ranges. Value "2" takes every entry in
                 ' lstSentaku.
-                If CType(Me.cboOuputShiji.SelectedItem, ListItemBase).Value.Equals("1") Then
+                If Me.cboOuputShiji.SelectedItem.Value.Equals("1") Then
                     ' 事業所コード ※From
                     If Not cboJigyoshoCodeFrom.DisplayText.Equals(String.Empty) Then
                         ' Office codes are parsed to Integer. Department and staff codes stay
                         ' as text, so leading zeros are kept.
-                        mParams.JigyoshoCodeFrom = Integer.Parse(CType(Me.cboJigyoshoCodeFrom, GrapeCity.Win.Input.Combo).DisplayText)
+                        mParams.JigyoshoCodeFrom = Integer.Parse(Me.cboJigyoshoCodeFrom.DisplayText)
                     End If
                     ' 事業所コード ※To
                     If Not cboJigyoshoCodeTo.DisplayText.Equals(String.Empty) Then
-                        mParams.JigyoshoCodeTo = Integer.Parse(CType(Me.cboJigyoshoCodeTo, GrapeCity.Win.Input.Combo).DisplayText)
+                        mParams.JigyoshoCodeTo = Integer.Parse(Me.cboJigyoshoCodeTo.DisplayText)
                     End If
                     ' 部課コード ※From
                     If Not cboBukaCodeFrom.DisplayText.Equals(String.Empty) Then
-                        mParams.BukaCodeFrom = CType(Me.cboBukaCodeFrom, GrapeCity.Win.Input.Combo).DisplayText
+                        mParams.BukaCodeFrom = Me.cboBukaCodeFrom.DisplayText
                     End If
                     ' 部課コード ※To
                     If Not cboBukaCodeTo.DisplayText.Equals(String.Empty) Then
-                        mParams.BukaCodeTo = CType(Me.cboBukaCodeTo, GrapeCity.Win.Input.Combo).DisplayText
+                        mParams.BukaCodeTo = Me.cboBukaCodeTo.DisplayText
                     End If
                     ' 社員コード ※From
                     If Not cboShainCodeFrom.DisplayText.Equals(String.Empty) Then
-                        mParams.ShainCodeFrom = CType(Me.cboShainCodeFrom, GrapeCity.Win.Input.Combo).DisplayText
+                        mParams.ShainCodeFrom = Me.cboShainCodeFrom.DisplayText
                     End If
                     ' 社員コード ※To
                     If Not cboShainCodeTo.DisplayText.Equals(String.Empty) Then
-                        mParams.ShainCodeTo = CType(Me.cboShainCodeTo, GrapeCity.Win.Input.Combo).DisplayText
+                        mParams.ShainCodeTo = Me.cboShainCodeTo.DisplayText
                     End If
-                ElseIf CType(Me.cboOuputShiji.SelectedItem, ListItemBase).Value.Equals("2") Then
+                ElseIf Me.cboOuputShiji.SelectedItem.Value.Equals("2") Then
                     For i As Integer = 0 To lstSentaku.Items.Count - 1 Step 1
                         mParams.KanriIDs.Add(CType(Me.lstSentaku.Items(i), ListItemBase).Value)
                     Next

@@ -260,9 +260,9 @@ Partial Public Class frmShahoRevision
             If Me.koteikyuHendouSetFlg AndAlso dtRow.KoteikyuHendouKbnChangeKbn Then
                 ' The colour is set in both branches, so a row that is filled again never
                 ' keeps the green mark from the record shown before.
-                Me.dgdHokenSantei.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i * 3 + 1), Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(228, Byte), Integer), CType(CType(187, Byte), Integer)))
+                Me.dgdHokenSantei.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i * 3 + 1), Color.FromArgb(216, 228, 187))
             Else
-                Me.dgdHokenSantei.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i * 3 + 1), Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(255, Byte), Integer)))
+                Me.dgdHokenSantei.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i * 3 + 1), Color.FromArgb(220, 210, 255))
             End If
             '2016/07/05 障害対応#4753 end
 

@@ -286,9 +286,9 @@ Partial Public Class frmShahoRevision
 
             ''' 入力モードのセル          
             Me.dgdHokenSantei.CellPosition = New Position(PART_NISSU, i * 3 + 2)
-            Me.dgdHokenSantei.CellEditor = CType(rowEditor, GridEditor)
+            Me.dgdHokenSantei.CellEditor = rowEditor
             Me.dgdHokenSantei.CellPosition = New Position(16, i * 3 + 2)
-            Me.dgdHokenSantei.CellEditor = CType(rowEditor, GridEditor)
+            Me.dgdHokenSantei.CellEditor = rowEditor
 
             ' Column 16 uses a different editor on each row: a number on the first, the cloned
             ' combo box on the second, and an era-year/month date on the third.
@@ -302,7 +302,7 @@ Partial Public Class frmShahoRevision
             Me.dgdHokenSantei.CellAlignHorizontal = GrapeCity.Win.ElTabelle.AlignHorizontal.Unknown
 
             Me.dgdHokenSantei.CellPosition = New Position(17, i * 3 + 2)
-            Me.dgdHokenSantei.CellEditor = CType(rowEditor, GridEditor)
+            Me.dgdHokenSantei.CellEditor = rowEditor
             Me.dgdHokenSantei.CellAlignHorizontal = GrapeCity.Win.ElTabelle.AlignHorizontal.Center
 
             Dim ddLine As New GrapeCity.Win.ElTabelle.BorderLine

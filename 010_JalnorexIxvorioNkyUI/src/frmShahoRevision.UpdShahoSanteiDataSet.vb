@@ -220,9 +220,9 @@ Partial Public Class frmShahoRevision
             rowT_NkyShahoSantei.Riyu = CType(t_NkyRevision.Tables(0).Rows(i).Item("Riyu"), String)
         End If
         '固定給変動区分
-        rowT_NkyShahoSantei.NKoteikyuHendouKbn = CType(t_NkyRevision.Tables(0).Rows(i).Item("KoteikyuHendouKbn"), Object)
+        rowT_NkyShahoSantei.NKoteikyuHendouKbn = t_NkyRevision.Tables(0).Rows(i).Item("KoteikyuHendouKbn")
         '固定給変動区分変更区分
-        rowT_NkyShahoSantei.NKoteikyuHendouKbnChangeKbn = CType(t_NkyRevision.Tables(0).Rows(i).Item("KoteikyuHendouKbnChangeKbn"), Object)
+        rowT_NkyShahoSantei.NKoteikyuHendouKbnChangeKbn = t_NkyRevision.Tables(0).Rows(i).Item("KoteikyuHendouKbnChangeKbn")
 
         ' The row joins the table only after every field has converted. If a conversion above
         ' throws, no row is added, but the month shift and the kanriIDHash entry already made
