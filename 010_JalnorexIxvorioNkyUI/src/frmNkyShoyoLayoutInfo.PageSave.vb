@@ -279,8 +279,7 @@ Partial Public Class frmNkyShoyoLayoutInfo
         ' The code is the one-character item division followed directly by the ID, with no
         ' separator, for example "3" and 15 give "315". PageSave splits it back at position 1,
         ' so the division must stay one character long.
-        Dim strVal As String = koyouKbnID & NullReplace.NStr(koumokuID)
-        Return strVal
+        Return koyouKbnID & NullReplace.NStr(koumokuID)
     End Function
 
     ''' <summary>
