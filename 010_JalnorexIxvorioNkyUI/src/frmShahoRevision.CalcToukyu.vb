@@ -191,12 +191,13 @@ Partial Public Class frmShahoRevision
             If Me.santeiKbn = 1 Then
                 ' A move of zero or one grade is not normally a change. The branches below
                 ' count a one-grade move as two at the ends of the table: a rise when Houshu
-                ' is 1415000 or more; a rise into grade "2" when the average m is below
-                ' MIN_KENPO_HOUSYU or is 0; a fall when Houshu is under 53000; a fall into
-                ' grade "49" when m is at or above MAX_KENPO_HOUSYU or is 0. A move of two or
-                ' more grades in either direction always starts as SHAHO_GEPPEN.
+                ' is MAX_KENPO_HOUSYU or more; a rise into grade "2" when the average m is
+                ' below MIN_KENPO_HOUSYU or is 0; a fall when Houshu is under
+                ' MIN_KENPO_HOUSYU; a fall into grade "49" when m is at or above
+                ' MAX_KENPO_HOUSYU or is 0. A move of two or more grades in either direction
+                ' always starts as SHAHO_GEPPEN.
                 If y >= 0 And y < 2 Then
-                    If y = 1 And Houshu >= 1415000 Then
+                    If y = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     ElseIf y = 1 And m <> 0 And m < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
@@ -209,7 +210,7 @@ Partial Public Class frmShahoRevision
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                     End If
                 ElseIf y < 0 And y > -2 Then
-                    If y = -1 And Houshu < 53000 Then
+                    If y = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     ElseIf y = -1 And m <> 0 And m >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
@@ -245,7 +246,7 @@ Partial Public Class frmShahoRevision
                 ' that is not a change leaves the kind cell blank instead of setting
                 ' SHAHO_SANTEI.
                 If y >= 0 And y < 2 Then
-                    If y = 1 And Houshu >= 1415000 Then
+                    If y = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     ElseIf y = 1 And m <> 0 And m < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
@@ -258,7 +259,7 @@ Partial Public Class frmShahoRevision
                         Me.dgdHokenSantei(4, index * 3).Text = String.Empty
                     End If
                 ElseIf y < 0 And y > -2 Then
-                    If y = -1 And Houshu < 53000 Then
+                    If y = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     ElseIf y = -1 And m <> 0 And m >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
@@ -330,10 +331,10 @@ Partial Public Class frmShahoRevision
             drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(n)
             If Me.santeiKbn = 1 Then
                 ' These are the pension rules, built like the health ones. The thresholds are
-                ' 665000 and 83000, and the end grades are "2" and KOUNEN_SECOND_GRADE,
-                ' checked against MIN_KOUNEN_HOUSYU and MAX_KOUNEN_HOUSYU.
+                ' MAX_KOUNEN_HOUSYU and MIN_KOUNEN_HOUSYU, and the end grades are "2" and
+                ' KOUNEN_SECOND_GRADE.
                 If n >= 0 And n < 2 Then
-                    If n = 1 And Houshu >= 665000 Then
+                    If n = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     ElseIf n = 1 And m <> 0 And m < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
@@ -346,7 +347,7 @@ Partial Public Class frmShahoRevision
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                     End If
                 ElseIf n < 0 And n > -2 Then
-                    If n = -1 And Houshu < 83000 Then
+                    If n = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     ElseIf n = -1 And m <> 0 And m >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
@@ -373,7 +374,7 @@ Partial Public Class frmShahoRevision
                 End If
             Else
                 If n >= 0 And n < 2 Then
-                    If n = 1 And Houshu >= 665000 Then
+                    If n = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     ElseIf n = 1 And m <> 0 And m < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
@@ -386,7 +387,7 @@ Partial Public Class frmShahoRevision
                         Me.dgdHokenSantei(7, index * 3).Text = String.Empty
                     End If
                 ElseIf n < 0 And n > -2 Then
-                    If n = -1 And Houshu < 83000 Then
+                    If n = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     ElseIf n = -1 And m <> 0 And m >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
