@@ -84,8 +84,8 @@ Partial Public Class frmNkyShainTsukinInfo
                     Else
                         '次の社員へ　ロジックで遷移ならば
                         Dim parFoam = CType(Me.ParentForm, frmNkyShainInfoInput)
-                        Dim dataTable = parFoam.NkyShainInfoInputData.NkyShainInfoData
-                        Dim row As NkyShainInfoData.M_NkyShainInfoRow = CType(dataTable.Tables(0).Rows(0), NkyShainInfoData.M_NkyShainInfoRow)
+                        Dim shainInfoDataSet = parFoam.NkyShainInfoInputData.NkyShainInfoData
+                        Dim row As NkyShainInfoData.M_NkyShainInfoRow = CType(shainInfoDataSet.Tables(0).Rows(0), NkyShainInfoData.M_NkyShainInfoRow)
 
                         '変更前のTxtはまだ更新されていないので更新
                         If Not NullReplace.NStr(row.NShainCode).Equals(RTrim(NullReplace.NStr(txtShainCode.DBValue))) Then

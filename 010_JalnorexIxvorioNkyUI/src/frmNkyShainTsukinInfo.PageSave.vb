@@ -113,14 +113,14 @@ Partial Public Class frmNkyShainTsukinInfo
 
         ' The combo's own text is looked up in that combo's items, so typed text that is not
         ' in the list stores a null type ID.
-        Dim tsukinhiKoumoku2 As String = GetTsukinhiKoumoku(focusChangeCbo.Text.TrimEnd(), focusChangeCbo)
+        Dim tsukinKbnID As String = GetTsukinhiKoumoku(focusChangeCbo.Text.TrimEnd(), focusChangeCbo)
 
-        If String.IsNullOrEmpty(tsukinhiKoumoku2) Then
+        If String.IsNullOrEmpty(tsukinKbnID) Then
             ShainInfoData(0).SetTsukinKbnIDNull()
         Else
             ' Unlike the pay item fields, the whole Description is stored here as the type ID,
             ' without splitting off a first character.
-            ShainInfoData(0).NTsukinKbnID = tsukinhiKoumoku2
+            ShainInfoData(0).NTsukinKbnID = tsukinKbnID
         End If
 
         '■変動通勤費入力区分

@@ -45,7 +45,7 @@ Partial Public Class frmNkyShainTsukinInfo
             ' アクティブセルをシートの再右下/左上に移動する。
             ' それ以外の場合（マウスでシートに入った場合）は移動しない。
             '------------------------------------------------------------------------
-            Dim c As Integer
+            Dim lastColumn As Integer
             ' Keys.Tab is 9, the same value as Keys.Back Or Keys.LButton, so this first test
             ' matches Shift+Tab. Shift+Tab enters at the bottom-right cell and Tab or Enter at the
             ' top-left, so keyboard focus keeps moving in the same direction.
@@ -54,16 +54,16 @@ Partial Public Class frmNkyShainTsukinInfo
                 ' Shift+Tabでシートに入った場合
 
                 ' 最終列を取得する（非表示の列を除く（ループでtheCellが使用できないため、手動ループ））
-                c = shtTsukinTeiki.MaxColumns - 1
+                lastColumn = shtTsukinTeiki.MaxColumns - 1
                 ' Hidden columns are skipped so the active cell lands on the last visible column.
-                ' At least one column must be visible; otherwise c drops below zero and the error
-                ' is reported by the Catch below.
-                Do While shtTsukinTeiki.Columns(c).Hidden = True
-                    c -= 1
+                ' At least one column must be visible; otherwise lastColumn drops below zero and
+                ' the error is reported by the Catch below.
+                Do While shtTsukinTeiki.Columns(lastColumn).Hidden = True
+                    lastColumn -= 1
                 Loop
 
                 ' アクティブセルを設定する
-                shtTsukinTeiki.ActivePosition = New GrapeCity.Win.ElTabelle.Position(c, shtTsukinTeiki.MaxRows - 1)
+                shtTsukinTeiki.ActivePosition = New GrapeCity.Win.ElTabelle.Position(lastColumn, shtTsukinTeiki.MaxRows - 1)
             ElseIf LastKeyData = Keys.Tab OrElse LastKeyData = Keys.Enter Then
                 ' Tab/Returnでシートに入った場合
 

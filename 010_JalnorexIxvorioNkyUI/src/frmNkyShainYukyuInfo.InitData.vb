@@ -294,11 +294,11 @@ Partial Public Class frmNkyShainYukyuInfo
             syainRows = dss.Tables(0).Select("ShainCode = " & "'" & NullReplace.NStr(Me.txtShainCode.DBValue).TrimEnd.Replace("'", "''") & "' and ShainStatus=" & stus)
         End If
         ' A value of 0 means no listed employee has the entered code.
-        Dim oldKanriID As Integer = 0
+        Dim newKanriID As Integer = 0
 
         If syainRows.Length > 0 Then
             syainRow = syainRows(0)
-            oldKanriID = NullReplace.NInt(syainRow("KanriID"))
+            newKanriID = NullReplace.NInt(syainRow("KanriID"))
         End If
 
         If Me.processMode = 1 Then
@@ -311,7 +311,7 @@ Partial Public Class frmNkyShainYukyuInfo
             Else
                 ' In Enter mode, a code found in the list counts as a duplicate. Answering Yes
                 ' continues and switches to that employee.
-                If 0 <> oldKanriID Then
+                If 0 <> newKanriID Then
                     '社員コード重複の場合
                     If UIUtil.ShowMessage(parentFrm.UserContext, "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "") <> DialogResult.Yes Then
                         Me.txtShainCode.Focus()
@@ -337,10 +337,10 @@ Partial Public Class frmNkyShainYukyuInfo
                 Return
             Else
 
-                If 0 = oldKanriID Then
+                If 0 = newKanriID Then
                     '社員コード未登録の場合
                     Me.txtShainCode.SetError()
-                    ' Answering Yes continues with oldKanriID still 0, so InitData skips loading
+                    ' Answering Yes continues with newKanriID still 0, so InitData skips loading
                     ' the employee fields.
                     If UIUtil.ShowMessage(parentFrm.UserContext, "Nky_Err_ShainCodeNotExist", "", "", "", "", "", "") <> DialogResult.Yes Then
                         ' This restores the code that the last InitData stored in Me.Code.
@@ -372,7 +372,7 @@ Partial Public Class frmNkyShainYukyuInfo
         parentFrm.GetShainListData(0)
         ' kanriID must be updated before GetShainData and InitData, because InitData loads the
         ' employee by kanriID.
-        Me.kanriID = oldKanriID
+        Me.kanriID = newKanriID
         parentFrm.parKanriID = Me.kanriID
         parentFrm.GetShainData(Me.kanriID, True)
 

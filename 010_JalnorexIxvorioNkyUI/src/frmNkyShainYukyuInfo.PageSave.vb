@@ -351,20 +351,20 @@ Partial Public Class frmNkyShainYukyuInfo
 
             ' Without basic info the method stops here, so base dates 1 and 2 keep whatever
             ' they showed before.
-            Dim arr As NkyBasicInfoData.M_NkyBasicInfoRow() = Me.nkyBasicInfo
+            Dim nkyBasicInfoRows As NkyBasicInfoData.M_NkyBasicInfoRow() = Me.nkyBasicInfo
             '基本情報
-            If 0 = arr.Length Then
+            If 0 = nkyBasicInfoRows.Length Then
                 Exit Sub
             End If
 
             '年次有給基準日１のセット
             '基本情報.年次有給基準日をセットする。
-            If (arr(0).IsYuukyuKijunDateNull) Then
+            If (nkyBasicInfoRows(0).IsYuukyuKijunDateNull) Then
                 Me.txtYuukyuKijunMonth1.DBValue = DBNull.Value
                 Me.txtYuukyuKijunDay1.DBValue = DBNull.Value
             Else
-                Me.txtYuukyuKijunMonth1.DBValue = arr(0).YuukyuKijunDate.Month
-                Me.txtYuukyuKijunDay1.DBValue = arr(0).YuukyuKijunDate.Day
+                Me.txtYuukyuKijunMonth1.DBValue = nkyBasicInfoRows(0).YuukyuKijunDate.Month
+                Me.txtYuukyuKijunDay1.DBValue = nkyBasicInfoRows(0).YuukyuKijunDate.Day
             End If
             Me.txtYuukyuKijunMonth1.IsOverWrite = False
             Me.txtYuukyuKijunDay1.IsOverWrite = False

@@ -467,18 +467,18 @@ Partial Public Class frmNkyShainYukyuInfo
             nkyShainSearchDataHolder = holder
 
             Dim selectedKanriId As Integer = 0
-            Dim dr As DialogResult = DialogResult.None
+            Dim result As DialogResult = DialogResult.None
 
             If Not nkyShainSearchDataHolder Is Nothing Then
                 selectedKanriId = nkyShainSearchDataHolder.ParmKanriId
-                dr = nkyShainSearchDataHolder.ParmResult
+                result = nkyShainSearchDataHolder.ParmResult
             End If
 
             ' A callback with ParmKanriId 0 changes nothing on screen.
             If selectedKanriId <> 0 Then
                 Dim i As Integer
 
-                If DialogResult.OK = dr Then
+                If DialogResult.OK = result Then
                     ' Finds the row whose first column matches the chosen ID, then takes columns
                     ' 1, 2 and 5 for code, name and department. With no match, the fields keep
                     ' their values.

@@ -35,7 +35,7 @@ Partial Public Class frmNkyShainYukyuInfo
 
         ' All checks run even after a failure. Each failure calls Focus, so the last failing
         ' field keeps the focus.
-        Dim rt As Boolean = False
+        Dim hasError As Boolean = False
 
         'フォーカス設定用に先行でエラークリア
         txtYuukyuKijunMonth1.ClearError()
@@ -51,14 +51,14 @@ Partial Public Class frmNkyShainYukyuInfo
             NInt(txtYuukyuKijunDay1.DBValue) = 0 Then
             txtYuukyuKijunDay1.SetError()
             txtYuukyuKijunDay1.Focus()
-            rt = True
+            hasError = True
         End If
 
         If NInt(txtYuukyuKijunDay1.DBValue) <> 0 AndAlso _
             NInt(txtYuukyuKijunMonth1.DBValue) = 0 Then
             txtYuukyuKijunMonth1.SetError()
             txtYuukyuKijunMonth1.Focus()
-            rt = True
+            hasError = True
         End If
 
         If NInt(txtYuukyuKijunDay1.DBValue) <> 0 AndAlso _
@@ -69,7 +69,7 @@ Partial Public Class frmNkyShainYukyuInfo
                     NInt(txtYuukyuKijunDay1.DBValue)) Then
                 txtYuukyuKijunDay1.SetError()
                 txtYuukyuKijunDay1.Focus()
-                rt = True
+                hasError = True
             End If
         End If
 
@@ -77,14 +77,14 @@ Partial Public Class frmNkyShainYukyuInfo
             NInt(txtYuukyuKijunDay2.DBValue) = 0 Then
             txtYuukyuKijunDay2.SetError()
             txtYuukyuKijunDay2.Focus()
-            rt = True
+            hasError = True
         End If
 
         If NInt(txtYuukyuKijunDay2.DBValue) <> 0 AndAlso _
             NInt(txtYuukyuKijunMonth2.DBValue) = 0 Then
             txtYuukyuKijunMonth2.SetError()
             txtYuukyuKijunMonth2.Focus()
-            rt = True
+            hasError = True
         End If
 
         If NInt(txtYuukyuKijunDay2.DBValue) <> 0 AndAlso _
@@ -94,12 +94,12 @@ Partial Public Class frmNkyShainYukyuInfo
                     NInt(txtYuukyuKijunDay2.DBValue)) Then
                 txtYuukyuKijunDay2.SetError()
                 txtYuukyuKijunDay2.Focus()
-                rt = True
+                hasError = True
             End If
         End If
 
         ' One message is shown however many fields failed. True means an error was found.
-        If rt Then
+        If hasError Then
             Jalnorex.Ixvorio.Framework.UI.UIUtil.ShowMessage(CType(Me.UserContext, UserContextData), "Nky_Err_ShikyuDateInput", "", "", "", "", "", "")
             Return True
         End If
@@ -252,10 +252,10 @@ Partial Public Class frmNkyShainYukyuInfo
     '''-----------------------------------------------------------------------------
     Private Sub frmNkyShainYukyuInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '親フォームの抽出データを変数に格納
-        Dim onePow As frmNkyShainInfoInput
+        Dim parentFrm As frmNkyShainInfoInput
         ' The tab must be hosted in frmNkyShainInfoInput. Any other parent makes the cast
         ' throw, and a missing parent gives a null reference during Load.
-        onePow = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
-        Me.basicInfoData = onePow.NkyShainInfoInputData.NkyBasicInfoData
+        parentFrm = DirectCast(Me.ParentForm, frmNkyShainInfoInput)
+        Me.basicInfoData = parentFrm.NkyShainInfoInputData.NkyBasicInfoData
     End Sub
 End Class

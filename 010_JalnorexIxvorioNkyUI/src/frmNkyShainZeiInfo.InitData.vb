@@ -103,11 +103,11 @@ Partial Public Class frmNkyShainZeiInfo
         '基本情報住民税区分（所在地　）
         If Me.nkyBasicInfo.Tables(0).Rows.Count > 0 Then
             ' Only the first row of the basic info table is read.
-            Dim dtNkyBasicInfoData As NkyBasicInfoData.M_NkyBasicInfoRow
-            dtNkyBasicInfoData = DirectCast(Me.nkyBasicInfo.Tables(0).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow)
+            Dim basicInfoRow As NkyBasicInfoData.M_NkyBasicInfoRow
+            basicInfoRow = DirectCast(Me.nkyBasicInfo.Tables(0).Rows(0), NkyBasicInfoData.M_NkyBasicInfoRow)
             ' This replaces the value taken from the parent form. It falls back to "0" when the
             ' basic info table has no row.
-            Me.syaYinNyuyokuKodoHosiki = NStr(dtNkyBasicInfoData.NShainKbn).TrimEnd
+            Me.syaYinNyuyokuKodoHosiki = NStr(basicInfoRow.NShainKbn).TrimEnd
         Else
             Me.syaYinNyuyokuKodoHosiki = "0"
         End If

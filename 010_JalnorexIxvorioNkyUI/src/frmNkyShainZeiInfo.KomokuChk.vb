@@ -125,7 +125,7 @@ Partial Public Class frmNkyShainZeiInfo
         Dim businessLogic As New ServiceGateway.NkyShainInfoInputBusinessLogicGW()
         businessLogic.SetData(UserContext, parent.NkyShainInfoInputData, _
                               NullReplace.NInt(parent.NkyShainInfoInputData.NkyShainInfoData.Tables(0).Rows(0).Item("KanriID")), False)
-        Dim I As Integer
+        Dim shainSentaku As Integer
 
         ' In mode 1 the ID is reset to 0 and the parent is put in loop add mode, so the next entry
         ' is a new record.
@@ -135,14 +135,14 @@ Partial Public Class frmNkyShainZeiInfo
             parent.parKanriID = kanriID
         ElseIf processMode = 2 Then
             If optShainSentaku1.Checked Then
-                I = 0
+                shainSentaku = 0
             ElseIf optShainSentaku2.Checked Then
-                I = 1
+                shainSentaku = 1
             ElseIf optShainSentaku3.Checked Then
-                I = 2
+                shainSentaku = 2
             End If
 
-            cugiKanriID = parent.GetNextKanriID(kanriID, I)
+            cugiKanriID = parent.GetNextKanriID(kanriID, shainSentaku)
             ' A next ID of 0 is taken to mean there is no next employee, so kanriID is left
             ' unchanged.
             If cugiKanriID <> 0 Then

@@ -138,11 +138,11 @@ Partial Public Class frmNkyShainZeiInfo
             shainRow = newDataset.Tables(0).Select("ShainCode = '" & NullReplace.NStr(txtShainCode.DBValue).TrimEnd().Replace("'", "''") & "' and ShainStatus=" & shainstatusFilter)
         End If
 
-        Dim prevKanriID = 0
+        Dim newKanriID = 0
         If shainRow.Length > 0 Then
             dr = shainRow(0)
             ' Only the first match is used. A value of 0 means no employee has this code.
-            prevKanriID = NullReplace.NInt(dr.Item("KanriID"))
+            newKanriID = NullReplace.NInt(dr.Item("KanriID"))
         End If
 
         ' In mode 1 an existing match counts as a duplicate. In any other mode, a missing
@@ -152,7 +152,7 @@ Partial Public Class frmNkyShainZeiInfo
             If String.Empty.Equals(NullReplace.NStr(txtShainCode.DBValue).TrimEnd()) Then
                 txtShainCode.Focus()
                 Exit Sub
-            ElseIf prevKanriID <> 0 Then
+            ElseIf newKanriID <> 0 Then
                 '検索対象の対象管理IDがある場合、エラーとする 
                 If (UIUtil.ShowMessage(DirectCast(Frm.UserContext, UserContextData), "Nky_Err_ShainCodeDuplicate", "", "", "", "", "", "") <> Windows.Forms.DialogResult.Yes) Then
                     txtShainCode.Focus()
@@ -173,7 +173,7 @@ Partial Public Class frmNkyShainZeiInfo
             If String.Empty.Equals(NullReplace.NStr(txtShainCode.DBValue).TrimEnd()) Then
                 txtShainCode.Focus()
                 Exit Sub
-            ElseIf prevKanriID = 0 Then
+            ElseIf newKanriID = 0 Then
                 '対象の社員が登録されていなかった場合の処理を追記します
                 txtShainCode.SetError()
                 '検索対象の管理IDがない場合、エラーとする
@@ -191,10 +191,10 @@ Partial Public Class frmNkyShainZeiInfo
         End If
 
         'それまで表示していた社員を一旦セーブする。
-        Dim INeResult As New NkyShainInfoInputBusinessLogicGW
+        Dim shainInfoInputGW As New NkyShainInfoInputBusinessLogicGW
         ' This saves under Frm.parKanriID while it still names the employee shown until now.
         ' It must run before parKanriID is replaced below.
-        INeResult.SetData(DirectCast(UserContext, UserContextData), Frm.NkyShainInfoInputData, Frm.parKanriID, False)
+        shainInfoInputGW.SetData(DirectCast(UserContext, UserContextData), Frm.NkyShainInfoInputData, Frm.parKanriID, False)
 
         '社員選択状態を保持する
         If (optShainSentaku1.Checked) Then
@@ -209,7 +209,7 @@ Partial Public Class frmNkyShainZeiInfo
         Frm.shainStatus = lastShainSentaku
         Frm.GetShainListData(0)
 
-        kanriID = prevKanriID
+        kanriID = newKanriID
         Frm.parKanriID = kanriID
         Frm.GetShainData(kanriID, True)
 

@@ -33,7 +33,7 @@ Partial Public Class frmNkyShainZeiInfo
                 Exit Try
             End If
 
-            Dim I_data() As System.Data.DataRow
+            Dim shichosonCodeRows() As System.Data.DataRow
 
             Dim tmpNkyShainInfoInput As frmNkyShainInfoInput = CType(Me.ParentForm, frmNkyShainInfoInput)
 
@@ -41,13 +41,13 @@ Partial Public Class frmNkyShainZeiInfo
                 ' The code is wrapped in single quotes in the DataTable.Select filter, so
                 ' every apostrophe is doubled to keep it part of the literal instead of ending
                 ' the string.
-                I_data = .Tables(0).Select("ShichosonCode = '" & NullReplace.NStr(txtShichosonCode.Text).Replace("'", "''") & "'")
+                shichosonCodeRows = .Tables(0).Select("ShichosonCode = '" & NullReplace.NStr(txtShichosonCode.Text).Replace("'", "''") & "'")
             End With
 
-            If I_data.Length > 0 Then
+            If shichosonCodeRows.Length > 0 Then
                 ' Only the first matching row is used, so a duplicated code shows the name of
                 ' whichever row Select returns first.
-                Dim data As NkyShichosonData.M_NkyShichosonRow = CType(I_data(0), NkyShichosonData.M_NkyShichosonRow)
+                Dim data As NkyShichosonData.M_NkyShichosonRow = CType(shichosonCodeRows(0), NkyShichosonData.M_NkyShichosonRow)
 
                 txtShichosonName.DBValue = data.NShichosonName
             Else
@@ -125,18 +125,18 @@ Partial Public Class frmNkyShainZeiInfo
                 Exit Try
             End If
 
-            Dim I_data() As System.Data.DataRow
+            Dim shichosonCodeRows() As System.Data.DataRow
 
             Dim tmpNkyShainInfoInput As frmNkyShainInfoInput = CType(Me.ParentForm, frmNkyShainInfoInput)
 
             With tmpNkyShainInfoInput.NkyShainInfoInputData.NkyShichosonData
                 ' Same quoting rule as the pre-move lookup: apostrophes are doubled before the
                 ' code goes into the filter.
-                I_data = .Tables(0).Select("ShichosonCode = '" & NullReplace.NStr(txtShichosonCodeAfter6.Text).Replace("'", "''") & "'")
+                shichosonCodeRows = .Tables(0).Select("ShichosonCode = '" & NullReplace.NStr(txtShichosonCodeAfter6.Text).Replace("'", "''") & "'")
             End With
 
-            If I_data.Length > 0 Then
-                Dim data As NkyShichosonData.M_NkyShichosonRow = CType(I_data(0), NkyShichosonData.M_NkyShichosonRow)
+            If shichosonCodeRows.Length > 0 Then
+                Dim data As NkyShichosonData.M_NkyShichosonRow = CType(shichosonCodeRows(0), NkyShichosonData.M_NkyShichosonRow)
 
                 txtShichosonNameAfter6.DBValue = data.NShichosonName
             Else
