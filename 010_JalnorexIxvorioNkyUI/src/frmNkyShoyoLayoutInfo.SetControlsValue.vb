@@ -115,7 +115,7 @@ Partial Public Class frmNkyShoyoLayoutInfo
         ' type 1 or 2 resets the named slot to its first entry. type 3 moves this slot's text to
         ' the text box linked to combo, then resets this slot. Any other type only refreshes the
         ' text, and only when mode is False.
-        Dim iResult As Integer
+        Dim itemIndex As Integer
 
         Dim targetText As JalnorexResultTextEditor
 
@@ -125,29 +125,29 @@ Partial Public Class frmNkyShoyoLayoutInfo
         Select Case controlsName.Substring(3, 3)
             Case STR_SHI
                 '支給
-                For iResult = 1 To 18
+                For itemIndex = 1 To 18
                     ' Slots 6 to 12 have no control. Slot 18 is skipped too, so its fixed text is
                     ' never reset or moved here.
-                    Select Case iResult
+                    Select Case itemIndex
                         Case 6 To 12, 18
                             Continue For
                     End Select
-                    If controlsName.Equals(cboShikyu(iResult).Name) Then
+                    If controlsName.Equals(cboShikyu(itemIndex).Name) Then
                         If 1 = type OrElse 2 = type Then
-                            cboShikyu(iResult).SelectedIndex = 0
+                            cboShikyu(itemIndex).SelectedIndex = 0
                             '項目名表示
                             If False = mode Then
                                 ' The first entry has just been selected, so with mode False the
                                 ' text comes from that entry. With mode True it is left blank.
-                                txtShikyu(iResult).DBValue = SplitString(cboShikyu(iResult).Text)
+                                txtShikyu(itemIndex).DBValue = SplitString(cboShikyu(itemIndex).Text)
                             Else
-                                txtShikyu(iResult).DBValue = String.Empty
+                                txtShikyu(itemIndex).DBValue = String.Empty
                             End If
                             ' Remove then Add replaces the flag already stored for this name
                             ' rather than adding the key a second time.
-                            itemtable.Remove(cboShikyu(iResult).Name)
-                            itemtable.Add(cboShikyu(iResult).Name, False)
-                            SetRendoOnly(txtShikyu(iResult), True)
+                            itemtable.Remove(cboShikyu(itemIndex).Name)
+                            itemtable.Add(cboShikyu(itemIndex).Name, False)
+                            SetRendoOnly(txtShikyu(itemIndex), True)
                         ElseIf 3 = type Then
                             ' For type 3, combo must not be Nothing, because combo.Name is read
                             ' here.
@@ -158,101 +158,101 @@ Partial Public Class frmNkyShoyoLayoutInfo
                             ' slot's text is cleared below, or it is lost. DirectCast throws if
                             ' the linked entry is not a JalnorexResultTextEditor.
                             targetText = DirectCast(cboControlsTable.Item(combo.Name), JalnorexResultTextEditor)
-                            targetText.DBValue = txtShikyu(iResult).Text
+                            targetText.DBValue = txtShikyu(itemIndex).Text
                             SetRendoOnly(targetText, False)
 
-                            cboShikyu(iResult).SelectedIndex = 0
+                            cboShikyu(itemIndex).SelectedIndex = 0
                             '項目名表示
-                            txtShikyu(iResult).DBValue = String.Empty
-                            itemtable.Remove(cboShikyu(iResult).Name)
-                            itemtable.Add(cboShikyu(iResult).Name, False)
-                            SetRendoOnly(txtShikyu(iResult), True)
+                            txtShikyu(itemIndex).DBValue = String.Empty
+                            itemtable.Remove(cboShikyu(itemIndex).Name)
+                            itemtable.Add(cboShikyu(itemIndex).Name, False)
+                            SetRendoOnly(txtShikyu(itemIndex), True)
                         Else
                             If False = mode Then
-                                txtShikyu(iResult).DBValue = SplitString(cboShikyu(iResult).Text)
+                                txtShikyu(itemIndex).DBValue = SplitString(cboShikyu(itemIndex).Text)
                             End If
                         End If
                     End If
-                Next iResult
+                Next itemIndex
             Case STR_KOJ
                 '控除"
-                For iResult = 1 To 21
-                    Select Case iResult
+                For itemIndex = 1 To 21
+                    Select Case itemIndex
                         ' Slots 9 to 12 have no control. Slots 7 and 19 to 21 hold fixed texts and
                         ' are skipped, so they are never reset or moved here.
                         Case 7, 9 To 12, 19, 20, 21
                             Continue For
                     End Select
-                    If controlsName.Equals(cboKojo(iResult).Name) Then
+                    If controlsName.Equals(cboKojo(itemIndex).Name) Then
                         If 1 = type OrElse 2 = type Then
-                            cboKojo(iResult).SelectedIndex = 0
+                            cboKojo(itemIndex).SelectedIndex = 0
                             '項目名表示
                             If False = mode Then
-                                txtKojo(iResult).DBValue = SplitString(cboKojo(iResult).Text)
+                                txtKojo(itemIndex).DBValue = SplitString(cboKojo(itemIndex).Text)
                             Else
-                                txtKojo(iResult).DBValue = String.Empty
+                                txtKojo(itemIndex).DBValue = String.Empty
                             End If
-                            itemtable.Remove(cboKojo(iResult).Name)
-                            itemtable.Add(cboKojo(iResult).Name, False)
-                            SetRendoOnly(txtKojo(iResult), True)
+                            itemtable.Remove(cboKojo(itemIndex).Name)
+                            itemtable.Add(cboKojo(itemIndex).Name, False)
+                            SetRendoOnly(txtKojo(itemIndex), True)
                         ElseIf 3 = type Then
                             itemtable.Remove(combo.Name)
                             itemtable.Add(combo.Name, True)
 
                             targetText = DirectCast(cboControlsTable.Item(combo.Name), JalnorexResultTextEditor)
-                            targetText.DBValue = txtKojo(iResult).Text
+                            targetText.DBValue = txtKojo(itemIndex).Text
                             SetRendoOnly(targetText, False)
 
-                            cboKojo(iResult).SelectedIndex = 0
+                            cboKojo(itemIndex).SelectedIndex = 0
                             '項目名表示
-                            txtKojo(iResult).DBValue = String.Empty
-                            itemtable.Remove(cboKojo(iResult).Name)
-                            itemtable.Add(cboKojo(iResult).Name, False)
-                            SetRendoOnly(txtKojo(iResult), True)
+                            txtKojo(itemIndex).DBValue = String.Empty
+                            itemtable.Remove(cboKojo(itemIndex).Name)
+                            itemtable.Add(cboKojo(itemIndex).Name, False)
+                            SetRendoOnly(txtKojo(itemIndex), True)
                         Else
                             If False = mode Then
-                                txtKojo(iResult).DBValue = SplitString(cboKojo(iResult).Text)
+                                txtKojo(itemIndex).DBValue = SplitString(cboKojo(itemIndex).Text)
                             End If
                         End If
                     End If
-                Next iResult
+                Next itemIndex
 
             Case STR_OTH
                 '帳票設定子コード
-                For iResult = 1 To 2
-                    If controlsName.Equals(cboOther(iResult).Name) Then
+                For itemIndex = 1 To 2
+                    If controlsName.Equals(cboOther(itemIndex).Name) Then
                         If 1 = type OrElse 2 = type Then
-                            cboOther(iResult).SelectedIndex = 0
+                            cboOther(itemIndex).SelectedIndex = 0
                             '項目名表示
                             If False = mode Then
-                                txtOther(iResult).DBValue = SplitString(cboOther(iResult).Text)
+                                txtOther(itemIndex).DBValue = SplitString(cboOther(itemIndex).Text)
                             Else
-                                txtOther(iResult).DBValue = String.Empty
+                                txtOther(itemIndex).DBValue = String.Empty
                             End If
-                            itemtable.Remove(cboOther(iResult).Name)
-                            itemtable.Add(cboOther(iResult).Name, False)
-                            SetRendoOnly(txtOther(iResult), True)
+                            itemtable.Remove(cboOther(itemIndex).Name)
+                            itemtable.Add(cboOther(itemIndex).Name, False)
+                            SetRendoOnly(txtOther(itemIndex), True)
                         ElseIf 3 = type Then
                             itemtable.Remove(combo.Name)
                             itemtable.Add(combo.Name, True)
 
                             targetText = DirectCast(cboControlsTable.Item(combo.Name), JalnorexResultTextEditor)
-                            targetText.DBValue = txtOther(iResult).Text
+                            targetText.DBValue = txtOther(itemIndex).Text
                             SetRendoOnly(targetText, False)
 
-                            cboOther(iResult).SelectedIndex = 0
+                            cboOther(itemIndex).SelectedIndex = 0
                             '項目名表示
-                            txtOther(iResult).DBValue = String.Empty
-                            itemtable.Remove(cboOther(iResult).Name)
-                            itemtable.Add(cboOther(iResult).Name, False)
-                            SetRendoOnly(txtOther(iResult), True)
+                            txtOther(itemIndex).DBValue = String.Empty
+                            itemtable.Remove(cboOther(itemIndex).Name)
+                            itemtable.Add(cboOther(itemIndex).Name, False)
+                            SetRendoOnly(txtOther(itemIndex), True)
                         Else
                             If False = mode Then
-                                txtOther(iResult).DBValue = SplitString(cboOther(iResult).Text)
+                                txtOther(itemIndex).DBValue = SplitString(cboOther(itemIndex).Text)
                             End If
                         End If
                     End If
-                Next iResult
+                Next itemIndex
 
             Case Else
 

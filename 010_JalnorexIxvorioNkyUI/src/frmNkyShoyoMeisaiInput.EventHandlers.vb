@@ -762,15 +762,15 @@ Partial Public Class frmNkyShoyoMeisaiInput
         If e.Modifiers <> Keys.Shift Then 'シフト以外
 
             ' For example, idx 10 (txtShikyucode11) gives 11, which is txtKojocode1.
-            Dim tmp As Integer = idx + 1
+            Dim nextIndex As Integer = idx + 1
 
             ' After the last field the loop below does not run, and focus ends on the confirm
             ' button.
-            If tmp > UBound(aryInputControls) Then
+            If nextIndex > UBound(aryInputControls) Then
                 btnAffirmation.Focus()
             End If
 
-            For i As Integer = tmp To UBound(aryInputControls)
+            For i As Integer = nextIndex To UBound(aryInputControls)
                 ' Read-only fields and fields with this background colour are skipped.
                 If aryInputControls(i).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
                     aryInputControls(i).Focus()
@@ -786,14 +786,14 @@ Partial Public Class frmNkyShoyoMeisaiInput
         Else 'Shift+Enter
 
             'Upならコメント
-            Dim tmp As Integer = idx - 1
+            Dim previousIndex As Integer = idx - 1
 
             ' Before the first field, focus wraps back to the comment box.
-            If tmp < LBound(aryInputControls) Then
+            If previousIndex < LBound(aryInputControls) Then
                 txtComment.Focus()
             End If
 
-            For i As Integer = tmp To LBound(aryInputControls) Step -1
+            For i As Integer = previousIndex To LBound(aryInputControls) Step -1
                 If aryInputControls(i).ReadOnly = False And aryInputControls(i).BackColor.Equals(Color.FromArgb(237, 242, 242)) = False Then
                     aryInputControls(i).Focus()
                     'F5ガイドの設定

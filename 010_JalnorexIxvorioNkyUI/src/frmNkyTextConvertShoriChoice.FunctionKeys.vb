@@ -512,16 +512,16 @@ Partial Public Class frmNkyTextConvertShoriChoice
 
         Catch ex As Exception
 
-            Dim ex2 As Exception = ex
+            Dim innermostEx As Exception = ex
 
-            While ex2.InnerException Is Nothing = False
-                ex2 = ex2.InnerException
+            While innermostEx.InnerException Is Nothing = False
+                innermostEx = innermostEx.InnerException
             End While
 
             ' Only the innermost exception is tested, so a SqlException wrapped by the gateway
             ' layers with Number 511 still gets the record-size message. Every other failure shows
             ' the outer exception.
-            If TypeOf ex2 Is System.Data.SqlClient.SqlException AndAlso DirectCast(ex2, System.Data.SqlClient.SqlException).Number = 511 Then
+            If TypeOf innermostEx Is System.Data.SqlClient.SqlException AndAlso DirectCast(innermostEx, System.Data.SqlClient.SqlException).Number = 511 Then
                 UIUtil.ShowMessage(UserContext, "Nky_Err_ConvertRecordSizeExceed", "", "", "", "", "", "")
             Else
                 ShowExceptionMessage(ex)

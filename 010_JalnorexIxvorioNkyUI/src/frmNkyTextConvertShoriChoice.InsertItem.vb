@@ -39,11 +39,11 @@ Partial Public Class frmNkyTextConvertShoriChoice
             ' Sorting the whole table by DataListID descending puts the highest ID first, so the
             ' new ID is that value plus one. For example, existing IDs 3 and 7 give 8, and an
             ' empty table gives 1.
-            Dim temparr As DataRow() = NkyTextConvertResultData.NkyDataListData.T_NkyDataList.Select("", "DataListID DESC")
+            Dim dataListRows As DataRow() = NkyTextConvertResultData.NkyDataListData.T_NkyDataList.Select("", "DataListID DESC")
             Dim newDataListID As Integer
 
-            If temparr.Length > 0 Then
-                newDataListID = CInt(temparr(0).Item("DataListID")) + 1
+            If dataListRows.Length > 0 Then
+                newDataListID = CInt(dataListRows(0).Item("DataListID")) + 1
             Else
                 newDataListID = 1
             End If
@@ -133,13 +133,13 @@ Partial Public Class frmNkyTextConvertShoriChoice
             ' Decimal.ToString keeps trailing zeros, so "1.50" counts as two fractional digits.
             ' With precision 5 and scale 2, "123.45" passes, "1234.5" fails (4 integer digits >
             ' 3), and "1.234" fails (3 fractional digits > 2).
-            Dim _strs As String() = temp.ToString.Split("."c)
+            Dim valueParts As String() = temp.ToString.Split("."c)
 
-            If _strs(0).Length > (precision - scale) Then
+            If valueParts(0).Length > (precision - scale) Then
                 Return False
             End If
-            If _strs.Length = 2 Then
-                If _strs(1).Length > scale Then
+            If valueParts.Length = 2 Then
+                If valueParts(1).Length > scale Then
                     Return False
                 End If
             End If

@@ -563,27 +563,27 @@ Partial Public Class frmNkyTextConvertShoriChoice
     ''' <remarks></remarks>
     Private Function GetShainCodeColumnNo() As Integer
         Dim columnNo As Integer = -1
-        Dim tmpRows() As DataRow = Nothing
+        Dim shainCodeItemRows() As DataRow = Nothing
         Dim logicGW As NkyTextConvertShoriChoiceBusinessLogicGW
         Try
             logicGW = New NkyTextConvertShoriChoiceBusinessLogicGW
-            tmpRows = mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem.Select("DataKoumokuColumn = 'ShainCode'")
+            shainCodeItemRows = mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem.Select("DataKoumokuColumn = 'ShainCode'")
             ' Returns -1 unless exactly one item has DataKoumokuColumn ShainCode. A missing or
             ' repeated item both give -1.
-            If tmpRows.Length = 1 Then
+            If shainCodeItemRows.Length = 1 Then
                 ' DataListMeisaiID counts from 1, so subtracting 1 gives a zero-based column.
                 ' The loop below then moves it right by the width of each earlier item.
-                columnNo = CType(tmpRows(0), Jalnorex.Ixvorio.Nky.Data.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItemRow).DataListMeisaiID - 1
+                columnNo = CType(shainCodeItemRows(0), Jalnorex.Ixvorio.Nky.Data.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItemRow).DataListMeisaiID - 1
                 ' The For bounds are read once, so adding to columnNo inside the loop does not
                 ' lengthen the loop. It still runs over the items before the staff code item,
                 ' and each adds its own column count.
-                For tmpCddm As Integer = 0 To columnNo - 1
-                    columnNo = columnNo + logicGW.GetItemCount(UserContext, mParams, mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem(tmpCddm).DataKoumokuKbn.Substring(0, 1))
+                For itemIndex As Integer = 0 To columnNo - 1
+                    columnNo = columnNo + logicGW.GetItemCount(UserContext, mParams, mDS.NkyTextConvertShoriChoiceItemData.T_NkyTextConvertShoriChoiceItem(itemIndex).DataKoumokuKbn.Substring(0, 1))
                 Next
             End If
             Return columnNo
         Finally
-            tmpRows = Nothing
+            shainCodeItemRows = Nothing
             logicGW = Nothing
         End Try
     End Function
