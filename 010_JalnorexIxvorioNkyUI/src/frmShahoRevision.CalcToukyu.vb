@@ -45,8 +45,8 @@ Partial Public Class frmShahoRevision
             drTekiyoKaishiYm.ShuseiHeikin = CDec(Me.dgdHokenSantei(14, index * 3 + 2).Text)
         End If
 
-        Dim ds As String
-        Dim dt As String
+        Dim shahoKaishiYmd As String
+        Dim shahoSoshitsuYmd As String
         Dim drHanteiKenpoHoukenTekiyoZen() As DataRow
         Dim drHanteiKenpoHoukenTekiyoJyogai() As DataRow
         Dim drHanteiKounenHoukenTekiyoZen() As DataRow
@@ -55,20 +55,20 @@ Partial Public Class frmShahoRevision
         Dim drHanteiKounenDoutouFusaiTekiyoZen() As DataRow
         Dim drowKenpoHyojunHoushu() As DataRow
         Dim drowKounenHyojunHoushu() As DataRow
-        Dim s, m, y, n As Integer
+        Dim toukyuSaNoJyuzen, heikinHoushu, kenpoToukyuSa, kounenToukyuSa As Integer
         ' tmpGyomuDate1 and tmpGyomuDate2 must be yyyyMMdd. They are rewritten as yyyy/MM/dd
         ' for the #...# date literals in the DataTable filters.
-        ds = Me.tmpGyomuDate1.Substring(0, 4) & "/" & Me.tmpGyomuDate1.Substring(4, 2) & "/" & Me.tmpGyomuDate1.Substring(6, 2)
-        dt = Me.tmpGyomuDate2.Substring(0, 4) & "/" & Me.tmpGyomuDate2.Substring(4, 2) & "/" & Me.tmpGyomuDate2.Substring(6, 2)
-        ' Coverage is in effect when it was acquired on or before ds and lost after dt. A
-        ' missing acquisition date counts as 1800/01/01 and a missing loss date as 9999/12/31,
-        ' so coverage with no end date still matches.
-        drHanteiKenpoHoukenTekiyoZen = Me.t_NkyRevision.Tables(0).Select("shain_KanriID = " & Me.dgdHokenSantei(18, index * 3).Text & " AND  ISNULL(shainHoken_KenpoShutokuYmd, '1800/01/01') <= #" & ds _
-                                                 & "# AND ISNULL(shainHoken_KenpoSoshitsuYmd, '9999/12/31') > #" & dt & "#")
+        shahoKaishiYmd = Me.tmpGyomuDate1.Substring(0, 4) & "/" & Me.tmpGyomuDate1.Substring(4, 2) & "/" & Me.tmpGyomuDate1.Substring(6, 2)
+        shahoSoshitsuYmd = Me.tmpGyomuDate2.Substring(0, 4) & "/" & Me.tmpGyomuDate2.Substring(4, 2) & "/" & Me.tmpGyomuDate2.Substring(6, 2)
+        ' Coverage is in effect when it was acquired on or before shahoKaishiYmd and lost after
+        ' shahoSoshitsuYmd. A missing acquisition date counts as 1800/01/01 and a missing loss
+        ' date as 9999/12/31, so coverage with no end date still matches.
+        drHanteiKenpoHoukenTekiyoZen = Me.t_NkyRevision.Tables(0).Select("shain_KanriID = " & Me.dgdHokenSantei(18, index * 3).Text & " AND  ISNULL(shainHoken_KenpoShutokuYmd, '1800/01/01') <= #" & shahoKaishiYmd _
+                                                 & "# AND ISNULL(shainHoken_KenpoSoshitsuYmd, '9999/12/31') > #" & shahoSoshitsuYmd & "#")
         ' A true SanteiAge70 or GeppenAge70 selects the pension row whatever the coverage
         ' dates are.
-        drHanteiKounenHoukenTekiyoZen = Me.t_NkyRevision.Tables(0).Select("shain_KanriID = " & Me.dgdHokenSantei(18, index * 3).Text & " AND ((SanteiAge70 = 'True' OR GeppenAge70 = 'True') OR (ISNULL(shainHoken_KounenShutokuYmd, '1800/01/01') <= #" & ds _
-                                                & "# AND ISNULL(shainHoken_KounenSoshitsuYmd, '9999/12/31') > #" & dt & "#))")
+        drHanteiKounenHoukenTekiyoZen = Me.t_NkyRevision.Tables(0).Select("shain_KanriID = " & Me.dgdHokenSantei(18, index * 3).Text & " AND ((SanteiAge70 = 'True' OR GeppenAge70 = 'True') OR (ISNULL(shainHoken_KounenShutokuYmd, '1800/01/01') <= #" & shahoKaishiYmd _
+                                                & "# AND ISNULL(shainHoken_KounenSoshitsuYmd, '9999/12/31') > #" & shahoSoshitsuYmd & "#))")
         ' HokenShubetsu 1 rows drive the health branches and HokenShubetsu 3 rows drive the
         ' pension branches. ShikakuShutokuKbn 1 and 2 select the two row sets tested below.
         drHanteiKenpoHoukenTekiyoJyogai = Me.m_NkyShainHokenKanyu.M_NkyShainKanyuRireki.Select("KanriID = " & Me.dgdHokenSantei(18, index * 3).Text & " AND HokenShubetsu = 1" & " AND HihokenshaKbn = true" & " AND ShikakuShutokuKbn =1")
@@ -156,21 +156,21 @@ Partial Public Class frmShahoRevision
             End If
         End If
 
-        ' m is HeikinHoushu from the first history row. With no row, or with a zero average, m
-        ' stays 0, and the rules below read 0 as "no average known".
+        ' heikinHoushu is HeikinHoushu from the first history row. With no row, or with a zero
+        ' average, it stays 0, and the rules below read 0 as "no average known".
         Dim Heikin() As DataRow = Me.m_NkyShainToukyu.M_NkyShainToukyuRireki.Select("KanriID = " & CType(drTekiyoKaishiYm.KanriID, String))
         If Heikin.Length > 0 Then
             If NInt(Heikin(0)("HeikinHoushu")) <> 0 Then
-                m = NInt(Heikin(0)("HeikinHoushu"))
+                heikinHoushu = NInt(Heikin(0)("HeikinHoushu"))
             Else
-                m = 0
+                heikinHoushu = 0
             End If
         End If
         '健保等級
         If (Me.dgdHokenSantei(5, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(3, index * 3 + 2).Text.Equals(String.Empty) = True) Then
             If Me.santeiKbn = 1 Then
-                s = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - 0
-                drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(s)
+                toukyuSaNoJyuzen = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - 0
+                drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(toukyuSaNoJyuzen)
                 Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                 Me.dgdHokenSantei(4, index * 3 + 1).Text = String.Empty
                 Me.dgdHokenSantei(4, index * 3 + 2).Text = "↑"
@@ -184,39 +184,39 @@ Partial Public Class frmShahoRevision
             Me.dgdHokenSantei(4, index * 3 + 1).Text = String.Empty
             drTekiyoKaishiYm.KenpoToukyuKekka = ""
         ElseIf (Me.dgdHokenSantei(5, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(3, index * 3 + 2).Text.Equals(String.Empty) = False) Then
-            ' y is the new grade minus the current grade. For example, new 22 and current 20
-            ' give y = 2 and KenpoToukyuSa 2.
-            y = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(3, index * 3 + 2).Text)
-            drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(y)
+            ' kenpoToukyuSa is the new grade minus the current grade, and the row's KenpoToukyuSa
+            ' holds its size. For example, new 22 and current 20 give 2 and KenpoToukyuSa 2.
+            kenpoToukyuSa = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(3, index * 3 + 2).Text)
+            drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(kenpoToukyuSa)
             If Me.santeiKbn = 1 Then
                 ' A move of zero or one grade is not normally a change. The branches below
                 ' count a one-grade move as two at the ends of the table: a rise when Houshu
-                ' is MAX_KENPO_HOUSYU or more; a rise into grade "2" when the average m is
-                ' below MIN_KENPO_HOUSYU or is 0; a fall when Houshu is under
-                ' MIN_KENPO_HOUSYU; a fall into grade "49" when m is at or above
+                ' is MAX_KENPO_HOUSYU or more; a rise into grade "2" when the average
+                ' heikinHoushu is below MIN_KENPO_HOUSYU or is 0; a fall when Houshu is under
+                ' MIN_KENPO_HOUSYU; a fall into grade "49" when heikinHoushu is at or above
                 ' MAX_KENPO_HOUSYU or is 0. A move of two or more grades in either direction
                 ' always starts as SHAHO_GEPPEN.
-                If y >= 0 And y < 2 Then
-                    If y = 1 And Houshu >= MAX_KENPO_HOUSYU Then
+                If kenpoToukyuSa >= 0 And kenpoToukyuSa < 2 Then
+                    If kenpoToukyuSa = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = 1 And m <> 0 And m < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = 1 And m = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                     End If
-                ElseIf y < 0 And y > -2 Then
-                    If y = -1 And Houshu < MIN_KENPO_HOUSYU Then
+                ElseIf kenpoToukyuSa < 0 And kenpoToukyuSa > -2 Then
+                    If kenpoToukyuSa = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = -1 And m <> 0 And m >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = -1 And m = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -233,8 +233,8 @@ Partial Public Class frmShahoRevision
                 ' Otherwise the mark falls back to SHAHO_SANTEI. KenpoToukyuSa keeps the value
                 ' set above in both cases.
                 If Me.dgdHokenSantei(4, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And y > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And y < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuSa > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuSa < 0) Then
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                     End If
@@ -245,27 +245,27 @@ Partial Public Class frmShahoRevision
                 ' Outside a regular revision the grade rules are the same as above. A move
                 ' that is not a change leaves the kind cell blank instead of setting
                 ' SHAHO_SANTEI.
-                If y >= 0 And y < 2 Then
-                    If y = 1 And Houshu >= MAX_KENPO_HOUSYU Then
+                If kenpoToukyuSa >= 0 And kenpoToukyuSa < 2 Then
+                    If kenpoToukyuSa = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = 1 And m <> 0 And m < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = 1 And m = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = String.Empty
                     End If
-                ElseIf y < 0 And y > -2 Then
-                    If y = -1 And Houshu < MIN_KENPO_HOUSYU Then
+                ElseIf kenpoToukyuSa < 0 And kenpoToukyuSa > -2 Then
+                    If kenpoToukyuSa = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = -1 And m <> 0 And m >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf y = -1 And m = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -278,8 +278,8 @@ Partial Public Class frmShahoRevision
                 ' The same direction and day-count checks apply here, but a mark that fails
                 ' them is cleared rather than set to SHAHO_SANTEI.
                 If Me.dgdHokenSantei(4, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And y > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And y < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuSa > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuSa < 0) Then
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = String.Empty
                     End If
@@ -310,8 +310,8 @@ Partial Public Class frmShahoRevision
         '厚生年金
         If (Me.dgdHokenSantei(8, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(6, index * 3 + 2).Text.Equals(String.Empty) = True) Then
             If Me.santeiKbn = 1 Then
-                s = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - 0
-                drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(s)
+                toukyuSaNoJyuzen = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - 0
+                drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(toukyuSaNoJyuzen)
                 Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                 Me.dgdHokenSantei(7, index * 3 + 1).Text = String.Empty
                 Me.dgdHokenSantei(7, index * 3 + 2).Text = "↑"
@@ -326,34 +326,35 @@ Partial Public Class frmShahoRevision
             Me.dgdHokenSantei(7, index * 3 + 1).Text = String.Empty
             drTekiyoKaishiYm.KounenToukyuKekka = ""
         ElseIf (Me.dgdHokenSantei(8, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(6, index * 3 + 2).Text.Equals(String.Empty) = False) Then
-            ' n is the new pension grade minus the current one. KounenToukyuSa holds its size.
-            n = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(6, index * 3 + 2).Text)
-            drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(n)
+            ' kounenToukyuSa is the new pension grade minus the current one, and the row's
+            ' KounenToukyuSa holds its size.
+            kounenToukyuSa = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(6, index * 3 + 2).Text)
+            drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(kounenToukyuSa)
             If Me.santeiKbn = 1 Then
                 ' These are the pension rules, built like the health ones. The thresholds are
                 ' MAX_KOUNEN_HOUSYU and MIN_KOUNEN_HOUSYU, and the end grades are "2" and
                 ' KOUNEN_SECOND_GRADE.
-                If n >= 0 And n < 2 Then
-                    If n = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
+                If kounenToukyuSa >= 0 And kounenToukyuSa < 2 Then
+                    If kounenToukyuSa = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = 1 And m <> 0 And m < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = 1 And m = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                     End If
-                ElseIf n < 0 And n > -2 Then
-                    If n = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
+                ElseIf kounenToukyuSa < 0 And kounenToukyuSa > -2 Then
+                    If kounenToukyuSa = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = -1 And m <> 0 And m >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = -1 And m = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -365,35 +366,35 @@ Partial Public Class frmShahoRevision
                 ' The pension change mark needs a matching KoteikyuHendouKbn direction and all
                 ' three day counts at or above nissuKantei. Otherwise it becomes SHAHO_SANTEI.
                 If Me.dgdHokenSantei(7, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And n > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And n < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuSa > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuSa < 0) Then
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                     End If
                     If (NInt(Me.dgdHokenSantei(10, index * 3).Text) >= nissuKantei And NInt(Me.dgdHokenSantei(10, index * 3 + 1).Text) >= nissuKantei And NInt(Me.dgdHokenSantei(10, index * 3 + 2).Text) >= nissuKantei) = False Then Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                 End If
             Else
-                If n >= 0 And n < 2 Then
-                    If n = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
+                If kounenToukyuSa >= 0 And kounenToukyuSa < 2 Then
+                    If kounenToukyuSa = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = 1 And m <> 0 And m < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = 1 And m = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = String.Empty
                     End If
-                ElseIf n < 0 And n > -2 Then
-                    If n = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
+                ElseIf kounenToukyuSa < 0 And kounenToukyuSa > -2 Then
+                    If kounenToukyuSa = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = -1 And m <> 0 And m >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf n = -1 And m = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -405,8 +406,8 @@ Partial Public Class frmShahoRevision
                 ' The pension change mark needs the same checks, but a mark that fails them is
                 ' cleared.
                 If Me.dgdHokenSantei(7, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And n > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And n < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuSa > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuSa < 0) Then
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = String.Empty
                     End If
@@ -449,35 +450,35 @@ Partial Public Class frmShahoRevision
             drTekiyoKaishiYm.SanteiKbn = Int32.Parse("0")
         End If
 
-        Dim m_ym As Integer
-        Dim Y_ym As Integer
+        Dim tekiyoMonth As Integer
+        Dim tekiyoYear As Integer
 
         ' m_SanteiKaishiYm must be yyyyMM: the year is in the first four characters and the
         ' month is everything after them.
-        Y_ym = Int32.Parse(Me.m_SanteiKaishiYm.Substring(0, 4))
+        tekiyoYear = Int32.Parse(Me.m_SanteiKaishiYm.Substring(0, 4))
         ' The new grades apply from the start month plus 5 when SanteiKbn is 0, and plus 3
         ' otherwise. isTokureiYokugetsu adds one more month. The sum is at most 18, so one
         ' wrap is enough. For example, month 9 with SanteiKbn 0 and the special case gives 15,
         ' which becomes month 3 of the next year.
         If drTekiyoKaishiYm.SanteiKbn = 0 Then
-            m_ym = Int32.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 5
+            tekiyoMonth = Int32.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 5
 
         Else
-            m_ym = Int32.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 3
+            tekiyoMonth = Int32.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 3
         End If
         '特例用
         If Me.isTokureiYokugetsu Then
-            m_ym = m_ym + 1
+            tekiyoMonth = tekiyoMonth + 1
         End If
-        If m_ym > 12 Then
-            m_ym = m_ym - 12
-            Y_ym = Y_ym + 1
+        If tekiyoMonth > 12 Then
+            tekiyoMonth = tekiyoMonth - 12
+            tekiyoYear = tekiyoYear + 1
         End If
 
         ' The third row shows the month as yyyy年MM月, while the data row stores yyyyMM. For
         ' example, month 2 is written as "02".
-        Me.dgdHokenSantei(PART_NISSU, index * 3 + 2).Text = Y_ym.ToString() & "年" & m_ym.ToString().PadLeft(2, "0"c) & "月"
-        drTekiyoKaishiYm.TekiyoKaishiYm = Y_ym.ToString() & m_ym.ToString().PadLeft(2, "0"c)
+        Me.dgdHokenSantei(PART_NISSU, index * 3 + 2).Text = tekiyoYear.ToString() & "年" & tekiyoMonth.ToString().PadLeft(2, "0"c) & "月"
+        drTekiyoKaishiYm.TekiyoKaishiYm = tekiyoYear.ToString() & tekiyoMonth.ToString().PadLeft(2, "0"c)
     End Sub
 
 End Class

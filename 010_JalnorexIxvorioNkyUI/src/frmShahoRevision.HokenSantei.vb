@@ -68,8 +68,8 @@ Partial Public Class frmShahoRevision
         ' The cell may hold DBNull or Nothing; both clear the stored month. A date keeps only year
         ' and month as yyyyMM.
         If Not IsDBNull(dgdHokenSantei.Item(16, index * 3 + 2).Value) AndAlso Not dgdHokenSantei.Item(16, index * 3 + 2).Value Is Nothing Then
-            Dim mm As Date = dgdHokenSantei.Item(16, index * 3 + 2).Value
-            shahoSanteicheck.ShokoukyuYm = mm.ToString("yyyyMM")
+            Dim shokoukyuDate As Date = dgdHokenSantei.Item(16, index * 3 + 2).Value
+            shahoSanteicheck.ShokoukyuYm = shokoukyuDate.ToString("yyyyMM")
         Else
             shahoSanteicheck.NShokoukyuYm = DBNull.Value
         End If
@@ -81,8 +81,8 @@ Partial Public Class frmShahoRevision
         End If
         '従前改定月
         If Not IsDBNull(dgdHokenSantei.Item(KISAN_NISSU, index * 3 + 2).Value) AndAlso Not dgdHokenSantei.Item(KISAN_NISSU, index * 3 + 2).Value Is Nothing Then
-            Dim mm As Date = dgdHokenSantei.Item(KISAN_NISSU, index * 3 + 2).Value
-            shahoSanteicheck.JyuzenKaiteiTsuki = mm.ToString("yyyyMM")
+            Dim kaiteiDate As Date = dgdHokenSantei.Item(KISAN_NISSU, index * 3 + 2).Value
+            shahoSanteicheck.JyuzenKaiteiTsuki = kaiteiDate.ToString("yyyyMM")
         Else
             ' Unlike the other fields, an empty previous revision month is stored as "000000", not
             ' DBNull.
@@ -452,8 +452,8 @@ Partial Public Class frmShahoRevision
 
                         '支給平均を計算
                         Dim total As Integer = 0
-                        For tmp As Integer = 0 To 3 - 1
-                            If Convert.ToInt32(dgdHokenSantei.Item(10, rowIndex * 3 + tmp).Value) >= NissuNum1 Then
+                        For rowOffset As Integer = 0 To 3 - 1
+                            If Convert.ToInt32(dgdHokenSantei.Item(10, rowIndex * 3 + rowOffset).Value) >= NissuNum1 Then
                                 total += 1
                             End If
                         Next

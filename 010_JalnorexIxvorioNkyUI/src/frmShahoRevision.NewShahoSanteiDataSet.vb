@@ -130,33 +130,33 @@ Partial Public Class frmShahoRevision
         End If
 
         ' 対象月を取得する
-        Dim y As Integer = CInt(Me.m_SanteiKaishiYm.Substring(4))
+        Dim kaishiMonth As Integer = CInt(Me.m_SanteiKaishiYm.Substring(4))
 
-        Dim m As Integer = CInt(Me.m_SanteiKaishiYm.Substring(0, 4))
+        Dim kaishiYear As Integer = CInt(Me.m_SanteiKaishiYm.Substring(0, 4))
 
         ' kisoYear1, kisoYear2 and kisoyear3 are set here and compared further down against the
         ' fiscal start year. That comparison decides whether each month's data comes from the
         ' current tables or the previous-year tables.
-        drSaiyo.ShiharaiKisoTsuki1 = y
-        kisoYear1 = m
+        drSaiyo.ShiharaiKisoTsuki1 = kaishiMonth
+        kisoYear1 = kaishiYear
         ' Only a month of 12 or more wraps month 2 into the next year. A smaller month simply
         ' moves one forward, so month 4 gives month 5 in the same year.
-        If y >= 12 Then
-            drSaiyo.ShiharaiKisoTsuki2 = y - SANTEI_KISONISSU_TANJIKAN
-            kisoYear2 = m + 1
+        If kaishiMonth >= 12 Then
+            drSaiyo.ShiharaiKisoTsuki2 = kaishiMonth - SANTEI_KISONISSU_TANJIKAN
+            kisoYear2 = kaishiYear + 1
         Else
-            drSaiyo.ShiharaiKisoTsuki2 = y + 1
-            kisoYear2 = m
+            drSaiyo.ShiharaiKisoTsuki2 = kaishiMonth + 1
+            kisoYear2 = kaishiYear
         End If
 
         ' Month 3 wraps into the next year depending on SANTEI_KISONISSU_TANJIKAN. Otherwise it is
         ' two months after month 1 in the same year.
-        If y >= SANTEI_KISONISSU_TANJIKAN Then
-            drSaiyo.ShiharaiKisoTsuki3 = y - 10
-            kisoyear3 = m + 1
+        If kaishiMonth >= SANTEI_KISONISSU_TANJIKAN Then
+            drSaiyo.ShiharaiKisoTsuki3 = kaishiMonth - 10
+            kisoyear3 = kaishiYear + 1
         Else
-            drSaiyo.ShiharaiKisoTsuki3 = y + 2
-            kisoyear3 = m
+            drSaiyo.ShiharaiKisoTsuki3 = kaishiMonth + 2
+            kisoyear3 = kaishiYear
         End If
 
         ' kanriID drives every filter below and has no DBNull check of its own.
@@ -714,7 +714,7 @@ Partial Public Class frmShahoRevision
             ' against it as yyyymmdd numbers. Both bounds are inclusive.
             Dim dr() As DataRow = m_NkyShainToukyuKaitei.M_NkyShainToukyuRireki.Select("KanriID = " & kanriID & " And StartYmd <= " & kaisikhatue & " And EndYmd >= " & kaisikhatue)
             If 0 < dr.Length Then
-                Dim d2 As String = String.Empty
+                Dim jyuzenKaiteiTsuki As String = String.Empty
                 ' With fiscal year Y taken from FromJigyoNendo, a start year-month before Y07
                 ' measures against the previous year. A grade row that started before (Y-1)0701
                 ' gives (Y-1)09, and a later row keeps its own start year-month. Later start
@@ -722,17 +722,17 @@ Partial Public Class frmShahoRevision
                 If NullReplace.NInt(m_SanteiKaishiYm) < NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "07") Then
 
                     If NullReplace.NInt(dr(0)("StartYmd")) < NullReplace.NInt((UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "0701") Then
-                        d2 = (UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "09"
+                        jyuzenKaiteiTsuki = (UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "09"
                     Else
                         ' This reads the first six characters of StartYmd, so that column must
                         ' have at least six characters as text.
-                        d2 = NullReplace.NStr(dr(0)("StartYmd")).Substring(0, 6)
+                        jyuzenKaiteiTsuki = NullReplace.NStr(dr(0)("StartYmd")).Substring(0, 6)
                     End If
                 Else
                     If NullReplace.NInt(dr(0)("StartYmd")) < NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "0701") Then
-                        d2 = UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "09"
+                        jyuzenKaiteiTsuki = UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "09"
                     Else
-                        d2 = NullReplace.NStr(dr(0)("StartYmd")).Substring(0, 6)
+                        jyuzenKaiteiTsuki = NullReplace.NStr(dr(0)("StartYmd")).Substring(0, 6)
                     End If
 
                 End If
@@ -743,18 +743,18 @@ Partial Public Class frmShahoRevision
                         ' gets "000000". The GoTo then skips the two hire-date checks below.
                         If UserContext.Komonsaki.FromJigyoNendo.Year = CDate(.Item("shain_NyushaYmd")).Year Then
                             If NullReplace.NInt(m_SanteiKaishiYm) < NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "07") Then
-                                d2 = "000000"
+                                jyuzenKaiteiTsuki = "000000"
                                 GoTo NyushaHanteiEnd
 
                             End If
                         End If
                         If NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "0601") <= NullReplace.NInt(DirectCast(.Item("shain_NyushaYmd"), Date).ToString("yyyyMMdd")) Then
-                            If NullReplace.NInt(d2) < NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "10") Then
-                                d2 = "000000"
+                            If NullReplace.NInt(jyuzenKaiteiTsuki) < NullReplace.NInt(UserContext.Komonsaki.FromJigyoNendo.Year.ToString & "10") Then
+                                jyuzenKaiteiTsuki = "000000"
                             End If
                         ElseIf NullReplace.NInt((UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "0601") <= NullReplace.NInt(DirectCast(.Item("shain_NyushaYmd"), Date).ToString("yyyyMMdd")) Then
-                            If NullReplace.NInt(d2) < NullReplace.NInt((UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "10") Then
-                                d2 = "000000"
+                            If NullReplace.NInt(jyuzenKaiteiTsuki) < NullReplace.NInt((UserContext.Komonsaki.FromJigyoNendo.Year - 1).ToString & "10") Then
+                                jyuzenKaiteiTsuki = "000000"
                             End If
                         End If
                     End If
@@ -763,32 +763,32 @@ NyushaHanteiEnd:
 
                 ' JyuzenKaiteiTsuki is set only when a grade row covers kaisikhatue. Otherwise it
                 ' keeps whatever default the row has.
-                drSaiyo.JyuzenKaiteiTsuki = d2
+                drSaiyo.JyuzenKaiteiTsuki = jyuzenKaiteiTsuki
 
             End If
         End If
 
-        Dim l1 As Integer
-        Dim l9 As Integer
-        l9 = Integer.Parse(Me.m_SanteiKaishiYm.Substring(0, 4))
+        Dim tekiyoMonth As Integer
+        Dim tekiyoYear As Integer
+        tekiyoYear = Integer.Parse(Me.m_SanteiKaishiYm.Substring(0, 4))
         ' The start month moves forward 5 months when santeiKbn is 1 and 3 months otherwise, plus
         ' 1 more when isTokureiYokugetsu is set.
         If santeiKbn = 1 Then
-            l1 = Integer.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 5
+            tekiyoMonth = Integer.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 5
         Else
-            l1 = Integer.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 3
+            tekiyoMonth = Integer.Parse(Me.m_SanteiKaishiYm.Substring(4)) + 3
         End If
         If isTokureiYokugetsu = True Then
-            l1 = l1 + 1
+            tekiyoMonth = tekiyoMonth + 1
         End If
         ' The largest total offset is 6, so a start month of 12 or less needs only one wrap. For
         ' example, Y11 plus 3 gives (Y+1)02.
-        If l1 > 12 Then
-            l1 = l1 - 12
-            l9 = l9 + 1
+        If tekiyoMonth > 12 Then
+            tekiyoMonth = tekiyoMonth - 12
+            tekiyoYear = tekiyoYear + 1
         End If
         ' The month is padded to two digits, so TekiyoKaishiYm is always yyyyMM.
-        drSaiyo.TekiyoKaishiYm = l9.ToString & l1.ToString.PadLeft(2, "0"c)
+        drSaiyo.TekiyoKaishiYm = tekiyoYear.ToString & tekiyoMonth.ToString.PadLeft(2, "0"c)
         drSaiyo.ShokoukyuKbn = "0"
         drSaiyo.KoteikyuHendouKbnChangeKbn = False
 

@@ -75,7 +75,7 @@ Partial Public Class frmShahoRevision
         Else
             Me.dgdHokenSantei(2, i * 3 + 2).Text = String.Empty
         End If
-        Dim day As String
+        Dim birthdayText As String
         Dim JyuzenKaiteiTukiStr As String
         If dtRow.NBirthday IsNot DBNull.Value Then
             Dim jpEra As JapaneseEra
@@ -86,11 +86,11 @@ Partial Public Class frmShahoRevision
             '2015/08/16 税務対応 start
 
             '和暦-年-月-日に変更
-            day = jpEra.Era.Substring(0, 1) + jpEra.Year.ToString + "年" + jpEra.Month.ToString + "月" + jpEra.Day.ToString + "日"
+            birthdayText = jpEra.Era.Substring(0, 1) + jpEra.Year.ToString + "年" + jpEra.Month.ToString + "月" + jpEra.Day.ToString + "日"
 
             ' Column PART_NISSU holds the birthday on the top row, the insurance type on the
             ' middle row and the start month on the bottom row.
-            Me.dgdHokenSantei(PART_NISSU, i * 3).Text = day
+            Me.dgdHokenSantei(PART_NISSU, i * 3).Text = birthdayText
             '2015/08/16 税務対応 end
         Else
             With Me.dgdHokenSantei
@@ -106,15 +106,15 @@ Partial Public Class frmShahoRevision
             If Me.isTokureiYokugetsu Then
 
                 '特例有給月でなくても0のケースがあるのでEmpty値でない場合+1をセット
-                For spousei As Integer = 0 To 2
+                For rowOffset As Integer = 0 To 2
                     ' With the flag set, each month number that is not blank moves forward by
                     ' one, and 12 or more becomes 1. For example, 12, 1 and 2 are shown as 1,
                     ' 2 and 3. Blank cells stay blank.
-                    If Not .Item(9, i * 3 + spousei).Text.Equals(String.Empty) Then
-                        If 12 <= Integer.Parse(.Item(9, i * 3 + spousei).Text) Then
-                            .Item(9, i * 3 + spousei).Text = "1"
+                    If Not .Item(9, i * 3 + rowOffset).Text.Equals(String.Empty) Then
+                        If 12 <= Integer.Parse(.Item(9, i * 3 + rowOffset).Text) Then
+                            .Item(9, i * 3 + rowOffset).Text = "1"
                         Else
-                            .Item(9, i * 3 + spousei).Text = (Integer.Parse(.Item(9, i * 3 + spousei).Text) + 1).ToString
+                            .Item(9, i * 3 + rowOffset).Text = (Integer.Parse(.Item(9, i * 3 + rowOffset).Text) + 1).ToString
                         End If
                     End If
                 Next

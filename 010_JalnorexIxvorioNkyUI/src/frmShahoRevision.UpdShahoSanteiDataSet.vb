@@ -73,14 +73,14 @@ Partial Public Class frmShahoRevision
             ' back by one, and January wraps to December: 4, 5, 6 become 3, 4, 5, and 1, 2, 3
             ' become 12, 1, 2. The shift must run before the months are copied below, or the
             ' copied values stay unshifted.
-            For i2 As Integer = 1 To 3
+            For tsukiNo As Integer = 1 To 3
                 ' The month columns must hold a value whenever the flag is set, because CInt on
                 ' DBNull throws here.
-                If CInt(t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", i2))) = 1 Then
-                    t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", i2)) = 12
+                If CInt(t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", tsukiNo))) = 1 Then
+                    t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", tsukiNo)) = 12
                 Else
-                    t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", i2)) = _
-                        CInt(t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", i2))) - 1
+                    t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", tsukiNo)) = _
+                        CInt(t_NkyRevision.Tables(0).Rows(i).Item(String.Format("ShiharaiKisoTsuki{0}", tsukiNo))) - 1
                 End If
             Next
         End If
