@@ -118,11 +118,11 @@ Partial Public Class frmNkyTextConvertPickupSetting
                     End If
 
                     '給与データテーブルをKjunソートする
-                    Dim dr2() As DataRow
-                    dr2 = Item.Tables("info").Select("", "Kjun ASC")
+                    Dim sortedItemRows() As DataRow
+                    sortedItemRows = Item.Tables("info").Select("", "Kjun ASC")
                     ' This guard keeps Rows(Count) from being read on a sheet with no rows.
                     If shtDataItem.Rows.Count > 0 Then
-                        For Count As Integer = 0 To dr2.Length - 1
+                        For Count As Integer = 0 To sortedItemRows.Length - 1
                             'シートの行の高さを調整する
                             shtDataItem.Rows(Count).Height = 20
                         Next
@@ -170,10 +170,10 @@ Partial Public Class frmNkyTextConvertPickupSetting
                     End If
 
                     '給与データテーブルをKjunソートする
-                    Dim dr2() As DataRow
-                    dr2 = Item.Tables("info").Select("", "Kjun ASC")
+                    Dim sortedItemRows() As DataRow
+                    sortedItemRows = Item.Tables("info").Select("", "Kjun ASC")
                     If shtDataItem.Rows.Count > 0 Then
-                        For Count As Integer = 0 To dr2.Length - 1
+                        For Count As Integer = 0 To sortedItemRows.Length - 1
                             'シートの行の高さを調整する
                             shtDataItem.Rows(Count).Height = 20
                         Next
@@ -268,40 +268,40 @@ Partial Public Class frmNkyTextConvertPickupSetting
                             ' four source tables.
                             Filter = String.Format("KKbn={0} and KID={1} and SubKID={2}", DataKind, Kid, SubKid)
 
-                            Dim dr() As DataRow
-                            dr = Me.Item.Tables("info").Select(Filter)
+                            Dim itemRows() As DataRow
+                            itemRows = Me.Item.Tables("info").Select(Filter)
 
-                            If dr.Length > 0 Then
+                            If itemRows.Length > 0 Then
                                 '削除
-                                dr(0).Delete()
+                                itemRows(0).Delete()
                             End If
 
                             '元帳テーブル初期化する
-                            Dim dr1() As DataRow
-                            dr1 = Me.ShainI.Tables("info").Select(Filter)
-                            If dr1.Length > 0 Then
+                            Dim shainIRows() As DataRow
+                            shainIRows = Me.ShainI.Tables("info").Select(Filter)
+                            If shainIRows.Length > 0 Then
                                 ' The field may come from any of the four source tables. Each
                                 ' table that has a matching row gets KFlg set back to "0" in
                                 ' its first match.
-                                dr1(0)("KFlg") = "0"
+                                shainIRows(0)("KFlg") = "0"
                             End If
 
-                            Dim dr2() As DataRow
-                            dr2 = Me.KyuyoI.Tables("info").Select(Filter)
-                            If dr2.Length > 0 Then
-                                dr2(0)("KFlg") = "0"
+                            Dim kyuyoIRows() As DataRow
+                            kyuyoIRows = Me.KyuyoI.Tables("info").Select(Filter)
+                            If kyuyoIRows.Length > 0 Then
+                                kyuyoIRows(0)("KFlg") = "0"
                             End If
 
-                            Dim dr3() As DataRow
-                            dr3 = Me.KyuyoM.Tables("info").Select(Filter)
-                            If dr3.Length > 0 Then
-                                dr3(0)("KFlg") = "0"
+                            Dim kyuyoMRows() As DataRow
+                            kyuyoMRows = Me.KyuyoM.Tables("info").Select(Filter)
+                            If kyuyoMRows.Length > 0 Then
+                                kyuyoMRows(0)("KFlg") = "0"
                             End If
 
-                            Dim dr4() As DataRow
-                            dr4 = Me.ShoyoM.Tables("info").Select(Filter)
-                            If dr4.Length > 0 Then
-                                dr4(0)("KFlg") = "0"
+                            Dim shoyoMRows() As DataRow
+                            shoyoMRows = Me.ShoyoM.Tables("info").Select(Filter)
+                            If shoyoMRows.Length > 0 Then
+                                shoyoMRows(0)("KFlg") = "0"
                             End If
                         End If
                     Next
@@ -364,31 +364,31 @@ Partial Public Class frmNkyTextConvertPickupSetting
                     Dim Filter As String
                     Filter = String.Format("KKbn={0} and KID={1} and SubKID={2}", DataKind, Kid, SubKid)
 
-                    Dim dr() As DataRow
-                    dr = Item.Tables("info").Select(Filter)
+                    Dim itemRows() As DataRow
+                    itemRows = Item.Tables("info").Select(Filter)
 
-                    Dim dr1() As DataRow
-                    dr1 = ShainI.Tables("info").Select(Filter)
-                    If dr1.Length > 0 Then
-                        dr1(0)("KFlg") = "0"
+                    Dim shainIRows() As DataRow
+                    shainIRows = ShainI.Tables("info").Select(Filter)
+                    If shainIRows.Length > 0 Then
+                        shainIRows(0)("KFlg") = "0"
                     End If
 
-                    Dim dr2() As DataRow
-                    dr2 = KyuyoI.Tables("info").Select(Filter)
-                    If dr2.Length > 0 Then
-                        dr2(0)("KFlg") = "0"
+                    Dim kyuyoIRows() As DataRow
+                    kyuyoIRows = KyuyoI.Tables("info").Select(Filter)
+                    If kyuyoIRows.Length > 0 Then
+                        kyuyoIRows(0)("KFlg") = "0"
                     End If
 
-                    Dim dr3() As DataRow
-                    dr3 = KyuyoM.Tables("info").Select(Filter)
-                    If dr3.Length > 0 Then
-                        dr3(0)("KFlg") = "0"
+                    Dim kyuyoMRows() As DataRow
+                    kyuyoMRows = KyuyoM.Tables("info").Select(Filter)
+                    If kyuyoMRows.Length > 0 Then
+                        kyuyoMRows(0)("KFlg") = "0"
                     End If
 
-                    Dim dr4() As DataRow
-                    dr4 = ShoyoM.Tables("info").Select(Filter)
-                    If dr4.Length > 0 Then
-                        dr4(0)("KFlg") = "0"
+                    Dim shoyoMRows() As DataRow
+                    shoyoMRows = ShoyoM.Tables("info").Select(Filter)
+                    If shoyoMRows.Length > 0 Then
+                        shoyoMRows(0)("KFlg") = "0"
                     End If
                 Next
                 SetItemBackColorValue()
@@ -401,9 +401,9 @@ Partial Public Class frmNkyTextConvertPickupSetting
             End If
 
             '給与データテーブルをKjunソートする
-            Dim dr5() As DataRow
-            dr5 = Item.Tables("info").Select("", "Kjun ASC")
-            For Count As Integer = 0 To dr5.Length - 1
+            Dim sortedItemRows() As DataRow
+            sortedItemRows = Item.Tables("info").Select("", "Kjun ASC")
+            For Count As Integer = 0 To sortedItemRows.Length - 1
                 shtDataItem.Rows(Count).Height = 20
             Next
             shtDataItem.Redraw = True
