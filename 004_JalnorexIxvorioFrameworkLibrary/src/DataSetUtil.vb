@@ -20,7 +20,7 @@ Public Class DataSetUtil
     ''' <remarks></remarks>
     ''' <history>
     ''' 2016/08/16
-    ''' バージョンアップ検収試験修正依頼 No.012 による作成（15-080延長分）
+    ''' バージョンアップ検収試験修正依頼による作成
     ''' 対応内容を新規作成
     ''' </history>
     <Description("対象DataSet内の全てのDataTableに対し、CaseSensitiveの設定を行います。")>

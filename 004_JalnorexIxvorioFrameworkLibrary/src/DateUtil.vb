@@ -12,7 +12,7 @@ Imports EpapWebapi.Model
 ''' </remarks>
 ''' <history>
 ''' 2015/09/01
-''' H26年秋制度将来対応(No.054)に伴い、GetSystemGengoNendoメソッドを追加
+''' H26年秋制度将来対応に伴い、GetSystemGengoNendoメソッドを追加
 ''' </history>
 Public Class DateUtil
     ''' <summary>
@@ -206,7 +206,7 @@ Public Class DateUtil
     ''' <remarks></remarks>
     ''' <history>
     ''' 2015/09/01
-    ''' H26年秋制度将来対応(No.054)に伴い追加
+    ''' H26年秋制度将来対応に伴い追加
     ''' </history>
     ''' <see>
     ''' 関連設計：情報処理設計書_H26年秋制度共通対応.xlsx　内項目「共通：和暦年度」参照
