@@ -157,7 +157,7 @@ Partial Public Class NkyConvertBusinessLogic
         DefaultRecord.Add(New Object() {"01", 35, 0, "集い利用者ID", "M_NkyShainInfo", "TsudoiRiyoshaID", True, 58})
         DefaultRecord.Add(New Object() {"02", 36, 0, "配偶者氏名フリガナ", "M_NkyShainHaigusha", "HaiNameFurigana", True, 117})
         DefaultRecord.Add(New Object() {"02", 37, 1, "扶養者１氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 118})
-        'Add Start 2015/09/18 総額表TL52706
+        'Add Start 2015/09/18 総額表
         DefaultRecord.Add(New Object() {"02", 37, 2, "扶養者２氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 119})
         DefaultRecord.Add(New Object() {"02", 37, 3, "扶養者３氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 120})
         DefaultRecord.Add(New Object() {"02", 37, 4, "扶養者４氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 121})
@@ -167,7 +167,7 @@ Partial Public Class NkyConvertBusinessLogic
         DefaultRecord.Add(New Object() {"02", 37, 8, "扶養者８氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 125})
         DefaultRecord.Add(New Object() {"02", 37, 9, "扶養者９氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 126})
         DefaultRecord.Add(New Object() {"02", 37, 10, "扶養者１０氏名フリガナ", "M_NkyShainFuyosha", "FuyoNameFurigana", True, 127})
-        'Add End 2015/09/18 総額表TL52706
+        'Add End 2015/09/18 総額表
 
         DefaultRecord.Add(New Object() {"02", 38, 0, "配偶者国外居住", "M_NkyShainHaigusha", "HaiKokugaiFuyoKbn", True, 128})              '2017/4/10 39→38
         DefaultRecord.Add(New Object() {"02", 39, 1, "扶養者１国外居住", "M_NkyShainFuyosha", "FuyoKokugaiFuyoKbn", True, 129})            '2017/4/10 41→39

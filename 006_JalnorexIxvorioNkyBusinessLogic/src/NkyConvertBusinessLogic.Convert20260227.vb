@@ -84,7 +84,7 @@ Public Partial Class NkyConvertBusinessLogic
         convertTargetTable.Add("M_NkyShainInfo")
         convertTargetTable.Add("M_NkyShainTsukinTeiki")
 
-        ' 【#4410】20260401から雇用保険料率改正
+        ' 20260401から雇用保険料率改正
         Dim drs As DataRow() = ds.Tables("M_NkyCommonRyoritsu").Select("HokenShubetsu = 8")
         ' The rate is set only while it is still zero, so a rate already entered is kept. A
         ' HokenShubetsu = 8 row must exist for drs(0).
@@ -94,7 +94,7 @@ Public Partial Class NkyConvertBusinessLogic
             convertTargetTable.Add("M_NkyCommonRyoritsu")
         End If
 
-        ' 【#4428】駐車場代の追加
+        ' 駐車場代の追加
         ' M_NkyDataKoumoku
         whereClause = "DataKoumokuKbn = '{0}' AND DataKoumokuID = {1} "
         Dim drNkyKomoku As DataRow() = ds.Tables("M_NkyDataKoumoku").Select( _

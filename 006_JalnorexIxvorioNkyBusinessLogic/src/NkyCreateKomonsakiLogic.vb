@@ -969,7 +969,7 @@ Partial Public Class NkyCreateKomonsakiLogic
 
         Dim dr As NkyCalenderData.M_NkyCalenderRow
 
-        'Ver.11.02.02　No.7　5.計算区分担当　---------------------------- STA
+        'Ver.11.02.02　5.計算区分担当　---------------------------- STA
         Dim work_ds As DateTime = usercontext.Komonsaki.FromJigyoNendo
         Dim ds_Leap() As Integer
 
@@ -1022,7 +1022,7 @@ Partial Public Class NkyCreateKomonsakiLogic
             ' Tsuki i takes entry i - 1. So Tsuki 1 and 2 both get 31, and Tsuki 3 gets the
             ' 28-or-29 entry: 29 when FromJigyoNendo falls in a leap year, otherwise 28.
             dr.KisanNissu = ds_Leap(i - 1)
-            'Ver.11.02.02　No.7　5.計算区分担当　----------------------------- END
+            'Ver.11.02.02　5.計算区分担当　----------------------------- END
             dr.KisanNissuKbn = False
             dr.SetShoteiRoudouNissuNull()
             dr.SetShoteiRoudouJikanNull()

@@ -28,15 +28,15 @@ Partial Public Class NkyKyuyoCalcLogic
     ''' <returns>所得税計算データ</returns>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2016/12/07 Ⅰ.2.所得税計算処理変更対応
+    ''' 2016/12/07 所得税計算処理変更対応
     ''' </history>
     ''' <history>
-    ''' 2017/01/12 Task #150375
+    ''' 2017/01/12
     '''           課税対象額は{前月までの課税対象額累計 + 当月の課税対象額}の合計値であり、
     '''           対象月までの累計支給金額ではない為、計算に使用しないよう修正
     ''' </history>
     ''' <history>
-    ''' 2017/03/29 Task #157214
+    ''' 2017/03/29
     '''           所得税計算データ作成処理が１２月以降障害者控除額が常に連結・単身ではない場合の障害者控除額が減額されていた不具合対応
     ''' </history>
     ''' <history>
@@ -59,7 +59,6 @@ Partial Public Class NkyKyuyoCalcLogic
         ' it is parsed in the employee filter below.
         Dim kojoHasuShori As String = basicInfoData(0).KojoHasuShori
 
-        'Task #150375 修正-s
         '累計支給金額計算
         Dim kojoMeisaiList = (From kyuyoMeisai In kyuyoCalcData _
                               Join kakotsuki In kakotsukiData _
@@ -93,7 +92,6 @@ Partial Public Class NkyKyuyoCalcLogic
                 '課税対象額計算処理
                 Call SetKazeiTaishoKin(kojoMeisai, shotokuzeiCalcData.C_NkyKyuyoZeiCalc, tekiyoDate, kojoHasuShori)
             End Sub)
-        'Task #150375 修正-e
 
         shotokuzeiCalcData.C_NkyKyuyoZeiCalc.AcceptChanges()
         ' Each Group Join is followed by From, so it acts as an inner join. A pay line drops
@@ -119,7 +117,7 @@ Partial Public Class NkyKyuyoCalcLogic
     ''' <returns>電算機特例割合計算データ</returns>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2016/03/02 Task #151928
+    ''' 2016/03/02
     '''          電算機特例割合の計算の内、Math.Truncが不足している為対応
     ''' </history>
     Private Function CreateDensankiTokureiCalcData(ByVal tekiyoDate As String, _

@@ -10,7 +10,7 @@ Imports System.Text
 ''' 帳票出力用データ桁超えチェック
 ''' </summary>
 ''' <history>
-''' 11.12.22 PMS 896 11月給与(No877)　No.126 大桁チェック(ND3W030501ReportUsingProgram.vbの部分) </history>
+''' 11.12.22 11月給与　大桁チェック(ND3W030501ReportUsingProgram.vbの部分) </history>
 Public Class NkyLimitCheckLogic
     Inherits BusinessLogicBase
 

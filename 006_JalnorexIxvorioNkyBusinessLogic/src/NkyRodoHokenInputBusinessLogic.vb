@@ -9,14 +9,13 @@ Imports Jalnorex.Ixvorio.Framework.Library.Attribute
 ''' </summary>
 ''' <remarks>
 ''' Change History
-''' 2011/05/25 仕様No.2010-021対応
+''' 2011/05/25
 '''            (1)総額・明細欄の金額最大桁数変更(4桁⇒9桁)
 ''' </remarks>
 <ClassVersionAttribute("11.3.0")> _
 Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.Framework.BusinessLogic.BusinessLogicBase
 
 #Region "定数"
-    '★追加 2011/05/25 仕様No.2010-021対応---------------------------start-----
     ''' <summary>明細欄金額最大値</summary>
     Private Const MaxValueMeisai As Decimal = 999999999D         '9桁
     ''' <summary>明細欄金額最小値</summary>
@@ -25,7 +24,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
     Private Const MaxValueTotal As Decimal = 9999999999D         '10桁
     ''' <summary>総額欄金額最小値</summary>
     Private Const MinValueTotal As Decimal = -9999999999D        '10桁
-    '★追加 2011/05/25 仕様No.2010-021対応---------------------------end-------
 #End Region
 
 #Region "データの取得"
@@ -49,7 +47,7 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
     ''' <returns>対象DataSetクラス</returns>
     ''' <remarks>
     ''' Change History
-    ''' 2011/05/25 仕様No.2010-021対応
+    ''' 2011/05/25
     '''            (2)労働保険料データ書込時にオーバーフローエラーが発生する
     '''                ケースがある不具合に対応
     ''' </remarks>
@@ -225,7 +223,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
             ' below is HiHokensha plus YakuinHiHokensha and leaves the Konenrei amount out.
             dtNkyRodoHokenSanteiRow.RosaiHokenIppanRodoshaKingaku = dtNkyRodoHokenSanteiRow.JoyoRodoshaKingaku + dtNkyRodoHokenSanteiRow.YakuinRodoshaKingaku + dtNkyRodoHokenSanteiRow.RinjiRodoshaKingaku
 
-            '★追加 2011/05/25 仕様No.2010-021対応---------------------------start-----
             If dtKoyou.Length <> 0 Then
                 ' The first three filters read only the first matching row, but these add up
                 ' every matching row, since the combined RodoHokenKbn filter can match more
@@ -252,7 +249,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
                     dtNkyRodoHokenSanteiRow.KonenreiHiHokenshaKingaku += NullReplace.NDec(dtJinjiKyuyo(Item).Item("ChinginShukeiTaisho"))
                 Next
             End If
-            '★追加 2011/05/25 仕様No.2010-021対応---------------------------end-------
 
             NkyRodoHokenSanteiTable.T_NkyRodoHokenSantei.Rows.Add(dtNkyRodoHokenSanteiRow)
         Next counter
@@ -404,7 +400,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
                 '労働保険対象
                 dtNkyRodoHokenSanteiRow.RosaiHokenIppanRodoshaKingaku = dtNkyRodoHokenSanteiRow.JoyoRodoshaKingaku + dtNkyRodoHokenSanteiRow.YakuinRodoshaKingaku + dtNkyRodoHokenSanteiRow.RinjiRodoshaKingaku
 
-                '★追加 2011/05/25 仕様No.2010-021対応---------------------------start-----
                 If dtKoyou.Length <> 0 Then
                     For Item As Integer = 0 To dtKoyou.Length - 1
                         dtNkyRodoHokenSanteiRow.HiHokenshaKingaku += NullReplace.NDec(dtKoyou(Item).Item("ChinginShukeiTaisho"))
@@ -424,7 +419,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
                         dtNkyRodoHokenSanteiRow.KonenreiHiHokenshaKingaku += NullReplace.NDec(dtJinjiKyuyo(Item).Item("ChinginShukeiTaisho"))
                     Next
                 End If
-                '★追加 2011/05/25 仕様No.2010-021対応---------------------------end-------
             End If
 
             NkyRodoHokenSanteiTable.T_NkyRodoHokenSantei.Rows.Add(dtNkyRodoHokenSanteiRow)
@@ -478,7 +472,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
                 End If
 
 
-                '★追加 2011/05/25 仕様No.2010-021対応---------------------------start-----
                 If dtKoyou.Length <> 0 Then
                     For Item As Integer = 0 To dtKoyou.Length - 1
                         dtNkyRodoHokenSanteiRow.HiHokenshaKingaku += NullReplace.NDec(dtKoyou(Item).Item("ChinginShukeiTaisho"))
@@ -503,7 +496,6 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
                     '労働保険対象
                     dtNkyRodoHokenSanteiRow.RosaiHokenIppanRodoshaKingaku = dtNkyRodoHokenSanteiRow.JoyoRodoshaKingaku + dtNkyRodoHokenSanteiRow.YakuinRodoshaKingaku + dtNkyRodoHokenSanteiRow.RinjiRodoshaKingaku
                     dtNkyRodoHokenSanteiRow.KoyoHokenHiHokenshaKingaku = dtNkyRodoHokenSanteiRow.HiHokenshaKingaku + dtNkyRodoHokenSanteiRow.YakuinHiHokenshaKingaku
-                    '★追加 2011/05/25 仕様No.2010-021対応---------------------------end-------
                 End If
             Next
         End If
@@ -637,7 +629,7 @@ Public Class NkyRodoHokenInputBusinessLogic : Inherits Global.Jalnorex.Ixvorio.F
     ''' <param name="rodoHokenSanteiData"></param>
     ''' <remarks>
     ''' Change History
-    ''' 2011/05/25 仕様No.2010-021対応
+    ''' 2011/05/25
     '''            (1)総額・明細欄の金額最大桁数変更(4桁⇒9桁)
     ''' </remarks>
     Private Sub LimitCheck(ByVal rodoHokenSanteiData As NkyRodoHokenSanteiData)

@@ -89,7 +89,6 @@ Partial Public Class NkyShoyoCalcLogic
                     ' later groups are still processed.
                     Exit Sub
                 End If
-                'No.369(ストレス)
                 targetRowNkyHanteiData.取得扶養者数_上 = CCommon.C_SetFuyosu
 
             Next

@@ -472,7 +472,6 @@ Public Class NkyShoyoMeisaiAllReCalcBusinessLogic
                     '-------- 賞与計算結果データ登録 ----------------------------
 
                     .NKoumokuSetteichi = 0D
-                    '' 19.8.12 04274追加
                     '" 項目設定値区分 がTrue になる条件は以下の通り
                     ''　1.項目計算区分  ＝　" 1.入力項目"  and
                     ''　2.支給     ＝　" 0"
@@ -552,7 +551,6 @@ Public Class NkyShoyoMeisaiAllReCalcBusinessLogic
                         CONST_4_KOUMOKUSETTEICHIKBN_007.Equals(koumokuSetteiKbn) Then
                         .NKoumokuSetteichiKbn = False
                     Else
-                        '' 06716追加
                         '" 項目設定値区分 がTrue になる条件は
                         ''　1.項目計算区分  ＝　" 1.入力項目"  and
                         ''　2.控除      ＝　" 0"
@@ -611,7 +609,6 @@ Public Class NkyShoyoMeisaiAllReCalcBusinessLogic
                     .NKoumokuDisplayName = NStr(koumokuInfo.Item("KoumokuDisplayName"))
 
                     .NKoumokuSetteichi = 0D
-                    '' 19.8.12 04274追加
                     .NKoumokuSetteichiKbn = True
                     .NKoumokuZokuseiCode = NStr(koumokuInfo.Item("KoumokuZokuseiCode"))
                     .NTitlePrintKbn = NStr(koumokuInfo.Item("TitlePrintKbn"))
