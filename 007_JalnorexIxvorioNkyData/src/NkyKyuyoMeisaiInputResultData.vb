@@ -256,7 +256,7 @@ Public Class NkyKyuyoMeisaiInputResultData
     ''' <summary>禁終設定データ情報</summary>
     Private nkyKinshuInfo As NkyKinshuData
 
-    ''' <summary>給与計算用計算式設定からdatasetに変換して保持する(bug9626対応)</summary>
+    ''' <summary>給与計算用計算式設定からdatasetに変換して保持する</summary>
     Public NkyKyuyoKeisanShikiInfoData As DataSet
 
 
@@ -660,7 +660,6 @@ Public Class NkyKyuyoMeisaiInputResultData
     ''' <summary>
     ''' 給与料率情報 マップクラスを保持します。
     ''' </summary>
-    ''' <remarks>Bug11225 追加</remarks>
     Public Property NkyRyoritsuData() As DataSet
         Get
             Return nkyRyoristu
@@ -714,7 +713,7 @@ Public Class NkyKyuyoMeisaiInputResultData
         End Set
     End Property
     ''' <summary>
-    ''' 給与賞与　計算結果マップクラスを保持します。Bug9601
+    ''' 給与賞与　計算結果マップクラスを保持します。
     ''' </summary>
     Private _KyuyoCalcResultData As NkyKyuyoCalcResultData
 
@@ -736,7 +735,7 @@ Public Class NkyKyuyoMeisaiInputResultData
     End Property
 
     ''' <summary>
-    ''' 給与賞与　計算結果マップクラスを保持します。Bug9601
+    ''' 給与賞与　計算結果マップクラスを保持します。
     ''' </summary>
     Public Property KyuyoCalcResultData() As NkyKyuyoCalcResultData
         Get
