@@ -625,7 +625,7 @@ Public Class NkyChinginOutputDac
 
             parameters.Add("@GetKbn", paramList.Item(GETKBN))
 
-            '2014/2/24 NKYCOM-388 DataKbn追加
+            '2014/2/24 DataKbn追加
             parameters.Add("@DataKbn", paramList.Item(DATAKBN))
             parameters.Add("@SortKey", DBNull.Value)
             '2:個別指定

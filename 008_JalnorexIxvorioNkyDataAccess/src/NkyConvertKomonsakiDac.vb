@@ -111,7 +111,7 @@ Public Class NkyConvertKomonsakiDac
             Me.ExecUpdate(con, trans, strSql, param, DataVersion)
         End If
 
-        '社員保険の更新処理（予約者No.82）
+        '社員保険の更新処理
         param = New ParameterCollection
         sql = New StringBuilder
         ' No condition beyond the office and client, so every employee insurance row is reset

@@ -15,7 +15,7 @@ Imports System.Data.SqlClient
 ''' <update><br/>
 ''' 改修： 20150707_GNT_導入団体個別対応<br/>
 ''' </update><br/>
-''' 改修： 20170921_GNT_No.3_Subversion導入による新標準修正<br/>
+''' 改修： 20170921_GNT_Subversion導入による新標準修正<br/>
 <ClassVersion("12.1.0")> _
 Public Class NkyKyuyoInfoEntryResultDac
     Inherits DacBase
@@ -76,7 +76,7 @@ Public Class NkyKyuyoInfoEntryResultDac
 
 
             SelectDataEach(outputData, New NkyBasicInfoDac(), userContext)
-            '<Update> 20170921_GNT_No.3_Subversion導入による新標準修正
+            '<Update> 20170921_GNT_Subversion導入による新標準修正
             '印刷画面にてリアルタイムに「出力形式（帳票ごとに定数定義）」に応じたレイアウトを再表示する。
             outputData.NkyOutputStyleData = New NkyOutputStyleDac().SelectOutputStyleInfo(userContext.JimushoID, _
                                                             userContext.Komonsaki.NaibuID, 1, OUTPUTSTYLECODE_KYUYOICHIRAN, Nothing, Nothing, 0)
@@ -151,7 +151,7 @@ Public Class NkyKyuyoInfoEntryResultDac
                 nkyBasicInfoDac.UpdateKaniYoshikiKbn(userContext, basicinfo.KaniYoshikiKbn, con, trans)
 
                 '出力形式設定情報
-                '20170921_GNT_No.3_Subversion導入による新標準修正
+                '20170921_GNT_Subversion導入による新標準修正
                 Dim jmushoInfo As NkyJimushoInfoData.M_NkyJimushoInfoRow
                 ' This also needs one row, as above. The output-style code and version 0 match
                 ' the values SelectData reads with, so the same row is read back on the next

@@ -14,9 +14,6 @@ Imports Jalnorex.Ixvorio.Framework.Library
 '''     <para>Up Date 2011/09/08
 ''' 　　　　　　　メソッド SelectPrintData() を更新
 ''' </para>
-'''     <para>Up Date 2014/09/18
-''' 不具合No.1049対応
-''' </para>
 '''   　<para>Up Date 2017.08.30 for VS2013
 '''   </para>
 ''' </history>
@@ -63,7 +60,6 @@ Imports Jalnorex.Ixvorio.Framework.Library
     ''' <remarks>
     ''' 2009/01/30
     ''' Up Date 2011/09/08
-    ''' Up Date 2014/09/18 不具合No.1049対応
     ''' </remarks>
     Public Function SelectPrintData(ByVal JimushoID As String, _
                                     ByVal NaibuID As Integer, _
@@ -421,7 +417,6 @@ Imports Jalnorex.Ixvorio.Framework.Library
         strSelectHead.Append("          AND H.KoumokuID = I.KoumokuID ")
         strSelectHead.Append("          AND H.KoumokuKbn = I.KoumokuKbn ")
         strSelectHead.Append("          AND ( @TekiyoYMD BETWEEN I.StartYmd AND I.EndYmd ) ")
-        '2014.09.18 不具合No.1049対応
         strSelectHead.Append("LEFT JOIN M_NkyShainRyoritsu R  ")
         strSelectHead.Append("       ON  A.JimushoID = R.JimushoID  ")
         strSelectHead.Append("       AND A.NaibuID = R.NaibuID  ")

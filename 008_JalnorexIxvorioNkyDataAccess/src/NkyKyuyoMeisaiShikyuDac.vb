@@ -32,8 +32,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="NaibuID">内部ID</param>
     ''' <returns>社員給与情報</returns>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
-    ''' <history>2018/02/01 #4223</history>
     Public Function SelectInfo(ByVal JimushoID As String _
                             , ByVal NaibuID As Integer _
                             , Optional ByVal con As SqlConnection = Nothing _
@@ -99,8 +97,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="KanriID">管理ID1</param>
     ''' <returns>社員給与情報</returns>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
-    ''' <history>2018/02/01 #4223</history>
     Public Function SelectInfo2(ByVal JimushoID As String _
                             , ByVal NaibuID As Integer _
                             , ByVal Tsuki As Integer _
@@ -168,9 +164,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="KanriID">管理ID1</param>
     ''' <returns>社員給与情報</returns>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
-    ''' <history>2011/12/15 #2852</history>
-    ''' <history>2018/02/01 #4223</history>
     Public Function SelectInfo3(ByVal JimushoID As String _
                             , ByVal NaibuID As Integer _
                             , ByVal Tsuki As Integer _
@@ -254,7 +247,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="Tsuki">処理月</param>
     ''' <returns>社員給与情報</returns>
     ''' <remarks></remarks>
-    ''' <history>2018/02/01 #4223</history>
     Public Function SelectInfo4(ByVal JimushoID As String _
                             , ByVal NaibuID As Integer _
                             , ByVal Tsuki As Integer _
@@ -316,9 +308,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2011/03/30 #2441
-    ''' </history>
     Private Function GeDBTableInfo() As DataSet
         ' This is passed to ExecSelect as the factory for the result, so the rows are loaded
         ' into the typed NkyKyuyoMeisaiShikyuData.
@@ -340,8 +329,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="DataVersion">同時実行制御(0:なし、1:あり)</param>
     ''' <param name="UserID">ユーザーID</param>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
-    ''' <history>2018/02/01 #4223</history>
     Public Function InsertInfo(ByVal ds As DataSet _
                              , Optional ByVal con As SqlConnection = Nothing _
                              , Optional ByVal trans As SqlTransaction = Nothing _
@@ -501,7 +488,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="DataVersion">同時実行制御(0:なし、1:あり)</param>
     ''' <returns>処理件数</returns>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
     Public Function DeleteInfo(ByVal JimushoID As String _
                              , ByVal NaibuID As Integer _
                              , Optional ByVal con As SqlConnection = Nothing _
@@ -647,8 +633,6 @@ Public Class NkyKyuyoMeisaiShikyuDac
     ''' <param name="DataVersion">同時実行制御(0:なし、1:あり)</param>
     ''' <param name="UserID">ユーザーID</param>
     ''' <remarks></remarks>
-    ''' <history>2011/09/15 #2529</history>
-    ''' <history>2018/02/01 #4223</history>
     Public Function UpdateInfo(ByVal ds As DataSet _
                              , Optional ByVal con As SqlConnection = Nothing _
                              , Optional ByVal trans As SqlTransaction = Nothing _

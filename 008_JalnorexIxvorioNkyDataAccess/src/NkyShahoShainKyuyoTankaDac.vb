@@ -22,7 +22,7 @@ Public Class NkyShahoShainKyuyoTankaDac
     '''     テーブル情報を取得する
     ''' </summary>
     ''' <history>
-    ''' 　      2011/11/30 1000470 【SS】マスタ取込登録 を機能追加
+    ''' 　      2011/11/30 【SS】マスタ取込登録 を機能追加
     ''' </history>
     ''' -------------------------------------------------------------------------
     Private Function GeDBTableInfo() As System.Data.DataSet
@@ -43,7 +43,7 @@ Public Class NkyShahoShainKyuyoTankaDac
     '''     型付きデータセットのIDを取得します。
     ''' </summary>
     ''' <history>
-    ''' 　      2011/11/30 1000470 【SS】マスタ取込登録 を機能追加
+    ''' 　      2011/11/30 【SS】マスタ取込登録 を機能追加
     ''' </history>
     ''' -------------------------------------------------------------------------
     Public ReadOnly Property TypeDataSetId() As String
@@ -68,7 +68,7 @@ Public Class NkyShahoShainKyuyoTankaDac
     ''' <param name="trans">SQLトランザクション</param>
     ''' <param name="Dataversion">データバージョン</param>
     ''' <history>
-    ''' 　      2011/12/14 1000470 【SS】給与計算処理 を機能追加
+    ''' 　      2011/12/14 【SS】給与計算処理 を機能追加
     ''' </history>
     ''' -------------------------------------------------------------------------
     Public Overloads Function SelectShainKyuyoTankaData(ByVal JimushoID As String, ByVal NaibuID As Integer, ByVal SanteiKaishiYm As String, Optional ByVal con As SqlConnection = Nothing, Optional ByVal trans As SqlTransaction = Nothing, Optional ByVal Dataversion As Integer = 0) As DataSet

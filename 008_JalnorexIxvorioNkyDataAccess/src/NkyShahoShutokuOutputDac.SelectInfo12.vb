@@ -27,10 +27,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
    ''' <param name="DataVersion">データ連番</param>
    ''' <returns>取得結果のデータセット</returns>
    ''' <History>
-   ''' <para>2011/09/20 INS 2929 稼働10月対応のバックアップ</para>
-   ''' <para>2011/09/26 UPD 2929 健創法対応手直し</para>
+   ''' <para>2011/09/20 INS 稼働10月対応のバックアップ</para>
+   ''' <para>2011/09/26 UPD 健創法対応手直し</para>
    ''' </History>
-   ''' <Modified>2018/3/30 修正(対象№50)</Modified>
    Public Function SelectInfo12(ByVal GyomuDate As String, _
          ByVal JimushoID As String, _
          ByVal NaibuID As Integer, _
@@ -97,12 +96,12 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' IntKenpoCode is a numeric form of KenpoCodeKA, so codes compare as numbers: '9' comes
       ' before '10' instead of after it. NULL, and any value not of digits alone, becomes 0.
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       ' Both flags are returned in every branch. The branch filters test these same INfoA
       ' aliases.
       sql.Append("     INfoA.KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("FROM ")
       ' INfoA flattens each employee with the records valid on @GyomuDate. Every join is keyed
       ' on JimushoID, NaibuID and KanriID plus a StartYmd/EndYmd window. If a joined table has
@@ -134,10 +133,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       ' This is an INNER JOIN. An employee with no M_NkyShainHoken row valid on @GyomuDate
       ' appears in no branch at all. The other tables are LEFT JOINed, so their columns are
@@ -175,7 +174,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       ' KouseiHo supplies KouseiHoKbn. With no matching row the column is NULL, and the branch
       ' filters map that to 0 through ISNULL.
@@ -195,7 +194,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       ' With this LEFT JOIN, an employee with no matching B row still comes out, with the three
       ' code columns NULL. The exception is when the text from addWhereSql filters on B.
@@ -219,7 +218,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       ' This is the YoSho row's own M_NkyHoken row valid on @GyomuDate. Its codes are used only
       ' when the JigyoshoID 0 row has KenpoKbn '0'.
@@ -228,7 +227,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -243,7 +242,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(" BETWEEN HokenKaisha.StartYmd AND HokenKaisha.EndYmd) as B ")
       ' 2018/03/30 UPD END
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("   AND ( NOT((CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) = CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) ) OR (INfoA.KounenShutokuYmdKA IS NULL AND INfoA.KenpoShutokuYmdKA IS NULL))) ")
       ' The boundary is the day before the 70th birthday. Style 112 writes it as yyyymmdd text,
       ' so the string comparison orders like the date and ignores any time part. Example:
@@ -252,7 +251,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' birthday makes the test UNKNOWN and drops the row here.
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) > ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KounenShutokuYmdKA, 112) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' UNION here is not UNION ALL, so the combined result is de-duplicated across all
       ' branches. Branch '34' is the same as branch '14', except that KounenShutokuYmdKA is on
@@ -282,9 +281,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '34'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -314,10 +313,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("        ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("        KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -344,7 +343,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -360,7 +359,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -377,14 +376,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -393,7 +392,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(" BETWEEN HokenKaisha.StartYmd AND HokenKaisha.EndYmd) as B ")
       ' 2018/03/30 UPD END
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("   AND ( NOT((CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) = CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) ) OR (INfoA.KounenShutokuYmdKA IS NULL AND INfoA.KenpoShutokuYmdKA IS NULL))) ")
       ' This is the complement of the '>' test in branch '14'. When both the birthday and
       ' KounenShutokuYmdKA are present, each row lands in exactly one of the two branches.
@@ -401,7 +400,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 1952-02-29 birthday gives the boundary '20220227'.
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) <= ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KounenShutokuYmdKA, 112) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' Branch '54' keeps differing start dates and KouseiHoKbn = 1, with no birthday on file.
       ' A NULL birthday fails both age comparisons, so BirthdayKA IS NULL takes the place of
@@ -431,9 +430,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '54'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -463,10 +462,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -493,7 +492,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -509,7 +508,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -580,9 +579,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '25'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -612,10 +611,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -642,7 +641,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -658,7 +657,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -675,14 +674,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -691,11 +690,11 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(" BETWEEN HokenKaisha.StartYmd AND HokenKaisha.EndYmd) as B ")
       ' 2018/03/30 UPD END
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("   AND ( NOT((CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) = CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) ) OR (INfoA.KounenShutokuYmdKA IS NULL AND INfoA.KenpoShutokuYmdKA IS NULL))) ")
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) > ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KenpoShutokuYmdKA, 112) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' Branch '45': KenpoShutokuYmdKA is on or after the day before the 70th birthday, and
       ' KenkoHoKbn is 1.
@@ -724,9 +723,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '45'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -756,10 +755,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -786,7 +785,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -802,7 +801,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -819,14 +818,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -835,13 +834,13 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(" BETWEEN HokenKaisha.StartYmd AND HokenKaisha.EndYmd) as B ")
       ' 2018/03/30 UPD END
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("   AND ( NOT((CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) = CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112) ) OR (INfoA.KounenShutokuYmdKA IS NULL AND INfoA.KenpoShutokuYmdKA IS NULL))) ")
       ' This is the complement of the '>' test in branch '25'. For a present birthday and
       ' KenpoShutokuYmdKA, each row lands in exactly one of the two.
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) <= ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KenpoShutokuYmdKA, 112) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' Branch '55' is the KenkoHoKbn counterpart of branch '54': differing dates and no
       ' birthday on file.
@@ -870,9 +869,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '55'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -902,10 +901,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -932,7 +931,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -948,7 +947,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -965,14 +964,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1015,9 +1014,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '26'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1047,10 +1046,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1077,7 +1076,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1093,7 +1092,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1110,14 +1109,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1165,9 +1164,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '46'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1197,10 +1196,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1227,7 +1226,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1243,7 +1242,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1260,14 +1259,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1308,9 +1307,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '56'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1340,10 +1339,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1370,7 +1369,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1386,7 +1385,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1403,14 +1402,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1449,9 +1448,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '67'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1481,10 +1480,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1511,7 +1510,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1527,7 +1526,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1544,14 +1543,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1565,9 +1564,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' The same data can therefore move from branch '67' to branch '77' purely because of the
       ' day the report is run.
       sql.Append("  AND (((INfoA.KounenShutokuYmdKA IS NULL) AND (INfoA.KenpoShutokuYmdKA IS NULL)) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("  AND (CONVERT(CHAR(8), DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)), 112) > CONVERT(CHAR(8), GETDATE(), 112)) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' Branch '77': the same as '67', except that the day before the 70th birthday is on or
       ' before today.
@@ -1596,9 +1595,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '77'  ResultKind , ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1628,10 +1627,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1658,7 +1657,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1674,7 +1673,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1691,14 +1690,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")
@@ -1710,9 +1709,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' This is the both-NULL branch with '<=' against today. For a present birthday it is the
       ' complement of the '>' test in branch '67', so each such row lands in one of the two.
       sql.Append("  AND (((INfoA.KounenShutokuYmdKA IS NULL) AND (INfoA.KenpoShutokuYmdKA IS NULL)) ) ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("  AND (CONVERT(CHAR(8), DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)), 112) <= CONVERT(CHAR(8), GETDATE(), 112)) ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
       ' Branch '57': both start dates are NULL, there is no birthday, and both flags are 1. It
       ' has no age test. Its conditions come in a different order from the other branches,
@@ -1742,9 +1741,9 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("  INfoA.MikomiHoushuGenbutsuKA, ")
       sql.Append("  INfoA.FuyosuKA, ")
       sql.Append("  INfoA.JigyoshoCodeKA, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し START
+      ' 2011/09/26 UPD 健創法対応手直し START
       sql.Append("  '57'  ResultKind, ")
-      ' 2011/09/26 UPD 2929 健創法対応手直し END
+      ' 2011/09/26 UPD 健創法対応手直し END
       sql.Append("  case when IsNumeric(INfoA.KenpoCodeKA) = 1 and LTRIM(RTRIM(INfoA.KenpoCodeKA)) not like '%[^0-9]%' then cast(INfoA.KenpoCodeKA as int) else 0 end IntKenpoCode ")
       sql.Append("     ,INfoA.KouseiHoKbn, ")
       sql.Append("     INfoA.KenkoHoKbn ")
@@ -1774,10 +1773,10 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("        HokenA.KounenCode2 KounenCode2KA, ")
       sql.Append("        HokenA.KenpoShutokuYmd KenpoShutokuYmdKA, ")
       sql.Append("        HokenA.KounenShutokuYmd KounenShutokuYmdKA ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     ,KouseiHo.HihokenshaKbn KouseiHoKbn, ")
       sql.Append("     KenkoHo.HihokenshaKbn KenkoHoKbn ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     FROM     M_NkyShainInfo	A ")
       sql.Append("     INNER JOIN M_NkyShainHoken HokenA ON ")
       sql.Append("           HokenA.JimushoID = A.JimushoID ")
@@ -1804,7 +1803,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("           AND YuRirekiA.HokenShubetsu='4' ")
       sql.Append("           AND @GyomuDate ")
       sql.Append(" BETWEEN YuRirekiA.StartYmd AND YuRirekiA.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN  M_NkyShainKanyuRireki KouseiHo ON             ")
       sql.Append("     KouseiHo.JimushoID = A.JimushoID             ")
       sql.Append("     AND KouseiHo.NaibuID = A.NaibuID             ")
@@ -1820,7 +1819,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("     AND KenkoHo.HokenShubetsu='1'             ")
       sql.Append("     AND @GyomuDate ")
       sql.Append(" BETWEEN KenkoHo.StartYmd AND KenkoHo.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     ) INfoA ")
       sql.Append(" LEFT JOIN ")
       sql.Append("(SELECT ")
@@ -1837,14 +1836,14 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("          YoSho.EndYmd EndYmdKB ")
       sql.Append("     FROM M_NkyJigyosho YoSho ")
       ' 2018/03/30 UPD START
-      ' 2011/09/20 INS 2929 稼働10月対応START
+      ' 2011/09/20 INS 稼働10月対応START
       sql.Append("     LEFT JOIN M_NkyHoken Hoken on ")
       sql.Append("          Hoken.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND Hoken.NaibuID = YoSho.NaibuID ")
       sql.Append("          AND Hoken.JigyoshoID = YoSho.JigyoshoID ")
       sql.Append("          AND @GyomuDate ")
       sql.Append(" BETWEEN Hoken.StartYmd AND Hoken.EndYmd ")
-      ' 2011/09/20 INS 2929 稼働10月対応END
+      ' 2011/09/20 INS 稼働10月対応END
       sql.Append("     LEFT JOIN M_NkyHoken HokenKaisha on ")
       sql.Append("          HokenKaisha.JimushoID = YoSho.JimushoID ")
       sql.Append("          AND HokenKaisha.NaibuID = YoSho.NaibuID ")

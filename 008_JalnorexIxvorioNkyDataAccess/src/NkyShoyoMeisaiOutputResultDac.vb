@@ -11,7 +11,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
     ''' </summary>
     Private Const STR_FORMATYMD As String = "yyyyMMdd"
 
-    ''Mod 2013/12/11 ③④　開発14-1537　賞与支給日履歴管理機能の修正
+    ''Mod 2013/12/11 賞与支給日履歴管理機能の修正
     Public Function SelectData(ByVal userContext As NkyUserContextData, ByVal actionKbn As Integer, ByVal SubTitle As String, ByVal Kai As String, ByVal KobetuSikyubiFrom As String, ByVal KobetuSikyubiTo As String, ByVal KoyouKbnID As String, ByVal CommonSelectCustomInfo As NkyCommonSelectCustomInfo, ByVal cloudKyuyoOutputKbn As String) As NkyShoyoMeisaiOutputResultData
         Try
             ' A new result on every call, so Merge never mixes rows from an earlier request.
@@ -46,7 +46,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
         End Try
 
     End Function
-    ''End ④　開発14-1537　賞与支給日履歴管理機能の修正
+    ''End 賞与支給日履歴管理機能の修正
 
 #Region " 3.Cacheを調べ、なければデータベースより読み込む(ヘッダーと明細1件ずつ) "
     Private Sub SelectDataEach(ByVal resultData As NkyShoyoMeisaiOutputResultData, ByVal dac As INkyHistoryDac, ByVal userContext As NkyUserContextData)
@@ -59,7 +59,7 @@ Imports Jalnorex.Ixvorio.Nky.Data
 #Region " 1.選択された雇用形態区分に該当する可変項目(変数2～変数10)を取得する "
     Private Sub SelectDataKoyoukbn(ByVal resultData As NkyShoyoMeisaiOutputResultData, ByVal Kai As String, ByVal dac As NkyShoyoMeisaiOutputDac, ByVal userContext As NkyUserContextData)
 
-        ''Mod 2014/11/30 ③ 開発7-201(次期・追加開発項目)（出力印字順設定）賞与項目編集の内容変更
+        ''Mod 2014/11/30 （出力印字順設定）賞与項目編集の内容変更
         resultData.KoyoukbnInfo.Merge(dac.SelectKoyoukbn(userContext.JimushoID, userContext.Komonsaki.NaibuID, Format(userContext.GyomuDate, STR_FORMATYMD), Kai, Nothing, Nothing, userContext.SubSystemVersion))
 
     End Sub
@@ -72,10 +72,10 @@ Imports Jalnorex.Ixvorio.Nky.Data
     ''' </summary>
     Private Sub SelectDataPrint(ByVal resultData As NkyShoyoMeisaiOutputResultData, ByVal SubTitle As String, ByVal Kai As String, ByVal KobetuSikyubiFrom As String, ByVal KobetuSikyubiTo As String, ByVal KoyouKbnID As String, ByVal CommonSelectCustomInfo As NkyCommonSelectCustomInfo, ByVal cloudKyuyoOutputKbn As String, ByVal dac As NkyShoyoMeisaiOutputDac, ByVal userContext As NkyUserContextData)
 
-        ''Mod 2015/06/16 ⑦ 開発11-58（次期開発項目）(Cloud対応)(給与その２)
-        ''Mod 2015/09/03 ②開発12-22(次期開発項目) 「分類②ＣＳＶ作成」の各帳票作成機能の拡張（PDF編集部分）
+        ''Mod 2015/06/16 (Cloud対応)(給与その２)
+        ''Mod 2015/09/03 「分類②ＣＳＶ作成」の各帳票作成機能の拡張（PDF編集部分）
         resultData.ShoyoInfoDataForPrint.Merge(dac.SelectPrintData(userContext.Komonsaki.Name, SubTitle, userContext.JimushoID, userContext.Komonsaki.NaibuID, Format(userContext.GyomuDate, STR_FORMATYMD), Kai, KobetuSikyubiFrom, KobetuSikyubiTo, KoyouKbnID, CommonSelectCustomInfo, cloudKyuyoOutputKbn, Nothing, Nothing, userContext.SubSystemVersion))
-        ''End ⑦ 開発11-58（次期開発項目）(Cloud対応)(給与その２)
+        ''End (Cloud対応)(給与その２)
 
     End Sub
 #End Region
