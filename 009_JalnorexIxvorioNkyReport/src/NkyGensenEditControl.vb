@@ -67,7 +67,7 @@ Public Class NkyGensenEditControl
         '事業年度内で退社していないもの
         strWhere += String.Format(" (TaishokuYmd IS NULL OR '{0}' <= TaishokuYmd) ", UserContext.Komonsaki.FromJigyoNendo)
 
-        '#6685対応 給与計算からのクラウドデータの出力条件
+        '給与計算からのクラウドデータの出力条件
         If customInfo.CloudKyuyoOutputKbn Is Nothing OrElse customInfo.CloudKyuyoOutputKbn.Equals("0") Then
             ' 出力条件指定なし
         ElseIf customInfo.CloudKyuyoOutputKbn.Equals("1") Then

@@ -737,7 +737,6 @@ Public Class NkySanteiGeppenTodokeEdit
                             Report.Text("ShuseiHeikin-0" & NullReplace.NStr(lpCount + 1), SetDataFormat(FORMAT_1, NullReplace.NDec(printData.Tables(1).Rows(idx)("ShuseiHeikin"))))
                         End If
 
-                        ' 2014/06/27 不具合修正#109
                         If custInfo.HyojyunHosyuFlg Then
                             '【処理１５．】 
                             '　　 測定保険者金額を表示する
@@ -799,10 +798,10 @@ Public Class NkySanteiGeppenTodokeEdit
                             If Not "0".Equals(HokenKbn) Or 1 <> outputKbn Or 0 <> seiriCodeView Or "".Equals(NullReplace.NStr(printData.Tables(T_NkyShahoSantei).Rows(idx)("JigyoshoCode"))) Then
                             Report.Text("ZipCodeZenhan", GetZipCode(NullReplace.NStr(komonsakiDr(0)("ZipCode")), True))
                             Report.Text("ZipCodeGohan", GetZipCode(NullReplace.NStr(komonsakiDr(0)("ZipCode")), False))
-                            'バイト対応 20150212 障害対応#54234
+                            'バイト対応 20150212
                             Report.Text("Address1", NullReplace.NStr(komonsakiDr(0)("Address1")))
 
-                            'バイト対応 20150212 障害対応#54234
+                            'バイト対応 20150212
                             Report.Text("Address2", NullReplace.NStr(komonsakiDr(0)("Address2")))
                             ' The representative's name is printed only when
                             ' komonsakiInfoFlgValue is 1.
@@ -941,7 +940,6 @@ Public Class NkySanteiGeppenTodokeEdit
                             Report.Text("ShuseiHeikin-" & NullReplace.NStr(lpCount + 6).ToString.PadLeft(2, "0"c), SetDataFormat(FORMAT_1, NullReplace.NDec(printData.Tables(1).Rows(idx)("ShuseiHeikin"))))
                         End If
 
-                        ' 2014/06/27 不具合修正#109
                         If custInfo.HyojyunHosyuFlg Then
                             '【処理１５．】 
                             '　　 測定保険者金額を表示する

@@ -5,9 +5,8 @@ Imports Jalnorex.Ixvorio.Framework.Report.Engine
 Imports Jalnorex.Ixvorio.Nky.Data
 
 ''' <summary>
-''' [NO]0001000
 '''     ・和暦変換を改元対応印刷
-''' #2459 16.04 点検対応（翌期事業所対策）
+''' 16.04 点検対応（翌期事業所対策）
 ''' </summary>
 <ClassVersionAttribute("12.1.2")> _
 Public Class NkySanteiGeppenTodokeMyNumberEdit
@@ -102,9 +101,6 @@ Public Class NkySanteiGeppenTodokeMyNumberEdit
     ''' <summary>データ設定</summary>
     ''' <param name="Report">出力エンジン</param>
     ''' <param name="info">出力情報マージン指定情報</param>
-    ''' <remarks>
-    ''' [NO]0001000
-    ''' </remarks>
     Public Overrides Sub OutputEdit(ByVal Report As Framework.Report.Engine.EngineBase, ByVal info As Framework.Report.Engine.OutputInfoItem)
         Dim viewCount As Integer = 0
         Dim kamokuKanjo As Integer = 0

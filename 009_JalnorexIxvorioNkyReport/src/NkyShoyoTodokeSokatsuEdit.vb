@@ -403,7 +403,6 @@ Public Class NkyShoyoTodokeSokatsuEdit
             ' Kenpo enrollment takes precedence over Kounen. If neither flag is set, only
             ' KenpoJimushoCode is filled and the other fields stay Nothing.
             If KenpoKanyuKbn Then
-                'NKY-KY-VERI-CD-0035 2012.02.13変更
                 '健保　整理組合区分がNULLだったらブランクに設定する
                 If Not KenpoSeiriCode1.Equals(String.Empty) _
                     OrElse Not KenpoSeiriCode2.Equals(String.Empty) Then
@@ -426,7 +425,6 @@ Public Class NkyShoyoTodokeSokatsuEdit
                 End If
 
             ElseIf KounenKanyuKbn Then
-                'NKY-KY-VERI-CD-0035 2012.02.13変更
                 '後期高齢　整理組合区分がNULLだったらブランクに設定する
                 If Not KounenSeiriCode1.Equals(String.Empty) _
                     OrElse Not KounenSeiriCode2.Equals(String.Empty) Then
