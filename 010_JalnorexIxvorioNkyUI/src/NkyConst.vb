@@ -1684,10 +1684,10 @@ Partial Public Class NkyConst
     Public Const SHOYOSHIKYUKAI_OUTPUT_FLG_NAME_0 As String = "する"
     Public Const SHOYOSHIKYUKAI_OUTPUT_FLG_CODEKEY_1 As String = "1"
     Public Const SHOYOSHIKYUKAI_OUTPUT_FLG_NAME_1 As String = "しない"
-    '2012/08/01 074 Redmine52984 賞与支給回数の追加 START
+    '2012/08/01 賞与支給回数の追加 START
     Public Const SHOYOSHIKYUKAI_OUTPUT_FLG_CODEKEY_2 As String = "2"
     Public Const SHOYOSHIKYUKAI_OUTPUT_FLG_NAME_2 As String = "支給名称のみ出力"
-    '2012/08/01 074 Redmine52984 賞与支給回数の追加 END
+    '2012/08/01 賞与支給回数の追加 END
 #End Region
 
 #Region "ＦＢ改行フラグ"

@@ -123,7 +123,6 @@ Partial Public Class NkyInputSheetCommon
                     .SetDBValue(New GrapeCity.Win.ElTabelle.Position(15, cntRow), row(17))
                 End If
 
-                '42081-->
                 aryRowTashoku = oTashokuShainInfoData.C_NkyTashokuShainInfo.Select("KanriID = " & NInt(row(2)))
                 ' Rows matched in the retired-employee data get the （退） prefix on column 15. The
                 ' prefix goes on the same field that column 15 shows above.
@@ -210,7 +209,6 @@ CHECK_EXIT:
 
                     End If
                 End If
-                '42081<--
 
             End With
 
@@ -270,13 +268,11 @@ CHECK_EXIT:
         ' The message is set only when a retired-employee row has MeisaiCount 0 and at least one
         ' grid row was flagged retired.
         aryRowTashoku = oTashokuShainInfoData.C_NkyTashokuShainInfo.Select("MeisaiCount = 0")
-        '50078-->
         If aryRowTashoku.Length > 0 AndAlso isTaisyokuExist <> False Then
             TaisyokuMsg = "Nky_Inf_TaishokuShainExist"
         Else
             TaisyokuMsg = String.Empty
         End If
-        '50078<--
 
     End Sub
 
@@ -297,7 +293,6 @@ CHECK_EXIT:
         Dim oParam As Nky.Data.NkyInputSheetParametersData
 
         oParam = GetInputSheetParametersData(frm)
-        '50690-->
         If cboKoyouKbn.SelectedItem.Value IsNot Nothing Then
             oParam.KoyouKbnID = m_SelKoyoKBN
         Else

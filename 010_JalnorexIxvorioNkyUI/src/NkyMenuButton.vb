@@ -88,7 +88,6 @@ Partial Public Class NKyMenuButton
         If HelpController.Instance.IsItemHelp Then
             '　アイテム別ヘルプ表示
             HelpController.Instance.ShowItemHelp(Me)
-            '２０１１／０７／０１　T01-110012
             '　ユーザー設定メニュー画面の「項目で指定した画面メソッドを実行するためのボタン」に関する対応
             '　ユーザー設定メニュー画面の「MethodName」プロパティで指定されたメソッドを実行
         ElseIf (TryCast(Me.Parent.Parent.Parent.Parent, frmNkyUserSetteiMenu) IsNot Nothing) Then
@@ -163,9 +162,6 @@ Partial Public Class NKyMenuButton
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <remarks></remarks>
-    ''' <history>
-    '''　2011/04/11　T01-110005
-    ''' </history>
     Private Sub btnFrmNkyAmanoImport_Click(ByVal sender As Object)
         Try
             Dim dataHolder As New NkyAmanoKintaiDataHolder
@@ -196,9 +192,6 @@ Partial Public Class NKyMenuButton
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <remarks></remarks>
-    ''' <history>
-    '''　2011/04/11　T01-110005
-    ''' </history>
     Public Sub btnFrmNkyCloudShoyoMeisaiOutput_Click(ByVal sender As Object)
         Try
             Dim dataHolder As New NkyAmanoKintaiDataHolder
@@ -252,9 +245,6 @@ Partial Public Class NKyMenuButton
     ''' <param name="sender">　呼び元コントロール情報（NkyMenuButton）</param>
     ''' <param name="isKyuyo"> True:給与 False:賞与</param>
     ''' <remarks></remarks>
-    ''' <history>
-    '''　2010/08/26　T00-009500
-    ''' </history>
     Public Sub btnFrmNkyMeisaiAllReCalc_Click(ByVal sender As Object, ByVal isKyuyo As Boolean)
         Try
             Dim dataHolder As New NkyMeisaiAllReCalcDataHolder
@@ -273,9 +263,6 @@ Partial Public Class NKyMenuButton
     ''' <param name="sender">　呼び元コントロール情報（NkyMenuButton）</param>
     ''' <param name="isKyuyo"> True:給与 False:賞与</param>
     ''' <remarks></remarks>
-    ''' <history>
-    '''　2010/08/26　T00-009500
-    ''' </history>
     Public Sub btnFrmNkyMeisaiLock_Click(ByVal sender As Object, ByVal isKyuyo As Boolean)
         Try
             Dim dataHolder As New NkyMeisaiLockDataHolder

@@ -261,7 +261,6 @@ Partial Public Class NkyNofushoMaitsuki
     ''' <remarks></remarks>
     Private Sub txtMiseisan_OverWriteCheckedChanged() Handles txtMiseisan.OverWriteCheckedChanged
 
-        '2011/04/1 ZNKC-004 追加 ここから
 
         If m_IsSettingData Then Exit Sub
         Dim Honzei As Decimal = CalcHonzei()
@@ -285,7 +284,6 @@ Partial Public Class NkyNofushoMaitsuki
 
         End If
 
-        '2011/04/1 ZNKC-004 追加 ここまで
 
     End Sub
 

@@ -170,7 +170,7 @@ Partial Public Class NkyNofushoTokurei
     ''' </summary>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2012/11/14 商品管理番号：270 PM初期対応
+    ''' 2012/11/14 PM初期対応
     ''' </history>
     Private Function CheckDate() As Boolean
         ' Earlier error marks are cleared first, so a corrected range loses its error state. A
@@ -240,7 +240,7 @@ Partial Public Class NkyNofushoTokurei
     ''' </summary>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2012/09/14 商品管理番号：244 PM初期対応
+    ''' 2012/09/14 PM初期対応
     ''' </history>
     Private Sub NenNofushoCalc()
         ' Runs only when both months are chosen.
@@ -360,8 +360,7 @@ Partial Public Class NkyNofushoTokurei
     ''' <returns></returns>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2012/10/30 商品管理番号：258 PM初期対応
-    ''' 2014/08/04 商品管理番号：311
+    ''' 2012/10/30 PM初期対応
     ''' </history>
     Private Function CalcHonzei() As Decimal
 
@@ -412,7 +411,7 @@ Partial Public Class NkyNofushoTokurei
     ''' </summary>
     ''' <remarks></remarks>
     ''' <history>
-    ''' 2012/10/30 商品管理番号：258 PM初期対応
+    ''' 2012/10/30 PM初期対応
     ''' </history>
     Private Sub ShowGoukeiCalcResult()
 
@@ -537,8 +536,7 @@ Partial Public Class NkyNofushoTokurei
     ''' <returns>正常保存/異常終了を表す、boolean値</returns>
     ''' <remarks></remarks>
     ''' <histroy>
-    ''' 2012/08/30 商品管理番号：226 PM初期対応
-    ''' 2014/10/15 商品管理番号：317
+    ''' 2012/08/30 PM初期対応
     ''' </histroy>
     Friend Overloads Function SaveData() As Boolean Implements INkyNofushoInputControl.SaveData
         ' Nothing is saved and False is returned before loading, when either period combo has an

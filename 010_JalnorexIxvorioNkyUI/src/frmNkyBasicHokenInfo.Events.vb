@@ -291,11 +291,10 @@ Partial Public Class frmNkyBasicHokenInfo
                     Me.TokyuHokenFlg = False
                     Me.SetGamenData(HokenInfo, RyoritsuInfo, JigyoshoInfo)
                 ElseIf Me.StartYmd.Equals(dataHolder.TekiyoDay) = True Then
-                    ' 料率適用日付変更あれど、その適用日付で履歴情報の上書き更新をした場合、一覧に表示している20111228224554 add start
+                    ' 料率適用日付変更あれど、その適用日付で履歴情報の上書き更新をした場合、一覧に表示している
                     If Me.StartYmd <> RirekiStartYmd Then
                         Me.StartYmd = RirekiStartYmd
                     End If
-                    ' 20111228224554 add end
                 End If
             End If
         Catch ex As Exception
@@ -432,7 +431,6 @@ Partial Public Class frmNkyBasicHokenInfo
         Dim jigyoshoInfo As NkyJigyoshoData
         jigyoshoInfo = parentForm.NkyBasicInfoResultData.NkyJigyoshoData
 
-        '@ 20130513240841 upd
         Me.MotoHokenData = hokenInfo.Copy
 
         Me.MotoRitsuData = ritsuInfo.Copy
@@ -461,7 +459,6 @@ Partial Public Class frmNkyBasicHokenInfo
         ' ShainHokenFlg is written only when CheckHokenRyoKeisan is True. Yes gives 1 and any
         ' other answer gives 0. Otherwise the previous value stays.
         If CheckHokenRyoKeisan() Then
-            '@ 20121221383 経緯確認 redmine7859
             If Jalnorex.Ixvorio.Framework.UI.UIUtil.ShowMessage(CType(parentForm.UserContext, UserContextData), _
                                                            "Nky_Con_RyoritsuUpdate", "", "", "", "", "", "") = Windows.Forms.DialogResult.Yes Then
                 parentForm.ShainHokenFlg = 1

@@ -125,9 +125,7 @@ Public Class frmNkyKyuyoFBData
             '８．画面初期処理
             '------------------------------------------
             InitPage()
-            'NKY01-252 START
             lblDigitalMoneyNote1.Text = "※デジタルマネー(○○Pay等)への振込が無い場合は““しない””を選択してください。"
-            'NKY01-252 END
 
             '--社員一覧用パラメータ
             YobidasuMotoFormID = "frmNkyKyuyoFBData"               '呼出元画面ID
@@ -253,7 +251,6 @@ Public Class frmNkyKyuyoFBData
 
             Next
 
-            'NKY01-252 START
             '設定された「振込先デジタルマネー事業者」が「00-しない」の場合
             If 0 = NullReplace.NInt(m_FurikomiBankID.Item(cboGinkou.SelectedIndex)) Then
                 '振込口座関連を非表示
@@ -275,7 +272,6 @@ Public Class frmNkyKyuyoFBData
                 gpbformat.Visible = True
                 gpbformatDigital.Visible = False
             End If
-            'NKY01-252 END
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)

@@ -22,10 +22,10 @@ Partial Public Class frmNkyKyuyoLayoutInfo
 
 #End Region
 
-    '2018200009　テンプレート機能追加　----START----'
+    'テンプレート機能追加　----START----'
 
 
-    '2018200009　テンプレート機能追加　----END----'
+    'テンプレート機能追加　----END----'
 
 #Region "Utility"
 
@@ -37,7 +37,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function changeString(ByVal param As String, ByVal flag As String) As String
-        '2018200009　テンプレート機能追加　----START----'
+        'テンプレート機能追加　----START----'
 
         Dim PrmJun As String = NStr(hyojiJunjo)
 
@@ -120,7 +120,7 @@ Partial Public Class frmNkyKyuyoLayoutInfo
     ''' <remarks></remarks>
     Private Sub CompareValue(ByVal comboParm As Jalnorex.Ixvorio.Framework.UI.JalnorexComboEditor, ByVal mode As Boolean)
 
-        '2018200009　テンプレート機能追加　----START----'
+        'テンプレート機能追加　----START----'
 
         Dim lngComboLoop = 0
         Dim txtCombo = comboParm
@@ -486,9 +486,9 @@ Partial Public Class frmNkyKyuyoLayoutInfo
                 ' and the rest the ID. The field is set on every non-empty pass, so after the
                 ' loop it holds the last such combo's value.
                 koumokuYukyuID = NInt((GetComboCode(cboKintai(i), cboKintai(i).Text).Substring(1)))
-                '2018200022 - 欠勤休職サブフォーム表示仕様統一 ー START ー
+                '欠勤休職サブフォーム表示仕様統一 ー START ー
                 Chks = NkyCheckKyuyoYuukyuRow
-                '2018200022 - 欠勤休職サブフォーム表示仕様統一 ー  END  ー
+                '欠勤休職サブフォーム表示仕様統一 ー  END  ー
 
                 koumokuYukyuKBN = GetComboCode(cboKintai(i), cboKintai(i).Text).Substring(0, 1)
                 ' Only kind "6" sets flags 0 to 11, from the first returned row's attribute

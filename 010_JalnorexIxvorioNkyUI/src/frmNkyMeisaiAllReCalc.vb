@@ -133,7 +133,6 @@ Partial Public Class frmNkyMeisaiAllReCalc
             ' Activated fires every time the form regains focus, so the check and the warning must
             ' run only once.
             If Me.m_IsFirstActivate = True Then
-                'QRQCH01609
                 Dim errMessage As New Text.StringBuilder
                 ' Employees with no pay date are dropped from ShainList here, so AllReCalc never
                 ' receives them. The warning lists them one per line as code, a full-width space,

@@ -18,9 +18,9 @@ Partial Public Class frmNkyMenuPageNofushoShori2
     Private Sub MenuButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNofushoInput.Click
         Try
             Dim window As frmNkyMenu = Me.Parent.Parent
-            'BugID8844 START (賞与計算)
+            'START (賞与計算)
             FormController.Instance.Open(CType(sender, NKyMenuButton).Tag, window, Nothing)
-            'BugID8844 END (賞与計算)
+            'END (賞与計算)
         Catch ex As Exception
             ' Any failure, including the parent cast, is shown as a message instead of
             ' propagating.

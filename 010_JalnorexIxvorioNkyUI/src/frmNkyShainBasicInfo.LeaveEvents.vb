@@ -35,7 +35,7 @@ Partial Public Class frmNkyShainBasicInfo
             m_IsFunctionKeyDown = True
             If Me.processMode = 1 AndAlso Not String.Empty.Equals(Me.txtShainCode.Text) AndAlso Me.ActiveControl Is Me.txtShainCode Then
 
-                '[20516]新規追加モード時に氏名入力後選択ボタンでEnterすると、空の社員コードがDBに登録されてしまう
+                '新規追加モード時に氏名入力後選択ボタンでEnterすると、空の社員コードがDBに登録されてしまう
                 Me.btnAffirmation.Focus()
             End If
 
@@ -528,7 +528,7 @@ Partial Public Class frmNkyShainBasicInfo
 
                 Dim form As frmNkyShainInfoInput = CType(Me.ParentForm, frmNkyShainInfoInput)
                 dt = form.NkyShainInfoInputData.NkyBukaData
-                '[20395:18849]社員情報システムコモン 打鍵エラー対処（検査指摘）
+                '社員情報システムコモン 打鍵エラー対処（検査指摘）
                 dt.CaseSensitive = True
                 ' Apostrophes are doubled so a code like A'1 becomes 'A''1' and the filter
                 ' expression still parses. This lookup reads Text rather than DBValue.

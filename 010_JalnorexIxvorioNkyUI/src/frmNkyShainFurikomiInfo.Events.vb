@@ -68,7 +68,7 @@ Partial Public Class frmNkyShainFurikomiInfo
                 ' 20120524 Add-End ---------------------------------------------------------
             End If
 
-            ' Fix 20120907 [S12-017-06 被後見人」への不正な遷移は起こらない]
+            ' Fix 20120907 [被後見人」への不正な遷移は起こらない]
             ' 確定時、最終ページでかつ確定ボタン押下時処理実行 - Start ----------------------
             If Me.ActiveControl Is Me.btnAffirmation AndAlso Me.IsAffirmationClick AndAlso Me.IsLastPage Then
                 ' 確定処理を行う
@@ -281,9 +281,9 @@ Partial Public Class frmNkyShainFurikomiInfo
                 Dim ic As New OutputInfoCollection
 
                 Dim reportProductionDate As String = NkyCommon.GetApplyDate(DBNull.Value).ToString(STR_FORMATYMD)
-                ' 20110824 TM2010108 委任基準対応 Add -start
+                ' 20110824 委任基準対応 Add -start
                 ic.add(UserContext, PRINT_CLASSNAME, 1, ReportSyurui.ServerReport, ds, reportProductionDate)
-                ' 20110824 TM2010108 委任基準対応 Add -end
+                ' 20110824 委任基準対応 Add -end
 
                 'Add UPD 1/10 --------------------------------------START
                 reportController.ReportStart(UserContext, OutputSyurui.ClientReport, PrintSyurui.Direct, False, ic, False, False)
@@ -458,9 +458,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             form.Show()
             Me.ParentForm.BringToFront()
 
-            ' 99進捗管理 20120702 Mod-Start ----------------------------
             form.ShainInfoSelect(nkyShainSearchDataHolder)
-            ' 99進捗管理 20120702 Mod-End ------------------------------
         Catch ex As Exception
             ShowExceptionMessage(ex)
         End Try
@@ -485,7 +483,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             '必須入力チェック
             If Trim(NullReplace.NStr(txtShainCode.DBValue)) = String.Empty Then
                 txtShainCode.SetError()
-                ' メッセージの値を「職員が存在しない場合」に変更 16/05/24 Ⅰ.2.No.46 ============== BEGIN
+                ' メッセージの値を「職員が存在しない場合」に変更 16/05/24 ============== BEGIN
                 If UIUtil.ShowMessage(frmNkyShainInfoInput.UserContext, "Nky_Err_ShainCodeNotExist", , , , , , ) = System.Windows.Forms.DialogResult.OK Then
                     '============== END        ============== BEGIN
                     txtShainCode.Text = Code
@@ -520,7 +518,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             ' code reruns the list search.
             Dim cigiSentakuShainRow As NkyShainInfoData.M_NkyShainInfoRow = CType(cigiSentakuShainInfo.Tables(0).Rows(0), NkyShainInfoData.M_NkyShainInfoRow)
             If Not NullReplace.NStr(cigiSentakuShainRow.NShainCode).Equals(RTrim(NullReplace.NStr(txtShainCode.DBValue))) Then
-                ' 2016/09/23 Ⅲ.3.No.102,103 金融研修　一覧選択している職員コードをクリア。 修正============== START ==============
+                ' 2016/09/23 金融研修　一覧選択している職員コードをクリア。 修正============== START ==============
                 TxtShainCode_GotFocus4_8()
                 '2016/09/23 修正  ============== END ==============
             Else
@@ -560,13 +558,13 @@ Partial Public Class frmNkyShainFurikomiInfo
             If ValidatedShainFurikomiInfo() = False Then    'フォーカスリーブ時のチェック
                 Exit Sub
             End If
-            ' メッセージの値を「職員が存在しない場合」に変更 16/05/24 Ⅰ.2.No.46 ============== BEGIN
+            ' メッセージの値を「職員が存在しない場合」に変更 16/05/24 ============== BEGIN
             Dim frmNkyShainInfoInput As frmNkyShainInfoInput = CType(ParentForm, frmNkyShainInfoInput)
             lblShainName.Text = frmNkyShainInfoInput.GetShainName(NullReplace.NStr(txtShainCode.Text))
             ' The employee name comes from the typed code. The department name comes from kanriID,
             ' not from the typed code.
             lblBukaName.Text = frmNkyShainInfoInput.GetBukaName(frmNkyShainInfoInput.GetBukaCode(NullReplace.NStr(kanriID)))
-            ' 16/05/24 Ⅰ.2.No.46 ==============END =========================================
+            ' 16/05/24 ==============END =========================================
         Catch ex As Exception
             ShowExceptionMessage(ex)
         End Try
@@ -704,9 +702,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             ' Unlike the branch name, the account reading is filled whenever it is blank, with no
             ' read-only or overwrite condition.
             If NullReplace.NStr(txtKozaNameFurigana1.Text).TrimEnd() = String.Empty Then
-                ' Add Start 2016/09/26 Ⅲ.1.No.2 =========== BEGIN
                 txtKozaNameFurigana1.Text = tmpKozaNameFurigana1 '***半角カナ変換対応+++
-                ' Add Start 2016/09/26 Ⅲ.1.No.2 =========== END
             End If
             ' The buffer is cleared on every leave, so a reading captured for one entry cannot be
             ' written into a later one.
@@ -782,9 +778,7 @@ Partial Public Class frmNkyShainFurikomiInfo
             ' Unlike the branch name, the account reading is filled whenever it is blank, with no
             ' read-only or overwrite condition.
             If NullReplace.NStr(txtKozaNameFurigana2.Text).TrimEnd() = String.Empty Then
-                ' Add Start 2016/09/26 Ⅲ.1.No.2 =========== BEGIN
                 txtKozaNameFurigana2.Text = tmpKozaNameFurigana2 '***半角カナ変換対応+++
-                ' Add Start 2016/09/26 Ⅲ.1.No.2 ============== END
             End If
             ' The buffer is cleared on every leave, so a reading captured for one entry cannot be
             ' written into a later one.
@@ -818,9 +812,9 @@ Partial Public Class frmNkyShainFurikomiInfo
             guiBuka.MyDataHolder.ParmInterface = Me
             guiBuka.TargetControl = CType(sender, Control)
 
-            ' 20171004 要望管理266 金融機関一覧表示追加 ST ---------------------------------------------
+            ' 20171004 金融機関一覧表示追加 ST ---------------------------------------------
             guiBuka.ShowGuide(NkyJalnorexGuide2.ReturnKubun.Others)
-            ' 20171004 要望管理266 金融機関一覧表示追加 ED ---------------------------------------------
+            ' 20171004 金融機関一覧表示追加 ED ---------------------------------------------
 
             Me.txtFurikomiBankID.Shortcuts = New ShortcutCollection(New String() {
                     "Ctrl+Add",
@@ -869,9 +863,9 @@ Partial Public Class frmNkyShainFurikomiInfo
             ' "001" give "0001001". An empty branch code leaves only the bank code.
             guiBuka.BankCodeFull = txtBankCode1.Text & txtShitenCode1.Text  ' 銀行コード
             guiBuka.TargetControl = CType(sender, Control)
-            ' 20171004 要望管理266 金融機関一覧表示追加 ST ---------------------------------------------
+            ' 20171004 金融機関一覧表示追加 ST ---------------------------------------------
             guiBuka.ShowGuide(NkyJalnorexGuide2.ReturnKubun.Others)
-            ' 20171004 要望管理266 金融機関一覧表示追加 ED ---------------------------------------------
+            ' 20171004 金融機関一覧表示追加 ED ---------------------------------------------
 
             Me.txtBankCode1.Shortcuts = New ShortcutCollection(New String() {
                     "Ctrl+Add",

@@ -368,7 +368,7 @@ Partial Public Class frmNkyShainFurikomiShoyoInfo
     ''' <param name="e">シフトJIS変換後の文字列</param>
     ''' <remarks>シフトJISに変換された新たな文字列をtmpへ格納</remarks>
     ''' <history>
-    ''' 2015/07/30 #MinorTaskNo.105  Extendシフトjis対応
+    ''' 2015/07/30 Extendシフトjis対応
     ''' </history>
     Private Sub ShitenNameFurigana1_ResultString(ByVal sender As Object, ByVal e As GrapeCity.Win.Input.ResultStringEventArgs) Handles shitenNameFurigana1.ResultString
         ' Each event appends its string to the field. Nothing in this handler resets it, so

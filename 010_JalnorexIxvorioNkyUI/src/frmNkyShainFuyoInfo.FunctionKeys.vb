@@ -26,9 +26,6 @@ Partial Public Class frmNkyShainFuyoInfo
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2012/01/26 v07-25(No.140)
-    ''' </history>
     Private Sub frmNkyShainFuyoInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' マイナンバー項目の表示可否設定
@@ -169,9 +166,6 @@ Partial Public Class frmNkyShainFuyoInfo
 
     ''' <summary>ページ選択前処理（ページを離れる前に発生）</summary>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2012/02/14 v07-29(No.192)
-    ''' </history>
     Protected Overrides Function PageBeforeSelect() As Boolean
 
         Try
@@ -243,9 +237,6 @@ Partial Public Class frmNkyShainFuyoInfo
 #Region " 初期表示 "
     ''' <summary>ページ選択後の処理</summary>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2012/01/26 v07-25(NO.140)
-    ''' </history>
     Protected Overrides Sub PageAfterSelect()
 
         Try
@@ -349,9 +340,6 @@ Partial Public Class frmNkyShainFuyoInfo
 #Region " F5 "
     ''' <summary>共通メニューでのF5キー押下時、のちのちはスーパークイックメニューのF5キーも含む</summary>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2012/02/07 v07-29(No.167)
-    ''' </history>
     Private Sub frmNkyShainFuyoInfo_F5KeyDown() Handles Me.F5KeyDown
 
         Try
@@ -494,9 +482,6 @@ Partial Public Class frmNkyShainFuyoInfo
 
     ''' <summary>帳票出力ショートカットキー押下時の処理</summary>
     ''' <remarks></remarks>
-    ''' <history>
-    ''' 2012/02/14 v07-29(No.192)
-    ''' </history>
     Private Sub frmNkyShainFuyoInfo_F9KeyDown() Handles Me.F9KeyDown
 
         Try
@@ -613,11 +598,10 @@ Partial Public Class frmNkyShainFuyoInfo
                     ' 扶養マイナンバーID項目は空文字（Null値）を設定
                     .SetFuyoMyNumberIDNull()
 
-                    ' v07-25(No.190)対応
-                    ' v08-16(No.208)対応 クリアデータを未使用区分の"0"に変更
+                    ' クリアデータを未使用区分の"0"に変更
                     shtFuyoSha.SetDBValue(New GrapeCity.Win.ElTabelle.Position(15, 9), 0, False, False, "オーバーフローが発生しました。") ' 年少者区分
                     .NFuyoKbn = "0" ' v07-25(No.190)対応
-                    ' v09-02(No.211)対応 クリアデータを未使用区分の"3"から"0"に変更
+                    ' クリアデータを未使用区分の"3"から"0"に変更
                     shtFuyoSha.SetDBValue(New GrapeCity.Win.ElTabelle.Position(16, 9), 0, False, False, "オーバーフローが発生しました。") ' 特定扶養区分
                     .NFuyoTokuteiSpecialKojoKbn = False '2020/09/17_隠し非表示項目
                     ' v09-00 隠し項目にクリアデータを設定する

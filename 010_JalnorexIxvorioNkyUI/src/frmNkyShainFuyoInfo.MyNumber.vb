@@ -19,7 +19,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
 #Region "変数定義"
 
-    '【#351301】フラグを持つ
+    'フラグを持つ
 #End Region
 
 #Region "コントロール定義"
@@ -92,7 +92,6 @@ Partial Public Class frmNkyShainFuyoInfo
         ' False. A missing parent fails inside the Try and yields False.
         ParentForm = CType(Me.ParentForm, frmNkyShainInfoInput)
 
-        'Add Start 2021/02/18 #302512
         Try
 
             'コード重複チェック
@@ -114,7 +113,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     Return False
                 End If
             Else
-                'ADD 2021/06/03 スペースのみの箇所は登録不可とする #3014471
+                'ADD 2021/06/03 スペースのみの箇所は登録不可とする
                 If String.Empty.Equals(RTrim(NullReplace.NStr(txtShainCode.DBValue))) Then
                     'エラーメッセージ「コードを入力してください」
                     txtShainCode.SetError()
@@ -164,7 +163,6 @@ Partial Public Class frmNkyShainFuyoInfo
             ' no restore of Code.
             Return False
         End Try
-        'Add End 2021/02/18 #302512
 
     End Function
 
@@ -311,7 +309,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
     End Sub
 
-    'Add Start 2021/06/15 #3011830　新規入力パーツの制御
+    'Add Start 2021/06/15　新規入力パーツの制御
     Private Sub MyNumberSetEnabale()
 
         ' Business years up to 2014 disable every My Number label and button, and both flags end
@@ -368,10 +366,8 @@ Partial Public Class frmNkyShainFuyoInfo
 
 #Region "ダイアログ"
 
-    '【#351301】ADD-START
 
-    'Change Start 2021/11/15 No.427　ダイアログの表示内容変更
-    'Change Start 2021/10/13 No.383
+    'Change Start 2021/11/15　ダイアログの表示内容変更
     'Add Start 2021/06/21
     ''' <summary>
     ''' 「夫：本人、妻：家族の父・母・祖父・祖母　かつ　配偶者の有無が「あり」
@@ -386,12 +382,12 @@ Partial Public Class frmNkyShainFuyoInfo
             Exit Sub
         End If
 
-        '選択が無い場合抜ける - 2022/01/09 #322714
+        '選択が無い場合抜ける - 2022/01/09
         If IsNothing(cboHonKafuKbn.SelectedItem) Then
             Exit Sub
         End If
 
-        '選択値がない場合を考慮したコーディング - 2022/01/09 #322714
+        '選択値がない場合を考慮したコーディング - 2022/01/09
         If Not cboHonKafuKbn.SelectedItem Is Nothing Then
             '「0：被扶養者」の場合抜ける
             If NullReplace.NStr(cboHonKafuKbn.SelectedItem.Value).Equals("0") Then
@@ -463,7 +459,6 @@ Partial Public Class frmNkyShainFuyoInfo
             numberEditor.MaxValue = 99
             numberFormat = New Editors.NumberFormat("#0", "", "", "-", "", "", "")
         Else
-            'Chng Sta 2022/01/22 #322575
             '西暦
             shtFuyoSha.ColumnHeaders(7).Caption = "生年月日(西暦)"
             ' Era values are cleared before hiding the column, so no old era stays paired with a

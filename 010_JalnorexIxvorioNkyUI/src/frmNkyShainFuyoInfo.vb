@@ -75,9 +75,7 @@ Partial Public Class frmNkyShainFuyoInfo
 #End Region
 
 #Region "変数"
-    '№165 2016/11/09 Add Start
     Private lastShainSentaku As Integer = 0
-    '№165 2016/11/09 Add End
     Private shainInfoDataNky As NkyShainInfoData
 
     '扶養情報用変数
@@ -122,31 +120,23 @@ Partial Public Class frmNkyShainFuyoInfo
 
     Private intFuyoSouCnt As Integer = 0
 
-    '№019 2017/01/12 Add Start
     Private gensenFuyoCnt As Integer = 0
-    '№019 2017/01/12 Add End
 
     Private eraShortCutKeys() As Integer
 
     '入力チェック用変数
     Private m_changeFlg As Boolean = False
 
-    '№114 扶養削除（C)
+    '扶養削除（C)
     Private Code As String
 
-    '№114 2017/02/06 Add Start
     Private saveName As String = String.Empty
-    '№114 2017/02/06 Add End
 
-    '№358対応 2016/09/07 Add Start
     Private fuyoNumberIDList As List(Of Integer)
     Private numberButtonEnabled As Boolean = False
     Private numberLabelEnabled As Boolean = False
-    '№358対応 2016/09/07 Add End
 
-    '#k322 2019/11/14 Add Start
     Private WithEvents fuyoNameFurigana As ImeHandler
-    '#k322 2019/11/14 Add End
 
     Private WithEvents haiNameFurigana As New GrapeCity.Win.Input.Ime
 
@@ -194,9 +184,9 @@ Partial Public Class frmNkyShainFuyoInfo
     Private m_InitialShainFuyosha As NkyShainFuyoshaData
     Private m_InitialShainFuyoNinzu As NkyShainFuyoNinzuData
 
-    '2021/10/18 ナリワイ版対応 add start #f108
+    '2021/10/18 ナリワイ版対応 add start
     Private reCalcFlg As Boolean = False
-    '2021/10/18 ナリワイ版対応 add end #f108
+    '2021/10/18 ナリワイ版対応 add end
 
     Private Const PRINT_CLASSNAME As String = "NkyShainInfoEdit"
 

@@ -469,19 +469,15 @@ Partial Public Class frmNkyShainShahoInfo
 			resultRow = NkyShainToukyuRirekiInfo(i)
 
 			resultRow.NKenpoHoushu = EditRegistDateValue(NDec(txtKenpoHoushu.Text.TrimEnd))
-			'feat.#1150 [START]
 			If (NInt(txtKenpoHoushu.Text) = 0) Then
 				resultRow.NKounenHoushu = EditRegistDateValue(0D)
-				'2015.10  #24028対応　ここから
 			ElseIf (NInt(txtKenpoHoushu.Text) < 88000) Then
 				resultRow.NKounenHoushu = EditRegistDateValue(NDec(88000))
 			ElseIf (NInt(txtKenpoHoushu.Text) > 650000) Then
 				resultRow.NKounenHoushu = EditRegistDateValue(NDec(650000))
 			Else
 				resultRow.NKounenHoushu = EditRegistDateValue(NDec(txtKenpoHoushu.Text.TrimEnd))
-				'2015.10  #24028対応　ここまで
 			End If
-			'feat.#1150 [E N D]
 
 			resultRow.NKenpoToukyu = EditRegistDateValue(NInt(Me.txtKenpoToukyu.Text.TrimEnd))
 			resultRow.NKounenToukyu = EditRegistDateValue(NInt(Me.txtKounenToukyu.Text.TrimEnd))

@@ -135,15 +135,12 @@ Partial Public Class frmNkyShainShahoInfo
     Private koyouSoshitsuYmd As String = String.Empty
     Private syaYinNyuyokuKodoHosiki As String = "0"
 
-    '#1126824 ADD 2013/04/07 
     Private nkyShainSearchDataHolder As NkyShainSearchDataHolder
     Private nkyShainShahoDataHolder As NkyShainShahoDataHolder
 
-    '#1114881 Add 2012/10/04 Start
     Private form As frmNkyShainSearch         '別の社員コードフォームを格納
     Private formHyojunHoshu As frmNkyHyojunHoshuDetail
     Private formHokenShikaku As frmNkyHokenShikakuDetail
-    '#1114881 Add 2012/10/04 End
 
     Private oldSyayinCode As String = String.Empty
     Private jimushoID As String = String.Empty
@@ -190,11 +187,9 @@ Partial Public Class frmNkyShainShahoInfo
     Private savedKikinKakekin As String
     Private guiJalnorex As NkyJalnorexGuide2
 
-    '#1129494 Add 2013/06/11 Start
     Private popFlag As Integer = 0
     Private processMode As Integer = 0
     Private popUpFlg As Boolean = True
-    '#1129494 Add 2013/06/11 End
     Private lastShainSentaku As Integer = 0
     Private m_changeFlg As Boolean = False
     Private Code As String

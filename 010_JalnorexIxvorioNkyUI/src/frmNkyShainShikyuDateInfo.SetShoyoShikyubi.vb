@@ -148,7 +148,7 @@ Partial Public Class frmNkyShainShikyuDateInfo
 
 #End Region
 
-    '20150608 要望#250に伴い、別テーブルを更新、データ取得時のロジックを削除 START
+    '20150608 別テーブルを更新、データ取得時のロジックを削除 START
 #Region "データ保存処理[ｳﾝﾄｳｷ(基本,拡張),ｶﾞｯｷ(基本,拡張)]"
 
     ''' <summary>
@@ -161,6 +161,6 @@ Partial Public Class frmNkyShainShikyuDateInfo
     End Sub
 
 #End Region
-    '20150608 要望#250に伴い、別テーブルを更新、データ取得時のロジックを削除 END
+    '20150608 別テーブルを更新、データ取得時のロジックを削除 END
 
 End Class

@@ -128,7 +128,7 @@ Partial Public Class frmNkyShainTankaInfo
 	''' </summary>
 	''' <remarks>
 	''' <para>作成情報：2012/07/05</para>
-	''' <para>更新情報：2013/02/04 #2216	明細書き：画面の動きが変である。</para>
+	''' <para>更新情報：2013/02/04 明細書き：画面の動きが変である。</para>
 	''' </remarks>
 	Private Sub txtShainCode_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtShainCode.Enter
 		Dim inputForm As frmNkyShainInfoInput = CType(ParentForm, frmNkyShainInfoInput)
@@ -266,7 +266,7 @@ Partial Public Class frmNkyShainTankaInfo
 
 	''' <summary>入力項目チェック処理</summary>
 	''' <remarks></remarks>
-	''' <history>2013/02/04 #2216	明細書き：画面の動きが変である。</history>
+	''' <history>2013/02/04 明細書き：画面の動きが変である。</history>
 	Private Sub txtShainCode_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtShainCode.Leave
 		Try
 			Dim shainData As NkyShainInfoData

@@ -114,9 +114,9 @@ Partial Public Class frmNkyShainTsukinInfo
                 DoAffirmation() '確定処理
             End If
 
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 Start 修正区分:FW12
+            '20260401 Jalnorex2027対応 Start
             grbTsukinhiCaution.Visible = False
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 End
+            '20260401 Jalnorex2027対応 End
 
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
@@ -181,11 +181,11 @@ Partial Public Class frmNkyShainTsukinInfo
                 Exit Sub
             End If
 
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 Start 修正区分:FW12
+            '20260401 Jalnorex2027対応 Start
             If Not CheckTsukinhiKbn() Then
                 Exit Sub
             End If
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 End
+            '20260401 Jalnorex2027対応 End
 
             ''保存
             PageSave()
@@ -225,11 +225,11 @@ Partial Public Class frmNkyShainTsukinInfo
                 Exit Sub
             End If
 
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 Start 修正区分:FW12
+            '20260401 Jalnorex2027対応 Start
             If Not CheckTsukinhiKbn() Then
                 Exit Sub
             End If
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 End
+            '20260401 Jalnorex2027対応 End
 
             '保存
             PageSave()
@@ -267,11 +267,11 @@ Partial Public Class frmNkyShainTsukinInfo
             'フォーカスを「確定」ボタンへ移す
             btnAffirmation.Focus()
 
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 Start 修正区分:FW12
+            '20260401 Jalnorex2027対応 Start
             If Not CheckTsukinhiKbn() Then
                 Exit Sub
             End If
-            '20260401 Jalnorex2027対応 Jalnorex_sagi-2661 End
+            '20260401 Jalnorex2027対応 End
 
             If ChkErr() Then
                 ' Saves before the report data is built.
@@ -695,7 +695,7 @@ End Try
 End Sub
 '20260401 概要　Jalnorex2027改修対応　↑
 
-'21070 通勤区分のコンボロジック改善 2021/02/16 start
+'通勤区分のコンボロジック改善 2021/02/16 start
 '社員選択1
 Private Sub optShainSentaku1_Click(sender As Object, e As EventArgs) Handles optShainSentaku1.Click
 Try
@@ -735,7 +735,7 @@ Catch ex As Exception
 NkyCommon.ShowExceptionMessage(ex)
 End Try
 End Sub
-'21070 通勤区分のコンボロジック改善 2021/02/16 end
+'通勤区分のコンボロジック改善 2021/02/16 end
 
 '20260401 概要　Jalnorex2027改修対応　↓
 '起算月アクティブ処理

@@ -16,7 +16,7 @@ Imports System.Windows.Forms
 ''' 控除項目情報入力フォーム
 ''' </summary>
 ''' <history>
-''' [C100910977] 2011/01/11 規定対応(直接入力)
+''' 2011/01/11 規定対応(直接入力)
 ''' </history>
 <ClassVersionAttribute("1.2.0")>
 Partial Public Class frmNkyShoyoKojoInfo
@@ -277,7 +277,7 @@ Partial Public Class frmNkyShoyoKojoInfo
     ''' シートのデータを賞与控除項目情報マスターに編集します。
     ''' </summary>
     ''' <history>
-    ''' [C100910977] 2011/01/11 規定対応(直接入力)
+    ''' 2011/01/11 規定対応(直接入力)
     ''' </history>
     Private Sub SaveShoyoKojoData()
         If 0 = Me.ShoyoKojoYoyakuData.Length AndAlso 0 = Me.ShoyoKojoYuuzaData.Length Then

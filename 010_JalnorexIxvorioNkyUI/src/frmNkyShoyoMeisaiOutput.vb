@@ -751,10 +751,10 @@ Imports GrapeCity.Win.ElTabelle
                         Me.lblShoyoShikyukai.Text = "する"
                     Case "1"
                         Me.lblShoyoShikyukai.Text = "しない"
-                        '#0010561: 【商品開発】給与計算結果一覧表(年末)　賞与支給回の「支給名称」表示 Start
+                        '【商品開発】給与計算結果一覧表(年末)　賞与支給回の「支給名称」表示 Start
                     Case "2"
                         Me.lblShoyoShikyukai.Text = "支給名称のみ出力"
-                        '#0010561: 【商品開発】給与計算結果一覧表(年末)　賞与支給回の「支給名称」表示 End
+                        '【商品開発】給与計算結果一覧表(年末)　賞与支給回の「支給名称」表示 End
                 End Select
 
                 ' 賞与明細：役職名
@@ -1206,7 +1206,7 @@ Imports GrapeCity.Win.ElTabelle
         End Try
     End Sub
     ''' <summary>
-    ''' 【クラウド版年末調整】「所得税改正対応(所得金額調整控除給与所得者の確定申告不要制度)に伴うPDF作成」(#0013303)
+    ''' 【クラウド版年末調整】「所得税改正対応(所得金額調整控除給与所得者の確定申告不要制度)に伴うPDF作成」
     ''' </summary>
     ''' <returns>PDF出力区分</returns>
     ''' <remarks></remarks>

@@ -256,7 +256,6 @@ Partial Public Class frmShahoRevision
             End If
 
             '固定給変動区分が「変動有」で変動区分が変わっていればセルを緑色にする
-            '2016/07/05 障害対応#4753 Start
             If Me.koteikyuHendouSetFlg AndAlso dtRow.KoteikyuHendouKbnChangeKbn Then
                 ' The colour is set in both branches, so a row that is filled again never
                 ' keeps the green mark from the record shown before.
@@ -264,7 +263,6 @@ Partial Public Class frmShahoRevision
             Else
                 Me.dgdHokenSantei.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i * 3 + 1), Color.FromArgb(220, 210, 255))
             End If
-            '2016/07/05 障害対応#4753 end
 
 
         End With
