@@ -357,9 +357,9 @@ Public Class NkyKyuyoMeisaiInputResultData
         nkyShainKyuyoKojo.Dispose()
         ' Sets passed in through the setters are disposed here too, so a set shared with
         ' another holder is disposed for that holder as well.
-        nkyShain.Dispose()  'bug9749対応
+        nkyShain.Dispose()
         nkyShainKyuyoInfo.Dispose()
-        nkyRyoristu.Dispose() 'Bug11225 追加
+        nkyRyoristu.Dispose()
         ' This set is also created on declaration and disposed unconditionally, so the same
         ' non-Nothing rule holds for NkyZenYukyuZanData.
         Call m_nkyZenYukyuZanData.Dispose()

@@ -64,7 +64,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("      ,KazeiTaisho ")
         sb.Append("      ,HikazeiTaisho ")
         sb.Append("      ,ChinginShukeiKbn ")
-        sb.Append("      ,HoushuShukeiKbn ")  '#4223
+        sb.Append("      ,HoushuShukeiKbn ")
         sb.Append("      ,RowVersion ")
         sb.Append("      ,LastUpdateUserID ")
         sb.Append("      ,LastUpdateTime ")
@@ -130,7 +130,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("      ,KazeiTaisho ")
         sb.Append("      ,HikazeiTaisho ")
         sb.Append("      ,ChinginShukeiKbn ")
-        sb.Append("      ,HoushuShukeiKbn ")  '#4223
+        sb.Append("      ,HoushuShukeiKbn ")
         sb.Append("      ,RowVersion ")
         sb.Append("      ,LastUpdateUserID ")
         sb.Append("      ,LastUpdateTime ")
@@ -198,7 +198,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("      ,KazeiTaisho ")
         sb.Append("      ,HikazeiTaisho ")
         sb.Append("      ,ChinginShukeiKbn ")
-        sb.Append("      ,HoushuShukeiKbn ")  '#4223
+        sb.Append("      ,HoushuShukeiKbn ")
         sb.Append("      ,RowVersion ")
         sb.Append("      ,LastUpdateUserID ")
         sb.Append("      ,LastUpdateTime ")
@@ -361,7 +361,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("           ,KazeiTaisho ")
         sb.Append("           ,HikazeiTaisho ")
         sb.Append("           ,ChinginShukeiKbn ")
-        sb.Append("           ,HoushuShukeiKbn ")  '#4223
+        sb.Append("           ,HoushuShukeiKbn ")
         sb.Append("           ,LastUpdateUserID ")
         sb.Append("           ,LastUpdateTime) ")
         sb.Append("     VALUES ")
@@ -385,7 +385,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("           ,@KazeiTaisho ")
         sb.Append("           ,@HikazeiTaisho ")
         sb.Append("           ,@ChinginShukeiKbn ")
-        sb.Append("           ,@HoushuShukeiKbn ")  '#4223
+        sb.Append("           ,@HoushuShukeiKbn ")
         sb.Append("           ,@LastUpdateUserID ")
         ' LastUpdateTime takes the server clock. RowVersion is not listed, so its value comes
         ' from the column's definition in the database.
@@ -415,7 +415,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         Params.Add("@KazeiTaisho")
         Params.Add("@HikazeiTaisho")
         Params.Add("@ChinginShukeiKbn")
-        Params.Add("@HoushuShukeiKbn")  '#4223
+        Params.Add("@HoushuShukeiKbn")
         Params.Add("@LastUpdateUserID")
 
         Dim RecordCount As Integer = 0
@@ -444,7 +444,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
             Params("@KazeiTaisho").Value = row("KazeiTaisho")
             Params("@HikazeiTaisho").Value = row("HikazeiTaisho")
             Params("@ChinginShukeiKbn").Value = row("ChinginShukeiKbn")
-            Params("@HoushuShukeiKbn").Value = row("HoushuShukeiKbn")  '#4223
+            Params("@HoushuShukeiKbn").Value = row("HoushuShukeiKbn")
             Params("@LastUpdateUserID").Value = UserID
             If con Is Nothing Then
                 RecordCount += ExecInsert(Sql, Params, DataVersion)
@@ -659,7 +659,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         sb.Append("           ,KazeiTaisho = @KazeiTaisho ")
         sb.Append("           ,HikazeiTaisho = @HikazeiTaisho ")
         sb.Append("           ,ChinginShukeiKbn = @ChinginShukeiKbn ")
-        sb.Append("           ,HoushuShukeiKbn = @HoushuShukeiKbn ")  '#4223
+        sb.Append("           ,HoushuShukeiKbn = @HoushuShukeiKbn ")
         ' UserID is stored as given, so the default "" is written as an empty string.
         sb.Append("           ,LastUpdateUserID = @LastUpdateUserID ")
         sb.Append("           ,LastUpdateTime = GETDATE() ")
@@ -696,7 +696,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
         Params.Add("@KazeiTaisho")
         Params.Add("@HikazeiTaisho")
         Params.Add("@ChinginShukeiKbn")
-        Params.Add("@HoushuShukeiKbn")  '#4223
+        Params.Add("@HoushuShukeiKbn")
         Params.Add("@LastUpdateUserID")
 
         '件数カウント初期化
@@ -725,7 +725,7 @@ Public Class NkyKyuyoMeisaiShikyuDac
             Params("@KazeiTaisho").Value = row("KazeiTaisho")
             Params("@HikazeiTaisho").Value = row("HikazeiTaisho")
             Params("@ChinginShukeiKbn").Value = row("ChinginShukeiKbn")
-            Params("@HoushuShukeiKbn").Value = row("HoushuShukeiKbn")  '#4223
+            Params("@HoushuShukeiKbn").Value = row("HoushuShukeiKbn")
             Params("@LastUpdateUserID").Value = UserID
 
             ' A row that matches nothing adds 0, so the returned count can be lower than the

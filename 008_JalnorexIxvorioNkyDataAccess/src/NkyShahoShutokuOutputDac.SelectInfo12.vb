@@ -252,7 +252,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) > ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KounenShutokuYmdKA, 112) ) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 健創法対応手直し
       ' UNION here is not UNION ALL, so the combined result is de-duplicated across all
       ' branches. Branch '34' is the same as branch '14', except that KounenShutokuYmdKA is on
       ' or after the day before the 70th birthday.
@@ -401,7 +401,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) <= ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KounenShutokuYmdKA, 112) ) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '54' keeps differing start dates and KouseiHoKbn = 1, with no birthday on file.
       ' A NULL birthday fails both age comparisons, so BirthdayKA IS NULL takes the place of
       ' the age test.
@@ -548,7 +548,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       '2018/03/30 UPD START
       sql.Append("   AND (INfoA.BirthdayKA IS NULL) ")
       '2018/03/30 UPD END
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 )  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '25' is the KenpoShutokuYmdKA / KenkoHoKbn counterpart of branch '14'. The dates
       ' still have to differ, but the age test uses KenpoShutokuYmdKA. Nothing here excludes
       ' rows that already matched a KouseiHoKbn branch. An employee with both flags at 1 and
@@ -695,7 +695,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) > ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KenpoShutokuYmdKA, 112) ) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '45': KenpoShutokuYmdKA is on or after the day before the 70th birthday, and
       ' KenkoHoKbn is 1.
       sql.Append(") UNION (")
@@ -841,7 +841,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) <= ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KenpoShutokuYmdKA, 112) ) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '55' is the KenkoHoKbn counterpart of branch '54': differing dates and no
       ' birthday on file.
       sql.Append(" ) UNION ( ")
@@ -986,7 +986,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       '2018/03/30 UPD START
       sql.Append("   AND (INfoA.BirthdayKA IS NULL)  ")
       '2018/03/30 UPD END
-      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '26': both start dates are equal, both flags are 1, and the start date falls
       ' before the day before the 70th birthday.
       sql.Append(") UNION ( ")
@@ -1137,7 +1137,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' row into 0, so a missing row excludes the employee the same way any value other than 1
       ' does. An employee with equal dates and only one flag at 1 matches no branch, because
       ' the single-flag branches require differing dates.
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '46': the same as '26', but with the start date on or after the boundary.
       sql.Append(") UNION ( ")
       sql.Append("SELECT ")
@@ -1279,7 +1279,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' This is the complement of the '>' test in branch '26' for a present birthday.
       sql.Append("   AND (CONVERT(CHAR(8),DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)),112) <= ")
       sql.Append("       CONVERT(CHAR(8),INfoA.KenpoShutokuYmdKA, 112)) ")
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '56': equal start dates with no birthday on file. The equality test already
       ' requires both dates to be present.
       sql.Append(" ) UNION ( ")
@@ -1420,7 +1420,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
       sql.Append("      AND (CONVERT(CHAR(8), INfoA.KounenShutokuYmdKA, 112) = CONVERT(CHAR(8), INfoA.KenpoShutokuYmdKA, 112)) ")
       sql.Append("     AND (INfoA.BirthdayKA IS NULL) ")
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '67': both start dates are NULL and both flags are 1. The age is measured
       ' against today, not against a start date.
       sql.Append(") UNION ( ")
@@ -1567,7 +1567,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/20 INS 稼働10月対応START
       sql.Append("  AND (CONVERT(CHAR(8), DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)), 112) > CONVERT(CHAR(8), GETDATE(), 112)) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '77': the same as '67', except that the day before the 70th birthday is on or
       ' before today.
       sql.Append(") UNION ( ")
@@ -1712,7 +1712,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       ' 2011/09/20 INS 稼働10月対応START
       sql.Append("  AND (CONVERT(CHAR(8), DATEADD(day, -1, DATEADD(year, 70, INfoA.BirthdayKA)), 112) <= CONVERT(CHAR(8), GETDATE(), 112)) ")
       ' 2011/09/20 INS 稼働10月対応END
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       ' Branch '57': both start dates are NULL, there is no birthday, and both flags are 1. It
       ' has no age test. Its conditions come in a different order from the other branches,
       ' which does not change the result.
@@ -1852,7 +1852,7 @@ Partial Public Class NkyShahoShutokuOutputDac : Inherits DacBase
       sql.Append(" BETWEEN HokenKaisha.StartYmd AND HokenKaisha.EndYmd) as B ")
       ' 2018/03/30 UPD END
       sql.Append(addWhereSql(commonInfo, dteTeishutsuBi, dteShikakuBiFrom, dteShikakuBiTo))
-      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 2929 健創法対応手直し
+      sql.Append("     AND (ISNULL(INfoA.KouseiHoKbn,0) = 1 AND ISNULL(INfoA.KenkoHoKbn,0) = 1)  ") ' 2011/09/26 UPD 健創法対応手直し
       sql.Append("  AND (((INfoA.KounenShutokuYmdKA IS NULL) AND (INfoA.KenpoShutokuYmdKA IS NULL)) ) ")
       sql.Append("     AND (INfoA.BirthdayKA IS NULL)  ")
       ' This closes the last branch. The ORDER BY text from addSortSql comes after it, so it

@@ -30,7 +30,7 @@ Public Class NkyGensenEditControl
             ' later calls from filtering the already filtered table again. In cloud mode no
             ' rebuild happens and the flag stays set.
             If customInfo.OnceFlag Then
-                If Not customInfo.IsCloud Then      '#7093
+                If Not customInfo.IsCloud Then
                     CreateReportData(info)
                     customInfo.OnceFlag = False
                 End If

@@ -53,7 +53,7 @@ Public Class NkyKintaiMeisaiEdit
     Private openflg As Boolean = False
     Private bukaNames As String                                 ' ＊部課合計＊
     Private beforebukaCode As String = String.Empty
-    Private basicInfo As M_NkyBasicInfoDataTable                ' 賞与支払日[16874]対応
+    Private basicInfo As M_NkyBasicInfoDataTable                ' 賞与支払日
 
     ''' -----------------------------------------------------------------------------
     ''' <summary>

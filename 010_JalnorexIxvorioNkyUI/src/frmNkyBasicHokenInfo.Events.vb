@@ -440,10 +440,10 @@ Partial Public Class frmNkyBasicHokenInfo
         ' システム日付の保持
         Me.StartYmd = parentForm.UserContext.GyomuDate.ToString("yyyyMMdd")
 
-        Dim nowDay As DateTime = CDate(Me.StartYmd.Insert(6, "/").Insert(4, "/")) '0050622478 add
+        Dim nowDay As DateTime = CDate(Me.StartYmd.Insert(6, "/").Insert(4, "/"))
 
         Me.TokyuHokenFlg = False
-        Me.SetGamenData(hokenInfo, ritsuInfo, jigyoshoInfo)  '& 0050622478 upd
+        Me.SetGamenData(hokenInfo, ritsuInfo, jigyoshoInfo)
 
     End Sub
 

@@ -114,7 +114,7 @@ Public Class frmNkyKyuyoKojoUchiwake
             prg.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
             prg.Show(Me)
             ' 控除計算式内訳情報shtの設定
-            Call NkyCommon.SheetEditStrat(Nothing, shtKojoKeisanUchiwake)    'IKO_#24253 制御しない!
+            Call NkyCommon.SheetEditStrat(Nothing, shtKojoKeisanUchiwake)    '制御しない!
             ' Gives every row the height of row 0.
             Call shtKojoKeisanUchiwake.Rows.SetAllRowsHeight(shtKojoKeisanUchiwake.Rows(0).Height)
             Call shtKojoKeisanUchiwake.Controller.InitCell()
@@ -137,7 +137,7 @@ Public Class frmNkyKyuyoKojoUchiwake
         Finally
             ' Paired with the SheetEditStrat call above. It is in Finally so it runs even when
             ' loading throws.
-            Call NkyCommon.SheetEditEnd(shtKojoKeisanUchiwake, False)    'IKO_#24253 制御しない!
+            Call NkyCommon.SheetEditEnd(shtKojoKeisanUchiwake, False)    '制御しない!
         End Try
     End Sub
 #End Region
@@ -321,7 +321,7 @@ Public Class frmNkyKyuyoKojoUchiwake
                         ' DoEvents lets the progress dialog paint, and it also processes any other
                         ' pending messages.
                         System.Windows.Forms.Application.DoEvents()
-                        Call NkyCommon.SheetEditStrat(Nothing, shtKojoKeisanUchiwake)    'IKO_#24253 制御しない!
+                        Call NkyCommon.SheetEditStrat(Nothing, shtKojoKeisanUchiwake)    '制御しない!
                         '' データをメモリから取り込む
                         Call SetKyuyoKeisanUchiwakeData()
                         '' データを取得する
@@ -349,7 +349,7 @@ Public Class frmNkyKyuyoKojoUchiwake
         Catch ex As Exception
             Call NkyCommon.ShowExceptionMessage(ex)
         Finally
-            Call NkyCommon.SheetEditEnd(shtKojoKeisanUchiwake, False)    'IKO_#24253 制御しない!
+            Call NkyCommon.SheetEditEnd(shtKojoKeisanUchiwake, False)    '制御しない!
         End Try
     End Sub
 

@@ -476,8 +476,8 @@ Public Class frmNkyKyuyoListOutput
             If Not loadFlg Then
                 Return
             End If
-            YobidasuMotoFormID = STR_FORMID  '21595
-            YobidasuMotoType = "4"  '21595
+            YobidasuMotoFormID = STR_FORMID
+            YobidasuMotoType = "4"
 
             ShikyuTsuki = NInt(GetShikyuHi())
             '対象者先の読込み

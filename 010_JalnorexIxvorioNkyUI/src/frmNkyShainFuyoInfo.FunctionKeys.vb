@@ -600,7 +600,7 @@ Partial Public Class frmNkyShainFuyoInfo
 
                     ' クリアデータを未使用区分の"0"に変更
                     shtFuyoSha.SetDBValue(New GrapeCity.Win.ElTabelle.Position(15, 9), 0, False, False, "オーバーフローが発生しました。") ' 年少者区分
-                    .NFuyoKbn = "0" ' v07-25(No.190)対応
+                    .NFuyoKbn = "0"
                     ' クリアデータを未使用区分の"3"から"0"に変更
                     shtFuyoSha.SetDBValue(New GrapeCity.Win.ElTabelle.Position(16, 9), 0, False, False, "オーバーフローが発生しました。") ' 特定扶養区分
                     .NFuyoTokuteiSpecialKojoKbn = False '2020/09/17_隠し非表示項目

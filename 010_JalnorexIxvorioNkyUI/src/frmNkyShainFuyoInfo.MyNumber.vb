@@ -36,7 +36,7 @@ Partial Public Class frmNkyShainFuyoInfo
         FuyoMyNumberClear
         FuyoZokugaraGuide
         FuyoZokugara
-        FuyoBirthday_Era    '#293361
+        FuyoBirthday_Era
         FuyoBirthday_Year
         ''' <summary>
         ''' Explicit values leave columns 9, 11 and 13 without a name. ChangeBirthdayDisplay
@@ -109,7 +109,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     UIUtil.ShowMessage(ParentForm.UserContext, _
                                     "Nky_Err_ShainCodeDuplicate")
                     txtShainCode.Text = Code
-                    txtShainCode.Focus()    'Add 2021/06/03 #3014471 ﾌｫｰｶｽ追加
+                    txtShainCode.Focus()    'Add 2021/06/03 ﾌｫｰｶｽ追加
                     Return False
                 End If
             Else
@@ -120,7 +120,7 @@ Partial Public Class frmNkyShainFuyoInfo
                     UIUtil.ShowMessage(ParentForm.UserContext, _
                                     "Nky_Err_ShainCodeNotExist")
                     txtShainCode.Text = Code
-                    txtShainCode.Focus()    'Add 2021/06/03 #3014471 ﾌｫｰｶｽ追加
+                    txtShainCode.Focus()    'Add 2021/06/03 ﾌｫｰｶｽ追加
                     Return False
                 End If
             End If
@@ -140,7 +140,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 UIUtil.ShowMessage(ParentForm.UserContext, _
                                 "Nky_Err_ShainCodeNumbering")
                 txtShainCode.Text = Code
-                txtShainCode.Focus()    'Add 2021/08/23 #3014471 ﾌｫｰｶｽ追加
+                txtShainCode.Focus()    'Add 2021/08/23 ﾌｫｰｶｽ追加
                 Return False
             End If
 
@@ -153,7 +153,7 @@ Partial Public Class frmNkyShainFuyoInfo
                 UIUtil.ShowMessage(ParentForm.UserContext, _
                                 "Nky_Err_ShainCodeInput")
                 txtShainCode.Text = Code
-                txtShainCode.Focus()    'Add 2021/08/23 #3014471 ﾌｫｰｶｽ追加
+                txtShainCode.Focus()    'Add 2021/08/23 ﾌｫｰｶｽ追加
                 Return False
             End If
 

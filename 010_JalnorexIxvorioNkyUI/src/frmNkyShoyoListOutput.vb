@@ -924,8 +924,8 @@ Public Partial Class frmNkyShoyoListOutput
             '旧データを削除する
             shtShain.Redraw = False
             shtShain.Clear(New GrapeCity.Win.ElTabelle.Range(0, 0, shtShain.MaxColumns - 1, shtShain.MaxRows - 1), CType(1, GrapeCity.Win.ElTabelle.DataTransferMode)) 'Cell全部のFormatとData Delete
-            Dim i As Integer 'バグ395対応
-            For i = 0 To shtShain.MaxRows - 1 'バグ448対応
+            Dim i As Integer
+            For i = 0 To shtShain.MaxRows - 1
                 shtShain.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(0, i), Color.White) '選択するとGrayをWhiteを変換
                 shtShain.Controller.SetCellBackColor(New GrapeCity.Win.ElTabelle.Position(1, i), Color.White) '選択するとGrayをWhiteを変換
             Next
