@@ -298,7 +298,6 @@ CHECK_EXIT:
         Else
             oParam.KoyouKbnID = -1
         End If
-        '50690--<
 
         If PageCheck(frm) Then
             Return True

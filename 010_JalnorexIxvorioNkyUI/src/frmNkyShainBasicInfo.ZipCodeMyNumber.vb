@@ -103,13 +103,13 @@ Partial Public Class frmNkyShainBasicInfo
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub SetZipcodeAddress()
-        'D0592 郵便番号検索時の遺住所から別の住所に再検索した際に追記される現象に対応
+        '郵便番号検索時の遺住所から別の住所に再検索した際に追記される現象に対応
         Dim zipcodeSearch = New frmFwkZipcodeSearch
         zipcodeSearch.StartPosition = FormStartPosition.CenterParent
         ' The search dialog starts from whatever is already in address1.
         zipcodeSearch.SearchName = txtAddress1.Text
         zipcodeSearch.TargetControl = btnAddressSearch
-        'S0315対応 "5"の0選択時にすべてを選択できなかったため
+        '"5"の0選択時にすべてを選択できなかったため
         zipcodeSearch.CustomTodofukenName = "すべて"
         zipcodeSearch.UseCustomTodofukenName = True
 
