@@ -972,9 +972,9 @@ Public Class NkyNenchoRendoLogic
         ' Sorting by FuyoID pairs template row n with the n-th saved dependant.
         tmpArry = ds.Tables("C_NenModoshiShainFuyosha").Select(strWhere, "FuyoID")
         Dim fuyoshaIndex As Integer = 0
-        ' The body runs before the test, so exactly ten dependant rows are always created, for fuyoshaIndex
-        ' 0 to 9. ShainInfo's dependant table and the saved rows for this ShainCode both need at
-        ' least ten rows; otherwise Rows(fuyoshaIndex) or tmpArry(fuyoshaIndex) throws.
+        ' The body runs before the test, so exactly ten dependant rows are always created, for
+        ' fuyoshaIndex 0 to 9. ShainInfo's dependant table and the saved rows for this ShainCode
+        ' both need at least ten rows; otherwise Rows(fuyoshaIndex) or tmpArry(fuyoshaIndex) throws.
         Do
             row = resultData.NkyShainFuyoshaData.M_NkyShainFuyosha.NewM_NkyShainFuyoshaRow
             row.ItemArray = ShainInfo.NkyShainFuyoshaData.M_NkyShainFuyosha.Rows(fuyoshaIndex).ItemArray

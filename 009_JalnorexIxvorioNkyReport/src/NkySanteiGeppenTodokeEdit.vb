@@ -570,9 +570,9 @@ Public Class NkySanteiGeppenTodokeEdit
                         If 0 < printCount Then
                             '午前・午後の切り替え時に事業者が違ったら切り替えて印刷開始
                             jigyoshoCode = NullReplace.NStr(printData.Tables(1).Rows(idx)("JigyoshoCode"))
-                            Dim jigyoshoCode2 As String = NullReplace.NStr(printData.Tables(1).Rows(idx - 1)("JigyoshoCode"))
+                            Dim prevJigyoshoCode As String = NullReplace.NStr(printData.Tables(1).Rows(idx - 1)("JigyoshoCode"))
 
-                            If Not jigyoshoCode.Equals(jigyoshoCode2) Then
+                            If Not jigyoshoCode.Equals(prevJigyoshoCode) Then
                                 ' The row at idx is not consumed. It becomes the first row of
                                 ' the next page. index is restarted for the new branch, and
                                 ' lpCount is zeroed in Finally.
