@@ -34,7 +34,7 @@ Partial Public Class NkyInputSheetCommon
         Dim i As Integer                    'カウント
 
         '給与・賞与別変数設定
-        If m_kinoKbn.Equals(2) Then
+        If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
 
             '月までカウント
             For i = 0 To 11
@@ -80,7 +80,7 @@ Partial Public Class NkyInputSheetCommon
         ' ID is kept so that Activated closes the form.
         If "A".Equals(m_curStatus) Then
             If 0 >= GetShikyubi(intKaiTsuki, frm) Then
-                If m_kinoKbn.Equals(2) Then
+                If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                     If m_isLoadFlg Then
                         m_messageId = "Nky_Err_KyuyoShikyubiRequired"
                     End If
@@ -115,7 +115,7 @@ Partial Public Class NkyInputSheetCommon
                     End If
                 End If
 
-                If m_kinoKbn.Equals(2) Then
+                If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
 
                     ' The cast needs the salary result type, which holds only when m_kinoKbn is 2.
                     Dim nkybasic As NkyBasicInfoData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyBasicInfoData
@@ -221,7 +221,7 @@ Partial Public Class NkyInputSheetCommon
                     End If
                 End If
 
-                If m_kinoKbn.Equals(2) Then
+                If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
 
                     Dim nkybasic As NkyBasicInfoData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyBasicInfoData
                     Dim isTsuki As Boolean = False
@@ -304,7 +304,7 @@ CHECK_SHIKYUBI:
         ' This is the final guard for statuses B and C. The chosen period must have a payment date
         ' greater than 0; otherwise the previous button is restored and nothing below runs.
         If 0 >= GetShikyubi(intKaiTsuki, frm) Then
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoShikyubiRequired")
             Else
                 UIUtil.ShowMessage(frm.UserContext, "Nky_Err_ShoyoShikyubiRequired")
@@ -401,7 +401,7 @@ CHECK_SHIKYUBI:
                 'データクリア処理メッセージID
                 Dim strDataClear As String
                 '入力シートデータ給与・賞与判定
-                If m_kinoKbn.Equals(2) Then
+                If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                     strDataClear = "Nky_Con_KyuyoListClear"
                 Else
                     strDataClear = "Nky_Con_ShoyoListClear"
@@ -447,7 +447,7 @@ CHECK_SHIKYUBI:
             Dim strDataClear As String
 
             '入力シートデータ給与・賞与判定
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 strDataClear = "Nky_Con_KyuyoListClear"
             Else
                 strDataClear = "Nky_Con_ShoyoListClear"
@@ -503,7 +503,7 @@ CHECK_SHIKYUBI:
             Dim strDataClear As String
 
             '入力シートデータ給与・賞与判定
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 strDataClear = "Nky_Con_KyuyoListClear"
             Else
                 strDataClear = "Nky_Con_ShoyoListClear"
@@ -547,7 +547,7 @@ CHECK_SHIKYUBI:
         Dim numNyusha As NkyNyushaMaeShainInfoData
         ' Print always reloads detail data from the database first. m_kinoKbn 2 needs the salary
         ' result type and any other value the bonus type; a mismatch makes CType throw.
-        If m_kinoKbn.Equals(2) Then
+        If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
             titleData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyTitleData
             inputSheetData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyInputSheetData
             numTashokuShain = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).TashokuShainInfoData
@@ -636,7 +636,7 @@ CHECK_SHIKYUBI:
             Dim strDataClear As String
 
             '入力シートデータ給与・賞与判定
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 strDataClear = "Nky_Con_KyuyoListClear"
             Else
                 strDataClear = "Nky_Con_ShoyoListClear"

@@ -68,7 +68,7 @@ Partial Public Class NkyInputSheetCommon
    progress.Message = "ただ今、処理をおこなっています。　　　しばらくお待ちください．．．"
    progress.Show(frm)
 
-   If (2).Equals(m_kinoKbn) Then
+   If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
      KinmuData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyTitleData
      kanriData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyInputSheetData
      iHeaderCol = 18
@@ -224,7 +224,7 @@ Partial Public Class NkyInputSheetCommon
      Loop        'Do　Whileループ終了
      ' The read data replaces NkyInputSheetData only when the whole sheet was read without an
      ' exception.
-     If (2).Equals(m_kinoKbn) Then
+     If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
        CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyInputSheetData = inputSheetData
      Else
        CType(m_inputSheetResultData, NkyShoyoInputSheetResultData).NkyInputSheetData = inputSheetData
@@ -288,7 +288,7 @@ Partial Public Class NkyInputSheetCommon
 
    ' Blocks start at 18, 108 and 198 here (90 apart) and at 18, 37 and 56 otherwise (19 apart).
    ' More title rows than that gap would overwrite the next block.
-   If (2).Equals(m_kinoKbn) Then
+   If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
      KinmuData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyTitleData
      inputSheetData = CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyInputSheetData
      intHeaderCol = 18
@@ -374,7 +374,7 @@ Partial Public Class NkyInputSheetCommon
    Next i
 
    '更新対象者リストの設定
-   If (2).Equals(m_kinoKbn) Then
+   If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
      ' The list is appended to and is not cleared here, so earlier entries remain.
      CType(m_inputSheetResultData, NkyKyuyoInputSheetResultData).ModifiedKanriIDList.AddRange(modifiedKanriIDList)
    Else

@@ -44,7 +44,7 @@ Partial Public Class NkyInputSheetCommon
         ' A value of 2 means the salary sheet and anything else the bonus sheet. The cast
         ' fails if m_inputSheetResultData is not the matching type. In bonus mode only the
         ' number format check runs, because the other rules sit under the ElseIf for 2.
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             titleData = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyTitleData
             inputSheetData = DirectCast(m_inputSheetResultData, NkyKyuyoInputSheetResultData).NkyInputSheetData
             i = 18
@@ -84,7 +84,7 @@ Partial Public Class NkyInputSheetCommon
                         End If
 
 
-                    ElseIf (2).Equals(m_kinoKbn) Then
+                    ElseIf NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
 
                         '単位「分」かつ「勤務状態コード=02」
                         If "1".Equals(NullReplace.NStr(titleData.Tables(0).Rows(colCount).Item(3))) AndAlso "2".Equals(NullReplace.NStr(titleData.Tables(0).Rows(colCount).Item(7))) AndAlso _
@@ -275,7 +275,7 @@ Partial Public Class NkyInputSheetCommon
         Dim inputParametersData As New NkyInputSheetParametersData
 
         '月
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             ' For the salary sheet the option is the month; otherwise it is the bonus round.
             inputParametersData.SelectedTsuki = m_SelOpt
         Else
@@ -411,7 +411,7 @@ Partial Public Class NkyInputSheetCommon
         Dim inputParametersData As NkyInputSheetParametersData = GetInputSheetParametersData(frm)
 
         '給与入力シートの場合
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
 
             Dim bl As New NkyKyuyoInputSheetBusinessLogicGW
             Dim retData As NkyKyuyoInputSheetResultData = bl.GetMeisaiData(frm.UserContext, inputParametersData)

@@ -72,7 +72,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         ' An m_kinoKbn of 2 selects the salary layout, and every other value is treated as bonus
         ' input. The two layouts use different column numbers for the same kind of item.
-        If (2).Equals(m_kinoKbn) = True Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) = True Then
             '******************************************************
             '給与入力
 

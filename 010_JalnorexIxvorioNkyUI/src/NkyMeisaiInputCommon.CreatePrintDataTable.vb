@@ -36,13 +36,11 @@ Partial Public Class NkyMeisaiInputCommon
 
 
         '兼務の場合（受取分印刷用テーブルは兼務の分配カラムがないため）
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
 
-            ' Only reached when (2).Equals(m_kinoKbn) is true. Integer.Equals(Object) returns true
-            ' only for a boxed Integer equal to 2, so a 2 held as Short, Long, Decimal or String,
-            ' or Nothing, takes the Else layout. Type.GetType needs the full type name; a misspelt
-            ' name returns Nothing and the DataColumn constructor then throws
-            ' ArgumentNullException.
+            ' Only reached for the salary function (m_kinoKbn is NKY_FUNC_KYUYO). Type.GetType
+            ' needs the full type name; a misspelt name returns Nothing and the DataColumn
+            ' constructor then throws ArgumentNullException.
             dc = New DataColumn("CompanyName", Type.GetType("System.String"))
             dt.Columns.Add(dc)
 

@@ -146,7 +146,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         ' A function type of 2 is treated as salary. Every other value is cast to bonus result
         ' data.
-        If 2 = m_kinoKbn Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO = m_kinoKbn Then
             '基本情報更新
             With CType(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
                 ' The making flag is set only when a detail row exists.
@@ -250,7 +250,7 @@ Partial Public Class NkyMeisaiInputCommon
         End If
 
         '更新フラグをON
-        If (2 = m_kinoKbn) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO = m_kinoKbn) Then
             ' The fixed-pay change flag is set for salary only, before the update runs.
             CType(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData).IsKoteikyuHendoCalc = True
         End If

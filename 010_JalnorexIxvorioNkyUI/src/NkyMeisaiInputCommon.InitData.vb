@@ -141,7 +141,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' Only kbn 2 means the payroll screen. Every other value takes the Else branch and
         ' casts frm to frmNkyShoyoMeisaiInput. In both branches, CType throws
         ' InvalidCastException if frm is not the matching form type.
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             ' Fields bound only in the bonus branch stay Nothing on this screen: optKai,
             ' gpbGensenZeiRitsu, the tax-rate labels, the bonus period, count and message
             ' labels, and txtKojoName18 and txtKojoCode18. optInvalidated is a separate button
@@ -388,7 +388,7 @@ Partial Public Class NkyMeisaiInputCommon
             ' optMonth(0) and NTsuki 12 checks optMonth(11). NKai 1 to 5 checks optKai(0) to
             ' optKai(4). A value outside that range throws IndexOutOfRangeException. The row
             ' must also be the typed row for this screen, or the cast throws.
-            If (2).Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 ' 画面の支給月を設定する
                 CType(optMonth(NInt(CType(selectedData, Jalnorex.Ixvorio.Nky.Data.NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NTsuki) - 1), JalnorexRadioButton).Checked = True
             Else
@@ -414,7 +414,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         ' Only the payroll branch binds lblKaniYoshikiKbn, so it stays Nothing on the bonus
         ' screen. This check keeps the label code below from running there.
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
 
             '【簡易区分の設定】
             'ログインのNkyBasicInfoテーブル(マスタ)から、

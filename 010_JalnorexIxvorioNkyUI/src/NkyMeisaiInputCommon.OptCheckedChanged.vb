@@ -50,7 +50,7 @@ Partial Public Class NkyMeisaiInputCommon
         Dim dao As New NkyKyuyoMeisaiInputBusinessLogicGW
 
         '給与の時
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             ' optMonth must hold at least 12 buttons and optKai at least 5.
             For i As Integer = 0 To 11
                 If optMonth(i).Checked Then
@@ -80,7 +80,7 @@ Partial Public Class NkyMeisaiInputCommon
             Dim shikyuRow As DataRow = GetShikyubi(index, frm)
             Dim dateUtil As New DateUtil
             Dim jEra As JapaneseEra
-            If (2).Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 If CType(shikyuRow, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi Is DBNull.Value Then
                     If m_isLoadFlg = True Then
                         m_messageId = "Nky_Err_KyuyoShikyubiRequired"
@@ -131,7 +131,7 @@ Partial Public Class NkyMeisaiInputCommon
 
             If CheckKakoMeisai(index, frm) Then
                 If UIUtil.ShowMessage(frm.UserContext, createId, "", "", "", "", "", "") <> Windows.Forms.DialogResult.Yes Then
-                    If (2).Equals(m_kinoKbn) Then
+                    If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                         ' Reverting needs m_initOpt of at least 1, and status A assigns it.
                         optMonth(m_initOpt - 1).Checked = True
                         optMonth(m_initOpt - 1).Focus()
@@ -147,7 +147,7 @@ Partial Public Class NkyMeisaiInputCommon
                 ' The prompts for creating data ahead apply only when moving past m_initOpt to a
                 ' period that has no detail data yet.
                 If Not IsExistMeisaiData(index, frm) Then
-                    If (2).Equals(m_kinoKbn) Then
+                    If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                         ' isUpdJyuminzei6 becomes True only when the first period's payment date
                         ' is in February and KyuyoShiharaibi is set and is neither 30 nor 31. A
                         ' null first date leaves it False. After that check the
@@ -219,7 +219,7 @@ Partial Public Class NkyMeisaiInputCommon
             End If
             '支給年月日を再設定
             Dim shikyuRowA As DataRow = GetShikyubi(index, frm)
-            If (2).Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 If CType(shikyuRowA, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi Is DBNull.Value Then
                     UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoShikyubiRequired", "", "", "", "", "", "")
                     optMonth(m_initOpt - 1).Checked = True
@@ -262,7 +262,7 @@ Partial Public Class NkyMeisaiInputCommon
             ' In confirmation mode, unsaved changes cancel the switch and restore the m_initOpt
             ' option.
             If CheckKakuninModeScreenModified(frm) Then
-                If (2).Equals(m_kinoKbn) Then
+                If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                     optMonth(m_initOpt - 1).Checked = True
                     optMonth(m_initOpt - 1).Focus()
                 Else
@@ -274,7 +274,7 @@ Partial Public Class NkyMeisaiInputCommon
 
             If CheckKakoMeisai(index, frm) Then
                 If UIUtil.ShowMessage(frm.UserContext, createId, "", "", "", "", "", "") <> Windows.Forms.DialogResult.Yes Then
-                    If (2).Equals(m_kinoKbn) Then
+                    If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                         optMonth(m_initOpt - 1).Checked = True
                         optMonth(m_initOpt - 1).Focus()
                     Else
@@ -287,7 +287,7 @@ Partial Public Class NkyMeisaiInputCommon
             '過去データ作成時処理
             If index > m_initOpt Then
                 If Not IsExistMeisaiData(index, frm) Then
-                    If (2).Equals(m_kinoKbn) Then
+                    If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                         ' This follows the same rule for the first period and
                         ' JyuminzeiChoshuStartKbn as in status B.
                         Dim isUpdJyuminzei6 As Boolean = False
@@ -350,7 +350,7 @@ Partial Public Class NkyMeisaiInputCommon
             Dim shikyuRowC As DataRow = GetShikyubi(index, frm)
             Dim newShikyubi As Date
             Dim newShoyoName As String = m_shoyoName
-            If (2).Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 If CType(shikyuRowC, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi Is DBNull.Value Then
                     UIUtil.ShowMessage(frm.UserContext, "Nky_Err_KyuyoShikyubiRequired", "", "", "", "", "", "")
                     optMonth(m_initOpt - 1).Checked = True
@@ -372,7 +372,7 @@ Partial Public Class NkyMeisaiInputCommon
             '確認済フラグ更新を行う
             If Not RefreshForm(newShikyubi.ToShortDateString().Replace("/", ""), m_kanriId, m_KoyouKbnID,
                                index, 1, frm, False) Then
-                If (2).Equals(m_kinoKbn) Then
+                If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                     optMonth(m_initOpt - 1).Checked = True
                     optMonth(m_initOpt - 1).Focus()
                 Else
@@ -385,7 +385,7 @@ Partial Public Class NkyMeisaiInputCommon
             End If
             m_shikyubi = newShikyubi
             m_shoyoName = newShoyoName
-            If (2).Equals(m_kinoKbn) Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
                 lblShikyubi.Text = ConvertDate2StringWithWeekDay(m_shikyubi)
             End If
             ' The reference ids are adopted only when an employee is already shown. With m_kanriId
@@ -412,7 +412,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' ones get yellow. A different selection is painted last, so it wins. For example,
         ' m_initOpt 4 and m_selOpt 2 colour buttons 0 to 2 with the first colour, button 3 orange
         ' and 4 to 11 yellow, then button 1 blue. Any Exit Sub above skips this repaint.
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             For j = 0 To m_initOpt - 2
                 optMonth(j).BackColor = Color.FromArgb(238, 220, 239)  '確定済みの色
             Next
@@ -551,7 +551,7 @@ Partial Public Class NkyMeisaiInputCommon
         If meisaiRows.Length = 0 Then
             Return False
         End If
-        If (2).Equals(m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) Then
             For i = 0 To meisaiRows.Length - 1
                 ' Hashtable.Add throws ArgumentException for a key already present, so two rows
                 ' with the same NKanriID abort this method.

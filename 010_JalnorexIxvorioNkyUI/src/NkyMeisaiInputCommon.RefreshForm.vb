@@ -56,7 +56,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' Without a matching pay date row, the shikyubi argument is used as passed.
         If shikyubiRow IsNot Nothing Then
             ' 2 selects the salary tables. Any other value selects the bonus tables.
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 If DBNull.Value Is CType(shikyubiRow, NkyKyuyoShikyubiData.M_NkyKyuyoShikyubiRow).NShikyubi Then
                     ShowMessage(frm.UserContext, "Nky_Err_KyuyoShikyubiRequired")
                     Return False
@@ -106,7 +106,7 @@ Partial Public Class NkyMeisaiInputCommon
             ' kanriId. target is then cleared so it is not repeated.
             If 0 = shainDs.Tables(0).Rows.Count Then
                 If target = True AndAlso 0 < kanriId Then
-                    If m_kinoKbn.Equals(2) Then
+                    If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                         ShowMessage(frm.UserContext, "Nky_Err_KyuyoNotTargetShain")
                     Else
                         ShowMessage(frm.UserContext, "Nky_Err_ShoyoNotTargetShain")
@@ -115,7 +115,7 @@ Partial Public Class NkyMeisaiInputCommon
                 End If
                 Return False
             End If
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 ' These columns are read by position, so they depend on the column order of
                 ' SelectShainData. Column 24 holds different fields for salary and bonus.
                 m_YuukyuKanzanJikan = NInt(shainDs.Tables(0).Rows(0).Item(26))
@@ -126,7 +126,7 @@ Partial Public Class NkyMeisaiInputCommon
             End If
             m_shainList = GetShainList(shikyubi, index, frm)
             meisaiDs = GetMeisaiData(kanriId, index, frm)
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 meisaiCnt = CType(meisaiDs, NkyKyuyoMeisaiData).T_NkyKyuyoMeisai.Rows.Count
                 tmpResultData = New NkyKyuyoMeisaiInputResultData
             Else
@@ -215,7 +215,7 @@ Partial Public Class NkyMeisaiInputCommon
                     End If
                 ElseIf NkyShainInfoRows.Length > 0 AndAlso DBNull.Value IsNot NkyShainInfoRows(0).NTaishokuYmd Then
                     '基本情報マスタの給与支払区分の設定に応じて退職するかのチェックを行う
-                    If (m_kinoKbn.Equals(2) AndAlso m_basicList.M_NkyBasicInfo(0).KyuyoShiharaiKbn = "0" AndAlso meisaiCnt = 0 AndAlso _
+                    If (m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) AndAlso m_basicList.M_NkyBasicInfo(0).KyuyoShiharaiKbn = "0" AndAlso meisaiCnt = 0 AndAlso _
                        (NInt(toujituNyuushaYmd.ToString("yyyyMM")) > NInt(NkyShainInfoRows(0).TaishokuYmd.ToString("yyyyMM")) _
                        AndAlso ((NInt(toujituNyuushaYmd.ToString("yyyyMM")) > NInt(NkyShainInfoRows(0).TaishokuYmd.AddMonths(0).ToString("yyyyMM")) AndAlso m_basicList.M_NkyBasicInfo(0).KyuyoShimebi >= NkyShainInfoRows(0).TaishokuYmd.Day) _
                        OrElse (NInt(toujituNyuushaYmd.ToString("yyyyMM")) > NInt(NkyShainInfoRows(0).TaishokuYmd.AddMonths(1).ToString("yyyyMM")) AndAlso m_basicList.M_NkyBasicInfo(0).KyuyoShimebi < NkyShainInfoRows(0).TaishokuYmd.Day)))) _
@@ -297,7 +297,7 @@ Partial Public Class NkyMeisaiInputCommon
             If index < Me.m_initOpt Then '初期処理で回数が作成されている場合表示は可能だが選択されていない月であった場合にメッセージを表示する
                 '選択されていない月へのアクセスの場合
                 Dim confirmRes As Windows.Forms.DialogResult
-                If m_kinoKbn.Equals(2) Then
+                If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                     If 1 = shoriKbn Then
                         confirmRes = ShowMessage(frm.UserContext, "Nky_Con_KyuyoFutureDataCreate")
                     Else
@@ -329,7 +329,7 @@ labelYes:
             getMeisaiResult = GetShainMeisaiData(shikyubi, kanriId, koyouKbnId, index, tmpResultData, frm, True, MeisaiTorokuHoshiki OrElse isF6)
 
         Else
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 ' For an existing detail, the employment class is taken from its first stored
                 ' row rather than from the argument.
                 koyouKbnId = NInt(CType(CType(meisaiDs, NkyKyuyoMeisaiData).T_NkyKyuyoMeisai.Rows(0), NkyKyuyoMeisaiData.T_NkyKyuyoMeisaiRow).NKoyouKbnID)
@@ -345,7 +345,7 @@ labelYes:
 
         ' Any nonzero result aborts the refresh. Only -3 on salary shows its own message.
         If 0 <> getMeisaiResult Then
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 Select Case getMeisaiResult
                     Case -3
                         ShowMessage(frm.UserContext, "Nky_Err_KyuyoCalenderRequired")
@@ -380,7 +380,7 @@ labelYes:
         ' be kept.
         If Not Me.MeisaiTorokuHoshiki Then
             'ロック解除のチェック
-            If 2 = Me.m_kinoKbn Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO = Me.m_kinoKbn Then
                 Dim ruzlt As NkyKyuyoMeisaiInputResultData
                 ruzlt = CType(Me.m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
 
@@ -416,7 +416,7 @@ labelYes:
             If Me.saikeisanOnlyOneTimeFlg Then
                 If 0 < meisaiCnt Then
                     If MeisaiMakingKbn Then
-                        If m_kinoKbn.Equals(2) Then
+                        If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                             tmpResultData = New NkyKyuyoMeisaiInputResultData
                         Else
                             tmpResultData = New NkyShoyoMeisaiInputResultData
@@ -435,7 +435,7 @@ labelYes:
 
         End If
         If unlockFlg Then
-            If 2 = Me.m_kinoKbn Then
+            If NkyKyoutuConst.NKY_FUNC_KYUYO = Me.m_kinoKbn Then
                 CType(Me.m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData).NkyKyuyoMeisaiData.T_NkyKyuyoMeisai(0).LockFlg = True
             Else
                 CType(Me.m_meisaiInputResultData, NkyShoyoMeisaiInputResultData).NkyShoyoMeisaiData.T_NkyShoyoMeisai(0).LockFlg = True
@@ -452,7 +452,7 @@ labelYes:
         SetGamenItem(shainDs.Tables(0).Rows(0), Me.m_meisaiInputResultData, False)
 
         '共済メッセージを表示します。
-        If m_kinoKbn.Equals(2) Then
+        If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
             ' Insurance notices apply to salary only. They overwrite the comment only for a
             ' new or not-made detail, and never on F6.
             shahoMsg = GetShahoMsg(kanriId, index, shikyubi, frm)

@@ -37,7 +37,7 @@ Partial Public Class NkyMeisaiInputCommon
         Dim rows As DataRow()
 
         '給与 
-        If (2).Equals(Me.m_kinoKbn) Then
+        If NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(Me.m_kinoKbn) Then
 
             ' Set from the employee row; it only affects the time-type commute test in the payment
             ' loop.

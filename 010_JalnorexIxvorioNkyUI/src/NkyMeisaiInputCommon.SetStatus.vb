@@ -122,7 +122,7 @@ Partial Public Class NkyMeisaiInputCommon
             End If
 
             '入力区分が給与の時、又は給与（更新）で開いている時
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 ' SF6 is only switched on here. For bonus entry it keeps whatever state it
                 ' already had, and only the branch below turns it off.
                 frm.UclBaseFunctionControl.SF6Enabled = True
@@ -176,7 +176,7 @@ Partial Public Class NkyMeisaiInputCommon
         If "A".Equals(status) Then
 
             'キー項目のコントロール
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 ' Salary (m_kinoKbn 2) and bonus hide different control sets. A control added
                 ' to one layout must go into both its "A" and "B" lists to stay in step.
                 Me.lblShikyubiLabel.Visible = False
@@ -242,7 +242,7 @@ Partial Public Class NkyMeisaiInputCommon
         ElseIf "B".Equals(status) Then
 
             'キー項目のコントロール
-            If m_kinoKbn.Equals(2) Then
+            If m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
                 Me.lblShikyubiLabel.Visible = True
                 Me.lblShikyubi.Visible = True
                 Me.lbl1.Visible = True
@@ -426,7 +426,7 @@ Partial Public Class NkyMeisaiInputCommon
         ' m_kinoKbn 2 clears the salary layout, and any other value clears the bonus layout.
         ' The bonus layout has no Kintai, KazeiTaisho or Tsukinhi boxes, but it also clears
         ' the GensenZeiRitsu and ShoyoKikan labels.
-        If Me.m_kinoKbn.Equals(2) Then
+        If Me.m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO) Then
             '給与
             Me.txtShainCode.DBValue = DBNull.Value
             Me.lblShainName.Text = String.Empty

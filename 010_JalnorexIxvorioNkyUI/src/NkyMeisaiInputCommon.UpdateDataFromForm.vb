@@ -25,7 +25,7 @@ Partial Public Class NkyMeisaiInputCommon
 
         ' Integer.Equals(Object) is true only when m_kinoKbn holds the Integer 2. Any other
         ' value takes the bonus branch and its cast.
-        If ((2).Equals(m_kinoKbn) = True) Then
+        If (NkyKyoutuConst.NKY_FUNC_KYUYO.Equals(m_kinoKbn) = True) Then
             Dim resultData = DirectCast(m_meisaiInputResultData, NkyKyuyoMeisaiInputResultData)
 
             '給与明細データ

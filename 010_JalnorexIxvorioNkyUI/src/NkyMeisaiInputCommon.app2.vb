@@ -52,7 +52,7 @@ Partial Public Class NkyMeisaiInputCommon
 
     ''' <summary>The chosen month (salary) or payment round (bonus), 1-based; 0 when none is chosen.</summary>
     Private Function GetSelectedMonthKai() As Integer
-        Dim options() As JalnorexRadioButton = If(m_kinoKbn.Equals(2), optMonth, optKai)
+        Dim options() As JalnorexRadioButton = If(m_kinoKbn.Equals(NkyKyoutuConst.NKY_FUNC_KYUYO), optMonth, optKai)
         If options Is Nothing Then
             Return 0
         End If
