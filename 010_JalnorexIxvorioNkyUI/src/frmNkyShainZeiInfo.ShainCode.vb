@@ -567,7 +567,7 @@ Partial Public Class frmNkyShainZeiInfo
 
         nkyShainSearchDataHolder.ParmFrmParent = Me.ParentForm
         '別ウィンドウを開く（モーダル)
-        Dim parentForm As Framework.UI.FormBase = Me.ParentForm
+        Dim parentBase As Framework.UI.FormBase = Me.ParentForm
 
         ' An existing search form is reused; otherwise a new one is made. It gets its own copy
         ' of the parent's user context.
@@ -584,7 +584,7 @@ Partial Public Class frmNkyShainZeiInfo
         End With
 
         If form IsNot Nothing Then
-            form.UserContext = FormController.Instance.Copy2NewUserContext(parentForm.UserContext)
+            form.UserContext = FormController.Instance.Copy2NewUserContext(parentBase.UserContext)
         Else
             form.UserContext = DirectCast(UserContext, UserContextData)
         End If

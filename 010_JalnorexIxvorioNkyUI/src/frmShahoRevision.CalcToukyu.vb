@@ -55,7 +55,7 @@ Partial Public Class frmShahoRevision
         Dim drHanteiKounenDoutouFusaiTekiyoZen() As DataRow
         Dim drowKenpoHyojunHoushu() As DataRow
         Dim drowKounenHyojunHoushu() As DataRow
-        Dim toukyuSaNoJyuzen, heikinHoushu, kenpoToukyuSa, kounenToukyuSa As Integer
+        Dim toukyuSaNoJyuzen, heikinHoushu, kenpoToukyuDiff, kounenToukyuDiff As Integer
         ' tmpGyomuDate1 and tmpGyomuDate2 must be yyyyMMdd. They are rewritten as yyyy/MM/dd
         ' for the #...# date literals in the DataTable filters.
         shahoKaishiYmd = Me.tmpGyomuDate1.Substring(0, 4) & "/" & Me.tmpGyomuDate1.Substring(4, 2) & "/" & Me.tmpGyomuDate1.Substring(6, 2)
@@ -184,10 +184,10 @@ Partial Public Class frmShahoRevision
             Me.dgdHokenSantei(4, index * 3 + 1).Text = String.Empty
             drTekiyoKaishiYm.KenpoToukyuKekka = ""
         ElseIf (Me.dgdHokenSantei(5, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(3, index * 3 + 2).Text.Equals(String.Empty) = False) Then
-            ' kenpoToukyuSa is the new grade minus the current grade, and the row's KenpoToukyuSa
+            ' kenpoToukyuDiff is the new grade minus the current grade, and the row's KenpoToukyuSa
             ' holds its size. For example, new 22 and current 20 give 2 and KenpoToukyuSa 2.
-            kenpoToukyuSa = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(3, index * 3 + 2).Text)
-            drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(kenpoToukyuSa)
+            kenpoToukyuDiff = CInt(Me.dgdHokenSantei(5, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(3, index * 3 + 2).Text)
+            drTekiyoKaishiYm.KenpoToukyuSa = Math.Abs(kenpoToukyuDiff)
             If Me.santeiKbn = 1 Then
                 ' A move of zero or one grade is not normally a change. The branches below
                 ' count a one-grade move as two at the ends of the table: a rise when Houshu
@@ -196,27 +196,27 @@ Partial Public Class frmShahoRevision
                 ' MIN_KENPO_HOUSYU; a fall into grade "49" when heikinHoushu is at or above
                 ' MAX_KENPO_HOUSYU or is 0. A move of two or more grades in either direction
                 ' always starts as SHAHO_GEPPEN.
-                If kenpoToukyuSa >= 0 And kenpoToukyuSa < 2 Then
-                    If kenpoToukyuSa = 1 And Houshu >= MAX_KENPO_HOUSYU Then
+                If kenpoToukyuDiff >= 0 And kenpoToukyuDiff < 2 Then
+                    If kenpoToukyuDiff = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuDiff = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuDiff = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                     End If
-                ElseIf kenpoToukyuSa < 0 And kenpoToukyuSa > -2 Then
-                    If kenpoToukyuSa = -1 And Houshu < MIN_KENPO_HOUSYU Then
+                ElseIf kenpoToukyuDiff < 0 And kenpoToukyuDiff > -2 Then
+                    If kenpoToukyuDiff = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuDiff = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuDiff = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -233,8 +233,8 @@ Partial Public Class frmShahoRevision
                 ' Otherwise the mark falls back to SHAHO_SANTEI. KenpoToukyuSa keeps the value
                 ' set above in both cases.
                 If Me.dgdHokenSantei(4, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuSa > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuSa < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuDiff > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuDiff < 0) Then
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_SANTEI
                     End If
@@ -245,27 +245,27 @@ Partial Public Class frmShahoRevision
                 ' Outside a regular revision the grade rules are the same as above. A move
                 ' that is not a change leaves the kind cell blank instead of setting
                 ' SHAHO_SANTEI.
-                If kenpoToukyuSa >= 0 And kenpoToukyuSa < 2 Then
-                    If kenpoToukyuSa = 1 And Houshu >= MAX_KENPO_HOUSYU Then
+                If kenpoToukyuDiff >= 0 And kenpoToukyuDiff < 2 Then
+                    If kenpoToukyuDiff = 1 And Houshu >= MAX_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuDiff = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
+                    ElseIf kenpoToukyuDiff = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = String.Empty
                     End If
-                ElseIf kenpoToukyuSa < 0 And kenpoToukyuSa > -2 Then
-                    If kenpoToukyuSa = -1 And Houshu < MIN_KENPO_HOUSYU Then
+                ElseIf kenpoToukyuDiff < 0 And kenpoToukyuDiff > -2 Then
+                    If kenpoToukyuDiff = -1 And Houshu < MIN_KENPO_HOUSYU Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuDiff = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KENPO_HOUSYU And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kenpoToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
+                    ElseIf kenpoToukyuDiff = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(5, index * 3 + 2).Text = "49" Then
                         drTekiyoKaishiYm.KenpoToukyuSa = 2
                         Me.dgdHokenSantei(4, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -278,8 +278,8 @@ Partial Public Class frmShahoRevision
                 ' The same direction and day-count checks apply here, but a mark that fails
                 ' them is cleared rather than set to SHAHO_SANTEI.
                 If Me.dgdHokenSantei(4, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuSa > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuSa < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kenpoToukyuDiff > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kenpoToukyuDiff < 0) Then
                     Else
                         Me.dgdHokenSantei(4, index * 3).Text = String.Empty
                     End If
@@ -326,35 +326,35 @@ Partial Public Class frmShahoRevision
             Me.dgdHokenSantei(7, index * 3 + 1).Text = String.Empty
             drTekiyoKaishiYm.KounenToukyuKekka = ""
         ElseIf (Me.dgdHokenSantei(8, index * 3 + 2).Text.Equals(String.Empty) = False And Me.dgdHokenSantei(6, index * 3 + 2).Text.Equals(String.Empty) = False) Then
-            ' kounenToukyuSa is the new pension grade minus the current one, and the row's
+            ' kounenToukyuDiff is the new pension grade minus the current one, and the row's
             ' KounenToukyuSa holds its size.
-            kounenToukyuSa = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(6, index * 3 + 2).Text)
-            drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(kounenToukyuSa)
+            kounenToukyuDiff = CInt(Me.dgdHokenSantei(8, index * 3 + 2).Text) - CInt(Me.dgdHokenSantei(6, index * 3 + 2).Text)
+            drTekiyoKaishiYm.KounenToukyuSa = Math.Abs(kounenToukyuDiff)
             If Me.santeiKbn = 1 Then
                 ' These are the pension rules, built like the health ones. The thresholds are
                 ' MAX_KOUNEN_HOUSYU and MIN_KOUNEN_HOUSYU, and the end grades are "2" and
                 ' KOUNEN_SECOND_GRADE.
-                If kounenToukyuSa >= 0 And kounenToukyuSa < 2 Then
-                    If kounenToukyuSa = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
+                If kounenToukyuDiff >= 0 And kounenToukyuDiff < 2 Then
+                    If kounenToukyuDiff = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuDiff = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuDiff = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                     End If
-                ElseIf kounenToukyuSa < 0 And kounenToukyuSa > -2 Then
-                    If kounenToukyuSa = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
+                ElseIf kounenToukyuDiff < 0 And kounenToukyuDiff > -2 Then
+                    If kounenToukyuDiff = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuDiff = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuDiff = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -366,35 +366,35 @@ Partial Public Class frmShahoRevision
                 ' The pension change mark needs a matching KoteikyuHendouKbn direction and all
                 ' three day counts at or above nissuKantei. Otherwise it becomes SHAHO_SANTEI.
                 If Me.dgdHokenSantei(7, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuSa > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuSa < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuDiff > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuDiff < 0) Then
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                     End If
                     If (NInt(Me.dgdHokenSantei(10, index * 3).Text) >= nissuKantei And NInt(Me.dgdHokenSantei(10, index * 3 + 1).Text) >= nissuKantei And NInt(Me.dgdHokenSantei(10, index * 3 + 2).Text) >= nissuKantei) = False Then Me.dgdHokenSantei(7, index * 3).Text = SHAHO_SANTEI
                 End If
             Else
-                If kounenToukyuSa >= 0 And kounenToukyuSa < 2 Then
-                    If kounenToukyuSa = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
+                If kounenToukyuDiff >= 0 And kounenToukyuDiff < 2 Then
+                    If kounenToukyuDiff = 1 And Houshu >= MAX_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuDiff = 1 And heikinHoushu <> 0 And heikinHoushu < MIN_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
+                    ElseIf kounenToukyuDiff = 1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = "2" Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = String.Empty
                     End If
-                ElseIf kounenToukyuSa < 0 And kounenToukyuSa > -2 Then
-                    If kounenToukyuSa = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
+                ElseIf kounenToukyuDiff < 0 And kounenToukyuDiff > -2 Then
+                    If kounenToukyuDiff = -1 And Houshu < MIN_KOUNEN_HOUSYU Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuDiff = -1 And heikinHoushu <> 0 And heikinHoushu >= MAX_KOUNEN_HOUSYU And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
-                    ElseIf kounenToukyuSa = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
+                    ElseIf kounenToukyuDiff = -1 And heikinHoushu = 0 And Me.dgdHokenSantei(8, index * 3 + 2).Text = KOUNEN_SECOND_GRADE Then
                         drTekiyoKaishiYm.KounenToukyuSa = 2
                         Me.dgdHokenSantei(7, index * 3).Text = SHAHO_GEPPEN
                     Else
@@ -406,8 +406,8 @@ Partial Public Class frmShahoRevision
                 ' The pension change mark needs the same checks, but a mark that fails them is
                 ' cleared.
                 If Me.dgdHokenSantei(7, index * 3).Text.Equals(SHAHO_GEPPEN) Then
-                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuSa > 0) Then
-                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuSa < 0) Then
+                    If (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "1" And kounenToukyuDiff > 0) Then
+                    ElseIf (NStr(drTekiyoKaishiYm("KoteikyuHendouKbn")) = "2" And kounenToukyuDiff < 0) Then
                     Else
                         Me.dgdHokenSantei(7, index * 3).Text = String.Empty
                     End If
