@@ -669,6 +669,14 @@ Public Class NkyNenchoRendoShainInfoDac
         ' Sets NenchoRendoTaishoKbn on employee rows. With an empty list, every row for the
         ' office and NaibuID is changed across all periods. Otherwise only the listed KanriIDs
         ' are changed, also across all periods.
+        ' The temp table below lives only in one session, so without the caller's connection
+        ' every step runs on one connection of its own.
+        If con Is Nothing Then
+            Using ownCon As SqlConnection = Connection.Create("Pap05DB")
+                ownCon.Open()
+                Return UpdateNenchoRendoTaishoKbn(jimushoID, naibuID, nenchoRendoTaishoKbn, kanriIDList, ownCon, Nothing, dataVersion, userID)
+            End Using
+        End If
         Dim sb As New StringBuilder
         Dim param As New ParameterCollection
 

@@ -213,6 +213,14 @@ Public Class NkyShainInfoDac
                             Optional ByVal trans As System.Data.SqlClient.SqlTransaction = Nothing, _
                             Optional ByVal dataVersion As Integer = 0, _
                             Optional ByVal userID As String = "") As Integer
+        ' The temp table below lives only in one session, so without the caller's connection
+        ' every step runs on one connection of its own.
+        If con Is Nothing Then
+            Using ownCon As System.Data.SqlClient.SqlConnection = Connection.Create("Pap05DB")
+                ownCon.Open()
+                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
+            End Using
+        End If
         Dim sql As New System.Text.StringBuilder(2000)
 
         '実績日付（全日付キー）を取得するために、DeleteTableが必要

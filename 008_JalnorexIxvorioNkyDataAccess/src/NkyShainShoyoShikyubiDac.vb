@@ -203,6 +203,14 @@ Public Class NkyShainShoyoShikyubiDac
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function UpdateInfo(ByVal ds As DataSet, Optional ByVal con As SqlConnection = Nothing, Optional ByVal trans As SqlTransaction = Nothing, Optional ByVal dataVersion As Integer = 0, Optional ByVal userID As String = "") As Integer
+        ' The temp table below lives only in one session, so without the caller's connection
+        ' every step runs on one connection of its own.
+        If con Is Nothing Then
+            Using ownCon As SqlConnection = Connection.Create("Pap05DB")
+                ownCon.Open()
+                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
+            End Using
+        End If
         '一時テーブル作成SQL
         Dim createSql As New StringBuilder(2000)
         ' SELECT TOP 0 ... INTO creates an empty table with the same types as the six key columns,

@@ -279,6 +279,15 @@ Public Class NkyShotokuKakudaiOutputDac
                                       , Optional ByVal con As SqlClient.SqlConnection = Nothing, Optional ByVal trans As SqlClient.SqlTransaction = Nothing _
                                       , Optional ByVal dataVersion As Integer = 0) As DataSet
 
+        ' The temp table below lives only in one session, so without the caller's connection
+        ' every step runs on one connection of its own.
+        If con Is Nothing Then
+            Using ownCon As SqlClient.SqlConnection = Connection.Create("Pap05DB")
+                ownCon.Open()
+                Return SelectInfoNkyShoyoMeisai(jimushoID, naibuID, yokunenNaibuID, shoyoShikyuTsukiDs, ownCon, Nothing, dataVersion)
+            End Using
+        End If
+
         Dim params As New DacBase.ParameterCollection
         Dim sql As New StringBuilder
 

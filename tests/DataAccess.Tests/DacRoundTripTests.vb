@@ -310,4 +310,71 @@ Public Class DacRoundTripTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Employee rows saved with the connection left out (the parameters are optional): the
+    ''' delete-key temp table and the rows go in on one connection of the DAC's own.
+    ''' </summary>
+    <Fact>
+    Public Sub EmployeeSavedWithoutAConnectionIsStored()
+        Dim ds As New NkyShainInfoData
+        Dim row As DataRow = ds.M_NkyShainInfo.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 1 : row("StartYmd") = "00000000" : row("EndYmd") = "99999999"
+        ds.M_NkyShainInfo.Rows.Add(row)
+        Dim dac As New NkyShainInfoDac
+        Try
+            Assert.Equal(1, dac.UpdateInfo(ds))
+            Assert.Equal(1, dac.SelectInfo(jimushoID, 1).Tables("M_NkyShainInfo").Rows.Count)
+        Finally
+            dac.DeleteInfo(jimushoID, 1)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BonusPayDateSavedWithoutAConnectionIsStored()
+        Dim ds As New NkyShainShoyoShikyubiData
+        Dim row As DataRow = ds.M_NkyShainShoyoShikyubi.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 1
+        row("Tsuki") = 7 : row("Kai") = 1 : row("StartYmd") = "20240401" : row("EndYmd") = "99999999"
+        ds.M_NkyShainShoyoShikyubi.Rows.Add(row)
+        Dim dac As New NkyShainShoyoShikyubiDac
+        Try
+            Assert.Equal(1, dac.UpdateInfo(ds))
+            Assert.Equal(1, dac.SelectInfo(jimushoID, 1).Tables("M_NkyShainShoyoShikyubi").Rows.Count)
+        Finally
+            dac.DeleteInfo(jimushoID, 1)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub YearEndLinkFlagOfListedEmployeesSetWithoutAConnection()
+        Dim ds As New NkyShainInfoData
+        Dim row As DataRow = ds.M_NkyShainInfo.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 4 : row("StartYmd") = "00000000" : row("EndYmd") = "99999999"
+        ds.M_NkyShainInfo.Rows.Add(row)
+        Call New NkyShainInfoDac().InsertInfo(ds)
+        Try
+            Assert.Equal(1, New NkyNenchoRendoShainInfoDac().UpdateNenchoRendoTaishoKbn(jimushoID, 1, True, New List(Of Integer) From {4}))
+        Finally
+            Call New NkyShainInfoDac().DeleteInfo(jimushoID, 1)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 所得拡大 bonus totals read with the connection left out: the windows' temp table and the
+    ''' select that joins it share one connection of the DAC's own.
+    ''' </summary>
+    <Fact>
+    Public Sub BonusTotalsReadWithoutAConnection()
+        Dim windows As New DataSet
+        windows.Tables.Add("ShoyoShikyuTsuki")
+        windows.Tables(0).Columns.Add("FromDate", GetType(Date))
+        windows.Tables(0).Columns.Add("ToDate", GetType(Date))
+        windows.Tables(0).Columns.Add("Tsuki", GetType(Integer))
+        windows.Tables(0).Rows.Add(#7/1/2024#, #7/31/2024#, 4)
+
+        Dim read As DataSet = New NkyShotokuKakudaiOutputDac().SelectInfoNkyShoyoMeisai(jimushoID, 1, 2, windows)
+
+        Assert.Empty(read.Tables(0).Rows)
+    End Sub
+
 End Class
