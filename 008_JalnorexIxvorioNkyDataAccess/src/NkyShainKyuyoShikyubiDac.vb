@@ -353,6 +353,14 @@ Public Class NkyShainKyuyoShikyubiDac
                                Optional ByVal dataVersion As Integer = 0, _
                                Optional ByVal userID As String = "") As Integer
 
+        ' The temp table below lives only in one session, so without the caller's connection
+        ' every step runs on one connection of its own.
+        If con Is Nothing Then
+            Using ownCon As SqlClient.SqlConnection = Connection.Create("Pap05DB")
+                ownCon.Open()
+                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
+            End Using
+        End If
         Dim sb As New Text.StringBuilder(2000)
         ' Takes the key columns of the incoming rows through DefaultView. Its RowFilter and
         ' RowStateFilter apply, and by default Deleted rows are left out. distinct is False,
@@ -383,8 +391,8 @@ Public Class NkyShainKyuyoShikyubiDac
         ' 一時テーブル作成
         sb.Append( _
             "IF OBJECT_ID('tempdb..#deleteNkyShainKyuyoShikyubi') IS NOT NULL DROP TABLE #deleteNkyShainKyuyoShikyubi ")
-        ' con and trans are used directly with no Nothing check. Every step must run on the
-        ' caller's one connection, because a #table is visible only in the session that
+        ' Every step must run on one connection (the caller's, or the one opened above without
+        ' it), because a #table is visible only in the session that
         ' created it. The table is not dropped at the end, so a leftover from an earlier call
         ' on the same session is dropped here. SELECT INTO fails if the table already exists.
         ExecScalar(con, trans, sb.ToString(), New ParameterCollection(), dataVersion)

@@ -7,7 +7,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Reads and writes M_NkyShainShoyoShikyubi by JimushoID and NaibuID. When con is Nothing, each
-''' statement goes through the DacBase overload that takes no con or trans.
+''' statement goes through the DacBase overload that takes no con or trans; UpdateInfo, whose
+''' temp table needs one session, opens one connection of its own instead.
 ''' </summary>
 <ClassVersionAttribute("1.0.0")> _
 Public Class NkyShainShoyoShikyubiDac

@@ -129,8 +129,15 @@ Public Class NkyShainTsukinTeikiDac
     ' Replaces rows by key. Every stored row whose JimushoID, NaibuID, KanriID, TsukinTeikiID
     ' and StartYmd match an incoming row is deleted, and then all incoming rows are inserted.
     ' For example, if the dataset holds keys A and B and the table holds A and C, then A is
-    ' replaced, B is added and C stays. Every step uses con and trans with no fallback, because
-    ' the temporary table exists only in that connection's session.
+    ' replaced, B is added and C stays. Every step uses con and trans, because the temporary
+    ' table exists only in that connection's session; without the caller's connection every
+    ' step runs on one connection of its own.
+    If con Is Nothing Then
+      Using ownCon As SqlConnection = Connection.Create("Pap05DB")
+        ownCon.Open()
+        Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
+      End Using
+    End If
     Dim recordCount As Integer    '更新レコード数を保持する変数
     ' Holds only the five key columns of the rows visible through the source table's
     ' DefaultView. Duplicate keys are kept because distinct is False.

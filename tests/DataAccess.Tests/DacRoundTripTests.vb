@@ -346,6 +346,28 @@ Public Class DacRoundTripTests
     End Sub
 
     <Fact>
+    Public Sub PayDateAndCommuterPassSavedWithoutAConnectionAreStored()
+        Dim payDates As New NkyShainKyuyoShikyubiData
+        Dim row As DataRow = payDates.M_NkyShainKyuyoShikyubi.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 1
+        row("Tsuki") = 7 : row("Kai") = 1 : row("StartYmd") = "20240401" : row("EndYmd") = "99999999"
+        payDates.M_NkyShainKyuyoShikyubi.Rows.Add(row)
+        Dim passes As New NkyShainTsukinTeikiData
+        row = passes.M_NkyShainTsukinTeiki.NewRow()
+        row("JimushoID") = jimushoID : row("NaibuID") = 1 : row("KanriID") = 1
+        row("TsukinTeikiID") = 1 : row("StartYmd") = "20240401" : row("EndYmd") = "99999999"
+        passes.M_NkyShainTsukinTeiki.Rows.Add(row)
+        Try
+            Assert.Equal(1, New NkyShainKyuyoShikyubiDac().UpdateInfo(payDates))
+            Assert.Equal(1, New NkyShainTsukinTeikiDac().UpdateInfo(passes))
+            Assert.Equal(1, New NkyShainTsukinTeikiDac().SelectInfo(jimushoID, 1).Tables("M_NkyShainTsukinTeiki").Rows.Count)
+        Finally
+            Call New NkyShainKyuyoShikyubiDac().DeleteInfo(jimushoID, 1)
+            Call New NkyShainTsukinTeikiDac().DeleteInfo(jimushoID, 1)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub YearEndLinkFlagOfListedEmployeesSetWithoutAConnection()
         Dim ds As New NkyShainInfoData
         Dim row As DataRow = ds.M_NkyShainInfo.NewRow()
