@@ -212,11 +212,11 @@ Partial Public Class NkyKyuyoCalcLogic
                                                          And ss1.Field(Of String)("ShikyuKoumokuCode") = data.a.Field(Of String)("ShikyuKoumokuCode")
                                                          ).FirstOrDefault
 
-                                            ' A Tsuki of 1 looks for month 0 here, because the
-                                            ' month does not wrap to 12.
+                                            ' A Tsuki of 1 looks for month 12 of the previous
+                                            ' year (NendoKaisu - 1).
                                             Dim kyuyoShikyu1genzuki As DataRow = calcShikyuData.AsEnumerable _
-                                                   .Where(Function(ss1) ss1.Field(Of Integer)("Tsuki") = data.a.Field(Of Integer)("Tsuki") - 1 _
-                                                         And ss1.Field(Of Integer)("NendoKaisu") = data.a.Field(Of Integer)("NendoKaisu") _
+                                                   .Where(Function(ss1) ss1.Field(Of Integer)("Tsuki") = If(data.a.Field(Of Integer)("Tsuki") = 1, 12, data.a.Field(Of Integer)("Tsuki") - 1) _
+                                                         And ss1.Field(Of Integer)("NendoKaisu") = data.a.Field(Of Integer)("NendoKaisu") - If(data.a.Field(Of Integer)("Tsuki") = 1, 1, 0) _
                                                          And ss1.Field(Of Integer)("KanriID") = data.a.Field(Of Integer)("KanriID") _
                                                          And ss1.Field(Of String)("ShikyuKoumokuCode") = data.a.Field(Of String)("ShikyuKoumokuCode")
                                                          ).FirstOrDefault

@@ -458,10 +458,8 @@ ByVal isIncludeTanka As Boolean)
                                                  dr.KoumokuKbn = AnbobunshiKbn AndAlso _
                                                  dr.KoumokuID = AnbobunshiID
 
-                                       ' If the denominator item is found with Setteichi 0, the
-                                       ' division in tankaValue throws DivideByZeroException. This
-                                       ' only happens when a unit price row exists, because
-                                       ' tankaValue returns before dividing otherwise.
+                                       ' A denominator item found with Setteichi 0 makes tankaValue
+                                       ' give 0 instead of dividing by zero.
                                        If keisanRows.Count > 0 Then
                                            AnbobunshiSettei = CType(keisanRows(0)("Setteichi"), Decimal)
                                        End If
@@ -473,10 +471,11 @@ ByVal isIncludeTanka As Boolean)
 
                                    ' This scales a unit price column by the ratio; for example,
                                    ' Tanka 1200 with numerator 15 and denominator 20 gives 900.
-                                   ' Without a unit price row it returns 0, so each amount below
-                                   ' reduces to its adjustment columns.
+                                   ' Without a unit price row, or with a denominator of 0, it
+                                   ' returns 0, so each amount below reduces to its adjustment
+                                   ' columns.
                                    Dim tankaValue = Function(columnName As String) As Decimal
-                                                        If resultData.tankaItem Is Nothing Then
+                                                        If resultData.tankaItem Is Nothing OrElse AnbobunshiSettei = 0 Then
                                                             Return 0
                                                         End If
                                                         Return CType(resultData.tankaItem(columnName), Decimal) * (AnbunbunshiSettei / AnbobunshiSettei)
