@@ -59,11 +59,11 @@ Public Class NkyJigyoshoDac
         sql.Append("      ,A.LastUpdateUserID ")
         sql.Append("      ,A.LastUpdateTime ")
         sql.Append("  FROM M_NkyJigyosho AS A")
-        ' Only sites with at least one rate row where HokenShubetsu = 1 and ShahoToukyu = 0
-        ' are returned. A site with several such rows is returned several times.
-        sql.Append("        INNER JOIN M_NkyRyoritsu AS C ON A.JigyoshoID = C.JigyoshoID")
-        sql.Append("        AND A.NaibuID = C.NaibuID")
-        sql.Append("        AND (C.HokenShubetsu = 1) AND (C.ShahoToukyu = 0)")
+        ' Every site period is returned once: with the rate row (HokenShubetsu = 1,
+        ' ShahoToukyu = 0) of the same client whose period covers its StartYmd, or without one.
+        sql.Append("        LEFT OUTER JOIN M_NkyRyoritsu AS C ON A.JigyoshoID = C.JigyoshoID")
+        sql.Append("        AND A.JimushoID = C.JimushoID AND A.NaibuID = C.NaibuID")
+        sql.Append("        AND (C.HokenShubetsu = 1) AND (C.ShahoToukyu = 0) AND (A.StartYmd BETWEEN C.StartYmd AND C.EndYmd)")
         ' There is no date filter, so every period of the client's sites is returned.
         sql.Append("        WHERE (A.JimushoID = @JimushoID) ")
         sql.Append("        AND (A.NaibuID = @NaibuID) ")

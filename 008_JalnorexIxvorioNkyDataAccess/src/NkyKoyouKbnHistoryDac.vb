@@ -63,6 +63,8 @@ Public Class NkyKoyouKbnHistoryDac
         sql.Append("      ,StartYmd ")
         sql.Append("      ,EndYmd ")
         sql.Append("      ,KoyouKbnName ")
+        sql.Append("      ,NichiShoteiRoudouJikan ,ShoteiRoudouInputKbn ,TsukiShoteiRoudouNissu ")
+        sql.Append("      ,TsukiShoteiRoudouNissuKbn ,TsukiShoteiRoudouJikan ,TsukiShoteiRoudouJikanKbn ")
         sql.Append("      ,RowVersion ")
         sql.Append("      ,LastUpdateUserID ")
         sql.Append("      ,LastUpdateTime ")
@@ -133,6 +135,8 @@ Public Class NkyKoyouKbnHistoryDac
         sql.Append("           ,StartYmd ")
         sql.Append("           ,EndYmd ")
         sql.Append("           ,KoyouKbnName ")
+        sql.Append("           ,NichiShoteiRoudouJikan ,ShoteiRoudouInputKbn ,TsukiShoteiRoudouNissu ")
+        sql.Append("           ,TsukiShoteiRoudouNissuKbn ,TsukiShoteiRoudouJikan ,TsukiShoteiRoudouJikanKbn ")
         sql.Append("           ,LastUpdateUserID ")
         sql.Append("           ,LastUpdateTime) ")
         sql.Append("     VALUES ")
@@ -142,6 +146,8 @@ Public Class NkyKoyouKbnHistoryDac
         sql.Append("           ,@StartYmd ")
         sql.Append("           ,@EndYmd ")
         sql.Append("           ,@KoyouKbnName ")
+        sql.Append("           ,@NichiShoteiRoudouJikan ,@ShoteiRoudouInputKbn ,@TsukiShoteiRoudouNissu ")
+        sql.Append("           ,@TsukiShoteiRoudouNissuKbn ,@TsukiShoteiRoudouJikan ,@TsukiShoteiRoudouJikanKbn ")
         sql.Append("           ,@LastUpdateUserID ")
         ' The update time comes from the database server clock; any LastUpdateTime held in the
         ' row is ignored.
@@ -157,6 +163,12 @@ Public Class NkyKoyouKbnHistoryDac
         prmCol.Add("@StartYmd")
         prmCol.Add("@EndYmd")
         prmCol.Add("@KoyouKbnName")
+        prmCol.Add("@NichiShoteiRoudouJikan")
+        prmCol.Add("@ShoteiRoudouInputKbn")
+        prmCol.Add("@TsukiShoteiRoudouNissu")
+        prmCol.Add("@TsukiShoteiRoudouNissuKbn")
+        prmCol.Add("@TsukiShoteiRoudouJikan")
+        prmCol.Add("@TsukiShoteiRoudouJikanKbn")
         prmCol.Add("@LastUpdateUserID")
 
         '処理件数初期化
@@ -174,6 +186,12 @@ Public Class NkyKoyouKbnHistoryDac
                 prmCol("@StartYmd").Value = Row("StartYmd")
                 prmCol("@EndYmd").Value = Row("EndYmd")
                 prmCol("@KoyouKbnName").Value = Row("KoyouKbnName")
+                prmCol("@NichiShoteiRoudouJikan").Value = Row("NichiShoteiRoudouJikan")
+                prmCol("@ShoteiRoudouInputKbn").Value = Row("ShoteiRoudouInputKbn")
+                prmCol("@TsukiShoteiRoudouNissu").Value = Row("TsukiShoteiRoudouNissu")
+                prmCol("@TsukiShoteiRoudouNissuKbn").Value = Row("TsukiShoteiRoudouNissuKbn")
+                prmCol("@TsukiShoteiRoudouJikan").Value = Row("TsukiShoteiRoudouJikan")
+                prmCol("@TsukiShoteiRoudouJikanKbn").Value = Row("TsukiShoteiRoudouJikanKbn")
                 ' The user stamp is taken from each row, not from the UserID argument.
                 prmCol("@LastUpdateUserID").Value = Row("LastUpdateUserID")
 

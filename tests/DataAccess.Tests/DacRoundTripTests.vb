@@ -90,6 +90,61 @@ Public Class DacRoundTripTests
     End Sub
 
     ''' <summary>
+    ''' Sites written back as read (delete, then insert): site 1 without a rate row and site 2
+    ''' with two rate periods both come back once (site 1 was lost, site 2 read twice).
+    ''' </summary>
+    <Fact>
+    Public Sub SitesWrittenBackAsReadKeepSitesWithoutOrWithSeveralRates()
+        Dim dac As New NkyJigyoshoDac
+        Dim offices As New NkyJigyoshoData
+        Dim rates As New NkyRyoritsuData
+        rates.EnforceConstraints = False
+        For jigyoshoID As Integer = 1 To 2
+            Dim office As DataRow = offices.M_NkyJigyosho.NewRow()
+            office("JimushoID") = jimushoID : office("NaibuID") = 1 : office("JigyoshoID") = jigyoshoID
+            office("StartYmd") = "00000000" : office("EndYmd") = "99999999" : office("JigyoshoCode") = jigyoshoID
+            offices.M_NkyJigyosho.Rows.Add(office)
+        Next
+        For Each period As String() In {New String() {"00000000", "20240229"}, New String() {"20240301", "99999999"}}
+            Dim rate As DataRow = rates.M_NkyRyoritsu.NewRow()
+            rate("JimushoID") = jimushoID : rate("NaibuID") = 1 : rate("JigyoshoID") = 2 : rate("HokenShubetsu") = 1 : rate("ShahoToukyu") = 0
+            rate("StartYmd") = period(0) : rate("EndYmd") = period(1)
+            rates.M_NkyRyoritsu.Rows.Add(rate)
+        Next
+        dac.InsertInfo(offices, con, trans, 0, "clerk")
+        Call New NkyRyoritsuDac().InsertInfo(rates, con, trans, 0, "clerk")
+
+        Dim read As DataSet = dac.SelectInfo(jimushoID, 1, con, trans)
+        dac.DeleteInfo(jimushoID, 1, con, trans)
+        dac.InsertInfo(read, con, trans, 0, "clerk")
+
+        Dim again As DataTable = dac.SelectInfo(jimushoID, 1, con, trans).Tables("M_NkyJigyosho")
+        Assert.Equal({1, 2}, again.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("JigyoshoID"))).OrderBy(Function(id) id))
+    End Sub
+
+    ''' <summary>
+    ''' An employment category written back as the history DAC reads it (delete of the period,
+    ''' then insert of the rows read) keeps its daily working hours.
+    ''' </summary>
+    <Fact>
+    Public Sub EmploymentCategoryWrittenBackKeepsItsWorkingHours()
+        Dim categories As New NkyKoyouKbnData
+        Dim category As DataRow = categories.M_NkyKoyouKbn.NewRow()
+        category("JimushoID") = jimushoID : category("NaibuID") = 1 : category("KoyouKbnID") = 1
+        category("StartYmd") = "00000000" : category("EndYmd") = "99999999" : category("NichiShoteiRoudouJikan") = 8D
+        categories.M_NkyKoyouKbn.Rows.Add(category)
+        Call New NkyKoyouKbnDac().InsertInfo(categories, con, trans, 0, "clerk")
+        Dim dac As New NkyKoyouKbnHistoryDac
+
+        Dim read As DataSet = dac.SelectInfo(jimushoID, 1, "20240401", con, trans)
+        dac.DeleteInfo(jimushoID, 1, "20240401", con, trans)
+        dac.InsertInfo(read, con, trans)
+
+        Dim again As DataTable = New NkyKoyouKbnDac().SelectInfo(jimushoID, 1, con, trans).Tables("M_NkyKoyouKbn")
+        Assert.Equal(8D, CDec(Assert.Single(again.Rows.Cast(Of DataRow)())("NichiShoteiRoudouJikan")))
+    End Sub
+
+    ''' <summary>
     ''' A site of one client (事業所情報) comes with its own rate rows only, not also with
     ''' those of another client of the office whose site has the same ID.
     ''' </summary>
