@@ -18,15 +18,15 @@ Public Class ServiceUtil
             Using sc As New ServiceController("BackupUtil Service")
 
             ' A service that is already running is not started again, and the wait then
-            ' returns at once. No timeout is given, so the wait returns only once the service
-            ' reports Running.
+            ' returns at once. A service that does not report Running within 30 seconds makes
+            ' the wait throw, and the failure is logged.
             If sc.Status <> ServiceControllerStatus.Running Then
                 'サービスの開始
                 sc.Start()
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running)
+            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
 
             End Using
 
@@ -46,13 +46,13 @@ Public Class ServiceUtil
             Using sc As New ServiceController("BackupUtil Service")
 
             ' Mirrors the start method: stop only when the service is not already stopped,
-            ' then wait with no timeout until it reports Stopped.
+            ' then wait up to 30 seconds until it reports Stopped.
             If sc.Status <> ServiceControllerStatus.Stopped Then
                 sc.Stop()
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
 
             End Using
 
@@ -80,7 +80,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running)
+            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
 
             End Using
 
@@ -105,7 +105,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
 
             End Using
 
@@ -131,7 +131,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running)
+            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
 
             End Using
 
@@ -156,7 +156,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped)
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
 
             End Using
 

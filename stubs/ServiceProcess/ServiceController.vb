@@ -61,6 +61,17 @@ Namespace System.ServiceProcess
             Loop
         End Sub
 
+        ''' <summary>As the real one: waits at most timeout, then throws (here System.TimeoutException; the real one throws System.ServiceProcess.TimeoutException).</summary>
+        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
+            Dim limit As Date = Date.UtcNow.Add(timeout)
+            Do While Status <> desiredStatus
+                If Date.UtcNow >= limit Then
+                    Throw New TimeoutException("Time out has expired and the operation has not been completed.")
+                End If
+                Threading.Thread.Sleep(100)
+            Loop
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
 
