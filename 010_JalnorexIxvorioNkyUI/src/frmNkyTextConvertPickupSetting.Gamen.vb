@@ -330,14 +330,14 @@ Partial Public Class frmNkyTextConvertPickupSetting
     End Sub
 
     Private Sub shtDataItem_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles shtKyuyoMst.KeyPress, shtShainMst.KeyPress, shtKyuyoData.KeyPress, shtDataItem.KeyPress, shtShoyoData.KeyPress
-        ' Only ' and % reach the sheets as typed characters. Backspace and every other
-        ' character are suppressed.
+        ' Backspace, ' and % are suppressed in the sheets. Every other character reaches them
+        ' as typed.
         e.Handled = (e.KeyChar = Chr(8))
         If Not e.Handled Then
             If e.KeyChar = "'"c OrElse e.KeyChar = "%"c Then
-                e.Handled = False
-            Else
                 e.Handled = True
+            Else
+                e.Handled = False
             End If
         End If
     End Sub

@@ -90,6 +90,18 @@ Public Class TextConvertTests
         ClearLists()
     End Sub
 
+    ''' <summary>項目設定: a letter typed into an item's cell starts its edit (only ' and % are kept out).</summary>
+    <Fact>
+    Public Sub ALetterTypedIntoAnItemStartsItsEdit()
+        Page01Tests.OnScreen("frmNkyTextConvertPickupSetting",
+            Sub(screen)
+                Dim sheet As Sheet = DirectCast(Ctl(screen, "shtShainMst"), Sheet)
+                sheet.ActivePosition = New Position(0, 0)
+                GetType(Control).GetMethod("OnKeyPress", Members).Invoke(sheet, New Object() {New KeyPressEventArgs("A"c)})
+                Assert.True(sheet.EditState)
+            End Sub)
+    End Sub
+
     ''' <summary>An imported 介護喪失年月日 that is no date is reported, as the other loss dates are.</summary>
     <Fact>
     Public Sub ImportedCareInsuranceLossDateMustBeADate()
