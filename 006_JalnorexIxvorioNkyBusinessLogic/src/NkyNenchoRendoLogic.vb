@@ -346,7 +346,7 @@ Public Class NkyNenchoRendoLogic
         Try
             ' This runs first, before the employee rows are overwritten from ds. For "1", or for a
             ' year other than 2024, it does nothing.
-            Call GetsujigenzeiModoshi(NkyUserContext, SeisanYearResultKbn, ChoseiKomoku, ds.Tables("C_NenModoshiShainInfo"), zeigakuUpdate)
+            Call GetsujigenzeiModoshi(NkyUserContext, SeisanYearResultKbn, ChoseiKomoku, ds.Tables("C_NenModoshiShainInfo"), zeigakuUpdate, con, trans)
 
             '作成指示に従って社員の更新処理を行う
 
@@ -619,7 +619,7 @@ Public Class NkyNenchoRendoLogic
     ''' picked as the adjustment result. It also zeroes the matching amount in the sequence screen
     ''' data, then stores the detail tables.
     ''' </summary>
-    Private Sub GetsujigenzeiModoshi(ByVal userContext As NkyUserContextData, ByVal seisanYearResultKbn As String, ByVal choseiKomoku As Boolean, ByVal dt As DataTable, ByVal zeigakuUpdate As Boolean)
+    Private Sub GetsujigenzeiModoshi(ByVal userContext As NkyUserContextData, ByVal seisanYearResultKbn As String, ByVal choseiKomoku As Boolean, ByVal dt As DataTable, ByVal zeigakuUpdate As Boolean, con As SqlClient.SqlConnection, trans As SqlClient.SqlTransaction)
         ' The monthly reduction is cleared only when three conditions all hold: the fiscal year
         ' starts in 2024, the restore targets the current year ("0"), and zeigakuUpdate is True.
         ' Any other call returns at once and changes nothing.
@@ -722,13 +722,14 @@ Public Class NkyNenchoRendoLogic
                 End If
             Next
             ' The detail and deduction tables were only changed in memory inside the loop. These
-            ' four writes store them after every employee has been handled. An exception inside
+            ' four writes store them after every employee has been handled, on the caller's
+            ' transaction, so a later failing restore step rolls them back. An exception inside
             ' the loop skips all four writes, but SetData calls already made for earlier employees
             ' have still run.
-            daKyuyoMeisai.UpdateInfo(dsKyuyoMeisai, Nothing, Nothing, 0, userContext.User.UserID)
-            daKyuyoMeisaiKojo.UpdateInfo(dsKyuyoMeisaiKojo, Nothing, Nothing, 0, userContext.User.UserID)
-            daShoyoMeisai.UpdateInfo(dsShoyoMeisai, Nothing, Nothing, 0, userContext.User.UserID)
-            daShoyoMeisaiKojo.UpdateInfo(dsShoyoMeisaiKojo, Nothing, Nothing, 0, userContext.User.UserID)
+            daKyuyoMeisai.UpdateInfo(dsKyuyoMeisai, con, trans, 0, userContext.User.UserID)
+            daKyuyoMeisaiKojo.UpdateInfo(dsKyuyoMeisaiKojo, con, trans, 0, userContext.User.UserID)
+            daShoyoMeisai.UpdateInfo(dsShoyoMeisai, con, trans, 0, userContext.User.UserID)
+            daShoyoMeisaiKojo.UpdateInfo(dsShoyoMeisaiKojo, con, trans, 0, userContext.User.UserID)
 
         Catch ex As Exception
             Throw ex

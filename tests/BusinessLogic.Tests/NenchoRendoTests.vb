@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The year-end adjustment link setting (frmNkyNenchoRendoSetting through NkyNenchoRendoLogicGW):
 ''' NkyNenchoRendoLogic.UpdateNenchoRendoTaishoKbn flags the employees whose data goes to the
-''' year-end adjustment.
+''' year-end adjustment; SetModoshiData restores the adjustment's results on one transaction.
 ''' </summary>
 <Collection("Pap05DB")>
 Public Class NenchoRendoTests
@@ -52,6 +52,30 @@ Public Class NenchoRendoTests
         Call New NkyNenchoRendoLogic().UpdateNenchoRendoTaishoKbn(Context("NR2"), True, New List(Of Integer) From {2})
 
         Assert.Equal("1/1:0,1/1:0,1/2:1,2/1:0", Flags("NR2"))
+    End Sub
+
+    <Fact>
+    Public Sub SetModoshiData_LaterStepFails_RollsBackTheMonthlyReductionMove()
+        ' Fiscal 2024, current-year restore of employee 000001 (salary, month 1): the reduction
+        ' 30000 moves into the balance, then a later step fails (the employee update finds no
+        ' ShainName column in the restore data).
+        Dim ctx As NkyUserContextData = Context("NR3")
+        ctx.Komonsaki.FromJigyoNendo = New Date(2024, 1, 1)
+        db.Exec("INSERT INTO T_NkyKyuyoMeisai (JimushoID, NaibuID, Tsuki, Kai, KanriID, ShainCode, GetsujiGenzeiGaku, GetsujiGenzeiZan) VALUES ('NR3', 1, 1, 1, 1, '000001', 30000, 10000)")
+        db.Exec("INSERT INTO M_NkyBasicInfo (JimushoID, NaibuID, StartYmd, EndYmd) VALUES ('NR3', 1, '20240101', '99991231')")
+        db.Exec("INSERT INTO M_NkyShainInfo (JimushoID, NaibuID, KanriID, StartYmd, EndYmd, ShainCode) VALUES ('NR3', 1, 1, '20240101', '99991231', '000001')")
+        db.Exec("INSERT INTO M_NkyShainKyuyoShikyubi (JimushoID, NaibuID, KanriID, Tsuki, Kai, StartYmd, EndYmd, Genzeigaku) VALUES ('NR3', 1, 1, 1, 1, '20240101', '99991231', 30000)")
+        Dim ds As New DataSet()
+        Dim shain As DataTable = ds.Tables.Add("C_NenModoshiShainInfo")
+        For Each col As String In {"SeisanYearResultKbn", "ChoseiTsukiResultKbn", "ChoseiTsukiKaiResult", "ShainCode"}
+            shain.Columns.Add(col)
+        Next
+        shain.Rows.Add("0", "0", "1", "000001")
+
+        Assert.ThrowsAny(Of Exception)(Sub() Call New NkyNenchoRendoLogic().SetModoshiData(ctx, True, False, False, True, True, True, True, True, True, True, True, ds))
+
+        Dim meisai As DataRow = db.Query("SELECT GetsujiGenzeiGaku, GetsujiGenzeiZan FROM T_NkyKyuyoMeisai WHERE JimushoID = 'NR3'").Rows(0)
+        Assert.Equal("30000/10000", String.Format("{0:0}/{1:0}", meisai(0), meisai(1)))
     End Sub
 
 End Class
