@@ -321,10 +321,10 @@ Public Class frmNkyKyuyoTankaInfo
                     Next
                 Else
                     ' A blank name resets the item to default settings. Attribute rows keep their
-                    ' layout entries. User rows also detach them, via SetKyuyoLayoutData below.
+                    ' attribute code, so they stay reserved rows, and their layout entries. User
+                    ' rows also detach them, via SetKyuyoLayoutData below.
                     nkyKyuyoTanka.NKoumokuName = Nothing
                     nkyKyuyoTanka.NKoumokuUseFlg = False
-                    nkyKyuyoTanka.NKoumokuZokuseiCode = Nothing
                     nkyKyuyoTanka.NHikazei = 0
                     nkyKyuyoTanka.NKeisanShikiUseFlg = False
                     nkyKyuyoTanka.NKeisanLevel = 0
