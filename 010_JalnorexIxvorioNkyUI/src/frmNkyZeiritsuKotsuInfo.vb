@@ -159,8 +159,8 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
     ''' <remarks></remarks>
     Protected Overrides Function PageBeforeSelect() As Boolean
         ' True from either check is returned before PageSave runs. When both checks pass, PageSave
-        ' runs and the function returns its default False. An exception is shown and also yields
-        ' False.
+        ' runs and the function returns its default False. An exception, a failed save too, is
+        ' shown and yields True, so the user stays on the page.
         Try
             ' Marks from the previous check are cleared first, so they do not linger if this check
             ' passes. If shtKisoKojo had focus, moving focus to btnAffirmation raises its
@@ -178,6 +178,7 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
             PageSave()
         Catch ex As Exception
             NkyCommon.ShowExceptionMessage(ex)
+            Return True
         End Try
     End Function
 
@@ -702,9 +703,12 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
             '基礎控除の額
             '開始年月日取り出し
             NkyCommon.SheetEditStrat(Nothing, shtKisoKojo)
-            ' This is read before the Clear on the next line empties the table. At least one row
-            ' must exist, and every rebuilt row takes this start date.
-            Dim startYmd As String = CStr(dataKojokiso.M_NkyKyuyoGensenTokureiKiso.Rows(0)("StartYmd"))
+            ' This is read before the Clear below empties the table, and every rebuilt row takes
+            ' this start date. With no rows, it is the start of the business year.
+            Dim startYmd As String = frm.UserContext.JigyoStartYmd
+            If 0 < dataKojokiso.M_NkyKyuyoGensenTokureiKiso.Count Then
+                startYmd = CStr(dataKojokiso.M_NkyKyuyoGensenTokureiKiso.Rows(0)("StartYmd"))
+            End If
 
             dataKojokiso.M_NkyKyuyoGensenTokureiKiso.Clear()
             Dim sort As GrapeCity.Win.ElTabelle.SortItem() = _
@@ -739,7 +743,7 @@ Partial Public Class frmNkyZeiritsuKotsuInfo
             Next
 
         Catch ex As Exception
-            NkyCommon.ShowExceptionMessage(ex)
+            Throw
         Finally
             NkyCommon.SheetEditEnd(shtKisoKojo, False)
         End Try

@@ -464,9 +464,11 @@ Public Class frmNkyZeiritsuKyuyoRateInfo
             Dim row As Integer
 
             ' StartYmd is read from the first table row before Clear, because Clear removes it.
-            ' The table must hold at least one row. If it is empty, Rows(0) throws before Clear,
-            ' the exception is shown, and the table is left as it was.
-            Dim wsTekiyoStartya As String = CStr(spreadData.M_NkyKyuyoGensenTokurei3.Rows(0).Item("StartYmd"))
+            ' If the table is empty, the rows typed take the start of the business year.
+            Dim wsTekiyoStartya As String = frm.UserContext.JigyoStartYmd
+            If 0 < spreadData.M_NkyKyuyoGensenTokurei3.Count Then
+                wsTekiyoStartya = CStr(spreadData.M_NkyKyuyoGensenTokurei3.Rows(0).Item("StartYmd"))
+            End If
 
             spreadData.M_NkyKyuyoGensenTokurei3.Clear()
 

@@ -690,10 +690,12 @@ Partial Public Class frmNkyZeiritsuOtsuKyuyoInfo
 
             ' The rows are rebuilt directly in the parent frame's dataset.
             nkyKyuyoGensenOtsuran = frm.NkyZeiritsuInfoData.NkyKyuyoGensenOtsuranData
-            ' The start date must be read before Clear empties the table. With no rows,
-            ' Rows(0) throws, the handler below shows the error, and the table is left as it
-            ' was.
-            Dim startYmdTxt As String = CStr(nkyKyuyoGensenOtsuran.M_NkyKyuyoGensenOtsuran.Rows(0)("StartYmd"))
+            ' The start date must be read before Clear empties the table. With no rows, the
+            ' rows typed take the start of the business year.
+            Dim startYmdTxt As String = frm.UserContext.JigyoStartYmd
+            If (nkyKyuyoGensenOtsuran.M_NkyKyuyoGensenOtsuran.Rows.Count > 0) Then
+                startYmdTxt = CStr(nkyKyuyoGensenOtsuran.M_NkyKyuyoGensenOtsuran.Rows(0)("StartYmd"))
+            End If
             nkyKyuyoGensenOtsuran.M_NkyKyuyoGensenOtsuran.Clear()
 
             For i As Integer = 1 To 3

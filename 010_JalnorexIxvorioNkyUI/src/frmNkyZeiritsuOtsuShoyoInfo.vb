@@ -322,10 +322,12 @@ Public Class frmNkyZeiritsuOtsuShoyoInfo
 
             SheetEditStrat(Nothing, shtOtsuShoyoInfo)
 
-            Dim tekiyoDate As String
+            Dim tekiyoDate As String = parent.UserContext.JigyoStartYmd
             ' StartYmd must be read before Clear below wipes the table. If the table has no rows,
-            ' Rows(0) throws and the catch runs before anything is cleared, so the old data stays.
-            tekiyoDate = CStr(shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Rows(0)("StartYmd"))
+            ' the rows typed take the start of the business year.
+            If 0 < shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Count Then
+                tekiyoDate = CStr(shoyoGensenOtsuranData.M_NkyShoyoGensenOtsuran.Rows(0)("StartYmd"))
+            End If
 
             ' The table is rebuilt wholly from the sheet, so any row that fails the checks below
             ' is dropped rather than kept.

@@ -305,9 +305,12 @@ Public Class frmNkyZeiritsuShotokuKojoInfo
         Call NkyCommon.SheetEditStrat(Nothing, shtKyuyoSyutokuKojo)
         Try
         Dim nkyKyuyoGensenTokurei1Row As NkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1Row
-        ' StartYmd has to be read before Clear discards the rows. With an empty table, Rows(0)
-        ' throws, and PageSave has no catch of its own.
-        Dim startYmd As String = CStr(nkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1.Rows(0)("StartYmd"))
+        ' StartYmd has to be read before Clear discards the rows. With an empty table, the rows
+        ' typed take the start of the business year.
+        Dim startYmd As String = parentForm.UserContext.JigyoStartYmd
+        If 0 < nkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1.Count Then
+            startYmd = CStr(nkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1.Rows(0)("StartYmd"))
+        End If
         nkyKyuyoGensenTokurei1Data.M_NkyKyuyoGensenTokurei1.Clear()
         ' Sorting by column 0 puts the saved rows, and their NGyoID numbers, in ascending
         ' threshold order.

@@ -334,8 +334,11 @@ Public Class frmNkyZeiritsuShoyoRateInfo
             Dim frm As frmNkyZeiritsuInfo = Me.ParentForm
             Dim spreadData As NkyShoyoGensenKouranData = frm.NkyZeiritsuInfoData.NkyShoyoGensenKouranData
 
-            ' Read before Clear; an empty table throws here and is left as it was.
-            Dim wsTekiyoStartya As String = CStr(spreadData.M_NkyShoyoGensenKouran.Rows(0).Item("StartYmd"))
+            ' Read before Clear; with an empty table the rows typed take the business year's start.
+            Dim wsTekiyoStartya As String = frm.UserContext.JigyoStartYmd
+            If 0 < spreadData.M_NkyShoyoGensenKouran.Count Then
+                wsTekiyoStartya = CStr(spreadData.M_NkyShoyoGensenKouran.Rows(0).Item("StartYmd"))
+            End If
 
             spreadData.M_NkyShoyoGensenKouran.Clear()
 

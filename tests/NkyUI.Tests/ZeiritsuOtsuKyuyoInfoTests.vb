@@ -46,4 +46,14 @@ Public Class ZeiritsuOtsuKyuyoInfoTests
         End Using
     End Sub
 
+    ''' <summary>With no thresholds yet either, the typed row is kept, dated from the start of the
+    ''' business year.</summary>
+    <Fact>
+    Public Sub TypedRowIsKeptWhenNoTableHadRows()
+        Dim data As New Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData()
+        ZeiritsuEmptyTableTests.LeaveTypedPage(data, "frmNkyZeiritsuOtsuKyuyoInfo", "shtOtsuKyuyoInfo", 0, 0, 105000, 1, 0, 107000, 2, 0, 3800)
+        Assert.Equal({"1/20260101/105000/107000/3800"}, ZeiritsuEmptyTableTests.Rows(data, "NkyKyuyoGensenOtsuranBetsuData",
+            "M_NkyKyuyoGensenOtsuranBetsu", "ShahoKojoKagen", "ShahoKojoJyogen", "Gensen"))
+    End Sub
+
 End Class

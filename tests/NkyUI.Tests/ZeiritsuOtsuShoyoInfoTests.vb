@@ -38,4 +38,14 @@ Public Class ZeiritsuOtsuShoyoInfoTests
         End Using
     End Sub
 
+    ''' <summary>With no rows of the table yet, a row typed on the sheet is kept, dated from the start
+    ''' of the business year.</summary>
+    <Fact>
+    Public Sub TypedRowIsKeptWhenTheTableHadNone()
+        Dim data As New Jalnorex.Ixvorio.Nky.Data.NkyZeiritsuInfoResultData()
+        ZeiritsuEmptyTableTests.LeaveTypedPage(data, "frmNkyZeiritsuOtsuShoyoInfo", "shtOtsuShoyoInfo", 0, 0, 222000, 1, 0, 20.42D)
+        Assert.Equal({"1/20260101/222000/20.42"}, ZeiritsuEmptyTableTests.Rows(data, "NkyShoyoGensenOtsuranData",
+            "M_NkyShoyoGensenOtsuran", "ShahoKojo", "GensenZeiRitsu"))
+    End Sub
+
 End Class
