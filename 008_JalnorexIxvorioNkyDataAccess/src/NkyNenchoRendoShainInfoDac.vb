@@ -672,10 +672,7 @@ Public Class NkyNenchoRendoShainInfoDac
         ' The temp table below lives only in one session, so without the caller's connection
         ' every step runs on one connection of its own.
         If con Is Nothing Then
-            Using ownCon As SqlConnection = Connection.Create("Pap05DB")
-                ownCon.Open()
-                Return UpdateNenchoRendoTaishoKbn(jimushoID, naibuID, nenchoRendoTaishoKbn, kanriIDList, ownCon, Nothing, dataVersion, userID)
-            End Using
+            Return OnOwnConnection(Function(ownCon) UpdateNenchoRendoTaishoKbn(jimushoID, naibuID, nenchoRendoTaishoKbn, kanriIDList, ownCon, Nothing, dataVersion, userID))
         End If
         Dim sb As New StringBuilder
         Dim param As New ParameterCollection

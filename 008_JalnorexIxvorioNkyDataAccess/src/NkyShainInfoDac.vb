@@ -216,10 +216,7 @@ Public Class NkyShainInfoDac
         ' The temp table below lives only in one session, so without the caller's connection
         ' every step runs on one connection of its own.
         If con Is Nothing Then
-            Using ownCon As System.Data.SqlClient.SqlConnection = Connection.Create("Pap05DB")
-                ownCon.Open()
-                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
-            End Using
+            Return OnOwnConnection(Function(ownCon) UpdateInfo(ds, ownCon, Nothing, dataVersion, userID))
         End If
         Dim sql As New System.Text.StringBuilder(2000)
 

@@ -356,10 +356,7 @@ Public Class NkyShainKyuyoShikyubiDac
         ' The temp table below lives only in one session, so without the caller's connection
         ' every step runs on one connection of its own.
         If con Is Nothing Then
-            Using ownCon As SqlClient.SqlConnection = Connection.Create("Pap05DB")
-                ownCon.Open()
-                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
-            End Using
+            Return OnOwnConnection(Function(ownCon) UpdateInfo(ds, ownCon, Nothing, dataVersion, userID))
         End If
         Dim sb As New Text.StringBuilder(2000)
         ' Takes the key columns of the incoming rows through DefaultView. Its RowFilter and

@@ -207,10 +207,7 @@ Public Class NkyShainShoyoShikyubiDac
         ' The temp table below lives only in one session, so without the caller's connection
         ' every step runs on one connection of its own.
         If con Is Nothing Then
-            Using ownCon As SqlConnection = Connection.Create("Pap05DB")
-                ownCon.Open()
-                Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
-            End Using
+            Return OnOwnConnection(Function(ownCon) UpdateInfo(ds, ownCon, Nothing, dataVersion, userID))
         End If
         '一時テーブル作成SQL
         Dim createSql As New StringBuilder(2000)

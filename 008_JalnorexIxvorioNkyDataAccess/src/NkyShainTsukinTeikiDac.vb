@@ -133,10 +133,7 @@ Public Class NkyShainTsukinTeikiDac
     ' table exists only in that connection's session; without the caller's connection every
     ' step runs on one connection of its own.
     If con Is Nothing Then
-      Using ownCon As SqlConnection = Connection.Create("Pap05DB")
-        ownCon.Open()
-        Return UpdateInfo(ds, ownCon, Nothing, dataVersion, userID)
-      End Using
+      Return OnOwnConnection(Function(ownCon) UpdateInfo(ds, ownCon, Nothing, dataVersion, userID))
     End If
     Dim recordCount As Integer    '更新レコード数を保持する変数
     ' Holds only the five key columns of the rows visible through the source table's

@@ -282,10 +282,7 @@ Public Class NkyShotokuKakudaiOutputDac
         ' The temp table below lives only in one session, so without the caller's connection
         ' every step runs on one connection of its own.
         If con Is Nothing Then
-            Using ownCon As SqlClient.SqlConnection = Connection.Create("Pap05DB")
-                ownCon.Open()
-                Return SelectInfoNkyShoyoMeisai(jimushoID, naibuID, yokunenNaibuID, shoyoShikyuTsukiDs, ownCon, Nothing, dataVersion)
-            End Using
+            Return OnOwnConnection(Function(ownCon) SelectInfoNkyShoyoMeisai(jimushoID, naibuID, yokunenNaibuID, shoyoShikyuTsukiDs, ownCon, Nothing, dataVersion))
         End If
 
         Dim params As New DacBase.ParameterCollection

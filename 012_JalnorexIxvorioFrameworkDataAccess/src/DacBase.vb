@@ -300,6 +300,16 @@ Partial Public MustInherit Class DacBase
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Runs work on a connection of its own, opened before and closed after it: for a DAC method
+    ''' whose steps share one session (a # temp table) when its caller passes no connection.
+    ''' </summary>
+    Protected Shared Function OnOwnConnection(Of T)(ByVal work As Func(Of SqlConnection, T)) As T
+        Using con As SqlConnection = OpenConnection()
+            Return work(con)
+        End Using
+    End Function
+
 #Region "private"
     ''' <summary>Opens a connection of its own to Pap05DB.</summary>
     Private Shared Function OpenConnection() As SqlConnection
