@@ -6,6 +6,9 @@ Imports System.ServiceProcess
 ''' <remarks></remarks>
 Public Class ServiceUtil
 
+    ''' <summary>How long a start or stop waits for the service to report its new state.</summary>
+    Private Shared ReadOnly WAIT_TIMEOUT As TimeSpan = TimeSpan.FromSeconds(30)
+
     ''' <summary>
     ''' BackupUtilサービス開始用
     ''' </summary>
@@ -26,7 +29,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Running, WAIT_TIMEOUT)
 
             End Using
 
@@ -52,7 +55,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, WAIT_TIMEOUT)
 
             End Using
 
@@ -80,7 +83,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Running, WAIT_TIMEOUT)
 
             End Using
 
@@ -105,7 +108,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, WAIT_TIMEOUT)
 
             End Using
 
@@ -131,7 +134,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Running, WAIT_TIMEOUT)
 
             End Using
 
@@ -156,7 +159,7 @@ Public Class ServiceUtil
             End If
 
             '指定した状態になるまで待機
-            sc.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
+            sc.WaitForStatus(ServiceControllerStatus.Stopped, WAIT_TIMEOUT)
 
             End Using
 

@@ -54,13 +54,6 @@ Namespace System.ServiceProcess
             SetStatus(ServiceControllerStatus.Stopped)
         End Sub
 
-        ''' <summary>Status changes at once here, so this returns when the status is already the one asked for.</summary>
-        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
-            Do While Status <> desiredStatus
-                Threading.Thread.Sleep(100)
-            Loop
-        End Sub
-
         ''' <summary>As the real one: waits at most timeout, then throws (here System.TimeoutException; the real one throws System.ServiceProcess.TimeoutException).</summary>
         Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
             Dim limit As Date = Date.UtcNow.Add(timeout)
